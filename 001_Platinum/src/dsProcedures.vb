@@ -1,0 +1,6 @@
+Partial Class dsProcedures
+    Partial Class usp_GetPatientActivityDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class dsTodaysApptAllResources
+End Class

@@ -1,0 +1,3 @@
+Partial Class dsTransportationRpt
+
+End Class

@@ -1,0 +1,81 @@
+Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraScheduler.UI
+
+Partial Public Class frmAppointmentCustom
+
+    Inherits Form
+
+    Partial Public Class frmAppointmentCustomController
+
+        Inherits AppointmentFormController
+
+#Region "Source Field"
+        Private Shadows Property SourceAlertRemarks() As String
+            Get
+                Return CType(SourceAppointment.CustomFields("Alert Remarks"), String)
+            End Get
+            Set(ByVal value As String)
+                SourceAppointment.CustomFields("Alert Remarks") = value
+            End Set
+        End Property
+
+        Private Shadows Property SourceLocationId() As Integer
+            Get
+                ' The stored value is read back through a String conversion, so it must be numeric
+                ' text; anything else throws on read.
+                Return CInt(CType(SourceAppointment.CustomFields("Location Id"), String))
+            End Get
+            Set(ByVal value As Integer)
+                SourceAppointment.CustomFields("Location Id") = value
+            End Set
+        End Property
+
+        Private Shadows Property SourceRecurrenceId() As Integer
+            Get
+                ' Same rule as the location id: the field must hold text that converts to an
+                ' Integer.
+                Return CInt(CType(SourceAppointment.CustomFields("Recurrence Id"), String))
+            End Get
+            Set(ByVal value As Integer)
+                SourceAppointment.CustomFields("Recurrence Id") = value
+            End Set
+        End Property
+#End Region
+
+#Region " Apts Activities "
+        ''' <summary>
+        ''' The base comparison runs first; a name or status difference then counts as a change even
+        ''' when the base reports none.
+        ''' </summary>
+        Public Overrides Function IsAppointmentChanged() As Boolean
+            If Not MyBase.IsAppointmentChanged Then
+                If SourceCustomName <> CustomName OrElse SourceCustomStatus <> CustomStatus Then Return True
+                Return False
+            Else : Return True
+            End If
+        End Function
+
+#End Region
+
+#Region "Methods"
+        ''' <summary>
+        ''' Copies each form value back onto the stored appointment's custom fields.
+        ''' </summary>
+        Protected Overrides Sub ApplyCustomFieldsValues()
+            SourceCustomName = CustomName
+            SourceCustomStatus = CustomStatus
+            SourcePatientId = PatientId
+            SourceTransportation = Transportation
+            SourceTransportationAddress = TransportationAddress
+            SourceTransportationRemarks = TransportationRemarks
+            SourceLocationId = LocationId
+            SourceRecurrenceId = RecurrenceId
+            SourceAlert = Alert
+            SourceAlertActive = AlertActive
+            SourceAlertRemarks = AlertRemarks
+        End Sub
+
+#End Region
+    End Class
+
+End Class

@@ -1,0 +1,106 @@
+Imports System.Data
+Imports System.Data.SqlClient
+Imports DevExpress.XtraEditors.Controls
+
+Public Class frmDeleteImageCategory
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+        ' With nothing selected, reading ItemDescription below would fail.
+        If IsNothing(cboCategory.SelectedItem) = True Then
+            Exit Sub
+        End If
+        Dim sCatName As String
+        Dim myBox As ComboBoxItem
+        myBox = cboCategory.SelectedItem
+        sCatName = myBox.ItemDescription
+        Dim strMsg As String
+        strMsg = "Delete Category" + vbCrLf + sCatName + Chr(13) + "Are you sure?"
+
+        ' Answering No returns before the connection is opened.
+        If (MsgBox(strMsg, MsgBoxStyle.YesNo, "Confirm") = MsgBoxResult.No) Then
+            Exit Sub
+        End If
+
+        Dim iCatID As Long
+        ' ItemValue is the MetaDataID stored by the Load handler, and it keys the delete below.
+        iCatID = CType(cboCategory.SelectedItem, ComboBoxItem).ItemValue
+        Dim strUpdate As String
+        strUpdate = "Select ImageCategory From DocumentImages Where ImageCategory = " & iCatID & ""
+        Dim strDeleteCatID As String
+        strDeleteCatID = ""
+        Dim dbCmd As SqlCommand
+        dbCmd = New SqlCommand
+        Dim sqlTrans As SqlClient.SqlTransaction
+
+        Me.Cursor = Cursors.WaitCursor
+        If cnAdoConnection.State = ConnectionState.Closed Then
+            cnAdoConnection.Open()
+        End If
+        ' Both statements share this transaction, so if the second fails the MetaData delete is
+        ' rolled back too.
+        sqlTrans = cnAdoConnection.BeginTransaction()
+        dbCmd.Transaction = sqlTrans
+        dbCmd.Connection = cnAdoConnection
+        Try
+            strDeleteCatID = "Delete from MetaData where MetaDataID = " & iCatID
+            dbCmd.CommandText = strDeleteCatID
+            Dim i As Integer
+            i = dbCmd.ExecuteNonQuery
+            dbCmd.CommandText = strUpdate
+            dbCmd.ExecuteNonQuery()
+            sqlTrans.Commit()
+        Catch ex As Exception
+            sqlTrans.Rollback()
+            Me.Cursor = Cursors.Default
+            Call ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+
+        ' This runs after both commit and rollback, so the shared connection is closed on either
+        ' path.
+        cnAdoConnection.Close()
+        dbCmd.Dispose()
+        sqlTrans.Dispose()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub frmDeleteImageCategory_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dReader As SqlDataReader
+        Dim strSQL As String
+        Dim strCatName As String
+        Dim iCatID As Long
+        Try
+            ' The subquery yields one minimum ID, so the list holds at most one category.
+            strSQL = "Select MetaDataID, MetaData  From MetaData Where MetaDataID in (Select min(MetaDataID) from MetaData Where ukey ='23')"
+            strCatName = ""
+            Dim dbCmd As SqlCommand
+            dbCmd = New SqlCommand(strSQL, cnAdoConnection)
+            cboCategory.Properties.Items.Clear()
+            dbCmd.CommandType = CommandType.Text
+            If (cnAdoConnection.State = ConnectionState.Closed) Then
+                dbCmd.Connection.Open()
+            End If
+            dReader = dbCmd.ExecuteReader
+            Dim cstName As String
+            While dReader.Read
+                cstName = ""
+                ' Rows with a null ID are skipped, so every listed item carries an ID for the
+                ' delete.
+                If Not dReader.IsDBNull(0) Then
+                    iCatID = dReader.GetValue(0)
+                    cstName = dReader.GetString(1)
+                    cboCategory.Properties.Items.Add(New ComboBoxItem(iCatID, cstName))
+                End If
+            End While
+            dReader.Close()
+            dbCmd = Nothing
+            cnAdoConnection.Close()
+        Catch ex As Exception
+            Call ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            cnAdoConnection.Close()
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,363 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Private Sub SaveNewPatient()
+        Dim lngPatientID As Long
+        Dim strStatus As String
+        Dim programoptions As clsProgramOptions
+
+        Dim SaveString As String = ClsLibrary.UserName
+        ' The user name is joined straight onto the first name with no separator. For example,
+        ' user "admin", first "Jane", last "Doe" gives "adminJane Doe".
+        Dim CaseLogString As String = "" & ClsLibrary.UserName & "" & tbxFirstName.Text & Chr(32) & tbxLastName.Text
+        Dim transaction As SqlClient.SqlTransaction = Nothing
+        ' Names are trimmed, and the title is appended only when it is non-blank after trimming.
+        ' The appended title itself is not trimmed. For example, " Jane ", "Doe", "Dr" gives "Jane
+        ' Doe Dr", and a blank title gives "Jane Doe".
+        Dim ActivityString As String = (Trim(tbxFirstName.Text) & Chr(32) & Trim(tbxLastName.Text)) + IIf(Trim(tbxTitle.Text) <> "", " " & tbxTitle.Text, "")
+
+        Dim strSQL As String
+        Dim PatientNumber As String
+
+
+        Me.Cursor = Cursors.WaitCursor
+
+        lngPatientID = 0
+        strStatus = ""
+        ' A new options object is created and filled on every save, so the numbering choice below
+        ' follows the current options.
+        programoptions = New clsProgramOptions
+        PatientNumber = ""
+
+        'Get default options
+        programoptions.GetProgramOptions()
+
+        'If automatically numbered patient, create patient number here
+        '----------------------------------------------------------------------------------------------------------------------------
+        If programoptions.AutoGeneratePatientNumbers = True Then
+            ' Concatenating with "" turns a Nothing result into an empty string, so PatientNumber
+            ' is never Nothing.
+            PatientNumber = "" & ClsLibrary.GeneratePatientNumber(LegacyDBString(tbxFirstName.Text))
+        Else
+            PatientNumber = "" & LegacyDBString(tbxPatNo.Text)
+        End If
+
+        'Insert new patient
+        '----------------------------------------------------------------------------------------------------------------------------
+        strSQL = "INSERT INTO tblPatientDetails (BatchFlag, Password, Firstname, " &
+            "Lastname, Title, ProfessionID, Work, " &
+            "Home, Mobile, Email, Counselling, " &
+            "Couns, Rebate, Rebate2, CounsContDB, CounsMOB, " &
+            "ReferralDate, Referrer, ReferrerID, AuthorisationStatus, PaymentTypeID, FundingIPIPIndicator, RedMedNo, " &
+            "AuthNo, ReviewDate, MedicareNo, MedicareNoExpiry, MedicareIndex, " &
+            "DVA, DVANo, DVAIndex, DVAExpiry, " &
+            "DVAContactNumber, DVAFirstname, DVALastname, ProviderLocationID, FolderNo, " &
+            "InsCorpClassName, AuthNumber, AuthRefDate, AltRefNumber, " &
+            "WCNumber, WCRefDate, " &
+            "ConsultingStatus, PaymentProfileID, " &
+            "MVANo, MVAExpiryDate, MVAIndex, ScriptGPLocationID, ScriptSpecialistLocationID, RedMedIssuedByGP," &
+            "AccidentDate, AccidentTime, AtWork, WithoutFault, HealthInsuranceNumber, HealthInsuranceExpiry, AccidentCompanyID, " &
+            "IsHitAndRun, ReferralTypeID " &
+            ") VALUES ( " &
+            "@BatchFlag, @Password, @Firstname, " &
+            "@Lastname, @Title, @ProfessionID, @Work, " &
+            "@Home, @Mobile, @Email, @Counselling, " &
+            "@Couns, @Rebate, @Rebate2, @CostContainmentDB, @CostContainmentMOB, " &
+            "@ReferralDate, @Referrer, @ReferrerID, @AuthorisationStatus, @PaymentTypeID, @FundingIPIPIndicator, @RedMedNo, " &
+            "@AuthNo, @ReviewDate, @MedicareNo, @MedicareExpiryDate, @MedicareIndex, " &
+            "@DVA, @DVANo, @DVAIndex, @DVAExpiryDate, " &
+            "@DVAContactNumber, @DVAFirstname, @DVALastname, @ProviderLocationID, @FolderNo, " &
+            "@InsCorpClassName, @AuthNumber, @AuthRefDate, @AltRefNumber, " &
+            "@WCNumber, @WCRefDate, " &
+            "@ConsultingStatus, @PaymentProfileID, " &
+            "@MVANo, @MVAExpiryDate, @MVAIndex, @ScriptGPLocationID, @ScriptSpecialistLocationID,  @RedMedIssuedByGP, " &
+            "@AccidentDate, @AccidentTime, @AtWork, @WithoutFault, @HealthInsuranceNumber, @HealthInsuranceExpiry, @AccidentCompanyID, " &
+            "@IsHitAndRun, @ReferralTypeID " &
+            ");" & vbNewLine &
+            "SELECT SCOPE_IDENTITY();" & vbNewLine
+
+        Try
+            ' Only a Closed connection is opened; a connection that is already open is used as it
+            ' is.
+            If cnnPlatinumDB.State = ConnectionState.Closed Then
+                cnnPlatinumDB.Open()
+            End If
+
+            transaction = cnnPlatinumDB.BeginTransaction
+
+            Dim cmdInsert As SqlClient.SqlCommand = New SqlClient.SqlCommand(strSQL, cnnPlatinumDB)
+
+
+            ' Parameters are bound by name, so the order of these calls is free; @Lastname is
+            ' added before @Firstname, for example. Columns are matched to VALUES by position in
+            ' the SQL, so any column added to or removed from the INSERT must be changed at the
+            ' same place in both lists. Parameter names need not match column names:
+            ' @CostContainmentDB fills CounsContDB.
+            cmdInsert.Parameters.AddWithValue("@BatchFlag", chxBatchFlag.Checked)
+            ' The patient number from the option check above goes into the Password column.
+            cmdInsert.Parameters.AddWithValue("@Password", PatientNumber)
+            cmdInsert.Parameters.AddWithValue("@Lastname", DBString(tbxLastName.Text))
+            cmdInsert.Parameters.AddWithValue("@Firstname", DBString(tbxFirstName.Text))
+            cmdInsert.Parameters.AddWithValue("@Title", DBString(tbxTitle.Text))
+            cmdInsert.Parameters.AddWithValue("@ProfessionID", DBString(tbxProfession.Text))
+            cmdInsert.Parameters.AddWithValue("@Work", DBString(tbxWork.Text))
+            cmdInsert.Parameters.AddWithValue("@Home", DBString(tbxHome.Text))
+            cmdInsert.Parameters.AddWithValue("@Mobile", DBString(tbxMobile.Text))
+            cmdInsert.Parameters.AddWithValue("@Email", DBString(tbxEmail.Text))
+            cmdInsert.Parameters.AddWithValue("@Counselling", DBString(tbxCounselling.Text))
+            cmdInsert.Parameters.AddWithValue("@Couns", DBString(tbxCouns.Text))
+            cmdInsert.Parameters.AddWithValue("@Rebate", DBString(tbxRebate.Text))
+            cmdInsert.Parameters.AddWithValue("@Rebate2", DBString(tbxRebate2.Text))
+            cmdInsert.Parameters.AddWithValue("@CostContainmentDB", DBString(tbxCostContainmentDB.Text))
+            cmdInsert.Parameters.AddWithValue("@CostContainmentMOB", DBString(tbxCostContainmentMOB.Text))
+            cmdInsert.Parameters.AddWithValue("@Referrer", DBString(tbxReferrer.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferralDate", DBDate(tbxRefDate.Text))
+            cmdInsert.Parameters.AddWithValue("@PaymentTypeID", DBString(tbxPayment.Text))
+            cmdInsert.Parameters.AddWithValue("@FundingIPIPIndicator", DBNumber(tbxFundingIPIPIndicator.Text))
+            cmdInsert.Parameters.AddWithValue("@RedMedNo", DBString(tbxRedMedNoMedicare.Text))      'RedMedNo,
+
+            cmdInsert.Parameters.AddWithValue("@AuthNo", DBString(tbxAuthNo.Text))                  'AuthNo, 
+            cmdInsert.Parameters.AddWithValue("@ReviewDate", DBString(tbxReviewDate.Text))          'ReviewDate,
+            cmdInsert.Parameters.AddWithValue("@MedicareNo", DBString(tbxAuthMedicareNo.Text))      'MedicareNo,
+            cmdInsert.Parameters.AddWithValue("@MedicareExpiryDate", DBString(tbxAuthMedicareExpiry.Text))
+            cmdInsert.Parameters.AddWithValue("@MedicareIndex", DBString(tbxAuthMedicareIndex.Text))
+
+            ' Index 0 is treated like no selection, and so is -1. Either one stores NULL instead
+            ' of a list item's value.
+            If ddlReferrer.SelectedIndex > 0 Then
+                cmdInsert.Parameters.AddWithValue("@ReferrerID", CType(ddlReferrer.SelectedItem, naGrd).ItemDataMember)
+            Else
+                cmdInsert.Parameters.AddWithValue("@ReferrerID", DBNull.Value)
+            End If
+
+            If ddlAuthorisationStatus.SelectedIndex > 0 Then
+                cmdInsert.Parameters.AddWithValue("@AuthorisationStatus", CType(ddlAuthorisationStatus.SelectedItem, naGrd).ItemDataMember)
+            Else
+                cmdInsert.Parameters.AddWithValue("@AuthorisationStatus", DBNull.Value)
+            End If
+
+            cmdInsert.Parameters.AddWithValue("@DVA", DBString(tbxDVA.Text))            'DVA,
+            cmdInsert.Parameters.AddWithValue("@DVANo", DBString(tbxDVANo.Text))          'DVANo, 
+            cmdInsert.Parameters.AddWithValue("@DVAIndex", DBString(tbxDVAIndex.Text))         'DVAIndex, 
+            cmdInsert.Parameters.AddWithValue("@DVAExpiryDate", DBString(tbxDVAExpiryDate.Text))     'DVAExpiry, 
+
+            cmdInsert.Parameters.AddWithValue("@DVAContactNumber", DBString(tbxDVAContact.Text))     'DVAContactNumber, 
+            cmdInsert.Parameters.AddWithValue("@DVAFirstname", DBString(tbxDVAFirstname.Text))      'DVAFirstname, 
+            cmdInsert.Parameters.AddWithValue("@DVALastname", DBString(tbxDVALastname.Text))        'DVALastname, 
+
+            cmdInsert.Parameters.AddWithValue("@ProviderLocationID", DBString(tbxEnteredInLocation.Text))         'ProviderLocationID, 
+
+            cmdInsert.Parameters.AddWithValue("@FolderNo", DBString(tbxFolderNo.Text))          'FolderNo, 
+
+            cmdInsert.Parameters.AddWithValue("@InsCorpClassName", DBString(tbxInsCorpClassName.Text))      'InsCorpClassName, 
+            cmdInsert.Parameters.AddWithValue("@AuthNumber", DBString(tbxAuthNumber.Text))          'AuthNumber, 
+            cmdInsert.Parameters.AddWithValue("@AuthRefDate", DBDate(tbxAuthRefDate.Text))        'AuthRefDate, 
+            cmdInsert.Parameters.AddWithValue("@AltRefNumber", DBNumber(tbxAltRef.Text))            'AltRefNumber, 
+
+            'WorkCover#, WCRefDate
+
+            cmdInsert.Parameters.AddWithValue("@WCNumber", DBString(tbxWorkCoverNo.Text))           'WCNumber, 
+            cmdInsert.Parameters.AddWithValue("@WCRefDate", DBString(tbxWCRefDate.Text))            'WCRefDate, 
+
+            If ddlConsultingStatus.SelectedIndex > 0 Then
+                cmdInsert.Parameters.AddWithValue("@ConsultingStatus", CType(ddlConsultingStatus.SelectedItem, naGrd).ItemDataMember)        'client status"
+            Else
+                cmdInsert.Parameters.AddWithValue("@ConsultingStatus", DBNull.Value)        'client status"
+            End If
+
+
+            'Default payment type
+            If ddlPaymentProfile.SelectedIndex > 0 Then
+                cmdInsert.Parameters.AddWithValue("@PaymentProfileID", CType(ddlPaymentProfile.SelectedItem, naGrd).ItemDataMember)
+            Else
+                cmdInsert.Parameters.AddWithValue("@PaymentProfileID", DBNull.Value)
+            End If
+
+            cmdInsert.Parameters.AddWithValue("@MVANo", DBString(tbxMVANo.Text))        'MVANo
+            cmdInsert.Parameters.AddWithValue("@MVAExpiryDate", DBString(tbxMVAExpiryDate.Text))        'MVAExpiryDate
+            cmdInsert.Parameters.AddWithValue("@MVAIndex", DBString(tbxMVAIndex.Text))      'MVAIndex
+
+            cmdInsert.Parameters.AddWithValue("@ScriptGPLocationID", DBString(tbxScriptGPLocationID.Text))          'ScriptGPLocationID, 
+
+            cmdInsert.Parameters.AddWithValue("@AccidentDate", DBDateTime(tbxDOA.Text))                   'AccidentDate
+            cmdInsert.Parameters.AddWithValue("@AccidentTime", DBDateTime(tbxAccTime.Text))               'AccidentTime
+
+            cmdInsert.Parameters.AddWithValue("@ScriptSpecialistLocationID", DBString(tbxScriptSpecialist.Text))    'ScriptSpecialistLocationID
+            cmdInsert.Parameters.AddWithValue("@RedMedIssuedByGP", GetRedMedIssuedByGP())      'RedMedIssuedByGP
+
+            cmdInsert.Parameters.AddWithValue("@HealthInsuranceNumber", DBString(tbxPrivateHealthFundNumber.Text))               'HealthInsuranceNumber
+            cmdInsert.Parameters.AddWithValue("@AtWork", chkAtWork.Checked)                   'AtWork
+            cmdInsert.Parameters.AddWithValue("@WithoutFault", chkWithoutFault.Checked)       'WithoutFault
+            cmdInsert.Parameters.AddWithValue("@IsHitAndRun", chkIsHitAndRun.Checked)
+            cmdInsert.Parameters.AddWithValue("@HealthInsuranceExpiry", DBString(tbxPrivateHealthFundExpiry.Text))               '@HealthInsuranceExpiry
+            If ddlAccidentCompany.SelectedIndex > 0 Then
+                cmdInsert.Parameters.AddWithValue("@AccidentCompanyID", CType(ddlAccidentCompany.SelectedItem, naGrd).ItemDataMember)        'AccidentCompanyID
+            Else
+                cmdInsert.Parameters.AddWithValue("@AccidentCompanyID", DBNull.Value)        'AccidentCompanyID
+            End If
+
+            If ddlReferralType.SelectedIndex > 0 Then
+                cmdInsert.Parameters.AddWithValue("@ReferralTypeID", CType(ddlReferralType.SelectedItem, naGrd).ItemDataMember)
+            Else
+                cmdInsert.Parameters.AddWithValue("@ReferralTypeID", DBNull.Value)
+            End If
+
+            ' Once a transaction is open on the connection, SqlClient refuses to run a command on
+            ' it unless the command's Transaction is set to that transaction.
+            cmdInsert.Transaction = transaction
+
+            ' The batch ends with SELECT SCOPE_IDENTITY(), so ExecuteScalar returns the identity
+            ' of the row just inserted by this command, not the last identity from any other
+            ' session. NewPatientID is a form-level field; the UPDATE, the case log and the combo
+            ' selection below all depend on it.
+            NewPatientID = cmdInsert.ExecuteScalar()
+
+            'Update Patient Status
+            strSQL = "UPDATE tblPatientDetails SET PatientStatus = 'Patient', StatusComment = '', " &
+                "AddressLine1 = @AddressLine1, AddressLine2 = @AddressLine2, Suburb = @Suburb, Postcode = @Postcode, State = @State, " &
+                "CorrespondenceAddressLine1 = @CorrespondenceAddressLine1, CorrespondenceAddressLine2 = @CorrespondenceAddressLine2, " &
+                "CorrespondenceSuburb = @CorrespondenceSuburb, CorrespondencePostcode = @CorrespondencePostcode, CorrespondenceState = @CorrespondenceState, " &
+                "Gender = @Gender, LocationID = @LocationID, ClientTypeID = @ClientTypeID, TypeOfClient = @TypeOfClient, ClientType = @ClientType, " &
+                "NumberhistoryScheduled = @NumberhistoryScheduled, ScheduledLocation = @ScheduledLocation, AcceptingCharges = @AcceptingCharges, " &
+                "ReferrerFirstname = @ReferrerFirstname, ReferrerLastname = @ReferrerLastname, ReferrerTitle = @ReferrerTitle, ReferrerPhone = @ReferrerPhone, " &
+                "DoNotPhone = @DoNotPhone, DoNotSendAccountings = @DoNotSendAccountings, DoNotSendMarketingInfo = @DoNotSendMarketingInfo, " &
+                "DoNotSendSMS = @DoNotSendSMS, ReceiveMonthlySatisfactionSurvey = @ReceiveMonthlySatisfactionSurvey, " &
+                "IsOHSReferral = @IsOHSReferral, RegardsTo = @RegardsTo, AtFault = @AtFault, AtFaultAgreed = @AtFaultAgreed, " &
+                "SettlementReceived = @SettlementReceived, FromQBE = @FromQBE, Reversal = @Reversal, " &
+                "Diagnosis = @Diagnosis, Prognosis = @Prognosis, MedicareCardName = @MedicareCardName, DVACardName = @DVACardName, " &
+                "ACDNo = @ACDNo, ACDPaymentProfileID = @ACDPaymentProfileID, DNRComment = @DNRComment, " &
+                "DateOfBirth = @DateOfBirth, InitialContactDate = @InitialContactDate, AppointmentDate = @AppointmentDate, " &
+                "LastWorkoverCostContainmentDate = @LastWorkoverCostContainmentDate, DNRDate = @DNRDate, ACDExpiryDate = @ACDExpiryDate, " &
+                "ReceivedCompleteFiles = @ReceivedCompleteFiles, ReceivedIncompleteFiles = @ReceivedIncompleteFiles, " &
+                "ReceivedMedNotes = @ReceivedMedNotes, RemovedNotes = @RemovedNotes, " &
+                "BrokenAppointment = @BrokenAppointment, RescheduledAppointment = @RescheduledAppointment " &
+                "WHERE PatientID = @PatientID"
+            ' The same command is reused for the UPDATE, so every insert parameter is still in its
+            ' collection. The UPDATE ignores the ones it does not name, but each parameter added
+            ' below must use a name not already added above.
+            cmdInsert.CommandText = strSQL
+            If cnnPlatinumDB.State = ConnectionState.Closed Then
+                cnnPlatinumDB.Open()
+            End If
+            ' The new identity ties the UPDATE to the row the INSERT just created.
+            cmdInsert.Parameters.AddWithValue("@PatientID", NewPatientID)
+            cmdInsert.Parameters.AddWithValue("@AddressLine1", DBString(tbxAddressLine1.Text))
+            cmdInsert.Parameters.AddWithValue("@AddressLine2", DBString(tbxAddressLine2.Text))
+            cmdInsert.Parameters.AddWithValue("@Suburb", DBString(tbxAddressSuburb.Text))
+            cmdInsert.Parameters.AddWithValue("@Postcode", DBString(tbxAddressPostcode.Text))
+            cmdInsert.Parameters.AddWithValue("@State", DBString(tbxAddressState.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondenceAddressLine1", DBString(tbxCorrespondenceAddressLine1.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondenceAddressLine2", DBString(tbxCorrespondenceAddressLine2.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondenceSuburb", DBString(tbxCorrespondenceSuburb.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondencePostcode", DBString(tbxCorrespondencePostcode.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondenceState", DBString(tbxCorrespondenceState.Text))
+            cmdInsert.Parameters.AddWithValue("@Gender", DBString(cbxGender.Text))
+            cmdInsert.Parameters.AddWithValue("@LocationID", DBString(tbxLocationDesc.Text))
+            cmdInsert.Parameters.AddWithValue("@ClientTypeID", DBString(tbxClientTypeDesc.Text))
+            cmdInsert.Parameters.AddWithValue("@TypeOfClient", DBString(tbxTypeOfClient.Text))
+            cmdInsert.Parameters.AddWithValue("@ClientType", DBString(tbxClientType.Text))
+            cmdInsert.Parameters.AddWithValue("@NumberhistoryScheduled", DBString(tbxHistoryScheduled.Text))
+            cmdInsert.Parameters.AddWithValue("@ScheduledLocation", DBString(tbxScheduledLocation.Text))
+            cmdInsert.Parameters.AddWithValue("@AcceptingCharges", DBString(tbxAcceptingCharges.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferrerFirstname", DBString(tbxRefFirstname.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferrerLastname", DBString(tbxRefLastname.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferrerTitle", DBString(tbxRefTitle.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferrerPhone", DBString(tbxRefPhone.Text))
+            cmdInsert.Parameters.AddWithValue("@DoNotPhone", chkDoNotPhone.Checked)
+            cmdInsert.Parameters.AddWithValue("@DoNotSendAccountings", chkDoNotSendAccounts.Checked)
+            cmdInsert.Parameters.AddWithValue("@DoNotSendMarketingInfo", chkDoNotSendMarketing.Checked)
+            cmdInsert.Parameters.AddWithValue("@DoNotSendSMS", chkDoNotSendSMS.Checked)
+            cmdInsert.Parameters.AddWithValue("@ReceiveMonthlySatisfactionSurvey", chkReceiveMonthlySatisfactionSurvey.Checked)
+            cmdInsert.Parameters.AddWithValue("@IsOHSReferral", chkIsOHSReferral.Checked)
+            cmdInsert.Parameters.AddWithValue("@RegardsTo", cbxRegardsTo.Checked)
+            cmdInsert.Parameters.AddWithValue("@AtFault", chkAtFault.Checked)
+            cmdInsert.Parameters.AddWithValue("@AtFaultAgreed", chkAtFaultAgreed.Checked)
+            cmdInsert.Parameters.AddWithValue("@SettlementReceived", chkSettlementReceived.Checked)
+            cmdInsert.Parameters.AddWithValue("@FromQBE", chkFromQBE.Checked)
+            cmdInsert.Parameters.AddWithValue("@Reversal", chkReversal.Checked)
+
+            cmdInsert.Parameters.AddWithValue("@Diagnosis", DBString(tbxDiagnosis.Text))
+            cmdInsert.Parameters.AddWithValue("@Prognosis", DBString(tbxPrognosis.Text))
+            cmdInsert.Parameters.AddWithValue("@MedicareCardName", DBString(tbxMedicareCardName.Text))
+            cmdInsert.Parameters.AddWithValue("@DVACardName", DBString(tbxDVACardName.Text))
+            cmdInsert.Parameters.AddWithValue("@ACDNo", DBString(tbxACD.Text))
+            cmdInsert.Parameters.AddWithValue("@ACDPaymentProfileID", DBString(tbxACDType.Text))
+            cmdInsert.Parameters.AddWithValue("@DNRComment", DBString(tbxDNRComments.Text))
+
+            cmdInsert.Parameters.AddWithValue("@DateOfBirth", DBDate(tbxDateOfBirth.Text))
+            cmdInsert.Parameters.AddWithValue("@InitialContactDate", DBDate(tbxInitialContactDate.Text))
+            cmdInsert.Parameters.AddWithValue("@AppointmentDate", DBDate(tbxApptDate.Text))
+            cmdInsert.Parameters.AddWithValue("@LastWorkoverCostContainmentDate", DBDate(tbxLastWorkoverCostContainmentDate.Text))
+            cmdInsert.Parameters.AddWithValue("@DNRDate", DBDate(tbxDNRDate.Text))
+            cmdInsert.Parameters.AddWithValue("@ACDExpiryDate", DBDate(tbxACDExpiry.Text))
+            cmdInsert.Parameters.AddWithValue("@ReceivedCompleteFiles", DBDate(tbxReceivedCompleteFiles.Text))
+            cmdInsert.Parameters.AddWithValue("@ReceivedIncompleteFiles", DBDate(tbxReceivedIncompleteFiles.Text))
+            cmdInsert.Parameters.AddWithValue("@ReceivedMedNotes", DBDate(tbxReceivedMedNotes.Text))
+            cmdInsert.Parameters.AddWithValue("@RemovedNotes", DBDate(tbxRemovedNotes.Text))
+            cmdInsert.Parameters.AddWithValue("@BrokenAppointment", DBDate(tbxBrokenAppointment.Text))
+            cmdInsert.Parameters.AddWithValue("@RescheduledAppointment", DBDate(tbxRescheduledAppointment.Text))
+
+            cmdInsert.Transaction = transaction
+
+            Dim result = cmdInsert.ExecuteScalar
+
+            ' The commit covers both the INSERT and the UPDATE. If either throws, the Catch rolls
+            ' back both, so a patient row without its address and dates is never left committed.
+            transaction.Commit()
+
+        Catch ex As Exception
+            ' The transaction is still Nothing when Open or BeginTransaction fails, and then there
+            ' is nothing to roll back.
+            If transaction IsNot Nothing Then
+                transaction.Rollback()
+            End If
+            Me.Cursor = Cursors.Default
+            cnnPlatinumDB.Close()
+            ' Exit Sub skips the case log, the list refresh and the ID reset, so a failed save
+            ' leaves the screen as it was.
+            ClsLibrary.DisplayError(Me, "An error has occured while attempting to add new patient.", ex.Message, True, "")
+            Exit Sub
+        End Try
+
+        'Update case log
+        '----------------------------------------------------------------------------------------------------------------------------
+        ClsLibrary.AddPatientCaseLog(SaveString, CaseLogString, NewPatientID)
+
+        ' This point is reached only after the commit. The case log above is written outside the
+        ' transaction.
+        cnnPlatinumDB.Close()
+
+        LoadPatientDetails()
+
+
+        ' The list is cleared before refilling, so the new patient appears once rather than being
+        ' added to the old entries.
+        cbxPatient.Items.Clear()
+        FillPatientComboBox()
+
+        With cbxPatient.Items
+            ' This selects the entry whose value is the new patient's ID. If none matches, the
+            ' selection is left as FillPatientComboBox set it.
+            For intCounter = 0 To cbxPatient.Items.Count - 1
+                If CType(cbxPatient.Items(intCounter), naGrd).ItemDataMember = NewPatientID Then
+                    cbxPatient.SelectedIndex = intCounter
+                    Exit For
+                End If
+            Next
+        End With
+
+        ' The reset must come after the selection loop, which still reads NewPatientID.
+        NewPatientID = 0
+
+        ' The wait cursor set at the start is restored here on success, and in the Catch on
+        ' failure.
+        Me.Cursor = Cursors.Default
+
+        Me.Refresh()
+
+        ShowInfoMessageBox("Patient saved")
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,78 @@
+Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraSpellChecker
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraSchedulerDemos
+Imports DevExpress.Utils
+Imports DevExpress.XtraRichEdit
+Imports DevExpress.XtraRichEdit.API.Native
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraReports.UI
+Imports System.Data.OleDb
+Imports System.Drawing.Printing
+Imports DevExpress.XtraPrinting
+Imports System.Math
+Imports OSSMTP_Plus
+Imports System.Net.Mail
+Imports DevExpress.XtraTreeList.Nodes
+Imports AxSCANNERLib
+Imports DevExpress.Office
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbTemporary As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPop3User As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCustomer As System.Windows.Forms.RadioButton
+    Friend WithEvents rbOauth2User As System.Windows.Forms.RadioButton
+    Friend WithEvents cbCustLedger As System.Windows.Forms.ComboBox
+
+    ''' <summary>
+    ''' Codes do not follow the check order: Pop3 is 1 and Customer is 2.
+    ''' </summary>
+    Private Function GetuserType() As Integer
+        If rbTemporary.Checked Then
+            Return 0
+        ElseIf rbCustomer.Checked Then
+            Return 2
+        ElseIf rbPop3User.Checked Then
+            Return 1
+        ElseIf rbOauth2User.Checked Then
+            Return 3
+        End If
+        ' With no button checked the result is 0, the same code as Temporary.
+        Return 0
+    End Function
+
+#Region "Patient Ledger"
+    Private Sub btnNewPatient_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNewPatient.Click
+        If PatientDirty() Then
+            If MsgBox("There are unsaved changes to this " & PatientLabel & ". Save Changes?", MsgBoxStyle.YesNo, PatientLabel & " Save Work") = MsgBoxResult.Yes Then
+                ' The save must run before ClearChk below, which empties the fields; answering No
+                ' discards the edits.
+                btnSaveChk_Click(Me, e)
+            End If
+        End If
+        ClearChk()
+        ' This needs at least one item in the list, or setting index 0 throws.
+        cbCustLedger.SelectedIndex = 0
+        txtLastName.Focus()
+    End Sub
+
+    Private Sub txtLastName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtLastName.GotFocus
+        ' Concatenating with "" keeps the stored search text a string even if Text is Nothing.
+        LedgerSearchText = "" & txtLastName.Text
+    End Sub
+
+    Private Sub txtLastName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtLastName.KeyDown
+        handlekeys(txtLastName, e)
+    End Sub
+
+    Private Sub txtLastName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtLastName.Leave
+
+    End Sub
+
+    Private Sub txtFirstName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtFirstName.Leave
+
+    End Sub
+#End Region
+End Class

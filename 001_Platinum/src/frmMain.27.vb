@@ -1,0 +1,269 @@
+Imports System.Data.SqlClient
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Maintenance Other "
+
+    ''' <summary>
+    ''' Saves the patient row and its address row in one transaction on cnERS, writes audit text,
+    ''' releases the record lock and reloads the patient list with the selection restored.
+    ''' </summary>
+    Public Sub UpdatePatientOverride()
+
+        Dim PatientID As Long
+        Dim FormDataRow As DataRow
+        Dim FormLookupAddressRow As DataRow
+        Dim ErrMsg As String = ""
+        Dim SavedOK As Boolean
+        Dim RowString As String = ""
+        ' Captured on entry so ReleaseRecord gets the form reference as it stood when the save
+        ' began.
+        Dim CallingFormRef As String = CurrentFormRef
+        Dim CallingFormPosition As Integer
+        Dim SqlTransaction As SqlTransaction = Nothing
+        Dim FormTableName As String
+        Dim UpdateSQLString As String = ""
+
+        PatientID = CType(cmbPatient.SelectedItem, clsComboItem).ItemID
+        ' Both datasets must already hold the loaded patient's row at index 0; an empty table
+        ' throws here, before any transaction starts.
+        FormDataRow = dsPatient.Tables(PatientTable).Rows(0)
+        FormLookupAddressRow = dsPatientAddress.Tables(PatientAddressTable).Rows(0)
+        SavedOK = True
+        FormTableName = PatientTable
+        ' Stored now because the list is cleared and refilled below. For example, index 3 is
+        ' restored as index 3, which still counts the blank row at 0.
+        CallingFormPosition = cmbPatient.SelectedIndex
+
+        If cnERS.State <> ConnectionState.Open Then cnERS.Open()
+        ' Both updates share this transaction. A command run on this connection without it set
+        ' would be refused by SqlClient.
+        SqlTransaction = cnERS.BeginTransaction
+        Me.Cursor = Cursors.WaitCursor
+
+        With FormDataRow
+            .BeginEdit()
+
+            .Item("Confidential") = IIf(chkConfidential.Checked, True, False)
+            .Item("LastName") = Trim(txtLastName.Text)
+            .Item("FirstName") = Trim(txtFirstName.Text)
+            .Item("MiddleInitials") = Trim(txtMiddleInitials.Text)
+            .Item("AlternateName") = Trim(txtAlternateName.Text)
+            .Item("Sex") = Trim(txtSex.Text)
+            .Item("MaritalStatus") = Trim(txtMaritalStatus.Text)
+            .Item("SocialSecurityNumber") = Trim(txtSocialSecurityNumber.Text)
+            .Item("DOB") = Trim(txtDOB.Text)
+            .Item("DOD") = Trim(txtDOD.Text)
+            .Item("SpouseFirstName") = Trim(txtSpouseFirstName.Text)
+            .Item("SpouseLastName") = Trim(txtSpouseLastName.Text)
+            .Item("Accessories") = Trim(txtAccessories.Text)
+            .Item("AllergicTo") = Trim(txtAllergicTo.Text)
+            .Item("PolicyGroup") = Trim(txtPolicyGroup.Text)
+            .Item("Comments") = Trim(txtComments.Text)
+            .Item("Race") = Trim(cmbRace.Text)
+            .Item("InPatient") = NumberOrNull(txtInPatient.Text)
+            .Item("PatientNumber") = Trim(txtPatientNumber.Text)
+            .Item("Height") = DecimalOrNull(txtHeight.Text)
+            .Item("Weight") = Trim(txtWeight.Text)
+            .Item("BuildingName") = Trim(txtLocation.Text)
+            .Item("Floor") = Trim(txtFloor.Text)
+            .Item("Ward") = Trim(txtWard.Text)
+            .Item("Room") = Trim(txtRoom.Text)
+            .Item("Bed") = Trim(txtBed.Text)
+            ' Index 0 is the blank entry, so only a real selection stores an ID; otherwise the
+            ' column becomes DBNull.
+            If cmbAddress1Format.SelectedIndex > 0 Then .Item("Address1FormatID") = CType(cmbAddress1Format.SelectedItem, clsComboItem).ItemID Else .Item("Address1FormatID") = DBNull.Value
+            If cmbAddress2FPCGroupID.SelectedIndex > 0 Then .Item("Address2FPCGroupID") = CType(cmbAddress2FPCGroupID.SelectedItem, clsComboItem).ItemID Else .Item("Address2FPCGroupID") = DBNull.Value
+            .Item("Address1Name") = Trim(txtAddress1Name.Text)
+            .Item("Address1Street1") = Trim(txtAddress1Street1.Text)
+            .Item("Address1Street2") = Trim(txtAddress1Street2.Text)
+            .Item("Address1Street3") = Trim(txtAddress1Street3.Text)
+            .Item("Address1Street4") = Trim(txtAddress1Street4.Text)
+            .Item("Address1City") = Trim(txtAddress1City.Text)
+            .Item("Address1State") = Trim(txtAddress1State.Text)
+            .Item("Address1Postcode") = Trim(txtAddress1Postcode.Text)
+            .Item("Address1Country") = Trim(txtAddress1Country.Text)
+            .Item("Address1Phone1") = Trim(txtAddress1Phone1.Text)
+            .Item("Address1Phone2") = Trim(txtAddress1Phone2.Text)
+            .Item("Address1Distance") = NumberOrNull(txtAddress1Distance.Text)
+            .Item("Address1Rate") = DecimalOrNull(txtAddress1Rate.Text)
+            .Item("Address1Fax") = Trim(txtAddress1Fax.Text)
+            .Item("Address1Mobile") = Trim(txtAddress1Mobile.Text)
+            If cmbAddress1Type.SelectedIndex > 0 Then .Item("Address1TypeID") = CType(cmbAddress1Type.SelectedItem, clsComboItem).ItemID Else .Item("Address1TypeID") = DBNull.Value
+            If cmbAddress1Region.SelectedIndex > 0 Then .Item("Address1RegionID") = CType(cmbAddress1Region.SelectedItem, clsComboItem).ItemID Else .Item("Address1RegionID") = DBNull.Value
+            .Item("Address1IsInPhoneBook") = Trim(txtAddress1IsInPhoneBook.Text)
+            .Item("Address1Email") = Trim(txtAddress1Email.Text)
+            .Item("Address1Contact") = Trim(txtAddress1Contact.Text)
+            .Item("Address1Website") = Trim(txtAddress1Website.Text)
+            ' Non-numeric text, including empty, is stored as DBNull rather than failing the
+            ' column conversion.
+            If IsNumeric(txtAddress1PhoneBookPriority.Text) Then .Item("Address1PhoneBookPriority") = txtAddress1PhoneBookPriority.Text Else .Item("Address1PhoneBookPriority") = DBNull.Value
+            If IsNumeric(txtAddress1PricePaidPriority.Text) Then .Item("Address1PricePaidPriority") = txtAddress1PricePaidPriority.Text Else .Item("Address1PricePaidPriority") = DBNull.Value
+            .Item("Address1WAN") = Trim(txtAddress1WAN.Text)
+            .Item("Address1FormattedName") = GetFormattedAddress()
+            .EndEdit()
+
+        End With
+
+        Try
+
+            'Create a database update audit records.
+            ErrMsg = CreateUpdateAudit(dsPatient, PatientTable, "")
+            UpdateSQLString = cmn.GetRowString(dsPatient, PatientTable, "PatientID", PatientID)
+            ' Only the last four characters are checked. For example, a string ending "XDEAD"
+            ' gives "DEAD", which skips this table's update and marks SavedOK False.
+            RowString = Microsoft.VisualBasic.Right(UpdateSQLString, 4)
+            If RowString = "DEAD" Then
+                SavedOK = False
+            Else
+                'Update the database table for this view
+                daPatient.UpdateCommand = cnERS.CreateCommand
+                daPatient.UpdateCommand.CommandText = UpdateSQLString
+                ' Enlists the command in the shared transaction so a later rollback also undoes
+                ' this write.
+                daPatient.UpdateCommand.Transaction = SqlTransaction
+                daPatient.Update(dsPatient, PatientTable)
+            End If
+
+            FormTableName = PatientAddressTable
+            With FormLookupAddressRow
+                .BeginEdit()
+                .Item("Address2Name") = Trim(txtAddress2Name.Text)
+                .Item("Address2Street1") = Trim(txtAddress2Street1.Text)
+                .Item("Address2Street2") = Trim(txtAddress2Street2.Text)
+                .Item("Address2Street3") = Trim(txtAddress2Street3.Text)
+                .Item("Address2Street4") = Trim(txtAddress2Street4.Text)
+                .Item("Address2City") = Trim(txtAddress2City.Text)
+                .Item("Address2State") = Trim(txtAddress2State.Text)
+                .Item("Address2Postcode") = Trim(txtAddress2Postcode.Text)
+                .Item("Address2Country") = Trim(txtAddress2Country.Text)
+                .Item("Address2Phone1") = Trim(txtAddress2Phone1.Text)
+                .Item("Address2Phone2") = Trim(txtAddress2Phone2.Text)
+                .Item("Address2Fax") = Trim(txtAddress2Fax.Text)
+                .Item("Address2Mobile") = Trim(txtAddress2Mobile.Text)
+                .Item("Address2ContactName") = Trim(txtAddress2Name.Text)
+                .Item("Address2IsInPhoneBook") = Trim(txtAddress2IsInPhoneBook.Text)
+                .Item("Address2Email") = Trim(txtAddress2Email.Text)
+                .Item("Address2WAN") = Trim(txtAddress2WAN.Text)
+                .Item("Address2Phone3") = Trim(txtAddress2Phone3.Text)
+                .Item("Address2Directions") = Trim(txtAddress2Directions.Text)
+                .Item("Address2Region") = Trim(txtAddress2Region.Text)
+                .Item("Address2Reference") = Trim(txtAddress2Reference.Text)
+                .Item("Address2Notes") = Trim(txtAddress2Notes.Text)
+                .Item("Period1Active") = chkPeriod1Active.Checked
+                .Item("Period2Active") = chkPeriod2Active.Checked
+                .Item("Period3Active") = chkPeriod3Active.Checked
+                .Item("Period4Active") = chkPeriod4Active.Checked
+                .Item("Period5Active") = chkPeriod5Active.Checked
+                .Item("Period6Active") = chkPeriod6Active.Checked
+                .Item("Period7Active") = chkPeriod7Active.Checked
+                .Item("Period8Active") = chkPeriod8Active.Checked
+                .Item("Period9Active") = chkPeriod9Active.Checked
+                .Item("Period10Active") = chkPeriod10Active.Checked
+                .Item("Period11Active") = chkPeriod11Active.Checked
+                .Item("Period12Active") = chkPeriod12Active.Checked
+                .Item("Note1") = Trim(txtNote1.Text)
+                .Item("Note2") = Trim(txtNote2.Text)
+                .Item("Note3") = Trim(txtNote3.Text)
+                .Item("Note4") = Trim(txtNote4.Text)
+                .Item("Note5") = Trim(txtNote5.Text)
+                .Item("Note6") = Trim(txtNote6.Text)
+                .Item("Note7") = Trim(txtNote7.Text)
+                .Item("Period1Amount") = NumberOrNull(txtPeriod1Amount.Text)
+                .Item("Period2Amount") = NumberOrNull(txtPeriod2Amount.Text)
+                .Item("Period3Amount") = NumberOrNull(txtPeriod3Amount.Text)
+                .Item("Period4Amount") = NumberOrNull(txtPeriod4Amount.Text)
+                .Item("Period5Amount") = NumberOrNull(txtPeriod5Amount.Text)
+                .Item("Period6Amount") = NumberOrNull(txtPeriod6Amount.Text)
+                .Item("Period7Amount") = NumberOrNull(txtPeriod7Amount.Text)
+                .Item("Period8Amount") = NumberOrNull(txtPeriod8Amount.Text)
+                .Item("Period9Amount") = NumberOrNull(txtPeriod9Amount.Text)
+                .Item("Period10Amount") = NumberOrNull(txtPeriod10Amount.Text)
+                .Item("Period11Amount") = NumberOrNull(txtPeriod11Amount.Text)
+                .Item("Period12Amount") = NumberOrNull(txtPeriod12Amount.Text)
+                .EndEdit()
+
+            End With
+
+            ' Audit text from both tables is joined with a line break and later passed to
+            ' ReleaseRecord.
+            If ErrMsg <> "" Then
+                ErrMsg = ErrMsg & vbCrLf & CreateUpdateAudit(dsPatientAddress, PatientAddressTable, "")
+                Dim TestString As String = ErrMsg.Substring(Len(ErrMsg) - 1, 1)
+                If TestString = vbCrLf Then ErrMsg = ErrMsg.Substring(0, Len(ErrMsg) - 1)
+            Else
+                ErrMsg = CreateUpdateAudit(dsPatientAddress, PatientAddressTable, "")
+            End If
+
+            UpdateSQLString = cmn.GetRowString(dsPatientAddress, PatientAddressTable, "PatientID", PatientID)
+            RowString = Microsoft.VisualBasic.Right(UpdateSQLString, 4)
+            ' Rollback happens only when both rows report DEAD. If just one does, the other row's
+            ' update still goes ahead and is committed.
+            If RowString = "DEAD" And (Not SavedOK) Then
+                SqlTransaction.Rollback()
+                SqlTransaction = Nothing
+                Me.Cursor = Cursors.Default
+                MsgBox("Someone has already changed this record on the server." & vbCrLf & "The update has failed; you will now have to try again.", MsgBoxStyle.Information, "Whoa matey!")
+                cnERS.Close()
+                Exit Sub
+            Else
+                If (RowString <> "DEAD") Then
+                    ' The same adapter is reused for the address table, with its UpdateCommand
+                    ' replaced by the address row's command text.
+                    daPatient.UpdateCommand = cnERS.CreateCommand
+                    daPatient.UpdateCommand.CommandText = UpdateSQLString
+                    daPatient.UpdateCommand.Transaction = SqlTransaction
+                    daPatient.Update(dsPatientAddress, PatientAddressTable)
+                End If
+            End If
+
+            'and commit all the changes.
+            SqlTransaction.Commit()
+
+        Catch DBConcurErr As System.Data.DBConcurrencyException
+            ' The rollback also undoes the patient-table write made earlier in this transaction.
+            ' This branch leaves without releasing the record or reloading the list.
+            SqlTransaction.Rollback()
+            Me.Cursor = Cursors.Default
+            ConcurrencyError()
+            daPatient.Dispose()
+            dsPatient.Dispose()
+            dsPatientAddress.Dispose()
+            Exit Sub
+        Catch ex As Exception
+            ' Unlike the concurrency branch, this one falls through, so the record is still
+            ' released and the list reloaded.
+            SqlTransaction.Rollback()
+            Me.Cursor = Cursors.Default
+            ShowErrorMessage(Me, "UpdatePatientOverride", ex.Message, True, "")
+
+        End Try
+
+        daPatient.Dispose()
+        dsPatient.Dispose()
+        dsPatientAddress.Dispose()
+        ReleaseRecord(CallingFormRef, ErrMsg, CLng(PatientID))
+
+        FillCombo()
+        ' The list is rebuilt with the blank item first so that index 0 keeps meaning "none",
+        ' matching the SelectedIndex > 0 checks.
+        cmbPatient.Items.Clear()
+        '++ 19/04/2010 - Adding Blank Item to the combobox PR00071733.
+        Dim PatientItemID As Long = 0
+        Dim PatientItemText As String = "(Blank Row)"
+        cmbPatient.Items.Add(New clsComboItem(PatientItemID, PatientItemText))
+
+        FillInIDCombo(cmbPatient, PATIENT_TABLE, 0)
+
+        ' Throws ArgumentOutOfRangeException if the refilled list is shorter than the saved
+        ' position.
+        cmbPatient.SelectedIndex = CallingFormPosition
+        cnERS.Close()
+        Me.Cursor = Cursors.Default
+        Refresh()
+        SetMenu("Patient")
+
+    End Sub
+
+#End Region
+End Class

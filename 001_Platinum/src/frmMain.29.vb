@@ -1,0 +1,296 @@
+Imports System.Data.SqlClient
+Imports System.Drawing.Printing
+Imports DevExpress.Utils.Drawing
+Imports DevExpress.XtraReports.UI
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraEditors.Controls
+Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraScheduler.iCalendar.Components
+Imports DevExpress.XtraGrid
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Both the Save button and the Save menu item pass Me as the sender to cmdSaveNotes_Click, so
+    ''' all saving runs through that one handler.
+    ''' </summary>
+    Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
+        cmdSaveNotes_Click(Me, e)
+    End Sub
+
+    Private Sub mnuSave_Click(sender As Object, e As EventArgs) Handles mnuSave.Click
+        cmdSaveNotes_Click(Me, e)
+    End Sub
+
+    ''' <summary>
+    ''' Takes the row from the grid's current cell. Column 0 of that row holds the ClinicianID that
+    ''' is matched against the items in cmbList.
+    ''' </summary>
+    Private Sub dgList_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgList.CellDoubleClick
+
+        Dim rowIndex As Integer
+        Dim colIndex As Integer
+        rowIndex = dgList.CurrentCellAddress.Y
+        colIndex = dgList.CurrentCellAddress.X
+
+        ' If the clicked row's clinician is already selected, this returns before the
+        ' unsaved-changes prompt and before any reload.
+        If CType(cmbList.SelectedItem, ListItems.ClinicianItem).ClinicianID = dgList.Item(0, rowIndex).Value Then
+            Exit Sub
+        End If
+
+        ' The prompt comes before PopulatePatientList so that pending edits can be saved first.
+        ' Answering No does not cancel the double-click; the reload below still goes ahead and the
+        ' changes are not saved.
+        If PatientDirty() = True Then
+            If MsgBox("There are unsaved changes in " & gsSystemName & ", save them now?", MsgBoxStyle.YesNo, gsSystemName & " - Unsaved Changes") = MsgBoxResult.Yes Then
+                cmdSaveNotes_Click(Me, e)
+            End If
+        End If
+
+        ' The cursor is reset on both paths, because an exception skips the reset at the end of
+        ' the Try block.
+        Try
+            Me.Cursor = Cursors.WaitCursor
+
+            ' The loop below searches cmbList as it stands after this call.
+            PopulatePatientList()
+
+            ' Select the entry in cmbList that matches the clicked row
+            With cmbList.Items
+                ' A linear scan where the first matching ClinicianID wins. If no item matches,
+                ' SelectedIndex is left as it was.
+                For i As Integer = 0 To cmbList.Items.Count - 1
+                    If CType(cmbList.Items(i), ListItems.ClinicianItem).ClinicianID = dgList.Item(0, rowIndex).Value Then
+
+                        cmbList.SelectedIndex = i
+                        Exit For
+                    End If
+                Next
+            End With
+
+            cmbList.Focus()
+            Me.Cursor = Cursors.Default
+        Catch ex As Exception
+            ' Any exception from the reload or the search ends up here, and the user sees
+            ' ex.Message.
+            ShowErrorMessage(Me, "Error whilst retrieving Clinician list.", ex.Message, True, "")
+            Me.Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Records the text before editing begins. sMyOldText is shared by several fields, so it always
+    ''' holds the value of whichever of those fields gained focus most recently. Prefixing with ""
+    ''' turns Nothing into an empty string.
+    ''' </summary>
+    Private Sub cmbLastName_GotFocus(sender As Object, e As EventArgs) Handles cmbLastName.GotFocus
+        sMyOldText = "" & cmbLastName.Text
+    End Sub
+
+    ''' <summary>
+    ''' Each key press is handed to DoListSearch so the drop-down can be searched while the user
+    ''' types.
+    ''' </summary>
+    Private Sub cmbLastName_KeyDown(sender As Object, e As KeyEventArgs) Handles cmbLastName.KeyDown
+        DoListSearch(cmbLastName, e)
+    End Sub
+
+    Private Sub cmbLastName_Leave(sender As Object, e As EventArgs) Handles cmbLastName.Leave
+        ' Every Leave handler follows this pattern. Prefixing "" to the result of SafeTrim means
+        ' the Text property is never set to Nothing.
+        cmbLastName.Text = "" & SafeTrim(cmbLastName.Text)
+    End Sub
+
+    Private Sub cmbFirstName_Leave(sender As Object, e As EventArgs) Handles cmbFirstName.Leave
+        cmbFirstName.Text = "" & SafeTrim(cmbFirstName.Text)
+    End Sub
+
+    Private Sub cmbClinician_Leave(sender As Object, e As EventArgs) Handles cmbClinician.Leave
+        cmbClinician.Text = "" & SafeTrim(cmbClinician.Text)
+    End Sub
+
+    Private Sub cmbMiddleName_Leave(sender As Object, e As EventArgs) Handles cmbMiddleName.Leave
+        cmbMiddleName.Text = "" & SafeTrim(cmbMiddleName.Text)
+    End Sub
+
+    Private Sub cmbEthnicity_GotFocus(sender As Object, e As EventArgs) Handles cmbEthnicity.GotFocus
+    End Sub
+
+    Private Sub cmbEthnicity_KeyDown(sender As Object, e As KeyEventArgs) Handles cmbEthnicity.KeyDown
+        DoListSearch(cmbEthnicity, e)
+    End Sub
+
+    Private Sub cmbEthnicity_Leave(sender As Object, e As EventArgs) Handles cmbEthnicity.Leave
+        cmbEthnicity.Text = "" & SafeTrim(cmbEthnicity.Text)
+    End Sub
+
+    Private Sub cmbSex_Leave(sender As Object, e As EventArgs) Handles cmbSex.Leave
+        ' Trimming happens before the check, so a value that is only spaces becomes empty and
+        ' skips validation.
+        cmbSex.Text = "" & SafeTrim(cmbSex.Text)
+        ' An empty sex field is allowed and is never checked.
+        If cmbSex.Text <> "" Then
+            If IsValidSex(cmbSex.Text) = False Then
+                ' The message neither clears the value nor keeps focus on the field, so invalid
+                ' text stays in place when focus moves on.
+                MsgBox("Invalid data.", MsgBoxStyle.OkOnly)
+            End If
+        End If
+    End Sub
+
+    Private Sub txtTitle_GotFocus(sender As Object, e As EventArgs) Handles txtTitle.GotFocus
+        sMyOldText = "" & txtTitle.Text
+    End Sub
+
+    Private Sub txtTitle_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTitle.KeyDown
+        DoListSearch(txtTitle, e)
+    End Sub
+
+    Private Sub txtTitle_Leave(sender As Object, e As EventArgs) Handles txtTitle.Leave
+        txtTitle.Text = "" & SafeTrim(txtTitle.Text)
+    End Sub
+
+    Private Sub txtPreviousName_Leave(sender As Object, e As EventArgs) Handles txtPreviousName.Leave
+        txtPreviousName.Text = "" & SafeTrim(txtPreviousName.Text)
+    End Sub
+
+    Private Sub txtKnownAs_Leave(sender As Object, e As EventArgs) Handles txtKnownAs.Leave
+        txtKnownAs.Text = "" & SafeTrim(txtKnownAs.Text)
+    End Sub
+
+    Private Sub cmbRefClinician_GotFocus(sender As Object, e As EventArgs) Handles cmbRefClinician.GotFocus
+        sMyOldText = "" & cmbRefClinician.Text
+    End Sub
+
+    Private Sub cmbRefClinician_KeyDown(sender As Object, e As KeyEventArgs) Handles cmbRefClinician.KeyDown
+        DoListSearch(cmbRefClinician, e)
+    End Sub
+
+    Private Sub cmbRefClinician_Leave(sender As Object, e As EventArgs) Handles cmbRefClinician.Leave
+        cmbRefClinician.Text = "" & SafeTrim(cmbRefClinician.Text)
+    End Sub
+
+    Private Sub txtNationality_Leave(sender As Object, e As EventArgs) Handles txtNationality.Leave
+        txtNationality.Text = "" & SafeTrim(txtNationality.Text)
+    End Sub
+
+    Private Sub txtAddress1_Leave(sender As Object, e As EventArgs) Handles txtAddress1.Leave
+        txtAddress1.Text = "" & SafeTrim(txtAddress1.Text)
+    End Sub
+
+    Private Sub txtAddress2_Leave(sender As Object, e As EventArgs) Handles txtAddress2.Leave
+        txtAddress2.Text = "" & SafeTrim(txtAddress2.Text)
+    End Sub
+
+    Private Sub txtAddress3_Leave(sender As Object, e As EventArgs) Handles txtAddress3.Leave
+        txtAddress3.Text = "" & SafeTrim(txtAddress3.Text)
+    End Sub
+
+    Private Sub txtTown_Leave(sender As Object, e As EventArgs) Handles txtTown.Leave
+        txtTown.Text = "" & SafeTrim(txtTown.Text)
+    End Sub
+
+    Private Sub txtCounty_Leave(sender As Object, e As EventArgs) Handles txtCounty.Leave
+        txtCounty.Text = "" & SafeTrim(txtCounty.Text)
+    End Sub
+
+    Private Sub txtPostcode_Leave(sender As Object, e As EventArgs) Handles txtPostcode.Leave
+        txtPostcode.Text = "" & SafeTrim(txtPostcode.Text)
+    End Sub
+
+    Private Sub txtHomePhone_Leave(sender As Object, e As EventArgs) Handles txtHomePhone.Leave
+        txtHomePhone.Text = "" & SafeTrim(txtHomePhone.Text)
+    End Sub
+
+    Private Sub txtWorkPhone_Leave(sender As Object, e As EventArgs) Handles txtWorkPhone.Leave
+        txtWorkPhone.Text = "" & SafeTrim(txtWorkPhone.Text)
+    End Sub
+
+    Private Sub txtMobilePhone_Leave(sender As Object, e As EventArgs) Handles txtMobilePhone.Leave
+        txtMobilePhone.Text = "" & SafeTrim(txtMobilePhone.Text)
+    End Sub
+
+    Private Sub txtEmail_Leave(sender As Object, e As EventArgs) Handles txtEmail.Leave
+        txtEmail.Text = "" & SafeTrim(txtEmail.Text)
+    End Sub
+
+    Private Sub txtOccupation_Leave(sender As Object, e As EventArgs) Handles txtOccupation.Leave
+        txtOccupation.Text = "" & SafeTrim(txtOccupation.Text)
+    End Sub
+
+    Private Sub txtEmployer_Leave(sender As Object, e As EventArgs) Handles txtEmployer.Leave
+        txtEmployer.Text = "" & SafeTrim(txtEmployer.Text)
+    End Sub
+
+    Private Sub txtNextOfKin_Leave(sender As Object, e As EventArgs) Handles txtNextOfKin.Leave
+        txtNextOfKin.Text = "" & SafeTrim(txtNextOfKin.Text)
+    End Sub
+
+    Private Sub txtNOKRelationship_Leave(sender As Object, e As EventArgs) Handles txtNOKRelationship.Leave
+        txtNOKRelationship.Text = "" & SafeTrim(txtNOKRelationship.Text)
+    End Sub
+
+    Private Sub txtNOKPhone_Leave(sender As Object, e As EventArgs) Handles txtNOKPhone.Leave
+        txtNOKPhone.Text = "" & SafeTrim(txtNOKPhone.Text)
+    End Sub
+
+    Private Sub txtNOKAddress_Leave(sender As Object, e As EventArgs) Handles txtNOKAddress.Leave
+        txtNOKAddress.Text = "" & SafeTrim(txtNOKAddress.Text)
+    End Sub
+
+    Private Sub txtInsurer_Leave(sender As Object, e As EventArgs) Handles txtInsurer.Leave
+        txtInsurer.Text = "" & SafeTrim(txtInsurer.Text)
+    End Sub
+
+    Private Sub txtPolicyNumber_Leave(sender As Object, e As EventArgs) Handles txtPolicyNumber.Leave
+        txtPolicyNumber.Text = "" & SafeTrim(txtPolicyNumber.Text)
+    End Sub
+
+    Private Sub txtAuthorisationCode_Leave(sender As Object, e As EventArgs) Handles txtAuthorisationCode.Leave
+        txtAuthorisationCode.Text = "" & SafeTrim(txtAuthorisationCode.Text)
+    End Sub
+
+    Private Sub txtSchemeName_Leave(sender As Object, e As EventArgs) Handles txtSchemeName.Leave
+        txtSchemeName.Text = "" & SafeTrim(txtSchemeName.Text)
+    End Sub
+
+    Private Sub txtComments_Leave(sender As Object, e As EventArgs) Handles txtComments.Leave
+        txtComments.Text = "" & SafeTrim(txtComments.Text)
+    End Sub
+
+    Private Sub cmbRefGP_GotFocus(sender As Object, e As EventArgs) Handles cmbRefGP.GotFocus
+        sMyOldText = "" & cmbRefGP.Text
+    End Sub
+
+    Private Sub cmbRefGP_KeyDown(sender As Object, e As KeyEventArgs) Handles cmbRefGP.KeyDown
+        DoListSearch(cmbRefGP, e)
+    End Sub
+
+    Private Sub cmbRefGP_Leave(sender As Object, e As EventArgs) Handles cmbRefGP.Leave
+        cmbRefGP.Text = "" & SafeTrim(cmbRefGP.Text)
+    End Sub
+
+    Private Sub cmbGPPractice_GotFocus(sender As Object, e As EventArgs) Handles cmbGPPractice.GotFocus
+        sMyOldText = "" & cmbGPPractice.Text
+    End Sub
+
+    Private Sub cmbGPPractice_KeyDown(sender As Object, e As KeyEventArgs) Handles cmbGPPractice.KeyDown
+        DoListSearch(cmbGPPractice, e)
+    End Sub
+
+    Private Sub cmbGPPractice_Leave(sender As Object, e As EventArgs) Handles cmbGPPractice.Leave
+        cmbGPPractice.Text = "" & SafeTrim(cmbGPPractice.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Only cmbReferralSource's GotFocus is handled here, so it records sMyOldText but does no list
+    ''' search or trimming in this file.
+    ''' </summary>
+    Private Sub cmbReferralSource_GotFocus(sender As Object, e As EventArgs) Handles cmbReferralSource.GotFocus
+        sMyOldText = "" & cmbReferralSource.Text
+    End Sub
+
+End Class

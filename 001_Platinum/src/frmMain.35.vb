@@ -1,0 +1,332 @@
+Imports DevExpress.XtraScheduler
+Imports DevExpress.XtraEditors
+
+Partial Public Class frmMain
+    Inherits Form
+
+    ''' <summary>
+    ''' Runs before the scheduler's built-in editor opens. Every exit path sets e.Handled, so only
+    ''' frmAppointmentCustom is ever shown.
+    ''' </summary>
+    Private Sub schedulerControl_EditAppointmentFormShowing(ByVal sender As Object, ByVal e As AppointmentFormEventArgs) Handles schedulerControl.EditAppointmentFormShowing
+
+        LoadAllFiles()
+
+        ' End stops the whole application, not just this handler.
+        If IsReadOnly() Then
+            End
+        End If
+
+        If IsCalendarLocked() Then
+            End
+        End If
+        ' All three fields are checked. A phone box still holding gPhoneInvalidText counts as
+        ' empty.
+        If CType(txtApptPatientName, TextEdit).Text = "" Or
+            CType(txtApptPatientPhone, TextEdit).Text = gPhoneInvalidText Or
+            CType(txtApptPatientPhone, TextEdit).Text = "" Then
+            ' Handled stops the scheduler from opening its own appointment form.
+            e.Handled = True
+            MsgBox("Please insure the Patient Name and Phone fields are Populated." & vbCrLf & vbCrLf &
+                   "An appointment cannot be made without them.", MsgBoxStyle.Exclamation, "Cannot Make Appointment")
+            Exit Sub
+        End If
+
+        ' From here on, any error skips to the next line, so the refresh and the e.Handled below
+        ' always run.
+        On Error Resume Next
+
+        Dim apt As Appointment = e.Appointment
+        ' blnInvalidSubject is True when the subject is not empty and False when it is empty.
+        If apt.Subject = "" Then
+            blnInvalidSubject = False
+        Else
+            blnInvalidSubject = True
+        End If
+        Dim DetailsMode As Boolean
+        ' DetailsMode is True only for a recurring appointment that is not yet in storage.
+        If apt.IsRecurring = True AndAlso schedulerStorage.Appointments.IsNewAppointment(apt) = True Then
+            DetailsMode = True
+        Else
+            DetailsMode = False
+        End If
+        Dim frmAppt As New frmAppointmentCustom(CType(sender, SchedulerControl), apt, DetailsMode)
+        ' The dialog result goes back to the scheduler so it knows whether the edit was accepted.
+        e.DialogResult = frmAppt.ShowDialog()
+
+        schedulerControl.Refresh()
+        e.Handled = True
+    End Sub
+
+    Private Sub schedulerControl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles schedulerControl.MouseMove
+        Dim mApp As clsAppointment
+        Dim dteDate As Date
+
+        Try
+            ' The panel updates only when the option is on, both patient panels are open and F2 is
+            ' not held.
+            If gShowPatientInformation = False Then
+                Exit Sub
+            End If
+
+            If Me.splcPatientInformation.Panel2Collapsed Then Exit Sub
+            If Me.splcPatientInformationMaximized.Panel2Collapsed Then Exit Sub
+            ' Set by F2 in KeyDown and cleared on any key release, so the panel stays frozen only
+            ' while F2 is held.
+            If blnFreezePatientInformation Then Exit Sub
+
+            mApp = New clsAppointment
+            mApp.GetAppointmentInformation(e)
+            Me.txtPatientName.Text = mApp.PatientName
+            Me.txtPatientAddress.Text = mApp.Address
+            Me.txtCityStateZip.Text = mApp.CityStateZip
+            Me.txtHomePhone.Text = mApp.HomePhone
+            Me.txtCellPhone.Text = mApp.CellPhone
+            Me.txtWorkPhone.Text = mApp.WorkPhone
+            Me.txtPhoneOther.Text = mApp.OtherPhone
+            Me.txtEmailAddress.Text = mApp.Email
+            Me.txtInsuranceName.Text = mApp.InsuranceName
+            Me.txtInsuranceGroup.Text = mApp.InsuranceGroup
+            Me.txtInsurancePolicy.Text = mApp.InsurancePolicy
+            Me.txtInsuranceCoPay.Text = mApp.CoPay
+            Me.txtInsuranceDeduct.Text = mApp.Deduct
+            ' A missing or non-date value shows as blank instead of raising an error. Dates show
+            ' month and day without leading zeros and a four-digit year.
+            If IsDate(mApp.DateEntered) Then
+                dteDate = mApp.DateEntered
+                Me.txtDateEntered.Text = Format(dteDate, "M/d/yyyy")
+            Else
+                Me.txtDateEntered.Text = ""
+            End If
+            Me.txtApptEnteredBy.Text = mApp.EnteredBy
+            Me.txtTransportation.Text = mApp.Transportation
+            Me.txtTransportationAddress.Text = mApp.TransportationAddress
+            Me.txtApptType.Text = mApp.ApptType
+            Me.txtApptStatus.Text = mApp.AppointmentStatus
+            Me.txtApptRemarks.Text = mApp.ApptRemarks
+            Me.txtPatientRemarks.Text = mApp.PatientRemarks
+
+            lblPatientName.Visible = True
+            lblPatientAddress.Visible = True
+            lblCityStateZip.Visible = True
+            lblHomePhone.Visible = True
+        Catch
+        End Try
+    End Sub
+
+
+    Private Sub cmdAppointments_Click(sender As System.Object, e As System.EventArgs)
+        frmAppointments.Show()
+    End Sub
+
+    Private Sub cmdReferringProviders_Click(sender As System.Object, e As System.EventArgs) Handles cmdReferringProviders.Click
+        LoadForm(frmReferringProvider, False)
+        frmReferringProvider.Show()
+        If cboReferringProvider.Text <> "" Then frmReferringProvider.cboLookup.Text = cboReferringProvider.Text
+    End Sub
+
+    Private Sub cmdInsuranceCompanies2_Click(sender As System.Object, e As System.EventArgs) Handles cmdInsuranceCompanies2.Click
+        LoadForm(frmInsuranceCompany, False)
+        frmInsuranceCompany.Show()
+        If cboInsuranceName2.Text <> "" Then frmInsuranceCompany.txtInsuranceCompany.Text = cboInsuranceName2.Text
+    End Sub
+
+    Private Sub cmdInsuranceCompanies_Click(sender As System.Object, e As System.EventArgs) Handles cmdInsuranceCompanies.Click
+        LoadForm(frmInsuranceCompany, False)
+        frmInsuranceCompany.Show()
+        If cboInsuranceName.Text <> "" Then frmInsuranceCompany.txtInsuranceCompany.Text = cboInsuranceName.Text
+    End Sub
+
+    Private Sub chkAutoHide0815_Click(sender As System.Object, e As System.EventArgs) Handles chkAutoHide0815.Click
+
+        If tmrAutoHide.Enabled Then
+            tmrAutoHide.Enabled = False      'unpin screen
+            blnPinClicked = True
+            chkAutoHide0815.Image = My.Resources.pin_black
+
+        Else
+            tmrAutoHide.Enabled = True      'pin screen
+            blnPinClicked = False
+            chkAutoHide0815.Image = My.Resources.unpin1616
+        End If
+
+    End Sub
+
+    Private Sub schedulerControl_keydown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles schedulerControl.KeyDown
+        Try
+            If e.KeyCode = System.Windows.Forms.Keys.F2 Then
+
+                ' Keeps the patient panel on the current appointment while the mouse moves.
+                blnFreezePatientInformation = True
+            ElseIf e.KeyCode = System.Windows.Forms.Keys.F3 Then
+                GetAppointmentInformationPopUp()
+            ElseIf e.KeyCode = System.Windows.Forms.Keys.F4 Then '>>Enable Drag Resize For Appointments
+
+                ' Drag and resize work only while F4 is held. KeyUp sets all three back to None.
+                If blnOptionChangeLocation Then
+                    If blnOptionsEnableDrag Then
+                        ' Custom rather than All, so each move is still decided per appointment by
+                        ' the scheduler's custom checks.
+                        schedulerControl.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.Custom
+                    End If
+                    If blnOptionsEnableDragAcrossLocations Then
+                        schedulerControl.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.Custom
+                    End If
+                    If blnOptionsEnableResize Then
+                        schedulerControl.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.Custom
+                    End If
+                    schedulerControl.Refresh()
+                End If
+
+
+            ElseIf e.KeyCode = System.Windows.Forms.Keys.Delete Then
+                ' Stops the scheduler from acting on the Delete key.
+                e.SuppressKeyPress = True
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub schedulerControl_keyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles schedulerControl.KeyUp
+        Try
+            ' Any released key ends the F2 freeze, not only F2.
+            blnFreezePatientInformation = False
+            If e.KeyCode = System.Windows.Forms.Keys.F4 Then '>>Disable Drag Resize For Appointments
+                If blnOptionChangeLocation Then
+                    schedulerControl.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.None
+                    schedulerControl.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.None
+                    schedulerControl.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.None
+
+                    schedulerControl.Refresh()
+                End If
+
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub pnlClick(sender As System.Object, e As System.EventArgs)
+        ' Does nothing when the second panel of panelLeft is already showing.
+        If panelLeft.Panel2Collapsed = False Then
+            Exit Sub
+        End If
+
+        splcPatientInformationMaximized.Panel2Collapsed = False
+        splcPatientInformation.Panel2Collapsed = False
+        splcPatientInformation.Panel1Collapsed = True
+    End Sub
+
+    Private Sub barDisplayPatientInfo_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barDisplayPatientInfo.ItemClick
+        LoadForm(frmOptions, False)
+        frmOptions.Show()
+    End Sub
+
+    Private Sub barMaximizeAppointments_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barMaximizeAppointments.ItemClick
+        Call LoadAllFiles()
+        If IsReadOnly() Then
+            End
+        End If
+        If IsCalendarLocked() Then
+            End
+        End If
+
+        ' panelLeft stays hidden while its panels are switched and is shown again at the end.
+        panelLeft.Visible = False
+        ' Collapses whichever panel is still open, so repeated clicks move between the two views.
+        If panelLeft.Panel1Collapsed Then
+            panelLeft.Panel2Collapsed = True
+        Else
+            panelLeft.Panel1Collapsed = True
+            splcPatientInformationMaximized.Panel2Collapsed = True
+        End If
+
+        ' The literal caption is matched as well as gRestoreAppointmentViewText, so either label
+        ' counts as the restored state.
+        If barMaximizeAppointments.Caption = gRestoreAppointmentViewText Or barMaximizeAppointments.Caption = "Restore Appt View" Then
+            barMaximizeAppointments.Caption = gMaximizeAppointmentViewText
+            barMaximizeAppointments.Glyph = My.Resources.Period_16x16
+            barMaximizeAppointments.SuperTip.Items.Clear()
+            Dim SuperToolTipItem1 As DevExpress.Utils.ToolTipItem = barMaximizeAppointments.SuperTip.Items.Add("Maximize Appointment View")
+        Else
+            barMaximizeAppointments.Glyph = My.Resources.Persons
+            barMaximizeAppointments.SuperTip.Items.Clear()
+            Dim SuperToolTipItem1 As DevExpress.Utils.ToolTipItem = barMaximizeAppointments.SuperTip.Items.Add(gRestoreAppointmentViewText & " to View " & gViewPatientInformationText)
+            barMaximizeAppointments.Caption = gViewPatientInformationText
+
+            ' Reopens the patient panel only if it was showing before, as recorded in
+            ' pIsPatientInformationDisplayed.
+            If pIsPatientInformationDisplayed = True Then
+                splcPatientInformationMaximized.Panel2Collapsed = False
+                splcPatientInformation.Panel2Collapsed = False
+                splcPatientInformation.Panel1Collapsed = True
+                chkAutoHidePatientInfo.Tag = cAutoHide0815
+                chkAutoHidePatientInfo.Image = My.Resources.pin_black
+            End If
+            ' blnPinClicked is set when the auto-hide timer was switched off, and that pin state
+            ' is applied again here.
+            If blnPinClicked Then
+                HTAbtn.PerformClick()
+            End If
+        End If
+        DisableButtons()
+        panelLeft.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Handles barViewPatientInformation. Sets pIsPatientInformationDisplayed, which the restore
+    ''' path above reads.
+    ''' </summary>
+    Private Sub barMaximizeAppointments_ItemClick_OLD(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barViewPatientInformation.ItemClick
+        Call LoadAllFiles()
+
+        If panelLeft.Panel2Collapsed = False Then
+            Exit Sub
+        End If
+
+        splcPatientInformationMaximized.Panel2Collapsed = False
+        splcPatientInformation.Panel2Collapsed = False
+        splcPatientInformation.Panel1Collapsed = True
+        chkAutoHidePatientInfo.Tag = cAutoHide0815
+        chkAutoHidePatientInfo.Image = My.Resources.pin_black
+        pIsPatientInformationDisplayed = True
+    End Sub
+
+    Private Sub barLocations_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barLocations.ItemClick
+        LoadForm(frmLocations, False)
+        Me.Cursor = Cursors.WaitCursor
+        frmLocations.Show()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub barProviders_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barProviders.ItemClick
+        LoadForm(frmProviders, False)
+        Me.Cursor = Cursors.WaitCursor
+        frmProviders.Show()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub barUsers_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barUsers.ItemClick
+        ' Here the wait cursor covers both LoadForm and Show.
+        Me.Cursor = Cursors.WaitCursor
+        LoadForm(frmUsers, False)
+        frmUsers.Show()
+
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub barReferringProvider_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barReferringProvider.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        LoadForm(frmReferringProvider, False)
+        frmReferringProvider.Show()
+
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub barInsuranceCompany_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barInsuranceCompany.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        LoadForm(frmInsuranceCompany, False)
+        frmInsuranceCompany.Show()
+
+        Me.Cursor = Cursors.Default
+    End Sub
+End Class

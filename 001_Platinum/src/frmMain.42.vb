@@ -1,0 +1,273 @@
+#Region "Imports"
+Imports DevExpress.XtraGrid.Columns
+#End Region
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Unique ID of the appointment that the history, patient alerts and header report handlers use
+    ''' to find the patient. Each handler reads it as it stands at the moment of the click.
+    ''' </summary>
+    Dim _HotID As Integer
+    Friend WithEvents cboDoctors As System.Windows.Forms.ComboBox
+    Friend WithEvents GridViewIcd As DevExpress.XtraGrid.Views.Grid.GridView
+
+#Region "Alerts"
+    ''' <summary>
+    ''' Opens the alerts screen on expired alerts. The wait cursor is shown on this form only while
+    ''' they load.
+    ''' </summary>
+    Private Sub AlertsToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnAlerts.ItemClick
+        Helper.OpenForm(frmAlerts, True)
+        Me.Cursor = Cursors.WaitCursor
+        frmAlerts.Show()
+        frmAlerts.lblCaption.Text = "Alerts"
+
+        frmAlerts.GetExpiredAlerts()
+
+        frmAlerts.lblRecCount.Text = "No of records"
+
+        Me.Cursor = Cursors.Default
+
+    End Sub
+
+#End Region
+
+#Region "Appointment History"
+    Private Sub btnAppointmentHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnApointmentHistory.Click
+        Helper.OpenForm(frmAppointmentHistory, True)
+        Me.Cursor = Cursors.WaitCursor
+        Dim oAppointment As New clsAppointment
+        ' The patient comes from the appointment in _HotID, not from a patient picker, so these
+        ' screens always follow that appointment.
+        oAppointment.GetAppointmentByUniqueID(_HotID)
+        Dim _PatientId As Integer = oAppointment.PatientId
+        frmAppointmentHistory.GetAllAppointmentHistoryAll(_PatientId)
+        frmAppointmentHistory.txtCheckId.Text = _PatientId
+        frmAppointmentHistory.Show()
+        frmAppointmentHistory.Label3.Text = oAppointment.PatientName
+        Me.Cursor = Cursors.Default
+
+    End Sub
+#End Region
+
+#Region "Appointment History(Doctor)"
+    Private Sub btnAppointmentHistoryDr_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnAppointmentHistoryDr.ItemClick
+        Helper.OpenForm(frmAppointmentHistory, True)
+        Me.Cursor = Cursors.WaitCursor
+        frmAppointmentHistory.Show()
+        ' This is the same form as the patient history, but it shows the doctor picker and loads
+        ' no patient's history.
+        frmAppointmentHistory.Label2.Visible = True
+        frmAppointmentHistory.cboDoctors.Visible = True
+        Me.Cursor = Cursors.Default
+    End Sub
+#End Region
+
+#Region "New Patient"
+
+    Private Sub NewPatientToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnNewPatient.ItemClick
+        frmPatient.Show()
+        frmPatient.lblCaption.Text = "New Patient"
+    End Sub
+#End Region
+
+#Region "Patient Alerts"
+
+    Private Sub barbtnPatientAlerts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnPatientAlerts.Click
+        Helper.OpenForm(frmPatientAlerts, True)
+        Me.Cursor = Cursors.WaitCursor
+        Dim oAppointment As New clsAppointment
+        oAppointment.GetAppointmentByUniqueID(_HotID)
+        frmPatientAlerts.Show()
+        GetAllPatientAlerts(oAppointment.PatientId)
+        frmPatientAlerts.Label2.Text = oAppointment.PatientName
+        Me.Cursor = Cursors.Default
+    End Sub
+#End Region
+
+#Region "Patient Header Report"
+
+    Private Sub barbtnPatientHeaderReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnPatientHeaderReport.Click
+        Dim objAppointment As New clsAppointment
+        objAppointment.GetAppointmentByUniqueID(_HotID)
+        Dim _PatientId As Integer = objAppointment.PatientId
+        frmPatient.PatientHeaderReport(_PatientId)
+
+    End Sub
+#End Region
+
+#Region "Daily Attendance"
+
+    Private Sub DailyAttendance_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnDailyAttendance.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        Helper.OpenForm(frmReports, True)
+        DailyPatientAttendance()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+#End Region
+
+#Region "Grab Lost"
+    Private Sub barbtnGrabLost_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnGrabLost.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        Helper.OpenForm(frmReports, True)
+        GrabLostReport()
+
+
+        Me.Cursor = Cursors.Default
+    End Sub
+#End Region
+
+#Region "Excess Payment"
+    Private Sub barbtnExcessPayment_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnExcessPayment.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        Helper.OpenForm(frmReports, True)
+        ExcessPaymentReport()
+
+
+        Me.Cursor = Cursors.Default
+    End Sub
+
+#End Region
+
+#Region "New Claimed Discovered"
+    Private Sub barbtnClaims_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnClaims.ItemClick
+        ' Each claims report handler opens frmReportDates with a one-day range of today. Only the
+        ' caption, set last, differs between them.
+        Helper.OpenForm(frmReportDates, True)
+        frmReportDates.Show()
+        frmReportDates.dtpStartDate.DateTime = Today
+        frmReportDates.dtpEndDate.DateTime = Today
+        frmReportDates.lblCaption.Text = "Claim Details"
+
+    End Sub
+#End Region
+
+#Region "New Claimed Submitted"
+
+    Private Sub barbtnClaimDetails_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnClaimDetails.ItemClick
+        Helper.OpenForm(frmReportDates, True)
+        frmReportDates.Show()
+        frmReportDates.dtpStartDate.DateTime = Today
+        frmReportDates.dtpEndDate.DateTime = Today
+        frmReportDates.lblCaption.Text = "Claim Details"
+    End Sub
+
+    Private Sub barbtnReport_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnReport.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        Helper.OpenForm(frmReports, True)
+        LoadReport("")
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub btnClaimsSubmitted_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnClaimSubmitted.ItemClick
+        Helper.OpenForm(frmReportDates, True)
+        frmReportDates.Show()
+        frmReportDates.dtpStartDate.DateTime = Today
+        frmReportDates.dtpEndDate.DateTime = Today
+        frmReportDates.lblCaption.Text = "Daily Summary by Payer"
+    End Sub
+
+    Private Sub btnClaimsPendingDue2_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnClaimsPendingDue2.ItemClick
+        Helper.OpenForm(frmReportDates, True)
+        frmReportDates.Show()
+        frmReportDates.dtpStartDate.DateTime = Today
+        frmReportDates.dtpEndDate.DateTime = Today
+        frmReportDates.lblCaption.Text = "Claims Pending as at Date"
+    End Sub
+
+    Private Sub btnClaimsPaid_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnClaimsPaid.ItemClick
+        Helper.OpenForm(frmReportDates, True)
+        frmReportDates.Show()
+        frmReportDates.dtpStartDate.DateTime = Today
+        frmReportDates.dtpEndDate.DateTime = Today
+        frmReportDates.lblCaption.Text = "Claims Paid"
+    End Sub
+
+#End Region
+
+#Region "Diagnosis Add"
+
+    Private Sub barbtnPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnPatientDiagnosisAdd.Click
+        Dim Id As Long
+        ' Reads the group ID from the selected cboDoctors item, which must be a GroupInfo. Any
+        ' other item type makes the cast throw before the form is opened.
+        Id = CType(cboDoctors.SelectedItem, GroupInfo).ID
+
+
+        Me.Cursor = Cursors.WaitCursor
+        Helper.OpenForm(frmDiagnosis, True)
+        If CurrentPage = "ICD9" Then
+            frmDiagnosis.Text = "Add ICD9 Diagnosis"
+        End If
+
+        frmDiagnosis.txtGroupId.Text = Id
+        frmDiagnosis.Text = "Diagnosis for" + _CurrentCtx + "."
+        frmDiagnosis.txtLoadType.Text = 1
+        frmDiagnosis.LoadDiagnosis(1)
+        ' The cursor is reset before ShowDialog, because ShowDialog blocks until the diagnosis
+        ' form is closed.
+        Me.Cursor = Cursors.Default
+        frmDiagnosis.ShowDialog()
+
+    End Sub
+#End Region
+
+#Region "Delete Diagnosis"
+
+    Private Sub barbtnPatientDiagnosisDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnPatientDiagnosisDelete.Click
+        Dim DiagnosisDesc As String
+        Dim _PatientDiagnosisCode As Integer
+        Dim temprow As DataRow
+        Try
+            ' With no focused row, reading from temprow throws. The catch turns that into a silent
+            ' return, so nothing is deleted.
+            temprow = GridViewIcd.GetDataRow(GridViewIcd.FocusedRowHandle)
+            DiagnosisDesc = temprow.Item(1)
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        ' Column 0 holds the ZSystemID key used by the delete. Column 1 is only the description
+        ' shown in the prompt.
+        _PatientDiagnosisCode = temprow.Item(0)
+        ' YesNo returns only Yes or No. No falls through and leaves the row in place.
+        If MsgBox("Are you sure you want to delete patient diagnosis, " + DiagnosisDesc + "Delete?", MsgBoxStyle.YesNo, "Confirm") = MsgBoxResult.No Then
+        Else
+            Try
+                Dim sql2 As String = "DELETE FROM ZItemPtDiagnosis Where ZSystemID = @ZSystemID"
+                Dim cmd2 As New SqlClient.SqlCommand(sql2, MySQLcon)
+                cmd2.Parameters.AddWithValue("@ZSystemID", _PatientDiagnosisCode)
+                ' The shared connection is opened only if it is closed. It is closed again on both
+                ' the success and the error path.
+                If MySQLcon.State = ConnectionState.Closed Then
+                    cmd2.Connection.Open()
+                End If
+                Dim rowsAffected As Integer = cmd2.ExecuteNonQuery
+                MySQLcon.Close()
+
+            Catch ex As Exception
+                MySQLcon.Close()
+                DisplayMessage(Me, "Error deleting at selected template", ex.Message, True, "")
+
+            End Try
+            ' The diagnosis list is reloaded even when the delete failed, so the grid shows what
+            ' is actually stored.
+            GetPatientDiagnosis()
+        End If
+
+    End Sub
+#End Region
+
+#Region "Data Center"
+    Private Sub barbtnDataCenter_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnDataCenter.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        Helper.OpenForm(frmDataCenter, True)
+        frmDataCenter.Show()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+#End Region
+
+End Class

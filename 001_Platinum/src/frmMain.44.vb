@@ -1,0 +1,285 @@
+Imports System.Data.SqlClient
+Imports Platinum.modGeneric
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Private blnPatientProcedures As Boolean
+    Private AppointmentID As Integer
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents tabPatientProcedures As System.Windows.Forms.TabPage
+    Friend WithEvents cboSelectPatients As System.Windows.Forms.ComboBox
+    Friend WithEvents grdPatientProcedures As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdPatientPrescriptions As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdPatientProceduresPrint As System.Windows.Forms.Button
+    Friend WithEvents cboPatientProceduresSelect As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdPatientProcedures As System.Windows.Forms.Button
+
+    Private Sub cmdPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientDiagnosisAdd.Click
+        ' A list item whose Item is 0 stands for "no patient", so the diagnosis form is never
+        ' opened without a patient.
+        Dim PatientID As Long = CLng(CType(cboSelectPatients.SelectedItem, modListItems.ListItem).Item)
+        If (PatientID = 0) Then MsgBox(strNoPatientSelected, MsgBoxStyle.Exclamation, strInformation) : Exit Sub
+        Me.Cursor = Cursors.WaitCursor
+        LoadForm(FormInstances.objfrmAddDiagnosis, True)
+        ' The patient ID and type are set before LoadProcedures is called, so they are already in
+        ' place when it runs.
+        FormInstances.objfrmAddProcedure.lblPatientID.Text = PatientID
+        FormInstances.objfrmAddProcedure.cbotype.Text = 3
+        FormInstances.objfrmAddProcedure.LoadProcedures()
+        FormInstances.objfrmAddProcedure.Text = "Add Diagnosis - " + strSelectedPatientName + " - Platinum"
+        ' The wait cursor is reset before ShowDialog, because ShowDialog blocks until the dialog
+        ' is closed.
+        Me.Cursor = Cursors.Default
+        FormInstances.objfrmAddProcedure.ShowDialog()
+    End Sub
+
+    Private Sub cmdDeletePrescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeletePrescription.Click
+        Dim strText As String
+        Dim intPrescriptionID As Integer
+        ' Column 0 of the focused row is the prescription ID and column 1 is the text shown in the
+        ' confirmation.
+        Dim row As DataRow = grdPatientPrescriptions.GetDataRow(grdPatientPrescriptions.FocusedRowHandle)
+        strText = row(1)
+        intPrescriptionID = row(0)
+        If MsgBox("Delete prescription - " + strText + "?", MsgBoxStyle.YesNo, strApplication) = MsgBoxResult.No Then Exit Sub
+        Dim strSQL As String
+        Dim cmdWrite As SqlCommand
+        Try
+            strSQL = "DELETE From Prescriptions WHERE PrescriptionID = " & intPrescriptionID
+            cmdWrite = New SqlCommand(strSQL, dbConnection)
+            ' An already open shared connection is reused, but it is closed after the delete in
+            ' every case, even if it was open beforehand.
+            If dbConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+            Dim intRowsChanged As Integer = cmdWrite.ExecuteNonQuery
+            dbConnection.Close()
+        Catch ex As Exception
+            dbConnection.Close()
+            Call LogException(Me, "cmdDeletePrescription_Click", ex.Message, True, "")
+            Call dbConnection.Close()
+        End Try
+        ' The grid is reloaded whether or not the delete succeeded, so it shows what is actually
+        ' in the database.
+        GetPatientPrescriptions()
+    End Sub
+
+    Private Sub cmdDeleteProcedure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteProcedure.Click
+        Dim strText As String
+        Dim intProcedureID As Integer
+        ' Column 0 of the focused row is the procedure ID and column 1 is the text shown in the
+        ' confirmation.
+        Dim row As DataRow = grdPatientProcedures.GetDataRow(grdPatientProcedures.FocusedRowHandle)
+        strText = row(1)
+        intProcedureID = row(0)
+        If MsgBox("Delete procedure - " + strText + "?", MsgBoxStyle.YesNo, strApplication) = MsgBoxResult.No Then Exit Sub
+        Dim strSQL As String
+        Dim cmdWrite As SqlCommand
+        Try
+            strSQL = "DELETE From Procedures WHERE ProcedureID = " & intProcedureID
+            cmdWrite = New SqlCommand(strSQL, dbConnection)
+            If dbConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+            Dim intRowsChanged As Integer = cmdWrite.ExecuteNonQuery
+            dbConnection.Close()
+        Catch ex As Exception
+            dbConnection.Close()
+            Call LogException(Me, "cmdDeleteProcedure_Click", ex.Message, True, "")
+            Call dbConnection.Close()
+        End Try
+        ' The grid is reloaded whether or not the delete succeeded, so it shows what is actually
+        ' in the database.
+        GetPatientProcedures()
+    End Sub
+
+    Private Sub cmdPatientDiagnosis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientDiagnosis.Click
+        ShowPatientDiagnosis(Me, e)
+    End Sub
+
+    Private Sub lblPatientDiagnosis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblPatientDiagnosis.Click
+        ShowPatientDiagnosis(Me, e)
+    End Sub
+
+    Private Sub mnuPatientOpportunity_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPatientOpportunity.ItemClick
+       If ValidatePatient() = False Then Exit Sub
+       FormInstances.objfrmPatientOpportunity.Show()
+    End Sub
+
+    Private Sub mnuAddNewPatient_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddNewPatient.ItemClick
+        LoadForm(FormInstances.objfrmWaitingList, True)
+        FormInstances.objfrmWaitingList.Show()
+    End Sub
+
+    Private Sub cmdPatientWaitingList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientWaitingList.Click
+        Dim objAppointment As New clsAppointment
+        ' The patient comes from the appointment currently held in AppointmentID, not from the
+        ' patient combo on this form.
+        objAppointment.GetAppointmentByUniqueID(AppointmentID)
+        Dim intPatientID As Integer = objAppointment.PatientId
+
+        Dim intLoc As Integer
+        LoadForm(FormInstances.objfrmAddWaitingList, True)
+        FormInstances.objfrmAddWaitingList.Show()
+        Try
+            ' FindString returns the first item that starts with the ID text, or -1 when none
+            ' does. An index of -1 clears the selection.
+            intLoc = FormInstances.objfrmAddWaitingList.cboPatientIDs.FindString(intPatientID)
+            ' The index found in cboPatientIDs is applied to cboSelectPatients, so both lists must
+            ' be in the same order.
+            FormInstances.objfrmAddWaitingList.cboSelectPatients.SelectedIndex = intLoc
+        Catch
+            FormInstances.objfrmEditWaitingList.cboSelectPatients.SelectedIndex = 0
+        End Try
+        FormInstances.objfrmAddWaitingList.dtDate.DateTime = objAppointment.AppointmentStartDate
+        ' The patient is locked so the waiting list entry stays with the appointment's patient.
+        FormInstances.objfrmAddWaitingList.cboSelectPatients.Enabled = False
+
+    End Sub
+
+    Private Sub cmdPatientDoctorsLetters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientDoctorsLetters.Click
+        cmdStandardLetters_Click(Me, e)
+    End Sub
+
+    Private Sub cmdPatientLetters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientLetters.Click
+        cmdStandardLetters_Click(Me, e)
+    End Sub
+
+    Private Sub cmdPatientProceduresPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientProceduresPrint.Click
+        PrintPatientPage(TabPage6.Name.ToString())
+        cmdPatientProcedures.Visible = False
+    End Sub
+
+    Private Sub cmdPatientProcedures_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientProcedures.Click
+        ' This flag records that the procedures page is the one being worked on.
+        blnPatientProcedures = True
+        cboPatientProceduresSelect.Visible = True
+        cboPatientProceduresSelect.BringToFront()
+        cmdPatientProceduresPrint.Visible = True
+        cmdPatientProceduresPrint.BringToFront()
+        PopulateComboFromDatabase(tabPatientProcedures, cboPatientProceduresSelect)
+    End Sub
+
+    Private Sub cboPatientProceduresSelect_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPatientProceduresSelect.SelectedIndexChanged
+        PopulatePatientPage(cboPatientProceduresSelect, tabPatientProcedures)
+    End Sub
+
+    Private Sub mnuPatientPrescriptions_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPatientPrescriptions.ItemClick
+        FormInstances.objfrmPrescriptions.Show()
+    End Sub
+
+    Private Sub cmdScanDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdScanDocs.Click
+        ' Scanning needs a valid appointment because the patient is taken from it.
+        If ValidateAppointment() = False Then Exit Sub
+        Dim objAppointment As clsAppointment
+        Dim intPatientID As Integer
+        Dim intLoc As Integer
+        Dim strPatientName As String = ""
+
+        LoadForm(FormInstances.objfrmScanDocs, True)
+
+        objAppointment = New clsAppointment
+        objAppointment.GetAppointmentByUniqueID(AppointmentID)
+        intPatientID = objAppointment.PatientId
+        strPatientName = objAppointment.PatientName
+        FormInstances.objfrmScanDocs.Show()
+
+        Try
+            intLoc = FormInstances.objfrmScanDocs.cboDoctors.FindString(intPatientID)
+            FormInstances.objfrmScanDocs.cboSelectPatients.SelectedIndex = intLoc
+        Catch
+            FormInstances.objfrmScanDocs.cboSelectPatients.SelectedIndex = 0
+        End Try
+
+        FormInstances.objfrmScanDocs.cboSelectPatients.Enabled = False
+    End Sub
+
+    Private Sub mnuCategoriesImages_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuCategoriesImages.ItemClick
+        ' InputBox returns an empty string on Cancel as well as on a blank entry, so both go to
+        ' the empty branch.
+        Dim strImageCategories As String = InputBox("Please enter new Image category", "User Image Categories", "")
+        If strImageCategories = "" Then
+            MsgBox("Category cannot be empty", MsgBoxStyle.Information, "Image Categories")
+            Exit Sub
+        Else
+            ' Longer entries are cut to the first 50 characters. For example, a 60-character entry
+            ' keeps characters 1 to 50.
+            If Len(strImageCategories) > 50 Then
+                strImageCategories = strImageCategories.Substring(0, 50).ToString
+            End If
+            Try
+                Dim strSQL As String
+                ' There is no WHERE clause, so every ProgramOptions row is updated, and the
+                ' entered text replaces the stored value rather than being added to it.
+                strSQL = "UPDATE ProgramOptions SET ImageCategories = @ImageCategories"
+                Dim cmdWrite As New SqlCommand(strSQL, dbConnection)
+                cmdWrite.Parameters.AddWithValue("@ImageCategories", strImageCategories)
+                If dbConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+                cmdWrite.ExecuteNonQuery()
+                dbConnection.Close()
+                LogMessage(strCategoriesChangedTeethImages)
+            Catch ex As Exception
+                dbConnection.Close()
+                Call LogException(Me, "mnuCategoriesImages_ItemClick", ex.Message, True, "")
+            End Try
+        End If
+    End Sub
+
+    Private Sub mnuScanDocuments_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuScanDocuments.ItemClick
+        If ValidateAppointment() = False Then Exit Sub
+        Dim objProgramOptions As New clsProgramOptions
+        objProgramOptions.GetProgramOptions()
+
+        ' Scanning is refused until an images path is set. The options screen is opened so the
+        ' path can be entered.
+        If objProgramOptions.ImagesPath = "" Then
+            MsgBox("Please set the images path in the program options first.", MsgBoxStyle.Exclamation, "Images Path")
+            ShowProgramOptions()
+        Else
+            LoadForm(FormInstances.objfrmScanDocs, True)
+            ' Show is not modal, so the wait cursor only covers loading the form.
+            Me.Cursor = Cursors.WaitCursor
+            FormInstances.objfrmScanDocs.Show()
+            Me.Cursor = Cursors.Default
+        End If
+    End Sub
+
+    Private Sub mnuUserDeleteImageCategory_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuUserDeleteImageCategory.ItemClick
+        LoadForm(FormInstances.objfrmDeleteImageCategory, True)
+        Me.Cursor = Cursors.WaitCursor
+        FormInstances.objfrmDeleteImageCategory.Show()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub mnuToothCategories_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuCategoriesTeeth.ItemClick
+        Dim objProgramOptions As New clsProgramOptions
+        objProgramOptions.GetProgramOptions()
+
+        Dim strTemp As String = objProgramOptions.ScannerAnnotation
+        ' The prompt starts with the current ScannerAnnotation text, so the user edits the
+        ' existing list instead of retyping it.
+        Dim strToothCategories As String = InputBox(strInputBoxPleaseEnterNew + "Tooth Image category", "User Defined Image Categories", strTemp)
+        If strToothCategories = "" Then
+            MsgBox("Image category cannot be empty", MsgBoxStyle.Information, "Image Categories")
+            Exit Sub
+        Else
+            ' Longer entries are cut to the first 200 characters. For example, a 250-character
+            ' entry keeps characters 1 to 200.
+            If Len(strToothCategories) > 200 Then
+                strToothCategories = strToothCategories.Substring(0, 200).ToString
+            End If
+            Try
+                Dim strSQL As String
+                ' Every ProgramOptions row gets the edited text, because there is no WHERE clause.
+                strSQL = "UPDATE ProgramOptions SET ScannerAnnotation = @ScannerAnnotation"
+                Dim cmdWrite As New SqlCommand(strSQL, dbConnection)
+                cmdWrite.Parameters.AddWithValue("@ScannerAnnotation", strToothCategories)
+                If dbConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+                Dim intRowsChanged As Integer = cmdWrite.ExecuteNonQuery
+                dbConnection.Close()
+                LogMessage(strCategoriesChangedTeethImages)
+            Catch ex As Exception
+                dbConnection.Close()
+                Call LogException(Me, "mnuToothCategories_ItemClick", ex.Message, True, "")
+            End Try
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,355 @@
+Imports Platinum.frmTickledItems
+Imports System.Data.SqlClient
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ejAd As System.Windows.Forms.TextBox
+    Friend WithEvents ejTitle As System.Windows.Forms.TextBox
+    Friend WithEvents ejAdd As TextBox
+    Friend WithEvents btnReportNow As Button
+    Friend WithEvents cAssessor As ComboBox
+    Friend WithEvents dgData As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btnCaseFileReport As Button
+    Friend WithEvents cContacts As ComboBox
+
+#Region " Web Portal "
+
+    ''' <summary>
+    ''' Runs the stored procedure named by GetSQL(162010) with id as its one parameter and binds the
+    ''' result to the contact list grid. If the command cannot be set up, the method returns without
+    ''' loading anything and the grid keeps its old data.
+    ''' </summary>
+    Private Sub LoadContacts(ByVal id As Integer)
+
+        Dim ad As SqlDataAdapter
+        Dim ds As New DataSet
+        ad = New SqlDataAdapter
+
+        Dim dt As New DataTable
+        Dim sql As String = GetSQL(162010)
+        dt.Dispose()
+
+        ds.Clear()
+        ds.Dispose()
+
+        ' AddWithKey brings primary-key information into the filled table along with the rows.
+        ad.MissingSchemaAction = MissingSchemaAction.AddWithKey
+        ad.SelectCommand = New SqlCommand(sql, GetConnection)
+
+        Try
+            ' The connection is shared, so it is opened only when not already open. It is closed
+            ' again once the fill is done.
+            If GetConnection.State <> ConnectionState.Open Then
+                GetConnection.Open()
+            End If
+
+            ad.SelectCommand.CommandType = CommandType.StoredProcedure
+
+            Dim sp As SqlParameter = ad.SelectCommand.Parameters.AddWithValue(GetSQL(823), id)
+
+        Catch ex As Exception
+            Exit Sub
+        End Try
+
+        ' The table name given here must match the one read back on the next step.
+        ad.Fill(ds, GetSQL(162057))
+
+        dt = ds.Tables(GetSQL(162057))
+
+        ad.Dispose()
+
+        GetConnection.Close()
+
+        Try
+            frmContactList.gcData.DataSource = dt
+            frmContactList.Refresh()
+            ' Best fit runs first so that column 3's fixed width of 500 is not resized again. The
+            ' grid needs at least four columns, or the error is reported through HandleException.
+            Call frmContactList.dgData.BestFitColumns()
+            frmContactList.dgData.Columns(3).Width = 500
+        Catch ex As Exception
+            HandleException(Me, GetSQL(162076), ex.Message, True, "")
+        End Try
+
+        ds.Dispose()
+
+    End Sub
+
+    ''' <summary>
+    ''' The same action is used by btnWaitingList2 to btnWaitingList5. It does nothing while no
+    ''' assessor is chosen or the box shows the text GetSQL(60093).
+    ''' </summary>
+    Private Sub btnWaitingList1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList1.Click
+
+        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
+            Exit Sub
+        End If
+
+        Try
+
+            ' DirectCast throws unless the selected item is a ComboValue, for example when the
+            ' text was typed in. That error is reported by the handler below.
+            Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, ComboValue).Value)
+            Dim assid As Integer = id
+
+            OpenForm(frmAddWaitingList, True)
+
+            Call frmAddWaitingList.Show()
+
+            Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
+            ' FindString matches a prefix and ignores case, and it returns -1 when nothing
+            ' matches. In that case the current selection is left as it is.
+            Dim ST As Integer = frmAddWaitingList.cAssessor.FindString(q)
+
+            If ST <> -1 Then
+                frmAddWaitingList.cAssessor.SelectedIndex = ST
+            End If
+
+            frmAddWaitingList.mqt.DateTime = Today
+
+            ' The assessor is locked so the new entry stays tied to the one chosen here.
+            frmAddWaitingList.cAssessor.Enabled = False
+
+
+        Catch ex As Exception
+            HandleException(Me, GetSQL(162117), ex.Message, True, "")
+        End Try
+
+    End Sub
+
+    Private Sub btnScanDocs1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs1.Click
+
+        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
+            Exit Sub
+        End If
+
+        ' The scan screen opens only after ScanValid passes.
+        If Not ScanValid() Then Exit Sub
+
+        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, ComboValue).Value)
+        Dim i As Integer
+
+        Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
+
+        OpenForm(frmScanDocs, True)
+        Call frmScanDocs.Show()
+
+        Try
+            ' The id is matched as text by prefix, so id 1 also matches an item starting with
+            ' "12". If setting the index throws, the first item is chosen instead.
+            i = frmScanDocs.cContacts.FindString(CStr(id))
+            frmScanDocs.cAssessor.SelectedIndex = i
+        Catch
+            frmScanDocs.cAssessor.SelectedIndex = 0
+        End Try
+
+        frmScanDocs.cAssessor.Enabled = False
+
+    End Sub
+
+    Private Sub btnViewer1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer1.Click
+
+        ' EmailValid is checked before the assessor, so its outcome decides even when no assessor
+        ' is chosen.
+        If Not EmailValid() Then Exit Sub
+
+        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
+            Exit Sub
+        End If
+
+        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, ComboValue).Value)
+        Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
+
+        OpenForm(frmViewer, True)
+        Call frmViewer.Show()
+
+        Dim i As Integer
+
+        Try
+            i = frmViewer.cContacts.FindString(CStr(id))
+            frmViewer.cmbSrchPurpose.SelectedIndex = i
+        Catch
+            frmViewer.cmbSrchPurpose.SelectedIndex = 0
+        End Try
+
+        ' Both boxes are locked so the viewer stays on the preselected values.
+        frmViewer.cmbSrchPurpose.Enabled = False
+        frmViewer.cAssessor.Enabled = False
+
+    End Sub
+
+    Private Sub btnReports1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports1.Click
+
+        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
+            Exit Sub
+        End If
+
+        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, ComboValue).Value)
+        Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
+
+        OpenForm(frmReportSelector, True)
+
+        With frmReportSelector.ContactsView
+            ' The rows are cleared first, so the selector shows only these two rows for the
+            ' current id and none from an earlier use.
+            .Rows.Clear()
+            Dim rowIndex As Integer = .Rows.Add(GetSQL(75696), id)
+            .Rows.Add(GetSQL(70966), id)
+        End With
+
+        Dim result As DialogResult
+
+        ' ShowDialog is modal and blocks until the selector is closed.
+        result = frmReportSelector.ShowDialog()
+
+    End Sub
+
+    ''' <summary>
+    ''' These forwarders pass Me as sender, so the shared handler cannot tell which tab's button was
+    ''' clicked.
+    ''' </summary>
+    Private Sub btnNotes2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes2.Click
+        btnNotes1_Click(Me, e)
+    End Sub
+
+    Private Sub btnNotes3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes3.Click
+        btnNotes1_Click(Me, e)
+    End Sub
+
+    Private Sub btnNotes4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes4.Click
+        btnNotes1_Click(Me, e)
+    End Sub
+
+    Private Sub btnNotes5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes5.Click
+        btnNotes1_Click(Me, e)
+    End Sub
+
+    Private Sub btnTickle2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTickle2.Click
+        btnTickle1_Click(Me, e)
+    End Sub
+
+    Private Sub btnTickle3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTickle3.Click
+        btnTickle1_Click(Me, e)
+    End Sub
+
+    Private Sub btnTickle4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTickle4.Click
+        btnTickle1_Click(Me, e)
+    End Sub
+
+    Private Sub btnTickle5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTickle5.Click
+        btnTickle1_Click(Me, e)
+    End Sub
+
+    Private Sub btnHistory2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory2.Click
+        btnHistory1_Click(Me, e)
+    End Sub
+
+    Private Sub btnHistory3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory3.Click
+        btnHistory1_Click(Me, e)
+    End Sub
+
+    Private Sub btnHistory4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory4.Click
+        btnHistory1_Click(Me, e)
+    End Sub
+
+    Private Sub btnHistory5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory5.Click
+        btnHistory1_Click(Me, e)
+    End Sub
+
+    Private Sub btnFollowUp2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUp2.Click
+        btnFollowUp1_Click(Me, e)
+    End Sub
+
+    Private Sub btnFollowUp3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUp3.Click
+        btnFollowUp1_Click(Me, e)
+    End Sub
+
+    Private Sub btnFollowUp4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUp4.Click
+        btnFollowUp1_Click(Me, e)
+    End Sub
+
+    Private Sub btnFollowUp5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUp5.Click
+        btnFollowUp1_Click(Me, e)
+    End Sub
+
+    Private Sub btnWaitingList2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList2.Click
+        btnWaitingList1_Click(Me, e)
+    End Sub
+
+    Private Sub btnWaitingList3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList3.Click
+        btnWaitingList1_Click(Me, e)
+    End Sub
+
+    Private Sub btnWaitingList4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList4.Click
+        btnWaitingList1_Click(Me, e)
+    End Sub
+
+    Private Sub btnWaitingList5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList5.Click
+        btnWaitingList1_Click(Me, e)
+    End Sub
+
+    Private Sub btnScanDocs2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs2.Click
+        btnScanDocs1_Click(Me, e)
+    End Sub
+
+    Private Sub btnScanDocs3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs3.Click
+        btnScanDocs1_Click(Me, e)
+    End Sub
+
+    Private Sub btnScanDocs4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs4.Click
+        btnScanDocs1_Click(Me, e)
+    End Sub
+
+    Private Sub btnScanDocs5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs5.Click
+        btnScanDocs1_Click(Me, e)
+    End Sub
+
+    Private Sub btnViewer2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer2.Click
+        btnViewer1_Click(Me, e)
+    End Sub
+
+    Private Sub btnViewer3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer3.Click
+        btnViewer1_Click(Me, e)
+    End Sub
+
+    Private Sub btnViewer4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer4.Click
+        btnViewer1_Click(Me, e)
+    End Sub
+
+    Private Sub btnViewer5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer5.Click
+        btnViewer1_Click(Me, e)
+    End Sub
+
+    Private Sub btnReports2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports2.Click
+        btnReports1_Click(Me, e)
+    End Sub
+
+    Private Sub btnReports3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports3.Click
+        btnReports1_Click(Me, e)
+    End Sub
+
+    Private Sub btnReports4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports4.Click
+        btnReports1_Click(Me, e)
+    End Sub
+
+    Private Sub btnReports5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports5.Click
+        btnReports1_Click(Me, e)
+    End Sub
+
+    Private Sub barFiles_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barFiles.ItemClick
+        ' Visibility is only ever set to True here, so the button stays shown after the first
+        ' click.
+        Me.btnCaseFileReport.Visible = True
+    End Sub
+
+    Private Sub btnAssessment_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnAssessment.ItemClick
+
+        Me.btnReportNow.Visible = True
+
+    End Sub
+
+#End Region
+
+
+End Class

@@ -1,0 +1,71 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents txtDoctor As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhone As System.Windows.Forms.TextBox
+    Friend WithEvents cmbEstimateQuickClick As System.Windows.Forms.ComboBox
+
+    Private Sub btnNewTreatmentPlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewTreatmentPlan.Click
+        If (cmbEstimateQuickClick.Text = "" Or cmbEstimateQuickClick.Text = "Select Patient") Then
+            Exit Sub
+        End If
+
+        ' The patient ID comes from the selected item's data, not from the displayed text.
+        Dim MyID As Integer = CType(cmbEstimateQuickClick.SelectedItem, MyListItem).MyItemData
+
+        Dim TempString As String
+        TempString = "" & txtName.Text & " - " & txtDoctor.Text & " - " & txtPhone.Text
+        ShowHideMDIForm(frmTreatmentPlan, True)
+        frmTreatmentPlan.Show()
+
+        frmTreatmentPlan.mnuTreatmentPlan.Caption = TempString
+        ' This caption carries the patient ID to the treatment-plan window.
+        frmTreatmentPlan.barLastVisit.Caption = MyID
+
+        ' This entry is added before GetPatientTreatmentPlans loads the patient's own plans.
+        frmTreatmentPlan.cmbTreatmentPlans.Items.Add(New MyListItem(-1, strNewTreatmentPlanString))
+        frmTreatmentPlan.GetPatientTreatmentPlans()
+
+        frmTreatmentPlan.Refresh()
+
+    End Sub
+
+    Private Sub btnDeleteEstimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteEstimate.Click
+
+        If (cmbEstimateQuickClick.Text = "Select Patient") Then
+            Exit Sub
+        End If
+
+        If MsgBox("Are you sure you want to remove the patient estimate: " & Trim(cmbEstimateQuickClick.Text) & "?", MsgBoxStyle.YesNo, "Warning") = MsgBoxResult.No Then
+            Exit Sub
+        End If
+
+        Dim MyID As Integer = CType(cmbEstimateQuickClick.SelectedItem, MyListItem).MyItemData
+
+        Dim strCmd As String
+
+        Dim myCommand As SqlClient.SqlCommand
+        Try
+            strCmd = "Delete from tbl_estimate where patient_id = " & MyID
+            myCommand = New SqlClient.SqlCommand(strCmd, MyConnection)
+            ' The connection is shared, so it is opened only when closed and is closed again on
+            ' both success and failure.
+            If MyConnection.State = ConnectionState.Closed Then
+                myCommand.Connection.Open()
+            End If
+            Dim num1 As Integer = myCommand.ExecuteNonQuery
+            MyConnection.Close()
+        Catch ex As Exception
+            MyConnection.Close()
+            LogError(Me, cERR_MODIFY_PATIENT, ex.Message, True, "")
+        End Try
+
+        ' These refreshes run whether or not the delete succeeded; a failure is only logged.
+        FillPatientComboBox()
+        cmbEstimateQuickClick.SelectedIndex = 0
+        FillComboBoxQuickClick()
+
+    End Sub
+
+End Class

@@ -1,0 +1,154 @@
+Imports System.Data.SqlClient
+Imports System.Net
+Imports System.IO
+Imports System.IO.Compression
+Imports System.Text
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Private intUniqueID As Integer
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+
+    Private Function UpdateAvailable() As Boolean
+
+        Try
+
+            Dim serverversion As String = GetServerVersion()
+            Dim localversion As String = My.Application.Info.Version.ToString
+
+            ' The comparison is of plain strings, so any difference, including an older or padded
+            ' server value, opens the update dialog.
+            If serverversion <> localversion Then
+
+                frmUpdate.ShowDialog()
+
+            End If
+
+        Catch
+
+        End Try
+
+    End Function
+
+    Private Function GetServerVersion() As String
+
+        Dim version As String = ""
+        Dim response As HttpWebResponse = Nothing
+
+        Try
+
+            If GetResponse(response) Then
+                Dim html As String = GetResponseContent(response)
+
+                html = html.Split(New String() {"<table>"}, StringSplitOptions.None)(1)
+                html = html.Split(New String() {"</table>"}, StringSplitOptions.None)(0)
+
+                response.Close()
+                version = html
+            End If
+        Catch ex As Exception
+
+        End Try
+
+        ' This is empty when the request fails or the page has no table markup.
+        Return version
+
+    End Function
+
+    Private Shared Function GetResponseContent(ByVal result As HttpWebResponse) As String
+        Dim content As String = ""
+        Try
+            Using resStream As System.IO.Stream = result.GetResponseStream
+                ' The request asks for gzip or deflate, so the body is decompressed according to
+                ' Content-Encoding. It is then read as UTF-8 whatever charset the server declares.
+                Using sr As StreamReader = New StreamReader(If(result.ContentEncoding.ToLower.Contains("gzip"), New GZipStream(resStream, CompressionMode.Decompress), If(result.ContentEncoding.ToLower.Contains("deflate"), New DeflateStream(resStream, CompressionMode.Decompress), resStream)), Encoding.UTF8)
+                    content = sr.ReadToEnd()
+                End Using
+            End Using
+        Catch ex As Exception
+
+        End Try
+        Return content
+    End Function
+
+    Private Function GetResponse(ByRef result As HttpWebResponse) As Boolean
+
+        result = Nothing
+        Try
+            Dim httpRequest As HttpWebRequest = WebRequest.Create("https://updates.example/update.html")
+            httpRequest.KeepAlive = True
+            httpRequest.Headers.Set(HttpRequestHeader.CacheControl, "max-age=0")
+            httpRequest.Accept = "text/html,application/xhtml+xml,application/xml;q=0.9,*/*;q=0.8"
+            httpRequest.UserAgent = "Mozilla/5.0 (Windows NT 5.1; rv:28.0) Gecko/20100101 Firefox/28.0"
+            httpRequest.Headers.Set(HttpRequestHeader.AcceptEncoding, "gzip, deflate")
+            httpRequest.Headers.Set(HttpRequestHeader.AcceptLanguage, "en-US,en;q=0.5")
+            httpRequest.Headers.Set(HttpRequestHeader.Cookie, "")
+            result = httpRequest.GetResponse()
+        Catch serverException As WebException
+            Return False
+        Catch ex As Exception
+            If result IsNot Nothing Then result.Close()
+            Return False
+        End Try
+        Return True
+    End Function
+
+    Private Sub barTreatmentManagement_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barTreatmentManagement.Click
+
+        PrepareForm(Patients.frmTreatmentPlan, True)
+
+        Me.Cursor = Cursors.WaitCursor
+
+        Dim objAppointment As New clsAppointment
+        Dim intPatientID As Integer
+        Dim strPatientName As String
+
+        objAppointment.GetAppointmentByUniqueID(Me.intUniqueID)
+        intPatientID = objAppointment.PatientId
+        ' Concatenating with "" turns a Nothing name into an empty caption.
+        strPatientName = "" & objAppointment.PatientName
+
+        PrepareForm(Patients.frmTreatmentPlan, True)
+
+        Patients.frmTreatmentPlan.Show()
+        Patients.frmTreatmentPlan.barPatientName.Caption = strPatientName
+        Patients.frmTreatmentPlan.barPatientID.Caption = intPatientID
+        Patients.frmTreatmentPlan.Refresh()
+
+        Me.Cursor = Cursors.Default
+
+    End Sub
+
+    Private Sub brEmailMember_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles brEmailMember.ItemClick
+
+        PrepareForm(frmEmailCampaign, True)
+
+        frmEmailCampaign.Show()
+        ' Member and prospect campaigns share one form, and only the tab toggled here is shown.
+        frmEmailCampaign.tcMember.Visible = True
+        frmEmailCampaign.tcProspect.Visible = False
+
+    End Sub
+
+    Private Sub btnProspectEmail_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnProspectEmail.ItemClick
+
+        PrepareForm(frmEmailCampaign, True)
+
+        frmEmailCampaign.Show()
+
+        frmEmailCampaign.tcProspect.Visible = True
+        frmEmailCampaign.tcMember.Visible = False
+
+    End Sub
+
+    Private Sub teWebSMSPassword_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles teWebSMSPassword.TextChanged
+
+    End Sub
+
+    Private Sub brThemeEditor_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles brThemeEditor.ItemClick
+
+        Dim frmDialog As DialogResult = frmStyleEditor.ShowDialog()
+
+    End Sub
+End Class

@@ -1,0 +1,65 @@
+Partial Class frmNotesBasic
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents XrCheckEditZoom As DevExpress.XtraReports.UserDesigner.CommandBarCheckItem
+    Friend WithEvents XrBarEditItemPrintPreviewZoom As DevExpress.XtraReports.UserDesigner.CommandBarItem
+    Friend WithEvents mbiZoomIn As DevExpress.XtraReports.UserDesigner.CommandBarItem
+    Friend WithEvents mbiZoomOut As DevExpress.XtraReports.UserDesigner.CommandBarItem
+    Friend WithEvents BarMdiChildrenListItem1 As DevExpress.XtraBars.BarMdiChildrenListItem
+    Friend WithEvents beiPrintPreviewZoom As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents cbiRecentlyUsedFonts As DevExpress.XtraReports.UserDesigner.RecentlyUsedItemsComboBox
+    Friend WithEvents beiSize As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents cbePageSize As DevExpress.XtraReports.UserDesigner.DesignRepositoryItemComboBox
+    Friend WithEvents barNewTools As DevExpress.XtraReports.UserDesigner.DesignBar
+    Friend WithEvents llPreviewPageCountLabel As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents cmbLabelSize As DevExpress.XtraReports.UserDesigner.CommandBarItem
+    Friend WithEvents xrZoom As DevExpress.XtraReports.UserDesigner.XRZoomBarEditItem
+    Friend WithEvents caePaperKind As DevExpress.XtraReports.UserDesigner.DesignRepositoryItemComboBox
+    Friend WithEvents barBtnGoToPrinterSettings As DevExpress.XtraReports.UserDesigner.CommandBarItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents XrDesignMdiController1 As DevExpress.XtraReports.UserDesigner.XRDesignMdiController
+    Friend WithEvents XtraTabbedMdiManager1 As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager
+
+    Friend WithEvents CommonBarEditing1 As DevExpress.XtraRichEdit.UI.CommonBar
+    Friend WithEvents edtNew As DevExpress.XtraRichEdit.UI.FileNewItem
+    Friend WithEvents edtOpen As DevExpress.XtraRichEdit.UI.FileOpenItem
+    Friend WithEvents edtSave As DevExpress.XtraRichEdit.UI.FileSaveItem
+    Friend WithEvents edtSaveAs As DevExpress.XtraRichEdit.UI.FileSaveAsItem
+    Friend WithEvents edtQuickPrint As DevExpress.XtraRichEdit.UI.QuickPrintItem
+    Friend WithEvents edtPrint As DevExpress.XtraRichEdit.UI.PrintItem
+    Friend WithEvents edtPrintPreview As DevExpress.XtraRichEdit.UI.PrintPreviewItem
+    Friend WithEvents edtUndo As DevExpress.XtraRichEdit.UI.UndoItem
+    Friend WithEvents edtRedo As DevExpress.XtraRichEdit.UI.RedoItem
+    Friend WithEvents edtCut As DevExpress.XtraRichEdit.UI.CutItem
+    Friend WithEvents edtCopy As DevExpress.XtraRichEdit.UI.CopyItem
+    Friend WithEvents edtPaste As DevExpress.XtraRichEdit.UI.PasteItem
+    Friend WithEvents edtFontName As DevExpress.XtraRichEdit.UI.ChangeFontNameItem
+    Friend WithEvents rFontNameComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemFontEdit
+    Friend WithEvents edtFontSize As DevExpress.XtraRichEdit.UI.ChangeFontSizeItem
+    Friend WithEvents rFontSizeAndSpacingComboBox2 As DevExpress.XtraRichEdit.Design.RepositoryItemRichEditFontSizeEdit
+    Friend WithEvents btnFontColor As DevExpress.XtraRichEdit.UI.ChangeFontColorItem
+    Friend WithEvents edtFontBackColor As DevExpress.XtraRichEdit.UI.ChangeFontBackColorItem
+    Friend WithEvents btnBold As DevExpress.XtraRichEdit.UI.ToggleFontBoldItem
+    Friend WithEvents btnItalic As DevExpress.XtraRichEdit.UI.ToggleFontItalicItem
+    Friend WithEvents btnUnderline As DevExpress.XtraRichEdit.UI.ToggleFontUnderlineItem
+    Friend WithEvents btnDoubleUnderline As DevExpress.XtraRichEdit.UI.ToggleFontDoubleUnderlineItem
+    Friend WithEvents btnStrikeout As DevExpress.XtraRichEdit.UI.ToggleFontStrikeoutItem
+    Friend WithEvents btnSuperscript As DevExpress.XtraRichEdit.UI.ToggleFontSuperscriptItem
+    Friend WithEvents btnSubscript As DevExpress.XtraRichEdit.UI.ToggleFontSubscriptItem
+    Friend WithEvents btnChangeCase As DevExpress.XtraRichEdit.UI.ChangeTextCaseItem
+    Friend WithEvents btnMakeTextUpperCase As DevExpress.XtraRichEdit.UI.MakeTextUpperCaseItem
+    Friend WithEvents btnMakeTextLowerCase As DevExpress.XtraRichEdit.UI.MakeTextLowerCaseItem
+    Friend WithEvents btnToggleTextCase As DevExpress.XtraRichEdit.UI.ToggleTextCaseItem
+    Friend WithEvents btnIncreaseFontSize As DevExpress.XtraRichEdit.UI.FontSizeIncreaseItem
+    Friend WithEvents btnDecreaseFontSize As DevExpress.XtraRichEdit.UI.FontSizeDecreaseItem
+    Friend WithEvents btnClearFormatting As DevExpress.XtraRichEdit.UI.ClearFormattingItem
+    Friend WithEvents btnShowFontForm As DevExpress.XtraRichEdit.UI.ShowFontFormItem
+    Friend WithEvents FormattingBar As DevExpress.XtraRichEdit.UI.ParagraphBar
+    Friend WithEvents btnParagraphAlignmentLeft As DevExpress.XtraRichEdit.UI.ToggleParagraphAlignmentLeftItem
+    Friend WithEvents btnParagraphAlignmentCenter As DevExpress.XtraRichEdit.UI.ToggleParagraphAlignmentCenterItem
+    Friend WithEvents btnParagraphAlignmentRight As DevExpress.XtraRichEdit.UI.ToggleParagraphAlignmentRightItem
+    Friend WithEvents btnParagraphJustify As DevExpress.XtraRichEdit.UI.ToggleParagraphAlignmentJustifyItem
+End Class

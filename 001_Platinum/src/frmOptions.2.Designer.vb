@@ -1,0 +1,54 @@
+Partial Class frmOptions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents txtArchivalIPDCopiesFolder As System.Windows.Forms.TextBox
+    Friend WithEvents clUnderlinedHeaderColor As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents cmdArchivalIPDCopiesFolder As System.Windows.Forms.Button
+    Friend WithEvents txtDailyNoteCalendarLink As System.Windows.Forms.TextBox
+    Friend WithEvents lblAssignedStaff_DailyNoteCalendarLink As System.Windows.Forms.Label
+    Friend WithEvents lblReadingOrder_DailyNoteCalendarLink As System.Windows.Forms.Label
+    Friend WithEvents cmbAssignedStaffRef_DailyNoteCalendarLink As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdSettingsDNC_Link As System.Windows.Forms.Button
+    Friend WithEvents cmbReadingOrder_DailyNoteCalendarLink As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdDailyNoteCalendarLink As System.Windows.Forms.Button
+    Friend WithEvents chkUseVerinoteFileNumber As System.Windows.Forms.CheckBox
+    Friend WithEvents grpNotesFrom As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents radCarbonMark As System.Windows.Forms.RadioButton
+    Friend WithEvents radDeclarationDate As System.Windows.Forms.RadioButton
+    Friend WithEvents chkIncludeModifiedControlName As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIncludeEnteredControlName As System.Windows.Forms.CheckBox
+    Friend WithEvents radVoiceWizard As System.Windows.Forms.RadioButton
+    Friend WithEvents chkIncludeModifiedDateTime As System.Windows.Forms.CheckBox
+    Friend WithEvents chkIncludeEnteredDateTime As System.Windows.Forms.CheckBox
+    Friend WithEvents grpNoteSignatureSource As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents radTranscriptionNotes As System.Windows.Forms.RadioButton
+    Friend WithEvents radNoteSignatureDefault As System.Windows.Forms.RadioButton
+    Friend WithEvents tabNoteSignature As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpNoteSigEntry As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents txtNoteSignatureOverride As System.Windows.Forms.TextBox
+    Friend WithEvents radVerinote As System.Windows.Forms.RadioButton
+    Friend WithEvents radStaffSignature As System.Windows.Forms.RadioButton
+    Friend WithEvents fbdArchivalNotesFolder As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents cmdArchivalNotesFolder As System.Windows.Forms.Button
+    Friend WithEvents chkAllowTestingServerConnection As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAutoCorrectOnNoteEditForm As System.Windows.Forms.CheckBox
+    Friend WithEvents grpNoteWizard As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblNoteWizardWindowTitle As System.Windows.Forms.Label
+    Friend WithEvents txtNoteWizardWindowTitle As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtNSRIContact As System.Windows.Forms.TextBox
+    Friend WithEvents lblNSRIPhone As System.Windows.Forms.Label
+    Friend WithEvents txtNSRIPhone As System.Windows.Forms.TextBox
+    Friend WithEvents lblNSRIOpening As System.Windows.Forms.Label
+    Friend WithEvents txtNSRIOpening As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblNSRIClosing As System.Windows.Forms.Label
+    Friend WithEvents txtNSRIClosing As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents ErrorProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents txtNoteWizardFileName_New As System.Windows.Forms.TextBox
+    Friend WithEvents chkNoteWizardUseFileName As System.Windows.Forms.CheckBox
+    Friend WithEvents grpCompleteDate As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents chkCompleteDateBeforeReview As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCompleteDateDisplayTime As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,50 @@
+Imports System.Data.SqlClient
+
+Public Class frmPDFProperties
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+        Dim _Query As String = ""
+        Dim _mySqlCommand As SqlCommand
+        Try
+
+            ' Concatenating with "" guarantees each parameter gets a String, never Nothing.
+            Dim p_Author As String = ("" & txtAuthor.Text)
+            Dim p_Creator As String = ("" & txtCreator.Text)
+            Dim p_Producer As String = ("" & txtProducer.Text)
+            Dim p_Title As String = ("" & txtTitle.Text)
+            Dim p_Subject As String = ("" & txtSubject.Text)
+
+            ' No WHERE clause, so every row in the table receives these five values.
+            _Query = "Update SMT_PDF_PRINT_CONTROL Set  PDF_Author = @P1 , PDF_Creator  = @P2 , PDF_Producer  = @P3 , PDF_Title  = @P4 , PDF_Subject  = @P5"
+            _mySqlCommand = New SqlCommand(_Query, Temptables.myConnection)
+            _mySqlCommand.Parameters.AddWithValue("@P1", p_Author)
+            _mySqlCommand.Parameters.AddWithValue("@P2", p_Creator)
+            _mySqlCommand.Parameters.AddWithValue("@P3", p_Producer)
+            _mySqlCommand.Parameters.AddWithValue("@P4", p_Title)
+            _mySqlCommand.Parameters.AddWithValue("@P5", p_Subject)
+
+
+            ' The connection is shared through Temptables; it is opened only if closed, and closed
+            ' afterwards either way.
+            If Temptables.myConnection.State = ConnectionState.Closed Then _mySqlCommand.Connection.Open()
+            _mySqlCommand.ExecuteNonQuery()
+            Temptables.myConnection.Close()
+
+        Catch ex As Exception
+            Temptables.ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            Temptables.myConnection.Close()
+            ' Returning here skips the confirmation and keeps the dialog open with the entered
+            ' values.
+            Exit Sub
+        End Try
+        DisplayMessage("&Update")
+        Me.Close()
+    End Sub
+
+
+
+End Class

@@ -1,0 +1,184 @@
+Public Class frmPatientsForReports
+
+    Private Sub frmPatientsForReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' In demo mode only the captions change; the chosen item's ID is still passed on as the
+        ' patient ID.
+        If gstrClientMachineType = "CLSC DEMO" Then
+            lblPatient.Text = "Clinic :"
+            Me.Text = "Choose a Clinic"
+        End If
+        LoadComboBox(cboPatient)
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+        ' txtSource is hidden and holds the source that picks which report to open; any value
+        ' other than the two cases below opens nothing.
+        Dim strSource As String = txtSource.Text
+        Dim strName As String = cboPatient.Text
+        Dim intPatientID As Integer
+
+        ' The dialog is closed before the selection is checked, so the missing-patient message
+        ' appears after the dialog has gone.
+        Me.Close()
+
+        Try
+            ' With no item selected, SelectedItem is Nothing, so reading ID throws and the catch
+            ' shows the message and stops before any report opens.
+            intPatientID = CInt(CType(cboPatient.SelectedItem, IDAndStringPair).ID)
+        Catch
+            MsgBox("Please choose a patient!", MsgBoxStyle.Exclamation, "Error!")
+            Exit Sub
+        End Try
+
+        Select Case strSource
+            Case "PHReport"
+                PatientHeaderReport(intPatientID)
+            Case "MasterPatientList"
+                frmMasterPatientList.Show()
+                PopulateMasterPatientListGridInReports(intPatientID)
+
+                frmMasterPatientList.lblPatient.Text = strName
+
+        End Select
+
+    End Sub
+
+    Private Sub PopulateMasterPatientListGridInReports(ByVal int As Integer)
+        Dim adoDataAdapter As SqlClient.SqlDataAdapter
+        Dim adoDataSet As New DataSet
+        Dim ado_table As DataTable
+
+        Dim strSQL As String
+
+        adoDataAdapter = New SqlClient.SqlDataAdapter
+        ado_table = New DataTable
+
+        strSQL = "exec ReptPatientList "
+
+        ado_table.Dispose()
+        adoDataSet.Clear()
+        adoDataSet.Dispose()
+
+        adoDataAdapter.MissingSchemaAction = MissingSchemaAction.AddWithKey
+        adoDataAdapter.SelectCommand = New SqlClient.SqlCommand(strSQL, gcnSQL)
+
+        Try
+
+            If gcnSQL.State <> ConnectionState.Open Then
+                gcnSQL.Open()
+            End If
+            adoDataAdapter.SelectCommand.CommandType = CommandType.StoredProcedure
+            adoDataAdapter.SelectCommand.Parameters.AddWithValue("@PatientId", int)
+
+        Catch ex As Exception
+            ' If the connection cannot be opened, the grid is left as it was and no message is
+            ' shown.
+            Exit Sub
+        End Try
+
+
+        adoDataAdapter.Fill(adoDataSet, "t1")
+        ado_table = adoDataSet.Tables("t1")
+        adoDataAdapter.Dispose()
+
+        ' This closes the shared connection even if it was already open before this method ran.
+        gcnSQL.Close()
+
+
+        Try
+            frmMasterPatientList.grdPatientList.DataSource = ado_table
+            frmMasterPatientList.Refresh()
+
+            frmMasterPatientList.grdvPatientList.BestFitColumns()
+
+            ' This needs at least four columns in the result; with fewer, the exception is caught
+            ' and its message is shown.
+            frmMasterPatientList.grdvPatientList.Columns(3).Width = 500
+
+
+        Catch ex As Exception
+
+            Dim Result As MsgBoxResult = MsgBox(ex.Message)
+        End Try
+
+        adoDataSet.Dispose()
+    End Sub
+
+    Public Sub PatientHeaderReport(ByVal intPatientID As Integer)
+        Me.Cursor = Cursors.WaitCursor
+        Dim rdsEncounterHeader As Microsoft.Reporting.WinForms.ReportDataSource
+        Dim rdsCompany As Microsoft.Reporting.WinForms.ReportDataSource
+        Dim rdsAppointmentHistory As Microsoft.Reporting.WinForms.ReportDataSource
+        Dim rdsPreviousAppointment As Microsoft.Reporting.WinForms.ReportDataSource
+
+        Try
+
+            ' frmReports is reused across calls and only created when it is Nothing.
+            If frmReports Is Nothing Then
+                frmReports = New frmReports
+            End If
+
+            frmReports.Show()
+
+            rdsEncounterHeader = New Microsoft.Reporting.WinForms.ReportDataSource
+            rdsCompany = New Microsoft.Reporting.WinForms.ReportDataSource
+            rdsAppointmentHistory = New Microsoft.Reporting.WinForms.ReportDataSource
+            rdsPreviousAppointment = New Microsoft.Reporting.WinForms.ReportDataSource
+
+            'DataSource for the encounterheader report data
+            rdsEncounterHeader.Name = "daTableEncounterHeader"
+            ' Each Name must match a dataset name in frmReports.rdlc, or the report cannot find
+            ' its data.
+            rdsEncounterHeader.Value = frmReports.dsEncounterHeader.vPatientEncounterHeaderReport
+
+            'DataSource for the company info
+            rdsCompany.Name = "daTableCompany"
+            rdsCompany.Value = frmReports.dsCompanyInformation.tblCompany
+
+            'DataSource for the Appointment History data
+            rdsAppointmentHistory.Name = "daTableAppointment"
+            rdsAppointmentHistory.Value = frmReports.dsAppointmentHistory.vAppointmentHistoryReport
+
+            'DataSource for the Previous Appointment data
+            rdsPreviousAppointment.Name = "daTablePreviousAppointment"
+            rdsPreviousAppointment.Value = frmReports.dsPreviousAppt.vAppointmentHistoryReportPrevAppt
+
+            'Fill dataset
+            frmReports.tblCompanyTableAdapter1.Fill(frmReports.dsCompanyInformation.tblCompany)
+            frmReports.vPatientEncounterHeaderReportTableAdapter1.FillByPatientId(frmReports.dsEncounterHeader.vPatientEncounterHeaderReport, intPatientID)
+            frmReports.vAppointmentHistoryReportTableAdapter1.FillByNextAppointment(frmReports.dsAppointmentHistory.vAppointmentHistoryReport, intPatientID)
+            frmReports.vAppointmentHistoryReportPrevApptTableAdapter1.Fill(frmReports.dsPreviousAppt.vAppointmentHistoryReportPrevAppt, intPatientID)
+
+            'Clear report
+            frmReports.rvZoom.LocalReport.DataSources.Clear()
+
+            'First datasource - Patient Encountered Header
+
+            frmReports.rvZoom.LocalReport.DataSources.Add(rdsEncounterHeader)
+            ' The list is cleared first, so a reused frmReports holds just these four sources and
+            ' not repeats from earlier runs.
+            frmReports.rvZoom.LocalReport.DataSources.Add(rdsCompany)
+            frmReports.rvZoom.LocalReport.DataSources.Add(rdsAppointmentHistory)
+            frmReports.rvZoom.LocalReport.DataSources.Add(rdsPreviousAppointment)
+
+            'Set path location 
+            frmReports.rvZoom.LocalReport.ReportEmbeddedResource = "Platinum.frmReports.rdlc"
+            frmReports.rvZoom.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
+            frmReports.rvZoom.RefreshReport()
+
+
+        Catch ex As Exception
+
+            Me.Cursor = Cursors.Default
+            Dim Result As MsgBoxResult = MsgBox(ex.Message)
+        End Try
+
+        Me.Cursor = Cursors.Default
+
+
+    End Sub
+End Class

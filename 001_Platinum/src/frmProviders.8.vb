@@ -1,0 +1,265 @@
+Partial Public Class frmProviders
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' WithEvents is what allows the Handles clauses below to bind to these controls; without it
+    ''' those handlers do not compile.
+    ''' </summary>
+    Friend WithEvents c7685420b28fa883bbb386230b3b2c233 As System.Windows.Forms.TextBox
+    Friend WithEvents c06abaa8602996480fbfe77fabeaaa8ea As System.Windows.Forms.ComboBox
+    Friend WithEvents c1a0e2e7c6f57544ea0ae6e6fd220c05e As System.Windows.Forms.TextBox
+    Friend WithEvents c1fe1e4ba48e1f0e40369b96abe505575 As System.Windows.Forms.TextBox
+    Friend WithEvents c9c7edd44119043ea5def849f2a468ec5 As System.Windows.Forms.TextBox
+    Friend WithEvents ce871cdf0bd92df09f4362ca5ae988f95 As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' A single ErrorProvider shows a separate icon for each control, and SetError with "" removes
+    ''' the icon for that control only.
+    ''' </summary>
+    Friend WithEvents c3a0bd3ae58d6a9e9392577cc76d02fa8 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents cbb39bf5d13ec75bef7990bd4e6f3d73d As System.Windows.Forms.TextBox
+
+#Region "Private Events - Profile Tab"
+    ''' <summary>
+    ''' Every GotFocus handler writes to this same shared member, so it holds the value of whichever
+    ''' field gained focus last.
+    ''' </summary>
+    Private Sub ProfileText1_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c1fe1e4ba48e1f0e40369b96abe505575.GotFocus
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c1fe1e4ba48e1f0e40369b96abe505575.Text
+    End Sub
+    Private Sub ProfileText1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c1fe1e4ba48e1f0e40369b96abe505575.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c1fe1e4ba48e1f0e40369b96abe505575, e)
+    End Sub
+    Private Sub ProfileText1_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c1fe1e4ba48e1f0e40369b96abe505575.Leave
+        ' Concatenating with "" gives an empty string when the call returns Nothing.
+        c1fe1e4ba48e1f0e40369b96abe505575.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c1fe1e4ba48e1f0e40369b96abe505575.Text)
+    End Sub
+    Private Sub ProfileText2_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = ce871cdf0bd92df09f4362ca5ae988f95.Text
+    End Sub
+    Private Sub ProfileText2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(ce871cdf0bd92df09f4362ca5ae988f95, e)
+    End Sub
+    Private Sub ProfileText3_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.GotFocus
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c9c7edd44119043ea5def849f2a468ec5.Text
+    End Sub
+    Private Sub ProfileText3_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c9c7edd44119043ea5def849f2a468ec5, e)
+    End Sub
+    Private Sub ProfileText2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.Leave
+        ce871cdf0bd92df09f4362ca5ae988f95.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(ce871cdf0bd92df09f4362ca5ae988f95.Text)
+    End Sub
+    Private Sub ProfileText3_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.Leave
+        c9c7edd44119043ea5def849f2a468ec5.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c9c7edd44119043ea5def849f2a468ec5.Text)
+    End Sub
+    Private Sub ProfileText4_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.GotFocus
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c467f22cc4153fac0e5bde48d041b135c.Text
+    End Sub
+    Private Sub ProfileText4_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c467f22cc4153fac0e5bde48d041b135c, e)
+    End Sub
+    Private Sub ProfileText4_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.Leave
+        c467f22cc4153fac0e5bde48d041b135c.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c467f22cc4153fac0e5bde48d041b135c.Text)
+    End Sub
+    Private Sub ProfileText5_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.GotFocus
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c0b431ec5c82dbab684ed9a2292a5f3e7.Text
+    End Sub
+    Private Sub ProfileText5_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c0b431ec5c82dbab684ed9a2292a5f3e7, e)
+    End Sub
+    Private Sub ProfileText5_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.Leave
+        ' The reformatting runs first, so both the blank test and the validity check below see the
+        ' reformatted text.
+        c0b431ec5c82dbab684ed9a2292a5f3e7.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c0b431ec5c82dbab684ed9a2292a5f3e7.Text)
+        If c0b431ec5c82dbab684ed9a2292a5f3e7.Text <> "" Then
+            ' A failed check here only shows a message; unlike the phone and code boxes, focus
+            ' moves on and the text is kept.
+            If Not A.c1a5f6184e573d28d1024ab8c9e47e98c.cc6b1e079a4c8c5c967dd39df988d5a1c(c0b431ec5c82dbab684ed9a2292a5f3e7.Text) Then
+                Dim result As MsgBoxResult
+                result = MsgBox(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(152407))
+            End If
+        End If
+    End Sub
+    Private Sub ProfileText6_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.GotFocus
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c7685420b28fa883bbb386230b3b2c233.Text
+    End Sub
+    Private Sub ProfileText6_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c7685420b28fa883bbb386230b3b2c233.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c7685420b28fa883bbb386230b3b2c233, e)
+    End Sub
+    Private Sub ProfileText6_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.Leave
+        c7685420b28fa883bbb386230b3b2c233.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c7685420b28fa883bbb386230b3b2c233.Text)
+    End Sub
+#Region "Validating"
+    ''' <summary>
+    ''' Validated follows only a Validating that was not cancelled, so this clears any icon set by
+    ''' an earlier failure.
+    ''' </summary>
+    Private Sub Phone1_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.Validated
+        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbbe464355e6451e56a27b21d08b83a25, "")
+    End Sub
+    ''' <summary>
+    ''' Empty or space-only text passes. Any other text must be exactly 10 characters long and pass
+    ''' IsNumeric. For example, "5551234567" passes and the 9-character "555123456" fails.
+    ''' </summary>
+    Private Sub Phone1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.Validating
+        If Trim(cbbe464355e6451e56a27b21d08b83a25.Text) <> "" Then
+            If Len(cbbe464355e6451e56a27b21d08b83a25.Text) <> 10 _
+                Or Not IsNumeric(cbbe464355e6451e56a27b21d08b83a25.Text) Then
+                ' Cancelling keeps focus in the box and suppresses Validated, so the error icon
+                ' stays until a valid entry is made. SelectAll lets the next keystrokes replace
+                ' the rejected value.
+                e.Cancel = True
+                cbbe464355e6451e56a27b21d08b83a25.SelectAll()
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbbe464355e6451e56a27b21d08b83a25, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+            End If
+        End If
+    End Sub
+    Private Sub Phone2_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.Validated
+        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cf4912f7d48cf0f78323e603b386bb7e6, "")
+    End Sub
+    Private Sub Phone2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.Validating
+        If Trim(cf4912f7d48cf0f78323e603b386bb7e6.Text) <> "" Then
+            If Len(cf4912f7d48cf0f78323e603b386bb7e6.Text) <> 10 _
+                Or Not IsNumeric(cf4912f7d48cf0f78323e603b386bb7e6.Text) Then
+                e.Cancel = True
+                cf4912f7d48cf0f78323e603b386bb7e6.SelectAll()
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cf4912f7d48cf0f78323e603b386bb7e6, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+            End If
+        End If
+    End Sub
+    Private Sub Phone3_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validated
+        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, "")
+    End Sub
+    Private Sub Phone3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validating
+        If Trim(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) <> "" Then
+            If Len(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) <> 10 _
+                Or Not IsNumeric(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) Then
+                e.Cancel = True
+                c233723b2bdfca0a3a3d1d0cf7385d86f.SelectAll()
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+            End If
+        End If
+    End Sub
+    Private Sub Phone4_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.Validated
+        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, "")
+    End Sub
+    Private Sub Phone4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.Validating
+        If Trim(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) <> "" Then
+            If Len(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) <> 10 _
+                Or Not IsNumeric(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) Then
+                e.Cancel = True
+                ce38624b37cdb6ec5a8ff4e2139b8b35f.SelectAll()
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+            End If
+        End If
+    End Sub
+    Private Sub Phone5_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.Validated
+        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c636045057bdf995133fff3634ca91d80, "")
+    End Sub
+    Private Sub Phone5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c636045057bdf995133fff3634ca91d80.Validating
+        If Trim(c636045057bdf995133fff3634ca91d80.Text) <> "" Then
+            If Len(c636045057bdf995133fff3634ca91d80.Text) <> 10 _
+                Or Not IsNumeric(c636045057bdf995133fff3634ca91d80.Text) Then
+                e.Cancel = True
+                c636045057bdf995133fff3634ca91d80.SelectAll()
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c636045057bdf995133fff3634ca91d80, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+            End If
+        End If
+    End Sub
+#End Region
+    Private Sub CityCombo_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c06abaa8602996480fbfe77fabeaaa8ea.GotFocus
+        ' The combo stores its SelectedIndex as text rather than its displayed text, so a combo
+        ' with nothing selected is stored as "-1".
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = CStr(c06abaa8602996480fbfe77fabeaaa8ea.SelectedIndex)
+    End Sub
+    Private Sub CityCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c06abaa8602996480fbfe77fabeaaa8ea.KeyDown
+        ' Keys in the combo go to a different shared handler than the one used by the text and
+        ' phone boxes.
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c21fb7c9f955f30497a96e825f49c8d08(c06abaa8602996480fbfe77fabeaaa8ea, e)
+    End Sub
+    Private Sub Phone1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cbbe464355e6451e56a27b21d08b83a25, e)
+    End Sub
+    Private Sub Phone2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cf4912f7d48cf0f78323e603b386bb7e6, e)
+    End Sub
+    Private Sub Phone3_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c233723b2bdfca0a3a3d1d0cf7385d86f, e)
+    End Sub
+    Private Sub Phone4_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(ce38624b37cdb6ec5a8ff4e2139b8b35f, e)
+    End Sub
+    Private Sub Phone5_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c636045057bdf995133fff3634ca91d80.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c636045057bdf995133fff3634ca91d80, e)
+    End Sub
+    Private Sub ZipText_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.GotFocus
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = cbb39bf5d13ec75bef7990bd4e6f3d73d.Text
+    End Sub
+    Private Sub ZipText_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.KeyDown
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cbb39bf5d13ec75bef7990bd4e6f3d73d, e)
+        ' Enter runs the lookup at once without moving focus. The shared key handler has already
+        ' run by this point. Leaving the field later runs the lookup a second time.
+        If e.KeyCode = Keys.Enter Then ZipText_Leave(sender, e)
+    End Sub
+    ''' <summary>
+    ''' In Windows Forms, Leave fires before Validating, so this lookup runs even on text that
+    ''' ZipText_Validating then rejects.
+    ''' </summary>
+    Private Sub ZipText_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Leave
+        ' Blank or space-only input clears both the list and the text box without querying the
+        ' database.
+        If Trim(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) = "" Then
+            c06abaa8602996480fbfe77fabeaaa8ea.Items.Clear() : c1a0e2e7c6f57544ea0ae6e6fd220c05e.Text = ""
+            Exit Sub
+        End If
+        ' The list is cleared before the query runs, so a failed lookup leaves it empty rather
+        ' than showing the entries for the previous code.
+        c06abaa8602996480fbfe77fabeaaa8ea.Items.Clear()
+        Dim sql As String
+        sql = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53349)
+        Try
+            Dim command = New SqlClient.SqlCommand(sql, A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e)
+            ' The text is passed untrimmed, so any surrounding spaces reach the stored procedure.
+            command.Parameters.AddWithValue(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53390), cbb39bf5d13ec75bef7990bd4e6f3d73d.Text)
+            command.CommandType = CommandType.StoredProcedure
+            ' Only a Closed connection is opened here; one that is already open is reused as it
+            ' is.
+            If A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed Then command.Connection.Open()
+            Dim reader As SqlClient.SqlDataReader
+            reader = command.ExecuteReader
+            ' Each row adds its column 7 value to the list, while column 3 is overwritten on every
+            ' row. With three rows the list gets three entries and the text box keeps the third
+            ' row's value. With no rows the list stays empty and the text box keeps its old text.
+            While reader.Read()
+                c06abaa8602996480fbfe77fabeaaa8ea.Items.Add("" + reader.GetValue(7))
+                c1a0e2e7c6f57544ea0ae6e6fd220c05e.Text = "" + reader.GetValue(3)
+            End While
+            reader.Close()
+        Catch ex As Exception
+            A.c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        ' This Close runs after a successful read and after a caught exception alike, and it
+        ' closes the shared connection even when the connection was already open before this
+        ' handler ran.
+        A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+    End Sub
+    Private Sub ZipText_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validated
+        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, "")
+    End Sub
+    Private Sub ZipText_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validating
+        If Trim(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) <> "" Then
+            ' Blank text passes. Otherwise the result of the check on the raw text decides, and a
+            ' failure keeps focus in the box just as the phone boxes do.
+            If Not A.c1a5f6184e573d28d1024ab8c9e47e98c.cf20f499649b314493bb50695f5e9c465(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) Then
+                e.Cancel = True
+                cbb39bf5d13ec75bef7990bd4e6f3d73d.SelectAll()
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53407))
+            End If
+        End If
+    End Sub
+#End Region
+    Private Sub OpenDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles c695d85bb78c3dddc817559b091e663f6.Click
+        Dim result As DialogResult
+        ' ShowDialog is modal, so this handler does not continue until the dialog closes.
+        result = A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.c843c0ef6ae4b451618f8d2247fb78979.ShowDialog()
+    End Sub
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmRecurrenceCustom
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents teStartTime As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents teEndTime As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbTimes As System.Windows.Forms.RadioButton
+    Friend WithEvents rbBy As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNever As System.Windows.Forms.RadioButton
+    Friend WithEvents RecurrenceRange As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents beiEnds As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents beiStarts As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents rbLastDayOfTheMonth As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDayOfWeek As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDayOfMonth As System.Windows.Forms.RadioButton
+    Friend WithEvents seMonthCount As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnCancelPatternEditing As System.Windows.Forms.Button
+    Friend WithEvents btnApplyPattern As System.Windows.Forms.Button
+    Friend WithEvents btnCancelEditing As System.Windows.Forms.Button
+    Friend WithEvents grpMonthly As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seYearMonthDay As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents rbDayOfMonthYear As System.Windows.Forms.RadioButton
+    Friend WithEvents cbWeekDayNameYear As System.Windows.Forms.RadioButton
+    Friend WithEvents grpWeekly As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents seWeekCount As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents cbFriday As System.Windows.Forms.CheckBox
+    Friend WithEvents cbThursday As System.Windows.Forms.CheckBox
+    Friend WithEvents cbWednesday As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTuesday As System.Windows.Forms.CheckBox
+    Friend WithEvents cbSunday As System.Windows.Forms.CheckBox
+    Friend WithEvents cbSaturday As System.Windows.Forms.CheckBox
+    Friend WithEvents cbMonday As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seYearMonth As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seYearlyWeekDayNumber As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents rbTheYearly As System.Windows.Forms.RadioButton
+    Friend WithEvents rbTheDayYearly As System.Windows.Forms.RadioButton
+    Friend WithEvents cmbYearlyDayPart As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbYearlyDayNumber As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl21 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbTheYearlyDayPart As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+End Class

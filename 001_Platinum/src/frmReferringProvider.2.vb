@@ -1,0 +1,265 @@
+Partial Public Class frmReferringProvider
+    Inherits System.Windows.Forms.Form
+
+    Dim refProvDataSet As DataSet
+    Dim refProvdataAdapter As SqlClient.SqlDataAdapter
+    Private isNewReferrer As Boolean
+    Friend WithEvents txtProviderAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmailAddress As System.Windows.Forms.TextBox
+    Friend WithEvents chkIsActive As System.Windows.Forms.CheckBox
+    Friend WithEvents cboProviderCity As System.Windows.Forms.ComboBox
+    Friend WithEvents txtProviderTitle As System.Windows.Forms.TextBox
+    Friend WithEvents txtProviderCredentials As System.Windows.Forms.TextBox
+    Friend WithEvents cboProviders As System.Windows.Forms.ComboBox
+    Friend WithEvents txtProviderAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents mtxtProviderPhone As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtxtProviderFax As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtxtProviderCell As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtxtProviderPager As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtxtProviderOther As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtDEA As System.Windows.Forms.TextBox
+
+    Private Sub frmReferringProvider_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        If ReferringProviderDirty() = True Then
+            If MsgBox("Data on this form has changed.  Would you like to save it before exiting?", MsgBoxStyle.YesNo, "Data Dirty") = MsgBoxResult.Yes Then
+                ' Cancelling the close keeps the form open while the save runs, so its validation
+                ' and duplicate messages can still stop it. The form stays open after saving, and
+                ' answering No lets the close go ahead.
+                e.Cancel = True
+                btnSave_Click(Me, e)
+            End If
+        End If
+    End Sub
+
+    Private Sub frmReferringProvider_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim referringProviderID As Long = 0
+        Dim mySQL As String = ""
+        Try
+            'Lock the form down for security access
+            FormSetup(Me, "Referring Provider Setup")
+            PositionForm(Me)
+
+            Select Case g_CurrentUserGroup
+                Case "Administrator"
+                Case "Management"
+            End Select
+
+            LoadReferringProvidersToDropdown()
+
+            If IsDemoMode = True Then
+                ' Demo mode allows longer zip codes than the five characters accepted otherwise.
+                txtZipCode.MaxLength = 7
+            Else
+                txtZipCode.MaxLength = 5
+            End If
+
+            ' Index 0 is selected here so the form starts on the new-entry item. Changing the
+            ' index raises SelectedIndexChanged, which clears and reloads the fields.
+            cboProviders.SelectedIndex = 0
+
+            txtProviderName.Focus()
+        Catch Ex As Exception
+            g_CurrentConnection.Close()
+            ErrorMessage(Me, Ex.StackTrace, Ex.Message, True, "")
+        End Try
+        Exit Sub
+    End Sub
+
+    Private Sub cboProviders_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboProviders.Enter
+        ' The prompt comes when focus enters the list, before a different provider can be picked
+        ' and the edits are cleared.
+        If ReferringProviderDirty() = True Then
+            If MsgBox("Data on this form has changed.  Would you like to save it before exiting?", MsgBoxStyle.YesNo, "Data Dirty") = MsgBoxResult.Yes Then
+                btnSave_Click(Me, e)
+            End If
+        End If
+
+    End Sub
+
+    Private Sub cboProviders_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboProviders.SelectedIndexChanged
+        'run retrieve logic
+        ClearReferringProviderForm()
+        LoadReferringProvider()
+        txtProviderName.Focus()
+    End Sub
+
+    'clears out the current referring provider data
+    Private Sub ClearReferringProviderForm()
+
+        'reset all controls here
+        txtProviderName.Text = ""
+        txtEmailAddress.Text = ""
+        txtProviderAddress1.Text = ""
+        mtxtProviderPager.Text = ""
+        mtxtProviderFax.Text = ""
+        mtxtProviderOther.Text = ""
+        txtNPI.Text = ""
+        txtState.Text = ""
+        txtZipCode.Text = ""
+        chkIsActive.Checked = True
+        txtProviderCredentials.Text = ""
+        txtProviderTitle.Text = ""
+        mtxtProviderPhone.Text = ""
+        txtProviderAddress2.Text = ""
+        mtxtProviderCell.Text = ""
+        txtDEA.Text = ""
+
+        'clear city box
+        cboProviderCity.Items.Clear()
+
+    End Sub
+
+    'load current referring provider data to form
+    Private Sub LoadReferringProvider()
+        Dim iEnteredID As Long = CLng(CType(cboProviders.SelectedItem, SelectReferringProviderBLL).ProviderID)
+
+        'get the data for the selected provider
+        refProvDataSet.Clear()
+        refProvDataSet.Dispose()
+
+        ' AddWithKey makes Fill also bring the table's key information.
+        refProvdataAdapter.MissingSchemaAction = MissingSchemaAction.AddWithKey
+
+
+        refProvdataAdapter.SelectCommand = New SqlClient.SqlCommand("GetReferringProviders", g_CurrentConnection)
+
+        Try
+            If g_CurrentConnection.State <> ConnectionState.Open Then
+                g_CurrentConnection.Open()
+            End If
+
+            refProvdataAdapter.SelectCommand.CommandType = CommandType.StoredProcedure
+
+            refProvdataAdapter.SelectCommand.Parameters.AddWithValue("@pResourceNumber", iEnteredID)
+
+        Catch Ex As Exception
+            g_CurrentConnection.Close()
+            ErrorMessage(Me, Ex.StackTrace, Ex.Message, True, "")
+            Exit Sub
+        End Try
+
+        refProvdataAdapter.Fill(refProvDataSet, "ReferringProviders")
+
+        refProvdataAdapter.Dispose()
+
+        g_CurrentConnection.Close()
+
+        With refProvDataSet.Tables("ReferringProviders")
+
+            ' With no row for this ID the fields stay as ClearReferringProviderForm left them.
+            If .Rows.Count > 0 Then
+                txtProviderName.Text = "" + .Rows(0)("ReferringProviderName")
+                txtProviderCredentials.Text = "" + .Rows(0)("Credentials")
+                txtProviderTitle.Text = "" + .Rows(0)("Title")
+
+                chkIsActive.Checked = .Rows(0)("Active")
+                txtZipCode.Text = "" + .Rows(0)("ZipCode")
+
+                If Trim(txtZipCode.Text) <> "" Then
+                    SelectZipForCity(cboProviderCity, txtState, txtZipCode.Text)
+                Else
+                    cboProviderCity.Items.Clear()
+                    txtState.Text = ""
+                End If
+
+                ' The stored City and State are set after the zip lookup, so they replace whatever
+                ' the lookup put there.
+                cboProviderCity.Text = "" + .Rows(0)("City")
+                txtState.Text = "" + .Rows(0)("State")
+                txtEmailAddress.Text = "" + .Rows(0)("EmailAddress")
+                mtxtProviderOther.Text = "" + .Rows(0)("OtherPhone")
+                mtxtProviderPager.Text = "" + .Rows(0)("Pager")
+                mtxtProviderCell.Text = "" + .Rows(0)("CellPhone")
+                txtProviderAddress2.Text = "" + .Rows(0)("Address2")
+                mtxtProviderFax.Text = "" + .Rows(0)("Fax")
+                mtxtProviderPhone.Text = "" + .Rows(0)("WorkPhone")
+                txtNPI.Text = "" + .Rows(0)("NPI")
+                txtProviderAddress1.Text = "" + .Rows(0)("Address1")
+                txtDEA.Text = "" + .Rows(0)("DEA")
+            End If
+
+        End With
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Dim enteredID As Long = CLng(CType(cboProviders.SelectedItem, SelectReferringProviderBLL).ProviderID)
+        Dim referringProviderID As Long = 0
+        Dim iExistingResources As Long
+        Dim myStr As String = ""
+        g_IsRefProviderDirty = False
+
+        If Not FormValidation.CheckTextBoxIsBlank(txtProviderName, "Provider Name") Then
+            Exit Sub
+        End If
+
+        iExistingResources = CheckRefProvName()
+
+        ' Index 0 is the new-entry item, so any existing record with this name is a duplicate.
+        If cboProviders.SelectedIndex = 0 Then
+            If iExistingResources > 0 Then
+                ShowErrorMessage("Duplicate Referring Provider", "This name already exists in the database!")
+                g_CurrentConnection.Close()
+                Exit Sub
+            End If
+        Else
+            ' An unchanged name is expected to be counted once, because the record being edited
+            ' already carries it, so only a count above one is a duplicate. Example: editing
+            ' "Smith" without renaming gives a count of 1 and saves, while a count of 2 is
+            ' refused.
+            If Trim(txtProviderName.Text) = cboProviders.Text Then
+                If iExistingResources > 1 Then
+                    ShowErrorMessage("Duplicate Referring Provider", "This name already exists in the database!")
+                    g_CurrentConnection.Close()
+                    Exit Sub
+                End If
+            Else
+                ' A renamed record is not in the count under its new name, so any match means
+                ' another provider already uses it.
+                If iExistingResources > 0 Then
+                    ShowErrorMessage("Duplicate Referring Provider", "This name already exists in the database!")
+                    g_CurrentConnection.Close()
+                    Exit Sub
+                End If
+            End If
+        End If
+
+        ' Index 0 marks a new entry, and isNewReferrer records this for the save.
+        If cboProviders.SelectedIndex = 0 Then
+            isNewReferrer = True
+            Call SaveReferringProvider()
+        Else
+            isNewReferrer = False
+            Call SaveReferringProvider()
+        End If
+
+        Dim x As String
+        Dim y As String
+
+        ' The main window's typed selections are kept before its lists are cleared, then put back
+        ' afterwards so the refresh does not blank them.
+        x = "" & frmMain.cboReferringProvider1.Text
+        y = "" & frmMain.cboReferringProvider2.Text
+        frmMain.cboReferringProvider1.Items.Clear()
+        frmMain.cboReferringProvider2.Items.Clear()
+
+        myStr = ""
+        referringProviderID = 0
+        ' Each list is rebuilt with a blank first entry of ID 0 ahead of the loaded providers.
+        frmMain.cboReferringProvider1.Items.Add(New SelectReferringProviderBLL(referringProviderID, myStr))
+        LoadComboBox(frmMain.cboReferringProvider1, "", 0)
+        myStr = ""
+        referringProviderID = 0
+        frmMain.cboReferringProvider2.Items.Add(New SelectReferringProviderBLL(referringProviderID, myStr))
+        LoadComboBox(frmMain.cboReferringProvider2, "", 0)
+
+        frmMain.cboReferringProvider1.Text = x
+        frmMain.cboReferringProvider2.Text = y
+
+    End Sub
+
+End Class

@@ -1,0 +1,67 @@
+Public Class frmTransportation
+
+    Private Sub btnCancel_Click(sender As System.Object, e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnOK1_Click(sender As System.Object, e As System.EventArgs) Handles btnOK1.Click
+        If cboAddress.Text = "" Then
+            MsgBox("Invalid Address selected!", MsgBoxStyle.Information, "Transportation")
+            Exit Sub
+        End If
+        Dim ModuleName As String
+        ModuleName = ""
+        Dim DataSource As String = "Appointments"
+
+        Dim Showvar As Integer = 0
+
+        ' txtPatientId is hidden and must hold a whole number before Save is pressed; this
+        ' conversion runs outside the Try block.
+        Dim PatientId As Integer = txtPatientId.Text
+
+        Dim t As New SqlClient.SqlCommand("MGM_PATIENT_ADDRESS_SAVE", SqlConnectionclass.Connection)
+        Try
+            ' The connection is shared, so it is opened only when not already open.
+            If SqlConnectionclass.Connection.State = ConnectionState.Open Then Else SqlConnectionclass.Connection.Open()
+            Dim Namep As SqlClient.SqlParameter = t.Parameters.AddWithValue("@Address", cboAddress.Text)
+            Dim PatientIdp As SqlClient.SqlParameter = t.Parameters.AddWithValue("@PatientId", PatientId)
+            t.CommandType = CommandType.StoredProcedure
+            Showvar = t.ExecuteScalar()
+            SqlConnectionclass.Connection.Close()
+            t.Dispose()
+            ' Only a scalar result of 1 counts as success and ends the handler here.
+            If Showvar = 1 Then
+                SqlConnectionclass.ShowMessage(Me, "Address successfully added.", "Address successfully added.", False, "")
+                Exit Sub
+            End If
+
+        Catch ex As Exception
+            SqlConnectionclass.Connection.Close()
+            SqlConnectionclass.ShowMessage(Me, ex.StackTrace, ex.Message, True, "")
+            Exit Sub
+        End Try
+
+        SqlConnectionclass.LogActivityWithHL7(ModuleName, DataSource, PatientId)
+        Me.Refresh()
+
+        clsDoctor.AddAddressToComboBox("cboTransportationAddress")
+
+    End Sub
+
+    Private Sub frmTransportation_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        ' cboAddress is Sorted, so "Add New" takes its alphabetical place among the addresses
+        ' rather than staying last.
+        Dim q = cboAddress.Items.Add("Add New")
+    End Sub
+
+    Private Sub cboAddress1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAddress.SelectedIndexChanged
+        ' Choosing the "Add New" entry opens the add-address dialog modally.
+        If cboAddress.Text = "Add New" Then
+            frmAddAddress.Text = "Add Address"
+            frmAddAddress.Label1.Text = "Address:"
+            Dim r = frmAddAddress.ShowDialog()
+
+        End If
+
+    End Sub
+End Class

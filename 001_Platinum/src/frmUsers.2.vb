@@ -1,0 +1,133 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
+
+Partial Public Class frmUsers
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tab_User As System.Windows.Forms.TabPage
+    Friend WithEvents cbo_UserGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents lblUserGroup As System.Windows.Forms.Label
+    Friend WithEvents btn_Expire As System.Windows.Forms.Button
+    Friend WithEvents tab_UserGroup As System.Windows.Forms.Button
+    Friend WithEvents lblLastLogin As System.Windows.Forms.Label
+    Friend WithEvents chk_OnSchedule As System.Windows.Forms.CheckedListBox
+    Friend WithEvents txtUser_Name As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_Name As System.Windows.Forms.Label
+    Friend WithEvents txt_Password As System.Windows.Forms.TextBox
+    Friend WithEvents lblUserName As System.Windows.Forms.Label
+    Friend WithEvents txtPass_word As System.Windows.Forms.TextBox
+    Friend WithEvents lblPassWord As System.Windows.Forms.Label
+    Friend WithEvents txtExpire As System.Windows.Forms.TextBox
+    Friend WithEvents lblExpire As System.Windows.Forms.Label
+    Friend WithEvents btnUnlock As System.Windows.Forms.Button
+    Friend WithEvents btnReset As System.Windows.Forms.Button
+    Friend WithEvents txtSign_on As System.Windows.Forms.TextBox
+    Friend WithEvents cmd_PopulateUsers As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tab_Users As System.Windows.Forms.TabPage
+    Friend WithEvents dgvUsers As DevExpress.XtraGrid.GridControl
+    Friend WithEvents dgvwUsers As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents clmnID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents clmnUserName As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents clmnUser_Name As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents clmnUserGroup As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents lblCount As DevExpress.XtraEditors.LabelControl
+
+    Private Sub frmUsers_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        Dim Response As Object
+        Dim val_UserID As Long
+        ' This needs a selected item in cbo_UserGroup, or .Value is read from Nothing. Load gives
+        ' it one by selecting index 0.
+        val_UserID = CLng(CType(cbo_UserGroup.SelectedItem, ccellsAndValues).Value)
+
+        ' When UserDirty1 is set, the form closes without asking to save. The flag is cleared
+        ' before the data objects are disposed.
+        If UserDirty1 = True Then
+
+            UserDirty1 = False
+            Me.AdoUserGroups.Dispose()
+            Me.AdoUsers.Dispose()
+
+        Else
+
+            If UserDirty() Then
+
+                Response = MsgBox(CLR016, MsgBoxStyle.YesNo, CLR286)
+                If Response = MsgBoxResult.Yes Then
+
+                    ' Cancelling keeps the form open, and tab_UserGroup_Click is called to save
+                    ' the changes. Answering No lets the form close with the changes discarded.
+                    e.Cancel = True
+                    tab_UserGroup_Click(Me, e)
+
+                End If
+
+            End If
+
+            Me.AdoUserGroups.Dispose()
+            Me.AdoUsers.Dispose()
+
+        End If
+
+    End Sub
+
+    Private Sub frmUsers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Dim val_UserID As Long
+        Dim sqlUserGroupName As String = ""
+        val_UserID = 0
+
+        Try
+
+            tabUnit.TabPages.Remove(tab_User)
+            ClerksPasswordExpire(Me, "Clerk.Password_Expire")
+            AddDeleteBtn(Me)
+            sqlUserGroupName = "UserGroup_Name"
+
+            Select Case gUserName
+                Case "System"
+                Case "BillingClerk"
+                Case Else
+            End Select
+
+            ' This entry has value 0 and is added before the fill.
+            Dim CmbItem28a As New ccellsAndValues(val_UserID, sqlUserGroupName)
+            cbo_UserGroup.Items.Add(CmbItem28a)
+
+            FillAComboBoxWithMRUAndValue(cbo_UserGroup, "", 0)
+
+            'Fill CHECKBOX WITH VALUES
+            FillControl(chkOffices, "")
+            ' Every office starts checked.
+            For i As Integer = 0 To chkOffices.Items.Count - 1
+                chkOffices.SetItemChecked(i, True)
+            Next
+
+            FillControl(chk_OnSchedule, "")
+            For j As Integer = 0 To chk_OnSchedule.Items.Count - 1
+                chk_OnSchedule.SetItemChecked(j, True)
+            Next
+
+            ' Sign-on codes allow 7 characters when gLongSignOn is set, and 5 otherwise.
+            If gLongSignOn Then
+                txtSign_on.MaxLength = 7
+            Else
+                txtSign_on.MaxLength = 5
+            End If
+
+            cbo_UserGroup.SelectedIndex = 0
+            txtFind.Focus()
+
+        Catch ex As Exception
+            ' A failure skips the rest of the setup, so later controls may be left unfilled.
+            DisplayFormLevelErrors(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+
+        ' This sits outside the Try, so it runs even when the setup above fails, and its own
+        ' errors are not passed to DisplayFormLevelErrors.
+        GetLoggedInUsers()
+
+    End Sub
+
+End Class

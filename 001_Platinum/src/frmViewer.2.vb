@@ -1,0 +1,182 @@
+Imports System.Data.SqlClient
+Imports DevExpress.XtraRichEdit.API.Native
+Imports DevExpress.XtraPrinting
+Imports DevExpress.XtraPrinting.Preview
+Imports DevExpress.XtraReports.UI
+Imports DevExpress.XtraScheduler
+Imports System.Net.Mail
+
+Partial Public Class frmViewer
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents tdlTree As DevExpress.XtraTreeList.TreeList
+    Friend WithEvents cboIndexes As System.Windows.Forms.ComboBox
+
+    Private categoryIndex As Integer()
+
+
+    Private Sub frmViewer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ReleaseViewer()
+    End Sub
+
+    Private Sub frmViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FillPatientComboBoxViewer()
+        Me.SetupTreeColumns(tdlTree)
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        cboOutputType.Properties.Items.Add("")
+        ' Selecting the first entry means an output type is always set before saving or copying.
+        cboOutputType.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' AppendNode fills columns by array position, so this order must match the arrays built when
+    ''' nodes are added.
+    ''' </summary>
+    Private Sub SetupTreeColumns(ByVal tree As DevExpress.XtraTreeList.TreeList)
+        tree.BeginUpdate()
+        tree.Columns.Add()
+        tree.Columns(0).Caption = ""
+        tree.Columns(0).VisibleIndex = 0
+        tree.Columns.Add()
+        tree.Columns(1).Caption = ""
+        tree.Columns(1).VisibleIndex = 1
+        tree.Columns(1).Visible = False
+        tree.Columns.Add()
+        tree.Columns(2).Caption = ""
+        tree.Columns(2).VisibleIndex = 2
+        tree.Columns(2).Visible = False
+        tree.Columns.Add()
+        tree.Columns(3).Caption = ""
+        tree.Columns(3).VisibleIndex = 3
+        tree.Columns.Add()
+        tree.Columns(4).Caption = ""
+        tree.Columns(4).VisibleIndex = 4
+        tree.Columns(4).Visible = False
+        tree.Columns.Add()
+        tree.Columns(5).Caption = ""
+        tree.Columns(5).VisibleIndex = 5
+        tree.Columns(5).Visible = False
+        tree.EndUpdate()
+    End Sub
+
+    Public Sub GetTreeParentNodesCategories()
+        Dim GrandParentId As Integer = 0
+        Dim Index As Integer = 0
+        ' This runs before the Try, so an empty patient selection throws here and is not reported
+        ' through ShowError.
+        Dim t As Integer = CInt(CType(cboIndexes.SelectedItem, cls_indexes).patientid)
+
+        ' The tree is cleared before the query, so a failed load leaves it empty rather than
+        ' showing the previous patient.
+        Me.tdlTree.ClearNodes()
+        Try
+            Dim sql As String = "sp_get_tree_parent_nodes_categories"
+            Dim cmd As New SqlCommand(sql, con)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.AddWithValue("@category_type_id", t)
+
+            If con.State = ConnectionState.Closed Then con.Open()
+
+            Dim dr As SqlDataReader = cmd.ExecuteReader()
+            Dim nodeParent As DevExpress.XtraTreeList.Nodes.TreeListNode = Nothing
+            Dim nodeGrandParent As DevExpress.XtraTreeList.Nodes.TreeListNode = Nothing
+
+            Dim GrandParentDescription As String = ""
+            Dim GrandParentCreatedDate As String = ""
+
+            Dim PatientFileId As String = ""
+            Dim GrandParentUsername As String = ""
+            Dim GrandParentContactNo As String = ""
+            Dim sqldate As DateTime
+
+
+            Dim grandParentDescriptionFromSQL As String = ""
+            Dim grandParentIdFromSQL As Integer
+            Dim ccc As Integer = 0
+            Dim index2 As Integer = 0
+            ' Node appends are batched until EndUnboundLoad, so the tree is not redrawn once per
+            ' row.
+            Me.tdlTree.BeginUnboundLoad()
+
+            While dr.Read
+                With Me.tdlTree
+
+                    grandParentIdFromSQL = CInt(dr.GetValue(0))
+                    ' Columns 6 and 2 may be NULL and become "". Columns 3, 4, 5 and 7 are read
+                    ' with no NULL check, so a NULL there ends the load through the Catch.
+                    If Not dr.IsDBNull(6) Then
+                        GrandParentDescription = dr.GetString(6)
+                    Else
+                        GrandParentDescription = ""
+                    End If
+                    PatientFileId = dr.GetString(4)
+                    sqldate = dr.GetDateTime(3)
+                    ' Day comes first with two-digit day and month, whatever the machine culture
+                    ' is.
+                    GrandParentCreatedDate = sqldate.ToString("dd/MM/yyyy")
+                    GrandParentUsername = dr.GetString(5)
+                    If Not dr.IsDBNull(2) Then
+                        GrandParentContactNo = dr.GetString(2)
+                    Else
+                        GrandParentContactNo = ""
+                    End If
+                    ' A category node is added only when column 7 differs from the previous row.
+                    ' Rows must therefore come back grouped by category, or one category shows up
+                    ' as several nodes.
+                    If Not dr.GetString(7) = grandParentDescriptionFromSQL Then
+
+                        nodeGrandParent = tdlTree.AppendNode(New Object() { _
+                        dr.GetString(7)}, Nothing)
+
+
+                        ' Records each category node's position in flat append order. index2
+                        ' counts category nodes here and document nodes below. Category A with two
+                        ' documents, then B, gives positions 0 and 3.
+                        categoryIndex(ccc) = index2
+                        ccc = ccc + 1
+                        index2 = index2 + 1
+
+                    End If
+
+
+                    ' Values map by position onto the six columns made in SetupTreeColumns. These
+                    ' are description, id, file id, date, user and contact number.
+                    nodeParent = tdlTree.AppendNode(New Object() { _
+                    GrandParentDescription, grandParentIdFromSQL, _
+                    PatientFileId, _
+                    GrandParentCreatedDate, GrandParentUsername, GrandParentContactNo}, nodeGrandParent)
+
+
+
+                End With
+                grandParentDescriptionFromSQL = dr.GetString(7)
+                index2 = index2 + 1
+            End While
+
+
+            Me.tdlTree.EndUnboundLoad()
+            dr.Close()
+            con.Close()
+
+
+        Catch ex As Exception
+            con.Close()
+            ShowError(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+
+    End Sub
+
+
+End Class

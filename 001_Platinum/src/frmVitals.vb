@@ -1,0 +1,101 @@
+Public Class frmVitals
+    Private Sub frmVitals_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        VitalsFormOpen = False
+    End Sub
+    Private Sub frmVitals_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'Flag form open
+        VitalsFormOpen = True
+
+        'Set default date and time to current
+        deRecordDate.DateTime = Today
+        ' Only the time of day from this value is used when saving.
+        teTime.Time = Now
+
+        'Clear text
+        txtBloodPressure.Text = ""
+        txtHeartRate.Text = ""
+        txtTemperature.Text = ""
+    End Sub
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        'Exit screen
+        Me.Close()
+    End Sub
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+        Dim dtRecordDate As Date
+        Dim iPnrSid As Long
+        Dim sHeartRate As String
+        Dim sTemperature As String
+        Dim sBloodPressure As String
+
+        'Validate form
+        If cGlobals.Validation.ValidateDate(Me.deRecordDate, "Date") = False Then Exit Sub
+        ' At least one vital is required; text made only of spaces counts as empty.
+        If Trim$(txtBloodPressure.Text) = "" And _
+            Trim$(txtHeartRate.Text) = "" And _
+            Trim$(txtTemperature.Text) = "" Then
+            MsgBox("Please enter at least one vital to add an entry.", _
+                MsgBoxStyle.Exclamation, "Add Vitals")
+            Exit Sub
+        End If
+
+        'Get variables
+        iPnrSid = CType(frmPatientInformation.cmbPatients.SelectedItem, cGlobals.PNR).SynPnrsid
+        ' The date is set to Today at load, which is midnight, so adding the time of day gives the
+        ' full timestamp; for example midnight plus 09:30:00 gives 09:30:00 on that day.
+        dtRecordDate = deRecordDate.DateTime + teTime.Time.TimeOfDay
+        ' Blank fields are saved as empty strings.
+        sBloodPressure = "" & Trim$(txtBloodPressure.Text)
+        sHeartRate = "" & Trim$(txtHeartRate.Text)
+        sTemperature = "" & Trim$(txtTemperature.Text)
+
+        'Attempt to add the record
+        Try
+            Dim sSql As String = "insert into pnrpvs(pnrsid, createddate, status, changedorig, changednew, changedprompt) values(?, ?, 1, ?, ?, ?)"
+            Dim oCmd As New SqlClient.SqlCommand(sSql, g_sqlConn)
+            oCmd.Parameters.AddWithValue("pnrsid", iPnrSid)
+            oCmd.Parameters.AddWithValue("createddate", dtRecordDate)
+            oCmd.Parameters.AddWithValue("changednew", sHeartRate)
+            oCmd.Parameters.AddWithValue("changedprompt", sTemperature)
+            oCmd.Parameters.AddWithValue("changedorig", sBloodPressure)
+
+            ' The shared connection is opened only when closed, and is closed again after the
+            ' insert.
+            If g_sqlConn.State = ConnectionState.Closed Then
+                oCmd.Connection.Open()
+            End If
+
+            oCmd.ExecuteNonQuery()
+            g_sqlConn.Close()
+        Catch ex As Exception
+            ' Error number 5 gets a message naming the database type from g_DbType; every other
+            ' error goes to ErrorHandler. Both paths close the shared connection and leave before
+            ' the patient screen is refreshed.
+            If Err.Number = 5 Then
+                Dim sServer As String = IIf(g_DbType = "SQL", "SQL Server", "a MySQL database")
+                Dim sTool As String = IIf(g_DbType = "SQL", "SQL Server Management Studio", "MySQL")
+                Dim sError As String = "Cannot add data to " & sServer & "." & vbCr & "Ensure the logged in user can change the database using " & sTool
+                MsgBox(sError, MsgBoxStyle.Exclamation, "Database Error")
+                g_sqlConn.Close()
+                Exit Sub
+            Else
+                g_sqlConn.Close()
+                ErrorHandler(Me, ex.StackTrace, ex.Message, True, "")
+                Exit Sub
+            End If
+        End Try
+
+        'Refresh the patient's vitals list
+        frmPatientInformation.GetVitals(iPnrSid)
+
+        'Set the most recent vitals
+        If frmPatientInformation.dgvPatientVitals.RowCount > 0 Then
+            ' Row 0 fills the summary: cell 1 as MM/dd/yyyy, then cells 2 and 3 joined by " / ",
+            ' then cell 4.
+            frmPatientInformation.txtRecentVitals.Text = Format(frmPatientInformation.dgvPatientVitals.Rows(0).Cells(1).Value, "MM/dd/yyyy") & "                  " + frmPatientInformation.dgvPatientVitals.Rows(0).Cells(2).Value & " / " & frmPatientInformation.dgvPatientVitals.Rows(0).Cells(3).Value & "                  " & frmPatientInformation.dgvPatientVitals.Rows(0).Cells(4).Value
+        Else
+            frmPatientInformation.txtRecentVitals.Text = "<<No Vitals Found>>"
+        End If
+
+        Me.Dispose()
+    End Sub
+End Class

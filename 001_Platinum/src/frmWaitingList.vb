@@ -1,0 +1,423 @@
+Imports System.Data.SqlClient
+''' <summary>
+''' Waiting-list screen. Every database call here shares gc_Conn, opens it only when it is closed,
+''' and closes it again afterwards, so the next call can reopen it.
+''' </summary>
+Public Class frmWaitingList
+
+    Private intLastFocused As Integer
+
+
+    Private Sub frmWaitingList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Dim intRecords As Integer = GetWaitingListCount()
+        frmAppointmentBook.frmWaiting_List.Caption = "Waiting List (" & intRecords
+
+        If intRecords > 0 Then
+            If gv_Skin = "Black" Then
+                frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.Yellow
+            Else
+                frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.DarkBlue
+            End If
+        Else
+            If gv_Skin = "Black" Then
+                frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.White
+            Else
+                frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.Black
+            End If
+        End If
+
+    End Sub
+
+    Private Sub frmWaitingList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GetReport()
+        gcWaitingList.ContextMenuStrip = ContextMenuStrip1
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the grid from the waiting-list stored procedure. On any error the connection is
+    ''' closed, the error is logged and the grid keeps its previous state.
+    ''' </summary>
+    Sub GetReport()
+        Dim dt As New DataTable
+        Dim ds As New DataSet
+        Dim da As New SqlDataAdapter
+
+        Dim strSql As String
+
+        strSql = gc_ReportRunSWaitingList
+
+        ' Clearing the designer columns lets binding the DataTable create columns from the result
+        ' set, so the names used below must match the procedure's column names exactly.
+        gvWaitingList.Columns.Clear()
+        dt.Clear()
+        ds.Clear()
+        Try
+            If gc_Conn.State <> ConnectionState.Open Then
+                gc_Conn.Open()
+            End If
+            da.SelectCommand = New SqlCommand(strSql, gc_Conn)
+            da.SelectCommand.CommandType = CommandType.StoredProcedure
+
+            Dim rows As Integer = da.Fill(ds, "WaitingList")
+
+            da.Dispose()
+
+            gc_Conn.Close()
+
+            dt = ds.Tables("WaitingList")
+
+            gcWaitingList.DataSource = dt
+            gvWaitingList.Columns("ID").Visible = False
+            gvWaitingList.Columns("Name").Width = 130
+            gvWaitingList.Columns("Name").AppearanceCell.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+            gvWaitingList.Columns("AppointmentType").Width = 110
+            gvWaitingList.Columns("AppointmentType").AppearanceCell.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+            gvWaitingList.Columns("Provider").Width = 120
+            gvWaitingList.Columns("Provider").AppearanceCell.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+            gvWaitingList.Columns("DateEntered").Width = 90
+            gvWaitingList.Columns("DateEntered").AppearanceCell.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+            gvWaitingList.Columns("ExpirationDate").Width = 90
+            gvWaitingList.Columns("ExpirationDate").AppearanceCell.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
+            gvWaitingList.Columns("Patient Remarks").Width = 240
+            gvWaitingList.Columns("Patient Remarks").ColumnEdit = RepositoryItemMemoEdit1
+            ' Hidden by position, so the procedure must return at least ten columns. Positions 7,
+            ' 8 and 9 are the ones the hover panel and the create-appointment menu read.
+            gvWaitingList.Columns(7).Visible = False
+            gvWaitingList.Columns(8).Visible = False
+            gvWaitingList.Columns(9).Visible = False
+
+        Catch ex As Exception
+            gc_Conn.Close()
+            RecordErrorD(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+        '************************************************************************************************
+        'Desc:  Delete a record
+        'Parm:  In: sender, e
+        '  Out: None
+        'Retn:  None
+        Dim objDR As DataRow
+        Dim strRecord As String
+
+        objDR = gvWaitingList.GetDataRow(gvWaitingList.FocusedRowHandle)
+        If objDR Is Nothing Then
+            Exit Sub
+        End If
+        strRecord = objDR(1)
+        Dim recid As Integer = objDR(0)
+
+        ' Only No stops the delete; vbYesNo cannot return anything else.
+        If MsgBox("Are you sure you want to delete record # " & strRecord & "?", vbYesNo, "Confirmation") = MsgBoxResult.No Then
+
+        Else
+            Try
+                Dim strQuery As String = gc_UpdateDeleteWaitingList & recid
+                Dim cmd As New SqlCommand(strQuery, gc_Conn)
+                If gc_Conn.State = ConnectionState.Closed Then
+                    cmd.Connection.Open()
+                End If
+                Dim iCount As Integer = cmd.ExecuteNonQuery
+                gc_Conn.Close()
+
+            Catch ex As Exception
+                gc_Conn.Close()
+                RecordErrorD(Me, ex.StackTrace, ex.Message, True, "")
+            End Try
+
+            ' Runs after the Try, so the grid and the calendar counter refresh whether or not the
+            ' delete succeeded.
+            GetReport()
+
+            Dim intRecords As Integer = GetWaitingListCount()
+            frmAppointmentBook.frmWaiting_List.Caption = "Waiting List (" & intRecords
+
+            ' A non-zero count highlights the calendar's waiting-list item, yellow on the Black
+            ' skin and dark blue otherwise. Zero restores the normal text colour.
+            If intRecords > 0 Then
+                If gv_Skin = "Black" Then
+                    frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.Yellow
+                Else
+                    frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.DarkBlue
+                End If
+            Else
+                If gv_Skin = "Black" Then
+                    frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.White
+                Else
+                    frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.Black
+                End If
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        Dim dlgResult As DialogResult
+        dlgResult = frmWaitingListSettings.ShowDialog()
+    End Sub
+
+    Private Sub gcWaitingList_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gcWaitingList.DragLeave
+        frmAppointmentBook.gcSched.Focus()
+    End Sub
+
+    Private Sub gcWaitingList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gcWaitingList.MouseDown
+        gcWaitingList.ContextMenuStrip = ContextMenuStrip1
+    End Sub
+    Private Sub gcWaitingList_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gcWaitingList.MouseMove
+        Dim hi As DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo
+        hi = gvWaitingList.CalcHitInfo(New Point(e.X, e.Y))
+        Dim objDR As DataRow
+        ' This runs on every mouse move over a cell, not only when the hovered row changes, so
+        ' each move reloads the appointment.
+        If hi.InRowCell Then
+            intLastFocused = hi.RowHandle
+            Try
+                objDR = gvWaitingList.GetDataRow(gvWaitingList.CalcHitInfo(New Point(e.X, e.Y)).RowHandle)
+                ' Any failure here, such as a null row or a DBNull in column 7, returns and leaves
+                ' the panel showing the previously hovered patient.
+                mv_WaitingListAppID = objDR.Item(7)
+            Catch
+                Return
+            End Try
+            Dim appt As New clsAppointment
+            appt.GetAppointmentByID(mv_WaitingListAppID)
+            lblQVPatient.Text = appt.PatientName
+            lblQVAddress.Text = appt.Address
+            lblQVCity.Text = appt.CityStateZip
+            lblQVHomePhone.Text = appt.HomePhone
+            lblQVCellPhone.Text = appt.CellPhone
+            lblQVWorkPhone.Text = appt.WorkPhone
+            lblQVOtherPhone.Text = appt.OtherPhone
+            lblQVEmail.Text = appt.Email
+            lblQVInsuranceName.Text = appt.InsuranceName
+            lblQVInsuranceGroup.Text = appt.InsuranceGroup
+            lblQVInsurancePolicy.Text = appt.InsurancePolicy
+            lblQVInsuranceCoPay.Text = appt.CoPay
+            lblQVInsuranceDeduct.Text = appt.Deduct
+            txtQVPatientRemarks.Text = appt.PatientRemarks
+
+        Else
+            ' Integer.MinValue marks that the pointer is not over a data cell.
+            intLastFocused = Integer.MinValue
+            lblQVPatient.Text = ""
+            lblQVAddress.Text = ""
+            lblQVCity.Text = ""
+            lblQVHomePhone.Text = ""
+            lblQVCellPhone.Text = ""
+            lblQVWorkPhone.Text = ""
+            lblQVOtherPhone.Text = ""
+            lblQVEmail.Text = ""
+            lblQVInsuranceName.Text = ""
+            lblQVInsuranceGroup.Text = ""
+            lblQVInsurancePolicy.Text = ""
+            lblQVInsuranceCoPay.Text = ""
+            lblQVInsuranceDeduct.Text = ""
+            txtQVPatientRemarks.Text = ""
+
+        End If
+        hi = Nothing
+    End Sub
+
+    Private Sub gcWaitingList_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles gcWaitingList.DragOver
+        e.Effect = DragDropEffects.Move
+        ' Both drag events move focus to the calendar's scheduler, the drop target named in the
+        ' form's note.
+        frmAppointmentBook.gcSched.Focus()
+    End Sub
+
+    Private Sub mnuCreateAppointment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCreateAppointment.Click
+        Dim objDR As DataRow
+        Dim strPatient As String
+        Dim strStartDate As String
+        Dim strType As String
+        Dim iApptId As Integer
+        Dim iProvider As Integer
+        Dim iLocationID As Integer
+        Dim strLocation As String
+        Dim iDuration As Integer
+        Dim iLocId As Integer
+
+        ' The context menu only opens on a focused row handle of zero or more, so a data row is
+        ' expected here.
+        objDR = gvWaitingList.GetDataRow(gvWaitingList.FocusedRowHandle)
+        ' Concatenating with "" turns a DBNull into an empty string.
+        strPatient = "" & objDR(1)
+        strStartDate = "" & objDR(3)
+        strType = "" & objDR(2)
+        iApptId = "" & objDR(0)
+        iLocationID = objDR(9) 'this is the Schedule Template...NOT locid!
+        Dim s As String = CStr(iLocationID)
+        ' Takes characters 5 to 8 of the template's decimal text. For example, 10020031 gives 31
+        ' after conversion to Integer. The template needs at least eight digits or Substring
+        ' throws.
+        iProvider = s.Substring(4, 4)
+        strLocation = GetLocationById(iProvider)
+        iLocId = objDR(7)
+        iDuration = objDR(8)
+
+        frmAppointment.txtAppointmentId.Text = CStr(iApptId)
+        frmAppointment.txtPatient.Text = strPatient
+        frmAppointment.txtStartDateTime.Text = strStartDate
+        frmAppointment.txtType.Text = strType
+        frmAppointment.txtLocationName.Text = strLocation
+        frmAppointment.txtDuration.Text = CStr(iDuration)
+        frmAppointment.txtProvider.Text = CStr(iProvider)
+        frmAppointment.txtLocationId.Text = CStr(iLocId)
+        frmAppointment.txtChair.Text = CStr(iLocationID)
+        Dim dlgResult As DialogResult
+        dlgResult = frmAppointment.ShowDialog()
+    End Sub
+    ''' <summary>
+    ''' Looks up a name by id with gc_SelectUserNameById. Returns "" when no row matches, when the
+    ''' value is DBNull, or when the query fails.
+    ''' </summary>
+    Function GetLocationById(ByVal intLocId As Integer) As String
+
+        GetLocationById = ""
+        Dim strQuery As String = gc_SelectUserNameById & intLocId
+
+        Try
+            Dim cmd As New SqlCommand(strQuery, gc_Conn)
+            cmd.CommandType = CommandType.Text
+            If gc_Conn.State = ConnectionState.Closed Then
+                cmd.Connection.Open()
+            End If
+
+            GetLocationById = "" & cmd.ExecuteScalar
+
+            cmd = Nothing
+            gc_Conn.Close()
+        Catch ex As Exception
+            gc_Conn.Close()
+            RecordErrorD(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+
+        Return GetLocationById
+    End Function
+
+    Private Sub ContextMenuStrip1_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
+        Dim objDR As DataRow
+        objDR = gvWaitingList.GetDataRow(gvWaitingList.FocusedRowHandle)
+        ' Negative handles mean no data row is focused, so the menu is suppressed.
+        If gvWaitingList.FocusedRowHandle < 0 Then
+            e.Cancel = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the settings form and fills it from the stored appointment. Show runs that form's Load
+    ''' first, and the values set here overwrite whatever Load put there.
+    ''' </summary>
+    Private Sub EditRecordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditRecordToolStripMenuItem.Click
+        Dim objDR As DataRow
+        Dim strPatient As String
+        Dim strStartDate As Date
+        Dim iApptId As Integer
+
+        objDR = gvWaitingList.GetDataRow(gvWaitingList.FocusedRowHandle)
+        strPatient = objDR(1)
+        iApptId = objDR(0)
+        frmWaitingListSettings.Show()
+        frmWaitingListSettings.txtRecordID.Text = iApptId
+
+        Dim s As Integer
+        Dim strLocationId As String
+        Dim strResource As String
+        Dim strType As String
+        Dim strPatId As String
+        Dim strDetail As String
+        Dim x As Integer
+
+        Dim strSql As String = gc_GetAppointmentByid & iApptId
+        Dim cmd As New SqlCommand(strSql, gc_Conn)
+
+        strLocationId = ""
+        strResource = ""
+        strType = ""
+        strDetail = ""
+
+        Try
+            cmd.CommandType = CommandType.Text
+            If gc_Conn.State = ConnectionState.Closed Then
+                cmd.Connection.Open()
+            End If
+            Dim dr As SqlDataReader = cmd.ExecuteReader()
+            ' When no row is read, s stays 0, the strings stay empty and the date stays
+            ' Date.MinValue.
+            If dr.Read Then
+                s = dr.GetValue(1)
+                strPatId = "" & dr.GetValue(6)
+                strResource = "" & dr.GetValue(7)
+                ' The resource must be at least eight characters. Characters 5 to 8 are matched
+                ' against the type list and the first four against the provider list, so
+                ' "10020031" gives "0031" and "1002".
+                strLocationId = strResource.Substring(4, 4)
+                strType = "" & dr.GetValue(5)
+                strStartDate = dr.GetValue(2)
+                strDetail = "" & dr.GetValue(3)
+            End If
+
+            Try
+                ' FindString matches a prefix without regard to case, so "12" can find "123". It
+                ' returns -1 when nothing matches. The index is applied to cmbPatient, so both
+                ' combos must list patients in the same order.
+                Dim index As Integer = frmWaitingListSettings.cmbPatientID.FindString(CStr(s))
+                frmWaitingListSettings.cmbPatient.SelectedIndex = index
+            Catch
+                'Enter try catch since cbo has not been populated with current pt name.
+                frmWaitingListSettings.cmbPatient.SelectedIndex = 0
+            End Try
+
+            dr.Close()
+            cmd = Nothing
+            gc_Conn.Close()
+
+            Dim _cboT As ComboBox = frmWaitingListSettings.cmbType
+            ' Each item is selected in turn, raising the combo's selection events for every step.
+            ' When nothing matches, the last item stays selected. The provider and location loops
+            ' behave the same way.
+            For x = 0 To _cboT.Items.Count - 1
+                frmWaitingListSettings.cmbType.SelectedIndex = x
+                If strLocationId = CStr(CType(frmWaitingListSettings.cmbType.SelectedItem, AppointmentType).Name) Then
+                    frmWaitingListSettings.cmbType.SelectedIndex = x
+                    Exit For
+                End If
+            Next
+
+            strResource = strResource.Substring(0, 4)
+            Dim _cboP As ComboBox = frmWaitingListSettings.cmbProvider
+            For x = 0 To _cboP.Items.Count - 1
+                frmWaitingListSettings.cmbProvider.SelectedIndex = x
+                If strResource = CStr(CType(frmWaitingListSettings.cmbProvider.SelectedItem, AppointmentType).Name) Then
+                    frmWaitingListSettings.cmbProvider.SelectedIndex = x
+                    Exit For
+                End If
+            Next
+
+            Dim _cboL As ComboBox = frmWaitingListSettings.cmbLocation
+            frmWaitingListSettings.cmbLocation.SelectedIndex = 0
+            For x = 0 To _cboL.Items.Count - 1
+                _cboL.SelectedIndex = x
+                If strType = frmWaitingListSettings.cmbLocation.Text Then
+                    frmWaitingListSettings.cmbLocation.SelectedIndex = x
+                    Exit For
+                End If
+            Next
+
+            frmWaitingListSettings.Date1.DateTime = strStartDate
+            frmWaitingListSettings.txtDetail.Text = strDetail
+        Catch ex As Exception
+            gc_Conn.Close()
+            RecordError("EditRecord_Click", ex.StackTrace, ex.Message, True, "")
+        End Try
+
+
+    End Sub
+
+End Class
