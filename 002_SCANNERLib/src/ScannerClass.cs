@@ -275,5 +275,6 @@ namespace SCANNERLib
         /// </summary>
         [DispId(0x42), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         public virtual extern short Scan();
+        public virtual extern event _DScannerEvents_EndScanEventHandler EndScan;
     }
 }
