@@ -1,0 +1,1136 @@
+-- Platinum database schema (T-SQL). Tables, views and stored procedures named by the program's
+-- plain SQL, stored-procedure calls and typed datasets, with the columns and parameters their
+-- callers use. A new database is made from this file. Result columns of procedures read by
+-- position are in the order the callers read them.
+
+-- ============================================================ start-up
+CREATE TABLE tblControlInfo (
+    VersionID nvarchar(50) NULL
+)
+GO
+INSERT INTO tblControlInfo (VersionID) VALUES ('1.0.0.0')
+GO
+CREATE TABLE tasksLicenseRequests (
+    LicenseRequestID nvarchar(max) NULL,
+    LicenseType nvarchar(50) NULL,
+    LicenseSelected bit NOT NULL DEFAULT 0
+)
+GO
+-- One row of program options (UID 'platinum'), read by usp_CheckProgramOptions.
+CREATE TABLE tblProgramOptions (
+    UID nvarchar(50) NOT NULL PRIMARY KEY,
+    BusinessType nvarchar(50) NOT NULL DEFAULT '',
+    PasswordExpires bit NOT NULL DEFAULT 0,
+    PasswordExpireDays smallint NOT NULL DEFAULT 0,
+    GridStartTime datetime NOT NULL,
+    GridEndTime datetime NOT NULL,
+    WorkStartTime datetime NOT NULL,
+    WorkEndTime datetime NOT NULL,
+    AppointmentGridInterval smallint NOT NULL DEFAULT 15,
+    Weekdays nvarchar(20) NOT NULL DEFAULT '0111110',
+    UsersMustLogin bit NOT NULL DEFAULT 0,
+    AutoGeneratePatientNumbers bit NOT NULL DEFAULT 0,
+    PatientNumberStyle smallint NOT NULL DEFAULT 0,
+    AutoLogOutUsers bit NOT NULL DEFAULT 0,
+    LogOutMinutes smallint NOT NULL DEFAULT 0,
+    EnableUserDefinedFields bit NOT NULL DEFAULT 0,
+    EnforcePatientTypeDurations bit NOT NULL DEFAULT 0,
+    CustomColor0 int NOT NULL DEFAULT 16777215, CustomColor1 int NOT NULL DEFAULT 16777215,
+    CustomColor2 int NOT NULL DEFAULT 16777215, CustomColor3 int NOT NULL DEFAULT 16777215,
+    CustomColor4 int NOT NULL DEFAULT 16777215, CustomColor5 int NOT NULL DEFAULT 16777215,
+    CustomColor6 int NOT NULL DEFAULT 16777215, CustomColor7 int NOT NULL DEFAULT 16777215,
+    CustomColor8 int NOT NULL DEFAULT 16777215, CustomColor9 int NOT NULL DEFAULT 16777215,
+    CustomColor10 int NOT NULL DEFAULT 16777215, CustomColor11 int NOT NULL DEFAULT 16777215,
+    CustomColor12 int NOT NULL DEFAULT 16777215, CustomColor13 int NOT NULL DEFAULT 16777215,
+    CustomColor14 int NOT NULL DEFAULT 16777215, CustomColor15 int NOT NULL DEFAULT 16777215,
+    AppointmentRestriction smallint NOT NULL DEFAULT 0,
+    AllowDragging bit NOT NULL DEFAULT 1,
+    AllowDraggingResources bit NOT NULL DEFAULT 1,
+    AllowResizing bit NOT NULL DEFAULT 1,
+    SpellCheckerMode bit NOT NULL DEFAULT 0,
+    NotesPath nvarchar(255) NULL,
+    DisplayAddrOnAppt bit NOT NULL DEFAULT 0,
+    DisplayPhOnAppt bit NOT NULL DEFAULT 0,
+    DisplayApptTypeOnAppt bit NOT NULL DEFAULT 0,
+    AlertsCancelled bit NOT NULL DEFAULT 0,
+    AlertCancelledNum smallint NOT NULL DEFAULT 0,
+    AlertsNoShow bit NOT NULL DEFAULT 0,
+    AlertsNoShowNum smallint NOT NULL DEFAULT 0,
+    ImagesPath nvarchar(255) NULL,
+    ScannerDefault nvarchar(255) NULL,
+    ScannerShowTwain bit NOT NULL DEFAULT 0,
+    ScannerClearImageBuffer bit NOT NULL DEFAULT 0,
+    ScannerEnableFeeder bit NOT NULL DEFAULT 0,
+    ScannerEnableDuplex bit NOT NULL DEFAULT 0,
+    ScannerDPI nvarchar(10) NULL,
+    ScannerPixelType nvarchar(20) NULL,
+    ScannerOutputType nvarchar(20) NULL,
+    ScannerTIFCompression nvarchar(20) NULL,
+    ScannerAnnotation nvarchar(255) NULL,
+    ScannerAnnotationAdd bit NOT NULL DEFAULT 0,
+    ScannerAnnotationAlign int NOT NULL DEFAULT 0,
+    UserFriendlyName nvarchar(100) NULL,
+    DatabaseInterfaceOnly bit NOT NULL DEFAULT 0,
+    LunchSchedule bit NOT NULL DEFAULT 0,
+    LunchStartTime datetime NULL,
+    LunchEndTime datetime NULL,
+    EnableLocalRecodeWarnings bit NOT NULL DEFAULT 0,
+    ImageCategories nvarchar(max) NULL
+)
+GO
+INSERT INTO tblProgramOptions (UID, GridStartTime, GridEndTime, WorkStartTime, WorkEndTime)
+VALUES ('platinum', '1900-01-01 07:00:00', '1900-01-01 19:00:00', '1900-01-01 08:00:00', '1900-01-01 17:00:00')
+GO
+-- Column positions 0-75 as clsProgramOptions.GetProgramOptions reads them; positions it skips are NULL.
+CREATE PROCEDURE usp_CheckProgramOptions AS
+SELECT UID, BusinessType, PasswordExpires, PasswordExpireDays, GridStartTime, GridEndTime, WorkStartTime, WorkEndTime,
+    AppointmentGridInterval, Weekdays, UsersMustLogin, AutoGeneratePatientNumbers, NULL, PatientNumberStyle,
+    AutoLogOutUsers, LogOutMinutes, EnableUserDefinedFields, EnforcePatientTypeDurations,
+    CustomColor0, CustomColor1, CustomColor2, CustomColor3, CustomColor4, CustomColor5, CustomColor6, CustomColor7,
+    CustomColor8, CustomColor9, CustomColor10, CustomColor11, CustomColor12, CustomColor13, CustomColor14, CustomColor15,
+    AppointmentRestriction, AllowDragging, AllowDraggingResources, AllowResizing, NULL, SpellCheckerMode, NotesPath, NULL,
+    DisplayAddrOnAppt, DisplayPhOnAppt, DisplayApptTypeOnAppt, AlertsCancelled, AlertCancelledNum, AlertsNoShow,
+    AlertsNoShowNum, NULL, ImagesPath, NULL, ScannerDefault, ScannerShowTwain, ScannerClearImageBuffer,
+    ScannerEnableFeeder, ScannerEnableDuplex, ScannerDPI, ScannerPixelType, ScannerOutputType, ScannerTIFCompression,
+    ScannerAnnotation, ScannerAnnotationAdd, ScannerAnnotationAlign, NULL, NULL, NULL, UserFriendlyName,
+    DatabaseInterfaceOnly, NULL, LunchSchedule, LunchStartTime, LunchEndTime, NULL, NULL, EnableLocalRecodeWarnings
+FROM tblProgramOptions WHERE UID = 'platinum';
+GO
+CREATE TABLE maProgramOptions (
+    SystemName nvarchar(255) NULL, SearchPath nvarchar(255) NULL, MobileAlert nvarchar(255) NULL,
+    UserID nvarchar(50) NULL, DBID nvarchar(50) NULL, EncryptedPassword nvarchar(255) NULL,
+    CheckInsurance bit NULL, StartupTime nvarchar(50) NULL, RoomName nvarchar(255) NULL, RoomSize int NULL,
+    TrackingInterval int NULL, Stamp nvarchar(255) NULL, SessionLength nvarchar(50) NULL,
+    CheckInsuranceBenefit bit NULL, MaxResults nvarchar(50) NULL, SearchResults nvarchar(255) NULL, CheckEligibility bit NULL
+)
+GO
+CREATE TABLE ProgramOptions (
+    ImageCategories nvarchar(max) NULL,
+    ScannerAnnotation nvarchar(255) NULL
+)
+GO
+CREATE TABLE tblError64 (
+    ErrorID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ErrorDate datetime NULL DEFAULT (GETDATE()),
+    ErrorMessage nvarchar(max) NULL,
+    ErrorStackTrace nvarchar(max) NULL,
+    ErrorMethod nvarchar(255) NULL,
+    ErrorUser nvarchar(50) NULL,
+    ErrorComputer nvarchar(50) NULL,
+    VersionNumber nvarchar(50) NULL
+)
+GO
+
+-- ============================================================ users, profiles, locations
+CREATE TABLE tblUser (
+    UserId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LoginName nvarchar(50) NOT NULL,
+    FirstName nvarchar(50) NOT NULL DEFAULT '',
+    LastName nvarchar(50) NOT NULL DEFAULT '',
+    MiddleInitial nvarchar(5) NULL,
+    Password nvarchar(255) NULL,
+    PasswordExpirationDate datetime NOT NULL DEFAULT (GETDATE()),
+    Active bit NOT NULL DEFAULT 1
+)
+GO
+CREATE PROCEDURE GetUserInfoByLoginName @LoginName nvarchar(50) AS
+SELECT UserId, LoginName, FirstName, LastName, MiddleInitial, Password, PasswordExpirationDate FROM tblUser WHERE LoginName = @LoginName;
+GO
+CREATE PROCEDURE GetUserInfoByUserId @UserId int AS
+SELECT UserId, LoginName, FirstName, LastName, MiddleInitial, Password, PasswordExpirationDate FROM tblUser WHERE UserId = @UserId;
+GO
+CREATE PROCEDURE spSatisfyChange @UserId nvarchar(50), @Password nvarchar(255) AS
+UPDATE tblUser SET Password = @Password WHERE LoginName = @UserId;
+GO
+CREATE PROCEDURE spGetAllUsers @dtmAlert datetime = NULL, @intAddedBy int = NULL, @intAlertStatus int = NULL AS
+SELECT UserId, LoginName, FirstName, LastName FROM tblUser WHERE Active = 1 ORDER BY LastName, FirstName;
+GO
+CREATE TABLE Locations (
+    LocationID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(100) NOT NULL,
+    Line1 nvarchar(100) NULL, Line2 nvarchar(100) NULL, City nvarchar(50) NULL, County nvarchar(50) NULL,
+    PostalCode nvarchar(20) NULL, Telephone nvarchar(30) NULL, Fax nvarchar(30) NULL,
+    ClinicID int NULL
+)
+GO
+CREATE PROCEDURE sp_GetCCLocations @pClinicID int = NULL AS
+SELECT LocationID, Name FROM Locations WHERE @pClinicID IS NULL OR ClinicID = @pClinicID ORDER BY Name;
+GO
+CREATE PROCEDURE mpsFetchLocation @LocationID int AS
+SELECT LocationID, Name, Line1, Line2, City, County, PostalCode, Telephone, Fax FROM Locations WHERE LocationID = @LocationID;
+GO
+CREATE PROCEDURE mpsCheckIfLocationIsExisting @LocationName nvarchar(100), @LocationID int AS
+SELECT COUNT(*) FROM Locations WHERE Name = @LocationName AND LocationID <> @LocationID;
+GO
+CREATE PROCEDURE mpLocationsUpd @LocationID int, @Name nvarchar(100), @Line1 nvarchar(100) = NULL, @Line2 nvarchar(100) = NULL,
+    @City nvarchar(50) = NULL, @County nvarchar(50) = NULL, @PostalCode nvarchar(20) = NULL, @Telephone nvarchar(30) = NULL, @Fax nvarchar(30) = NULL AS
+UPDATE Locations SET Name = @Name, Line1 = @Line1, Line2 = @Line2, City = @City, County = @County, PostalCode = @PostalCode,
+    Telephone = @Telephone, Fax = @Fax WHERE LocationID = @LocationID;
+GO
+CREATE TABLE tblUserProfile (
+    UserId int NOT NULL PRIMARY KEY,
+    LocationId int NULL,
+    ActiveView int NOT NULL DEFAULT 0,
+    DaysVisibleProviders int NOT NULL DEFAULT 1,
+    WeekVisibleProviders int NOT NULL DEFAULT 1,
+    WorkWeekVisibleProviders int NOT NULL DEFAULT 1,
+    MonthVisibleProviders int NOT NULL DEFAULT 1,
+    TimeLineVisibleProviders int NOT NULL DEFAULT 1,
+    Theme nvarchar(50) NOT NULL DEFAULT ''
+)
+GO
+CREATE PROCEDURE GetUserProfile @UserId int AS
+SELECT p.UserId, p.LocationId, l.Name, p.ActiveView, p.DaysVisibleProviders, p.WeekVisibleProviders,
+    p.WorkWeekVisibleProviders, p.MonthVisibleProviders, p.TimeLineVisibleProviders, p.Theme
+FROM tblUserProfile p LEFT JOIN Locations l ON l.LocationID = p.LocationId WHERE p.UserId = @UserId;
+GO
+-- Per-user calendar view settings and the providers shown (typed dataset tblProvidersTemp).
+CREATE TABLE tblProvidersTemp (
+    UserID int NOT NULL,
+    ScheduleID int NULL, CalendarViewTypeID int NULL, ResourcesPerPage int NULL, WorkWeekResourcesPerPage int NULL,
+    WeekResourcesPerPage int NULL, MonthResourcesPerPage int NULL, TimelineResourcesPerPage int NULL,
+    SkinName nvarchar(50) NULL,
+    ProviderId bigint NULL, Provider nvarchar(100) NULL
+)
+GO
+CREATE PROCEDURE sp_GetCommunitiesForProviders @UserId int AS
+SELECT UserID, ProviderId, Provider FROM tblProvidersTemp WHERE UserID = @UserId AND Provider IS NOT NULL;
+GO
+CREATE TABLE userlist (
+    idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    usersName nvarchar(50) NULL, usersLname nvarchar(50) NULL, usersFname nvarchar(50) NULL, usersMname nvarchar(50) NULL,
+    signature nvarchar(255) NULL, loginName nvarchar(50) NULL, branchAccess nvarchar(50) NULL, fax nvarchar(30) NULL,
+    email nvarchar(100) NULL, activestatus nvarchar(20) NULL, zip nvarchar(20) NULL, pass nvarchar(255) NULL,
+    employeeID nvarchar(50) NULL, cityTown nvarchar(50) NULL, houseStreet nvarchar(100) NULL, barangay nvarchar(50) NULL,
+    branch nvarchar(50) NULL, provinceState nvarchar(50) NULL, loginPassword nvarchar(255) NULL,
+    dateregistered datetime NULL, mobile nvarchar(30) NULL
+)
+GO
+CREATE PROCEDURE sp_User_Info @key int AS
+SELECT idx, usersName, usersLname, usersFname, usersMname, loginName, email, mobile, fax, branch, activestatus FROM userlist WHERE idx = @key;
+GO
+CREATE TABLE user_Locations (
+    Key_value int NOT NULL,
+    Location nvarchar(100) NULL
+)
+GO
+CREATE TABLE usr (
+    id int NOT NULL,
+    usrnam nvarchar(50) NULL,
+    ustatus nvarchar(10) NULL
+)
+GO
+CREATE TABLE lUsers (
+    UserId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    UserNum nvarchar(20) NULL,
+    UserFullName nvarchar(100) NULL
+)
+GO
+
+-- ============================================================ appointments
+-- The scheduler's appointments (typed dataset PlatinumDataSet.Appointments) and the reminder call list's columns.
+CREATE TABLE Appointments (
+    UniqueID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Type int NULL, StartDate datetime NULL, EndDate datetime NULL, AllDay bit NULL,
+    Subject nvarchar(255) NULL, Location nvarchar(255) NULL, Description nvarchar(max) NULL,
+    Status int NULL, Label int NULL, ResourceID bigint NULL, ReminderInfo nvarchar(max) NULL, RecurrenceInfo nvarchar(max) NULL,
+    PatientId bigint NULL, UserId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()), Transportation bit NULL,
+    RecurrenceId int NULL, LocationId int NULL, TransportationRemarks nvarchar(255) NULL, TransportationAddress nvarchar(255) NULL,
+    OrigStartDate datetime NULL, OrigEndDate datetime NULL, Alert bit NULL, AlertRemarks nvarchar(255) NULL, AlertActive bit NULL,
+    Appt_id int NULL, Patient_id int NULL, PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL,
+    PatientSurname nvarchar(50) NULL, Start datetime NULL, Published int NULL, ApptEntryTime datetime NULL, DoctorId int NULL
+)
+GO
+CREATE TABLE DOCTORS (
+    DoctorId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    DoctorsShortName nvarchar(50) NULL,
+    TITLE nvarchar(20) NULL
+)
+GO
+CREATE TABLE AppointmentCategories (
+    CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Category nvarchar(100) NOT NULL,
+    Color int NOT NULL DEFAULT 0
+)
+GO
+CREATE PROCEDURE qsp_d_GetAppointmentCategory @Label int = NULL AS
+SELECT CategoryID, Category, Color FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label;
+GO
+CREATE PROCEDURE qsp_s_GetAppointmentByUniqueID @UniqueId int AS
+SELECT a.UniqueID, a.Type, a.StartDate, a.EndDate, a.AllDay, a.Subject, a.Location, a.Description, a.Status, a.Label,
+    a.ResourceID, a.ReminderInfo, a.RecurrenceInfo, a.PatientId, a.UserId, a.DateEntered, a.Transportation, a.RecurrenceId, a.LocationId
+FROM Appointments a WHERE a.UniqueID = @UniqueId;
+GO
+CREATE PROCEDURE qsp_s_GetAppointmentByRecurrencePatternId @id1 int AS
+SELECT p.FirstName + ' ' + p.LastName, p.Address1, p.City, p.State, p.ZipCode, p.HomePhone, p.CellPhone, p.WorkPhone
+FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId WHERE a.UniqueID = @id1;
+GO
+CREATE TABLE AppointmentHistory (
+    HistoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientId int NOT NULL,
+    AppointmentId int NULL,
+    StartDate datetime NULL, EndDate datetime NULL,
+    Provider nvarchar(100) NULL, Subject nvarchar(255) NULL,
+    AppointmentStatus int NULL, Deleted bit NOT NULL DEFAULT 0, DeleteReason nvarchar(255) NULL
+)
+GO
+CREATE PROCEDURE usp_GetAllAppointmentHistory @intPatientId int AS
+SELECT * FROM AppointmentHistory WHERE PatientId = @intPatientId ORDER BY StartDate DESC;
+GO
+CREATE PROCEDURE usp_GetAllAppointmentHistoryAllNoDelete @intPatientId int, @intAppointmentStatus int = NULL AS
+SELECT * FROM AppointmentHistory WHERE PatientId = @intPatientId AND Deleted = 0 ORDER BY StartDate DESC;
+GO
+CREATE PROCEDURE usp_GetAllAppointmentHistoryByStatus @intPatientId int, @intAppointmentStatus int AS
+SELECT * FROM AppointmentHistory WHERE PatientId = @intPatientId AND AppointmentStatus = @intAppointmentStatus ORDER BY StartDate DESC;
+GO
+CREATE PROCEDURE usp_GetAllAppointmentHistoryDelete @intPatientId int AS
+SELECT * FROM AppointmentHistory WHERE PatientId = @intPatientId AND Deleted = 1 ORDER BY StartDate DESC;
+GO
+CREATE TABLE appointment (
+    AptNum int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AptReasonNotes nvarchar(max) NULL
+)
+GO
+CREATE TABLE Scheduler (
+    AppointmentId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AppointmentDate datetime NULL, Confirmed bit NULL, CheckedIn bit NULL, PatientID int NULL, Appointment nvarchar(255) NULL,
+    Location nvarchar(100) NULL, Res2 nvarchar(100) NULL, Res1Color nvarchar(20) NULL, Res2Color nvarchar(20) NULL,
+    ResourceId int NULL, ConfirmedById int NULL, AppointmentTypeId int NULL, AMA bit NULL, PreviousApptWarning nvarchar(255) NULL,
+    WaitingListId int NULL, AptNum int NULL, TextPublish nvarchar(255) NULL, ConfirmedByUtilizer bit NULL, ClickProceed bit NULL,
+    Resource nvarchar(100) NULL, AppointmentType nvarchar(100) NULL, LocationId int NULL, AppointmentColor nvarchar(20) NULL,
+    PatientCell nvarchar(30) NULL
+)
+GO
+CREATE TABLE Schedule_WaitingList (
+    WaitingListId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientID int NULL, ResourceId int NULL, LocationId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()),
+    ExpiryDate datetime NULL, Remarks nvarchar(max) NULL
+)
+GO
+CREATE TABLE SYSTEM_DEFAULTS (
+    NumberID int NOT NULL PRIMARY KEY,
+    NumberValue int NULL
+)
+GO
+CREATE TABLE agents (
+    Code nvarchar(20) NOT NULL PRIMARY KEY,
+    BookingWeek int NULL
+)
+GO
+CREATE TABLE AppointmentTypes (
+    AppointmentTypeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AppointmentType nvarchar(100) NOT NULL,
+    Duration int NULL
+)
+GO
+CREATE PROCEDURE AddAppt @apptStatus int = NULL, @apptStartDateTime datetime = NULL, @apptEndDateTime datetime = NULL,
+    @apptAllDay bit = NULL, @apptSubject nvarchar(255) = NULL, @apptLocation nvarchar(255) = NULL, @apptAddress nvarchar(255) = NULL,
+    @apptLabel int = NULL, @apptClientID int = NULL, @apptInstructorResourceID int = NULL, @apptResource nvarchar(max) = NULL,
+    @apptSynchID nvarchar(50) = NULL, @CreatedBy int = NULL, @apptAppointmentTypeID int = NULL, @apptRecurring bit = NULL,
+    @Duration int = NULL, @apptInstructorId int = NULL, @apptRecurrenceInfo nvarchar(max) = NULL, @apptReminderInfo nvarchar(max) = NULL,
+    @DateCreated nvarchar(30) = NULL, @ModifiedBy nvarchar(30) = NULL, @DateModified nvarchar(30) = NULL AS
+INSERT INTO Appointments (Type, Status, StartDate, EndDate, AllDay, Subject, Location, TransportationAddress, Label, PatientId,
+    ResourceID, UserId, LocationId, RecurrenceInfo, ReminderInfo)
+VALUES (0, @apptStatus, @apptStartDateTime, @apptEndDateTime, @apptAllDay, @apptSubject, @apptLocation, @apptAddress, @apptLabel,
+    @apptClientID, @apptInstructorResourceID, @CreatedBy, @apptInstructorId, @apptRecurrenceInfo, @apptReminderInfo);
+GO
+CREATE TABLE tblAppointments (
+    FldAppointmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FldPatientID int NULL, FldAppointmentDate datetime NULL, FldPatientName nvarchar(100) NULL,
+    FldEmail nvarchar(100) NULL, FldProvider nvarchar(100) NULL
+)
+GO
+CREATE TABLE billingDate (
+    fldmonth datetime NULL, fldquarterEnd datetime NULL, fldUserName nvarchar(50) NULL,
+    fldBillType nvarchar(50) NULL, fldScheduleId int NULL, fldUserID int NULL
+)
+GO
+CREATE PROCEDURE spinsertBillingDaily @fldmonth datetime, @fldquarterEnd datetime, @fldBillType nvarchar(50), @fldScheduleId int = NULL, @fldUserID int = NULL AS
+INSERT INTO billingDate (fldmonth, fldquarterEnd, fldBillType, fldScheduleId, fldUserID) VALUES (@fldmonth, @fldquarterEnd, @fldBillType, @fldScheduleId, @fldUserID);
+GO
+CREATE TABLE lookups (
+    lkp_key nvarchar(50) NOT NULL PRIMARY KEY,
+    val nvarchar(255) NULL
+)
+GO
+
+-- ============================================================ alerts
+CREATE TABLE tblAlerts (
+    intAlertId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    intAlertType int NOT NULL DEFAULT 0, -- 0 general, 1 user, 2 patient, 3 appointment
+    intPatientID int NULL, intAppointmentID int NULL, intToUser int NULL,
+    intAddedBy int NULL, dtmAlertDate datetime NULL, dtmAlertEnd datetime NULL,
+    strRemarks nvarchar(max) NULL, bitActive bit NOT NULL DEFAULT 1
+)
+GO
+CREATE VIEW vAlerts AS
+SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
+    a.intToUser AS ToUser, a.bitActive AS Alert, a.dtmAlertDate AS AlertStart, a.dtmAlertEnd AS AlertEnd,
+    ap.StartDate AS ApptStart, ap.EndDate AS ApptEnd
+FROM tblAlerts a LEFT JOIN Appointments ap ON ap.UniqueID = a.intAppointmentID LEFT JOIN providers p ON p.Resource_ID = ap.ResourceID
+GO
+CREATE PROCEDURE spAddAlert @intAlertType int = 0, @intPatientID int = NULL, @intAppointmentID int = NULL, @intToUser int = NULL,
+    @intAddedBy int = NULL, @dtmAlertDate datetime = NULL, @dtmAlertEnd datetime = NULL, @strRemarks nvarchar(max) = NULL AS
+INSERT INTO tblAlerts (intAlertType, intPatientID, intAppointmentID, intToUser, intAddedBy, dtmAlertDate, dtmAlertEnd, strRemarks)
+VALUES (@intAlertType, @intPatientID, @intAppointmentID, @intToUser, @intAddedBy, @dtmAlertDate, @dtmAlertEnd, @strRemarks);
+SELECT SCOPE_IDENTITY();
+GO
+CREATE PROCEDURE spGetUserAlerts @intAddedBy int AS
+SELECT * FROM tblAlerts WHERE intAlertType = 1 AND (intToUser = @intAddedBy OR intAddedBy = @intAddedBy) AND bitActive = 1;
+GO
+CREATE PROCEDURE spGetExpiredAlerts @intAddedBy int = NULL, @intPatientID int = NULL, @bitActive bit = NULL, @dteStart datetime = NULL, @dteEnd datetime = NULL AS
+SELECT * FROM tblAlerts WHERE dtmAlertEnd < GETDATE();
+GO
+CREATE PROCEDURE spGetPatientAlertsByPatientID @intPatientID int, @bitActive bit, @dteStart datetime, @dteEnd datetime AS
+SELECT * FROM tblAlerts WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = @bitActive
+    AND dtmAlertDate BETWEEN @dteStart AND @dteEnd;
+GO
+CREATE PROCEDURE spGetPatientAlerts @intPatientID int AS
+SELECT * FROM tblAlerts WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = 1;
+GO
+CREATE PROCEDURE spGetGeneralAlerts AS
+SELECT * FROM tblAlerts WHERE intAlertType = 0 AND bitActive = 1;
+GO
+CREATE PROCEDURE spGetAppointmentAlerts @intAppointmentID int = NULL AS
+SELECT * FROM tblAlerts WHERE intAlertType = 3 AND bitActive = 1 AND (@intAppointmentID IS NULL OR intAppointmentID = @intAppointmentID);
+GO
+CREATE PROCEDURE spGetAlertsToUpdate @intAddedBy int, @dteStart datetime, @dteEnd datetime, @bitActive bit AS
+SELECT * FROM tblAlerts WHERE intAddedBy = @intAddedBy AND bitActive = @bitActive AND dtmAlertDate BETWEEN @dteStart AND @dteEnd;
+GO
+CREATE PROCEDURE spUpdatePatientAlert @intAlertId int, @strRemarks nvarchar(max), @bitActive bit = 1 AS
+UPDATE tblAlerts SET strRemarks = @strRemarks, bitActive = @bitActive WHERE intAlertId = @intAlertId;
+SELECT @intAlertId;
+GO
+CREATE PROCEDURE spUpdateAlert @intAlertId int, @bitActive bit, @strRemarks nvarchar(max), @dtmAlertDate datetime = NULL AS
+UPDATE tblAlerts SET bitActive = @bitActive, strRemarks = @strRemarks, dtmAlertDate = ISNULL(@dtmAlertDate, dtmAlertDate) WHERE intAlertId = @intAlertId;
+GO
+CREATE PROCEDURE spUpdateGeneralAlert @intAlertId int, @bitActive bit, @strRemarks nvarchar(max), @dtmAlertDate datetime AS
+UPDATE tblAlerts SET bitActive = @bitActive, strRemarks = @strRemarks, dtmAlertDate = @dtmAlertDate WHERE intAlertId = @intAlertId AND intAlertType = 0;
+SELECT @intAlertId;
+GO
+
+-- ============================================================ patients
+CREATE TABLE Patient (
+    PatientID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientNumber nvarchar(20) NULL,
+    FirstName nvarchar(50) NULL, LastName nvarchar(50) NULL, MiddleName nvarchar(50) NULL, Gender nvarchar(10) NULL,
+    DateOfBirth datetime NULL,
+    Address1 nvarchar(100) NULL, Address2 nvarchar(100) NULL, City nvarchar(50) NULL, State nvarchar(20) NULL, ZipCode nvarchar(20) NULL,
+    MailingAddress1 nvarchar(100) NULL, MailingAddress2 nvarchar(100) NULL, MailingCity nvarchar(50) NULL,
+    MailingState nvarchar(20) NULL, MailingZip nvarchar(20) NULL,
+    HomePhone nvarchar(20) NULL, CellPhone nvarchar(20) NULL, WorkPhone nvarchar(20) NULL,
+    Email nvarchar(100) NULL, Email2 nvarchar(100) NULL, Active bit NOT NULL DEFAULT 1, XPos int NULL, YPos int NULL
+)
+GO
+-- Patient pick lists read ID, name and phone (column 2 as 10 digits).
+CREATE PROCEDURE GetPatients AS
+SELECT PatientID, LastName + ', ' + FirstName, HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
+GO
+CREATE PROCEDURE GetPatientIndexesWithDescription AS
+SELECT PatientID, LastName + ', ' + FirstName, HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
+GO
+CREATE PROCEDURE sp_EMAIL_DDL_Patient AS
+SELECT PatientID, LastName + ', ' + FirstName, HomePhone FROM Patient WHERE Email IS NOT NULL AND Email <> '' ORDER BY LastName, FirstName;
+GO
+CREATE PROCEDURE uspRetrievePatientOptions @Id int = NULL AS
+SELECT PatientID, LastName + ', ' + FirstName, HomePhone FROM Patient WHERE @Id IS NULL OR @Id = 0 OR PatientID = @Id ORDER BY LastName, FirstName;
+GO
+CREATE PROCEDURE procCheckForExistingPatient @FirstName nvarchar(50), @LastName nvarchar(50) AS
+SELECT COUNT(*) FROM Patient WHERE FirstName = @FirstName AND LastName = @LastName;
+GO
+CREATE PROCEDURE sp_CheckDuplicatePatientName @FirstName nvarchar(50), @LastName nvarchar(50) AS
+SELECT COUNT(*) FROM Patient WHERE FirstName = @FirstName AND LastName = @LastName;
+GO
+CREATE PROCEDURE sp_CheckDuplicatePatientNameByItem @FirstName nvarchar(50), @LastName nvarchar(50), @ItemID nvarchar(10) AS
+SELECT COUNT(*) FROM Patient WHERE FirstName = @FirstName AND LastName = @LastName AND Gender = @ItemID;
+GO
+CREATE PROCEDURE procAddToTablePatients @FirstName nvarchar(50), @LastName nvarchar(50), @Address1 nvarchar(100) = NULL,
+    @City nvarchar(50) = NULL, @State nvarchar(20) = NULL, @ZipCode nvarchar(20) = NULL, @HomePhone nvarchar(20) = NULL,
+    @PatientNumber nvarchar(20) = NULL AS
+INSERT INTO Patient (FirstName, LastName, Address1, City, State, ZipCode, HomePhone, PatientNumber)
+VALUES (@FirstName, @LastName, @Address1, @City, @State, @ZipCode, @HomePhone, @PatientNumber);
+SELECT SCOPE_IDENTITY();
+GO
+CREATE PROCEDURE procUpdatePatientXYPos @PatientID int, @XPos int, @YPos int AS
+UPDATE Patient SET XPos = @XPos, YPos = @YPos WHERE PatientID = @PatientID;
+GO
+CREATE PROCEDURE MGM_PATIENT_ADDRESS_SAVE @PatientId int, @Address nvarchar(255) AS
+INSERT INTO PatientAddresses (PatientId, Address) VALUES (@PatientId, @Address);
+SELECT SCOPE_IDENTITY();
+GO
+CREATE TABLE PatientAddresses (
+    AddressId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientId int NOT NULL,
+    Address nvarchar(255) NULL
+)
+GO
+-- Patient search lists (frmMain.34): columns 0-6 as read.
+CREATE TABLE Patients (
+    PatientID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientCode nvarchar(20) NULL, PatientSurname nvarchar(50) NULL, PatientOtherNames nvarchar(100) NULL,
+    AddressLine1 nvarchar(100) NULL, Province nvarchar(50) NULL, City nvarchar(50) NULL, Phone nvarchar(30) NULL,
+    PatientType int NULL
+)
+GO
+CREATE TABLE tblPatientDetails (
+    PatientID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    BatchFlag nvarchar(10) NULL, Password nvarchar(255) NULL, Firstname nvarchar(50) NULL, Lastname nvarchar(50) NULL,
+    Title nvarchar(20) NULL, ProfessionID int NULL, Work nvarchar(30) NULL, Home nvarchar(30) NULL, Mobile nvarchar(30) NULL,
+    Email nvarchar(100) NULL, Counselling bit NULL, Couns nvarchar(50) NULL, Rebate money NULL, Rebate2 money NULL,
+    CounsContDB nvarchar(50) NULL, CounsMOB nvarchar(50) NULL, ReferralDate datetime NULL, Referrer nvarchar(100) NULL,
+    ReferrerID int NULL, AuthorisationStatus nvarchar(50) NULL, PaymentTypeID int NULL, FundingIPIPIndicator nvarchar(10) NULL,
+    RedMedNo nvarchar(50) NULL, AuthNo nvarchar(50) NULL, ReviewDate datetime NULL, MedicareNo nvarchar(50) NULL,
+    MedicareNoExpiry datetime NULL, MedicareIndex nvarchar(10) NULL, DVA bit NULL, DVANo nvarchar(50) NULL,
+    DVAIndex nvarchar(10) NULL, DVAExpiry datetime NULL, DVAContactNumber nvarchar(30) NULL, DVAFirstname nvarchar(50) NULL,
+    DVALastname nvarchar(50) NULL, ProviderLocationID int NULL, FolderNo nvarchar(50) NULL, InsCorpClassName nvarchar(100) NULL,
+    AuthNumber nvarchar(50) NULL, AuthRefDate datetime NULL, AltRefNumber nvarchar(50) NULL, WCNumber nvarchar(50) NULL,
+    WCRefDate datetime NULL, ConsultingStatus nvarchar(50) NULL, PaymentProfileID int NULL, MVANo nvarchar(50) NULL,
+    MVAExpiryDate datetime NULL, MVAIndex nvarchar(10) NULL, ScriptGPLocationID int NULL, ScriptSpecialistLocationID int NULL,
+    RedMedIssuedByGP bit NULL, AccidentDate datetime NULL, AccidentTime nvarchar(20) NULL, AtWork bit NULL, WithoutFault bit NULL,
+    HealthInsuranceNumber nvarchar(50) NULL, HealthInsuranceExpiry datetime NULL, AccidentCompanyID int NULL,
+    IsHitAndRun bit NULL, ReferralTypeID int NULL, PatientStatus nvarchar(50) NULL, StatusComment nvarchar(255) NULL,
+    AddressLine1 nvarchar(100) NULL, AddressLine2 nvarchar(100) NULL, Suburb nvarchar(50) NULL, Postcode nvarchar(20) NULL,
+    State nvarchar(20) NULL, CorrespondenceAddressLine1 nvarchar(100) NULL, CorrespondenceAddressLine2 nvarchar(100) NULL,
+    CorrespondenceSuburb nvarchar(50) NULL, CorrespondencePostcode nvarchar(20) NULL, CorrespondenceState nvarchar(20) NULL,
+    Gender nvarchar(10) NULL, LocationID int NULL, ClientTypeID int NULL, TypeOfClient nvarchar(50) NULL, ClientType nvarchar(50) NULL,
+    NumberhistoryScheduled int NULL, ScheduledLocation nvarchar(100) NULL, AcceptingCharges bit NULL,
+    ReferrerFirstname nvarchar(50) NULL, ReferrerLastname nvarchar(50) NULL, ReferrerTitle nvarchar(20) NULL,
+    ReferrerPhone nvarchar(30) NULL, DoNotPhone bit NULL, DoNotSendAccountings bit NULL, DoNotSendMarketingInfo bit NULL,
+    DoNotSendSMS bit NULL, ReceiveMonthlySatisfactionSurvey bit NULL, IsOHSReferral bit NULL, RegardsTo nvarchar(100) NULL,
+    AtFault bit NULL, AtFaultAgreed bit NULL, SettlementReceived bit NULL, FromQBE bit NULL, Reversal bit NULL,
+    Diagnosis nvarchar(max) NULL, Prognosis nvarchar(max) NULL, MedicareCardName nvarchar(100) NULL, DVACardName nvarchar(100) NULL,
+    ACDNo nvarchar(50) NULL, ACDPaymentProfileID int NULL, DNRComment nvarchar(255) NULL, DateOfBirth datetime NULL,
+    InitialContactDate datetime NULL, AppointmentDate datetime NULL, LastWorkoverCostContainmentDate datetime NULL,
+    DNRDate datetime NULL, ACDExpiryDate datetime NULL, ReceivedCompleteFiles bit NULL, ReceivedIncompleteFiles bit NULL,
+    ReceivedMedNotes bit NULL, RemovedNotes bit NULL, BrokenAppointment int NULL, RescheduledAppointment int NULL
+)
+GO
+CREATE TABLE PatientMaster (
+    [identifier] nvarchar(50) NULL, [First Name] nvarchar(50) NULL, [Last Name] nvarchar(50) NULL,
+    [Date] datetime NULL, [Patient OK] bit NULL, [Remark Ok] bit NULL
+)
+GO
+CREATE TABLE tblPatients (PatientNumber int NULL)
+GO
+CREATE TABLE tblTreatment (TreatmentNumber int NULL)
+GO
+CREATE TABLE tblOrtho (OrthoNumber int NULL)
+GO
+CREATE PROCEDURE spGetCurrentDBValues @DBID int AS
+SELECT * FROM tblPatientDetails WHERE PatientID = @DBID;
+GO
+CREATE VIEW vPatientEncounterHeaderReport AS
+SELECT p.FirstName + ' ' + p.LastName AS FullName, p.Address1 AS PatientAddress,
+    p.City + ', ' + p.State + ' ' + p.ZipCode AS CityStateZip, p.PatientNumber, p.HomePhone AS HPhone, p.CellPhone AS CPhone,
+    p.WorkPhone AS OPhone, p.WorkPhone AS WPhone, p.Email, p.Gender, p.DateOfBirth,
+    DATEDIFF(year, p.DateOfBirth, GETDATE()) AS age, NULL AS Spouse, NULL AS Parent,
+    NULL AS PatientRemarks, NULL AS CoPay, NULL AS Deductable, p.PatientID AS PatientId,
+    NULL AS InsuranceCompany, NULL AS PrimaryGroup, NULL AS PrimaryPolicy
+FROM Patient p
+GO
+CREATE VIEW vTransportationReport AS
+SELECT p.FirstName + ' ' + p.LastName AS FullName, p.Address1 AS PatientAddress,
+    p.City + ', ' + p.State + ' ' + p.ZipCode AS CityStateZip, p.PatientNumber, p.HomePhone AS HPhone, p.CellPhone AS CPhone,
+    p.WorkPhone AS OPhone, p.WorkPhone AS WPhone, a.TransportationAddress, a.TransportationRemarks, a.StartDate, r.Provider
+FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId LEFT JOIN providers r ON r.Resource_ID = a.ResourceID
+WHERE a.Transportation = 1
+GO
+CREATE VIEW vTodaysApptsAllResourcesReport AS
+SELECT a.Subject, a.StartDate, a.EndDate, a.Label, a.Status, r.Provider, a.AlertRemarks, c.Category, NULL AS StatusName
+FROM Appointments a LEFT JOIN providers r ON r.Resource_ID = a.ResourceID LEFT JOIN AppointmentCategories c ON c.CategoryID = a.Label
+WHERE CAST(a.StartDate AS date) = CAST(GETDATE() AS date)
+GO
+
+-- ============================================================ zip codes (SELECT * callers read State at 3, City at 7)
+CREATE TABLE CityStateZip (
+    ZipCode nvarchar(20) NULL, CityAndState nvarchar(100) NULL, County nvarchar(50) NULL, State nvarchar(20) NULL,
+    AreaCode nvarchar(10) NULL, TimeZone nvarchar(10) NULL, Country nvarchar(50) NULL, City nvarchar(50) NULL
+)
+GO
+CREATE TABLE ZipCodes (
+    ZipCode nvarchar(20) NULL, CityAndState nvarchar(100) NULL, County nvarchar(50) NULL, State nvarchar(20) NULL,
+    AreaCode nvarchar(10) NULL, TimeZone nvarchar(10) NULL, Country nvarchar(50) NULL, City nvarchar(50) NULL
+)
+GO
+CREATE TABLE sSchools (
+    School nvarchar(100) NULL, Alphabetical nvarchar(100) NULL, County nvarchar(50) NULL, State nvarchar(20) NULL,
+    AreaCode nvarchar(10) NULL, TimeZone nvarchar(10) NULL, Country nvarchar(50) NULL, City nvarchar(50) NULL
+)
+GO
+CREATE TABLE ClientList (
+    ClientID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ZipCode nvarchar(20) NULL, City nvarchar(50) NULL
+)
+GO
+CREATE PROCEDURE procGetCityStateByZipCode @ZipCode nvarchar(20) AS
+SELECT * FROM CityStateZip WHERE ZipCode = @ZipCode;
+GO
+CREATE PROCEDURE usp_Get_City_State_By_ZipCode @Zip nvarchar(20) AS
+SELECT * FROM CityStateZip WHERE ZipCode = @Zip;
+GO
+CREATE PROCEDURE selectid @id nvarchar(20) AS
+SELECT * FROM CityStateZip WHERE ZipCode = @id;
+GO
+CREATE PROCEDURE duplicateid @id nvarchar(20) AS
+SELECT COUNT(*) FROM CityStateZip WHERE ZipCode = @id;
+GO
+CREATE PROCEDURE sel_plat_Provider_locations_spe @zipcode nvarchar(20) AS
+SELECT * FROM CityStateZip WHERE ZipCode = @zipcode;
+GO
+CREATE PROCEDURE Query_Insurance_Maintenance @Param1 nvarchar(20) AS
+SELECT * FROM CityStateZip WHERE ZipCode = @Param1;
+GO
+
+-- ============================================================ providers and resources
+CREATE TABLE Resources (
+    Resource_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Location_ID int NULL, Name nvarchar(100) NULL, Disabled bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE providers (
+    ProviderID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Resource_ID int NULL, Location_ID int NULL, Provider nvarchar(100) NULL, Address nvarchar(100) NULL,
+    City nvarchar(50) NULL, State nvarchar(20) NULL, Payer nvarchar(100) NULL, Payor nvarchar(100) NULL,
+    PayerName nvarchar(100) NULL, Casenum1 nvarchar(50) NULL, Casenum2 nvarchar(50) NULL, Casenum3 nvarchar(50) NULL,
+    Casenum4 nvarchar(50) NULL, NPI nvarchar(20) NULL, ProviderScopeListID int NULL, UserID int NULL,
+    Color int NULL, Disabled bit NOT NULL DEFAULT 0
+)
+GO
+CREATE PROCEDURE _WEB_SEL_Provider_Check @Provider nvarchar(100) AS
+SELECT COUNT(*) FROM providers WHERE Provider = @Provider;
+GO
+CREATE PROCEDURE _WEB_SEL_ProviderInfo @ProvID int AS
+SELECT * FROM providers WHERE ProviderID = @ProvID;
+GO
+CREATE PROCEDURE SEL_Plat_CHECK_existing_PROVIDER_spi @providername nvarchar(100), @ProviderScopeListID int AS
+SELECT COUNT(*) FROM providers WHERE Provider = @providername AND ProviderScopeListID = @ProviderScopeListID;
+GO
+CREATE PROCEDURE spDALVIRENGetProviderDetails @piProviderID int AS
+SELECT * FROM providers WHERE ProviderID = @piProviderID;
+GO
+CREATE TABLE DALVIRENSysProviderLocations (
+    ProviderID int NOT NULL,
+    ProviderLocationID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LocationID int NOT NULL
+)
+GO
+CREATE PROCEDURE spDALVIRENGetProvLocs @piProviderID int AS
+SELECT ProviderID, ProviderLocationID, LocationID FROM DALVIRENSysProviderLocations WHERE ProviderID = @piProviderID;
+GO
+CREATE PROCEDURE spIS_GetLocationList AS
+SELECT LocationID, Name FROM Locations ORDER BY Name;
+GO
+CREATE PROCEDURE cp_provider_create @userid int AS
+INSERT INTO providers (UserID, Provider) SELECT UserId, FirstName + ' ' + LastName FROM tblUser WHERE UserId = @userid;
+GO
+CREATE PROCEDURE cp_provider_delete @userid int, @prov nvarchar(255) = NULL AS
+DELETE FROM providers WHERE UserID = @userid;
+SELECT @userid;
+GO
+CREATE TABLE tOrganization (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LocationID int NULL, ScopeID int NULL, ScopeName nvarchar(100) NULL, Color int NULL, Ordinal int NULL
+)
+GO
+CREATE PROCEDURE selProviderColor @LocationID int AS
+SELECT ID, Color, ScopeID, ScopeName, Ordinal FROM tOrganization WHERE LocationID = @LocationID ORDER BY Ordinal;
+GO
+CREATE TABLE Resource_details (
+    ResourceID int NOT NULL PRIMARY KEY,
+    email1 nvarchar(100) NULL
+)
+GO
+CREATE TABLE tblresoursename (
+    resource_id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    resource_name nvarchar(100) NULL, location_id int NULL
+)
+GO
+CREATE TABLE tblResource (
+    ResourceId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ResourceName nvarchar(100) NULL
+)
+GO
+CREATE TABLE VGroup (
+    VGroupId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    VGroupName nvarchar(100) NULL
+)
+GO
+CREATE TABLE Clinics (
+    ClinicID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    NPI nvarchar(20) NULL, CAQHLoginID nvarchar(50) NULL, MedLicenseExp nvarchar(20) NULL, CAQHExp nvarchar(20) NULL,
+    MedLicense nvarchar(50) NULL, Taxonomy nvarchar(50) NULL, State nvarchar(20) NULL, LocName nvarchar(100) NULL,
+    CAZUtilization nvarchar(50) NULL, ClinicPhone nvarchar(30) NULL, LocPhone nvarchar(30) NULL, ClinicFax nvarchar(30) NULL,
+    ClinicAreaCode nvarchar(10) NULL, ClinicZip nvarchar(20) NULL, ClinicCity nvarchar(50) NULL, UseLocGrp bit NOT NULL DEFAULT 0
+)
+GO
+CREATE PROCEDURE procGetClinicInfo @ClinicID int AS
+SELECT * FROM Clinics WHERE ClinicID = @ClinicID;
+GO
+
+-- ============================================================ referring providers and insurance
+CREATE TABLE tblReferringProvider (
+    ReferringProviderID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    UniqueReferringProvID nvarchar(50) NULL, ReferringProvFName nvarchar(50) NULL, ReferringProvMName nvarchar(50) NULL,
+    ReferringProvLName nvarchar(50) NULL, ReferringTitle nvarchar(20) NULL, ReferringSignature nvarchar(100) NULL,
+    ReferringAddress nvarchar(100) NULL, ReferringAddress2 nvarchar(100) NULL, ReferringState nvarchar(20) NULL,
+    ReferringOtherAddress nvarchar(100) NULL, ReferringEmail nvarchar(100) NULL, ReferringNPI nvarchar(20) NULL,
+    ReferringHomePhone nvarchar(30) NULL, ReferringMobilePhone nvarchar(30) NULL, ReferringOfficePhone nvarchar(30) NULL,
+    ReferringFax nvarchar(30) NULL, ReferringActive bit NULL
+)
+GO
+CREATE PROCEDURE spCheckRefProvName @ReferringProvFName nvarchar(50) AS
+SELECT ReferringProviderID FROM tblReferringProvider WHERE ReferringProvFName = @ReferringProvFName;
+GO
+CREATE TABLE ReferringProviders (
+    ResourceNumber int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ReferringProviderName nvarchar(100) NULL, Credentials nvarchar(50) NULL, Title nvarchar(20) NULL, Active bit NOT NULL DEFAULT 1,
+    ZipCode nvarchar(20) NULL, City nvarchar(50) NULL, State nvarchar(20) NULL, EmailAddress nvarchar(100) NULL,
+    OtherPhone nvarchar(30) NULL, Pager nvarchar(30) NULL, CellPhone nvarchar(30) NULL, Address1 nvarchar(100) NULL,
+    Address2 nvarchar(100) NULL, Fax nvarchar(30) NULL, WorkPhone nvarchar(30) NULL
+)
+GO
+CREATE PROCEDURE GetReferringProviders @pResourceNumber int AS
+SELECT * FROM ReferringProviders WHERE ResourceNumber = @pResourceNumber;
+GO
+CREATE PROCEDURE spLKUP_REFERRINGPROVIDER @REFERRINGPROVIDERNAME nvarchar(100) AS
+SELECT * FROM CityStateZip WHERE ZipCode IN (SELECT ZipCode FROM ReferringProviders WHERE ReferringProviderName LIKE @REFERRINGPROVIDERNAME + '%');
+GO
+CREATE PROCEDURE spINSERT_AdditionalReferringPhys @ADDREFPROVCHECK int AS
+INSERT INTO ReferringProviders (ReferringProviderName, Active) VALUES ('', @ADDREFPROVCHECK);
+SELECT SCOPE_IDENTITY();
+GO
+CREATE TABLE Referring_Providers (
+    ReferringProviderID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ProviderCode nvarchar(20) NULL, ProviderName nvarchar(100) NULL, AddressLine1 nvarchar(100) NULL,
+    Province nvarchar(50) NULL, City nvarchar(50) NULL, Phone nvarchar(30) NULL
+)
+GO
+CREATE TABLE Insurance_Companies (
+    InsuranceCompanyID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CompanyCode nvarchar(20) NULL, CompanyName nvarchar(100) NULL, AddressLine1 nvarchar(100) NULL,
+    Province nvarchar(50) NULL, City nvarchar(50) NULL, Phone nvarchar(30) NULL, InsClinicID int NULL
+)
+GO
+CREATE TABLE InsClinicStreetAddress (
+    CompanyID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CompanyCode nvarchar(20) NULL, CompanyName nvarchar(100) NULL, [Desc] nvarchar(255) NULL
+)
+GO
+CREATE TABLE Insurance_Maintenance (
+    InsID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Insurance_Company_Name nvarchar(100) NULL,
+    IC nvarchar(100) NULL, ICemail nvarchar(100) NULL, ICpanel_ID nvarchar(50) NULL, ICpanel bit NOT NULL DEFAULT 0,
+    ICaccountno nvarchar(50) NULL, ICIcCode nvarchar(20) NULL, ICcode nvarchar(20) NULL, ICacode nvarchar(20) NULL,
+    ICsalestel1 nvarchar(30) NULL, ICtel1 nvarchar(30) NULL, ICstafftel1 nvarchar(30) NULL, ICpic1 nvarchar(100) NULL,
+    ICfax1 nvarchar(30) NULL, ICmtel1 nvarchar(30) NULL
+)
+GO
+CREATE PROCEDURE jmICBR @InsID int AS
+SELECT * FROM Insurance_Maintenance WHERE InsID = @InsID;
+GO
+CREATE PROCEDURE usp_Select_Concurrent_Data @ikey int AS
+SELECT * FROM Insurance_Maintenance WHERE InsID = @ikey;
+GO
+CREATE TABLE Insurance_Plan (
+    PlanID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    iCompany int NULL, PlanName nvarchar(100) NULL
+)
+GO
+CREATE TABLE Insurance_Class (
+    ClassID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    iCompany int NULL, ClassName nvarchar(100) NULL
+)
+GO
+CREATE PROCEDURE paramInsPlan @iCompany int AS
+SELECT COUNT(*) FROM Insurance_Plan WHERE iCompany = @iCompany;
+GO
+CREATE TABLE tblCompany (
+    CompanyId tinyint NOT NULL PRIMARY KEY,
+    CompanyName varchar(100) NULL, CompanyAddress varchar(255) NULL, CompanyCity varchar(50) NULL,
+    CompanyPhone varchar(30) NULL, CompanyFax varchar(30) NULL, CompanyEmail varchar(100) NULL
+)
+GO
+
+-- ============================================================ clinical
+CREATE TABLE Prescriptions (
+    PrescriptionID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientID int NULL, Prescription nvarchar(255) NULL, PrescriptionDate datetime NULL
+)
+GO
+CREATE TABLE Procedures (
+    ProcedureID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientID int NULL, ProcedureName nvarchar(255) NULL, ProcedureDate datetime NULL
+)
+GO
+CREATE TABLE ZItemPtDiagnosis (
+    ZSystemID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientID int NULL, Diagnosis nvarchar(255) NULL, DiagnosisDate datetime NULL
+)
+GO
+-- Patient activity (typed datasets dsActivity / dsProcedures): TransId, Description, Date.
+CREATE TABLE PatientActivity (
+    TransId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientId int NOT NULL, ActivityType int NULL, Description nvarchar(255) NULL, [Date] datetime NULL
+)
+GO
+CREATE PROCEDURE usp_GetPatientActivity @PatientId int, @ActivityType int = NULL AS
+SELECT TransId, Description, [Date] FROM PatientActivity
+WHERE PatientId = @PatientId AND (@ActivityType IS NULL OR ActivityType = @ActivityType) ORDER BY [Date] DESC;
+GO
+CREATE TABLE Codes_Activity (
+    CodeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ActivityId int NOT NULL, -- 1 diagnoses, 2 prescriptions, 3 procedures
+    Code nvarchar(255) NOT NULL
+)
+GO
+CREATE PROCEDURE spGetCodes_Activity_Version @x_id int AS
+SELECT CodeID, Code FROM Codes_Activity WHERE ActivityId = @x_id ORDER BY Code;
+GO
+CREATE TABLE CodeValue_Screening (
+    CodeValueId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CodeTEXT nvarchar(50) NULL, CodeDESCRIPTION nvarchar(255) NULL, CodeTypeId int NULL
+)
+GO
+CREATE TABLE CodeList_Screening (
+    CodeListId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CodeValueId int NULL
+)
+GO
+CREATE PROCEDURE LoadCodes_Screenings @CodeTypeId int AS
+SELECT CodeValueId, CodeTEXT + ' - ' + CodeDESCRIPTION FROM CodeValue_Screening WHERE CodeTypeId = @CodeTypeId ORDER BY CodeTEXT;
+GO
+CREATE TABLE patientHeightWeight (
+    nID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    nPatientID int NULL, dRecordDate datetime NULL, strHeight nvarchar(20) NULL, strWeight nvarchar(20) NULL
+)
+GO
+-- Height (feet, inches) and the metric / imperial texts of the latest record.
+CREATE PROCEDURE usp_GetLatestHeightWeight @par_intPatietntID int AS
+SELECT TOP 1 0, 0, strHeight, strWeight FROM patientHeightWeight WHERE nPatientID = @par_intPatietntID ORDER BY dRecordDate DESC;
+GO
+CREATE TABLE pnrpvs (
+    pnrpvsid int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    pnrsid int NULL, createddate datetime NULL, status int NULL,
+    changedorig nvarchar(255) NULL, changednew nvarchar(255) NULL, changedprompt nvarchar(255) NULL
+)
+GO
+-- Vitals: ID, note, date text, time text, value.
+CREATE PROCEDURE prgetVitals @patid int AS
+SELECT pnrpvsid, changedprompt, CONVERT(varchar(10), createddate, 120), CONVERT(varchar(8), createddate, 108), changednew
+FROM pnrpvs WHERE pnrsid = @patid AND status = 1 ORDER BY createddate DESC;
+GO
+CREATE TABLE ClientLabs (
+    ClientLabId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LabId int NULL, LabLocationId int NULL, LabDescription nvarchar(255) NULL, LabDateOrdered datetime NULL,
+    LabDatePerformed datetime NULL, LabDateResultsRecieved datetime NULL, LabResults nvarchar(max) NULL, PatientId int NULL
+)
+GO
+CREATE PROCEDURE usp_GetPatientLabs @par_intPatietntID int AS
+SELECT c.ClientLabId AS LbID, c.LabDateOrdered AS Meta_LastDateSaved, NULL AS Meta_LastUser, t.LabType AS Lab_Name,
+    c.LabDescription AS TestLink, NULL AS Learn_More, c.LabDateResultsRecieved AS Date_Results_Saved, c.LabResults AS Lab_Result
+FROM ClientLabs c LEFT JOIN tblLabTypes t ON t.LabTypeID = c.LabId WHERE c.PatientId = @par_intPatietntID;
+GO
+CREATE TABLE Rels (
+    idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    deleted bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE LabLocations (
+    LabLocationID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LabLocation nvarchar(100) NULL, LabLocationAddress1 nvarchar(100) NULL, LabLocationAddress2 nvarchar(100) NULL,
+    LabLocationState nvarchar(20) NULL, LabLocationCity nvarchar(50) NULL, ZipCode nvarchar(20) NULL,
+    LabLocationPhone nvarchar(30) NULL, LabLocationPhone2 nvarchar(30) NULL, LabLocationContact nvarchar(100) NULL
+)
+GO
+CREATE PROCEDURE usp_Get_LabLocation_Information_By_LabLocation_or_LabID @LabLocationID int AS
+SELECT * FROM LabLocations WHERE LabLocationID = @LabLocationID;
+GO
+CREATE TABLE tblLabTypes (
+    LabTypeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LabType nvarchar(100) NULL, Remarks nvarchar(255) NULL
+)
+GO
+CREATE PROCEDURE Modalities_Get_Info @LabTypeID int AS
+SELECT LabTypeID, LabType, Remarks FROM tblLabTypes WHERE LabTypeID = @LabTypeID;
+GO
+CREATE PROCEDURE Modalities_Get_By_Name @LabTypeName nvarchar(100), @LabTypeID int AS
+SELECT COUNT(*) FROM tblLabTypes WHERE LabType = @LabTypeName AND LabTypeID <> @LabTypeID;
+GO
+CREATE TABLE PatientsNotesLegacy (
+    NoteId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    NoteDate datetime NULL DEFAULT (GETDATE()),
+    PatientId int NULL,
+    Note nvarchar(max) NULL
+)
+GO
+CREATE PROCEDURE uspRetrieveLegacyNotes @Id int AS
+SELECT NoteId, NoteDate, PatientId, Note FROM PatientsNotesLegacy WHERE PatientId = @Id ORDER BY NoteDate DESC;
+GO
+CREATE PROCEDURE InsertPatientsNotesLegacy @PatientId int, @Note nvarchar(max) AS
+INSERT INTO PatientsNotesLegacy (PatientId, Note) VALUES (@PatientId, @Note);
+GO
+CREATE PROCEDURE UpdatePatientsNotesLegacy @NoteId int, @Note nvarchar(max) AS
+UPDATE PatientsNotesLegacy SET Note = @Note WHERE NoteId = @NoteId;
+GO
+CREATE TABLE tbl_estimate (
+    estimate_id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    patient_id int NULL
+)
+GO
+CREATE TABLE Teeth (
+    [Teeth] nvarchar(20) NULL, [Set] nvarchar(20) NULL, [Codes] nvarchar(255) NULL, [Date] datetime NULL
+)
+GO
+
+-- ============================================================ treatment plans
+CREATE TABLE TreatmentPlanName (TreatmentPlanNameID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ColumnName nvarchar(100) NULL)
+GO
+CREATE TABLE Duration (DurationID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ColumnName nvarchar(100) NULL)
+GO
+CREATE TABLE Frequency (FrequencyID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ColumnName nvarchar(100) NULL)
+GO
+CREATE TABLE Dosage (DosageID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ColumnName nvarchar(100) NULL)
+GO
+CREATE TABLE TreatmentType (TreatmentTypeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ColumnName nvarchar(100) NULL)
+GO
+CREATE TABLE TPLGroup (GroupID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ColumnName nvarchar(100) NULL)
+GO
+CREATE TABLE tblTreatmentPlanGroups (recGroupsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Groups nvarchar(100) NULL)
+GO
+CREATE TABLE tblTreatmentPlanAssessment (recAssessmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Assessment nvarchar(255) NULL)
+GO
+CREATE TABLE tblTreatmentPlanObjectives (recObjectivesID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Objectives nvarchar(255) NULL)
+GO
+CREATE TABLE tblTreatmentPlanInterventions (recInterventionsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Intervention nvarchar(255) NULL)
+GO
+CREATE TABLE tblTreatmentPlanServiceSource (recServiceSourceID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ServiceSource nvarchar(255) NULL)
+GO
+CREATE TABLE tblTreatmentPlanTitles (recTitleID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Title nvarchar(255) NULL)
+GO
+CREATE TABLE tblTreatmentPlans (
+    recTreatmentPlanID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    recPracticeID int NULL, recItemNo int NULL, recReferenceNo nvarchar(50) NULL, recTitle nvarchar(255) NULL, recDate datetime NULL,
+    recTreatingMember nvarchar(100) NULL, recComment nvarchar(max) NULL, recCommentby nvarchar(100) NULL, recItemDate datetime NULL,
+    recGroup nvarchar(100) NULL, recAssessment nvarchar(255) NULL, recInterventionPlan nvarchar(255) NULL,
+    recServiceSource nvarchar(255) NULL, recSessionNumber int NULL, recICDCode nvarchar(20) NULL
+)
+GO
+CREATE TABLE Notes (
+    NoteID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Pman_table nvarchar(50) NULL, Record int NULL, ToothNumb nvarchar(10) NULL, Sequence int NULL, [Date] nvarchar(30) NULL,
+    Type_ nvarchar(50) NULL, TxProviders nvarchar(100) NULL, TxPt nvarchar(100) NULL, Condition nvarchar(255) NULL,
+    Tx nvarchar(255) NULL, Notes_ nvarchar(max) NULL, DateCreated datetime NULL DEFAULT (GETDATE())
+)
+GO
+
+-- ============================================================ documents and images
+CREATE TABLE ImagesCategory (
+    ImagesCategoryId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ImagesCategoryName nvarchar(100) NULL
+)
+GO
+CREATE TABLE Images (
+    ImagesId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientId int NULL, ImagesCategoryId int NULL, ImagesRemarks nvarchar(255) NULL, ScanDate datetime NULL,
+    ScannedBy nvarchar(50) NULL, ImagesPath nvarchar(255) NULL, ImagesName nvarchar(255) NULL
+)
+GO
+CREATE TABLE DocumentImages (
+    DocumentImageID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ImageCategory nvarchar(100) NULL
+)
+GO
+CREATE TABLE MetaData (
+    MetaDataID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    MetaData nvarchar(255) NULL,
+    ukey nvarchar(10) NULL
+)
+GO
+-- Document tree: id, parent, contact number, created date, patient file id, user name, description.
+CREATE TABLE tree_categories (
+    category_id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    parent_id int NULL, contact_no nvarchar(30) NULL, created_date datetime NULL DEFAULT (GETDATE()),
+    patient_file_id nvarchar(50) NULL, username nvarchar(50) NULL, description nvarchar(255) NULL, category_type_id int NULL
+)
+GO
+CREATE PROCEDURE sp_get_tree_parent_nodes_categories @category_type_id int AS
+SELECT category_id, parent_id, contact_no, created_date, patient_file_id, username, description
+FROM tree_categories WHERE parent_id IS NULL AND category_type_id = @category_type_id;
+GO
+CREATE TABLE SMT_PDF_PRINT_CONTROL (
+    PDF_Author nvarchar(100) NULL, PDF_Creator nvarchar(100) NULL, PDF_Producer nvarchar(100) NULL,
+    PDF_Title nvarchar(255) NULL, PDF_Subject nvarchar(255) NULL
+)
+GO
+CREATE TABLE TEMP_FILES (FILE_BASE_NAME nvarchar(255) NULL)
+GO
+
+-- ============================================================ e-mail and reminders
+CREATE TABLE Email_exclusions (id nvarchar(50) NOT NULL PRIMARY KEY)
+GO
+CREATE TABLE EmailLog (
+    EmailLogID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AppointmentID int NULL, Email nvarchar(100) NULL, SentDate datetime NULL DEFAULT (GETDATE()), Status nvarchar(50) NULL
+)
+GO
+CREATE PROCEDURE spSelEmailAppts @FirstDate datetime, @SecondDate datetime, @ThirdDate datetime = NULL AS
+SELECT a.UniqueID, a.StartDate, a.Subject, p.PatientID, p.FirstName, p.LastName, p.Email
+FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId
+WHERE a.StartDate BETWEEN @FirstDate AND @SecondDate AND p.Email IS NOT NULL AND p.Email <> '';
+GO
+CREATE PROCEDURE spInsEmailLog @AppointmentID int, @Email nvarchar(100), @Status nvarchar(50) = NULL AS
+INSERT INTO EmailLog (AppointmentID, Email, Status) VALUES (@AppointmentID, @Email, @Status);
+GO
+CREATE TABLE tblEmailCampaigns (
+    lID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    sCampaignName nvarchar(100) NULL, dtCreatedDate datetime NULL, dtModifiedDate datetime NULL,
+    sEmailDescription nvarchar(255) NULL, sEmailMessage nvarchar(max) NULL, sEmailSignature nvarchar(max) NULL, sName nvarchar(max) NULL
+)
+GO
+CREATE TABLE tblEmailCampaignLinks (
+    lLinkID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    lCampaignID int NULL, sLinkDescription nvarchar(255) NULL, sLink nvarchar(255) NULL
+)
+GO
+CREATE VIEW vwEmailCampLinks AS
+SELECT lCampaignID AS intCampaign_id, sLinkDescription AS strLinkText, sLink AS strFullLink FROM tblEmailCampaignLinks
+GO
+
+-- ============================================================ reports and data center
+CREATE TABLE tblReports (
+    intId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    strReportDescription nvarchar(255) NULL
+)
+GO
+CREATE VIEW vwDataCenter AS
+SELECT p.PatientID, p.FirstName, p.LastName, p.Email, p.City, p.State, p.ZipCode, a.StartDate, a.Subject
+FROM Patient p LEFT JOIN Appointments a ON a.PatientId = p.PatientID
+GO
+CREATE PROCEDURE spDataCenter @Start datetime = NULL, @End datetime = NULL AS
+SELECT * FROM vwDataCenter;
+GO
+CREATE PROCEDURE spDataCenterByDateRange @Start datetime, @End datetime AS
+SELECT * FROM vwDataCenter WHERE StartDate BETWEEN @Start AND @End;
+GO
+CREATE PROCEDURE ReptPatientList @PatientId int = NULL AS
+SELECT PatientID, PatientNumber, LastName, FirstName, Address1, City, State, ZipCode, HomePhone FROM Patient
+WHERE @PatientId IS NULL OR @PatientId = 0 OR PatientID = @PatientId ORDER BY LastName, FirstName;
+GO
+CREATE TABLE Charity (
+    CharityID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    Name nvarchar(100) NULL, FullAddress nvarchar(255) NULL, CityStateZip nvarchar(100) NULL,
+    AccountNo nvarchar(50) NULL, AdmitDate datetime NULL
+)
+GO
+CREATE PROCEDURE rs_Charity @Month int AS
+SELECT Name, FullAddress, CityStateZip, AccountNo, AdmitDate FROM Charity WHERE MONTH(AdmitDate) = @Month;
+GO
+
+-- ============================================================ options, settings, misc
+CREATE TABLE form_details (
+    form_name nvarchar(100) NOT NULL, control_name nvarchar(100) NOT NULL,
+    control_visible bit NULL, control_text nvarchar(255) NULL, control_left int NULL, control_top int NULL,
+    control_width int NULL, control_height int NULL
+)
+GO
+CREATE TABLE License_tbl (
+    Password_Code nvarchar(255) NULL, Device_ID nvarchar(255) NULL, Device_ID2 nvarchar(255) NULL, Expire_Date nvarchar(255) NULL
+)
+GO
+CREATE TABLE File_tbl (File_Name nvarchar(255) NULL)
+GO
+CREATE TABLE tblLicense (HostName nvarchar(100) NULL)
+GO
+CREATE TABLE client_dtl (clientinstanceid int NULL, status nvarchar(20) NULL)
+GO
+CREATE TABLE _tblCategory (
+    CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CategoryName nvarchar(100) NULL,
+    CategoryPrice nvarchar(20) NULL
+)
+GO
+-- Look-up lists of A.CommonModule: ID and text columns.
+CREATE TABLE LookupItems (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ListName nvarchar(50) NOT NULL, Name nvarchar(100) NULL, Code nvarchar(50) NULL, Description nvarchar(100) NULL, user_id int NULL
+)
+GO
+CREATE PROCEDURE BIPAY_TYPE_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'BIPAY_TYPE' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE ACC_RECS_TYPE_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'ACC_RECS_TYPE' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE SPECIFICATION_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'SPECIFICATION' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE SET_PROTOCOL_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'SET_PROTOCOL' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE ONT_CITIZENS_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'ONT_CITIZENS' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE UNIT_TYPE_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'UNIT_TYPE' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE ONT_SERVICE_STATUS_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'ONT_SERVICE_STATUS' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE document_types_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'document_types' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE prepare_measures_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'prepare_measures' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE TENDER_TYPES_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'TENDER_TYPES' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+CREATE PROCEDURE ART_PREPARATIONS_S @user_id int = NULL AS
+SELECT ID, Name, Code, Description FROM LookupItems WHERE ListName = 'ART_PREPARATIONS' AND (@user_id IS NULL OR user_id = @user_id);
+GO
+-- Audit trail (A.c1a5...: FB_AUDIT_INST and its checks).
+CREATE TABLE FB_AUDIT (
+    AuditID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    A_TaskCat nvarchar(50) NULL, A_IDNumber nvarchar(50) NULL, A_Type nvarchar(50) NULL, A_TypeItemID nvarchar(50) NULL,
+    A_LoggedAs nvarchar(100) NULL, MJ_IDNum nvarchar(50) NULL, SEQNO int NULL, A_Date datetime NULL DEFAULT (GETDATE())
+)
+GO
+CREATE PROCEDURE FB_AUDIT_INST @A_TaskCat nvarchar(50), @A_IDNumber nvarchar(50), @A_Type nvarchar(50), @A_TypeItemID nvarchar(50),
+    @A_LoggedAs nvarchar(100), @MJ_IDNum nvarchar(50) = NULL, @SEQNO int = NULL AS
+INSERT INTO FB_AUDIT (A_TaskCat, A_IDNumber, A_Type, A_TypeItemID, A_LoggedAs, MJ_IDNum, SEQNO)
+VALUES (@A_TaskCat, @A_IDNumber, @A_Type, @A_TypeItemID, @A_LoggedAs, @MJ_IDNum, @SEQNO);
+GO
+CREATE PROCEDURE MJ_Inst_Check @MJ_IDNum nvarchar(50), @SEQNO int AS
+SELECT COUNT(*) FROM FB_AUDIT WHERE MJ_IDNum = @MJ_IDNum AND SEQNO = @SEQNO;
+GO
+CREATE PROCEDURE CATCOMM_HEADER_BodySel @SEQNO int AS
+SELECT COUNT(*) FROM FB_AUDIT WHERE SEQNO = @SEQNO AND A_TaskCat = 'CATCOMM';
+GO
+CREATE PROCEDURE NOD_FIELDS_Tgr @SEQNO int AS
+SELECT COUNT(*) FROM FB_AUDIT WHERE SEQNO = @SEQNO AND A_TaskCat = 'NOD';
+GO
+-- Client check-in / check-out counts (A.Module1).
+CREATE TABLE ClientMovements (
+    MovementID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    cicoid int NULL, pid int NULL, MACAddress nvarchar(50) NULL, MovementDate datetime NULL DEFAULT (GETDATE()),
+    IsOut bit NOT NULL DEFAULT 0, IsCard bit NOT NULL DEFAULT 0, IsKeyClick bit NOT NULL DEFAULT 0
+)
+GO
+CREATE PROCEDURE getoutpatientcount @cicoid int AS
+SELECT COUNT(*) FROM ClientMovements WHERE cicoid = @cicoid AND IsOut = 1;
+GO
+CREATE PROCEDURE getoutpatientcrdcount @cicoid int, @pid int AS
+SELECT COUNT(*) FROM ClientMovements WHERE cicoid = @cicoid AND pid = @pid AND IsCard = 1;
+GO
+CREATE PROCEDURE gettodaysmovementcount AS
+SELECT COUNT(*) FROM ClientMovements WHERE CAST(MovementDate AS date) = CAST(GETDATE() AS date);
+GO
+CREATE PROCEDURE gettodayskeyclickcount AS
+SELECT COUNT(*) FROM ClientMovements WHERE CAST(MovementDate AS date) = CAST(GETDATE() AS date) AND IsKeyClick = 1;
+GO
+CREATE PROCEDURE getMACAddresscount @cicoid int AS
+SELECT COUNT(DISTINCT MACAddress) FROM ClientMovements WHERE cicoid = @cicoid;
+GO
+CREATE PROCEDURE getMACAddress @pid int AS
+SELECT MACAddress FROM ClientMovements WHERE pid = @pid ORDER BY MovementDate DESC;
+GO
