@@ -641,8 +641,8 @@ CREATE TABLE Resource_details (
 )
 GO
 CREATE TABLE tblresoursename (
-    resource_id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    resource_name nvarchar(100) NULL, location_id int NULL
+    resid int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    resourcename nvarchar(100) NULL, location_id int NULL
 )
 GO
 CREATE TABLE tblResource (

@@ -86,9 +86,9 @@ Partial Public Class frmInsuranceCompany
         Try
             ' The connection is shared through oDBC and is opened only when closed. Both the
             ' success and the failure paths below close it again.
-            If oDBC.cn.State = ConnectionState.Closed Then oDBC.cn.Open()
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
             Dim icincmd As SqlCommand
-            icincmd = New SqlCommand(UpdateQuery, oDBC.cn)
+            icincmd = New SqlCommand(UpdateQuery, gConnection)
             icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106733), GeneralFunctions.GetConvertDBValue(icname))
             icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106748), GeneralFunctions.GetConvertDBValue(stort_address))
             icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106761), GeneralFunctions.GetConvertDBValue(suite_number))
@@ -123,12 +123,12 @@ Partial Public Class frmInsuranceCompany
             Else
                 oDBC.InsertLogs(l_str_Insert, insertquery, oldicID)
             End If
-            oDBC.cn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            oDBC.cn.Close()
+            gConnection.Close()
             ' The exception is logged and not rethrown, so the reset and reload below also run
             ' after a failed save.
-            oDBC.LogError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         ' This clears the id so the next save starts from a blank record.
@@ -157,21 +157,21 @@ Partial Public Class frmInsuranceCompany
         Try
             Dim sp_name As String = DataAccess.FetchUserData(106894)
             Dim cmd As SqlCommand
-            cmd = New SqlCommand(sp_name, oDBC.cn)
+            cmd = New SqlCommand(sp_name, gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             Dim pareceicname As SqlParameter
             pareceicname = (cmd.Parameters.AddWithValue(DataAccess.FetchUserData(106733), Name))
 
-            If oDBC.cn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             Existingic = CLng(cmd.ExecuteScalar)
             cmd = Nothing
-            oDBC.cn.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            oDBC.cn.Close()
-            oDBC.LogError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         Return Existingic
     End Function

@@ -234,11 +234,11 @@ Public Class RptSchedulerDay
         lblDatePrinted.Text = "Printed: " & Now
 
         'match printing time scale with screen control time scale.
-        DayViewTimeCells1.VisibleTime.Start = frmScheduler.MyScheduler.Views.WorkWeekView.VisibleTime.Start
-        DayViewTimeCells1.VisibleTime.End = frmScheduler.MyScheduler.Views.WorkWeekView.VisibleTime.End
+        DayViewTimeCells1.VisibleTime.Start = frmMain.SchedulerControl1.Views.WorkWeekView.VisibleTime.Start
+        DayViewTimeCells1.VisibleTime.End = frmMain.SchedulerControl1.Views.WorkWeekView.VisibleTime.End
 
         ' The time scale sets the row count. For example, 6:00 to 19:00 at 30 minutes gives 26
         ' rows.
-        DayViewTimeCells1.TimeScale = frmScheduler.MyScheduler.Views.WorkWeekView.TimeScale
+        DayViewTimeCells1.TimeScale = frmMain.SchedulerControl1.Views.WorkWeekView.TimeScale
     End Sub
 End Class

@@ -230,12 +230,12 @@ Public Class RptSchedulerWeek
         ' The report shows seven days but takes its hours from the screen's WorkWeekView,
         ' replacing the designer's full-day 00:00 to 23:59:59.9999999 range. Only the hours are
         ' copied, not the days.
-        Me.DayViewTimeCells1.VisibleTime.Start = ScreenModule_CalendarScreen.SchedulerControl1.WorkWeekView.VisibleTime.Start
-        Me.DayViewTimeCells1.VisibleTime.End = ScreenModule_CalendarScreen.SchedulerControl1.WorkWeekView.VisibleTime.End
+        Me.DayViewTimeCells1.VisibleTime.Start = frmMain.SchedulerControl1.WorkWeekView.VisibleTime.Start
+        Me.DayViewTimeCells1.VisibleTime.End = frmMain.SchedulerControl1.WorkWeekView.VisibleTime.End
 
         ' Copying the scale keeps the printed rows the same height in time as the screen,
         ' replacing the designer's 30 minutes.
-        Me.DayViewTimeCells1.TimeScale = ScreenModule_CalendarScreen.SchedulerControl1.WorkWeekView.TimeScale
+        Me.DayViewTimeCells1.TimeScale = frmMain.SchedulerControl1.WorkWeekView.TimeScale
 
     End Sub
 End Class

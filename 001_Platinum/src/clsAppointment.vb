@@ -358,7 +358,7 @@ Public Class clsAppointment
         ' Timeline is Left to Right
         ' Medium, Monthly, More is Top to Bottom
 
-        Dim vi As SchedulerViewInfoBase = frmMain.scMain.ActiveView.ViewInfo
+        Dim vi As SchedulerViewInfoBase = frmMain.SchedulerControl1.ActiveView.ViewInfo
         Dim hi As SchedulerHitInfo = vi.CalcHitInfo(e.Location, False)
         Dim ApptId As Integer
         Dim uid As Integer
@@ -373,11 +373,11 @@ Public Class clsAppointment
 
                     ' UniqueID text is converted to Long. Non-numeric text throws, and the catch
                     ' below handles it.
-                    utype = CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.UniqueID).ToString()
-                    uid = CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.UserId).ToString
-                    ApptId = CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.ResourceId).ToString
-                    DateEntered = "" & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.DateEntered).ToString
-                    Transportation = "" & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.Transportation).ToString
+                    utype = CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.UniqueID).ToString()
+                    uid = CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.UserId).ToString
+                    ApptId = CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.ResourceId).ToString
+                    DateEntered = "" & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.DateEntered).ToString
+                    Transportation = "" & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.Transportation).ToString
 
                     ' Only the exact value "on" gives "Yes". Empty, null or any other text gives
                     ' "No".
@@ -389,13 +389,13 @@ Public Class clsAppointment
 
                     ' Transportation addresses are cut to at most 25 characters, and shorter text
                     ' is unchanged.
-                    TransportationAddress = Left("" & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.TransportationAddress).ToString, 25)
+                    TransportationAddress = Left("" & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.TransportationAddress).ToString, 25)
                     ' The label text is converted to Integer, so an empty or non-numeric cell
                     ' throws. The outer catch then ends the method, and fields set before that
                     ' point keep their new values.
-                    intLabel = Left("" & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.Label).ToString(), 25)
-                    citem = CInt(CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.Status).ToString())
-                    ApptRemarks = vbCrLf & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.Description).ToString()
+                    intLabel = Left("" & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.Label).ToString(), 25)
+                    citem = CInt(CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.Status).ToString())
+                    ApptRemarks = vbCrLf & CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.Description).ToString()
 
                     ' The Status column selects the category name and the Label column selects the
                     ' status name, the reverse of what the column names suggest. citem holds the
@@ -403,7 +403,7 @@ Public Class clsAppointment
                     ApptType = GetCategory(citem)
 
                     ' Label is status ((Status2 = (Pending, Confirmed, Waiting to Pay, Doctor Hold, Specialist Hold, Cancelled, Done))
-                    AppointmentStatus = CType(intLabel, clsGeneral.AppointmentStatus1).ToString
+                    AppointmentStatus = CType(intLabel, SchedulingHelpers.AppointmentStatus).ToString
 
                     ' The UniqueID value is passed in, and patient fields come from the first row
                     ' the procedure returns.
@@ -422,14 +422,14 @@ Public Class clsAppointment
                     ' Non-normal appointment types read from their recurrence pattern's row, and
                     ' only the patient fields are refreshed. DateEntered, Transportation,
                     ' ApptType, AppointmentStatus and EnteredBy keep the values they had before.
-                    utype = CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.RecurrencePattern.GetSourceObject(frmMain.scMain.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.UniqueID).ToString()
+                    utype = CType(CType(hi.ViewInfo, AppointmentViewInfo).Appointment.RecurrencePattern.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), System.Data.DataRowView)(frmMain.AppointmentColumns.UniqueID).ToString()
                     GetAppointmentByID(utype)
                 End If
             End If
 
         Catch ex As Exception
             ' Any failure is only logged, so properties assigned before it keep their new values.
-            clsGeneral.WriteToLogFile("Information", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Information", ex.StackTrace, ex.Message, True, "")
 
         End Try
 
@@ -444,7 +444,7 @@ Public Class clsAppointment
         'Get labels easthetic name
         Dim sqlString As String = "qsp_d_GetAppointmentCategory"
 
-        Dim cmd As New SqlClient.SqlCommand(sqlString, clsGeneral.cnnDB)
+        Dim cmd As New SqlClient.SqlCommand(sqlString, gConnection)
         Dim dt As SqlClient.SqlDataReader
         Dim objectname As String = ""
         Dim count As Integer = 0
@@ -455,7 +455,7 @@ Public Class clsAppointment
             ' The connection is opened only when it is Closed, and it is closed again on every
             ' path. This shared connection is therefore closed after the call even if it was open
             ' before.
-            If clsGeneral.cnnDB.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
@@ -475,33 +475,33 @@ Public Class clsAppointment
             dt.Close()
 
             cmd = Nothing
-            clsGeneral.cnnDB.Close()
+            gConnection.Close()
         Catch ex As Exception
             cmd = Nothing
-            clsGeneral.cnnDB.Close()
-            clsGeneral.WriteToLogFile("GetCategory", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage("GetCategory", ex.StackTrace, ex.Message, True, "")
         End Try
         ' This runs after both the success and error paths. Closing a SqlConnection that is
         ' already closed is allowed.
         cmd = Nothing
-        clsGeneral.cnnDB.Close()
+        gConnection.Close()
         Return category
     End Function
 
     Public Function GetAppointmentStartTime(ByVal e As System.Object) As DateTime
 
-        Dim vi As SchedulerViewInfoBase = frmMain.scMain.ActiveView.ViewInfo
+        Dim vi As SchedulerViewInfoBase = frmMain.SchedulerControl1.ActiveView.ViewInfo
         Dim hi As SchedulerHitInfo = vi.CalcHitInfo(e.Location, False)
         Dim startTime As DateTime
 
         Try
-            Dim viStart As SchedulerViewInfoBase = frmMain.scMain.ActiveView.ViewInfo
+            Dim viStart As SchedulerViewInfoBase = frmMain.SchedulerControl1.ActiveView.ViewInfo
             ' Passing True limits the hit test to the view layout, so the cell under the point is
             ' reported even where an appointment covers it.
             Dim hiStart As SchedulerHitInfo = viStart.CalcHitInfo(e.Location, True)
             startTime = hiStart.ViewInfo.Interval.Start
         Catch ex As Exception
-            clsGeneral.WriteToLogFile("Information", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Information", ex.StackTrace, ex.Message, True, "")
         End Try
 
         ' If the hit test fails, the default DateTime value is returned.
@@ -511,18 +511,18 @@ Public Class clsAppointment
     Public Function GetAppointmentResource(ByVal e As System.Object) As Resource
 
         Dim aResource As Resource
-        Dim vi As SchedulerViewInfoBase = frmMain.scMain.ActiveView.ViewInfo
+        Dim vi As SchedulerViewInfoBase = frmMain.SchedulerControl1.ActiveView.ViewInfo
         Dim hi As SchedulerHitInfo = vi.CalcHitInfo(e.Location, False)
         aResource = Nothing
         Try
-            Dim viStart As SchedulerViewInfoBase = frmMain.scMain.ActiveView.ViewInfo
+            Dim viStart As SchedulerViewInfoBase = frmMain.SchedulerControl1.ActiveView.ViewInfo
             Dim hiStart As SchedulerHitInfo = viStart.CalcHitInfo(e.Location, True)
 
 
             aResource = hiStart.ViewInfo.Resource
 
         Catch ex As Exception
-            clsGeneral.WriteToLogFile("Information", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Information", ex.StackTrace, ex.Message, True, "")
         End Try
 
         ' This returns Nothing when the hit test fails or the cell has no resource.
@@ -535,7 +535,7 @@ Public Class clsAppointment
     Public Sub GetAppointmentByID(ByVal PId As Long)
         Dim sqlString As String = "qsp_s_GetAppointmentByRecurrencePatternId"
         Dim dt As SqlClient.SqlDataReader
-        Dim cmd As New SqlClient.SqlCommand(sqlString, clsGeneral.cnnDB)
+        Dim cmd As New SqlClient.SqlCommand(sqlString, gConnection)
         Dim phonenos As String
         phonenos = ""
         CityStateZip = ""
@@ -545,7 +545,7 @@ Public Class clsAppointment
         Dim PId1 As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@id1", PId)
 
         Try
-            If clsGeneral.cnnDB.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
@@ -616,14 +616,14 @@ Public Class clsAppointment
             dt.Close()
 
             cmd = Nothing
-            clsGeneral.cnnDB.Close()
+            gConnection.Close()
         Catch ex As Exception
             cmd = Nothing
-            clsGeneral.cnnDB.Close()
-            clsGeneral.WriteToLogFile("Information", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage("Information", ex.StackTrace, ex.Message, True, "")
         End Try
         cmd = Nothing
-        clsGeneral.cnnDB.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -646,20 +646,20 @@ Public Class clsAppointment
         Try
             ' With nothing selected, this index fails. The catch logs the error and the dialog is
             ' not shown.
-            Dim citem As Appointment = frmMain.scMain.SelectedAppointments(0)
+            Dim citem As Appointment = frmMain.SchedulerControl1.SelectedAppointments(0)
 
             Dim apptKind As AppointmentType = citem.Type
             If (apptKind = AppointmentType.Normal) Then
 
-                UniqueId = CType(citem.GetSourceObject(frmMain.scMain.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.UniqueID).ToString()
-                EnteredByUserId = CType(citem.GetSourceObject(frmMain.scMain.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.UserId).ToString()
+                UniqueId = CType(citem.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.UniqueID).ToString()
+                EnteredByUserId = CType(citem.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.UserId).ToString()
                 ' The DateEntered column must hold a date. A null cell cannot be converted, so it
                 ' throws and no dialog is shown.
-                mdate = CType(citem.GetSourceObject(frmMain.scMain.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.DateEntered)
+                mdate = CType(citem.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.DateEntered)
             Else
-                UniqueId = CType(citem.RecurrencePattern.GetSourceObject(frmMain.scMain.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.UniqueID).ToString()
-                EnteredByUserId = CType(citem.RecurrencePattern.GetSourceObject(frmMain.scMain.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.UserId).ToString()
-                mdate = CType(citem.RecurrencePattern.GetSourceObject(frmMain.scMain.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.DateEntered)
+                UniqueId = CType(citem.RecurrencePattern.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.UniqueID).ToString()
+                EnteredByUserId = CType(citem.RecurrencePattern.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.UserId).ToString()
+                mdate = CType(citem.RecurrencePattern.GetSourceObject(frmMain.SchedulerControl1.ActiveView.Storage), DataRowView)(frmMain.AppointmentColumns.DateEntered)
             End If
             'EnteredBy
             objconsuluser.GetUserInfoByUserId(EnteredByUserId)
@@ -669,14 +669,14 @@ Public Class clsAppointment
 
             ' The date is shown as the weekday name, month name, day without a leading zero, and
             ' four-digit year.
-            frmMain.lblDate.Text = "" & Format(mdate, "dddd, MMMM d, yyyy")
+            frmQVPopUp.statusDateEntered.Caption = "" & Format(mdate, "dddd, MMMM d, yyyy")
 
-            frmMain.lblUserName.Text = DisplayString
+            frmQVPopUp.statusUserName.Caption = DisplayString
             ' The call is modal and returns only after the dialog closes.
-            quickView.ShowDialog()
+            frmQVPopUp.ShowDialog()
 
         Catch ex As Exception
-            clsGeneral.WriteToLogFile("Information", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Information", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -686,7 +686,7 @@ Public Class clsAppointment
     ''' </summary>
     Public Function IsAppointment(ByVal e As System.Object) As Boolean
 
-        Dim vi As SchedulerViewInfoBase = frmMain.scMain.ActiveView.ViewInfo
+        Dim vi As SchedulerViewInfoBase = frmMain.SchedulerControl1.ActiveView.ViewInfo
         Dim hi As SchedulerHitInfo = vi.CalcHitInfo(e.Location, False)
         Dim retb As Boolean
         Try
@@ -697,7 +697,7 @@ Public Class clsAppointment
             End If
 
         Catch ex As Exception
-            clsGeneral.WriteToLogFile("Information", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Information", ex.StackTrace, ex.Message, True, "")
 
         End Try
         Return retb
@@ -710,14 +710,14 @@ Public Class clsAppointment
     Public Sub GetAppointmentByUniqueID(ByVal intApptId As Long)
         Dim sqlString As String = "qsp_s_GetAppointmentByUniqueID"
         Dim dt As SqlClient.SqlDataReader
-        Dim cmd As New SqlClient.SqlCommand(sqlString, clsGeneral.cnnDB)
+        Dim cmd As New SqlClient.SqlCommand(sqlString, gConnection)
 
         cmd.CommandType = CommandType.StoredProcedure
         Dim UniqueId As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@UniqueId", intApptId)
 
 
         Try
-            If clsGeneral.cnnDB.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
@@ -753,12 +753,12 @@ Public Class clsAppointment
             dt.Close()
 
             cmd = Nothing
-            clsGeneral.cnnDB.Close()
+            gConnection.Close()
         Catch ex As Exception
-            clsGeneral.WriteToLogFile("Information", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Information", ex.StackTrace, ex.Message, True, "")
         End Try
         cmd = Nothing
-        clsGeneral.cnnDB.Close()
+        gConnection.Close()
 
     End Sub
 

@@ -78,13 +78,13 @@ Public Class clsCompany
 
         Const intOptions As Int32 = 1255
         Dim strStatement As String = myConsts.Statment(intOptions)
-        Dim cmd As New SqlCommand(strStatement, cnPlatinum)
+        Dim cmd As New SqlCommand(strStatement, gConnection)
         cmd.CommandType = CommandType.Text
 
         Try
             ' The connection is shared. It is opened only when closed, but it is closed at the end
             ' either way, so a caller that had it open finds it closed afterwards.
-            If cnPlatinum.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
@@ -111,11 +111,11 @@ Public Class clsCompany
 
             dbRead2.Close()
         Catch ex As Exception
-            ExceptionLog(myConsts.Statment(1304), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(myConsts.Statment(1304), ex.StackTrace, ex.Message, True, "")
 
         End Try
         cmd = Nothing
-        cnPlatinum.Close()
+        gConnection.Close()
 
     End Sub
 

@@ -145,11 +145,11 @@ Public Class clsEmailOptions
 
         Const intOptions = 1325
         Dim sscString As String = myConsts.Statment(intOptions)
-        Dim cmd As New SqlCommand(sscString, cnPlatinum)
+        Dim cmd As New SqlCommand(sscString, gConnection)
         cmd.CommandType = CommandType.Text
 
         Try
-            If cnPlatinum.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
@@ -234,13 +234,13 @@ Public Class clsEmailOptions
                 dbRead.Close()
                 cmd = Nothing
 
-                cnPlatinum.Close()
+                gConnection.Close()
             End If
         Catch ex As Exception
             ' On failure the connection is closed before logging, and the error is not rethrown.
             cmd = Nothing
-            cnPlatinum.Close()
-            ExceptionLog(myConsts.Statment(1410), ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(myConsts.Statment(1410), ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -255,11 +255,11 @@ Public Class clsEmailOptions
         ' The campaign id is appended to the end of the statement text. Being an Integer, it adds
         ' only digits and possibly a minus sign; for example, 42 appends "42".
         Dim sscString As String = myConsts.Statment(intOptions) & intCampId
-        Dim cmd As New SqlCommand(sscString, cnPlatinum)
+        Dim cmd As New SqlCommand(sscString, gConnection)
         cmd.CommandType = CommandType.Text
 
         Try
-            If cnPlatinum.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
@@ -296,12 +296,12 @@ Public Class clsEmailOptions
                 dbRead.Close()
                 cmd = Nothing
 
-                cnPlatinum.Close()
+                gConnection.Close()
             End If
         Catch ex As Exception
             cmd = Nothing
-            cnPlatinum.Close()
-            ExceptionLog(myConsts.Statment(1600), ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(myConsts.Statment(1600), ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub

@@ -103,7 +103,7 @@ Public Class clsImages
 
         Const intOptions = 1679
         Dim sscString As String = myConsts.Statment(intOptions)
-        Dim cmd As New SqlCommand(sscString, cnPlatinum)
+        Dim cmd As New SqlCommand(sscString, gConnection)
         cmd.CommandType = CommandType.StoredProcedure
         cmd.Parameters.AddWithValue(myConsts.Statment(823), intPatId)
         cmd.Parameters.AddWithValue(myConsts.Statment(1724), intCatId)
@@ -111,7 +111,7 @@ Public Class clsImages
         Dim myTree As DevExpress.XtraTreeList.TreeList
 
         Try
-            If cnPlatinum.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
@@ -146,16 +146,16 @@ Public Class clsImages
 
             dbRead.Close()
             cmd = Nothing
-            cnPlatinum.Close()
+            gConnection.Close()
         Catch ex As Exception
             cmd = Nothing
-            cnPlatinum.Close()
-            ExceptionLog(myConsts.Statment(1857), ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(myConsts.Statment(1857), ex.StackTrace, ex.Message, True, "")
         End Try
         ' Closing an already closed SqlConnection has no effect, so this repeated close after the
         ' Try changes nothing.
         cmd = Nothing
-        cnPlatinum.Close()
+        gConnection.Close()
     End Sub
 
     ''' <summary>
@@ -166,12 +166,12 @@ Public Class clsImages
 
         Const intOptions = 1910
         Dim sscString As String = myConsts.Statment(intOptions)
-        Dim cmd As New SqlCommand(sscString, cnPlatinum)
+        Dim cmd As New SqlCommand(sscString, gConnection)
         cmd.CommandType = CommandType.StoredProcedure
         cmd.Parameters.AddWithValue(myConsts.Statment(1947), intImageId)
 
         Try
-            If cnPlatinum.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
@@ -198,15 +198,15 @@ Public Class clsImages
 
             dbRead2.Close()
             cmd = Nothing
-            cnPlatinum.Close()
+            gConnection.Close()
         Catch ex As Exception
             cmd = Nothing
-            cnPlatinum.Close()
-            ExceptionLog(myConsts.Statment(1857), ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(myConsts.Statment(1857), ex.StackTrace, ex.Message, True, "")
         End Try
 
         cmd = Nothing
-        cnPlatinum.Close()
+        gConnection.Close()
 
     End Sub
 

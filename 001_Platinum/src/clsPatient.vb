@@ -21,13 +21,13 @@ Public Class clsPatient
 
         'Get all the patient information (without PatId, already have it on the patient page)
         Dim strSQL As String = clsConstants.GetStoredProcedureName(aTPS.Proc_clsPatient_GetPatientInformation)
-        objPatientCmd = New SqlCommand(strSQL, clsMain.PLATINUM_CNX)
+        objPatientCmd = New SqlCommand(strSQL, gConnection)
         objPatientCmd.CommandType = CommandType.StoredProcedure
         objPatientCmd.Parameters.AddWithValue(clsConstants.GetParameterName(aTPS.Proc_clsPatient_GetPatientInformation_p1), intPatientId)
         Try
             ' The connection is opened only when it is closed, so an open shared connection is
             ' reused. It is closed at the end either way.
-            If clsMain.PLATINUM_CNX.State = ConnectionState.Closed Then objPatientCmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then objPatientCmd.Connection.Open()
             objPatientReader = objPatientCmd.ExecuteReader
             If objPatientReader.Read Then
                 ' The other fields are filled only when column 0 (the full name) is not null.
@@ -52,11 +52,11 @@ Public Class clsPatient
             objPatientCmd = Nothing
             ' This closes the shared connection even if the caller had opened it before this
             ' call.
-            PLATINUM_CNX.Close()
+            gConnection.Close()
         Catch ex As Exception
             objPatientCmd = Nothing
-            PLATINUM_CNX.Close()
-            NewError("Class clsPatient method GetPatientInformation ", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage("Class clsPatient method GetPatientInformation ", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

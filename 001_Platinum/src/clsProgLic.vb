@@ -21,18 +21,18 @@ Public Class clsProgLic
         decrytKey = ""
         decrytFromDB = "SELECT LicenseRequestID FROM tasksLicenseRequests WHERE LicenseSelected = 1"
         Try
-            If PLATINUM_CNX.State = ConnectionState.Closed Then PLATINUM_CNX.Open()
-            Dim mySQLCmd As New SqlCommand(decrytFromDB, PLATINUM_CNX)
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim mySQLCmd As New SqlCommand(decrytFromDB, gConnection)
             mySQLCmd.CommandType = CommandType.Text
             ' Concatenating with an empty string turns a missing scalar into an empty string
             ' rather than Nothing.
             decrytKey = "" & mySQLCmd.ExecuteScalar
             mySQLCmd = Nothing
-            PLATINUM_CNX.Close()
-            decrytKey = clsSecurity.DecryptString(decrytKey, currentdecryptkey)
+            gConnection.Close()
+            decrytKey = clsSecurity.DecryptString(decrytKey, gEncryptionKey)
         Catch ex As Exception
-            PLATINUM_CNX.Close()
-            NewError("Class clsProgLic method DecryptCode ", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage("Class clsProgLic method DecryptCode ", ex.StackTrace, ex.Message, True, "")
         End Try
         Return decrytKey
     End Function
@@ -40,7 +40,7 @@ Public Class clsProgLic
     ''' <summary>
     ''' Sets the global current limits from the licence. The decrypted key is split on "_" into
     ''' at least eight numeric fields, and each limit is a field minus one or two digits of the
-    ''' Ghmkey string. "NoLicense" gives fixed defaults instead.
+    ''' device ID (GenerateDeviceID). "NoLicense" gives fixed defaults instead.
     ''' </summary>
     Public Sub GetLicenseInformation()
         Dim thekey As String
@@ -48,62 +48,62 @@ Public Class clsProgLic
         Dim lcode() As String
 
         thekey = DecryptCode()
-        decrypted = Ghmkey()
+        decrypted = GenerateDeviceID()
         lcode = thekey.Split("_"c)
         Try
             If thekey <> "NoLicense" Then
-                Locations = StrToInt(decrypted.Substring(0, 1))
-                Locations = Locations + StrToInt(decrypted.Substring(1, 1))
+                Locations = ConvertStringToInt(decrypted.Substring(0, 1))
+                Locations = Locations + ConvertStringToInt(decrypted.Substring(1, 1))
                 ' The string field is converted to a number by late binding. For example, if
-                ' the Ghmkey string starts with "23" and the first field is "15", then
+                ' the device ID starts with "TH" (2 and 3) and the first field is "15", then
                 ' Locations = 15 - (2 + 3) = 10. A non-numeric or missing field throws and is
                 ' logged below.
                 Locations = lcode(0) - Locations
 
-                Resources = StrToInt(decrypted.Substring(2, 1))
-                Resources = Resources + StrToInt(decrypted.Substring(3, 1))
+                Resources = ConvertStringToInt(decrypted.Substring(2, 1))
+                Resources = Resources + ConvertStringToInt(decrypted.Substring(3, 1))
                 Resources = lcode(1) - Resources
 
                 ' Digits at offsets 4 and 9 are not used. The string needs at least 13
                 ' characters, or Substring throws.
-                Users = StrToInt(decrypted.Substring(5, 1))
-                Users = Users + StrToInt(decrypted.Substring(6, 1))
+                Users = ConvertStringToInt(decrypted.Substring(5, 1))
+                Users = Users + ConvertStringToInt(decrypted.Substring(6, 1))
                 Users = lcode(2) - Users
 
-                Scanners = StrToInt(decrypted.Substring(7, 1))
+                Scanners = ConvertStringToInt(decrypted.Substring(7, 1))
                 Scanners = lcode(3) - Scanners
-                Viewers = StrToInt(decrypted.Substring(8, 1))
+                Viewers = ConvertStringToInt(decrypted.Substring(8, 1))
                 Viewers = lcode(4) - Viewers
-                Email = StrToInt(decrypted.Substring(10, 1))
+                Email = ConvertStringToInt(decrypted.Substring(10, 1))
                 Email = lcode(5) - Email
-                SMS = StrToInt(decrypted.Substring(11, 1))
+                SMS = ConvertStringToInt(decrypted.Substring(11, 1))
                 SMS = lcode(6) - SMS
-                Tele = StrToInt(decrypted.Substring(12, 1))
+                Tele = ConvertStringToInt(decrypted.Substring(12, 1))
                 Tele = lcode(7) - Tele
                 ' The globals are assigned only after all eight values are computed. A failure
                 ' earlier leaves them at their previous values, although some properties may
                 ' already have changed.
-                currentlocations = Locations
-                currentresources = Resources
-                currentusers = Users
-                currentscanners = Scanners
-                currentviewers = Viewers
-                currentemail = Email
-                currentsms = SMS
-                currenttele = Tele
+                gintLocations = Locations
+                gintResources = Resources
+                gintUsers = Users
+                gintScanners = Scanners
+                gintViewers = Viewers
+                gintAlerts = Email
+                gintSMS = SMS
+                gintCalls = Tele
             Else
                 ' Defaults used when no licence is selected.
-                currentlocations = 10
-                currentresources = 100
-                currentusers = 100
-                currentscanners = 100
-                currentviewers = 100
-                currentemail = 1
-                currentsms = 0
-                currenttele = 0
+                gintLocations = 10
+                gintResources = 100
+                gintUsers = 100
+                gintScanners = 100
+                gintViewers = 100
+                gintAlerts = 1
+                gintSMS = 0
+                gintCalls = 0
             End If
         Catch ex As System.Exception
-            NewError("Class clsProgLic method GetLicenseInformation ", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Class clsProgLic method GetLicenseInformation ", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

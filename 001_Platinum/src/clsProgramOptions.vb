@@ -570,14 +570,14 @@ Public Class clsProgramOptions
 
 
         sSQL = "usp_CheckProgramOptions"
-        cmdProgramOptions = New SqlCommand(sSQL, cnnDB)
+        cmdProgramOptions = New SqlCommand(sSQL, gConnection)
         cmdProgramOptions.CommandType = CommandType.StoredProcedure
 
         Try
 
             ' The shared connection is opened only when closed, but it is closed again at the end
             ' in every case.
-            If cnnDB.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmdProgramOptions.Connection.Open()
             End If
             dtrProgramOptions = cmdProgramOptions.ExecuteReader
@@ -732,22 +732,22 @@ Public Class clsProgramOptions
             End If
             dtrProgramOptions.Close()
             cmdProgramOptions = Nothing
-            cnnDB.Close()
+            gConnection.Close()
 
 
         Catch exError As Exception
             ' Errors are logged and not rethrown, so a caller cannot tell a failed load from a
             ' successful one.
             cmdProgramOptions = Nothing
-            cnnDB.Close()
+            gConnection.Close()
 			
-            LogError("clsProgramOptions", exError.StackTrace, exError.Message, True, "")
+            CreateErrorEMailMessage("clsProgramOptions", exError.StackTrace, exError.Message, True, "")
         End Try
 
         ' This runs after both the normal and the error path, so the connection always ends
         ' closed. Closing an already closed SqlConnection does nothing.
         cmdProgramOptions = Nothing
-        cnnDB.Close()
+        gConnection.Close()
 
     End Sub
 

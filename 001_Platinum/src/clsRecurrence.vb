@@ -253,12 +253,12 @@ Public Class clsRecurrence
         Dim strQString As String = cCommonDesc.Words(2416) & intRecurrenceId
         Dim RecurrenceConstraint As String
         Try
-            Dim cmdRecurrenceConstraint As New SqlClient.SqlCommand(strQString, cCommonDBClient)
+            Dim cmdRecurrenceConstraint As New SqlClient.SqlCommand(strQString, gConnection)
             cmdRecurrenceConstraint.CommandType = CommandType.Text
             ' The connection is opened only when it is Closed. It is closed again after every
             ' call, even when it was already open on entry, so callers must not expect it to stay
             ' open.
-            If cCommonDBClient.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmdRecurrenceConstraint.Connection.Open()
             End If
             RecurrenceConstraint = cmdRecurrenceConstraint.ExecuteScalar
@@ -266,7 +266,7 @@ Public Class clsRecurrence
         Catch ex As Exception
             RecurrenceConstraint = ""
         End Try
-        cCommonDBClient.Close()
+        gConnection.Close()
 
         Return RecurrenceConstraint
     End Function
@@ -451,21 +451,21 @@ Public Class clsRecurrence
         ' Errors are not rethrown. The caller cannot tell whether the save happened, and the only
         ' trace is the mail sent from the Catch.
         Try
-            If cCommonDBClient.State = ConnectionState.Closed Then
-                cCommonDBClient.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            cmdExcecuteScalar.Connection = cCommonDBClient
+            cmdExcecuteScalar.Connection = gConnection
             cmdExcecuteScalar.CommandText = strQstring
             Dim intNo As Integer
             intNo = cmdExcecuteScalar.ExecuteNonQuery
-            cCommonDBClient.Close()
+            gConnection.Close()
             cmdExcecuteScalar.Dispose()
         Catch ex As Exception
             ' The connection is closed and the command disposed on the failure path too, so a
             ' failed save does not leave the shared connection open.
-            cCommonDBClient.Close()
+            gConnection.Close()
             cmdExcecuteScalar.Dispose()
-            cCommonDB.SendMail(cCommonDesc.Words(2812), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(cCommonDesc.Words(2812), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

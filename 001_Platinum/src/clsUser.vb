@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 ''' <summary>
-''' Holds one staff account. The load methods fill it from stored procedures over the shared cnConn.
+''' Holds one staff account. The load methods fill it from stored procedures over the shared gConnection.
 ''' </summary>
 Public Class clsUser
 
@@ -77,14 +77,14 @@ Public Class clsUser
     Function GetUserInfo(ByVal strLoginName As String) As Boolean
         Dim objDA As SqlCommand
         Dim strSelect As String = "GetUserInfoByLoginName"
-        objDA = New SqlCommand(strSelect, cnConn)
+        objDA = New SqlCommand(strSelect, gConnection)
         objDA.CommandType = CommandType.StoredProcedure
         Dim objParam As SqlParameter
         objParam = objDA.Parameters.AddWithValue("@LoginName", strLoginName)
         Try
             ' The connection is opened only if it is closed, but it is closed on every path, so a
-            ' caller's open cnConn is closed afterwards.
-            If cnConn.State = ConnectionState.Closed Then
+            ' caller's open gConnection is closed afterwards.
+            If gConnection.State = ConnectionState.Closed Then
                 objDA.Connection.Open()
             End If
             Dim cmdReader As SqlDataReader
@@ -115,17 +115,17 @@ Public Class clsUser
                 End If
                 cmdReader.Close()
                 objDA = Nothing
-                cnConn.Close()
+                gConnection.Close()
             Else
                 GetUserInfo = False
                 cmdReader.Close()
-                cnConn.Close()
+                gConnection.Close()
             End If
         Catch ex As Exception
             objDA = Nothing
-            cnConn.Close()
+            gConnection.Close()
             ' The exception is logged and swallowed, and the function returns its default False.
-            Call SaveClientException("GetUserInfo", ex.StackTrace, ex.Message, True, "")
+            Call CreateErrorEMailMessage("GetUserInfo", ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Function
@@ -137,12 +137,12 @@ Public Class clsUser
     Sub GetUserInfoByUserId(ByVal intUserId As Integer)
         Dim objDA As SqlCommand
         Dim strSelect As String = "GetUserInfoByUserId"
-        objDA = New SqlCommand(strSelect, cnConn)
+        objDA = New SqlCommand(strSelect, gConnection)
         objDA.CommandType = CommandType.StoredProcedure
         Dim objParam As SqlParameter
         objParam = objDA.Parameters.AddWithValue("@UserId", intUserId)
         Try
-            If cnConn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 objDA.Connection.Open()
             End If
             Dim cmdReader As SqlDataReader
@@ -166,15 +166,15 @@ Public Class clsUser
                 End If
                 cmdReader.Close()
                 objDA = Nothing
-                cnConn.Close()
+                gConnection.Close()
             Else
                 cmdReader.Close()
-                cnConn.Close()
+                gConnection.Close()
             End If
         Catch ex As Exception
             objDA = Nothing
-            cnConn.Close()
-            Call SaveClientException("GetUserInfoByUserID", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage("GetUserInfoByUserID", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

@@ -97,15 +97,15 @@ Public Class clsUserProfile
     Sub GetUserProfile(ByVal lngUserId As Long)
         Dim cmdDA As SqlCommand
         Dim strSelect As String = "GetUserProfile"
-        cmdDA = New SqlCommand(strSelect, cnConn)
+        cmdDA = New SqlCommand(strSelect, gConnection)
         cmdDA.CommandType = CommandType.StoredProcedure
         Dim objParam As SqlParameter
         objParam = cmdDA.Parameters.AddWithValue("@UserId", lngUserId)
 
         Try
             ' The connection is opened only if it is closed and is closed on every path, so any
-            ' open cnConn is closed after this call.
-            If cnConn.State = ConnectionState.Closed Then
+            ' open gConnection is closed after this call.
+            If gConnection.State = ConnectionState.Closed Then
                 cmdDA.Connection.Open()
             End If
             Dim cmdReader As SqlDataReader
@@ -128,20 +128,20 @@ Public Class clsUserProfile
 
                 cmdReader.Close()
                 cmdDA = Nothing
-                cnConn.Close()
+                gConnection.Close()
             Else 'no user profile row
 
                 cmdReader.Close()
                 cmdDA = Nothing
-                cnConn.Close()
+                gConnection.Close()
 
             End If
         Catch ex As Exception
             cmdDA = Nothing
-            cnConn.Close()
+            gConnection.Close()
             ' The error is logged and swallowed, so the caller cannot tell a failure from a
             ' missing profile row.
-            Call SaveClientException("GetUserProfile", ex.StackTrace, ex.Message, True, "")
+            Call CreateErrorEMailMessage("GetUserProfile", ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub

@@ -25,11 +25,11 @@ Public Class frmActivateSoftware
             Exit Sub
         End If
 
-        ' The decryption result is judged by gblnCodeError right after this call, so nothing that
-        ' could change that flag may run in between.
-        strCheck = clsSecurity.DecryptStringAC(strCode, gstrKey)
+        ' The decryption result is judged by g_blnDecryptedStringHasInvalidCharactors right after
+        ' this call, so nothing that could change that flag may run in between.
+        strCheck = clsSecurity.DecryptStringAC(strCode, gEncryptionKey)
 
-        If gblnCodeError Then
+        If g_blnDecryptedStringHasInvalidCharactors Then
             MsgBox("License code entered is incorrect.", MsgBoxStyle.Exclamation, "License code")
             btnUpdate.Enabled = False
             Exit Sub
@@ -41,7 +41,7 @@ Public Class frmActivateSoftware
         strCompare = arrTemp(1)
 
         ' Binds the code to this installation. lblSerialNumber was filled from
-        ' LE_ScheduleToDisplay in Load, the same source GetNewLicenseInformation uses.
+        ' GenerateDeviceID in Load, the same source GetNewLicenseInformation uses.
         If lblSerialNumber.Text <> strCompare Then
             MsgBox("License key not valid for the serial number entered.", MsgBoxStyle.Exclamation, " Platinum Software")
             Exit Sub
@@ -98,7 +98,7 @@ Public Class frmActivateSoftware
     ''' <summary>
     ''' Decodes the eight "_"-separated fields in this order: locations, resources, users, scanners,
     ''' viewers, email, SMS, telephone. Each count is the field minus values that
-    ''' CalculateCodeNumber gives for fixed characters of the serial. Serial positions 4 and 9 are
+    ''' ConvertStringToInt gives for fixed characters of the serial. Serial positions 4 and 9 are
     ''' not used. Example: if field 0 is 12 and the first two serial characters give 3 and 4,
     ''' locations is 5. On any error the exception is logged, and the labels from the failing field
     ''' onward keep their earlier text.
@@ -107,48 +107,48 @@ Public Class frmActivateSoftware
 
         Dim strEnc As String = "", arrTemp() As String, strTemp As String
 
-        strEnc = LE_ScheduleToDisplay()
+        strEnc = GenerateDeviceID()
 
         arrTemp = strCd.Split("_"c)
 
         Try
-            strTemp = CStr(CalculateCodeNumber((strEnc.Substring(0, 1))))
-            strTemp = CStr(CDbl(strTemp) + CalculateCodeNumber((strEnc.Substring(1, 1))))
+            strTemp = CStr(ConvertStringToInt((strEnc.Substring(0, 1))))
+            strTemp = CStr(CDbl(strTemp) + ConvertStringToInt((strEnc.Substring(1, 1))))
             strTemp = CStr(CDbl(arrTemp(0)) - CDbl(strTemp))
             lblLocations.Text = strTemp
 
-            strTemp = CStr(CalculateCodeNumber((strEnc.Substring(2, 1))))
-            strTemp = CStr(CDbl(strTemp) + CalculateCodeNumber((strEnc.Substring(3, 1))))
+            strTemp = CStr(ConvertStringToInt((strEnc.Substring(2, 1))))
+            strTemp = CStr(CDbl(strTemp) + ConvertStringToInt((strEnc.Substring(3, 1))))
             strTemp = CStr(CDbl(arrTemp(1)) - CDbl(strTemp))
             lblResources.Text = strTemp
 
-            strTemp = CStr(CalculateCodeNumber((strEnc.Substring(5, 1))))
-            strTemp = CStr(CDbl(strTemp) + CalculateCodeNumber((strEnc.Substring(6, 1))))
+            strTemp = CStr(ConvertStringToInt((strEnc.Substring(5, 1))))
+            strTemp = CStr(CDbl(strTemp) + ConvertStringToInt((strEnc.Substring(6, 1))))
             strTemp = CStr(CDbl(arrTemp(2)) - CDbl(strTemp))
             lblUsers.Text = strTemp
 
-            strTemp = CStr(CalculateCodeNumber((strEnc.Substring(7, 1))))
+            strTemp = CStr(ConvertStringToInt((strEnc.Substring(7, 1))))
             strTemp = CStr(CDbl(arrTemp(3)) - CDbl(strTemp))
             lblScanners.Text = strTemp
 
-            strTemp = CStr(CalculateCodeNumber((strEnc.Substring(8, 1))))
+            strTemp = CStr(ConvertStringToInt((strEnc.Substring(8, 1))))
             strTemp = CStr(CDbl(arrTemp(4)) - CDbl(strTemp))
             lblViewers.Text = strTemp
 
-            strTemp = CStr(CalculateCodeNumber((strEnc.Substring(10, 1))))
+            strTemp = CStr(ConvertStringToInt((strEnc.Substring(10, 1))))
             strTemp = CStr(CDbl(arrTemp(5)) - CDbl(strTemp))
             lblEmailReminders.Text = strTemp
 
-            strTemp = CStr(CalculateCodeNumber((strEnc.Substring(11, 1))))
+            strTemp = CStr(ConvertStringToInt((strEnc.Substring(11, 1))))
             strTemp = CStr(CDbl(arrTemp(6)) - CDbl(strTemp))
             lblSMS.Text = strTemp
 
-            strTemp = CStr(CalculateCodeNumber((strEnc.Substring(12, 1))))
+            strTemp = CStr(ConvertStringToInt((strEnc.Substring(12, 1))))
             strTemp = CStr(CDbl(arrTemp(7)) - CDbl(strTemp))
             lblTele.Text = strTemp
 
         Catch ex As Exception
-            LogExceptions(Me, "GetNewLicenseInformation", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "GetNewLicenseInformation", ex.Message, True, "")
         End Try
     End Sub
 
@@ -165,11 +165,11 @@ Public Class frmActivateSoftware
 
             ' Opens the shared connection only if it is closed, and closes it again on both
             ' success and error.
-            If cnCornerStone.State = ConnectionState.Closed Then
-                cnCornerStone.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
 
-            Dim cmCommand As New SqlClient.SqlCommand(sSQL, cnCornerStone)
+            Dim cmCommand As New SqlClient.SqlCommand(sSQL, gConnection)
             cmCommand.CommandType = CommandType.Text
 
             Dim rdoReader As SqlClient.SqlDataReader
@@ -183,18 +183,18 @@ Public Class frmActivateSoftware
 
             cmCommand = Nothing
 
-            cnCornerStone.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnCornerStone.Close()
-            LogExceptions(Me, "LoadLocations", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "LoadLocations", ex.Message, True, "")
         End Try
 
 
     End Sub
 
     Private Sub frmActivateSoftware_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        lblSerialNumber.Text = LE_ScheduleToDisplay()
+        lblSerialNumber.Text = GenerateDeviceID()
     End Sub
 
     Private Sub LoadResources()
@@ -207,11 +207,11 @@ Public Class frmActivateSoftware
 
         Try
 
-            If cnCornerStone.State = ConnectionState.Closed Then
-                cnCornerStone.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
 
-            Dim cmCommand As New SqlClient.SqlCommand(sSQL, cnCornerStone)
+            Dim cmCommand As New SqlClient.SqlCommand(sSQL, gConnection)
             cmCommand.CommandType = CommandType.Text
 
             Dim rdoReader As SqlClient.SqlDataReader
@@ -225,11 +225,11 @@ Public Class frmActivateSoftware
 
             cmCommand = Nothing
 
-            cnCornerStone.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnCornerStone.Close()
-            LogExceptions(Me, "LoadResources", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "LoadResources", ex.Message, True, "")
         End Try
     End Sub
 
@@ -292,27 +292,27 @@ Public Class frmActivateSoftware
 
         Try
             Dim sSQL As String = "sprocTblGroupUpdate"
-            Dim cmKey As New SqlClient.SqlCommand(sSQL, cnCornerStone)
+            Dim cmKey As New SqlClient.SqlCommand(sSQL, gConnection)
             ' Stores the entered code text as typed, not the decoded counts.
             Dim pmPKId As SqlClient.SqlParameter = cmKey.Parameters.AddWithValue("@CodeData", strCode)
 
-            If cnCornerStone.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmKey.Connection.Open()
             End If
 
             Dim intTemp As Integer
             intTemp = cmKey.ExecuteNonQuery()
 
-            cnCornerStone.Close()
+            gConnection.Close()
 
-            AuditLogAdd("Update")
+            InsertAudit(Me.Name, "Update", 0)
 
         Catch exErr As Exception
-            cnCornerStone.Close()
-            LogExceptions(Me, "btnUpdate_Click", exErr.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "btnUpdate_Click", exErr.Message, True, "")
         End Try
 
-        ' When started externally, the license is read back from storage and shown on frmLic
+        ' When started externally, the license is read back from storage and shown on frmOptions
         ' instead of opening the main form.
         If Not gblnExternalStart Then
             frmMain.Show()
@@ -320,14 +320,14 @@ Public Class frmActivateSoftware
             Dim temp As clsProgLic = New clsProgLic
             temp.GetLicenseInformation()
 
-            frmLic.lblLocations.Text = CStr(gintLocations)
-            frmLic.lblResources.Text = CStr(gintUsers)
-            frmLic.lblUsers.Text = CStr(gintResources)
-            frmLic.lblScanners.Text = CStr(gintScanners)
-            frmLic.lblViewers.Text = CStr(gintViewers)
-            frmLic.lblEmailReminders.Text = IIf(gintAlerts = 0, "no", "yes")
-            frmLic.lblSMS.Text = IIf(gintSMS = 0, "no", "yes")
-            frmLic.lblTele.Text = IIf(gintCalls = 0, "no", "yes")
+            frmOptions.lblLocations.Text = CStr(gintLocations)
+            frmOptions.lblResources.Text = CStr(gintResources)
+            frmOptions.lblUsers.Text = CStr(gintUsers)
+            frmOptions.lblScanners.Text = CStr(gintScanners)
+            frmOptions.lblViewers.Text = CStr(gintViewers)
+            frmOptions.lblEmailReminders.Text = IIf(gintAlerts = 0, "no", "yes")
+            frmOptions.lblSMS.Text = IIf(gintSMS = 0, "no", "yes")
+            frmOptions.lblTele.Text = IIf(gintCalls = 0, "no", "yes")
         End If
 
         Me.Close()
@@ -391,21 +391,21 @@ Public Class frmActivateSoftware
 
             sSQL = "DELETE VGroup WHERE VGroupId = @VGroupId"
 
-            Dim cmCommand As New SqlClient.SqlCommand(sSQL, cnCornerStone)
+            Dim cmCommand As New SqlClient.SqlCommand(sSQL, gConnection)
             cmCommand.Parameters.AddWithValue("@VGroupId", lngId)
 
-            If cnCornerStone.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmCommand.Connection.Open()
             End If
 
             ' Run as a scalar query only to execute the DELETE; the result is not used.
             cmCommand.ExecuteScalar()
 
-            cnCornerStone.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnCornerStone.Close()
-            LogExceptions(Me, "DeleteSpecificLocation", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "DeleteSpecificLocation", ex.Message, True, "")
         End Try
 
     End Sub
@@ -433,20 +433,20 @@ Public Class frmActivateSoftware
 
             sSQL = "DELETE dbo.tblResource WHERE ResourceId = @ResourceId"
 
-            Dim cmCommand As New SqlClient.SqlCommand(sSQL, cnCornerStone)
+            Dim cmCommand As New SqlClient.SqlCommand(sSQL, gConnection)
             cmCommand.Parameters.AddWithValue("@ResourceId", lngId)
 
-            If cnCornerStone.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmCommand.Connection.Open()
             End If
 
             Dim objId As Object = cmCommand.ExecuteScalar()
 
-            cnCornerStone.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnCornerStone.Close()
-            LogExceptions(Me, "DeleteSpecificResource", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "DeleteSpecificResource", ex.Message, True, "")
         End Try
 
 

@@ -10,6 +10,14 @@ Public Class frmAddAppointmentWaiting
     ''' Holds the scheduler's slot length in minutes, not a start time.
     ''' </summary>
     Dim _StartTime As Short 'short
+    ' Options for the text published with the booking; none is switched on.
+    Private IncludeHeader, IncludeLocation, IncludeContact As Boolean
+    Private TextHeader As String = "", _PreviousApptWarnings As String = ""
+    Private ScheduleCheck As Boolean
+
+    Private Function ReturnTextHeader(ByVal strHeader As String) As String
+        Return strHeader
+    End Function
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
@@ -20,7 +28,7 @@ Public Class frmAddAppointmentWaiting
         ' The minute choices follow the main scheduler's time scale, so a booked time always falls
         ' on a grid slot. Only 5, 10, 15, 20, 30 and 60 fill cboMinute. Any other scale leaves it
         ' empty, and Save then exits because no minute can be picked.
-        _StartTime = CType(frmMain.ScheduleControl.WorkWeekView.TimeScale.Minutes, Short)
+        _StartTime = CType(frmMain.SchedulerControl1.WorkWeekView.TimeScale.Minutes, Short)
 
         'clear combos
         Me.cboMinute.Properties.Items.Clear()
@@ -114,9 +122,9 @@ Public Class frmAddAppointmentWaiting
         End If
 
         'create appointment in the database
-        PleaseWait1.Show()
+        frmMBox.Show()
         ' Forces the wait panel to paint before the database work blocks the UI thread.
-        PleaseWait1.Refresh()
+        frmMBox.Refresh()
 
         Dim Confirmed As Integer
         Dim ApptEndTime As Date
@@ -175,7 +183,7 @@ Public Class frmAddAppointmentWaiting
         Dim eTime As Date = popts.GridEndTime.ToString("hh:mm tt")
         If CDate(Time1) < sTime Or ApptEndTime > eTime Then
             'did not schedule
-            PleaseWait1.Close()
+            frmMBox.Close()
             MsgBox("This appointment cannot be scheduled due to program" & vbCrLf & _
                 "options for office start and end times.", MsgBoxStyle.Exclamation, "ATTENTION")
         Else
@@ -252,9 +260,9 @@ Public Class frmAddAppointmentWaiting
                                     "@AptNum," & vbNewLine & _
                                     "@TextPublish," & vbNewLine & _
                                     "@ConfirmedByUtilizer," & vbNewLine & _
-                                    "@ClickProceed)", cn)
+                                    "@ClickProceed)", gConnection)
             Try
-                If cn.State <> ConnectionState.Open Then cn.Open()
+                If gConnection.State <> ConnectionState.Open Then gConnection.Open()
                 Dim prmConfirmed As SqlParameter = acmdInsert1.Parameters.AddWithValue("@Confirmed", Confirmed)
                 acmdInsert1.Parameters.AddWithValue("@AppointmentDate", ApptStartDateTime)
                 ' The CheckedIn column receives the computed end date and time.
@@ -278,21 +286,21 @@ Public Class frmAddAppointmentWaiting
                 Dim prmres1color As SqlParameter = acmdInsert1.Parameters.AddWithValue("@Res1Color", "White")
                 Dim prmTextPublish As SqlParameter = acmdInsert1.Parameters.AddWithValue("@TextPublish", "")
                 Dim prmres2color As SqlParameter = acmdInsert1.Parameters.AddWithValue("@Res2Color", "White")
-                acmdInsert1.CommandType = CommandType.StoredProcedure
+                acmdInsert1.CommandType = CommandType.Text
                 acmdInsert1.ExecuteNonQuery()
-                cn.Close()
+                gConnection.Close()
                 acmdInsert1.Dispose()
             Catch Ex As Exception
                 ' A failed insert is only logged. The refresh, the success message and the
                 ' waiting-list prompt still follow.
-                Call WriteErrorLog(Me, "btnUpdate_Click", Ex.Message, True, "")
+                Call CreateErrorEMailMessage(Me, "btnUpdate_Click", Ex.Message, True, "")
             End Try
 
             'force refresh
             ScheduleCheck = True
             frmMain.RefreshSchedulerData()
             ScheduleCheck = False
-            PleaseWait1.Close()
+            frmMBox.Close()
 
             MsgBox("Appointment has been scheduled.", MsgBoxStyle.Information, "Appointment has been scheduled.")
 
@@ -304,38 +312,38 @@ Public Class frmAddAppointmentWaiting
                 Try
                     sql = "DELETE FROM Schedule_WaitingList WHERE WaitingListId=@WaitingListId"
 
-                    acmdDelete = New SqlCommand(sql, cn)
+                    acmdDelete = New SqlCommand(sql, gConnection)
                     acmdDelete.Parameters.AddWithValue("@WaitingListId", _waitingListId)
                     ' The connection is opened only when it is closed, since ReturnOfficeStartTime
                     ' and the insert both close it.
-                    If cn.State = ConnectionState.Closed Then
+                    If gConnection.State = ConnectionState.Closed Then
                         acmdDelete.Connection.Open()
                     End If
                     Dim _RowsAffected As Integer = acmdDelete.ExecuteNonQuery
-                    cn.Close()
+                    gConnection.Close()
 
                 Catch Ex As Exception
-                    cn.Close()
-                    Call WriteErrorLog(Me, Ex.StackTrace, Ex.Message, True, "")
+                    gConnection.Close()
+                    Call CreateErrorEMailMessage(Me, Ex.StackTrace, Ex.Message, True, "")
                 End Try
                 ' The waiting-list report and the count are reloaded only when the entry was
                 ' removed.
-                SchedulerWaitingList.GetReport()
-                Dim aCnt As Integer = ReturnWaitingListCount()
-                frmMain.AppointmentCount.Caption = "Waiting List #: " & aCnt
+                frmWaitingList.GetReport()
+                Dim aCnt As Integer = frmWaitingList.GetWaitingListCount()
+                frmMain.bbWaitingList.Caption = "Waiting List #: " & aCnt
                 ' The count colour depends on both the count and the skin. A non-zero count shows
                 ' yellow on "Broad Sheet" and dark blue otherwise. Zero shows white or black.
                 If aCnt > 0 Then
-                    If clsSkinSettings.Skin = "Broad Sheet" Then
-                        frmMain.AppointmentCount.Appearance.ForeColor = Color.Yellow
+                    If DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Broad Sheet" Then
+                        frmMain.bbWaitingList.Appearance.ForeColor = Color.Yellow
                     Else
-                        frmMain.AppointmentCount.Appearance.ForeColor = Color.DarkBlue
+                        frmMain.bbWaitingList.Appearance.ForeColor = Color.DarkBlue
                     End If
                 Else
-                    If clsSkinSettings.Skin = "Broad Sheet" Then
-                        frmMain.AppointmentCount.Appearance.ForeColor = Color.White
+                    If DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Broad Sheet" Then
+                        frmMain.bbWaitingList.Appearance.ForeColor = Color.White
                     Else
-                        frmMain.AppointmentCount.Appearance.ForeColor = Color.Black
+                        frmMain.bbWaitingList.Appearance.ForeColor = Color.Black
                     End If
                 End If
             End If
@@ -354,12 +362,12 @@ Public Class frmAddAppointmentWaiting
         Dim mySql As String = "SELECT NumberValue FROM SYSTEM_DEFAULTS WHERE NumberID =@NumberID"
         Try
             'create a new sql command
-            Dim cmdData As New SqlCommand(mySql, cn)
+            Dim cmdData As New SqlCommand(mySql, gConnection)
             cmdData.CommandType = CommandType.Text
             cmdData.Parameters.AddWithValue("@NumberID", AppointmentTypeId)
             'do the command
 
-            If cn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmdData.Connection.Open()
             End If
 
@@ -367,11 +375,11 @@ Public Class frmAddAppointmentWaiting
             'no longer need it
             cmdData = Nothing
         Catch Ex As Exception
-            Call WriteErrorLog(Me, Ex.StackTrace, Ex.Message, True, "")
+            Call CreateErrorEMailMessage(Me, Ex.StackTrace, Ex.Message, True, "")
         End Try
         ' The shared connection is closed after every call, even after an error. Callers must
         ' reopen it before using it again.
-        cn.Close()
+        gConnection.Close()
         Return ReturnValue
     End Function
 End Class

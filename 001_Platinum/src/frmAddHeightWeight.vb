@@ -1,5 +1,10 @@
 Imports System.Data.SqlClient
 Public Class frmAddHeightWeight
+
+    ' True while the dialog is open.
+    Private gbHeightWeightFormOpen As Boolean
+    ' The database engine behind the shared connection.
+    Private gcEngine As String = "SQL"
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
@@ -7,7 +12,7 @@ Public Class frmAddHeightWeight
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
 
         'Check for valid data.
-        If ReturnDevXDateEditValue(Me.deRecordDate, "Record Date") = False Then
+        If basic_Validate.check_if_DateTime_date_time_Picker(Me.deRecordDate, "Record Date") = False Then
             Exit Sub
         End If
 
@@ -18,7 +23,7 @@ Public Class frmAddHeightWeight
         End If
 
         'get form data
-        Dim nPatientID As Long = CType(frmPlatinum.cboPatient.SelectedItem, clsComboBoxItem).cdValue
+        Dim nPatientID As Long = CType(frmMain.cmbPatients.SelectedItem, Combo_Item).Item_Value
         Dim dRecordDate As Date = deRecordDate.DateTime
         Dim strHeight As String = "" & Trim(txtHeight.Text)
         Dim strWeight As String = "" & Trim(txtWeight.Text)
@@ -27,16 +32,16 @@ Public Class frmAddHeightWeight
         Dim oCommand As SqlCommand
         Try
             strSQL = "insert into patientHeightWeight (nPatientID,dRecordDate,strHeight,strWeight) values (@nPatientID,@dRecordDate,@strHeight,@strWeight)"
-            oCommand = New SqlCommand(strSQL, goCon)
+            oCommand = New SqlCommand(strSQL, gConnection)
             oCommand.Parameters.AddWithValue("@nPatientID", nPatientID)
             oCommand.Parameters.AddWithValue("@dRecordDate", dRecordDate)
             oCommand.Parameters.AddWithValue("@strHeight", strHeight)
             oCommand.Parameters.AddWithValue("@strWeight", strWeight)
-            If goCon.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 oCommand.Connection.Open()
             End If
             oCommand.ExecuteNonQuery()
-            goCon.Close()
+            gConnection.Close()
 
         Catch ex As Exception
             ' Error number 5 is treated as a connection failure. This path shows where to check
@@ -48,19 +53,19 @@ Public Class frmAddHeightWeight
                 Dim nResponse = MsgBox(strMsg, MsgBoxStyle.Exclamation, "Database Connection")
                 Exit Sub
             Else
-                goCon.Close()
-                LogError(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Exit Sub
             End If
         End Try
 
         'refresh patient height and weight
-        frmPlatinum.GetHeightWeight(nPatientID)
+        frmMain.GetHeightWeight(nPatientID)
         ' Row 0 is shown as the latest reading, formatted as "cell1 / cell2 cell3".
-        If frmPlatinum.GridView26.RowCount > 0 Then
-            frmPlatinum.tePatientHeightWeight.Text = frmPlatinum.GridView26.Rows(0).Cells(1).Value & " / " + frmPlatinum.GridView26.Rows(0).Cells(2).Value & " " & frmPlatinum.GridView26.Rows(0).Cells(3).Value
+        If frmMain.dgvHeightWeight.RowCount > 0 Then
+            frmMain.ceHeightWeight.Text = frmMain.dgvHeightWeight.Rows(0).Cells(1).Value & " / " + frmMain.dgvHeightWeight.Rows(0).Cells(2).Value & " " & frmMain.dgvHeightWeight.Rows(0).Cells(3).Value
         Else
-            frmPlatinum.tePatientHeightWeight.Text = "...no data..."
+            frmMain.ceHeightWeight.Text = "...no data..."
         End If
 
         ' Reached only after a successful insert. On error the dialog stays open so the entry can

@@ -1,5 +1,19 @@
 Public Class frmAddLab
 
+    ''' <summary>
+    ''' A choice past the blank first entry is required.
+    ''' </summary>
+    Private Function EnsureValidData(ByVal cbo As ComboBox, ByVal Caption As String) As Boolean
+        If cbo.SelectedIndex > 0 Then Return True
+        MsgBox(Caption & " is required", MsgBoxStyle.Exclamation, basic_Validate.Message_title)
+        cbo.Select()
+        Return False
+    End Function
+
+    Private Sub DisplayMessageWithoutButton(ByVal Message As String)
+        MsgBox(Message, MsgBoxStyle.Information, Me.Text)
+    End Sub
+
     Private Sub frmAddLab_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Clearing the hidden ids means a reused instance opens next time in insert mode with no
@@ -16,12 +30,12 @@ Public Class frmAddLab
             ' The blank first item lets SelectedIndex 0 mean nothing is chosen, and keeps index 0
             ' valid even when no other items are loaded.
             cboLabType.Items.Add("")
-            FormatComboBox(cboLabType, "cboLabType", 0)
+            LoadLabCombo(cboLabType, "cboLabType", 0)
             cboLabType.SelectedIndex = 0
 
             cboLabLocation.Items.Clear()
             cboLabLocation.Items.Add("")
-            FormatComboBox(cboLabLocation, "LabLocation", 0)
+            LoadLabCombo(cboLabLocation, "LabLocation", 0)
             cboLabLocation.SelectedIndex = 0
 
             ' Only the order date gets a default; the other two dates start empty and are saved as
@@ -29,7 +43,7 @@ Public Class frmAddLab
             deDateOrdered.DateTime = Today
 
         Catch ex As Exception
-            DisplayErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -58,10 +72,10 @@ Public Class frmAddLab
     Private Sub AddLabs()
         Dim query As String = ""
         Try
-            ' The cast expects a NameId item, so the blank first entry must already have been
+            ' The cast expects a Combo_Item, so the blank first entry must already have been
             ' rejected by the checks in btnUpdate_Click.
-            Dim LabId As Integer = CType(cboLabType.SelectedItem, entities.NameId).Id
-            Dim LabLocationId As Integer = CType(cboLabLocation.SelectedItem, entities.NameId).Id
+            Dim LabId As Integer = CType(cboLabType.SelectedItem, Combo_Item).Item_Value
+            Dim LabLocationId As Integer = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
             ' Prefixing "" keeps the parameter a String, never Nothing.
             Dim LabDescription As String = "" & Trim(txtLabDescription.Text)
             Dim LabDateOrdered As Date = deDateOrdered.DateTime
@@ -89,7 +103,7 @@ Public Class frmAddLab
 
             End If
 
-            Dim Command As New SqlClient.SqlCommand(query, SqlConn)
+            Dim Command As New SqlClient.SqlCommand(query, gConnection)
 
             'add the params to the command
             Dim paramLabId As SqlClient.SqlParameter = Command.Parameters.AddWithValue("@LabId", LabId)
@@ -122,16 +136,16 @@ Public Class frmAddLab
             Dim paramPatientId As SqlClient.SqlParameter = Command.Parameters.AddWithValue("@PatientId", PatientId)
             ' The shared connection is opened only when closed, and is closed again on both
             ' success and failure.
-            If SqlConn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 Command.Connection.Open()
             End If
 
             Dim NumberOfRows As Integer = Command.ExecuteNonQuery
-            SqlConn.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            DisplayErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            SqlConn.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
             Return
         End Try
 
@@ -153,23 +167,23 @@ Public Class frmAddLab
         deDateResultsRecieved.EditValue = Nothing
 
         Me.Close()
-        frmLabs.GetLabs()
+        frmMain.GetLabs()
 
     End Sub
 
     Private Sub btnAddDiagnosis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDiagnosis.Click
-        CreateOrShow(frmLabTypes, False)
+        FormAlreadyOpen(frmLabTypes, False)
         Me.Cursor = Cursors.WaitCursor
         frmLabTypes.Show()
-        frmLabTypes.lblValue.Text = ""
+        frmLabTypes.txtSource.Text = ""
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        CreateOrShow(frmLabLocation, False)
+        FormAlreadyOpen(frmLabLocation, False)
         Me.Cursor = Cursors.WaitCursor
         frmLabLocation.Show()
-        frmLabLocation.lblValue.Text = ""
+        frmLabLocation.txtSource.Text = ""
         Me.Cursor = Cursors.Default
     End Sub
 

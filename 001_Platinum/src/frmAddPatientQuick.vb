@@ -9,8 +9,8 @@ Public Class frmAddPatientQuick
         gMsg = ""
 
         'Test to see if required fields are filled in
-        If Not clsValidation.Validator.IsFilledIn(txtFirstName, "First Name") Then Exit Sub
-        If Not clsValidation.Validator.IsFilledIn(txtLastName, "Last Name") Then Exit Sub
+        If Not basic_Validate.sub_Text_Box(txtFirstName, "First Name") Then Exit Sub
+        If Not basic_Validate.sub_Text_Box(txtLastName, "Last Name") Then Exit Sub
         ' txtSource is hidden; any value other than these two means the button saves nothing after
         ' the name checks pass.
         If txtSource.Text = "Patient" Then
@@ -44,9 +44,9 @@ Public Class frmAddPatientQuick
 
         objProgramOptions.GetProgramOptions()
         If objProgramOptions.AutoGeneratePatientNumbers = True Then
-            NewPatientNumber = GetNextPatientNumber(txtLastName.Text)
+            NewPatientNumber = GetNewPatientNumber(txtLastName.Text)
         Else
-            NewPatientNumber = clsMiscFunctions.CheckForNull(txtPatientNumber.Text)
+            NewPatientNumber = Trim(txtPatientNumber.Text)
         End If
 
         SQL = "procAddToTablePatients"
@@ -59,23 +59,24 @@ Public Class frmAddPatientQuick
             ' does not carry it, so both executions below set Transaction first.
             cnTemp = gConnection.BeginTransaction
             cmdTemp = New SqlClient.SqlCommand(SQL, gConnection)
+            cmdTemp.CommandType = CommandType.StoredProcedure
 
             ' Passed as True whichever branch produced NewPatientNumber above.
             cmdTemp.Parameters.AddWithValue("@AutoGeneratePatientNumber", True)
             cmdTemp.Parameters.AddWithValue("@PatientNumber", NewPatientNumber)
-            cmdTemp.Parameters.AddWithValue("@FirstName", clsMiscFunctions.CheckForNull(txtFirstName.Text))
-            cmdTemp.Parameters.AddWithValue("@LastName", clsMiscFunctions.CheckForNull(txtLastName.Text))
-            cmdTemp.Parameters.AddWithValue("@MI", clsMiscFunctions.CheckForNull(txtMI.Text))
-            cmdTemp.Parameters.AddWithValue("@Address", clsMiscFunctions.CheckForNull(txtAddress.Text))
-            cmdTemp.Parameters.AddWithValue("@City", clsMiscFunctions.CheckForNull(cboPatientCity.Text))
-            cmdTemp.Parameters.AddWithValue("@State", clsMiscFunctions.CheckForNull(txtPatientState.Text))
-            cmdTemp.Parameters.AddWithValue("@ZipCode", clsMiscFunctions.CheckForNull(txtPatientZipCode.Text))
-            cmdTemp.Parameters.AddWithValue("@Apt", clsMiscFunctions.CheckForNull(txtApt.Text))
-            cmdTemp.Parameters.AddWithValue("@HPhone", clsMiscFunctions.CheckForNull(txtHPhone.Text))
-            cmdTemp.Parameters.AddWithValue("@CPhone", clsMiscFunctions.CheckForNull(txtCPhone.Text))
-            cmdTemp.Parameters.AddWithValue("@WPhone", clsMiscFunctions.CheckForNull(txtWPhone.Text))
-            cmdTemp.Parameters.AddWithValue("@WPhoneExt", clsMiscFunctions.CheckForNull(txtWorkExtension.Text))
-            cmdTemp.Parameters.AddWithValue("@Email", clsMiscFunctions.CheckForNull(txtEmail.Text))
+            cmdTemp.Parameters.AddWithValue("@FirstName", NullIfEmpty(txtFirstName.Text))
+            cmdTemp.Parameters.AddWithValue("@LastName", NullIfEmpty(txtLastName.Text))
+            cmdTemp.Parameters.AddWithValue("@MI", NullIfEmpty(txtMI.Text))
+            cmdTemp.Parameters.AddWithValue("@Address", NullIfEmpty(txtAddress.Text))
+            cmdTemp.Parameters.AddWithValue("@City", NullIfEmpty(cboPatientCity.Text))
+            cmdTemp.Parameters.AddWithValue("@State", NullIfEmpty(txtPatientState.Text))
+            cmdTemp.Parameters.AddWithValue("@ZipCode", NullIfEmpty(txtPatientZipCode.Text))
+            cmdTemp.Parameters.AddWithValue("@Apt", NullIfEmpty(txtApt.Text))
+            cmdTemp.Parameters.AddWithValue("@HPhone", NullIfEmpty(txtHPhone.Text))
+            cmdTemp.Parameters.AddWithValue("@CPhone", NullIfEmpty(txtCPhone.Text))
+            cmdTemp.Parameters.AddWithValue("@WPhone", NullIfEmpty(txtWPhone.Text))
+            cmdTemp.Parameters.AddWithValue("@WPhoneExt", NullIfEmpty(txtWorkExtension.Text))
+            cmdTemp.Parameters.AddWithValue("@Email", NullIfEmpty(txtEmail.Text))
 
             cmdTemp.Transaction = cnTemp
             ' The first column of the first row returned by procAddToTablePatients becomes the new
@@ -96,23 +97,23 @@ Public Class frmAddPatientQuick
             cnTemp.Rollback()
             Cursor = Cursors.Default
             gConnection.Close()
-            CatchMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
         ' Logging runs only after the commit, outside the transaction, and is skipped when the
         ' save failed.
-        TrackChanges(MyUserName, MyString, MyPatientID)
+        InsertAudit(MyUserName, MyString, MyPatientID)
         gConnection.Close()
         Cursor = Cursors.Default
         ' Both sources refresh the same two patient lists; only "New Patient" also closes the
         ' appointment form.
         If CodePatientName = "Patient" Then
-            frmApptCust.FillComboBoxQuickClick()
-            frmApptCust.FillPatientComboBox()
+            frmMain.FillComboBoxQuickClick()
+            frmMain.FillPatientComboBox()
         Else
-            frmApptCust.FillComboBoxQuickClick()
-            frmApptCust.FillPatientComboBox()
+            frmMain.FillComboBoxQuickClick()
+            frmMain.FillPatientComboBox()
             clsFormsLibrary.frmApptCust.Close()
         End If
 
@@ -203,7 +204,7 @@ Public Class frmAddPatientQuick
                 gConnection.Close()
             Catch ex As Exception
                 gConnection.Close()
-                CatchMessage(Me, ex.StackTrace, ex.Message, True, "")
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Exit Sub
             End Try
         End If
@@ -271,7 +272,7 @@ Public Class frmAddPatientQuick
 
         Catch ex As Exception
             gConnection.Close()
-            CatchMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -311,5 +312,14 @@ Public Class frmAddPatientQuick
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' A zip passes at the length Load allows: 5 digits, or 7 characters where gDisplayWorkPhone is set.
+    ''' </summary>
+    Private Function ValidateZipCode(ByVal ZipCode As String) As Boolean
+        ZipCode = Trim(ZipCode)
+        If gDisplayWorkPhone Then Return ZipCode.Length = 7
+        Return ZipCode.Length = 5 AndAlso ZipCode.All(AddressOf Char.IsDigit)
+    End Function
 
 End Class

@@ -23,6 +23,7 @@ Public Class frmAddWaitingList
         cboLocations.Items.Clear()
 
         UpdateLocationsCombo()
+        UpdateApptTypesCombo()
 
         SetComboSelection(cboLocations, "", 0)
         cboResource.SelectedIndex = -1
@@ -42,11 +43,11 @@ Public Class frmAddWaitingList
         Try
             cboPatient.Items.Clear()
             cbopatientIndex.Items.Clear()
-            SqlCmd = New SqlCommand(StrCmd, Cnn)
+            SqlCmd = New SqlCommand(StrCmd, gConnection)
             SqlCmd.CommandType = CommandType.StoredProcedure
-            ' Cnn is shared by the whole form. It is opened only when closed and closed again on
+            ' gConnection is shared by the whole form. It is opened only when closed and closed again on
             ' both paths, so the next query finds it closed.
-            If Cnn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 SqlCmd.Connection.Open()
             End If
             myReader = SqlCmd.ExecuteReader
@@ -66,16 +67,16 @@ Public Class frmAddWaitingList
                 PatId = CLng(myReader.GetValue(0))
                 ' Both patient lists get one item per row in the same order, so an index in
                 ' cboPatient matches the same index in cbopatientIndex.
-                Dim indexc As Integer = cboPatient.Items.Add(New ComboboxItem(PatId, StrPatient))
+                Dim indexc As Integer = cboPatient.Items.Add(New Combo_Item(PatId, StrPatient))
                 Dim indexclean As Integer = cbopatientIndex.Items.Add(PatId)
             End While
 
             myReader.Close()
             SqlCmd = Nothing
-            Cnn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            Cnn.Close()
-            Call CrashReport(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -108,15 +109,15 @@ Public Class frmAddWaitingList
                 Try
                     ' Every selected item is read as a ComboboxItem. Items added any other way
                     ' would make these casts throw.
-                    PatId = CInt(CType(cboPatient.SelectedItem, ComboboxItem).IntValue)
+                    PatId = CInt(CType(cboPatient.SelectedItem, Combo_Item).Item_Value)
                     Dim StrNotes As String = "" & Trim(txtRemarks.Text)
                     Dim StrDate As Date = deExpires.DateTime
                     Dim strSchedType As String = cboApptType.Text
                     Dim strResource As String = cboResource.Text
 
-                    Dim intApptTypeId As Integer = CInt(CType(cboApptType.SelectedItem, ComboboxItem).IntValue)
-                    Dim intResId As Integer = CInt(CType(cboResource.SelectedItem, ComboboxItem).IntValue)
-                    Dim intLocId As Integer = CInt(CType(cboLocations.SelectedItem, ComboboxItem).IntValue)
+                    Dim intApptTypeId As Integer = CInt(CType(cboApptType.SelectedItem, Combo_Item).Item_Value)
+                    Dim intResId As Integer = CInt(CType(cboResource.SelectedItem, Combo_Item).Item_Value)
+                    Dim intLocId As Integer = CInt(CType(cboLocations.SelectedItem, Combo_Item).Item_Value)
                     ' Joins the resource and location ids as digits, so resource 12 at location 3
                     ' gives 123. The joined number must fit in an Integer, or CInt throws and the
                     ' catch reports it.
@@ -131,7 +132,7 @@ Public Class frmAddWaitingList
                         StrCmd = GetLocalSqlCommand("strSqlWaitingLstUpdate") & waitingId
                     End If
 
-                    SqlCmd = New SqlCommand(StrCmd, Cnn)
+                    SqlCmd = New SqlCommand(StrCmd, gConnection)
                     SqlCmd.Parameters.AddWithValue("@PatIndex", PatId)
                     Dim dtp5 As SqlParameter = SqlCmd.Parameters.AddWithValue("@ExpiryDate", StrDate)
                     Dim dtp6 As SqlParameter = SqlCmd.Parameters.AddWithValue("@Remarks", StrNotes)
@@ -142,43 +143,43 @@ Public Class frmAddWaitingList
                     Dim dtpResourceId As SqlParameter = SqlCmd.Parameters.AddWithValue("@ResourceId", intResId)
                     SqlCmd.Parameters.AddWithValue("@LocId", intApptTypeId)
 
-                    If Cnn.State = ConnectionState.Closed Then
+                    If gConnection.State = ConnectionState.Closed Then
                         SqlCmd.Connection.Open()
                     End If
                     SqlCmd.ExecuteNonQuery()
-                    Cnn.Close()
+                    gConnection.Close()
 
                 Catch ex As Exception
-                    Cnn.Close()
-                    Call CrashReport(Me, ex.StackTrace, ex.Message, True, "")
+                    gConnection.Close()
+                    Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                     ' A failed save leaves the form open with its entries, and the scheduler and
                     ' counter are not refreshed.
                     Exit Sub
                 End Try
 
-                frmScheduler.GetReport()
+                frmWaitingList.GetReport()
                 ShowWaitingListForm("Add")
                 deExpires.DateTime = Nothing
                 txtRemarks.Text = ""
                 Dim intCount As Integer = CountWaitingList()
                 ' The caption ends with the fresh waiting-list count, so it is read only after the
                 ' save has committed.
-                frmMain.BarSubItem8.Caption = gStr_frmMain_Waitlst_BarSubItem & intCount
+                frmMain.bbWaitingList.Caption = gStr_frmMain_Waitlst_BarSubItem & intCount
 
                 ' The counter colour depends on both the skin and the count. With the white skin a
                 ' non-empty list shows yellow and an empty one white; otherwise it shows dark blue
                 ' and black.
                 If intCount > 0 Then
-                    If gWaitingLstSkin = gWhite Then
-                        frmMain.BarSubItem8.Appearance.ForeColor = Color.Yellow
+                    If DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = gWhite Then
+                        frmMain.bbWaitingList.Appearance.ForeColor = Color.Yellow
                     Else
-                        frmMain.BarSubItem8.Appearance.ForeColor = Color.DarkBlue
+                        frmMain.bbWaitingList.Appearance.ForeColor = Color.DarkBlue
                     End If
                 Else
-                    If gWaitingLstSkin = gWhite Then
-                        frmMain.BarSubItem8.Appearance.ForeColor = Color.White
+                    If DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = gWhite Then
+                        frmMain.bbWaitingList.Appearance.ForeColor = Color.White
                     Else
-                        frmMain.BarSubItem8.Appearance.ForeColor = Color.Black
+                        frmMain.bbWaitingList.Appearance.ForeColor = Color.Black
                     End If
                 End If
 
@@ -199,10 +200,10 @@ Public Class frmAddWaitingList
         Dim ItemAdded As Boolean = False
         Dim OutMsg_Renamed As String = ""
         Try
-            cboApptType.Items.Clear()
-            SqlCmd = New SqlCommand(StrCmd, Cnn)
+            cboLocations.Items.Clear()
+            SqlCmd = New SqlCommand(StrCmd, gConnection)
             SqlCmd.CommandType = CommandType.Text
-            If Cnn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 SqlCmd.Connection.Open()
             End If
             myReader = SqlCmd.ExecuteReader
@@ -210,15 +211,15 @@ Public Class frmAddWaitingList
                 ItemAdded = True
                 PatId = CLng(myReader.GetValue(0))
                 StrPatient = "" & myReader.GetString(1)
-                Dim indexc As Integer = cboApptType.Items.Add(New ComboboxItem(PatId, StrPatient))
+                Dim indexc As Integer = cboLocations.Items.Add(New Combo_Item(PatId, StrPatient))
             End While
 
             myReader.Close()
             SqlCmd = Nothing
-            Cnn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            Cnn.Close()
-            Call CrashReport(Me, "Update Locations Combo", ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, "Update Locations Combo", ex.Message, True, "")
         End Try
     End Sub
 
@@ -236,16 +237,16 @@ Public Class frmAddWaitingList
 
         ' Requires a selected location. SelectedItem is read before the Try, so it has no error
         ' handling.
-        Dim accLocId As ComboboxItem = cboLocations.SelectedItem
-        Dim iLocId As Integer = accLocId.IntValue
+        Dim accLocId As Combo_Item = cboLocations.SelectedItem
+        Dim iLocId As Integer = accLocId.Item_Value
         cboResource.Items.Clear()
 
         Dim sSql As String = "SELECT * FROM tblresoursename where location_id = " & iLocId
 
         Try
-            cmd = New SqlCommand(sSql, Cnn)
+            cmd = New SqlCommand(sSql, gConnection)
             cmd.CommandType = CommandType.Text
-            If Cnn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             renGetresource = cmd.ExecuteReader
@@ -255,17 +256,83 @@ Public Class frmAddWaitingList
                 resourceid = renGetresource("resid").ToString
                 sResourceName = renGetresource("resourcename").ToString
 
-                Dim indexc As Integer = cboResource.Items.Add(New ComboboxItem(resourceid, sResourceName))
+                Dim indexc As Integer = cboResource.Items.Add(New Combo_Item(resourceid, sResourceName))
             Loop
 
             renGetresource.Close()
             cmd.Dispose()
-            Cnn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            Cnn.Close()
-            CrashReport("cboLocations_SelectedIndexChanged", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage("cboLocations_SelectedIndexChanged", ex.StackTrace, ex.Message, True, "")
         End Try
-        Cnn.Close()
+        gConnection.Close()
+    End Sub
+
+    ' Separates the parts of a phone number in the patient list.
+    Private Const Dash As String = "-"
+    ' The waiting-list options of the calendar: with gWaitingLstCalender = gYes the patient label
+    ' shows gStrPatientIndexLabel; the main window's waiting-list item shows the count after the
+    ' caption, highlighted on the White skin.
+    Private Const gYes As String = "Y", gWhite As String = "White"
+    Private Const gStr_frmMain_Waitlst_BarSubItem As String = "Waiting List ("
+    Private gWaitingLstCalender As String = "", gStrPatientIndexLabel As String = ""
+
+    Private Sub UpdateApptTypesCombo()
+        Dim SqlCmd As New SqlCommand("SELECT AppointmentTypeID, AppointmentType FROM AppointmentTypes ORDER BY AppointmentType", gConnection)
+        Try
+            If gConnection.State = ConnectionState.Closed Then SqlCmd.Connection.Open()
+            Dim myReader As SqlDataReader = SqlCmd.ExecuteReader
+            While myReader.Read
+                cboApptType.Items.Add(New Combo_Item(CLng(myReader.GetValue(0)), "" & myReader.GetString(1)))
+            End While
+            myReader.Close()
+            gConnection.Close()
+        Catch ex As Exception
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' False, after asking for it, while nothing is chosen in the list.
+    ''' </summary>
+    Private Function IsNoSelect(ByVal cbo As ComboBox, ByVal strWhat As String) As Boolean
+        If cbo.SelectedIndex >= 0 Then Return True
+        MsgBox("Please select a " & strWhat & ".", MsgBoxStyle.Information, "Waiting List")
+        cbo.Focus()
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Selects the item showing strText, or the item at intIndex when none does.
+    ''' </summary>
+    Private Sub SetComboSelection(ByVal cbo As ComboBox, ByVal strText As String, ByVal intIndex As Integer)
+        Dim i As Integer = cbo.FindStringExact(strText)
+        If i < 0 AndAlso intIndex < cbo.Items.Count Then i = intIndex
+        cbo.SelectedIndex = i
+    End Sub
+
+    Private Function GetLocalSqlCommand(ByVal strKey As String) As String
+        Select Case strKey
+            Case "strSqlWaitingLstAdd"
+                Return "INSERT INTO Schedule_WaitingList (PatientID, ResourceId, LocationId, ExpiryDate, Remarks) VALUES (@PatIndex, @ResourceId, @LocId, @ExpiryDate, @Remarks)"
+            Case "strSqlWaitingLstUpdate"
+                ' The caller appends the waiting id.
+                Return "UPDATE Schedule_WaitingList SET PatientID = @PatIndex, ResourceId = @ResourceId, LocationId = @LocId, ExpiryDate = @ExpiryDate, Remarks = @Remarks WHERE WaitingListId = "
+            Case "strSqlReadClinicLocations"
+                Return "SELECT LocationID, Name FROM Locations ORDER BY Name"
+        End Select
+        Return ""
+    End Function
+
+    Private Function CountWaitingList() As Integer
+        Return frmWaitingList.GetWaitingListCount()
+    End Function
+
+    Private Sub ShowWaitingListForm(ByVal strMode As String)
+        frmWaitingList.Show()
+        frmWaitingList.BringToFront()
     End Sub
 
 End Class

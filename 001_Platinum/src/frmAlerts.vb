@@ -3,6 +3,57 @@ Public Class frmAlerts
 #Region "declarations"
     Dim dtAlerts As New DataTable
     Dim bSAlerts As New BindingSource
+
+    ''' <summary>
+    ''' Reloads the list named in txtSource, as Update does.
+    ''' </summary>
+    Private Sub FillLists()
+        dtAlerts.Clear()
+        Select Case txtSource.Text
+            Case "Appointments" : GetAppointmentAlerts()
+            Case "Patients" : GetPatientAlerts()
+            Case "General" : GetGeneralAlerts()
+            Case "User" : GetUserAlerts()
+            Case "Expired" : GetExpiredAlerts()
+        End Select
+    End Sub
+
+    Private Sub FlashNotificationWindow(ByVal Message As String)
+        MsgBox(Message, MsgBoxStyle.Information, Me.Text)
+    End Sub
+
+    Private Function CheckIfBlank2(ByVal ctl As Control, ByVal Caption As String) As Boolean
+        If Trim(ctl.Text) <> "" Then Return True
+        MsgBox(Caption & " is required", MsgBoxStyle.Exclamation, basic_Validate.Message_title)
+        ctl.Select()
+        Return False
+    End Function
+
+    Private Function CheckIfDateTime(ByVal ctl As Control, ByVal Value As String, ByVal Caption As String) As Boolean
+        If IsDate(Value) Then Return True
+        MsgBox(Caption & " must be a date and time.", MsgBoxStyle.Exclamation, basic_Validate.Message_title)
+        ctl.Select()
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Adds the active users (id, "Last, First") to the list after the entries already in it.
+    ''' </summary>
+    Private Sub FillComboFromTable(ByVal cbo As ComboBox, ByVal ListName As String, ByVal UserId As Integer)
+        Dim cmd As New SqlClient.SqlCommand("spGetAllUsers", gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Using dr As SqlClient.SqlDataReader = cmd.ExecuteReader()
+                While dr.Read()
+                    cbo.Items.Add(New Combo_Item(dr.GetValue(0), dr.GetString(3) & ", " & dr.GetString(2)))
+                End While
+            End Using
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
 #End Region
 
 #Region "Page Load"
@@ -27,10 +78,10 @@ Public Class frmAlerts
         deAlertDate.DateTime = Today
         deAlertTime.Time = TimeOfDay
 
-        ' The single-user option is offered only when gintUserID is not zero. The blank entry with
+        ' The single-user option is offered only when gLoginID is not zero. The blank entry with
         ' id -1 comes first, so no user is selected at first.
-        If gintUserID <> 0 Then
-            cboUser.Items.Add(New Common.structComboData(-1, strUsers))
+        If gLoginID <> 0 Then
+            cboUser.Items.Add(New Combo_Item(-1, strUsers))
             Call FillComboFromTable(cboUser, "cboUser", 0)
         Else
             optUser.Enabled = False
@@ -53,7 +104,7 @@ Public Class frmAlerts
         ' twice.
         cboUser.Items.Clear()
         Dim strUsers As String = ""
-        cboUser.Items.Add(New Common.structComboData(-1, strUsers))
+        cboUser.Items.Add(New Combo_Item(-1, strUsers))
         Call FillComboFromTable(cboUser, "cboUser", 0)
     End Sub
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
@@ -105,16 +156,16 @@ Public Class frmAlerts
         Dim iRowCount As Integer
         Dim intAddedBy As Long = 0
         Try
-            If Not gsqlConn.State = ConnectionState.Open Then gsqlConn.Open()
+            If Not gConnection.State = ConnectionState.Open Then gConnection.Open()
             ds = New DataSet
             sda = New SqlClient.SqlDataAdapter
-            sda.SelectCommand = New SqlClient.SqlCommand(strSQL, gsqlConn)
+            sda.SelectCommand = New SqlClient.SqlCommand(strSQL, gConnection)
             sda.SelectCommand.CommandType = CommandType.StoredProcedure
             sda.Fill(ds, "User")
             sda.Dispose()
             ' The connection is closed before the loop, so each AddAlertAllUsers2 call opens and
             ' closes it again.
-            gsqlConn.Close()
+            gConnection.Close()
             If ds.Tables("User").Rows.Count > 0 Then
 
                 For iRowCount = 0 To ds.Tables("User").Rows.Count - 1
@@ -125,8 +176,8 @@ Public Class frmAlerts
 
             ds.Dispose()
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            gsqlConn.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
             Return False
         End Try
         Return True
@@ -145,24 +196,24 @@ Public Class frmAlerts
             ' goes in @intAddedBy, and the current login goes in @intCenterId.
             intAlertStatusID = 4
             strSQL = "spAddAlert"
-            sqlcomm = New SqlClient.SqlCommand(strSQL, gsqlConn)
+            sqlcomm = New SqlClient.SqlCommand(strSQL, gConnection)
             sqlcomm.Parameters.AddWithValue("@dtmAlert", dtmAlertDateTime)
             Dim para2 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAlertStatus", intAlertStatusID)
             Dim para3 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAddedBy", intUserId)
             Dim para4 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@bitActive", "1")
             Dim para5 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@strRemarks", Trim(txtRemarks.Text))
-            Dim para6 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intCenterId", gintUserID)
-            If gsqlConn.State = ConnectionState.Closed Then sqlcomm.Connection.Open()
+            Dim para6 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intCenterId", gLoginID)
+            If gConnection.State = ConnectionState.Closed Then sqlcomm.Connection.Open()
 
             sqlcomm.ExecuteNonQuery()
             sqlcomm.Dispose()
 
         Catch ex As Exception
-            gsqlConn.Close()
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Return False
         End Try
-        gsqlConn.Close()
+        gConnection.Close()
         Return True
 
 
@@ -183,29 +234,29 @@ Public Class frmAlerts
                 intAddedBy = 0
             Else
                 ' The blank first entry carries id -1.
-                intAddedBy = CType(cboUser.SelectedItem, Common.structComboData).intID
+                intAddedBy = CType(cboUser.SelectedItem, Combo_Item).Item_Value
             End If
             strSQL = "spAddAlert"
-            sqlcomm = New SqlClient.SqlCommand(strSQL, gsqlConn)
+            sqlcomm = New SqlClient.SqlCommand(strSQL, gConnection)
             Dim para1 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@dtmAlert", dtmAlertDateTime)
             sqlcomm.Parameters.AddWithValue("@intAlertStatus", intAlertStatusID)
             Dim para3 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAddedBy", intAddedBy)
             Dim para4 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@bitActive", "1")
             Dim para5 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@strRemarks", Trim(txtRemarks.Text))
-            Dim para6 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intCenterId", gintUserID)
-            If gsqlConn.State = ConnectionState.Closed Then sqlcomm.Connection.Open()
+            Dim para6 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intCenterId", gLoginID)
+            If gConnection.State = ConnectionState.Closed Then sqlcomm.Connection.Open()
 
             ' ExecuteNonQuery returns the number of rows affected, not the id of the new alert.
             Dim intAlertId As Integer = sqlcomm.ExecuteNonQuery()
             sqlcomm.Dispose()
 
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             AddAlert = False
-            gsqlConn.Close()
+            gConnection.Close()
             Exit Function
         End Try
-        gsqlConn.Close()
+        gConnection.Close()
         AddAlert = True
     End Function
 #End Region
@@ -221,7 +272,7 @@ Public Class frmAlerts
         Try
 
             sqlda = New SqlClient.SqlDataAdapter
-            sqlda.SelectCommand = New SqlClient.SqlCommand("spGetAppointmentAlerts", gsqlConn)
+            sqlda.SelectCommand = New SqlClient.SqlCommand("spGetAppointmentAlerts", gConnection)
             dtAlerts.Locale = System.Globalization.CultureInfo.InvariantCulture
             ' Fill appends to dtAlerts, so callers clear it first or the rows appear twice.
             iRowCount = sqlda.Fill(dtAlerts)
@@ -231,10 +282,10 @@ Public Class frmAlerts
             sqlcomm.Dispose()
             ' Fill leaves the connection open if it was already open, so it is closed here
             ' explicitly.
-            gsqlConn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            gsqlConn.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
     Public Sub GetPatientAlerts()
@@ -244,17 +295,17 @@ Public Class frmAlerts
         Try
 
             sqlda = New SqlClient.SqlDataAdapter
-            sqlda.SelectCommand = New SqlClient.SqlCommand("spGetPatientAlerts", gsqlConn)
+            sqlda.SelectCommand = New SqlClient.SqlCommand("spGetPatientAlerts", gConnection)
             dtAlerts.Locale = System.Globalization.CultureInfo.InvariantCulture
             iRowCount = sqlda.Fill(dtAlerts)
             bSAlerts.DataSource = dtAlerts
             dgvAlerts.DataSource = bSAlerts
             sqlda.Dispose()
             sqlcomm.Dispose()
-            gsqlConn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            gsqlConn.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
     Public Sub GetGeneralAlerts()
@@ -263,7 +314,7 @@ Public Class frmAlerts
         Try
 
             sqlda = New SqlClient.SqlDataAdapter
-            sqlda.SelectCommand = New SqlClient.SqlCommand("spGetGeneralAlerts", gsqlConn)
+            sqlda.SelectCommand = New SqlClient.SqlCommand("spGetGeneralAlerts", gConnection)
 
             dtAlerts.Locale = System.Globalization.CultureInfo.InvariantCulture
             sqlda.Fill(dtAlerts)
@@ -271,10 +322,10 @@ Public Class frmAlerts
             dgvAlerts.DataSource = bSAlerts
             sqlda.Dispose()
             sqlcomm.Dispose()
-            gsqlConn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            gsqlConn.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
     Public Sub GetUserAlerts()
@@ -283,9 +334,9 @@ Public Class frmAlerts
 
         Try
 
-            sqlcomm = New SqlClient.SqlCommand("spGetUserAlerts", gsqlConn)
+            sqlcomm = New SqlClient.SqlCommand("spGetUserAlerts", gConnection)
             sqlcomm.CommandType = CommandType.StoredProcedure
-            sqlcomm.Parameters.AddWithValue("@intAddedBy", gintUserID)
+            sqlcomm.Parameters.AddWithValue("@intAddedBy", gLoginID)
             sqlda = New SqlClient.SqlDataAdapter
             sqlda.SelectCommand = sqlcomm
             dtAlerts.Locale = System.Globalization.CultureInfo.InvariantCulture
@@ -294,10 +345,10 @@ Public Class frmAlerts
             dgvAlerts.DataSource = bSAlerts
             sqlda.Dispose()
             sqlcomm.Dispose()
-            gsqlConn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            gsqlConn.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
     Public Sub GetExpiredAlerts()
@@ -306,9 +357,9 @@ Public Class frmAlerts
 
         Try
 
-            sqlcomm = New SqlClient.SqlCommand("spGetExpiredAlerts", gsqlConn)
+            sqlcomm = New SqlClient.SqlCommand("spGetExpiredAlerts", gConnection)
             sqlcomm.CommandType = CommandType.StoredProcedure
-            Dim param6 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAddedBy", gintUserID)
+            Dim param6 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAddedBy", gLoginID)
             sqlda = New SqlClient.SqlDataAdapter
             sqlda.SelectCommand = sqlcomm
             dtAlerts.Locale = System.Globalization.CultureInfo.InvariantCulture
@@ -317,10 +368,10 @@ Public Class frmAlerts
             dgvAlerts.DataSource = bSAlerts
             sqlda.Dispose()
             sqlcomm.Dispose()
-            gsqlConn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            gsqlConn.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
 #End Region
@@ -333,7 +384,7 @@ Public Class frmAlerts
         Dim iRowCount As Integer
 
         Try
-            sqlcomm = New SqlClient.SqlCommand("spGetPatientAlertsByPatientID", gsqlConn)
+            sqlcomm = New SqlClient.SqlCommand("spGetPatientAlertsByPatientID", gConnection)
             sqlcomm.CommandType = CommandType.StoredProcedure
             Dim param1 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intPatientID", intPatientId)
             Dim param2 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@bitActive", strStatus)
@@ -348,10 +399,10 @@ Public Class frmAlerts
             dgvAlerts.DataSource = bSAlerts
             sqlda.Dispose()
             sqlcomm.Dispose()
-            gsqlConn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            gsqlConn.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
 
@@ -396,7 +447,7 @@ Public Class frmAlerts
             Next
             Call FillLists()
         Catch ex As Exception
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -405,50 +456,50 @@ Public Class frmAlerts
     ''' row is not saved by this call.
     ''' </summary>
     Private Sub UpdatePatientAlert(ByVal intID As Integer, ByVal blnA As Boolean, ByVal strName As String, ByVal dteAlert As Date)
-        Dim sqlcomm As New SqlClient.SqlCommand("spUpdatePatientAlert", gsqlConn)
+        Dim sqlcomm As New SqlClient.SqlCommand("spUpdatePatientAlert", gConnection)
         Try
 
-            If gsqlConn.State <> ConnectionState.Open Then
-                gsqlConn.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
             Dim para1 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAlertId", intID)
             Dim para2 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@strRemarks", strName)
             sqlcomm.CommandType = CommandType.StoredProcedure
             Dim intAlertID As Object = sqlcomm.ExecuteScalar
-            gsqlConn.Close()
+            gConnection.Close()
             sqlcomm.Dispose()
 
         Catch ex As Exception
-            gsqlConn.Close()
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
     Private Sub UpdateAlert(ByVal intID As Integer, ByVal blnA As Boolean, ByVal strName As String, ByVal dteAlert As Date)
-        Dim sqlcomm As New SqlClient.SqlCommand("spUpdateAlert", gsqlConn)
+        Dim sqlcomm As New SqlClient.SqlCommand("spUpdateAlert", gConnection)
         Try
 
-            If gsqlConn.State <> ConnectionState.Open Then
-                gsqlConn.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
             Dim para1 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAlertId", intID)
             sqlcomm.Parameters.AddWithValue("@bitActive", blnA)
             Dim para3 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@strRemarks", strName)
             sqlcomm.CommandType = CommandType.StoredProcedure
             sqlcomm.ExecuteScalar()
-            gsqlConn.Close()
+            gConnection.Close()
             sqlcomm.Dispose()
 
         Catch ex As Exception
-            gsqlConn.Close()
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
     Private Sub UpdateGeneralAlert(ByVal intID As Integer, ByVal blnA As Boolean, ByVal strName As String, ByVal dteAlert As Date)
-        Dim sqlcomm As New SqlClient.SqlCommand("spUpdateGeneralAlert", gsqlConn)
+        Dim sqlcomm As New SqlClient.SqlCommand("spUpdateGeneralAlert", gConnection)
         Try
-            If gsqlConn.State <> ConnectionState.Open Then gsqlConn.Open()
+            If gConnection.State <> ConnectionState.Open Then gConnection.Open()
             ' This is the only update that also sends the alert date.
             Dim para1 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAlertId", intID)
             Dim para2 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@bitActive", blnA)
@@ -456,12 +507,12 @@ Public Class frmAlerts
             Dim para4 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@dtmAlertDate", dteAlert)
             sqlcomm.CommandType = CommandType.StoredProcedure
             Dim intAlertID As Object = sqlcomm.ExecuteScalar
-            gsqlConn.Close()
+            gConnection.Close()
             sqlcomm.Dispose()
 
         Catch ex As Exception
-            gsqlConn.Close()
-            FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 #End Region
@@ -479,7 +530,7 @@ Public Class frmAlerts
         Me.Cursor = Cursors.WaitCursor
         Call UpdateGrid()
         gblnAlerts = True
-        frmMDIMain.mdiSchedulerControl.RefreshSchedulerData()
+        frmMain.RefreshSchedulerData()
         dtAlerts.Clear()
         Select Case txtSource.Text
             Case "Appointments"
@@ -529,9 +580,9 @@ Public Class frmAlerts
             Dim sqlda As SqlClient.SqlDataAdapter
             Dim iRowCount As Integer
             Try
-                sqlcomm = New SqlClient.SqlCommand("spGetAlertsToUpdate", gsqlConn)
+                sqlcomm = New SqlClient.SqlCommand("spGetAlertsToUpdate", gConnection)
                 sqlcomm.CommandType = CommandType.StoredProcedure
-                sqlcomm.Parameters.AddWithValue("@intAddedBy", gintUserID)
+                sqlcomm.Parameters.AddWithValue("@intAddedBy", gLoginID)
                 Dim param1 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@dteStart", dteFrom)
                 Dim param2 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@dteEnd", dteTo)
                 Dim param3 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@bitActive", blnActive)
@@ -542,10 +593,10 @@ Public Class frmAlerts
                 dgvAlerts.DataSource = bSAlerts
                 sqlda.Dispose()
                 sqlcomm.Dispose()
-                gsqlConn.Close()
+                gConnection.Close()
             Catch ex As Exception
-                FormErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-                gsqlConn.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
             End Try
         End If
     End Sub

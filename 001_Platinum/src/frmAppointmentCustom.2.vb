@@ -36,6 +36,12 @@ Partial Public Class frmAppointmentCustom
     Friend WithEvents cmdAddstaff As System.Windows.Forms.Button
     Friend WithEvents chkPreventCalExport As DevExpress.XtraEditors.CheckEdit
 
+    Private ShouldSetKeyboardFocus As Boolean
+
+    Private Sub SetInitialKeyboardFocus()
+        Me.cmbLocation.Focus()
+    End Sub
+
     ''' <summary>
     ''' Handles each layout load but moves keyboard focus only while ShouldSetKeyboardFocus is set.
     ''' </summary>
@@ -50,16 +56,16 @@ Partial Public Class frmAppointmentCustom
     End Sub
     Protected ReadOnly Property Appointments() As AppointmentStorage
         Get
-            ' Looked up through Control.Storage on every read rather than cached, so it always
-            ' follows the current storage. It throws if Control or its Storage is Nothing.
-            Return Control.Storage.Appointments
+            ' Looked up through the scheduler's Storage on every read rather than cached, so it always
+            ' follows the current storage. It throws if the scheduler or its Storage is Nothing.
+            Return scheduler.Storage.Appointments
         End Get
     End Property
     Protected ReadOnly Property IsUpdateSuspended() As Boolean
         Get
             ' Any positive count means updates are suspended. Zero or below counts as not
             ' suspended.
-            Return updateSuspendCount > 0
+            Return updateLockCount > 0
         End Get
     End Property
 End Class

@@ -45,7 +45,7 @@ Partial Public Class frmAppointmentCustom
         My.Forms.frmAppointmentCustom.DateEdit4.Text = ""
         My.Forms.frmAppointmentCustom.TextBox38.Text = ""
         My.Forms.frmAppointmentCustom.TextBox39.Text = ""
-        modGlobal.blnRecurrenceChanged = False
+        blnRecurrenceChanged = False
         My.Forms.frmAppointmentCustom.TimeEdit2.Time = TimeEdit2.Time
         My.Forms.frmAppointmentCustom.TimeEdit3.Time = TimeEdit3.Time
 

@@ -163,9 +163,9 @@ Partial Public Class frmAppointmentCustom
         ' cmbLocation_SelectedIndexChanged.
         Me.cmbLocation.Items.Clear()
         strPreviousName = Language.GetString(60093)
-        Me.cmbLocation.Items.Add(New TherapistName(lngTherapistID, strPreviousName))
+        Me.cmbLocation.Items.Add(New Combo_Item(lngTherapistID, strPreviousName))
         Dim intCurrentYear As Integer
-        LoadComboBox(Me.cmbLocation, Language.GetString(53802), 0)
+        FillComboBox(Me.cmbLocation, Language.GetString(53802), 0)
 
         minuteInterval = CType(My.Forms.frmMain.SchedulerControl1.WorkWeekView.TimeScale.Minutes, Short)
 
@@ -244,14 +244,14 @@ Partial Public Class frmAppointmentCustom
         Dim strSQL As String = Language.GetString(60116)
         Dim cmdCurrentTrans As SqlCommand
         Try
-            cmdCurrentTrans = New SqlCommand(strSQL, SqlConnectionclass)
+            cmdCurrentTrans = New SqlCommand(strSQL, gConnection)
             cmdCurrentTrans.CommandType = CommandType.StoredProcedure
             Dim params As SqlParameterCollection = cmdCurrentTrans.Parameters
-            params.AddWithValue(Language.GetString(823), CType(Me.cmbLocation.SelectedItem, TherapistName).ID)
+            params.AddWithValue(Language.GetString(823), CType(Me.cmbLocation.SelectedItem, Combo_Item).Item_Value)
 
             ' Opens the shared connection only if it is closed. Both the success and error paths
             ' close it again.
-            If SqlConnectionclass.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmdCurrentTrans.Connection.Open()
             End If
 
@@ -265,10 +265,10 @@ Partial Public Class frmAppointmentCustom
             rdrCurrentTrans.Close()
             cmdCurrentTrans = Nothing
 
-            SqlConnectionclass.Close()
+            gConnection.Close()
         Catch e As Exception
-            SqlConnectionclass.Close()
-            ErrorMsgBox(Me, e.StackTrace, e.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, e.StackTrace, e.Message, True, "")
         End Try
 
 
@@ -297,8 +297,8 @@ Partial Public Class frmAppointmentCustom
             Dim thing As System.Windows.Forms.DialogResult = My.Forms.frmInput.ShowDialog()
             Me.cmbLocation.Items.Clear()
             strPreviousName = Language.GetString(60093)
-            Me.cmbLocation.Items.Add(New TherapistName(lngTherapistID, strPreviousName))
-            LoadComboBox(Me.cmbLocation, Language.GetString(53802), 0)
+            Me.cmbLocation.Items.Add(New Combo_Item(lngTherapistID, strPreviousName))
+            FillComboBox(Me.cmbLocation, Language.GetString(53802), 0)
             Me.cmbLocation.Text = strAddress
         Else
 
@@ -310,7 +310,7 @@ Partial Public Class frmAppointmentCustom
             ' add the patient's address
             Dim oAppt As New clsAppointment
 
-            Dim index As Integer = CInt(CType(Me.cmbLocation.SelectedItem, TherapistName).ID)
+            Dim index As Integer = CInt(CType(Me.cmbLocation.SelectedItem, Combo_Item).Item_Value)
             oAppt.GetAppointmentByID(index)
 
             ' The description is filled only when it is empty, so text already there is never

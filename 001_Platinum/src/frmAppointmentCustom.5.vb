@@ -19,11 +19,11 @@ Partial Public Class frmAppointmentCustom
         Dim cmdString As String = localization.ReadXmlValue(60211)
         Dim sParam As String = ceSubject.Text
         Try
-            Dim cmd As New SqlClient.SqlCommand(cmdString, connection.conn)
+            Dim cmd As New SqlClient.SqlCommand(cmdString, gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             Dim prm As SqlClient.SqlParameter = cmd.Parameters.AddWithValue(localization.ReadXmlValue(60276), sParam)
             ' Opens only a closed connection, so an open shared one is reused.
-            If connection.conn.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             rdr = cmd.ExecuteReader
             If rdr.Read Then
                 ' Only the first column of the first row is read. With no row, iMinutes stays 0
@@ -42,9 +42,9 @@ Partial Public Class frmAppointmentCustom
         Catch
         End Try
         ' Closes the shared connection even when the lookup failed.
-        connection.conn.Close()
+        gConnection.Close()
         ' Runs whether or not the duration lookup succeeded.
-        If connection.appointmentform_load Then
+        If blnAppOpen Then
             AddUDF()
             TextBox1.Text = localization.ReadXmlValue(60197) + ceSubject.Text + localization.ReadXmlValue(60204) + TextBox1.Text
         End If

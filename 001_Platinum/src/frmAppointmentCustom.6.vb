@@ -19,19 +19,19 @@ Partial Public Class frmAppointmentCustom
         Dim strRecurrencePattern As String = ""
 
         ' The location comes from the scheduler's location list, not from this form.
-        intLocationId = CType(frmScheduler.ddlLocation.SelectedItem, clsComboItem).ComboValue
+        intLocationId = CType(My.Forms.frmMain.ccLocation.SelectedItem, Combo_Item).Item_Value
 
         Dim dtGridStartTime As DateTime
         Dim dtGridEndTime As DateTime
 
         ' An empty patient field stops the save before anything is changed.
-        If txtPatient.Text = "" Then
-            MsgBox("Appointment needs to be attach to a patient" & strNewLine & "Please select a patient.", MsgBoxStyle.Information, "New Appointment")
+        If cmbLocation.Text = "" Then
+            MsgBox("Appointment needs to be attach to a patient" & vbNewLine & "Please select a patient.", MsgBoxStyle.Information, "New Appointment")
             Exit Sub
         End If
 
         ' The Timeline view skips the opening-hours check entirely.
-        If frmScheduler.SchedulerControl1.ActiveViewType <> SchedulerViewType.Timeline Then
+        If My.Forms.frmMain.SchedulerControl1.ActiveViewType <> SchedulerViewType.Timeline Then
             'check if time is in between the opening times
 
             Dim objPrgOptions As New clsProgramOptions
@@ -46,7 +46,7 @@ Partial Public Class frmAppointmentCustom
             ' The Then branch is empty on purpose, so only the Else rejects. Both bounds are
             ' inclusive: a start equal to the opening time or an end equal to the closing time is
             ' accepted.
-            If Not cmbStartTime.Time < dtGridStartTime And Not cmbEndTime.Time > dtGridEndTime Then
+            If Not teStart.Time < dtGridStartTime And Not teEnd.Time > dtGridEndTime Then
 
             Else
                 MsgBox("Appointment time is outside the opening times" & vbCrLf & "Please select another time slot.", MsgBoxStyle.Exclamation, "Opening Times")
@@ -81,33 +81,33 @@ Partial Public Class frmAppointmentCustom
             ' Every path after this point must reach EndUpdate: the single path at the
             ' non-repeating exit, the repeating path after the occurrence loop, and the Catch
             ' block.
-            frmScheduler.SchedulerControl1.BeginUpdate()
+            My.Forms.frmMain.SchedulerControl1.BeginUpdate()
 
             'set subject as it does not link to a field
             controller.Subject = txtSubject.Text
 
-            controller.SetStatus(cmbStatus.Status)
+            controller.SetStatus(cbeStatus.Status)
 
-            controller.SetLabel(cmbLabel.Label)
+            controller.SetLabel(cbeLabel.Label)
 
-            controller.AllDay = chkAllDay.Checked
+            controller.AllDay = cbeAllDay.Checked
 
             'populate custom controller
 
-            controller.DisplayStart = dtDate.DateTime.Date() + cmbStartTime.Time.TimeOfDay
-            controller.DisplayEnd = dtDateEnd.DateTime.Date() + cmbEndTime.Time.TimeOfDay
+            controller.DisplayStart = deDateBox.DateTime.Date() + teStart.Time.TimeOfDay
+            controller.DisplayEnd = deDateBoxEnd.DateTime.Date() + teEnd.Time.TimeOfDay
             controller.Description = Trim(txtDescription.Text)
-            controller.CustomName = txtAppointmentFor.Text
-            controller.CustomStatus = cmbCustomStatus.Text
-            controller.PatientId = CType(txtPatient.SelectedItem, clsComboItem).ComboValue
+            controller.CustomName = txtCustomName.Text
+            controller.CustomStatus = txtCustomStatus.Text
+            controller.PatientId = CType(cmbLocation.SelectedItem, Combo_Item).Item_Value
             controller.DateEntered = Now()
-            controller.UserId = intUserId
+            controller.UserId = gLoginID
             ' CInt of a Boolean gives -1 for True and 0 for False, and that is the value stored.
-            controller.Transportation = CInt(cbTransportation.Checked)
-            controller.TransportationAddress = txtTranspoAdd.Text
-            controller.TransportationRemarks = Trim(txtTranspo.Text)
-            controller.Alert = CInt(cbAlertMessage.Checked)
-            controller.AlertActive = CInt(cbAlert.Checked)
+            controller.Transportation = CInt(ceTransportation.Checked)
+            controller.TransportationAddress = txtTransportationAddress.Text
+            controller.TransportationRemarks = Trim(txtTransportationRemarks.Text)
+            controller.Alert = CInt(ceAlerts.Checked)
+            controller.AlertActive = CInt(ceAlertsActive.Checked)
             controller.AlertRemarks = Trim(txtAlertRemarks.Text)
 
             controller.LocationId = intLocationId
@@ -118,8 +118,8 @@ Partial Public Class frmAppointmentCustom
 
             'populate start date and end date
             If CDate(controller.OrigStartDate.ToString) = Date.MinValue Then
-                controller.OrigStartDate = dtDate.DateTime.Date() + cmbStartTime.Time.TimeOfDay
-                controller.OrigEndDate = dtDateEnd.DateTime.Date() + cmbEndTime.Time.TimeOfDay
+                controller.OrigStartDate = deDateBox.DateTime.Date() + teStart.Time.TimeOfDay
+                controller.OrigEndDate = deDateBoxEnd.DateTime.Date() + teEnd.Time.TimeOfDay
             End If
 
             controller.ApplyChanges()
@@ -128,20 +128,20 @@ Partial Public Class frmAppointmentCustom
             ' for repeating appointments.
             If blnIsRepeatingAppointment = False Then
 
-                frmScheduler.SchedulerControl1.EndUpdate()
+                My.Forms.frmMain.SchedulerControl1.EndUpdate()
                 RefreshScheduler()
 
                 Cursor.Current = Cursors.Default
 
                 If blnIsConnected Then
 
-                    intAppointmentCounter = GetAppointmentCounter(CType(txtPatient.SelectedItem, clsComboItem).ComboValue)
+                    intAppointmentCounter = GetAppointmentCounter(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
 
                 End If
 
                 If blnIsConnectedLocation Then
 
-                    intAppointmentLocationCounter = GetAppointmentLocationCounter(CType(txtPatient.SelectedItem, clsComboItem).ComboValue)
+                    intAppointmentLocationCounter = GetAppointmentLocationCounter(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
 
                 End If
 
@@ -172,7 +172,7 @@ Partial Public Class frmAppointmentCustom
 
                 End If
 
-                SendAppointmentNotifs(chkSendEmail.Checked, intAppointmentId)
+                SendAppointmentNotifs(ckEmailReminder.Checked, intAppointmentId)
                 SendSMS(chbSendSMS.Checked, intAppointmentId)
                 ' With a cellphone value, both the appointment SMS and the confirmation SMS are
                 ' sent. Otherwise only the appointment SMS is sent.
@@ -196,7 +196,7 @@ Partial Public Class frmAppointmentCustom
                 intLastAppointmentId = GetAppointment()
             End If
 
-            SendAppointmentNotifs(chkSendEmail.Checked, intLastAppointmentId)
+            SendAppointmentNotifs(ckEmailReminder.Checked, intLastAppointmentId)
             SendSMS(chbSendSMS.Checked, intLastAppointmentId)
 
             If strCellphone <> "" Then
@@ -226,40 +226,40 @@ Partial Public Class frmAppointmentCustom
             objApp.Description = controller.Description
             objApp.ResourceId = controller.ResourceId
 
-            objApp.Start = frmRecurrence.dtDate.Text & " " & cmbStartTime.Text
+            objApp.Start = frmRecurrenceCustom.dteStartDate.Text & " " & teStart.Text
             ' The length comes from the time editors, not from the dates. For example, 09:00 to
             ' 10:30 gives 90 minutes, so each occurrence keeps the same duration.
-            objApp.End = objApp.Start.AddMinutes(DateDiff(DateInterval.Minute, cmbStartTime.Time, cmbEndTime.Time))
+            objApp.End = objApp.Start.AddMinutes(DateDiff(DateInterval.Minute, teStart.Time, teEnd.Time))
 
             'check if a recurrence pattern is selected
-            If frmRecurrence.rbDaily.Checked Then
+            If frmRecurrenceCustom.optDaily.Checked Then
 
                 'daily recurrence
 
                 strRecurrencePattern = "daily recurrence: Appointment start every "
 
 
-                If frmRecurrence.rbDaily.Checked And Not frmRecurrence.rbDayInterval.Checked And Not frmRecurrence.rbEveryWeekday.Checked Then
+                If frmRecurrenceCustom.optDaily.Checked And Not frmRecurrenceCustom.optDailyEvery.Checked And Not frmRecurrenceCustom.optDaily0.Checked Then
                     'Daily recurrence
                     objApp.RecurrenceInfo.Type = RecurrenceType.Daily
 
                     'Start in date
                     objApp.RecurrenceInfo.Start = objApp.Start
 
-                    If frmRecurrence.rbEndAfter.Checked Then
+                    If frmRecurrenceCustom.optEndAfter.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
 
                         'End after
-                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
                         'End after (End date)
 
-                        objApp.RecurrenceInfo.End = objApp.RecurrenceInfo.Start.AddDays(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.End = objApp.RecurrenceInfo.Start.AddDays(frmRecurrenceCustom.seOccurrences.Text)
 
-                    ElseIf frmRecurrence.rbEndBy.Checked Then
+                    ElseIf frmRecurrenceCustom.optEndBy.Checked Then
                         ' Whole days between the recurrence start date and the end-by date are
                         ' added to Start to give the end.
-                        Dim intDays As Integer = CInt(DateDiff(DateInterval.Day, frmRecurrence.dtDate.DateTime, frmRecurrence.dtEndBy.DateTime))
+                        Dim intDays As Integer = CInt(DateDiff(DateInterval.Day, frmRecurrenceCustom.dteStartDate.DateTime, frmRecurrenceCustom.dteEndDate.DateTime))
                         objApp.RecurrenceInfo.Range = RecurrenceRange.EndByDate
                         'End after (End date)
 
@@ -270,7 +270,7 @@ Partial Public Class frmAppointmentCustom
                 End If
 
 
-                If frmRecurrence.rbDaily.Checked And frmRecurrence.rbDayInterval.Checked Then
+                If frmRecurrenceCustom.optDaily.Checked And frmRecurrenceCustom.optDailyEvery.Checked Then
                     'daily recurrence
 
                     objApp.RecurrenceInfo.Type = RecurrenceType.Daily
@@ -278,19 +278,19 @@ Partial Public Class frmAppointmentCustom
                     'Start in date
                     objApp.RecurrenceInfo.Start = objApp.Start
 
-                    objApp.RecurrenceInfo.Periodicity = frmRecurrence.seDayInterval.Text
+                    objApp.RecurrenceInfo.Periodicity = frmRecurrenceCustom.spnDaily.Text
 
-                    If frmRecurrence.rbEndAfter.Checked Then
+                    If frmRecurrenceCustom.optEndAfter.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
 
                         'End after
-                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
                         'End after (End date)
-                        objApp.RecurrenceInfo.End = objApp.RecurrenceInfo.Start.AddDays(frmRecurrence.seOccurrences.Text * frmRecurrence.seDayInterval.Text)
+                        objApp.RecurrenceInfo.End = objApp.RecurrenceInfo.Start.AddDays(frmRecurrenceCustom.seOccurrences.Text * frmRecurrenceCustom.spnDaily.Text)
 
-                    ElseIf frmRecurrence.rbEndBy.Checked Then
-                        Dim intDays As Integer = CInt(DateDiff(DateInterval.Day, frmRecurrence.dtDate.DateTime, frmRecurrence.dtEndBy.DateTime))
+                    ElseIf frmRecurrenceCustom.optEndBy.Checked Then
+                        Dim intDays As Integer = CInt(DateDiff(DateInterval.Day, frmRecurrenceCustom.dteStartDate.DateTime, frmRecurrenceCustom.dteEndDate.DateTime))
                         objApp.RecurrenceInfo.Range = RecurrenceRange.EndByDate
 
                         'End after (End date)
@@ -301,18 +301,18 @@ Partial Public Class frmAppointmentCustom
 
                 ' The "every weekday" option is stored as a weekly pattern limited to the selected
                 ' days, not as a daily one.
-                If frmRecurrence.rbDaily.Checked And frmRecurrence.rbEveryWeekday.Checked Then
+                If frmRecurrenceCustom.optDaily.Checked And frmRecurrenceCustom.optDaily0.Checked Then
                     'weekly recurrence
                     objApp.RecurrenceInfo.Type = RecurrenceType.Weekly
 
                     'Start in date
                     objApp.RecurrenceInfo.Start = objApp.Start
 
-                    If frmRecurrence.rbEndAfter.Checked Then
+                    If frmRecurrenceCustom.optEndAfter.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
 
                         'End after
-                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
                         'End after (End date)
                         Dim oInterval As TimeInterval
@@ -333,15 +333,15 @@ Partial Public Class frmAppointmentCustom
                         objApp.RecurrenceInfo.WeekDays = CType(CInt(strRecurEvery), WeekDays)
 
                         objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
-                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
 
-                    ElseIf frmRecurrence.rbEndBy.Checked Then
+                    ElseIf frmRecurrenceCustom.optEndBy.Checked Then
 
                         objApp.RecurrenceInfo.Range = RecurrenceRange.EndByDate
 
                         'End after (End date)
-                        objApp.RecurrenceInfo.End = frmRecurrence.dtEndBy.DateTime
+                        objApp.RecurrenceInfo.End = frmRecurrenceCustom.dteEndDate.DateTime
 
                         'Recur every
 
@@ -353,7 +353,7 @@ Partial Public Class frmAppointmentCustom
 
                 End If
 
-            ElseIf frmRecurrence.rbWeekly.Checked Then
+            ElseIf frmRecurrenceCustom.optWeekly.Checked Then
 
                 'weekly recurrence
 
@@ -363,14 +363,14 @@ Partial Public Class frmAppointmentCustom
                 objApp.RecurrenceInfo.Start = objApp.Start
 
                 objApp.RecurrenceInfo.Type = RecurrenceType.Weekly
-                objApp.RecurrenceInfo.Periodicity = frmRecurrence.seWeekInterval.Text
+                objApp.RecurrenceInfo.Periodicity = frmRecurrenceCustom.spnTimeWeek.Text
                 objApp.RecurrenceInfo.WeekDays = GetSelectedWeekDays()
 
-                If frmRecurrence.rbEndAfter.Checked Then
+                If frmRecurrenceCustom.optEndAfter.Checked Then
                     objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
 
                     'End after
-                    objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                    objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
                     'End after (End date)
                     Dim oInterval As TimeInterval
@@ -381,11 +381,11 @@ Partial Public Class frmAppointmentCustom
                     objApp.RecurrenceInfo.Range = RecurrenceRange.EndByDate
 
                     'End after (End date)
-                    objApp.RecurrenceInfo.End = frmRecurrence.dtEndBy.DateTime
+                    objApp.RecurrenceInfo.End = frmRecurrenceCustom.dteEndDate.DateTime
 
                 End If
 
-            ElseIf frmRecurrence.rbMonthly.Checked Then
+            ElseIf frmRecurrenceCustom.optMonthly.Checked Then
 
                 'monthly recurrence
 
@@ -398,46 +398,46 @@ Partial Public Class frmAppointmentCustom
 
                 ' A fixed day number with WeekOfMonth.None means "day N of the month". The other
                 ' branch uses a week position plus a weekday instead.
-                If frmRecurrence.rbDayOfMonth.Checked Then
+                If frmRecurrenceCustom.optMonthlyEvery.Checked Then
                     'On Monthday
-                    objApp.RecurrenceInfo.DayNumber = CInt(frmRecurrence.seDayNumber.Text)
+                    objApp.RecurrenceInfo.DayNumber = CInt(frmRecurrenceCustom.spnDay.Text)
                     'Of this Month
                     objApp.RecurrenceInfo.WeekOfMonth = WeekOfMonth.None
                     'recur every periodicity
-                    objApp.RecurrenceInfo.Periodicity = frmRecurrence.seMonthInterval.Text
+                    objApp.RecurrenceInfo.Periodicity = frmRecurrenceCustom.seMonthInterval.Text
 
-                    If frmRecurrence.rbEndAfter.Checked Then
+                    If frmRecurrenceCustom.optEndAfter.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
 
                         'End after
-                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
                         'End after (End date)
                         Dim oInterval As TimeInterval
                         oInterval = AppointmentCollection.CalcPatternInterval(objApp)
                         objApp.RecurrenceInfo.End = oInterval.End
 
-                    ElseIf frmRecurrence.rbEndBy.Checked Then
+                    ElseIf frmRecurrenceCustom.optEndBy.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.EndByDate
 
                         'End after (End date)
-                        objApp.RecurrenceInfo.End = frmRecurrence.dtEndBy.DateTime
+                        objApp.RecurrenceInfo.End = frmRecurrenceCustom.dteEndDate.DateTime
 
                     End If
 
-                ElseIf frmRecurrence.rbMonthlyThe.Checked Then
+                ElseIf frmRecurrenceCustom.optMonthly0.Checked Then
                     'recur every periodicity
-                    objApp.RecurrenceInfo.Periodicity = frmRecurrence.seMonthIntervalThe.Text
+                    objApp.RecurrenceInfo.Periodicity = frmRecurrenceCustom.seMonthIntervalThe.Text
 
                     'corresponding week and day of the month
-                    objApp.RecurrenceInfo.WeekOfMonth = GetWeekOfMonth(frmRecurrence.cmbWeekOfMonth.Text)
-                    objApp.RecurrenceInfo.WeekDays = GetWeekDays(frmRecurrence.cmbWeekDay.Text)
+                    objApp.RecurrenceInfo.WeekOfMonth = GetWeekOfMonth(frmRecurrenceCustom.cboMonth.Text)
+                    objApp.RecurrenceInfo.WeekDays = GetWeekDays(frmRecurrenceCustom.cboFirstMonthWeek.Text)
 
-                    If frmRecurrence.rbEndAfter.Checked Then
+                    If frmRecurrenceCustom.optEndAfter.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
 
                         'End after
-                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
                         'End after (End date)
                         Dim oInterval As TimeInterval
@@ -448,13 +448,13 @@ Partial Public Class frmAppointmentCustom
                         objApp.RecurrenceInfo.Range = RecurrenceRange.EndByDate
 
                         'End after (End date)
-                        objApp.RecurrenceInfo.End = frmRecurrence.dtEndBy.DateTime
+                        objApp.RecurrenceInfo.End = frmRecurrenceCustom.dteEndDate.DateTime
 
                     End If
 
                 End If
 
-            ElseIf frmRecurrence.rbYearly.Checked Then
+            ElseIf frmRecurrenceCustom.optYearly.Checked Then
 
                 'yearly recurrence
 
@@ -465,58 +465,58 @@ Partial Public Class frmAppointmentCustom
                 'Start in date
                 objApp.RecurrenceInfo.Start = objApp.Start
 
-                If frmRecurrence.rbYearlyEvery.Checked Then
+                If frmRecurrenceCustom.rbYearEvery.Checked Then
                     ' The yearly "every" option always repeats each year. Only the day and month
                     ' vary.
                     objApp.RecurrenceInfo.Periodicity = 1
                     objApp.RecurrenceInfo.WeekOfMonth = WeekOfMonth.None
-                    objApp.RecurrenceInfo.DayNumber = CInt(frmRecurrence.seYearDayNumber.Text)
+                    objApp.RecurrenceInfo.DayNumber = CInt(frmRecurrenceCustom.spnEveryYear.Text)
 
                     'the month should correspond to the recurrence
-                    objApp.RecurrenceInfo.Month = GetMonth(frmRecurrence.cmbYearMonth.Text)
+                    objApp.RecurrenceInfo.Month = GetMonth(frmRecurrenceCustom.cboDaysOfWeek.Text)
 
-                    If frmRecurrence.rbEndAfter.Checked Then
+                    If frmRecurrenceCustom.optEndAfter.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
 
                         'End after
-                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
                         'End after (End date)
                         Dim oInterval As TimeInterval
                         oInterval = AppointmentCollection.CalcPatternInterval(objApp)
                         objApp.RecurrenceInfo.End = oInterval.End
 
-                    ElseIf frmRecurrence.rbEndBy.Checked Then
+                    ElseIf frmRecurrenceCustom.optEndBy.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.EndByDate
 
                         'End after (End date)
-                        objApp.RecurrenceInfo.End = frmRecurrence.dtEndBy.DateTime
+                        objApp.RecurrenceInfo.End = frmRecurrenceCustom.dteEndDate.DateTime
 
                     End If
 
-                ElseIf frmRecurrence.rbYearlyThe.Checked Then
+                ElseIf frmRecurrenceCustom.rbSpecificDateYear.Checked Then
 
                     'corresponding day, week and month of the year
-                    objApp.RecurrenceInfo.WeekDays = GetWeekDays(frmRecurrence.cmbYearWeekDay.Text)
-                    objApp.RecurrenceInfo.WeekOfMonth = GetWeekOfMonth(frmRecurrence.cmbYearWeekOfMonth.Text)
-                    objApp.RecurrenceInfo.Month = GetMonth(frmRecurrence.cmbYearMonthThe.Text)
+                    objApp.RecurrenceInfo.WeekDays = GetWeekDays(frmRecurrenceCustom.cboDailyPeriod.Text)
+                    objApp.RecurrenceInfo.WeekOfMonth = GetWeekOfMonth(frmRecurrenceCustom.cboRecurEveryDaily.Text)
+                    objApp.RecurrenceInfo.Month = GetMonth(frmRecurrenceCustom.cboSecondMonthWeek.Text)
 
-                    If frmRecurrence.rbEndAfter.Checked Then
+                    If frmRecurrenceCustom.optEndAfter.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.OccurrenceCount
 
                         'End after
-                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrence.seOccurrences.Text)
+                        objApp.RecurrenceInfo.OccurrenceCount = CInt(frmRecurrenceCustom.seOccurrences.Text)
 
                         'End after (End date)
                         Dim oInterval As TimeInterval
                         oInterval = AppointmentCollection.CalcPatternInterval(objApp)
                         objApp.RecurrenceInfo.End = oInterval.End
 
-                    ElseIf frmRecurrence.rbEndBy.Checked Then
+                    ElseIf frmRecurrenceCustom.optEndBy.Checked Then
                         objApp.RecurrenceInfo.Range = RecurrenceRange.EndByDate
 
                         'End after (End date)
-                        objApp.RecurrenceInfo.End = frmRecurrence.dtEndBy.DateTime
+                        objApp.RecurrenceInfo.End = frmRecurrenceCustom.dteEndDate.DateTime
 
                     End If
 
@@ -527,7 +527,7 @@ Partial Public Class frmAppointmentCustom
 
             'determine recurrence pattern
 
-            frmScheduler.SchedulerStorage1.Appointments.Add(objApp)
+            My.Forms.frmMain.SchedulerStorage1.Appointments.Add(objApp)
 
             Dim calculator As OccurrenceCalculator = OccurrenceCalculator.CreateInstance(objApp.RecurrenceInfo)
 
@@ -538,8 +538,8 @@ Partial Public Class frmAppointmentCustom
             Dim objApp2 As Appointment = Nothing
             For ctr As Integer = 0 To appointments.Count - 1
                 ' Each occurrence becomes an independent normal appointment carrying the
-                ' controller's values. RecurStart and RecurEnd keep that occurrence's own times.
-                objApp2 = frmScheduler.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
+                ' controller's values. OrigStartDate and OrigEndDate keep that occurrence's own times.
+                objApp2 = My.Forms.frmMain.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
                 objApp2.ResourceId = controller.ResourceId
                 objApp2.Subject = appointments(ctr).Subject
                 objApp2.StatusId = controller.StatusId
@@ -548,27 +548,27 @@ Partial Public Class frmAppointmentCustom
                 objApp2.Start = appointments(ctr).Start
                 objApp2.End = appointments(ctr).End
 
-                objApp2.CustomFields("User_Entered_Id") = controller.UserId
-                objApp2.CustomFields("Patient_Id") = controller.PatientId
-                objApp2.CustomFields("Date_Entered") = controller.DateEntered
+                objApp2.CustomFields("UserId") = controller.UserId
+                objApp2.CustomFields("PatientId") = controller.PatientId
+                objApp2.CustomFields("DateEntered") = controller.DateEntered
                 objApp2.CustomFields("Transportation") = controller.Transportation
-                objApp2.CustomFields("Location_Id") = controller.LocationId
-                objApp2.CustomFields("Recurrence_Id") = intRecurrenceId
-                objApp2.CustomFields("Transportation_Address") = controller.TransportationAddress
-                objApp2.CustomFields("Transportation_Remarks") = controller.TransportationRemarks
+                objApp2.CustomFields("LocationId") = controller.LocationId
+                objApp2.CustomFields("RecurrenceId") = intRecurrenceId
+                objApp2.CustomFields("TransportationAddress") = controller.TransportationAddress
+                objApp2.CustomFields("TransportationRemarks") = controller.TransportationRemarks
                 objApp2.CustomFields("Alert") = controller.Alert
-                objApp2.CustomFields("Alert_Active") = controller.AlertActive
-                objApp2.CustomFields("Alert_Remarks") = controller.AlertRemarks
-                objApp2.CustomFields("RecurStart") = appointments(ctr).Start
-                objApp2.CustomFields("RecurEnd") = appointments(ctr).End
+                objApp2.CustomFields("AlertActive") = controller.AlertActive
+                objApp2.CustomFields("AlertRemarks") = controller.AlertRemarks
+                objApp2.CustomFields("OrigStartDate") = appointments(ctr).Start
+                objApp2.CustomFields("OrigEndDate") = appointments(ctr).End
 
-                frmScheduler.SchedulerStorage1.Appointments.Add(objApp2)
+                My.Forms.frmMain.SchedulerStorage1.Appointments.Add(objApp2)
 
                 ' The id is read after each Add, before the next occurrence is added, so notices
                 ' go out once per occurrence.
                 intNewAppointmentId = GetDisplayedAppointmentId()
                 intNewAppointmentId = GetAppointment()
-                SendAppointmentNotifs(chkSendEmail.Checked, intNewAppointmentId)
+                SendAppointmentNotifs(ckEmailReminder.Checked, intNewAppointmentId)
                 SendSMS(chbSendSMS.Checked, intNewAppointmentId)
 
                 If strCellphone <> "" Then
@@ -581,9 +581,9 @@ Partial Public Class frmAppointmentCustom
                     datStart = CDate(strCellphone)
                     datEnd = CDate(strEndTime)
 
-                    My.Forms.frmAppointmentCustom.cmbStartTime.Time = CDate(datStart.Hour.ToString & ":" & datStart.Minute.ToString)
+                    My.Forms.frmAppointmentCustom.teStart.Time = CDate(datStart.Hour.ToString & ":" & datStart.Minute.ToString)
 
-                    My.Forms.frmAppointmentCustom.cmbEndTime.Time = CDate(datEnd.Hour.ToString & ":" & datEnd.Minute.ToString)
+                    My.Forms.frmAppointmentCustom.teEnd.Time = CDate(datEnd.Hour.ToString & ":" & datEnd.Minute.ToString)
 
                     ' The confirmation times take the date of each occurrence and the hour and
                     ' minute of datStart and datEnd. For example, an occurrence on day D with
@@ -599,11 +599,11 @@ Partial Public Class frmAppointmentCustom
             Next
 
             ' Removing the template leaves only the separate normal bookings, each linked to the
-            ' others through Recurrence_Id.
-            frmScheduler.SchedulerStorage1.Appointments.Remove(objApp)
+            ' others through RecurrenceId.
+            My.Forms.frmMain.SchedulerStorage1.Appointments.Remove(objApp)
 
-            frmScheduler.SchedulerControl1.EndUpdate()
-            frmScheduler.RefreshSchedulerData()
+            My.Forms.frmMain.SchedulerControl1.EndUpdate()
+            My.Forms.frmMain.RefreshSchedulerData()
 
             Dim objRecurrence As clsRecurrence
             objRecurrence = New clsRecurrence
@@ -611,20 +611,20 @@ Partial Public Class frmAppointmentCustom
             ' text holds only the prefix chosen in the branches above.
             objRecurrence.SaveRecurrenceInfo(intRecurrenceId, strRecurrencePattern)
 
-            frmRecurrence.Close()
+            frmRecurrenceCustom.Close()
 
             Me.Close()
 
             If blnIsConnected Then
 
-                intAppointmentCounter = GetAppointmentCounter(CType(txtPatient.SelectedItem, clsComboItem).ComboValue)
+                intAppointmentCounter = GetAppointmentCounter(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
 
             End If
 
 
             If blnIsConnectedLocation Then
 
-                intAppointmentLocationCounter = GetAppointmentLocationCounter(CType(txtPatient.SelectedItem, clsComboItem).ComboValue)
+                intAppointmentLocationCounter = GetAppointmentLocationCounter(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
 
             End If
 
@@ -649,17 +649,17 @@ Partial Public Class frmAppointmentCustom
             ' Error number 5 is logged with a user message, sets blnMobileError, refreshes and
             ' closes the form. Any other error is only logged.
             If Err.Number = 5 Then
-                ErrorLogging(Me, ex.StackTrace, ex.Message, False, "Unable to save the appointment.")
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, False, "Unable to save the appointment.")
                 blnMobileError = True
-                frmScheduler.RefreshSchedulerData()
+                My.Forms.frmMain.RefreshSchedulerData()
                 Close()
             Else
 
-                ErrorLogging(Me, ex.StackTrace, ex.Message, True, "")
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             End If
 
-            frmScheduler.SchedulerControl1.EndUpdate()
-            frmMessageBox.Close()
+            My.Forms.frmMain.SchedulerControl1.EndUpdate()
+            frmMBox.Close()
 
         End Try
 

@@ -88,11 +88,11 @@ Partial Public Class frmAppointmentCustom
 
     Private Function GetSelectedWeeks() As WeekDays
         Dim rVal As WeekDays
-        If uMonthlyRecurring.chkSunday.Checked = True Then
+        If uMonthlyRecurring.ckSunday.Checked = True Then
             rVal = WeekDays.Sunday
         End If
 
-        If uMonthlyRecurring.chkMonday.Checked = True Then
+        If uMonthlyRecurring.ckMonday.Checked = True Then
             ' Len of the enum value is its storage size, so this branch always runs. The result is
             ' the OR of every checked day, and it stays 0 when no box is checked.
             If Len(rVal) > 1 Then
@@ -102,7 +102,7 @@ Partial Public Class frmAppointmentCustom
             End If
         End If
 
-        If uMonthlyRecurring.chkTuesday.Checked = True Then
+        If uMonthlyRecurring.ckTuesday.Checked = True Then
             If Len(rVal) > 1 Then
                 rVal = rVal Or WeekDays.Tuesday
             Else
@@ -110,7 +110,7 @@ Partial Public Class frmAppointmentCustom
             End If
         End If
 
-        If uMonthlyRecurring.chkWednesday.Checked = True Then
+        If uMonthlyRecurring.ckWednesday.Checked = True Then
             If Len(rVal) > 1 Then
                 rVal = rVal Or WeekDays.Wednesday
             Else
@@ -118,7 +118,7 @@ Partial Public Class frmAppointmentCustom
             End If
         End If
 
-        If uMonthlyRecurring.chkThursday.Checked = True Then
+        If uMonthlyRecurring.ckThursday.Checked = True Then
             If Len(rVal) > 1 Then
                 rVal = rVal Or WeekDays.Thursday
             Else
@@ -126,7 +126,7 @@ Partial Public Class frmAppointmentCustom
             End If
         End If
 
-        If uMonthlyRecurring.chkFriday.Checked = True Then
+        If uMonthlyRecurring.ckFriday.Checked = True Then
             If Len(rVal) > 1 Then
                 rVal = rVal Or WeekDays.Friday
             Else
@@ -134,7 +134,7 @@ Partial Public Class frmAppointmentCustom
             End If
         End If
 
-        If uMonthlyRecurring.chkSaturday.Checked = True Then
+        If uMonthlyRecurring.ckSaturday.Checked = True Then
             If Len(rVal) > 1 Then
                 rVal = rVal Or WeekDays.Saturday
             Else
@@ -151,11 +151,11 @@ Partial Public Class frmAppointmentCustom
 
         Try
 
-            Dim mySqlCommand As New SqlClient.SqlCommand(sSQL, cnnPlat)
+            Dim mySqlCommand As New SqlClient.SqlCommand(sSQL, gConnection)
             mySqlCommand.CommandType = CommandType.Text
-            mySqlCommand.Parameters.AddWithValue("@Code", Appointment.code)
+            mySqlCommand.Parameters.AddWithValue("@Code", gUserName)
 
-            If cnnPlat.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 mySqlCommand.Connection.Open()
             End If
 
@@ -230,10 +230,10 @@ Partial Public Class frmAppointmentCustom
             End If
             mySqlCommand = Nothing
             ' The connection is closed even when it was already open before this call.
-            cnnPlat.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnnPlat.Close()
-            ShowError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return rVal
@@ -304,33 +304,33 @@ Partial Public Class frmAppointmentCustom
         Call ShowPatientDetail()
     End Sub
 
-    Private Sub cboPhone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPhoneSearch.Click
+    Private Sub cboPhone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainBrowse.Click
         If cboPhone.Text <> "" Then
             Dim sID As Integer
             ' This handler runs on btnPhoneSearch.Click. It reads the patient ID from the selected
             ' ComboboxItem, not from the typed text.
-            sID = CType(cboPhone.SelectedItem, ComboboxItem).Value
+            sID = CType(cboPhone.SelectedItem, Combo_Item).Item_Value
 
             Dim oPatient As New clsAppointment
             Try
                 Call oPatient.GetAppointmentByID(sID)
                 ' Joining with "" turns a Nothing property into an empty string before it reaches
                 ' the TextBox.
-                frmAdd.txtName.Text = "" & oPatient.PatientName
-                frmAdd.txtAddress.Text = "" & oPatient.Address
-                frmAdd.txtCityStateZip.Text = "" & oPatient.CityStateZip
-                frmAdd.txtHomePhone.Text = "" & oPatient.HomePhone
-                frmAdd.txtWorkPhone.Text = "" & oPatient.WorkPhone
-                frmAdd.txtCellPhone.Text = "" & oPatient.CellPhone
-                frmAdd.txtEmail.Text = "" & oPatient.Email
-                frmAdd.txtPriName.Text = "" & oPatient.InsuranceName
-                frmAdd.txtPriGroupNum.Text = "" & oPatient.InsuranceGroup
-                frmAdd.txtPriPolNum.Text = "" & oPatient.InsurancePolicy
-                frmAdd.txtPriCoPay.Text = "" & oPatient.CoPay
-                frmAdd.txtPriDeduct.Text = "" & oPatient.Deduct
-                frmAdd.ckbNewPatient.Caption = ""
-                frmAdd.ckbPatientExists.Caption = ""
-                frmAdd.ShowDialog()
+                frmScheduleAppointmentInfo.MaskPhone1.Text = "" & oPatient.PatientName
+                frmScheduleAppointmentInfo.MaskPhone2.Text = "" & oPatient.Address
+                frmScheduleAppointmentInfo.MaskPhone3.Text = "" & oPatient.CityStateZip
+                frmScheduleAppointmentInfo.MaskPhone4.Text = "" & oPatient.HomePhone
+                frmScheduleAppointmentInfo.MaskPhone5.Text = "" & oPatient.WorkPhone
+                frmScheduleAppointmentInfo.MaskPhone6.Text = "" & oPatient.CellPhone
+                frmScheduleAppointmentInfo.MaskPhone7.Text = "" & oPatient.Email
+                frmScheduleAppointmentInfo.txtInsurance.Text = "" & oPatient.InsuranceName
+                frmScheduleAppointmentInfo.txtGroup.Text = "" & oPatient.InsuranceGroup
+                frmScheduleAppointmentInfo.txtPolicy.Text = "" & oPatient.InsurancePolicy
+                frmScheduleAppointmentInfo.txtCoPay.Text = "" & oPatient.CoPay
+                frmScheduleAppointmentInfo.txtDeductible.Text = "" & oPatient.Deduct
+                frmScheduleAppointmentInfo.barStaticUserEntered.Caption = ""
+                frmScheduleAppointmentInfo.barStaticDateEntered.Caption = ""
+                frmScheduleAppointmentInfo.ShowDialog()
             Catch
             End Try
         End If
@@ -354,18 +354,18 @@ Partial Public Class frmAppointmentCustom
         End If
 
         Try
-            If cnnPlat.State = ConnectionState.Closed Then
-                cnnPlat.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim mySqlCommand As New SqlClient.SqlCommand(sSql, cnnPlat)
+            Dim mySqlCommand As New SqlClient.SqlCommand(sSql, gConnection)
             ' ExecuteScalar gives back no value for an UPDATE. The changed row count is not
             ' checked, so an AptNum that matches nothing passes silently.
             mySqlCommand.ExecuteScalar()
             mySqlCommand = Nothing
-            cnnPlat.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnnPlat.Close()
-            ShowError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

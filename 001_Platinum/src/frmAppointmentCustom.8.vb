@@ -29,18 +29,18 @@ Partial Public Class frmAppointmentCustom
         Try
             ' The shared connection is reused if already open. It is closed on both the success
             ' and the error path, so each call leaves it closed.
-            If cnnWeb.State = ConnectionState.Closed Then
-                cnnWeb.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
 
-            Dim command As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, cnnWeb)
+            Dim command As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, gConnection)
             Dim sResult As Object = command.ExecuteScalar()
             command = Nothing
-            cnnWeb.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnnWeb.Close()
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -54,22 +54,22 @@ Partial Public Class frmAppointmentCustom
         sSQL = cSELECTCountAlertId
 
         Try
-            If cnnWeb.State = ConnectionState.Closed Then
-                cnnWeb.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim command As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, cnnWeb)
+            Dim command As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, gConnection)
             FindMaxAlert = command.ExecuteScalar()
             command = Nothing
-            cnnWeb.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnnWeb.Close()
+            gConnection.Close()
             FindMaxAlert = 0
         End Try
 
     End Function
 
     Private Function CheckIfAlertsExist() As Boolean
-        Dim iMaxAlert As Integer = FindMaxAlertId()
+        Dim iMaxAlert As Integer = FindMaxAlert()
         Dim iAlerts As Integer
         ' Zero means there is no alert id to look up, so the query is skipped.
         If iMaxAlert = 0 Then
@@ -80,10 +80,10 @@ Partial Public Class frmAppointmentCustom
         Dim sSQL As String = ""
         sSQL = cSelectAppointmentAlertId & iMaxAlert
         Try
-            If cnnWeb.State = ConnectionState.Closed Then
-                cnnWeb.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim command As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, cnnWeb)
+            Dim command As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, gConnection)
             iAlerts = command.ExecuteScalar()
 
             If iAlerts = 0 Then
@@ -93,11 +93,11 @@ Partial Public Class frmAppointmentCustom
             End If
 
             command = Nothing
-            cnnWeb.Close()
+            gConnection.Close()
         Catch ex As Exception
             ' The error is shown and the function returns its default value, False.
-            cnnWeb.Close()
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Function
@@ -107,7 +107,7 @@ Partial Public Class frmAppointmentCustom
 #Region "Buttons"
 
 
-    Private Sub SaveSupervisor(sender As Object, e As EventArgs) Handles btnSaveSupervisor.Click
+    Private Sub SaveSupervisor(sender As Object, e As EventArgs) Handles btnOK1.Click
         ' An empty cRecurrenceStartDate means a single occurrence. The editors keep their values,
         ' with the dates cut to midnight.
         If cRecurrenceStartDate = "" Then
@@ -147,18 +147,18 @@ Partial Public Class frmAppointmentCustom
         Dim sSQL As String = cClearAlerts & AppointmentId
 
         Try
-            If cnnWeb.State = ConnectionState.Closed Then
-                cnnWeb.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
 
-            Dim command As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, cnnWeb)
+            Dim command As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, gConnection)
             Dim sResult As Object = command.ExecuteScalar()
             command = Nothing
-            cnnWeb.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnnWeb.Close()
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub

@@ -12,10 +12,10 @@ Partial Public Class frmAppointmentCustom
 #Region "Source Field"
         Private Shadows Property SourceAlertRemarks() As String
             Get
-                Return CType(SourceAppointment.CustomFields("Alert Remarks"), String)
+                Return CType(SourceAppointment.CustomFields("AlertRemarks"), String)
             End Get
             Set(ByVal value As String)
-                SourceAppointment.CustomFields("Alert Remarks") = value
+                SourceAppointment.CustomFields("AlertRemarks") = value
             End Set
         End Property
 
@@ -23,10 +23,10 @@ Partial Public Class frmAppointmentCustom
             Get
                 ' The stored value is read back through a String conversion, so it must be numeric
                 ' text; anything else throws on read.
-                Return CInt(CType(SourceAppointment.CustomFields("Location Id"), String))
+                Return CInt(CType(SourceAppointment.CustomFields("LocationId"), String))
             End Get
             Set(ByVal value As Integer)
-                SourceAppointment.CustomFields("Location Id") = value
+                SourceAppointment.CustomFields("LocationId") = value
             End Set
         End Property
 
@@ -34,10 +34,10 @@ Partial Public Class frmAppointmentCustom
             Get
                 ' Same rule as the location id: the field must hold text that converts to an
                 ' Integer.
-                Return CInt(CType(SourceAppointment.CustomFields("Recurrence Id"), String))
+                Return CInt(CType(SourceAppointment.CustomFields("RecurrenceId"), String))
             End Get
             Set(ByVal value As Integer)
-                SourceAppointment.CustomFields("Recurrence Id") = value
+                SourceAppointment.CustomFields("RecurrenceId") = value
             End Set
         End Property
 #End Region

@@ -8,16 +8,16 @@ Partial Class frmAppointmentCustom
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.lblCustName = New System.Windows.Forms.Label
-        Me.cboSearchType = New System.Windows.Forms.ComboBox
-        Me.dteStartDate = New DevExpress.XtraEditors.DateEdit
-        Me.teStartTime = New DevExpress.XtraEditors.TimeEdit
+        Me.cmbLocation = New System.Windows.Forms.ComboBox
+        Me.deDateBox = New DevExpress.XtraEditors.DateEdit
+        Me.teStart = New DevExpress.XtraEditors.TimeEdit
         Me.lblStartDate = New System.Windows.Forms.Label
         Me.lblEndDate = New System.Windows.Forms.Label
-        Me.teEndTime = New DevExpress.XtraEditors.TimeEdit
-        Me.dteEndDate = New DevExpress.XtraEditors.DateEdit
-        Me.UcLmcCheck = New DevExpress.XtraEditors.CheckEdit
-        Me.ucStatusEdit = New DevExpress.XtraScheduler.UI.AppointmentStatusEdit
-        Me.ucLabelEdit = New DevExpress.XtraScheduler.UI.AppointmentLabelEdit
+        Me.teEnd = New DevExpress.XtraEditors.TimeEdit
+        Me.deDateBoxEnd = New DevExpress.XtraEditors.DateEdit
+        Me.cbeAllDay = New DevExpress.XtraEditors.CheckEdit
+        Me.cbeStatus = New DevExpress.XtraScheduler.UI.AppointmentStatusEdit
+        Me.cbeLabel = New DevExpress.XtraScheduler.UI.AppointmentLabelEdit
         Me.txtSub1 = New System.Windows.Forms.TextBox
         Me.txtCustId = New System.Windows.Forms.TextBox
         Me.txtSub2 = New System.Windows.Forms.TextBox
@@ -43,15 +43,98 @@ Partial Class frmAppointmentCustom
         Me.btnCancel = New System.Windows.Forms.Button
         Me.btnOK = New System.Windows.Forms.Button
         Me.chkLmcPass = New DevExpress.XtraEditors.CheckEdit
-        CType(Me.dteStartDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dteStartDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teStartTime.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teEndTime.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dteEndDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dteEndDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.UcLmcCheck.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ucStatusEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ucLabelEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.RadioButton8 = New System.Windows.Forms.RadioButton
+        Me.CheckBox8 = New System.Windows.Forms.CheckBox
+        Me.CheckBox9 = New System.Windows.Forms.CheckBox
+        Me.CheckBox10 = New System.Windows.Forms.CheckBox
+        Me.CheckBox11 = New System.Windows.Forms.CheckBox
+        Me.CheckBox12 = New System.Windows.Forms.CheckBox
+        Me.CheckBox13 = New System.Windows.Forms.CheckBox
+        Me.CheckBox14 = New System.Windows.Forms.CheckBox
+        Me.CheckBox17 = New System.Windows.Forms.CheckBox
+        Me.CheckBox18 = New System.Windows.Forms.CheckBox
+        Me.CheckBox19 = New System.Windows.Forms.CheckBox
+        Me.CheckBox20 = New System.Windows.Forms.CheckBox
+        Me.CheckBox21 = New System.Windows.Forms.CheckBox
+        Me.CheckBox22 = New System.Windows.Forms.CheckBox
+        Me.CheckBox23 = New System.Windows.Forms.CheckBox
+        Me.CheckBox24 = New System.Windows.Forms.CheckBox
+        Me.CheckBox25 = New System.Windows.Forms.CheckBox
+        Me.CheckBox26 = New System.Windows.Forms.CheckBox
+        Me.CheckBox27 = New System.Windows.Forms.CheckBox
+        Me.TextBox13 = New System.Windows.Forms.TextBox
+        Me.TextBox25 = New System.Windows.Forms.TextBox
+        Me.TextBox27 = New System.Windows.Forms.TextBox
+        Me.TextBox29 = New System.Windows.Forms.TextBox
+        Me.TextBox31 = New System.Windows.Forms.TextBox
+        Me.TextBox38 = New System.Windows.Forms.TextBox
+        Me.TextBox39 = New System.Windows.Forms.TextBox
+        Me.TextBox55 = New System.Windows.Forms.TextBox
+        Me.TextBox56 = New System.Windows.Forms.TextBox
+        Me.TextBox57 = New System.Windows.Forms.TextBox
+        Me.TextBox58 = New System.Windows.Forms.TextBox
+        Me.TextBox59 = New System.Windows.Forms.TextBox
+        Me.TextBox60 = New System.Windows.Forms.TextBox
+        Me.TextBox65 = New System.Windows.Forms.TextBox
+        Me.DateEdit5 = New DevExpress.XtraEditors.DateEdit
+        Me.Button9 = New System.Windows.Forms.Button
+        Me.Button10 = New System.Windows.Forms.Button
+        Me.Button11 = New System.Windows.Forms.Button
+        Me.Button12 = New System.Windows.Forms.Button
+        Me.Button13 = New System.Windows.Forms.Button
+        Me.Button14 = New System.Windows.Forms.Button
+        Me.chbSendSMS = New System.Windows.Forms.CheckBox
+        Me.DateEdit4 = New DevExpress.XtraEditors.DateEdit
+        Me.TimeEdit2 = New DevExpress.XtraEditors.TimeEdit
+        Me.TimeEdit3 = New DevExpress.XtraEditors.TimeEdit
+        Me.DateEdit6 = New DevExpress.XtraEditors.DateEdit
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.Label27 = New System.Windows.Forms.Label
+        Me.txtCustomName = New System.Windows.Forms.TextBox
+        Me.txtCustomStatus = New System.Windows.Forms.TextBox
+        Me.ceTransportation = New DevExpress.XtraEditors.CheckEdit
+        Me.txtTransportationRemarks = New System.Windows.Forms.TextBox
+        Me.txtTransportationAddress = New System.Windows.Forms.TextBox
+        Me.ceAlerts = New DevExpress.XtraEditors.CheckEdit
+        Me.ceAlertsActive = New DevExpress.XtraEditors.CheckEdit
+        Me.ceSingle = New DevExpress.XtraEditors.CheckEdit
+        Me.btnRecurr = New System.Windows.Forms.Button
+        Me.ceExcludeHoliday = New DevExpress.XtraEditors.CheckEdit
+        Me.ceDate = New DevExpress.XtraEditors.DateEdit
+        Me.FromTime = New DevExpress.XtraEditors.TimeEdit
+        Me.ToTime = New DevExpress.XtraEditors.TimeEdit
+        Me.ToDate = New DevExpress.XtraEditors.DateEdit
+        Me.ceSubject = New DevExpress.XtraScheduler.UI.AppointmentLabelEdit
+        Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.cboPhone = New System.Windows.Forms.ComboBox
+        Me.chkAlert = New DevExpress.XtraEditors.CheckEdit
+        Me.txtSpanNum = New System.Windows.Forms.TextBox
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.txtNotes = New System.Windows.Forms.TextBox
+        Me.btnSearch = New System.Windows.Forms.Button
+        Me.chkRecurring = New DevExpress.XtraEditors.CheckEdit
+        Me.txtPatientFullName = New System.Windows.Forms.TextBox
+        Me.chkBlocked = New DevExpress.XtraEditors.CheckEdit
+        Me.dateStartDate = New DevExpress.XtraEditors.DateEdit
+        Me.timeStartTime = New DevExpress.XtraEditors.TimeEdit
+        Me.timeEndTime = New DevExpress.XtraEditors.TimeEdit
+        Me.dateEndDate = New DevExpress.XtraEditors.DateEdit
+        Me.txtSubject = New System.Windows.Forms.TextBox
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.btnOK1 = New System.Windows.Forms.Button
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.txtAlertRemarks = New System.Windows.Forms.TextBox
+        Me.ckEmailReminder = New DevExpress.XtraEditors.CheckEdit
+        Me.Button6 = New System.Windows.Forms.Button
+        CType(Me.deDateBox.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.deDateBox.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.teStart.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.teEnd.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.deDateBoxEnd.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.deDateBoxEnd.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cbeAllDay.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cbeStatus.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cbeLabel.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ucUcCheck.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkOtherDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkOtherTime.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -68,39 +151,39 @@ Partial Class frmAppointmentCustom
         Me.lblCustName.Text = "Search By:"
         Me.lblCustName.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
-        'cboSearchType
+        'cmbLocation
         '
-        Me.cboSearchType.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
-        Me.cboSearchType.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
-        Me.cboSearchType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cboSearchType.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cboSearchType.FormattingEnabled = True
-        Me.cboSearchType.Location = New System.Drawing.Point(92, 12)
-        Me.cboSearchType.MaxDropDownItems = 10
-        Me.cboSearchType.Name = "cboSearchType"
-        Me.cboSearchType.Size = New System.Drawing.Size(186, 22)
-        Me.cboSearchType.TabIndex = 100
-        Me.cboSearchType.Tag = "Skip"
+        Me.cmbLocation.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.cmbLocation.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.cmbLocation.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbLocation.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbLocation.FormattingEnabled = True
+        Me.cmbLocation.Location = New System.Drawing.Point(92, 12)
+        Me.cmbLocation.MaxDropDownItems = 10
+        Me.cmbLocation.Name = "cmbLocation"
+        Me.cmbLocation.Size = New System.Drawing.Size(186, 22)
+        Me.cmbLocation.TabIndex = 100
+        Me.cmbLocation.Tag = "Skip"
         '
-        'dteStartDate
+        'deDateBox
         '
-        Me.dteStartDate.EditValue = Nothing
-        Me.dteStartDate.Location = New System.Drawing.Point(92, 68)
-        Me.dteStartDate.Name = "dteStartDate"
-        Me.dteStartDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.dteStartDate.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.dteStartDate.Size = New System.Drawing.Size(107, 20)
-        Me.dteStartDate.TabIndex = 103
+        Me.deDateBox.EditValue = Nothing
+        Me.deDateBox.Location = New System.Drawing.Point(92, 68)
+        Me.deDateBox.Name = "deDateBox"
+        Me.deDateBox.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.deDateBox.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.deDateBox.Size = New System.Drawing.Size(107, 20)
+        Me.deDateBox.TabIndex = 103
         '
-        'teStartTime
+        'teStart
         '
-        Me.teStartTime.EditValue = New Date(2010, 12, 28, 0, 0, 0, 0)
-        Me.teStartTime.Location = New System.Drawing.Point(209, 68)
-        Me.teStartTime.Name = "teStartTime"
-        Me.teStartTime.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.teStartTime.Properties.Mask.EditMask = "t"
-        Me.teStartTime.Size = New System.Drawing.Size(92, 20)
-        Me.teStartTime.TabIndex = 104
+        Me.teStart.EditValue = New Date(2010, 12, 28, 0, 0, 0, 0)
+        Me.teStart.Location = New System.Drawing.Point(209, 68)
+        Me.teStart.Name = "teStart"
+        Me.teStart.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.teStart.Properties.Mask.EditMask = "t"
+        Me.teStart.Size = New System.Drawing.Size(92, 20)
+        Me.teStart.TabIndex = 104
         '
         'lblStartDate
         '
@@ -120,52 +203,52 @@ Partial Class frmAppointmentCustom
         Me.lblEndDate.TabIndex = 105
         Me.lblEndDate.Text = "End Date:"
         '
-        'teEndTime
+        'teEnd
         '
-        Me.teEndTime.EditValue = New Date(2010, 12, 28, 0, 0, 0, 0)
-        Me.teEndTime.Location = New System.Drawing.Point(209, 91)
-        Me.teEndTime.Name = "teEndTime"
-        Me.teEndTime.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.teEndTime.Properties.Mask.EditMask = "t"
-        Me.teEndTime.Size = New System.Drawing.Size(92, 20)
-        Me.teEndTime.TabIndex = 106
+        Me.teEnd.EditValue = New Date(2010, 12, 28, 0, 0, 0, 0)
+        Me.teEnd.Location = New System.Drawing.Point(209, 91)
+        Me.teEnd.Name = "teEnd"
+        Me.teEnd.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.teEnd.Properties.Mask.EditMask = "t"
+        Me.teEnd.Size = New System.Drawing.Size(92, 20)
+        Me.teEnd.TabIndex = 106
         '
-        'dteEndDate
+        'deDateBoxEnd
         '
-        Me.dteEndDate.EditValue = Nothing
-        Me.dteEndDate.Location = New System.Drawing.Point(92, 91)
-        Me.dteEndDate.Name = "dteEndDate"
-        Me.dteEndDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.dteEndDate.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.dteEndDate.Size = New System.Drawing.Size(107, 20)
-        Me.dteEndDate.TabIndex = 105
+        Me.deDateBoxEnd.EditValue = Nothing
+        Me.deDateBoxEnd.Location = New System.Drawing.Point(92, 91)
+        Me.deDateBoxEnd.Name = "deDateBoxEnd"
+        Me.deDateBoxEnd.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.deDateBoxEnd.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.deDateBoxEnd.Size = New System.Drawing.Size(107, 20)
+        Me.deDateBoxEnd.TabIndex = 105
         '
-        'UcLmcCheck
+        'cbeAllDay
         '
-        Me.UcLmcCheck.Location = New System.Drawing.Point(244, 117)
-        Me.UcLmcCheck.Name = "UcLmcCheck"
-        Me.UcLmcCheck.Properties.Caption = "UC/LMC"
-        Me.UcLmcCheck.Size = New System.Drawing.Size(57, 19)
-        Me.UcLmcCheck.TabIndex = 109
-        Me.UcLmcCheck.TabStop = False
+        Me.cbeAllDay.Location = New System.Drawing.Point(244, 117)
+        Me.cbeAllDay.Name = "cbeAllDay"
+        Me.cbeAllDay.Properties.Caption = "UC/LMC"
+        Me.cbeAllDay.Size = New System.Drawing.Size(57, 19)
+        Me.cbeAllDay.TabIndex = 109
+        Me.cbeAllDay.TabStop = False
         '
-        'ucStatusEdit
+        'cbeStatus
         '
-        Me.ucStatusEdit.Location = New System.Drawing.Point(92, 202)
-        Me.ucStatusEdit.Name = "ucStatusEdit"
-        Me.ucStatusEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ucStatusEdit.Size = New System.Drawing.Size(209, 20)
-        Me.ucStatusEdit.TabIndex = 108
+        Me.cbeStatus.Location = New System.Drawing.Point(92, 202)
+        Me.cbeStatus.Name = "cbeStatus"
+        Me.cbeStatus.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cbeStatus.Size = New System.Drawing.Size(209, 20)
+        Me.cbeStatus.TabIndex = 108
         '
-        'ucLabelEdit
+        'cbeLabel
         '
-        Me.ucLabelEdit.Location = New System.Drawing.Point(92, 40)
-        Me.ucLabelEdit.Name = "ucLabelEdit"
-        Me.ucLabelEdit.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ucLabelEdit.Properties.Appearance.Options.UseFont = True
-        Me.ucLabelEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ucLabelEdit.Size = New System.Drawing.Size(209, 20)
-        Me.ucLabelEdit.TabIndex = 102
+        Me.cbeLabel.Location = New System.Drawing.Point(92, 40)
+        Me.cbeLabel.Name = "cbeLabel"
+        Me.cbeLabel.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbeLabel.Properties.Appearance.Options.UseFont = True
+        Me.cbeLabel.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cbeLabel.Size = New System.Drawing.Size(209, 20)
+        Me.cbeLabel.TabIndex = 102
         '
         'txtSub1
         '
@@ -440,17 +523,17 @@ Partial Class frmAppointmentCustom
         Me.Controls.Add(Me.txtSub2)
         Me.Controls.Add(Me.txtCustId)
         Me.Controls.Add(Me.txtSub1)
-        Me.Controls.Add(Me.ucLabelEdit)
-        Me.Controls.Add(Me.ucStatusEdit)
-        Me.Controls.Add(Me.UcLmcCheck)
-        Me.Controls.Add(Me.teEndTime)
-        Me.Controls.Add(Me.dteEndDate)
+        Me.Controls.Add(Me.cbeLabel)
+        Me.Controls.Add(Me.cbeStatus)
+        Me.Controls.Add(Me.cbeAllDay)
+        Me.Controls.Add(Me.teEnd)
+        Me.Controls.Add(Me.deDateBoxEnd)
         Me.Controls.Add(Me.lblEndDate)
         Me.Controls.Add(Me.lblStartDate)
-        Me.Controls.Add(Me.teStartTime)
-        Me.Controls.Add(Me.dteStartDate)
+        Me.Controls.Add(Me.teStart)
+        Me.Controls.Add(Me.deDateBox)
         Me.Controls.Add(Me.lblCustName)
-        Me.Controls.Add(Me.cboSearchType)
+        Me.Controls.Add(Me.cmbLocation)
         Me.Controls.Add(Me.txtSourceAddr)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -459,15 +542,15 @@ Partial Class frmAppointmentCustom
         Me.Name = "frmAppointmentCustom"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Appointment Form Customer Details Search"
-        CType(Me.dteStartDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dteStartDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teStartTime.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teEndTime.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dteEndDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dteEndDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.UcLmcCheck.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ucStatusEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ucLabelEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.deDateBox.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.deDateBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.teStart.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.teEnd.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.deDateBoxEnd.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.deDateBoxEnd.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cbeAllDay.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cbeStatus.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cbeLabel.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ucUcCheck.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkOtherDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkOtherTime.Properties, System.ComponentModel.ISupportInitialize).EndInit()
@@ -477,4 +560,66 @@ Partial Class frmAppointmentCustom
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents lblCustName As System.Windows.Forms.Label
+    Friend WithEvents txtSub1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCustId As System.Windows.Forms.TextBox
+    Friend WithEvents txtSub2 As System.Windows.Forms.TextBox
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents lblSource As System.Windows.Forms.Label
+    Friend WithEvents lblDestination As System.Windows.Forms.Label
+    Friend WithEvents ucUcCheck As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtSourceAddr As System.Windows.Forms.TextBox
+    Friend WithEvents lblSource2 As System.Windows.Forms.Label
+    Friend WithEvents txtDestinationAddr As System.Windows.Forms.TextBox
+    Friend WithEvents btnMap As System.Windows.Forms.Button
+    Friend WithEvents ttStartDate As System.Windows.Forms.ToolTip
+    Friend WithEvents btnRejectMove As System.Windows.Forms.Button
+    Friend WithEvents btnMainBrowse As System.Windows.Forms.Button
+    Friend WithEvents chkOtherDate As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lblOtherEndTime As System.Windows.Forms.Label
+    Friend WithEvents txtOtherEndTime As System.Windows.Forms.TextBox
+    Friend WithEvents chkOtherTime As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkUcPass As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkLmcPass As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckBox8 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox9 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox11 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox12 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox13 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox17 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox18 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox19 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox20 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox21 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox22 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox23 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox24 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox25 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox26 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox27 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox31 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox38 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox39 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox55 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox56 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox57 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox58 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox59 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox60 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox65 As System.Windows.Forms.TextBox
+    Friend WithEvents DateEdit5 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents chbSendSMS As System.Windows.Forms.CheckBox
 End Class

@@ -59,6 +59,14 @@ Partial Public Class frmAppointmentCustom
     Private Shared formCollection As New List(Of WeakReference)()
 
     ''' <summary>
+    ''' The default instance (My.Forms.frmAppointmentCustom) books a new appointment on the main
+    ''' window's calendar.
+    ''' </summary>
+    Public Sub New()
+        Me.New(My.Forms.frmMain.SchedulerControl1, New Appointment(AppointmentType.Normal), False)
+    End Sub
+
+    ''' <summary>
     ''' Apt must not be Nothing, because its Start and End are read below.
     ''' </summary>
     Public Sub New(ByVal control As SchedulerControl, ByVal Apt As Appointment, ByVal openRecurrenceForm As Boolean)
@@ -74,6 +82,8 @@ Partial Public Class frmAppointmentCustom
         Me.controller = New frmAppointmentCustomController(control, Apt)
         Me.editedAppointment = Apt
         Me.scheduler = control
+        Me.startControl = control : Me.acl1 = control
+        Me.form1 = Me.controller
         InitializeComponent()
 
         ' The controller's display range starts as the appointment's own start and end.
@@ -83,6 +93,7 @@ Partial Public Class frmAppointmentCustom
         ' Runs after InitializeComponent so the form's controls exist when the patient list is
         ' filled.
         PopulateComboBox()
+        UpdateFormControls()
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -59,6 +59,8 @@ Partial Class frmAppointmentHistory
         Me.txtPId = New System.Windows.Forms.TextBox()
         Me.btnPrint = New DevExpress.XtraEditors.SimpleButton()
         Me.btnCancel = New DevExpress.XtraEditors.SimpleButton()
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.cboDoctors = New System.Windows.Forms.ComboBox
         CType(Me.gcAppointmentStatus, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gcAppointmentStatus.SuspendLayout()
         CType(Me.dgvAppointments, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -336,7 +338,7 @@ Partial Class frmAppointmentHistory
         '
         'btnGo
         '
-        Me.btnGo.Image = Global.Platinum.My.Resources.Images.Reload24
+        Me.btnGo.Image = Global.Platinum.My.Resources.Reload24
         Me.btnGo.Location = New System.Drawing.Point(660, 580)
         Me.btnGo.Name = "btnGo"
         Me.btnGo.Size = New System.Drawing.Size(86, 30)
@@ -458,7 +460,7 @@ Partial Class frmAppointmentHistory
         'btnPrint
         '
         Me.btnPrint.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnPrint.Image = Global.Platinum.My.Resources.Images.Printer24
+        Me.btnPrint.Image = Global.Platinum.My.Resources.Printer24
         Me.btnPrint.Location = New System.Drawing.Point(660, 580)
         Me.btnPrint.Name = "btnPrint"
         Me.btnPrint.Size = New System.Drawing.Size(86, 30)
@@ -468,7 +470,7 @@ Partial Class frmAppointmentHistory
         'btnCancel
         '
         Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnCancel.Image = Global.Platinum.My.Resources.Images.Button_Cancel
+        Me.btnCancel.Image = Global.Platinum.My.Resources.Button_Cancel
         Me.btnCancel.Location = New System.Drawing.Point(836, 580)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(86, 30)
@@ -487,6 +489,18 @@ Partial Class frmAppointmentHistory
         Me.Controls.Add(Me.txtPId)
         Me.Controls.Add(Me.lblPatient)
         Me.Controls.Add(Me.cboPatient)
+        '
+        'Label2, cboDoctors: the doctor picker, shown for a doctor's history
+        '
+        Me.Label2.Location = New System.Drawing.Point(275, 21)
+        Me.Label2.Size = New System.Drawing.Size(50, 18)
+        Me.Label2.Text = "Doctor:"
+        Me.Label2.Visible = False
+        Me.cboDoctors.Location = New System.Drawing.Point(330, 16)
+        Me.cboDoctors.Size = New System.Drawing.Size(176, 23)
+        Me.cboDoctors.Visible = False
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.cboDoctors)
         Me.Controls.Add(Me.dgvAppointments)
         Me.Controls.Add(Me.gcAppointmentStatus)
         Me.Controls.Add(Me.btnGo)
@@ -540,4 +554,6 @@ Partial Class frmAppointmentHistory
     Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnPrint As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cboDoctors As System.Windows.Forms.ComboBox
 End Class

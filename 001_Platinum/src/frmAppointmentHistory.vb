@@ -13,6 +13,36 @@ Public Class frmAppointmentHistory
     Dim AppointmentHistoryDataTable As DataTable = New DataTable
     Dim AppointmentHistoryBindingSource As BindingSource = New BindingSource
 
+    Private ReadOnly Property PatientName As String
+        Get
+            Return cboPatient.Text
+        End Get
+    End Property
+
+    ' The report window the history is printed in.
+    Private ReadOnly Property frmReport As frmReports
+        Get
+            Return My.Forms.frmReports
+        End Get
+    End Property
+
+    ' Fills the patient list with every active patient, last name first.
+    Private Sub LoadPatientCombo(ByVal cbo As ComboBox)
+        Dim cmd As New SqlCommand("GetPatientIndexesWithDescription", gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Using rdr As SqlDataReader = cmd.ExecuteReader()
+                While rdr.Read()
+                    cbo.Items.Add(New Combo_Item(rdr.GetValue(0), "" & rdr.GetValue(1).ToString()))
+                End While
+            End Using
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
     Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -24,7 +54,7 @@ Public Class frmAppointmentHistory
 
     Private Sub AppointmentHistory_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Call Common.LoadPatientCombo(Me.cboPatient)
+        Call LoadPatientCombo(Me.cboPatient)
 
         If (PatientName = "_Select_ Patient...jdoe") Then
             lblPatient.Text = "-Select Patient"
@@ -88,7 +118,7 @@ Public Class frmAppointmentHistory
     Public Sub GetAllAppointmentHistoryAll(ByVal intPatId As Integer)
 
         Try
-            Dim cmd As New SqlCommand("usp_GetAllAppointmentHistory", Common.Connection)
+            Dim cmd As New SqlCommand("usp_GetAllAppointmentHistory", gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             Dim param1 As SqlParameter = cmd.Parameters.AddWithValue("@intPatientId", intPatId)
             Dim da As New SqlDataAdapter
@@ -103,10 +133,10 @@ Public Class frmAppointmentHistory
             cmd.Dispose()
             ' Fill opens a closed connection and closes it afterwards, but leaves an already-open
             ' one open. The explicit Close leaves the shared connection closed either way.
-            Common.Connection.Close()
+            gConnection.Close()
         Catch Excpt As Exception
-            Common.Connection.Close()
-            PopulateErrorTable(Me, Excpt.StackTrace, Excpt.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, Excpt.StackTrace, Excpt.Message, True, "")
         End Try
 
         GetAppointmentHistoryTotals()
@@ -117,7 +147,7 @@ Public Class frmAppointmentHistory
     Public Sub GetAllAppointmentHistoryAllNoDelete(ByVal intPatId As Integer)
 
         Try
-            Dim cmd As New SqlCommand("usp_GetAllAppointmentHistoryAllNoDelete", Common.Connection)
+            Dim cmd As New SqlCommand("usp_GetAllAppointmentHistoryAllNoDelete", gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             Dim param1 As SqlParameter = cmd.Parameters.AddWithValue("@intPatientId", intPatId)
             Dim da As New SqlDataAdapter
@@ -128,10 +158,10 @@ Public Class frmAppointmentHistory
             dgvAppointments.DataSource = AppointmentHistoryBindingSource
             da.Dispose()
             cmd.Dispose()
-            Common.Connection.Close()
+            gConnection.Close()
         Catch Excpt As Exception
-            Common.Connection.Close()
-            PopulateErrorTable(Me, Excpt.StackTrace, Excpt.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, Excpt.StackTrace, Excpt.Message, True, "")
         End Try
 
     End Sub
@@ -139,7 +169,7 @@ Public Class frmAppointmentHistory
     Public Sub GetAllAppointmentHistoryByStatus(ByVal intPatId As Integer, ByVal intStat As Integer)
 
         Try
-            Dim cmd As New SqlCommand("usp_GetAllAppointmentHistoryByStatus", Common.Connection)
+            Dim cmd As New SqlCommand("usp_GetAllAppointmentHistoryByStatus", gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             Dim param1 As SqlParameter = cmd.Parameters.AddWithValue("@intPatientId", intPatId)
             Dim param2 As SqlParameter = cmd.Parameters.AddWithValue("@intAppointmentStatus", intStat)
@@ -151,10 +181,10 @@ Public Class frmAppointmentHistory
             dgvAppointments.DataSource = AppointmentHistoryBindingSource
             da.Dispose()
             cmd.Dispose()
-            Common.Connection.Close()
+            gConnection.Close()
         Catch Excpt As Exception
-            Common.Connection.Close()
-            PopulateErrorTable(Me, Excpt.StackTrace, Excpt.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, Excpt.StackTrace, Excpt.Message, True, "")
         End Try
 
     End Sub
@@ -162,7 +192,7 @@ Public Class frmAppointmentHistory
     Public Sub GetAllAppointmentHistoryDelete(ByVal intPatId As Integer)
 
         Try
-            Dim cmd As New SqlCommand("usp_GetAllAppointmentHistoryDelete", Common.Connection)
+            Dim cmd As New SqlCommand("usp_GetAllAppointmentHistoryDelete", gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             Dim param1 As SqlParameter = cmd.Parameters.AddWithValue("@intPatientId", intPatId)
             Dim da As New SqlDataAdapter
@@ -173,10 +203,10 @@ Public Class frmAppointmentHistory
             dgvAppointments.DataSource = AppointmentHistoryBindingSource
             da.Dispose()
             cmd.Dispose()
-            Common.Connection.Close()
+            gConnection.Close()
         Catch Excpt As Exception
-            PopulateErrorTable(Me, Excpt.StackTrace, Excpt.Message, True, "")
-            Common.Connection.Close()
+            CreateErrorEMailMessage(Me, Excpt.StackTrace, Excpt.Message, True, "")
+            gConnection.Close()
         End Try
 
     End Sub
@@ -235,14 +265,14 @@ Public Class frmAppointmentHistory
 
         Catch ex As Exception
 
-            PopulateErrorTable(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
     End Sub
 
     Private Sub GetAppointmentHistory(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPatient.SelectedIndexChanged
         ' This assumes the combo items are ComboBoxItem objects whose Value is the patient id.
-        txtPId.Text = CStr(CType(Me.cboPatient.SelectedItem, ComboBoxItem).Value)
+        txtPId.Text = CStr(CType(Me.cboPatient.SelectedItem, Combo_Item).Item_Value)
         ' Strings.Left returns the whole string when it is shorter than 25 characters.
         Label1.Text = Strings.Left(cboPatient.Text, 25)
         btnGo_Click(sender, e)
@@ -252,9 +282,9 @@ Public Class frmAppointmentHistory
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
-        With AppointmentRpt
+        With Me
 
-            Call Common.CloseDoneForms(.frmReport, True)
+            Call FormAlreadyOpen(.frmReport, True)
 
             Try
                 Dim intPatientId As Integer = CInt(Me.txtPId.Text)

@@ -7,6 +7,20 @@ Public Class frmAppointmentReminders
     Private ds As New DataSet()
     Private da As New SqlDataAdapter
     Private dt As New DataTable
+    Private newSched As Boolean
+
+    ''' <summary>
+    ''' Sets the confirmation code (0 unconfirmed, 1 cancelled, 2 confirmed, 3 kept, 4 no-show) of an
+    ''' appointment.
+    ''' </summary>
+    Private Sub SetAppointmentMark(ByVal intApptId As Integer, ByVal intMark As Integer)
+        Dim cmd As New SqlClient.SqlCommand("UPDATE Appointments SET Published = @Published WHERE Appt_id = @Appt_id", gConnection)
+        cmd.Parameters.AddWithValue("@Published", intMark)
+        cmd.Parameters.AddWithValue("@Appt_id", intApptId)
+        If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+        cmd.ExecuteNonQuery()
+        gConnection.Close()
+    End Sub
     Sub New()
         InitializeComponent()
     End Sub
@@ -42,26 +56,26 @@ Public Class frmAppointmentReminders
         ds.Dispose()
         ' AddWithKey also loads the table's primary key information along with the rows.
         da.MissingSchemaAction = MissingSchemaAction.AddWithKey
-        da.SelectCommand = New SqlClient.SqlCommand(sql, cn)
+        da.SelectCommand = New SqlClient.SqlCommand(sql, gConnection)
         da.SelectCommand.Parameters.AddWithValue("@d", d)
         da.SelectCommand.Parameters.AddWithValue("@n", n)
         da.SelectCommand.Parameters.AddWithValue("@c", c)
         Try
             ' A State of 1 is ConnectionState.Open, so an already open connection is reused.
-            If Not cn.State = 1 Then
-                cn.Open()
+            If Not gConnection.State = 1 Then
+                gConnection.Open()
             End If
             da.SelectCommand.CommandType = CommandType.Text
         Catch ex As Exception
-            cn.Close()
+            gConnection.Close()
             ' If the connection cannot be opened, the error is shown and the grid keeps the rows
             ' it already had.
-            msg_Error(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
         da.Fill(ds, "data")
         da.Dispose()
-        cn.Close()
+        gConnection.Close()
         dt = ds.Tables("data")
 
         gridReminders.DataSource = dt
@@ -113,7 +127,7 @@ Public Class frmAppointmentReminders
         Try
             SetAppointmentMark(CInt(n), 0)
             newSched = True
-            frmInvoicedPatient.RefreshSchedulerData()
+            frmMain.RefreshSchedulerData()
             ' This reruns the search with the current filter, so a row whose new status no longer
             ' matches drops off the list.
             btnRefresh.PerformClick()
@@ -133,7 +147,7 @@ Public Class frmAppointmentReminders
         Try
             SetAppointmentMark(CInt(n), 2)
             newSched = True
-            frmInvoicedPatient.RefreshSchedulerData()
+            frmMain.RefreshSchedulerData()
             btnRefresh.PerformClick()
         Catch
             Dim n2 As MsgBoxResult = MsgBox("An error occurred whilst trying to set confirmation. Please try again.", MsgBoxStyle.Information, "Confirmed status")
@@ -151,7 +165,7 @@ Public Class frmAppointmentReminders
         Try
             SetAppointmentMark(CInt(n), 1)
             newSched = True
-            frmInvoicedPatient.RefreshSchedulerData()
+            frmMain.RefreshSchedulerData()
             btnRefresh.PerformClick()
         Catch
             Dim n2 As MsgBoxResult = MsgBox("An error occurred whilst trying to set confirmation. Please try again.", MsgBoxStyle.Information, "Confirmed status")
@@ -169,7 +183,7 @@ Public Class frmAppointmentReminders
         Try
             SetAppointmentMark(CInt(n), 3)
             newSched = True
-            frmInvoicedPatient.RefreshSchedulerData()
+            frmMain.RefreshSchedulerData()
             btnRefresh.PerformClick()
         Catch
             Dim n2 As MsgBoxResult = MsgBox("An error occurred whilst trying to set confirmation. Please try again.", MsgBoxStyle.Information, "Confirmed status")
@@ -187,7 +201,7 @@ Public Class frmAppointmentReminders
         Try
             SetAppointmentMark(CInt(n), 4)
             newSched = True
-            frmInvoicedPatient.RefreshSchedulerData()
+            frmMain.RefreshSchedulerData()
             btnRefresh.PerformClick()
         Catch
             MsgBox("An error occurred whilst trying to set confirmation. Please try again.", MsgBoxStyle.Information, "Confirmed status")

@@ -1,6 +1,11 @@
 Imports FusionDashboards.ImageConverter
 
 Public Class frmConcurrency
+
+    ''' <summary>
+    ''' Set when the user accepts the changes, so the caller knows the record was overwritten.
+    ''' </summary>
+    Public Changed As Boolean
     ''' <summary>
     ''' Closes the current instance of the concurrency form.
     ''' </summary>
@@ -28,7 +33,7 @@ Public Class frmConcurrency
                 End If
             Next
         Catch ex As Exception
-            Call ExceptionMsgGUIDAppend(Me, ex.StackTrace, ex.Message, True, "")
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Me.Close()
         End Try
     End Sub
@@ -47,24 +52,32 @@ Public Class frmConcurrency
         ' stays True and the form still closes.
         Select Case txtUpdate.Text
             Case "Location"
-                MainPage.CurrentLocation.UpdateLocationInfoOverride()
+                My.Forms.frmLocations.UpdateLocationInfoOverride()
 
             Case "Provider"
-                MainPage.CurrentProvider.UpdateProviderInfoOverride()
+                My.Forms.frmProviders.UpdateProviderInfoOverride()
 
             Case "User"
-                MainPage.CurrentUser.UpdateUserInfoOverride()
+                My.Forms.frmUsers.UpdateUserInfoOverride()
 
             Case "Patient"
-                MainPage.CurrentPatient.UpdatePatientOverride()
+                My.Forms.frmMain.UpdatePatientOverride()
 
             Case "Referring Provider"
-                MainPage.CurrentRefProvider.UpdateReferringProvider()
+                My.Forms.frmReferringProvider.UpdateReferringProvider()
 
             Case "Insurance Provider"
-                MainPage.CurrentInsCarrier.UpdateInsuranceCompany()
+                My.Forms.frmInsuranceCompany.UpdateInsuranceCompany()
         End Select
         Me.Close()
         Me.Dispose()
+    End Sub
+
+    Private Sub ChangeFormFont(ByVal frm As Form, ByVal fontName As String)
+        frm.Font = New Font(fontName, frm.Font.Size)
+    End Sub
+
+    Private Sub DoubleBufferForm(ByVal frm As Form)
+        GetType(Control).GetProperty("DoubleBuffered", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(frm, True, Nothing)
     End Sub
 End Class

@@ -59,14 +59,14 @@ Public Class frmDataCenter
             Do While readItems.Read
                 Description = "" & readItems.GetString(1)
                 id = readItems.GetValue(0)
-                cboEmailCampaign.Properties.Items.Add(New clsFiltersComboBox(id, Description))
+                cboEmailCampaign.Properties.Items.Add(New Combo_Item(id, Description))
             Loop
             readItems.Close()
             command = Nothing
             gConnection.Close()
         Catch ex As Exception
             gConnection.Close()
-            WriteToErrorLog(Me, "frmDataCenter", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "frmDataCenter", ex.Message, True, "")
         End Try
 
     End Sub
@@ -96,7 +96,7 @@ Public Class frmDataCenter
 
         Catch ex As Exception
             gConnection.Close()
-            WriteToErrorLog(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -136,7 +136,7 @@ Public Class frmDataCenter
 
         Catch ex As Exception
             gConnection.Close()
-            WriteToErrorLog(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -161,12 +161,24 @@ Public Class frmDataCenter
         End Select
     End Sub
 
+    ''' <summary>
+    ''' False, after showing the message and selecting the control, when the control holds no text.
+    ''' </summary>
+    Private Function FieldEntered(ByVal ctl As Control, ByVal message As String) As Boolean
+        If Trim(ctl.Text) = "" Then
+            MsgBox(message, MsgBoxStyle.Exclamation, Me.Text)
+            ctl.Select()
+            Return False
+        End If
+        Return True
+    End Function
+
     Private Sub GenerateReport(ByVal id As Integer)
         Cursor = Cursors.WaitCursor
         Dim dsData As DataSet
         Dim adData As SqlDataAdapter
 
-        CloseOpenForm(frmReports, True)
+        FormAlreadyOpen(frmReports, True)
         Try
             dsData = New DataSet
             adData = New SqlDataAdapter
@@ -208,7 +220,7 @@ Public Class frmDataCenter
 
             Catch ex As Exception
                 gConnection.Close()
-                WriteToErrorLog(Me, ex.StackTrace, ex.Message, True, "")
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Cursor = Cursors.Default
                 Exit Sub
             End Try
@@ -225,7 +237,7 @@ Public Class frmDataCenter
             rdsData.Value = dsData.Tables("vwDataCenter")
             ' The data source name "Table" must match the dataset name in rptDataCenter.rdlc, or
             ' the report renders no data.
-            With frmReports.cReportViewer.LocalReport
+            With frmReports.ReportViewer1.LocalReport
                 .DataSources.Clear()
                 .DataSources.Add(rdsData)
 
@@ -233,8 +245,8 @@ Public Class frmDataCenter
                 ' or moving the .rdlc breaks this string.
                 .ReportEmbeddedResource = "Platinum.rptDataCenter.rdlc"
             End With
-            frmReports.cReportViewer.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
-            frmReports.cReportViewer.RefreshReport()
+            frmReports.ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
+            frmReports.ReportViewer1.RefreshReport()
 
         Catch ex As Exception
             Cursor = Cursors.Default
@@ -268,9 +280,9 @@ Public Class frmDataCenter
 
     Private Sub SendNewEmailCampaign()
         oSMTP = New SMTPSession
-        ' DirectCast needs the selected item to be a clsFiltersComboBox. GetEmailCampaigns only
+        ' DirectCast needs the selected item to be a Combo_Item. GetEmailCampaigns only
         ' adds items of that type.
-        Dim intCampId As Integer = DirectCast(cboEmailCampaign.SelectedItem, clsFiltersComboBox).fltid
+        Dim intCampId As Integer = DirectCast(cboEmailCampaign.SelectedItem, Combo_Item).Item_Value
         Dim emailOptions As New clsEmailOptions
         Dim _LicEmailAccountSettings() As String
         emailOptions.GetEmailOptions()
@@ -359,7 +371,7 @@ Public Class frmDataCenter
             gConnection.Close()
         Catch ex As Exception
             gConnection.Close()
-            WriteToErrorLog(Me, "Error converting hyperlinks", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "Error converting hyperlinks", ex.Message, True, "")
         End Try
 
         Return message
@@ -412,7 +424,7 @@ Public Class frmDataCenter
             End If
         Catch ex As Exception
             gConnection.Close()
-            WriteToErrorLog(Me, "error checking if hyperlink is present", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "error checking if hyperlink is present", ex.Message, True, "")
         End Try
     End Function
 

@@ -61,7 +61,7 @@ Public Class frmDatabaseServer
             Me.txtLoginPassword.Text = ServerPass
         End If
 
-        Form1.Close()
+        frmLogin.Close()
     End Sub
 
     Private Sub GetSQLServers()
@@ -84,7 +84,7 @@ Public Class frmDatabaseServer
                 End If
             Next
         Catch ex As Exception
-            LogEvent(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         Finally
             Cursor.Current = Cursors.Default
             If Not dtServers Is Nothing Then
@@ -100,27 +100,27 @@ Public Class frmDatabaseServer
             MsgBox("An SQL Server name must be chosen before continuing", MsgBoxStyle.Exclamation, "Database Server")
             cboServers.Focus()
             Exit Sub
-        ElseIf Not validatetextbox(txtLoginUser, "User") Then
+        ElseIf Not basic_Validate.sub_Text_Box(txtLoginUser, "User") Then
             Exit Sub
-        ElseIf Not validatetextbox(txtLoginPassword, "Password") Then
+        ElseIf Not basic_Validate.sub_Text_Box(txtLoginPassword, "Password") Then
             Exit Sub
         End If
 
         WriteUserSettings()
 
         'Set Global cnSaver Connection String
-        strConnectionStringISP = getSQLServerOwnerConnection()
+        gConnectionString = GetMasterConnectionString()
         Dim strSQL As String = "CREATE DATABASE PSA_ISP"
-        cnSaverSAKEY = New SqlConnection(strConnectionStringISP)
-        Dim cmd As New SqlCommand(strSQL, cnSaverSAKEY)
+        gConnection = New SqlConnection(gConnectionString)
+        Dim cmd As New SqlCommand(strSQL, gConnection)
         Try
             Cursor = Cursors.WaitCursor
-            'Open the cnSaverSAKEY connection if it is closed
-            If cnSaverSAKEY.State = ConnectionState.Closed Then
-                cnSaverSAKEY.Open()
+            'Open the connection if it is closed
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
             Dim recordsaffected As Integer = cmd.ExecuteNonQuery
-            cnSaverSAKEY.Close()
+            gConnection.Close()
             Cursor = Cursors.Default
         Catch excp As Exception
             Dim message As String = "Login failed."
@@ -133,7 +133,7 @@ Public Class frmDatabaseServer
 
         Me.Close()
 
-        Dim dOK As DialogResult = Form1.ShowDialog
+        Dim dOK As DialogResult = frmLogin.ShowDialog
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
@@ -141,9 +141,9 @@ Public Class frmDatabaseServer
     End Sub
     Private Sub WriteUserSettings()
         Dim directoryPath As String
-        directoryPath = Dir$(strLocalAppComp, vbDirectory)
+        directoryPath = Dir$(PlatinumConfigPath, vbDirectory)
         If directoryPath = "" Then
-            MkDir(strLocalAppComp)
+            MkDir(PlatinumConfigPath)
         End If
 
         Dim filePath As String
@@ -159,14 +159,27 @@ Public Class frmDatabaseServer
         settingsWriter.WriteStartElement("Login_File") ' writes the opening tag of User Setting for the Platinum App
 
         ' add in the data for the current configuration
-        settingsWriter.WriteElementString("DBServer", encUrl(Trim(Me.cboServers.Text)))
-        settingsWriter.WriteElementString("User", encUrl(Trim(Me.txtLoginUser.Text)))
-        settingsWriter.WriteElementString("Password", encUrl(Trim(Me.txtLoginPassword.Text)))
+        settingsWriter.WriteElementString("DBServer", PL_Encryption_String(Trim(Me.cboServers.Text)))
+        settingsWriter.WriteElementString("User", PL_Encryption_String(Trim(Me.txtLoginUser.Text)))
+        settingsWriter.WriteElementString("Password", PL_Encryption_String(Trim(Me.txtLoginPassword.Text)))
 
         settingsWriter.WriteEndElement()
         ' close the file
         settingsWriter.Close()
     End Sub
+
+    ''' <summary>
+    ''' Reads back what WriteUserSettings wrote, as "server|user|password".
+    ''' </summary>
+    Private Function ReadUserSettings() As String
+        Dim xmldoc As New XmlDocument
+        xmldoc.Load(strLoginFile)
+        Dim values As New List(Of String)
+        For Each sName As String In New String() {"DBServer", "User", "Password"}
+            values.Add(clsSecurity.DecryptString(xmldoc.GetElementsByTagName(sName)(0).InnerText, gEncryptionKey))
+        Next
+        Return String.Join("|", values.ToArray())
+    End Function
 
     Private Sub btnEdit_Click(sender As System.Object, e As System.EventArgs) Handles btnEdit.Click
         Me.txtMessage.Visible = False

@@ -48,7 +48,7 @@ Partial Class frmDeleteImageCategory
         'btnCancel
         '
         Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnCancel.Image = Global.Platinum.My.Resources.Bricks_2f.Button_Cancel
+        Me.btnCancel.Image = Global.Platinum.My.Resources.Button_Cancel
         Me.btnCancel.Location = New System.Drawing.Point(162, 60)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(86, 32)
@@ -58,7 +58,7 @@ Partial Class frmDeleteImageCategory
         'btnUpdate
         '
         Me.btnUpdate.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnUpdate.Image = Global.Platinum.My.Resources.Bricks_2f.Button_Accept
+        Me.btnUpdate.Image = Global.Platinum.My.Resources.Button_Accept
         Me.btnUpdate.Location = New System.Drawing.Point(55, 60)
         Me.btnUpdate.Name = "btnUpdate"
         Me.btnUpdate.Size = New System.Drawing.Size(86, 32)

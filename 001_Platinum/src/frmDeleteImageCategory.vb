@@ -9,14 +9,14 @@ Public Class frmDeleteImageCategory
     End Sub
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
-        ' With nothing selected, reading ItemDescription below would fail.
+        ' With nothing selected, reading Item_Text below would fail.
         If IsNothing(cboCategory.SelectedItem) = True Then
             Exit Sub
         End If
         Dim sCatName As String
-        Dim myBox As ComboBoxItem
+        Dim myBox As Combo_Item
         myBox = cboCategory.SelectedItem
-        sCatName = myBox.ItemDescription
+        sCatName = myBox.Item_Text
         Dim strMsg As String
         strMsg = "Delete Category" + vbCrLf + sCatName + Chr(13) + "Are you sure?"
 
@@ -27,7 +27,7 @@ Public Class frmDeleteImageCategory
 
         Dim iCatID As Long
         ' ItemValue is the MetaDataID stored by the Load handler, and it keys the delete below.
-        iCatID = CType(cboCategory.SelectedItem, ComboBoxItem).ItemValue
+        iCatID = CType(cboCategory.SelectedItem, Combo_Item).Item_Value
         Dim strUpdate As String
         strUpdate = "Select ImageCategory From DocumentImages Where ImageCategory = " & iCatID & ""
         Dim strDeleteCatID As String
@@ -37,14 +37,14 @@ Public Class frmDeleteImageCategory
         Dim sqlTrans As SqlClient.SqlTransaction
 
         Me.Cursor = Cursors.WaitCursor
-        If cnAdoConnection.State = ConnectionState.Closed Then
-            cnAdoConnection.Open()
+        If gConnection.State = ConnectionState.Closed Then
+            gConnection.Open()
         End If
         ' Both statements share this transaction, so if the second fails the MetaData delete is
         ' rolled back too.
-        sqlTrans = cnAdoConnection.BeginTransaction()
+        sqlTrans = gConnection.BeginTransaction()
         dbCmd.Transaction = sqlTrans
-        dbCmd.Connection = cnAdoConnection
+        dbCmd.Connection = gConnection
         Try
             strDeleteCatID = "Delete from MetaData where MetaDataID = " & iCatID
             dbCmd.CommandText = strDeleteCatID
@@ -56,12 +56,12 @@ Public Class frmDeleteImageCategory
         Catch ex As Exception
             sqlTrans.Rollback()
             Me.Cursor = Cursors.Default
-            Call ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         ' This runs after both commit and rollback, so the shared connection is closed on either
         ' path.
-        cnAdoConnection.Close()
+        gConnection.Close()
         dbCmd.Dispose()
         sqlTrans.Dispose()
         Me.Cursor = Cursors.Default
@@ -77,10 +77,10 @@ Public Class frmDeleteImageCategory
             strSQL = "Select MetaDataID, MetaData  From MetaData Where MetaDataID in (Select min(MetaDataID) from MetaData Where ukey ='23')"
             strCatName = ""
             Dim dbCmd As SqlCommand
-            dbCmd = New SqlCommand(strSQL, cnAdoConnection)
+            dbCmd = New SqlCommand(strSQL, gConnection)
             cboCategory.Properties.Items.Clear()
             dbCmd.CommandType = CommandType.Text
-            If (cnAdoConnection.State = ConnectionState.Closed) Then
+            If (gConnection.State = ConnectionState.Closed) Then
                 dbCmd.Connection.Open()
             End If
             dReader = dbCmd.ExecuteReader
@@ -92,15 +92,15 @@ Public Class frmDeleteImageCategory
                 If Not dReader.IsDBNull(0) Then
                     iCatID = dReader.GetValue(0)
                     cstName = dReader.GetString(1)
-                    cboCategory.Properties.Items.Add(New ComboBoxItem(iCatID, cstName))
+                    cboCategory.Properties.Items.Add(New Combo_Item(iCatID, cstName))
                 End If
             End While
             dReader.Close()
             dbCmd = Nothing
-            cnAdoConnection.Close()
+            gConnection.Close()
         Catch ex As Exception
-            Call ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            cnAdoConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
 End Class

@@ -4,6 +4,15 @@
 ''' </summary>
 Public Class frmDiagnosis
 
+    ' True while the dialog is open.
+    Private FormIsOpen As Boolean
+    ' "Dental" names the allocations "tracking" in the duplicate message.
+    Private systemType As String = ""
+
+    Private Sub LogUserAction(ByVal Action As String)
+        InsertAudit(Me.Text, Action, CLng(txtPatientId.Text))
+    End Sub
+
     Private Sub frmDiagnosis_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Cleared on close, matching the True set in Load.
         FormIsOpen = False
@@ -29,13 +38,13 @@ Public Class frmDiagnosis
         Dim strSQL As String = "spGetCodes_Activity_Version"
 
         Dim myCommand As SqlClient.SqlCommand
-        myCommand = New SqlClient.SqlCommand(strSQL, myCon)
+        myCommand = New SqlClient.SqlCommand(strSQL, gConnection)
         myCommand.CommandType = CommandType.StoredProcedure
         Dim p1 As SqlClient.SqlParameter = myCommand.Parameters.AddWithValue("x_id", intActivityId)
 
         Try
             ' myCon is shared. It is opened only when closed and is closed again after the read.
-            If myCon.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
 
@@ -47,18 +56,18 @@ Public Class frmDiagnosis
                 ' and column 1 its text.
                 If Not myReader.IsDBNull(0) Then
                     With cboCode
-                        .Items.Add(New Item(myReader.GetValue(0), myReader.GetString(1)))
+                        .Items.Add(New Combo_Item(myReader.GetValue(0), myReader.GetString(1)))
                     End With
                 End If
             End While
 
             myReader.Close()
             myCommand = Nothing
-            myCon.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            myCon.Close()
-            Call DatabaseError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -69,12 +78,12 @@ Public Class frmDiagnosis
         Dim strSQL As String = "spGetCodes_Activity_Version"
 
         Dim myCommand As SqlClient.SqlCommand
-        myCommand = New SqlClient.SqlCommand(strSQL, myCon)
+        myCommand = New SqlClient.SqlCommand(strSQL, gConnection)
         myCommand.CommandType = CommandType.StoredProcedure
         myCommand.Parameters.AddWithValue("x_id", 2) 'prescriptions
 
         Try
-            If myCon.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
 
@@ -84,18 +93,18 @@ Public Class frmDiagnosis
             While myReader.Read()
                 If Not myReader.IsDBNull(0) Then
                     With cboCode
-                        .Items.Add(New Item(myReader.GetValue(0), myReader.GetString(1)))
+                        .Items.Add(New Combo_Item(myReader.GetValue(0), myReader.GetString(1)))
                     End With
                 End If
             End While
 
             myReader.Close()
             myCommand = Nothing
-            myCon.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            myCon.Close()
-            Call DatabaseError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -107,12 +116,12 @@ Public Class frmDiagnosis
         Dim strSQL As String = "spGetCodes_Activity_Version"
 
         Dim myCommand As SqlClient.SqlCommand
-        myCommand = New SqlClient.SqlCommand(strSQL, myCon)
+        myCommand = New SqlClient.SqlCommand(strSQL, gConnection)
         myCommand.CommandType = CommandType.StoredProcedure
         Dim p1 As SqlClient.SqlParameter = myCommand.Parameters.AddWithValue("x_id", 3) 'procedures
 
         Try
-            If myCon.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
 
@@ -122,18 +131,18 @@ Public Class frmDiagnosis
             While myReader.Read()
                 If Not myReader.IsDBNull(0) Then
                     With cboCode
-                        .Items.Add(New Item(myReader.GetValue(0), myReader.GetString(1)))
+                        .Items.Add(New Combo_Item(myReader.GetValue(0), myReader.GetString(1)))
                     End With
                 End If
             End While
 
             myReader.Close()
             myCommand = Nothing
-            myCon.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            myCon.Close()
-            Call DatabaseError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -162,26 +171,27 @@ Public Class frmDiagnosis
         ' txtPatientId must hold a whole number. This conversion runs outside the Try block.
         Dim intMainID As Integer = txtPatientId.Text
         ' This is only reached with an item selected, so the cast gets an Item.
-        Dim tActivityTypeId As Integer = CType(cboCode.SelectedItem, Item).data
+        Dim tActivityTypeId As Integer = CType(cboCode.SelectedItem, Combo_Item).Item_Value
         Dim tdate As DateTime = Me.deDiagDate.DateTime
 
         Try
             ' Converted inside the Try, so a non-numeric value goes to the Catch.
             Dim valActivity As Integer = CInt(txtActivityTypeId.Text)
             strSQL = "spUpdateAllocatedActivities"
-            myCmd = New SqlClient.SqlCommand(strSQL, myCon)
+            myCmd = New SqlClient.SqlCommand(strSQL, gConnection)
+            myCmd.CommandType = CommandType.StoredProcedure
             myCmd.Parameters.AddWithValue("inv_id", intMainID)
             p1 = myCmd.Parameters.AddWithValue("track_activity_id", valActivity)
             p2 = myCmd.Parameters.AddWithValue("alternative_id", tActivityTypeId)
             p3 = myCmd.Parameters.AddWithValue("date_exam", tdate)
 
-            If myCon.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCmd.Connection.Open()
             End If
 
             y = myCmd.ExecuteNonQuery
 
-            myCon.Close()
+            gConnection.Close()
         Catch exSQL As Exception
             ' For this error number the user is told to delete the existing allocation, and the
             ' dialog stays open.
@@ -193,17 +203,17 @@ Public Class frmDiagnosis
                 Exit Sub
             End If
 
-            myCon.Close()
-            Call DatabaseError(Me, exSQL.StackTrace, exSQL.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, exSQL.StackTrace, exSQL.Message, True, "")
             Exit Sub
         End Try
 
         ' Only reached after a successful save. All three patient lists are refreshed whatever the
         ' code type.
         LogUserAction("Save")
-        frmPatientMain.GetPatientDiagnosis()
-        frmPatientMain.GetPatientPrescriptions()
-        frmPatientMain.GetPatientProcedures()
+        frmMain.GetPatientDiagnosis()
+        frmMain.GetPatientPrescriptions()
+        frmMain.GetPatientProcedures()
         Me.Close()
     End Sub
 

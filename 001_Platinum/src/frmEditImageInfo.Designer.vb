@@ -77,7 +77,7 @@ Partial Class frmEditImageInfo
         '
         Me.btnAddCategory.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnAddCategory.AutoSize = True
-        Me.btnAddCategory.Image = Global.Platinum.My.Resources.imgResources.Add
+        Me.btnAddCategory.Image = Global.Platinum.My.Resources.Add
         Me.btnAddCategory.Location = New System.Drawing.Point(298, 27)
         Me.btnAddCategory.Name = "btnAddCategory"
         Me.btnAddCategory.Size = New System.Drawing.Size(24, 24)
@@ -128,7 +128,7 @@ Partial Class frmEditImageInfo
         'btnCancel
         '
         Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnCancel.Image = Global.Platinum.My.Resources.imgResources.Button_Cancel
+        Me.btnCancel.Image = Global.Platinum.My.Resources.Button_Cancel
         Me.btnCancel.Location = New System.Drawing.Point(236, 146)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(86, 32)
@@ -138,7 +138,7 @@ Partial Class frmEditImageInfo
         'btnUpdate
         '
         Me.btnUpdate.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnUpdate.Image = Global.Platinum.My.Resources.imgResources.Button_Accept
+        Me.btnUpdate.Image = Global.Platinum.My.Resources.Button_Accept
         Me.btnUpdate.Location = New System.Drawing.Point(133, 146)
         Me.btnUpdate.Name = "btnUpdate"
         Me.btnUpdate.Size = New System.Drawing.Size(86, 32)
@@ -148,7 +148,7 @@ Partial Class frmEditImageInfo
         'btnDelete
         '
         Me.btnDelete.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnDelete.Image = Global.Platinum.My.Resources.imgResources.Button_Cancel
+        Me.btnDelete.Image = Global.Platinum.My.Resources.Button_Cancel
         Me.btnDelete.Location = New System.Drawing.Point(29, 146)
         Me.btnDelete.Name = "btnDelete"
         Me.btnDelete.Size = New System.Drawing.Size(86, 32)

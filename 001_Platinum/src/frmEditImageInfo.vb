@@ -2,6 +2,11 @@ Imports System.Data.SqlClient
 
 Public Class frmEditImageInfo
 
+    Private UsrDomain As String = Environment.UserDomainName
+
+    Private Sub ShowMessage(ByVal Message As String)
+        MsgBox(Message, MsgBoxStyle.Information, Me.Text)
+    End Sub
 
     Private Sub frmEditImageInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillCboCategory()
@@ -11,13 +16,13 @@ Public Class frmEditImageInfo
         Try
             Dim strSql As String = "SELECT ImagesCategoryId,ImagesCategoryName From ImagesCategory"
             Dim Category As String = ""
-            Dim com As SqlCommand = New SqlCommand(strSql, cnSecurity)
+            Dim com As SqlCommand = New SqlCommand(strSql, gConnection)
             cboCategory.Properties.Items.Clear()
 
 
             com.CommandType = CommandType.Text
             ' The connection is opened only when it is closed, and every path closes it again.
-            If cnSecurity.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
 
                 com.Connection.Open()
             End If
@@ -31,16 +36,16 @@ Public Class frmEditImageInfo
 
                     Category = dr.GetString(1)
 
-                    cboCategory.Properties.Items.Add(New CategoryItem(CategoryID, Category))
+                    cboCategory.Properties.Items.Add(New Combo_Item(CategoryID, Category))
                 End If
 
             End While
             dr.Close()
             com = Nothing
-            cnSecurity.Close()
+            gConnection.Close()
         Catch ex As Exception
-            LogException(Me, ex.StackTrace, ex.Message, True, "")
-            cnSecurity.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
     Private Sub btnAddCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -58,20 +63,20 @@ Public Class frmEditImageInfo
             End If
             Try
                 Dim strPrgNodeCommand As String = "INSERT into ImagesCategory(ImagesCategoryName) VALUES (@Name)"
-                Dim cmd As New SqlCommand(strPrgNodeCommand, cnSecurity)
+                Dim cmd As New SqlCommand(strPrgNodeCommand, gConnection)
                 Dim CName As SqlParameter = cmd.Parameters.AddWithValue("@Name", strInsert)
-                If cnSecurity.State = ConnectionState.Closed Then
+                If gConnection.State = ConnectionState.Closed Then
 
                     cmd.Connection.Open()
                 End If
                 Dim myInt As Integer = cmd.ExecuteNonQuery()
-                cnSecurity.Close()
+                gConnection.Close()
                 ' The list is reloaded so the new category appears, sorted, in the combo box.
                 FillCboCategory()
                 ShowMessage("Update")
             Catch ex As Exception
-                cnSecurity.Close()
-                LogException(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             End Try
 
 
@@ -93,27 +98,27 @@ Public Class frmEditImageInfo
         Dim strName As String = "" & txtImageName.Text
         ' With no category selected, SelectedItem is Nothing and reading Value throws, also
         ' outside the Try.
-        intCategory = CType(Me.cboCategory.SelectedItem, CategoryItem).Value
+        intCategory = CType(Me.cboCategory.SelectedItem, Combo_Item).Item_Value
 
         Try
             ' Only the name, remarks and category are parameters; the id is added to the text as
             ' an Integer, so it can only be digits.
             Dim strPrgNodeCommand As String = "UPDATE Images Set ImagesCategoryId=@ImagesCategoryId" & ", ImagesName=@ImagesName" & ", ImagesRemarks=@ImagesRemarks WHERE ImagesId=" & intId
-            Dim cmd As New SqlCommand(strPrgNodeCommand, cnSecurity)
+            Dim cmd As New SqlCommand(strPrgNodeCommand, gConnection)
             Dim pRemarks As SqlParameter = cmd.Parameters.AddWithValue("@ImagesRemarks", strRemarks)
             Dim pName As SqlParameter = cmd.Parameters.AddWithValue("@ImagesName", strName)
             cmd.Parameters.AddWithValue("@ImagesCategoryId", intCategory)
-            If cnSecurity.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             Dim myInt As Integer = cmd.ExecuteNonQuery()
-            cnSecurity.Close()
+            gConnection.Close()
 
             ShowMessage("Update")
             ' The image browser tree is rebuilt so the new category or name shows at once.
-            frmImages.GetTreeParentNodesCategories()
+            frmViewer.GetTreeParentNodesCategories()
             Me.Close()
         Catch ex As Exception
-            cnSecurity.Close()
-            LogException(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -134,26 +139,26 @@ Public Class frmEditImageInfo
 
         Try
             Dim strPrgNodeCommand As String = "DELETE FROM Images WHERE ImagesId=" & intID
-            Dim cmd1 As New SqlCommand(strPrgNodeCommand, cnSecurity)
-            If cnSecurity.State = ConnectionState.Closed Then
+            Dim cmd1 As New SqlCommand(strPrgNodeCommand, gConnection)
+            If gConnection.State = ConnectionState.Closed Then
 
                 cmd1.Connection.Open()
             End If
             Dim myInt As Integer = cmd1.ExecuteNonQuery()
-            cnSecurity.Close()
+            gConnection.Close()
 
             ' The activity log is written only after the DELETE has run without an exception.
             Dim ActDesc As String = "Image: " & txtImageName.Text & ".  Computer: " & UsrDomain
-            WriteActivityMaintenance("Delete Patient Image Information", ActDesc, txtPatientId.Text)
+            InsertAudit("Delete Patient Image Information", ActDesc, txtPatientId.Text)
 
-            frmImages.FilePath.FileName = CStr(Nothing)
+            frmViewer.AxImageViewer1.FileName = CStr(Nothing)
 
             ShowMessage("Update")
-            frmImages.GetTreeParentNodesCategories()
+            frmViewer.GetTreeParentNodesCategories()
             Me.Close()
         Catch ex As Exception
-            cnSecurity.Close()
-            LogException(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub

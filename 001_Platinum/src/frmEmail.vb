@@ -17,10 +17,11 @@ Public Class frmEmail
     Dim Lasterror As String
     Dim BodyText As String
     Dim IsAllEmailed As Boolean
+    Public Shared isShown As Boolean
     Private WithEvents oSMTP As SMTPSession
 
-    Private Sub oSMTP_ErrorSMTP(ErrorCode As Integer, ErrorMessage As String)
-        lastemailsuccessful = True
+    Private Sub oSMTP_ErrorSMTP(ErrorCode As Integer, ErrorMessage As String) Handles oSMTP.ErrorSMTP
+        lastemailsuccessful = False
         Lasterror = ErrorMessage
     End Sub
 
@@ -43,7 +44,7 @@ Public Class frmEmail
         options.GetEmailOptions()
         ' The decrypted license holds server|port|username|password in that order. If there are
         ' fewer than four fields, the empty Catch leaves the remaining values unset.
-        FullCreds = "" & clsSecurity.DecryptString(options.EmailLicense, Key)
+        FullCreds = "" & clsSecurity.DecryptString(options.EmailLicense, gEncryptionKey)
 
         EmailInfo = FullCreds.Split("|"c)
         Try
@@ -109,7 +110,7 @@ Public Class frmEmail
         For Rowcount As Integer = 0 To dt1.Rows.Count - 1
 
             ' Reset per row so one row's result never carries into the next.
-            lastemailsuccessful = False
+            lastemailsuccessful = True
 
             ' successful is True only before the first row, so every row after the first waits 5
             ' s. For example, 10 rows means 45 s of pauses, and the UI is blocked throughout.
@@ -188,7 +189,7 @@ Public Class frmEmail
             drw.Item("E-Mail") = SendToEmail
 
             ' Logging and flagging run for every row, whether the send reported Yes or No.
-            InsertEmailLog(PAId, PatientID, Loc, SendToEmail, Lasterror, email)
+            InsertEmailLog(PAId, Loc, PatientID, SendToEmail, Lasterror, email)
             UpdateSamedaycheck(PAId)
             gcEmail.Refresh()
             successful = False
@@ -216,8 +217,8 @@ Public Class frmEmail
         Dim qu As String = ""
         qu = "SELECT count(*) FROM Email_exclusions WHERE [id] = '" & id & "'"
         Try
-            If cnPlatinumFennevo.State = ConnectionState.Closed Then cnPlatinumFennevo.Open()
-            Dim cm As New SqlClient.SqlCommand(qu, cnPlatinumFennevo)
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim cm As New SqlClient.SqlCommand(qu, gConnection)
             ans = cm.ExecuteScalar
             If ans = 0 Then
                 CheckExemptions = False
@@ -225,10 +226,10 @@ Public Class frmEmail
                 CheckExemptions = True
             End If
             cm = Nothing
-            cnPlatinumFennevo.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnPlatinumFennevo.Close()
-            LogError("CheckExemptions", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage("CheckExemptions", ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Function
@@ -248,11 +249,11 @@ Public Class frmEmail
 
         ' AddWithKey carries the primary key of the result into the table.
         adp.MissingSchemaAction = MissingSchemaAction.AddWithKey
-        adp.SelectCommand = New SqlClient.SqlCommand("spSelEmailAppts", cnPlatinumFennevo)
+        adp.SelectCommand = New SqlClient.SqlCommand("spSelEmailAppts", gConnection)
 
         Try
-            If Not cnPlatinumFennevo.State = ConnectionState.Open Then
-                cnPlatinumFennevo.Open()
+            If Not gConnection.State = ConnectionState.Open Then
+                gConnection.Open()
             End If
 
             adp.SelectCommand.CommandType = CommandType.StoredProcedure
@@ -273,8 +274,8 @@ Public Class frmEmail
             End If
 
         Catch ex As Exception
-            cnPlatinumFennevo.Close()
-            LogError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             ' Leaving here skips the fill, so the grid stays unbound.
             Exit Sub
         End Try
@@ -285,7 +286,7 @@ Public Class frmEmail
         gcEmail.Refresh()
         ' The adapter is disposed after its single fill, so FillGrid runs once per form instance.
         adp.Dispose()
-        cnPlatinumFennevo.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub InsertEmailLog(ByVal practiceactivityid As Integer, ByVal resourceid As Integer,
@@ -297,7 +298,7 @@ Public Class frmEmail
         qu = "spInsEmailLog"
 
         Try
-            cm = New SqlCommand(qu, cnPlatinumFennevo)
+            cm = New SqlCommand(qu, gConnection)
             Dim prmaid As SqlParameter = cm.Parameters.AddWithValue("@practiceactivityid", practiceactivityid)
             Dim prmresid As SqlParameter = cm.Parameters.AddWithValue("@resourceid", resourceid)
             Dim prmpid As SqlParameter = cm.Parameters.AddWithValue("@patientid", patientid)
@@ -307,13 +308,13 @@ Public Class frmEmail
 
             ' The shared connection is opened and closed on every call, so each row opens it
             ' several times.
-            If cnPlatinumFennevo.State = ConnectionState.Closed Then cm.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cm.Connection.Open()
 
             Dim ra As Integer = cm.ExecuteNonQuery()
-            cnPlatinumFennevo.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnPlatinumFennevo.Close()
-            LogError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -325,17 +326,17 @@ Public Class frmEmail
         qu = "spUpdateSamedaycheck_Email " & practiceactivityid
 
         Try
-            cm = New SqlCommand(qu, cnPlatinumFennevo)
+            cm = New SqlCommand(qu, gConnection)
 
-            If cnPlatinumFennevo.State = ConnectionState.Closed Then cm.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cm.Connection.Open()
 
             Dim ra As Integer = cm.ExecuteNonQuery()
             cm.Dispose()
 
-            cnPlatinumFennevo.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnPlatinumFennevo.Close()
-            LogError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -365,17 +366,17 @@ Public Class frmEmail
         SQL = "select [email1] from [Resource_details] where [ResourceID] = " & locationID
 
         Try
-            If cnPlatinumFennevo.State = ConnectionState.Closed Then cnPlatinumFennevo.Open()
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
 
-            Dim cm As New SqlClient.SqlCommand(SQL, cnPlatinumFennevo)
+            Dim cm As New SqlClient.SqlCommand(SQL, gConnection)
             ReturnValue = "" & cm.ExecuteScalar
 
             cm = Nothing
 
-            cnPlatinumFennevo.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnPlatinumFennevo.Close()
-            LogError("GetLocationEmail", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage("GetLocationEmail", ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return ReturnValue

@@ -40,6 +40,8 @@ Partial Class frmEmailCampaign
         Me.btnCancel = New System.Windows.Forms.Button
         Me.btnUpdate = New System.Windows.Forms.Button
         Me.btnDeleteLink = New System.Windows.Forms.Button
+        Me.tcMember = New System.Windows.Forms.Panel
+        Me.tcProspect = New System.Windows.Forms.Panel
         CType(Me.gridLinks, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -133,7 +135,7 @@ Partial Class frmEmailCampaign
         '
         'txtName
         '
-        Me.txtName.Location = New System.Drawing.Point(154, 37)
+        Me.txtName.Location = New System.Drawing.Point(0, 1)
         Me.txtName.MaxLength = 100
         Me.txtName.Name = "txtName"
         Me.txtName.Size = New System.Drawing.Size(301, 21)
@@ -147,13 +149,27 @@ Partial Class frmEmailCampaign
         Me.cboName.DropDownWidth = 290
         Me.cboName.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboName.FormattingEnabled = True
-        Me.cboName.Location = New System.Drawing.Point(154, 36)
+        Me.cboName.Location = New System.Drawing.Point(0, 0)
         Me.cboName.MaxDropDownItems = 10
         Me.cboName.Name = "cboName"
         Me.cboName.Size = New System.Drawing.Size(301, 22)
         Me.cboName.TabIndex = 88
         Me.cboName.Tag = ""
-        Me.cboName.Visible = False
+        '
+        'tcMember
+        '
+        Me.tcMember.Controls.Add(Me.txtName)
+        Me.tcMember.Location = New System.Drawing.Point(154, 36)
+        Me.tcMember.Name = "tcMember"
+        Me.tcMember.Size = New System.Drawing.Size(301, 23)
+        '
+        'tcProspect
+        '
+        Me.tcProspect.Controls.Add(Me.cboName)
+        Me.tcProspect.Location = New System.Drawing.Point(154, 36)
+        Me.tcProspect.Name = "tcProspect"
+        Me.tcProspect.Size = New System.Drawing.Size(301, 23)
+        Me.tcProspect.Visible = False
         '
         'gridLinks
         '
@@ -271,11 +287,11 @@ Partial Class frmEmailCampaign
         Me.Controls.Add(Me.btnAddLink)
         Me.Controls.Add(Me.gridLinks)
         Me.Controls.Add(Me.btnDeleteCampaign)
-        Me.Controls.Add(Me.cboName)
+        Me.Controls.Add(Me.tcProspect)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnUpdate)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.txtName)
+        Me.Controls.Add(Me.tcMember)
         Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.txtDisclaimer)
         Me.Controls.Add(Me.Label28)
@@ -313,4 +329,6 @@ Partial Class frmEmailCampaign
     Friend WithEvents colDescription As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colLink As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents btnDeleteLink As System.Windows.Forms.Button
+    Friend WithEvents tcMember As System.Windows.Forms.Panel
+    Friend WithEvents tcProspect As System.Windows.Forms.Panel
 End Class

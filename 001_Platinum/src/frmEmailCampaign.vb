@@ -12,14 +12,14 @@ Public Class frmEmailCampaign
         ' txtName and cboName sit in the same spot. Whichever is visible decides the mode: new
         ' campaign (insert) or the selected campaign (update).
         If txtName.Visible Then
-            If Not RequiredField(txtName, "Campaign Name") Then Exit Sub
+            If Not basic_Validate.sub_Text_Box(txtName, "Campaign Name") Then Exit Sub
         Else
-            If Not RequiredField(cboName, "Campaign Name") Then Exit Sub
+            If Not basic_Validate.sub_Combo_Box(cboName, "Campaign Name") Then Exit Sub
         End If
 
-        If Not RequiredField(txtSubject, "Email Subject Line") Then Exit Sub
-        If Not RequiredField(txtMessage, "Email Message") Then Exit Sub
-        If Not RequiredField(txtSignature, "Email Signature") Then Exit Sub
+        If Not basic_Validate.sub_Text_Box(txtSubject, "Email Subject Line") Then Exit Sub
+        If Not basic_Validate.sub_Text_Box(txtMessage, "Email Message") Then Exit Sub
+        If Not basic_Validate.sub_Text_Box(txtSignature, "Email Signature") Then Exit Sub
 
         ' Both branches catch and report their own errors without telling this method, so the form
         ' closes below whether or not the save succeeded.
@@ -36,6 +36,13 @@ Public Class frmEmailCampaign
 
 #End Region
 
+    ''' <summary>
+    ''' Tells a caller that waits on the form how it was left: "Save" gives OK, anything else Cancel.
+    ''' </summary>
+    Private Sub CloseForm(ByVal Action As String)
+        Me.DialogResult = If(Action = "Save", DialogResult.OK, DialogResult.Cancel)
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
@@ -50,10 +57,10 @@ Public Class frmEmailCampaign
 
     Private Sub btnDeleteCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteCampaign.Click
 
-        If Not RequiredField(cboName, "Campaign Name") Then Exit Sub
+        If Not basic_Validate.sub_Combo_Box(cboName, "Campaign Name") Then Exit Sub
 
         Try
-            Dim IDCampaign As Long = CType(cboName.SelectedItem, IDName).iID
+            Dim IDCampaign As Long = CType(cboName.SelectedItem, Combo_Item).Item_Value
 
             ' Prefixing "" turns a Nothing Text into an empty string for the message.
             Dim strName As String = "" & cboName.Text
@@ -65,14 +72,14 @@ Public Class frmEmailCampaign
             Dim strSQL As String = _
                 "DELETE FROM tblEmailCampaigns WHERE lID = " & IDCampaign
 
-            Dim cmd As New SqlClient.SqlCommand(strSQL, cnPlatinum)
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             Dim iResponse As Object = cmd.ExecuteScalar
-            cnPlatinum.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "DeleteCampaign", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "DeleteCampaign", ex.Message, True, "")
         End Try
         ' This runs after a failed delete as well. Only the No answer above skips it.
         CloseForm("Save")
@@ -95,7 +102,7 @@ Public Class frmEmailCampaign
     Private Sub GetOldCampaigns()
 
         ' Ordered by name so the combo list, which its autocomplete searches, is alphabetical.
-        Dim cmd As New SqlClient.SqlCommand("SELECT lID, sCampaignName FROM tblEmailCampaigns ORDER BY sCampaignName ASC", cnPlatinum)
+        Dim cmd As New SqlClient.SqlCommand("SELECT lID, sCampaignName FROM tblEmailCampaigns ORDER BY sCampaignName ASC", gConnection)
         Dim rst As SqlClient.SqlDataReader
         Dim iID As Integer
         Dim istr As String
@@ -104,7 +111,7 @@ Public Class frmEmailCampaign
         Try
 
             cmd.CommandType = CommandType.Text
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             rst = cmd.ExecuteReader
 
             Do While rst.Read
@@ -112,23 +119,23 @@ Public Class frmEmailCampaign
                 ' CInt requires lID to fit in Int32. A larger value throws, and the list stays
                 ' partly filled.
                 iID = CInt(rst.GetValue(0))
-                cboName.Items.Add(New IDName(iID, istr))
+                cboName.Items.Add(New Combo_Item(iID, istr))
             Loop
 
             rst.Close()
             cmd = Nothing
-            cnPlatinum.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "GetOldCampaigns", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "GetOldCampaigns", ex.Message, True, "")
         End Try
     End Sub
 
     Private Sub GetCampaignInfo()
 
         Try
-            Dim iID As Long = CType(cboName.SelectedItem, IDName).iID
+            Dim iID As Long = CType(cboName.SelectedItem, Combo_Item).Item_Value
 
             ' Column ordinals below must match this SELECT order. The subject line is stored in
             ' sEmailDescription and the unsubscribe text in sName. Ordinals 0 and 1, the dates,
@@ -136,10 +143,10 @@ Public Class frmEmailCampaign
             Dim strSQL As String = _
                 "SELECT dtModifiedDate, dtCreatedDate, sEmailDescription, sEmailMessage, sEmailSignature, sName " & _
                 "FROM tblEmailCampaigns WHERE lID=" & CStr(iID)
-            Dim cmd As New SqlClient.SqlCommand(strSQL, cnPlatinum)
+            Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
             Dim rst As SqlClient.SqlDataReader
 
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             rst = cmd.ExecuteReader
             If rst.Read Then
 
@@ -151,12 +158,12 @@ Public Class frmEmailCampaign
             End If
 
             ' Closed before ListLinks, which reopens the shared connection only when it is closed.
-            cnPlatinum.Close()
+            gConnection.Close()
             ListLinks(iID)
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "GetCampaignInfo", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "GetCampaignInfo", ex.Message, True, "")
         End Try
 
     End Sub
@@ -181,7 +188,7 @@ Public Class frmEmailCampaign
             ' ExecuteScalar picks up.
             Dim strSQL As String = "INSERT INTO tblEmailCampaigns (sCampaignName, dtCreatedDate, sEmailDescription, sEmailMessage, sEmailSignature, sName) " & _
 "VALUES (@CampaignName, NOW(), @EmailSubject, @EmailMessage, @EmailSignature, @EmailDisclaimer); SELECT @@Identity;"
-            Dim cmd As New SqlClient.SqlCommand(strSQL, cnPlatinum)
+            Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
 
             Dim CampaignNamePara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@CampaignName", CampaignName)
             Dim EmailSubjectPara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@EmailSubject", EmailSubject)
@@ -189,11 +196,11 @@ Public Class frmEmailCampaign
             Dim EmailSignaturePara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@EmailSignature", EmailSignature)
             Dim EmailDisclaimerPara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@EmailDisclaimer", EmailDisclaimer)
 
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             iID = CInt(cmd.ExecuteScalar)
 
             ' Closed here because each UpdateLinks call opens and closes the connection itself.
-            cnPlatinum.Close()
+            gConnection.Close()
 
             ' An empty grid makes Rows(0) throw inside LinksExist, which then returns False.
             If LinksExist() Then
@@ -209,8 +216,8 @@ Public Class frmEmailCampaign
             End If
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "UpdateCampaign", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "UpdateCampaign", ex.Message, True, "")
 
         End Try
 
@@ -222,19 +229,19 @@ Public Class frmEmailCampaign
 
             Dim strSQL As String = "INSERT INTO tblEmailCampaignLinks (lCampaignID, sLinkDescription, sLink) " & _
 "VALUES (@CampaignID, @Description, @Link)"
-            Dim cmd As New SqlClient.SqlCommand(strSQL, cnPlatinum)
+            Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
             Dim CampaignIDPara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@CampaignID", iCampaignID)
             Dim EmailDescriptionPara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@Description", strDescription)
             Dim EmailLinkPara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@Link", strLink)
 
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
 
             cmd.ExecuteNonQuery()
-            cnPlatinum.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "UpdateLinks", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "UpdateLinks", ex.Message, True, "")
 
         End Try
 
@@ -262,7 +269,7 @@ Public Class frmEmailCampaign
 
     Private Sub EditCampaign()
 
-        Dim iID As Long = CType(cboName.SelectedItem, IDName).iID
+        Dim iID As Long = CType(cboName.SelectedItem, Combo_Item).Item_Value
 
         'Gather the box values
         Try
@@ -286,7 +293,7 @@ Public Class frmEmailCampaign
             "sName = @EmailDisclaimer " &
             "WHERE lID = " & CStr(iID)
 
-            Dim cmd As New SqlClient.SqlCommand(strSQL, cnPlatinum)
+            Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
 
             Dim NamePara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@CampaignName", strName)
             Dim SubjectPara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@EmailSubject", strSubject)
@@ -294,10 +301,10 @@ Public Class frmEmailCampaign
             Dim SignaturePara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@EmailSignature", strSignature)
             Dim DisclaimerPara As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@EmailDisclaimer", strDisclaimer)
 
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             cmd.ExecuteNonQuery()
 
-            cnPlatinum.Close()
+            gConnection.Close()
 
             ' Links are replaced wholesale: every stored link for the campaign is deleted, then
             ' the grid rows are inserted again. The grid is the only source kept.
@@ -312,8 +319,8 @@ Public Class frmEmailCampaign
             End If
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "EditCampaign", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "EditCampaign", ex.Message, True, "")
         End Try
     End Sub
 
@@ -331,20 +338,20 @@ Public Class frmEmailCampaign
     Private Sub DeleteFromCampaignLinks(ByVal iID As Integer)
 
         Dim strSQL As String = "DELETE FROM tblEmailCampaignLinks WHERE lCampaignID = " & CStr(iID)
-        Dim cmd As New SqlClient.SqlCommand(strSQL, cnPlatinum)
+        Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
 
         Try
 
             cmd.CommandType = CommandType.Text
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             Dim rst = cmd.ExecuteScalar
 
             cmd = Nothing
-            cnPlatinum.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "DeleteFromCampaignLinks", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "DeleteFromCampaignLinks", ex.Message, True, "")
         End Try
 
     End Sub
@@ -353,7 +360,7 @@ Public Class frmEmailCampaign
     Private Sub ListLinks(ByVal iID As Integer)
 
         Dim strSQL As String = "SELECT sLinkDescription, sLink FROM tblEmailCampaignLinks WHERE lCampaignID = " & CStr(iID)
-        Dim cmd As New SqlClient.SqlCommand(strSQL, cnPlatinum)
+        Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
         Dim rst As SqlClient.SqlDataReader
 
         Try
@@ -362,7 +369,7 @@ Public Class frmEmailCampaign
             gridLinks.Rows.Clear()
 
             cmd.CommandType = CommandType.Text
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             rst = cmd.ExecuteReader
 
             'Iterates through the reader and allows you to add the returned values
@@ -371,11 +378,11 @@ Public Class frmEmailCampaign
             Loop
             rst.Close()
             cmd = Nothing
-            cnPlatinum.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "ListLinks", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "ListLinks", ex.Message, True, "")
         End Try
 
     End Sub
@@ -411,7 +418,7 @@ Public Class frmEmailCampaign
     ''' </summary>
     Private Sub DeleteLink()
 
-        Dim iCampaignID As Long = CType(cboName.SelectedItem, IDName).iID
+        Dim iCampaignID As Long = CType(cboName.SelectedItem, Combo_Item).Item_Value
         Dim iLinkID As Integer
 
         iLinkID = gridLinks.CurrentCellAddress.Y         ' this gives relative row in gridLinks
@@ -422,26 +429,26 @@ Public Class frmEmailCampaign
         Dim strSQL As String = "DELETE FROM tblEmailCampaignLinks WHERE lCampaignID = " & CStr(iCampaignID) & _
             " AND sLinkDescription = @Description"
 
-        Dim cmd As New SqlClient.SqlCommand(strSQL, cnPlatinum)
+        Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
         cmd.Parameters.AddWithValue("@Description", "" & iLinkName)
 
         Try
 
             cmd.CommandType = CommandType.Text
-            If cnPlatinum.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             cmd.ExecuteScalar()
 
             cmd = Nothing
 
-            cnPlatinum.Close()
+            gConnection.Close()
 
             ' Reloads the grid from the database. Rows added in the grid but not yet saved are
             ' dropped here.
             ListLinks(iCampaignID)
 
         Catch ex As Exception
-            cnPlatinum.Close()
-            DisplayError(Me, "DeleteLink", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "DeleteLink", ex.Message, True, "")
 
         End Try
 

@@ -21,6 +21,8 @@ Partial Class frmFirstDatabaseConnection
     Private Sub InitializeComponent()
         Me.Label11 = New System.Windows.Forms.Label
         Me.cboServers = New System.Windows.Forms.ComboBox
+        Me.Label12 = New System.Windows.Forms.Label
+        Me.cboDatabases = New System.Windows.Forms.ComboBox
         Me.lblVersion = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
@@ -45,6 +47,23 @@ Partial Class frmFirstDatabaseConnection
         Me.cboServers.Name = "cboServers"
         Me.cboServers.Size = New System.Drawing.Size(243, 21)
         Me.cboServers.TabIndex = 14
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Location = New System.Drawing.Point(251, 84)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(80, 13)
+        Me.Label12.TabIndex = 19
+        Me.Label12.Text = "&Baza danych:"
+        '
+        'cboDatabases
+        '
+        Me.cboDatabases.FormattingEnabled = True
+        Me.cboDatabases.Location = New System.Drawing.Point(254, 100)
+        Me.cboDatabases.Name = "cboDatabases"
+        Me.cboDatabases.Size = New System.Drawing.Size(120, 21)
+        Me.cboDatabases.TabIndex = 20
         '
         'lblVersion
         '
@@ -118,6 +137,8 @@ Partial Class frmFirstDatabaseConnection
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.cboServers)
+        Me.Controls.Add(Me.Label12)
+        Me.Controls.Add(Me.cboDatabases)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -131,6 +152,8 @@ Partial Class frmFirstDatabaseConnection
     End Sub
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents cboServers As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents cboDatabases As System.Windows.Forms.ComboBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents lblVersion As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label

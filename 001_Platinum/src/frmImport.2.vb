@@ -3,21 +3,16 @@ Imports System.IO
 Partial Public Class frmImport
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
-    Friend WithEvents AxDataGridView2 As System.Windows.Forms.DataGridView
-    Friend WithEvents AxDataGridView1 As System.Windows.Forms.DataGridView
 
     Private RowCurrent As Integer
 
-    Private Sub BarButtonItem5_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
+    Private Sub BarButtonItem5_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles c0179af0680f0297b2dd6b2a2efb0fb57.ItemClick
         ' Clears the previous import so rows and headers from an earlier file are not mixed in.
-        AxDataGridView1.Rows.Clear()
-        ListBox1.Items.Clear()
+        DataGridView1.Rows.Clear()
+        c6dbbab8f881a039b5eeb2f96a1be1311.Items.Clear()
         ReadDataFromTextFile()
         ' The count includes the header row.
-        BarStaticItem1.Caption = "Rows: " + CStr(AxDataGridView1.RowCount)
+        statusTotalRecords.Caption = "Rows: " + CStr(DataGridView1.RowCount)
     End Sub
 
 
@@ -36,12 +31,12 @@ Partial Public Class frmImport
 
             ' A cancelled dialog exits before the wait form or cursor change, so there is nothing
             ' to undo.
-            If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            If ofdChooseFile.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
                 Exit Sub
             End If
-            FILE_NAME = OpenFileDialog1.FileName.ToString()
-            WaitForm1.Show()
-            WaitForm1.Refresh()
+            FILE_NAME = ofdChooseFile.FileName.ToString()
+            frmWait.Show()
+            frmWait.Refresh()
 
 
             Me.Cursor = Cursors.WaitCursor
@@ -55,35 +50,35 @@ Partial Public Class frmImport
                     RowValues = Split(TextLine, vbTab)
 
                     ' Each line becomes one grid row, with values filling cells left to right.
-                    triedtoread = AxDataGridView1.Rows.Add(RowValues)
+                    triedtoread = DataGridView1.Rows.Add(RowValues)
 
                 Loop
                 objReader.Close()
-                For i = 0 To AxDataGridView1.Columns.Count() - 1
+                For i = 0 To DataGridView1.Columns.Count() - 1
                     ' Row 0 is the first line of the file and serves as the header row. It also
                     ' stays in the grid as data.
-                    If CStr(AxDataGridView1.Rows(0).Cells(i).Value) = "" Then
+                    If CStr(DataGridView1.Rows(0).Cells(i).Value) = "" Then
                         Continue For
                     Else
-                        ListBox1.Items.Add(AxDataGridView1.Rows(0).Cells(i).Value)
+                        c6dbbab8f881a039b5eeb2f96a1be1311.Items.Add(DataGridView1.Rows(0).Cells(i).Value)
                     End If
                 Next
 
             Else
                 Me.Cursor = Cursors.Default
-                WaitForm1.Close()
+                frmWait.Close()
                 MsgBox("File does not exist!", MsgBoxStyle.OkOnly)
             End If
 
         Catch ex As Exception
-            WaitForm1.Close()
-            errorlogfrm(Me, ex.StackTrace, ex.Message, True, "")
+            frmWait.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
             Me.Cursor = Cursors.Default
         End Try
 
         ' Runs after both the success path and the catch path.
-        WaitForm1.Close()
+        frmWait.Close()
 
 
         Me.Cursor = Cursors.Default
@@ -95,55 +90,55 @@ Partial Public Class frmImport
     Private Sub GetColumnNames()
 
         ' Target fields are listed in this order, and RowCurrent refers to these row indexes.
-        AxDataGridView2.Rows.Add("LastName")
-        AxDataGridView2.Rows.Add("FirstName")
-        AxDataGridView2.Rows.Add("Address1")
-        AxDataGridView2.Rows.Add("Address2")
-        AxDataGridView2.Rows.Add("City")
-        AxDataGridView2.Rows.Add("State")
-        AxDataGridView2.Rows.Add("Zip")
-        AxDataGridView2.Rows.Add("Country")
-        AxDataGridView2.Rows.Add("Phone")
-        AxDataGridView2.Rows.Add("MobilePhone")
-        AxDataGridView2.Rows.Add("EMailAddress")
-        AxDataGridView2.Rows.Add("CarrierName")
-        AxDataGridView2.Rows.Add("CarrierPhone")
-        AxDataGridView2.Rows.Add("PolicyNumber")
-        AxDataGridView2.Rows.Add("PolicyExpires")
-        AxDataGridView2.Rows.Add("Deductible")
-        AxDataGridView2.Rows.Add("Occupation")
-        AxDataGridView2.Rows.Add("Employer")
-        AxDataGridView2.Rows.Add("")
-        AxDataGridView2.Rows.Add("")
-        AxDataGridView2.Rows.Add("")
-        AxDataGridView2.Rows.Add("")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("LastName")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("FirstName")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Address1")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Address2")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("City")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("State")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Zip")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Country")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Phone")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("MobilePhone")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("EMailAddress")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("CarrierName")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("CarrierPhone")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("PolicyNumber")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("PolicyExpires")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Deductible")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Occupation")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Employer")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("")
+        cbe9961d19409354b75b2500a208e9c91.Rows.Add("")
     End Sub
 
-    Private Sub ListBox1_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ListBox1.DragOver
+    Private Sub ListBox1_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles c6dbbab8f881a039b5eeb2f96a1be1311.DragOver
         If (e.Data.GetDataPresent(DataFormats.Text)) Then
             e.Effect = DragDropEffects.Move
             ' Moves the selection under the pointer while dragging over the list.
-            ListBox1.SelectedIndex = ListBox1.IndexFromPoint(ListBox1.PointToClient(New Point(e.X, e.Y)))
+            c6dbbab8f881a039b5eeb2f96a1be1311.SelectedIndex = c6dbbab8f881a039b5eeb2f96a1be1311.IndexFromPoint(c6dbbab8f881a039b5eeb2f96a1be1311.PointToClient(New Point(e.X, e.Y)))
         End If
     End Sub
 
-    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseDown
+    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c6dbbab8f881a039b5eeb2f96a1be1311.MouseDown
         ' Drags the text of whatever item is selected when the mouse goes down.
-        ListBox1.DoDragDrop(ListBox1.Text, DragDropEffects.Move Or DragDropEffects.Copy)
+        c6dbbab8f881a039b5eeb2f96a1be1311.DoDragDrop(c6dbbab8f881a039b5eeb2f96a1be1311.Text, DragDropEffects.Move Or DragDropEffects.Copy)
     End Sub
 
-    Private Sub AxDataGridView2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles AxDataGridView2.DragDrop
+    Private Sub AxDataGridView2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles cbe9961d19409354b75b2500a208e9c91.DragDrop
         Dim I As Integer
         If (e.Data.GetDataPresent(DataFormats.Text)) Then
             ' The target row is RowCurrent, taken from the last mouse-up on this grid, not from
             ' the drop point. Cell 1 gets the dragged header text.
-            AxDataGridView2.Rows(RowCurrent).Cells(1).Value = e.Data.GetData(DataFormats.Text).ToString
-            For I = 0 To ListBox1.Items.Count - 1
-                If ListBox1.Items.Item(I).ToString = e.Data.GetData(DataFormats.Text).ToString Then
-                    ' Stores the header's position in ListBox1, not its grid column. Empty headers
+            cbe9961d19409354b75b2500a208e9c91.Rows(RowCurrent).Cells(1).Value = e.Data.GetData(DataFormats.Text).ToString
+            For I = 0 To c6dbbab8f881a039b5eeb2f96a1be1311.Items.Count - 1
+                If c6dbbab8f881a039b5eeb2f96a1be1311.Items.Item(I).ToString = e.Data.GetData(DataFormats.Text).ToString Then
+                    ' Stores the header's position in c6dbbab8f881a039b5eeb2f96a1be1311, not its grid column. Empty headers
                     ' were never listed, so the two can differ. With duplicate headers, the first
                     ' match wins.
-                    AxDataGridView2.Rows(RowCurrent).Cells(2).Value = I
+                    cbe9961d19409354b75b2500a208e9c91.Rows(RowCurrent).Cells(2).Value = I
                     Return
                 End If
             Next
@@ -153,7 +148,7 @@ Partial Public Class frmImport
     End Sub
 
 
-    Private Sub AxDataGridView2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles AxDataGridView2.DragEnter
+    Private Sub AxDataGridView2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles cbe9961d19409354b75b2500a208e9c91.DragEnter
         If (e.Data.GetDataPresent(DataFormats.Text)) Then
             e.Effect = DragDropEffects.Copy
         Else
@@ -161,14 +156,14 @@ Partial Public Class frmImport
         End If
     End Sub
 
-    Private Sub AxDataGridView2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AxDataGridView2.MouseUp
-        RowCurrent = AxDataGridView2.CurrentRow.Index
+    Private Sub AxDataGridView2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cbe9961d19409354b75b2500a208e9c91.MouseUp
+        RowCurrent = cbe9961d19409354b75b2500a208e9c91.CurrentRow.Index
     End Sub
 
-    Private Sub AxDataGridView2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AxDataGridView2.KeyDown
+    Private Sub AxDataGridView2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbe9961d19409354b75b2500a208e9c91.KeyDown
         If e.KeyCode = Keys.Delete Then
             ' Only the header text is cleared; the stored index in cell 2 stays.
-            AxDataGridView2.Rows(AxDataGridView2.CurrentRow.Index).Cells(1).Value = ""
+            cbe9961d19409354b75b2500a208e9c91.Rows(cbe9961d19409354b75b2500a208e9c91.CurrentRow.Index).Cells(1).Value = ""
         End If
     End Sub
 End Class

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class frmImport
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ca75fc91480b377fefc5bfa4f70d6750c.Click
         ' sMsg holds the required-field message, which is what the user sees when validation
         ' fails.
         Dim sMsg As String = gsMsgRequiredField : Dim lTrans As SqlTransaction = Nothing : Dim razon As String = "" : Dim sError As String = ""
@@ -11,7 +11,7 @@ Partial Public Class frmImport
 
         ' Refresh paints the wait panel at once, because the loop below holds the UI thread until
         ' the import ends.
-        pnWait.Show() : pnWait.Refresh()
+        frmWait.Show() : frmWait.Refresh()
         Dim sFldNombre1, sFldNombre2, sFldInicial, sFldSsid, sFldEmail, sFldTelefono, sFldSex, sFldBirth, sFldAddress1, sFldAddress2, sFldAddress3 As String
         Dim sFldCity, sFldOccupation, sFldInsurance, sFldNotes, sFldEmergencyName, sFldRefFrom, sFldRefTo, sFldState, sFldZip, sFldEmergencyPhone, sFldCountry As String
         Dim iPatientID As Integer
@@ -19,14 +19,14 @@ Partial Public Class frmImport
 
         ' Validation runs before anything is deleted or inserted, so a rejected mapping leaves the
         ' database untouched.
-        If Not ValidateFields() Then
-            pnWait.Close()
+        If Not ckImport() Then
+            frmWait.Close()
             MsgBox(sMsg, MsgBoxStyle.Exclamation, "Import")
         Else
             Me.Cursor = Cursors.WaitCursor
             ' Previous records are removed before the row loop and outside every row transaction.
             ' The rollback below therefore does not bring them back if the import fails later.
-            If chkDeletePrevious.Checked Then DeletePreviousRecords()
+            If optInsert.Checked Then DeletePreviousRecords()
             Try
                 sFldNombre1 = gFunFieldName("Nombre1")
                 sFldNombre2 = gFunFieldName("Nombre2")
@@ -103,177 +103,177 @@ Partial Public Class frmImport
                 ' Row 0 of the source grid is never imported; rows 1 through RowCount - 1 are.
                 ' With 5 rows, 4 patients are inserted. With 0 or 1 rows nothing is inserted, but
                 ' the main lists are still refreshed and the success message still shows.
-                For i As Integer = 1 To dgTable.RowCount - 1
+                For i As Integer = 1 To DataGridView1.RowCount - 1
 
-                    If cnGral.State = ConnectionState.Closed Then
-                        cnGral.Open()
+                    If gConnection.State = ConnectionState.Closed Then
+                        gConnection.Open()
                     End If
                     ' Each row gets its own transaction and is committed before the next row
                     ' starts. If row k fails, rows 1 to k-1 stay saved, and the rollback in the
                     ' handler undoes only the failing row.
-                    lTrans = cnGral.BeginTransaction
-                    Dim cmd As New SqlCommand(sQuery, cnGral)
+                    lTrans = gConnection.BeginTransaction
+                    Dim cmd As New SqlCommand(sQuery, gConnection)
                     cmd.CommandType = CommandType.Text
                     cmd.CommandText = sQuery
 
-                    ' Cell 2 of dgOK row n holds the source column chosen for field n. Rows 0 to
+                    ' Cell 2 of cbe9961d19409354b75b2500a208e9c91 row n holds the source column chosen for field n. Rows 0 to
                     ' 21 follow the field order of the insert, so reordering either side shifts
                     ' values into the wrong columns. For the two name fields, only a numeric
                     ' column choice reads the source; any other choice stores NULL.
                     Dim oNombre1 As Object
-                    oNombre1 = dgOK.Rows(0).Cells(2).Value
+                    oNombre1 = cbe9961d19409354b75b2500a208e9c91.Rows(0).Cells(2).Value
                     If IsNumeric(oNombre1) Then
-                        oNombre1 = gFunTruncate(dgTable.Rows(i).Cells(dgOK.Rows(0).Cells(2).Value).Value, 20)
+                        oNombre1 = gFunTruncate(DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(0).Cells(2).Value).Value, 20)
                     Else
                         oNombre1 = DBNull.Value
                     End If
                     Dim oNombre2 As Object
-                    oNombre2 = dgOK.Rows(1).Cells(2).Value
+                    oNombre2 = cbe9961d19409354b75b2500a208e9c91.Rows(1).Cells(2).Value
                     If IsNumeric(oNombre2) Then
-                        oNombre2 = gFunTruncate(dgTable.Rows(i).Cells(dgOK.Rows(1).Cells(2).Value).Value, 20)
+                        oNombre2 = gFunTruncate(DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(1).Cells(2).Value).Value, 20)
                     Else
                         oNombre2 = DBNull.Value
                     End If
                     Dim oInicial As Object
-                    oInicial = dgOK.Rows(2).Cells(2).Value
+                    oInicial = cbe9961d19409354b75b2500a208e9c91.Rows(2).Cells(2).Value
                     ' A mapping cell that is Nothing or an empty string compares equal to Nothing
                     ' under late binding. That field is then stored as NULL instead of being read
                     ' from the source row.
                     If oInicial <> Nothing Then
-                        oInicial = FormatText(oInicial, dgTable.Rows(i).Cells(dgOK.Rows(2).Cells(2).Value).Value, 1)
+                        oInicial = FormatText(oInicial, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(2).Cells(2).Value).Value, 1)
                     Else
                         oInicial = DBNull.Value
                     End If
                     Dim oSsid As Object
-                    oSsid = dgOK.Rows(3).Cells(2).Value
+                    oSsid = cbe9961d19409354b75b2500a208e9c91.Rows(3).Cells(2).Value
                     If oSsid <> Nothing Then
-                        oSsid = FormatText(oSsid, dgTable.Rows(i).Cells(dgOK.Rows(3).Cells(2).Value).Value, 50)
+                        oSsid = FormatText(oSsid, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(3).Cells(2).Value).Value, 50)
                     Else
                         oSsid = DBNull.Value
                     End If
                     Dim oEmail As Object
-                    oEmail = dgOK.Rows(4).Cells(2).Value
+                    oEmail = cbe9961d19409354b75b2500a208e9c91.Rows(4).Cells(2).Value
                     If oEmail <> Nothing Then
-                        oEmail = FormatText(oEmail, dgTable.Rows(i).Cells(dgOK.Rows(4).Cells(2).Value).Value, 20)
+                        oEmail = FormatText(oEmail, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(4).Cells(2).Value).Value, 20)
                     Else
                         oEmail = DBNull.Value
                     End If
                     Dim oTelefono As Object
-                    oTelefono = dgOK.Rows(5).Cells(2).Value
+                    oTelefono = cbe9961d19409354b75b2500a208e9c91.Rows(5).Cells(2).Value
                     If oTelefono <> Nothing Then
-                        oTelefono = FormatText(oTelefono, dgTable.Rows(i).Cells(dgOK.Rows(5).Cells(2).Value).Value, 30)
+                        oTelefono = FormatText(oTelefono, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(5).Cells(2).Value).Value, 30)
                     Else
                         oTelefono = DBNull.Value
                     End If
                     Dim oSex As Object
-                    oSex = dgOK.Rows(6).Cells(2).Value
+                    oSex = cbe9961d19409354b75b2500a208e9c91.Rows(6).Cells(2).Value
                     If oSex <> Nothing Then
-                        oSex = FormatText(oSex, dgTable.Rows(i).Cells(dgOK.Rows(6).Cells(2).Value).Value, 2)
+                        oSex = FormatText(oSex, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(6).Cells(2).Value).Value, 2)
                     Else
                         oSex = DBNull.Value
                     End If
                     Dim oBirth As Object
-                    oBirth = dgOK.Rows(7).Cells(2).Value
+                    oBirth = cbe9961d19409354b75b2500a208e9c91.Rows(7).Cells(2).Value
                     If oBirth <> Nothing Then
-                        oBirth = FormatText(oBirth, dgTable.Rows(i).Cells(dgOK.Rows(7).Cells(2).Value).Value, 10)
+                        oBirth = FormatText(oBirth, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(7).Cells(2).Value).Value, 10)
                     Else
                         oBirth = DBNull.Value
                     End If
                     Dim oAddress1 As Object
-                    oAddress1 = dgOK.Rows(8).Cells(2).Value
+                    oAddress1 = cbe9961d19409354b75b2500a208e9c91.Rows(8).Cells(2).Value
                     If oAddress1 <> Nothing Then
-                        oAddress1 = FormatValue(oAddress1, dgTable.Rows(i).Cells(dgOK.Rows(8).Cells(2).Value).Value)
+                        oAddress1 = FormatValue(oAddress1, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(8).Cells(2).Value).Value)
                     Else
                         oAddress1 = DBNull.Value
                     End If
                     Dim oAddress2 As Object
-                    oAddress2 = dgOK.Rows(9).Cells(2).Value
+                    oAddress2 = cbe9961d19409354b75b2500a208e9c91.Rows(9).Cells(2).Value
                     If oAddress2 <> Nothing Then
-                        oAddress2 = FormatValue(oAddress2, dgTable.Rows(i).Cells(dgOK.Rows(9).Cells(2).Value).Value)
+                        oAddress2 = FormatValue(oAddress2, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(9).Cells(2).Value).Value)
                     Else
                         oAddress2 = DBNull.Value
                     End If
                     Dim oAddress3 As Object
-                    oAddress3 = dgOK.Rows(10).Cells(2).Value
+                    oAddress3 = cbe9961d19409354b75b2500a208e9c91.Rows(10).Cells(2).Value
                     If oAddress3 <> Nothing Then
-                        oAddress3 = FormatValue(oAddress3, dgTable.Rows(i).Cells(dgOK.Rows(10).Cells(2).Value).Value)
+                        oAddress3 = FormatValue(oAddress3, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(10).Cells(2).Value).Value)
                     Else
                         oAddress3 = DBNull.Value
                     End If
                     Dim oCity As Object
-                    oCity = dgOK.Rows(11).Cells(2).Value
+                    oCity = cbe9961d19409354b75b2500a208e9c91.Rows(11).Cells(2).Value
                     If oCity <> Nothing Then
-                        oCity = FormatText(oCity, dgTable.Rows(i).Cells(dgOK.Rows(11).Cells(2).Value).Value, 10)
+                        oCity = FormatText(oCity, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(11).Cells(2).Value).Value, 10)
                     Else
                         oCity = DBNull.Value
                     End If
                     Dim oOccupation As Object
-                    oOccupation = dgOK.Rows(12).Cells(2).Value
+                    oOccupation = cbe9961d19409354b75b2500a208e9c91.Rows(12).Cells(2).Value
                     If oOccupation <> Nothing Then
-                        oOccupation = FormatValue(oOccupation, dgTable.Rows(i).Cells(dgOK.Rows(12).Cells(2).Value).Value)
+                        oOccupation = FormatValue(oOccupation, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(12).Cells(2).Value).Value)
                     Else
                         oOccupation = DBNull.Value
                     End If
                     Dim oInsurance As Object
-                    oInsurance = dgOK.Rows(13).Cells(2).Value
+                    oInsurance = cbe9961d19409354b75b2500a208e9c91.Rows(13).Cells(2).Value
                     If oInsurance <> Nothing Then
-                        oInsurance = FormatValue(oInsurance, dgTable.Rows(i).Cells(dgOK.Rows(13).Cells(2).Value).Value)
+                        oInsurance = FormatValue(oInsurance, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(13).Cells(2).Value).Value)
                     Else
                         oInsurance = DBNull.Value
                     End If
                     Dim oNotes As Object
-                    oNotes = dgOK.Rows(14).Cells(2).Value
+                    oNotes = cbe9961d19409354b75b2500a208e9c91.Rows(14).Cells(2).Value
                     If oNotes <> Nothing Then
-                        oNotes = FormatText(oNotes, dgTable.Rows(i).Cells(dgOK.Rows(14).Cells(2).Value).Value, 100)
+                        oNotes = FormatText(oNotes, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(14).Cells(2).Value).Value, 100)
                     Else
                         oNotes = DBNull.Value
                     End If
                     Dim oEmergencyName As Object
-                    oEmergencyName = dgOK.Rows(15).Cells(2).Value
+                    oEmergencyName = cbe9961d19409354b75b2500a208e9c91.Rows(15).Cells(2).Value
                     If oEmergencyName <> Nothing Then
-                        oEmergencyName = FormatText(oEmergencyName, dgTable.Rows(i).Cells(dgOK.Rows(15).Cells(2).Value).Value, 50)
+                        oEmergencyName = FormatText(oEmergencyName, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(15).Cells(2).Value).Value, 50)
                     Else
                         oEmergencyName = DBNull.Value
                     End If
                     Dim oRefFrom As Object
-                    oRefFrom = dgOK.Rows(16).Cells(2).Value
+                    oRefFrom = cbe9961d19409354b75b2500a208e9c91.Rows(16).Cells(2).Value
                     If oRefFrom <> Nothing Then
-                        oRefFrom = FormatName(oRefFrom, dgTable.Rows(i).Cells(dgOK.Rows(16).Cells(2).Value).Value)
+                        oRefFrom = FormatName(oRefFrom, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(16).Cells(2).Value).Value)
                     Else
                         oRefFrom = DBNull.Value
                     End If
                     Dim oRefTo As Object
-                    oRefTo = dgOK.Rows(17).Cells(2).Value
+                    oRefTo = cbe9961d19409354b75b2500a208e9c91.Rows(17).Cells(2).Value
                     If oRefTo <> Nothing Then
-                        oRefTo = FormatText(oRefTo, dgTable.Rows(i).Cells(dgOK.Rows(17).Cells(2).Value).Value, 6)
+                        oRefTo = FormatText(oRefTo, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(17).Cells(2).Value).Value, 6)
                     Else
                         oRefTo = DBNull.Value
                     End If
                     Dim oState As Object
-                    oState = dgOK.Rows(18).Cells(2).Value
+                    oState = cbe9961d19409354b75b2500a208e9c91.Rows(18).Cells(2).Value
                     If oState <> Nothing Then
-                        oState = FormatText(oState, dgTable.Rows(i).Cells(dgOK.Rows(18).Cells(2).Value).Value, 50)
+                        oState = FormatText(oState, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(18).Cells(2).Value).Value, 50)
                     Else
                         oState = DBNull.Value
                     End If
                     Dim oZip As Object
-                    oZip = dgOK.Rows(19).Cells(2).Value
+                    oZip = cbe9961d19409354b75b2500a208e9c91.Rows(19).Cells(2).Value
                     If oZip <> Nothing Then
-                        oZip = FormatValue(oZip, dgTable.Rows(i).Cells(dgOK.Rows(19).Cells(2).Value).Value)
+                        oZip = FormatValue(oZip, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(19).Cells(2).Value).Value)
                     Else
                         oZip = DBNull.Value
                     End If
                     Dim oEmergencyPhone As Object
-                    oEmergencyPhone = dgOK.Rows(20).Cells(2).Value
+                    oEmergencyPhone = cbe9961d19409354b75b2500a208e9c91.Rows(20).Cells(2).Value
                     If oEmergencyPhone <> Nothing Then
-                        oEmergencyPhone = FormatText(oEmergencyPhone, dgTable.Rows(i).Cells(dgOK.Rows(20).Cells(2).Value).Value, 50)
+                        oEmergencyPhone = FormatText(oEmergencyPhone, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(20).Cells(2).Value).Value, 50)
                     Else
                         oEmergencyPhone = DBNull.Value
                     End If
                     Dim oCountry As Object
-                    oCountry = dgOK.Rows(21).Cells(2).Value
+                    oCountry = cbe9961d19409354b75b2500a208e9c91.Rows(21).Cells(2).Value
                     If oCountry <> Nothing Then
-                        oCountry = FormatValue(oCountry, dgTable.Rows(i).Cells(dgOK.Rows(21).Cells(2).Value).Value)
+                        oCountry = FormatValue(oCountry, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(21).Cells(2).Value).Value)
                     Else
                         oCountry = DBNull.Value
                     End If
@@ -313,8 +313,8 @@ Partial Public Class frmImport
                     sQueryMaster = " Insert Into PatientMaster ([First Name], [Last Name], [identifier], [Date], [Patient OK], [Remark Ok]) " & _
                     "values (@Nombre1, @Nombre2, 'i' + Cast(@IDPaciente as varchar(100)), GetDate(), 0, 0)"
                     cmd.CommandText = sQueryMaster
-                    If cnGral.State = ConnectionState.Closed Then
-                        cnGral.Open()
+                    If gConnection.State = ConnectionState.Closed Then
+                        gConnection.Open()
                     End If
                     ' The key is added after the text switch, so the patient insert above never
                     ' sees @IDPaciente.
@@ -327,26 +327,26 @@ Partial Public Class frmImport
                     ' The connection is closed after every committed row and reopened at the top
                     ' of the next iteration.
                     cmd.Dispose()
-                    cnGral.Close()
+                    gConnection.Close()
 
                 Next
 
                 ' The main window's lists are reloaded only after every row has been committed.
                 ' Setting SelectedIndex to 0 requires the patient combo to hold at least one item.
-                frmPlatinum.FillPatientComboBox()
-                frmPlatinum.cmbPatient.SelectedIndex = 0
-                frmPlatinum.FillComboBoxQuickClick()
+                frmMain.FillPatientComboBox()
+                frmMain.cmbPatient.SelectedIndex = 0
+                frmMain.FillComboBoxQuickClick()
             Catch ex As Exception
                 lTrans.Rollback()
                 Me.Cursor = Cursors.Default
-                pnWait.Close()
-                gFunStandarError(Me, ex.StackTrace, ex.Message, True, "")
+                frmWait.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 ' After a failure the form stays open with its mappings intact; only the success
                 ' path closes it.
                 Exit Sub
             End Try
 
-            pnWait.Close()
+            frmWait.Close()
             Me.Cursor = Cursors.Default
             MsgBox(gsDataImported, MsgBoxStyle.Exclamation, gsUpdate)
 

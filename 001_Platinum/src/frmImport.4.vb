@@ -8,10 +8,6 @@ Imports DevExpress.XtraReports.UI
 Partial Public Class frmImport
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents dgvImport As System.Windows.Forms.DataGridView
-    Friend WithEvents dgvPrevAssessmentsod As System.Windows.Forms.DataGridView
-    Friend WithEvents rbBuilding As System.Windows.Forms.RadioButton
-    Friend WithEvents rbROM As System.Windows.Forms.RadioButton
 
     Private Function Convert_DBNull_To_Integer(ByVal Input As Object, ByVal comp As Object, ByVal pos As Object) As Object
         If IsNumeric(Input) = True Then
@@ -63,25 +59,25 @@ Partial Public Class frmImport
         Dim bv2 As Object
         ' At least one mapping row needs a value in column 1. This flag stays the result unless a
         ' later check clears it.
-        For i = 0 To dgvImport.RowCount - 1
-            If dgvImport.Rows(i).Cells(1).Value <> "" Then
+        For i = 0 To cbe9961d19409354b75b2500a208e9c91.RowCount - 1
+            If cbe9961d19409354b75b2500a208e9c91.Rows(i).Cells(1).Value <> "" Then
                 bFlg = True
                 Exit For
             End If
         Next
 
-        If rbROM.Checked = False And rbBuilding.Checked = False Then
+        If optAppend.Checked = False And optInsert.Checked = False Then
             bFlg = False
         Else
             ' Both mapping values must be numeric before they are used as column indexes below.
-            bv1 = dgvImport.Rows(0).Cells(2).Value
+            bv1 = cbe9961d19409354b75b2500a208e9c91.Rows(0).Cells(2).Value
             If IsNumeric(bv1) = True Then
 
             Else
                 bFlg = False
                 Return bFlg
             End If
-            bv2 = dgvImport.Rows(1).Cells(2).Value
+            bv2 = cbe9961d19409354b75b2500a208e9c91.Rows(1).Cells(2).Value
             If IsNumeric(bv2) = True Then
 
             Else
@@ -89,12 +85,12 @@ Partial Public Class frmImport
                 Return bFlg
             End If
 
-            For i = 1 To dgvPrevAssessmentsod.RowCount - 1
+            For i = 1 To DataGridView1.RowCount - 1
                 ' The numbers typed in column 2 of the first two mapping rows are used as column
                 ' indexes into the preview grid. Every preview row after row 0 must have both
                 ' mapped cells filled.
-                bv1 = dgvPrevAssessmentsod.Rows(i).Cells(dgvImport.Rows(0).Cells(2).Value).Value
-                bv2 = dgvPrevAssessmentsod.Rows(i).Cells(dgvImport.Rows(1).Cells(2).Value).Value
+                bv1 = DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(0).Cells(2).Value).Value
+                bv2 = DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(1).Cells(2).Value).Value
                 If CStr(bv1) = "" Or CStr(bv2) = "" Then
                     bFlg = False
                     Return bFlg
@@ -108,7 +104,7 @@ Partial Public Class frmImport
 
 #End Region
 
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c9fbcd566184f94dd2fe56d0f8728f967.Click
         Me.Close()
     End Sub
 

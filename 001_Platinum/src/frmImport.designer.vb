@@ -10,77 +10,77 @@ Partial Class frmImport
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmImport))
         Me.bar3 = New DevExpress.XtraBars.Bar
-        Me.barManager = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
         Me.bar1 = New DevExpress.XtraBars.Bar
-        Me.barbtnLoadText = New DevExpress.XtraBars.BarButtonItem
-        Me.bar2 = New DevExpress.XtraBars.Bar
-        Me.BarStaticItem1 = New DevExpress.XtraBars.BarStaticItem
+        Me.c0179af0680f0297b2dd6b2a2efb0fb57 = New DevExpress.XtraBars.BarButtonItem
+        Me.Bar4 = New DevExpress.XtraBars.Bar
+        Me.statusTotalRecords = New DevExpress.XtraBars.BarStaticItem
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl
-        Me.OpenFileDialog3 = New System.Windows.Forms.OpenFileDialog
-        Me.lstToFields = New System.Windows.Forms.ListBox
+        Me.ofdChooseFile = New System.Windows.Forms.OpenFileDialog
+        Me.c6dbbab8f881a039b5eeb2f96a1be1311 = New System.Windows.Forms.ListBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.dgvFields = New System.Windows.Forms.DataGridView
-        Me.FieldName = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.FromTextFile = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.ToPlatinumTable = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.simpleButton3 = New DevExpress.XtraEditors.SimpleButton
-        Me.simpleButton2 = New DevExpress.XtraEditors.SimpleButton
-        Me.dataGridView4 = New System.Windows.Forms.DataGridView
-        Me.DataGridViewTextBoxColumn90 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn91 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn92 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn93 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn94 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn95 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn96 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn97 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn98 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn99 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn100 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn101 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn102 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn103 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn104 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn105 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn106 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn107 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn108 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn109 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn110 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn111 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn112 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn113 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn114 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn115 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn116 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn117 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn118 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn119 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn120 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn121 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn122 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn123 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn124 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn125 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn126 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn127 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn128 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn129 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn130 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn131 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn132 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn133 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.GroupControl3 = New DevExpress.XtraEditors.GroupControl
-        Me.radioButton4 = New System.Windows.Forms.RadioButton
-        Me.radioButton3 = New System.Windows.Forms.RadioButton
-        CType(Me.barManager, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dgvFields, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dataGridView4, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GroupControl3, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.GroupControl3.SuspendLayout()
+        Me.cbe9961d19409354b75b2500a208e9c91 = New System.Windows.Forms.DataGridView
+        Me.colDatabaseFields = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colImportedField = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colColIndex = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.c9fbcd566184f94dd2fe56d0f8728f967 = New DevExpress.XtraEditors.SimpleButton
+        Me.ca75fc91480b377fefc5bfa4f70d6750c = New DevExpress.XtraEditors.SimpleButton
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView
+        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column3 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column4 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column5 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column7 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column8 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column9 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column10 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column11 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column12 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column13 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column14 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column15 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column16 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column17 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column18 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column19 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column20 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column21 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column22 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column23 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column24 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column25 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column26 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column27 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column28 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column29 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column30 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column31 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column32 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column33 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column34 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column35 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column36 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column37 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column38 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column39 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column40 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column41 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column42 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column43 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Column44 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.gcImportOptions = New DevExpress.XtraEditors.GroupControl
+        Me.optAppend = New System.Windows.Forms.RadioButton
+        Me.optInsert = New System.Windows.Forms.RadioButton
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cbe9961d19409354b75b2500a208e9c91, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gcImportOptions, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.gcImportOptions.SuspendLayout()
         Me.SuspendLayout()
         '
         'bar3
@@ -95,17 +95,17 @@ Partial Class frmImport
         Me.bar3.OptionsBar.UseWholeRow = True
         Me.bar3.Text = Global.[GlobalValueResources].StringTable.GetString(97320)
         '
-        'barManager
+        'BarManager1
         '
-        Me.barManager.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.bar1, Me.bar2})
-        Me.barManager.DockControls.Add(Me.barDockControlTop)
-        Me.barManager.DockControls.Add(Me.barDockControlBottom)
-        Me.barManager.DockControls.Add(Me.barDockControlLeft)
-        Me.barManager.DockControls.Add(Me.barDockControlRight)
-        Me.barManager.Form = Me
-        Me.barManager.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.barbtnLoadText, Me.BarStaticItem1})
-        Me.barManager.MaxItemId = 2
-        Me.barManager.StatusBar = Me.bar2
+        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.bar1, Me.Bar4})
+        Me.BarManager1.DockControls.Add(Me.barDockControlTop)
+        Me.BarManager1.DockControls.Add(Me.barDockControlBottom)
+        Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
+        Me.BarManager1.DockControls.Add(Me.barDockControlRight)
+        Me.BarManager1.Form = Me
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.c0179af0680f0297b2dd6b2a2efb0fb57, Me.statusTotalRecords})
+        Me.BarManager1.MaxItemId = 2
+        Me.BarManager1.StatusBar = Me.Bar4
         '
         'bar1
         '
@@ -113,40 +113,40 @@ Partial Class frmImport
         Me.bar1.DockCol = 0
         Me.bar1.DockRow = 0
         Me.bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.barbtnLoadText)})
+        Me.bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.c0179af0680f0297b2dd6b2a2efb0fb57)})
         Me.bar1.OptionsBar.AllowQuickCustomization = False
         Me.bar1.OptionsBar.DisableCustomization = True
         Me.bar1.OptionsBar.DrawDragBorder = False
         Me.bar1.OptionsBar.UseWholeRow = True
         Me.bar1.Text = Global.[GlobalValueResources].StringTable.GetString(97320)
         '
-        'barbtnLoadText
+        'c0179af0680f0297b2dd6b2a2efb0fb57
         '
-        Me.barbtnLoadText.Caption = Global.[GlobalValueResources].StringTable.GetString(97331)
-        Me.barbtnLoadText.Id = 0
-        Me.barbtnLoadText.Name = Global.[GlobalValueResources].StringTable.GetString(97366)
+        Me.c0179af0680f0297b2dd6b2a2efb0fb57.Caption = Global.[GlobalValueResources].StringTable.GetString(97331)
+        Me.c0179af0680f0297b2dd6b2a2efb0fb57.Id = 0
+        Me.c0179af0680f0297b2dd6b2a2efb0fb57.Name = Global.[GlobalValueResources].StringTable.GetString(97366)
         '
-        'bar2
+        'Bar4
         '
-        Me.bar2.BarName = Global.[GlobalValueResources].StringTable.GetString(70749)
-        Me.bar2.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Bottom
-        Me.bar2.DockCol = 0
-        Me.bar2.DockRow = 0
-        Me.bar2.DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
-        Me.bar2.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarStaticItem1)})
-        Me.bar2.OptionsBar.AllowQuickCustomization = False
-        Me.bar2.OptionsBar.DrawDragBorder = False
-        Me.bar2.OptionsBar.UseWholeRow = True
-        Me.bar2.Text = Global.[GlobalValueResources].StringTable.GetString(70749)
+        Me.Bar4.BarName = Global.[GlobalValueResources].StringTable.GetString(70749)
+        Me.Bar4.CanDockStyle = DevExpress.XtraBars.BarCanDockStyle.Bottom
+        Me.Bar4.DockCol = 0
+        Me.Bar4.DockRow = 0
+        Me.Bar4.DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
+        Me.Bar4.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.statusTotalRecords)})
+        Me.Bar4.OptionsBar.AllowQuickCustomization = False
+        Me.Bar4.OptionsBar.DrawDragBorder = False
+        Me.Bar4.OptionsBar.UseWholeRow = True
+        Me.Bar4.Text = Global.[GlobalValueResources].StringTable.GetString(70749)
         '
-        'BarStaticItem1
+        'statusTotalRecords
         '
-        Me.BarStaticItem1.Border = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.BarStaticItem1.Caption = Global.[GlobalValueResources].StringTable.GetString(97385)
-        Me.BarStaticItem1.Id = 1
-        Me.BarStaticItem1.LeftIndent = 15
-        Me.BarStaticItem1.Name = Global.[GlobalValueResources].StringTable.GetString(97440)
-        Me.BarStaticItem1.TextAlignment = System.Drawing.StringAlignment.Near
+        Me.statusTotalRecords.Border = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.statusTotalRecords.Caption = Global.[GlobalValueResources].StringTable.GetString(97385)
+        Me.statusTotalRecords.Id = 1
+        Me.statusTotalRecords.LeftIndent = 15
+        Me.statusTotalRecords.Name = Global.[GlobalValueResources].StringTable.GetString(97440)
+        Me.statusTotalRecords.TextAlignment = System.Drawing.StringAlignment.Near
         '
         'barDockControlTop
         '
@@ -176,18 +176,18 @@ Partial Class frmImport
         Me.barDockControlRight.Location = New System.Drawing.Point(859, 24)
         Me.barDockControlRight.Size = New System.Drawing.Size(0, 608)
         '
-        'OpenFileDialog3
+        'ofdChooseFile
         '
-        Me.OpenFileDialog3.FileName = Global.[GlobalValueResources].StringTable.GetString(97477)
+        Me.ofdChooseFile.FileName = Global.[GlobalValueResources].StringTable.GetString(97477)
         '
-        'lstToFields
+        'c6dbbab8f881a039b5eeb2f96a1be1311
         '
-        Me.lstToFields.FormattingEnabled = True
-        Me.lstToFields.ItemHeight = 14
-        Me.lstToFields.Location = New System.Drawing.Point(13, 354)
-        Me.lstToFields.Name = Global.[GlobalValueResources].StringTable.GetString(97508)
-        Me.lstToFields.Size = New System.Drawing.Size(139, 200)
-        Me.lstToFields.TabIndex = 12
+        Me.c6dbbab8f881a039b5eeb2f96a1be1311.FormattingEnabled = True
+        Me.c6dbbab8f881a039b5eeb2f96a1be1311.ItemHeight = 14
+        Me.c6dbbab8f881a039b5eeb2f96a1be1311.Location = New System.Drawing.Point(13, 354)
+        Me.c6dbbab8f881a039b5eeb2f96a1be1311.Name = Global.[GlobalValueResources].StringTable.GetString(97508)
+        Me.c6dbbab8f881a039b5eeb2f96a1be1311.Size = New System.Drawing.Size(139, 200)
+        Me.c6dbbab8f881a039b5eeb2f96a1be1311.TabIndex = 12
         '
         'Label1
         '
@@ -198,15 +198,15 @@ Partial Class frmImport
         Me.Label1.TabIndex = 17
         Me.Label1.Text = Global.[GlobalValueResources].StringTable.GetString(97537)
         '
-        'dgvFields
+        'cbe9961d19409354b75b2500a208e9c91
         '
-        Me.dgvFields.AllowDrop = True
-        Me.dgvFields.AllowUserToAddRows = False
-        Me.dgvFields.AllowUserToDeleteRows = False
-        Me.dgvFields.AllowUserToResizeColumns = False
-        Me.dgvFields.AllowUserToResizeRows = False
-        Me.dgvFields.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvFields.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.FieldName, Me.FromTextFile, Me.ToPlatinumTable})
+        Me.cbe9961d19409354b75b2500a208e9c91.AllowDrop = True
+        Me.cbe9961d19409354b75b2500a208e9c91.AllowUserToAddRows = False
+        Me.cbe9961d19409354b75b2500a208e9c91.AllowUserToDeleteRows = False
+        Me.cbe9961d19409354b75b2500a208e9c91.AllowUserToResizeColumns = False
+        Me.cbe9961d19409354b75b2500a208e9c91.AllowUserToResizeRows = False
+        Me.cbe9961d19409354b75b2500a208e9c91.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.cbe9961d19409354b75b2500a208e9c91.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colDatabaseFields, Me.colImportedField, Me.colColIndex})
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle1.Font = New System.Drawing.Font(Global.[GlobalValueResources].StringTable.GetString(2931), 8.25!)
@@ -214,320 +214,320 @@ Partial Class frmImport
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.White
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.dgvFields.DefaultCellStyle = DataGridViewCellStyle1
-        Me.dgvFields.Location = New System.Drawing.Point(196, 354)
-        Me.dgvFields.MultiSelect = False
-        Me.dgvFields.Name = Global.[GlobalValueResources].StringTable.GetString(97568)
-        Me.dgvFields.ReadOnly = True
-        Me.dgvFields.RowHeadersVisible = False
-        Me.dgvFields.Size = New System.Drawing.Size(326, 200)
-        Me.dgvFields.TabIndex = 22
+        Me.cbe9961d19409354b75b2500a208e9c91.DefaultCellStyle = DataGridViewCellStyle1
+        Me.cbe9961d19409354b75b2500a208e9c91.Location = New System.Drawing.Point(196, 354)
+        Me.cbe9961d19409354b75b2500a208e9c91.MultiSelect = False
+        Me.cbe9961d19409354b75b2500a208e9c91.Name = Global.[GlobalValueResources].StringTable.GetString(97568)
+        Me.cbe9961d19409354b75b2500a208e9c91.ReadOnly = True
+        Me.cbe9961d19409354b75b2500a208e9c91.RowHeadersVisible = False
+        Me.cbe9961d19409354b75b2500a208e9c91.Size = New System.Drawing.Size(326, 200)
+        Me.cbe9961d19409354b75b2500a208e9c91.TabIndex = 22
         '
-        'FieldName
+        'colDatabaseFields
         '
-        Me.FieldName.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97603)
-        Me.FieldName.Name = Global.[GlobalValueResources].StringTable.GetString(97634)
-        Me.FieldName.ReadOnly = True
-        Me.FieldName.Width = 150
+        Me.colDatabaseFields.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97603)
+        Me.colDatabaseFields.Name = Global.[GlobalValueResources].StringTable.GetString(97634)
+        Me.colDatabaseFields.ReadOnly = True
+        Me.colDatabaseFields.Width = 150
         '
-        'FromTextFile
+        'colImportedField
         '
-        Me.FromTextFile.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97669)
-        Me.FromTextFile.Name = Global.[GlobalValueResources].StringTable.GetString(97698)
-        Me.FromTextFile.ReadOnly = True
-        Me.FromTextFile.Width = 150
+        Me.colImportedField.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97669)
+        Me.colImportedField.Name = Global.[GlobalValueResources].StringTable.GetString(97698)
+        Me.colImportedField.ReadOnly = True
+        Me.colImportedField.Width = 150
         '
-        'ToPlatinumTable
+        'colColIndex
         '
-        Me.ToPlatinumTable.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97731)
-        Me.ToPlatinumTable.Name = Global.[GlobalValueResources].StringTable.GetString(97754)
-        Me.ToPlatinumTable.ReadOnly = True
-        Me.ToPlatinumTable.Visible = False
+        Me.colColIndex.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97731)
+        Me.colColIndex.Name = Global.[GlobalValueResources].StringTable.GetString(97754)
+        Me.colColIndex.ReadOnly = True
+        Me.colColIndex.Visible = False
         '
-        'simpleButton3
+        'c9fbcd566184f94dd2fe56d0f8728f967
         '
-        Me.simpleButton3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.simpleButton3.Image = Global.Platinum.My.Resources.Button_Cancel
-        Me.simpleButton3.Location = New System.Drawing.Point(751, 585)
-        Me.simpleButton3.Name = Global.[GlobalValueResources].StringTable.GetString(57065)
-        Me.simpleButton3.Size = New System.Drawing.Size(86, 30)
-        Me.simpleButton3.TabIndex = 116
-        Me.simpleButton3.Text = Global.[GlobalValueResources].StringTable.GetString(40564)
+        Me.c9fbcd566184f94dd2fe56d0f8728f967.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.c9fbcd566184f94dd2fe56d0f8728f967.Image = Global.Platinum.My.Resources.Button_Cancel
+        Me.c9fbcd566184f94dd2fe56d0f8728f967.Location = New System.Drawing.Point(751, 585)
+        Me.c9fbcd566184f94dd2fe56d0f8728f967.Name = Global.[GlobalValueResources].StringTable.GetString(57065)
+        Me.c9fbcd566184f94dd2fe56d0f8728f967.Size = New System.Drawing.Size(86, 30)
+        Me.c9fbcd566184f94dd2fe56d0f8728f967.TabIndex = 116
+        Me.c9fbcd566184f94dd2fe56d0f8728f967.Text = Global.[GlobalValueResources].StringTable.GetString(40564)
         '
-        'simpleButton2
+        'ca75fc91480b377fefc5bfa4f70d6750c
         '
-        Me.simpleButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.simpleButton2.Image = Global.Platinum.My.Resources.Button_Accept
-        Me.simpleButton2.Location = New System.Drawing.Point(554, 585)
-        Me.simpleButton2.Name = Global.[GlobalValueResources].StringTable.GetString(57092)
-        Me.simpleButton2.Size = New System.Drawing.Size(177, 30)
-        Me.simpleButton2.TabIndex = 115
-        Me.simpleButton2.Text = Global.[GlobalValueResources].StringTable.GetString(97777)
+        Me.ca75fc91480b377fefc5bfa4f70d6750c.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ca75fc91480b377fefc5bfa4f70d6750c.Image = Global.Platinum.My.Resources.Button_Accept
+        Me.ca75fc91480b377fefc5bfa4f70d6750c.Location = New System.Drawing.Point(554, 585)
+        Me.ca75fc91480b377fefc5bfa4f70d6750c.Name = Global.[GlobalValueResources].StringTable.GetString(57092)
+        Me.ca75fc91480b377fefc5bfa4f70d6750c.Size = New System.Drawing.Size(177, 30)
+        Me.ca75fc91480b377fefc5bfa4f70d6750c.TabIndex = 115
+        Me.ca75fc91480b377fefc5bfa4f70d6750c.Text = Global.[GlobalValueResources].StringTable.GetString(97777)
         '
-        'dataGridView4
+        'DataGridView1
         '
-        Me.dataGridView4.AllowUserToAddRows = False
-        Me.dataGridView4.AllowUserToDeleteRows = False
-        Me.dataGridView4.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dataGridView4.ColumnHeadersVisible = False
-        Me.dataGridView4.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn90, Me.DataGridViewTextBoxColumn91, Me.DataGridViewTextBoxColumn92, Me.DataGridViewTextBoxColumn93, Me.DataGridViewTextBoxColumn94, Me.DataGridViewTextBoxColumn95, Me.DataGridViewTextBoxColumn96, Me.DataGridViewTextBoxColumn97, Me.DataGridViewTextBoxColumn98, Me.DataGridViewTextBoxColumn99, Me.DataGridViewTextBoxColumn100, Me.DataGridViewTextBoxColumn101, Me.DataGridViewTextBoxColumn102, Me.DataGridViewTextBoxColumn103, Me.DataGridViewTextBoxColumn104, Me.DataGridViewTextBoxColumn105, Me.DataGridViewTextBoxColumn106, Me.DataGridViewTextBoxColumn107, Me.DataGridViewTextBoxColumn108, Me.DataGridViewTextBoxColumn109, Me.DataGridViewTextBoxColumn110, Me.DataGridViewTextBoxColumn111, Me.DataGridViewTextBoxColumn112, Me.DataGridViewTextBoxColumn113, Me.DataGridViewTextBoxColumn114, Me.DataGridViewTextBoxColumn115, Me.DataGridViewTextBoxColumn116, Me.DataGridViewTextBoxColumn117, Me.DataGridViewTextBoxColumn118, Me.DataGridViewTextBoxColumn119, Me.DataGridViewTextBoxColumn120, Me.DataGridViewTextBoxColumn121, Me.DataGridViewTextBoxColumn122, Me.DataGridViewTextBoxColumn123, Me.DataGridViewTextBoxColumn124, Me.DataGridViewTextBoxColumn125, Me.DataGridViewTextBoxColumn126, Me.DataGridViewTextBoxColumn127, Me.DataGridViewTextBoxColumn128, Me.DataGridViewTextBoxColumn129, Me.DataGridViewTextBoxColumn130, Me.DataGridViewTextBoxColumn131, Me.DataGridViewTextBoxColumn132, Me.DataGridViewTextBoxColumn133})
-        Me.dataGridView4.Location = New System.Drawing.Point(12, 30)
-        Me.dataGridView4.Name = Global.[GlobalValueResources].StringTable.GetString(97830)
-        Me.dataGridView4.RowHeadersVisible = False
-        Me.dataGridView4.Size = New System.Drawing.Size(825, 293)
-        Me.dataGridView4.TabIndex = 121
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView1.ColumnHeadersVisible = False
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4, Me.Column5, Me.Column6, Me.Column7, Me.Column8, Me.Column9, Me.Column10, Me.Column11, Me.Column12, Me.Column13, Me.Column14, Me.Column15, Me.Column16, Me.Column17, Me.Column18, Me.Column19, Me.Column20, Me.Column21, Me.Column22, Me.Column23, Me.Column24, Me.Column25, Me.Column26, Me.Column27, Me.Column28, Me.Column29, Me.Column30, Me.Column31, Me.Column32, Me.Column33, Me.Column34, Me.Column35, Me.Column36, Me.Column37, Me.Column38, Me.Column39, Me.Column40, Me.Column41, Me.Column42, Me.Column43, Me.Column44})
+        Me.DataGridView1.Location = New System.Drawing.Point(12, 30)
+        Me.DataGridView1.Name = Global.[GlobalValueResources].StringTable.GetString(97830)
+        Me.DataGridView1.RowHeadersVisible = False
+        Me.DataGridView1.Size = New System.Drawing.Size(825, 293)
+        Me.DataGridView1.TabIndex = 121
         '
-        'DataGridViewTextBoxColumn90
+        'Column1
         '
-        Me.DataGridViewTextBoxColumn90.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97857)
-        Me.DataGridViewTextBoxColumn90.Name = Global.[GlobalValueResources].StringTable.GetString(97857)
+        Me.Column1.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97857)
+        Me.Column1.Name = Global.[GlobalValueResources].StringTable.GetString(97857)
         '
-        'DataGridViewTextBoxColumn91
+        'Column2
         '
-        Me.DataGridViewTextBoxColumn91.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97872)
-        Me.DataGridViewTextBoxColumn91.Name = Global.[GlobalValueResources].StringTable.GetString(97872)
+        Me.Column2.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97872)
+        Me.Column2.Name = Global.[GlobalValueResources].StringTable.GetString(97872)
         '
-        'DataGridViewTextBoxColumn92
+        'Column3
         '
-        Me.DataGridViewTextBoxColumn92.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97887)
-        Me.DataGridViewTextBoxColumn92.Name = Global.[GlobalValueResources].StringTable.GetString(97887)
+        Me.Column3.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97887)
+        Me.Column3.Name = Global.[GlobalValueResources].StringTable.GetString(97887)
         '
-        'DataGridViewTextBoxColumn93
+        'Column4
         '
-        Me.DataGridViewTextBoxColumn93.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97902)
-        Me.DataGridViewTextBoxColumn93.Name = Global.[GlobalValueResources].StringTable.GetString(97902)
+        Me.Column4.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97902)
+        Me.Column4.Name = Global.[GlobalValueResources].StringTable.GetString(97902)
         '
-        'DataGridViewTextBoxColumn94
+        'Column5
         '
-        Me.DataGridViewTextBoxColumn94.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97917)
-        Me.DataGridViewTextBoxColumn94.Name = Global.[GlobalValueResources].StringTable.GetString(97917)
+        Me.Column5.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97917)
+        Me.Column5.Name = Global.[GlobalValueResources].StringTable.GetString(97917)
         '
-        'DataGridViewTextBoxColumn95
+        'Column6
         '
-        Me.DataGridViewTextBoxColumn95.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97932)
-        Me.DataGridViewTextBoxColumn95.Name = Global.[GlobalValueResources].StringTable.GetString(97932)
+        Me.Column6.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97932)
+        Me.Column6.Name = Global.[GlobalValueResources].StringTable.GetString(97932)
         '
-        'DataGridViewTextBoxColumn96
+        'Column7
         '
-        Me.DataGridViewTextBoxColumn96.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97947)
-        Me.DataGridViewTextBoxColumn96.Name = Global.[GlobalValueResources].StringTable.GetString(97947)
+        Me.Column7.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97947)
+        Me.Column7.Name = Global.[GlobalValueResources].StringTable.GetString(97947)
         '
-        'DataGridViewTextBoxColumn97
+        'Column8
         '
-        Me.DataGridViewTextBoxColumn97.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97962)
-        Me.DataGridViewTextBoxColumn97.Name = Global.[GlobalValueResources].StringTable.GetString(97962)
+        Me.Column8.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97962)
+        Me.Column8.Name = Global.[GlobalValueResources].StringTable.GetString(97962)
         '
-        'DataGridViewTextBoxColumn98
+        'Column9
         '
-        Me.DataGridViewTextBoxColumn98.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97977)
-        Me.DataGridViewTextBoxColumn98.Name = Global.[GlobalValueResources].StringTable.GetString(97977)
+        Me.Column9.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97977)
+        Me.Column9.Name = Global.[GlobalValueResources].StringTable.GetString(97977)
         '
-        'DataGridViewTextBoxColumn99
+        'Column10
         '
-        Me.DataGridViewTextBoxColumn99.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97992)
-        Me.DataGridViewTextBoxColumn99.Name = Global.[GlobalValueResources].StringTable.GetString(97992)
+        Me.Column10.HeaderText = Global.[GlobalValueResources].StringTable.GetString(97992)
+        Me.Column10.Name = Global.[GlobalValueResources].StringTable.GetString(97992)
         '
-        'DataGridViewTextBoxColumn100
+        'Column11
         '
-        Me.DataGridViewTextBoxColumn100.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98009)
-        Me.DataGridViewTextBoxColumn100.Name = Global.[GlobalValueResources].StringTable.GetString(98009)
+        Me.Column11.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98009)
+        Me.Column11.Name = Global.[GlobalValueResources].StringTable.GetString(98009)
         '
-        'DataGridViewTextBoxColumn101
+        'Column12
         '
-        Me.DataGridViewTextBoxColumn101.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98026)
-        Me.DataGridViewTextBoxColumn101.Name = Global.[GlobalValueResources].StringTable.GetString(98026)
+        Me.Column12.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98026)
+        Me.Column12.Name = Global.[GlobalValueResources].StringTable.GetString(98026)
         '
-        'DataGridViewTextBoxColumn102
+        'Column13
         '
-        Me.DataGridViewTextBoxColumn102.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98043)
-        Me.DataGridViewTextBoxColumn102.Name = Global.[GlobalValueResources].StringTable.GetString(98043)
+        Me.Column13.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98043)
+        Me.Column13.Name = Global.[GlobalValueResources].StringTable.GetString(98043)
         '
-        'DataGridViewTextBoxColumn103
+        'Column14
         '
-        Me.DataGridViewTextBoxColumn103.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98060)
-        Me.DataGridViewTextBoxColumn103.Name = Global.[GlobalValueResources].StringTable.GetString(98060)
+        Me.Column14.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98060)
+        Me.Column14.Name = Global.[GlobalValueResources].StringTable.GetString(98060)
         '
-        'DataGridViewTextBoxColumn104
+        'Column15
         '
-        Me.DataGridViewTextBoxColumn104.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98077)
-        Me.DataGridViewTextBoxColumn104.Name = Global.[GlobalValueResources].StringTable.GetString(98077)
+        Me.Column15.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98077)
+        Me.Column15.Name = Global.[GlobalValueResources].StringTable.GetString(98077)
         '
-        'DataGridViewTextBoxColumn105
+        'Column16
         '
-        Me.DataGridViewTextBoxColumn105.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98094)
-        Me.DataGridViewTextBoxColumn105.Name = Global.[GlobalValueResources].StringTable.GetString(98094)
+        Me.Column16.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98094)
+        Me.Column16.Name = Global.[GlobalValueResources].StringTable.GetString(98094)
         '
-        'DataGridViewTextBoxColumn106
+        'Column17
         '
-        Me.DataGridViewTextBoxColumn106.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98111)
-        Me.DataGridViewTextBoxColumn106.Name = Global.[GlobalValueResources].StringTable.GetString(98111)
+        Me.Column17.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98111)
+        Me.Column17.Name = Global.[GlobalValueResources].StringTable.GetString(98111)
         '
-        'DataGridViewTextBoxColumn107
+        'Column18
         '
-        Me.DataGridViewTextBoxColumn107.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98128)
-        Me.DataGridViewTextBoxColumn107.Name = Global.[GlobalValueResources].StringTable.GetString(98128)
+        Me.Column18.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98128)
+        Me.Column18.Name = Global.[GlobalValueResources].StringTable.GetString(98128)
         '
-        'DataGridViewTextBoxColumn108
+        'Column19
         '
-        Me.DataGridViewTextBoxColumn108.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98145)
-        Me.DataGridViewTextBoxColumn108.Name = Global.[GlobalValueResources].StringTable.GetString(98145)
+        Me.Column19.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98145)
+        Me.Column19.Name = Global.[GlobalValueResources].StringTable.GetString(98145)
         '
-        'DataGridViewTextBoxColumn109
+        'Column20
         '
-        Me.DataGridViewTextBoxColumn109.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98162)
-        Me.DataGridViewTextBoxColumn109.Name = Global.[GlobalValueResources].StringTable.GetString(98162)
+        Me.Column20.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98162)
+        Me.Column20.Name = Global.[GlobalValueResources].StringTable.GetString(98162)
         '
-        'DataGridViewTextBoxColumn110
+        'Column21
         '
-        Me.DataGridViewTextBoxColumn110.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98179)
-        Me.DataGridViewTextBoxColumn110.Name = Global.[GlobalValueResources].StringTable.GetString(98179)
+        Me.Column21.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98179)
+        Me.Column21.Name = Global.[GlobalValueResources].StringTable.GetString(98179)
         '
-        'DataGridViewTextBoxColumn111
+        'Column22
         '
-        Me.DataGridViewTextBoxColumn111.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98196)
-        Me.DataGridViewTextBoxColumn111.Name = Global.[GlobalValueResources].StringTable.GetString(98196)
+        Me.Column22.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98196)
+        Me.Column22.Name = Global.[GlobalValueResources].StringTable.GetString(98196)
         '
-        'DataGridViewTextBoxColumn112
+        'Column23
         '
-        Me.DataGridViewTextBoxColumn112.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98213)
-        Me.DataGridViewTextBoxColumn112.Name = Global.[GlobalValueResources].StringTable.GetString(98213)
+        Me.Column23.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98213)
+        Me.Column23.Name = Global.[GlobalValueResources].StringTable.GetString(98213)
         '
-        'DataGridViewTextBoxColumn113
+        'Column24
         '
-        Me.DataGridViewTextBoxColumn113.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98230)
-        Me.DataGridViewTextBoxColumn113.Name = Global.[GlobalValueResources].StringTable.GetString(98230)
+        Me.Column24.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98230)
+        Me.Column24.Name = Global.[GlobalValueResources].StringTable.GetString(98230)
         '
-        'DataGridViewTextBoxColumn114
+        'Column25
         '
-        Me.DataGridViewTextBoxColumn114.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98247)
-        Me.DataGridViewTextBoxColumn114.Name = Global.[GlobalValueResources].StringTable.GetString(98247)
+        Me.Column25.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98247)
+        Me.Column25.Name = Global.[GlobalValueResources].StringTable.GetString(98247)
         '
-        'DataGridViewTextBoxColumn115
+        'Column26
         '
-        Me.DataGridViewTextBoxColumn115.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98264)
-        Me.DataGridViewTextBoxColumn115.Name = Global.[GlobalValueResources].StringTable.GetString(98264)
+        Me.Column26.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98264)
+        Me.Column26.Name = Global.[GlobalValueResources].StringTable.GetString(98264)
         '
-        'DataGridViewTextBoxColumn116
+        'Column27
         '
-        Me.DataGridViewTextBoxColumn116.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98281)
-        Me.DataGridViewTextBoxColumn116.Name = Global.[GlobalValueResources].StringTable.GetString(98281)
+        Me.Column27.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98281)
+        Me.Column27.Name = Global.[GlobalValueResources].StringTable.GetString(98281)
         '
-        'DataGridViewTextBoxColumn117
+        'Column28
         '
-        Me.DataGridViewTextBoxColumn117.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98298)
-        Me.DataGridViewTextBoxColumn117.Name = Global.[GlobalValueResources].StringTable.GetString(98298)
+        Me.Column28.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98298)
+        Me.Column28.Name = Global.[GlobalValueResources].StringTable.GetString(98298)
         '
-        'DataGridViewTextBoxColumn118
+        'Column29
         '
-        Me.DataGridViewTextBoxColumn118.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98315)
-        Me.DataGridViewTextBoxColumn118.Name = Global.[GlobalValueResources].StringTable.GetString(98315)
+        Me.Column29.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98315)
+        Me.Column29.Name = Global.[GlobalValueResources].StringTable.GetString(98315)
         '
-        'DataGridViewTextBoxColumn119
+        'Column30
         '
-        Me.DataGridViewTextBoxColumn119.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98332)
-        Me.DataGridViewTextBoxColumn119.Name = Global.[GlobalValueResources].StringTable.GetString(98332)
+        Me.Column30.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98332)
+        Me.Column30.Name = Global.[GlobalValueResources].StringTable.GetString(98332)
         '
-        'DataGridViewTextBoxColumn120
+        'Column31
         '
-        Me.DataGridViewTextBoxColumn120.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98349)
-        Me.DataGridViewTextBoxColumn120.Name = Global.[GlobalValueResources].StringTable.GetString(98349)
+        Me.Column31.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98349)
+        Me.Column31.Name = Global.[GlobalValueResources].StringTable.GetString(98349)
         '
-        'DataGridViewTextBoxColumn121
+        'Column32
         '
-        Me.DataGridViewTextBoxColumn121.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98366)
-        Me.DataGridViewTextBoxColumn121.Name = Global.[GlobalValueResources].StringTable.GetString(98366)
+        Me.Column32.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98366)
+        Me.Column32.Name = Global.[GlobalValueResources].StringTable.GetString(98366)
         '
-        'DataGridViewTextBoxColumn122
+        'Column33
         '
-        Me.DataGridViewTextBoxColumn122.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98383)
-        Me.DataGridViewTextBoxColumn122.Name = Global.[GlobalValueResources].StringTable.GetString(98383)
+        Me.Column33.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98383)
+        Me.Column33.Name = Global.[GlobalValueResources].StringTable.GetString(98383)
         '
-        'DataGridViewTextBoxColumn123
+        'Column34
         '
-        Me.DataGridViewTextBoxColumn123.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98400)
-        Me.DataGridViewTextBoxColumn123.Name = Global.[GlobalValueResources].StringTable.GetString(98400)
+        Me.Column34.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98400)
+        Me.Column34.Name = Global.[GlobalValueResources].StringTable.GetString(98400)
         '
-        'DataGridViewTextBoxColumn124
+        'Column35
         '
-        Me.DataGridViewTextBoxColumn124.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98417)
-        Me.DataGridViewTextBoxColumn124.Name = Global.[GlobalValueResources].StringTable.GetString(98417)
+        Me.Column35.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98417)
+        Me.Column35.Name = Global.[GlobalValueResources].StringTable.GetString(98417)
         '
-        'DataGridViewTextBoxColumn125
+        'Column36
         '
-        Me.DataGridViewTextBoxColumn125.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98434)
-        Me.DataGridViewTextBoxColumn125.Name = Global.[GlobalValueResources].StringTable.GetString(98434)
+        Me.Column36.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98434)
+        Me.Column36.Name = Global.[GlobalValueResources].StringTable.GetString(98434)
         '
-        'DataGridViewTextBoxColumn126
+        'Column37
         '
-        Me.DataGridViewTextBoxColumn126.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98451)
-        Me.DataGridViewTextBoxColumn126.Name = Global.[GlobalValueResources].StringTable.GetString(98451)
+        Me.Column37.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98451)
+        Me.Column37.Name = Global.[GlobalValueResources].StringTable.GetString(98451)
         '
-        'DataGridViewTextBoxColumn127
+        'Column38
         '
-        Me.DataGridViewTextBoxColumn127.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98468)
-        Me.DataGridViewTextBoxColumn127.Name = Global.[GlobalValueResources].StringTable.GetString(98468)
+        Me.Column38.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98468)
+        Me.Column38.Name = Global.[GlobalValueResources].StringTable.GetString(98468)
         '
-        'DataGridViewTextBoxColumn128
+        'Column39
         '
-        Me.DataGridViewTextBoxColumn128.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98485)
-        Me.DataGridViewTextBoxColumn128.Name = Global.[GlobalValueResources].StringTable.GetString(98485)
+        Me.Column39.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98485)
+        Me.Column39.Name = Global.[GlobalValueResources].StringTable.GetString(98485)
         '
-        'DataGridViewTextBoxColumn129
+        'Column40
         '
-        Me.DataGridViewTextBoxColumn129.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98502)
-        Me.DataGridViewTextBoxColumn129.Name = Global.[GlobalValueResources].StringTable.GetString(98502)
+        Me.Column40.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98502)
+        Me.Column40.Name = Global.[GlobalValueResources].StringTable.GetString(98502)
         '
-        'DataGridViewTextBoxColumn130
+        'Column41
         '
-        Me.DataGridViewTextBoxColumn130.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98519)
-        Me.DataGridViewTextBoxColumn130.Name = Global.[GlobalValueResources].StringTable.GetString(98519)
+        Me.Column41.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98519)
+        Me.Column41.Name = Global.[GlobalValueResources].StringTable.GetString(98519)
         '
-        'DataGridViewTextBoxColumn131
+        'Column42
         '
-        Me.DataGridViewTextBoxColumn131.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98536)
-        Me.DataGridViewTextBoxColumn131.Name = Global.[GlobalValueResources].StringTable.GetString(98536)
+        Me.Column42.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98536)
+        Me.Column42.Name = Global.[GlobalValueResources].StringTable.GetString(98536)
         '
-        'DataGridViewTextBoxColumn132
+        'Column43
         '
-        Me.DataGridViewTextBoxColumn132.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98553)
-        Me.DataGridViewTextBoxColumn132.Name = Global.[GlobalValueResources].StringTable.GetString(98553)
+        Me.Column43.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98553)
+        Me.Column43.Name = Global.[GlobalValueResources].StringTable.GetString(98553)
         '
-        'DataGridViewTextBoxColumn133
+        'Column44
         '
-        Me.DataGridViewTextBoxColumn133.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98570)
-        Me.DataGridViewTextBoxColumn133.Name = Global.[GlobalValueResources].StringTable.GetString(98570)
+        Me.Column44.HeaderText = Global.[GlobalValueResources].StringTable.GetString(98570)
+        Me.Column44.Name = Global.[GlobalValueResources].StringTable.GetString(98570)
         '
-        'GroupControl3
+        'gcImportOptions
         '
-        Me.GroupControl3.Controls.Add(Me.radioButton4)
-        Me.GroupControl3.Controls.Add(Me.radioButton3)
-        Me.GroupControl3.Location = New System.Drawing.Point(554, 459)
-        Me.GroupControl3.Name = Global.[GlobalValueResources].StringTable.GetString(98587)
-        Me.GroupControl3.Size = New System.Drawing.Size(283, 95)
-        Me.GroupControl3.TabIndex = 126
-        Me.GroupControl3.Text = Global.[GlobalValueResources].StringTable.GetString(98618)
+        Me.gcImportOptions.Controls.Add(Me.optAppend)
+        Me.gcImportOptions.Controls.Add(Me.optInsert)
+        Me.gcImportOptions.Location = New System.Drawing.Point(554, 459)
+        Me.gcImportOptions.Name = Global.[GlobalValueResources].StringTable.GetString(98587)
+        Me.gcImportOptions.Size = New System.Drawing.Size(283, 95)
+        Me.gcImportOptions.TabIndex = 126
+        Me.gcImportOptions.Text = Global.[GlobalValueResources].StringTable.GetString(98618)
         '
-        'radioButton4
+        'optAppend
         '
-        Me.radioButton4.AutoSize = True
-        Me.radioButton4.Location = New System.Drawing.Point(16, 59)
-        Me.radioButton4.Name = Global.[GlobalValueResources].StringTable.GetString(98647)
-        Me.radioButton4.Size = New System.Drawing.Size(163, 18)
-        Me.radioButton4.TabIndex = 1
-        Me.radioButton4.TabStop = True
-        Me.radioButton4.Text = Global.[GlobalValueResources].StringTable.GetString(98666)
-        Me.radioButton4.UseVisualStyleBackColor = True
+        Me.optAppend.AutoSize = True
+        Me.optAppend.Location = New System.Drawing.Point(16, 59)
+        Me.optAppend.Name = Global.[GlobalValueResources].StringTable.GetString(98647)
+        Me.optAppend.Size = New System.Drawing.Size(163, 18)
+        Me.optAppend.TabIndex = 1
+        Me.optAppend.TabStop = True
+        Me.optAppend.Text = Global.[GlobalValueResources].StringTable.GetString(98666)
+        Me.optAppend.UseVisualStyleBackColor = True
         '
-        'radioButton3
+        'optInsert
         '
-        Me.radioButton3.AutoSize = True
-        Me.radioButton3.Location = New System.Drawing.Point(16, 35)
-        Me.radioButton3.Name = Global.[GlobalValueResources].StringTable.GetString(98727)
-        Me.radioButton3.Size = New System.Drawing.Size(193, 18)
-        Me.radioButton3.TabIndex = 0
-        Me.radioButton3.TabStop = True
-        Me.radioButton3.Text = Global.[GlobalValueResources].StringTable.GetString(98746)
-        Me.radioButton3.UseVisualStyleBackColor = True
+        Me.optInsert.AutoSize = True
+        Me.optInsert.Location = New System.Drawing.Point(16, 35)
+        Me.optInsert.Name = Global.[GlobalValueResources].StringTable.GetString(98727)
+        Me.optInsert.Size = New System.Drawing.Size(193, 18)
+        Me.optInsert.TabIndex = 0
+        Me.optInsert.TabStop = True
+        Me.optInsert.Text = Global.[GlobalValueResources].StringTable.GetString(98746)
+        Me.optInsert.UseVisualStyleBackColor = True
         '
         'Appearance
         '
@@ -539,13 +539,13 @@ Partial Class frmImport
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(859, 656)
-        Me.Controls.Add(Me.GroupControl3)
-        Me.Controls.Add(Me.dataGridView4)
-        Me.Controls.Add(Me.simpleButton3)
-        Me.Controls.Add(Me.simpleButton2)
-        Me.Controls.Add(Me.dgvFields)
+        Me.Controls.Add(Me.gcImportOptions)
+        Me.Controls.Add(Me.DataGridView1)
+        Me.Controls.Add(Me.c9fbcd566184f94dd2fe56d0f8728f967)
+        Me.Controls.Add(Me.ca75fc91480b377fefc5bfa4f70d6750c)
+        Me.Controls.Add(Me.cbe9961d19409354b75b2500a208e9c91)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.lstToFields)
+        Me.Controls.Add(Me.c6dbbab8f881a039b5eeb2f96a1be1311)
         Me.Controls.Add(Me.barDockControlLeft)
         Me.Controls.Add(Me.barDockControlRight)
         Me.Controls.Add(Me.barDockControlBottom)
@@ -554,12 +554,12 @@ Partial Class frmImport
         Me.Name = Global.[GlobalValueResources].StringTable.GetString(98811)
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = Global.[GlobalValueResources].StringTable.GetString(98830)
-        CType(Me.barManager, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dgvFields, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dataGridView4, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GroupControl3, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.GroupControl3.ResumeLayout(False)
-        Me.GroupControl3.PerformLayout()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cbe9961d19409354b75b2500a208e9c91, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gcImportOptions, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.gcImportOptions.ResumeLayout(False)
+        Me.gcImportOptions.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

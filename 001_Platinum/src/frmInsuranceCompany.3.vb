@@ -119,7 +119,7 @@ Partial Public Class frmInsuranceCompany
 
         intDRKey = CType(cboList.SelectedItem, clsComboObjects.cComboBoxItem).key
         'clear the datagrid in case of reuse
-        frmConcurrency.DataGridView1.Rows.Clear()
+        frmConcurrency.dgvConcurrency.Rows.Clear()
         dtCustomer = dspw.Tables("tblInsuranceCo")
         'Loop thru each column and load its original and current values into the datagrid.
         Dim intCol As Int32
@@ -129,12 +129,12 @@ Partial Public Class frmInsuranceCompany
             With dspw.Tables("tblInsuranceCo")
                 Dim curvalue As String = "" & drCustomer(.Columns(intCol), DataRowVersion.Current).ToString
                 Dim origvalue As String = "" & drCustomer(.Columns(intCol), DataRowVersion.Original).ToString
-                frmConcurrency.DataGridView1.Rows.Add(dtCustomer.Columns(intCol).ToString, origvalue, curvalue)
+                frmConcurrency.dgvConcurrency.Rows.Add(dtCustomer.Columns(intCol).ToString, origvalue, curvalue)
             End With
         Next
         ' This must run after the rows above exist, because it only sets cells in existing rows.
         Call LoadConcurrentDatagrid()
-        frmConcurrency.txtTitle.Text = "Insurance Company"
+        frmConcurrency.txtUpdate.Text = "Insurance Provider"
         Dim dlgres As DialogResult = frmConcurrency.ShowDialog
         dtCustomer.Dispose()
     End Sub
@@ -175,7 +175,7 @@ Partial Public Class frmInsuranceCompany
             If dt.Rows.Count > 0 Then
                 Dim dispCol As Int32
                 For dispCol = 0 To ds.Tables("currentdata").Columns.Count - 1
-                    With frmConcurrency.DataGridView1
+                    With frmConcurrency.dgvConcurrency
                         ' Values are written into grid rows by position, so the procedure's
                         ' columns must come in the same order as tblInsuranceCo's. If the
                         ' procedure returns more columns than the grid has rows, Rows(dispCol)

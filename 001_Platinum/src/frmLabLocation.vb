@@ -19,11 +19,81 @@ Public Class frmLabLocation
     ''' </summary>
     Dim IsCancelled As Boolean
 
+    ' The text a box held when it got focus (for cboCity, its selected index); Escape puts it back.
+    Private strPreviousText As String = ""
+    ' Seven-character zip codes.
+    Private EnableNYStateFunction As Boolean
+    Private LabLocationZipAuditID As String = "LabLocationZip"
+
+    Private Function FixNull(ByVal Value As Object) As String
+        If Value Is Nothing OrElse IsDBNull(Value) Then Return ""
+        Return Value.ToString
+    End Function
+
+    Private Sub FillWithBlanks(ByVal txt As Control, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then txt.Text = strPreviousText
+    End Sub
+
+    Private Sub FillComboWithBlanks(ByVal cbo As ComboBox, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape AndAlso IsNumeric(strPreviousText) Then cbo.SelectedIndex = CInt(strPreviousText)
+    End Sub
+
+    Private Function FailFieldEdit(ByVal txt As TextBox, ByVal Caption As String) As Boolean
+        Return basic_Validate.sub_Text_Box(txt, Caption)
+    End Function
+
+    Private Function IsValidZipCode(ByVal ZipCode As String) As Boolean
+        ZipCode = Trim(ZipCode)
+        If EnableNYStateFunction Then Return ZipCode.Length = 7
+        Return ZipCode.Length = 5 AndAlso ZipCode.All(AddressOf Char.IsDigit)
+    End Function
+
+    Private Function LabLocationNameExists(ByVal LocationName As String) As Boolean
+        Dim cmd As New SqlCommand("SELECT COUNT(*) FROM LabLocations WHERE LabLocation = @LabLocationName", gConnection)
+        cmd.Parameters.AddWithValue("@LabLocationName", LocationName)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Return CInt(cmd.ExecuteScalar()) > 0
+        Finally
+            gConnection.Close()
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Lists the cities of the zip code and sets the state from the last row.
+    ''' </summary>
+    Private Sub LoadCityInfoByZipCode(ByVal cbo As ComboBox, ByVal txtStateBox As TextBox, ByVal ZipCode As String)
+        cbo.Items.Clear()
+        Dim cmd As New SqlCommand("usp_Get_City_State_By_ZipCode", gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        cmd.Parameters.AddWithValue("@Zip", Trim(ZipCode))
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Using dr As SqlDataReader = cmd.ExecuteReader()
+                While dr.Read()
+                    cbo.Items.Add("" & dr.GetValue(7))
+                    txtStateBox.Text = "" & dr.GetValue(3)
+                End While
+            End Using
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Sub UpdateAuditTransaction(ByVal Source As String)
+        InsertAudit(Me.Text, Source, LabLocationID)
+    End Sub
+
+    Private Sub DisplayMessage(ByVal Message As String, ByVal Title As String)
+        MsgBox(Message, MsgBoxStyle.Exclamation, Title)
+    End Sub
+
 #Region "**************** Form Events & Related Procedures ****************"
 
     Private Sub frmLabLocation_FormClosing(ByVal sender As Object, _
                                            ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim currenLoc As Long = CType(cboLabLocation.SelectedItem, ClassLabLocationLink).Value
+        Dim currenLoc As Long = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
         Dim result As Object
 
         ' IsCancelled is a one-shot flag. btnUpdate_Click sets it after a duplicate-name message
@@ -64,8 +134,8 @@ Public Class frmLabLocation
 
             ' The first entry carries ID 0, which btnUpdate_Click treats as a new record to create
             ' rather than update.
-            cboLabLocation.Items.Add(New ClassLabLocationLink(locationID, mess))
-            LoadComboBox(cboLabLocation, "cboLabLocation", 0)
+            cboLabLocation.Items.Add(New Combo_Item(locationID, mess))
+            LoadLabCombo(cboLabLocation, "cboLabLocation", 0)
 
             ' This replaces the designer's limit of 5 characters.
             If EnableNYStateFunction Then
@@ -80,7 +150,7 @@ Public Class frmLabLocation
             txtLocation.Focus()
 
         Catch ex As Exception
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
 
@@ -146,7 +216,7 @@ Public Class frmLabLocation
 #Region "*************** Lab Update Button Procedures ************************"
 
     Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
-        Dim locationID As Long = CType(cboLabLocation.SelectedItem, ClassLabLocationLink).Value
+        Dim locationID As Long = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
         Dim zipcodeID As Long = 0
         Dim result2 As String = ""
         Dim LocationName As String = Trim(txtLocation.Text)
@@ -175,7 +245,7 @@ Public Class frmLabLocation
                 If CheckLabLocationNameExisting() Then
                     IsCancelled = True
                     DisplayMessage("This Lab Location name already exists.", "Lab Location")
-                    gdatMainConnection.Close()
+                    gConnection.Close()
                     Exit Sub
                 End If
                 ' A False result, from no changes or a caught error, leaves the edits on screen
@@ -187,8 +257,8 @@ Public Class frmLabLocation
             cboLabLocation.Items.Clear()
             result2 = "--Add--"
             ' zipcodeID is 0 here, so the rebuilt first entry again stands for a new record.
-            cboLabLocation.Items.Add(New ClassLabLocationLink(zipcodeID, result2))
-            LoadComboBox(cboLabLocation, "cboLabLocation", 0)
+            cboLabLocation.Items.Add(New Combo_Item(zipcodeID, result2))
+            LoadLabCombo(cboLabLocation, "cboLabLocation", 0)
             cboLabLocation.SelectedIndex = 0
 
             ' frmAddLab's list is refreshed only when txtSource holds that caller's marker. Its
@@ -196,13 +266,13 @@ Public Class frmLabLocation
             If txtSource.Text = "frmAddLab_btnAddLocation_Click" Then
                 frmAddLab.cboLabLocation.Items.Clear()
                 frmAddLab.cboLabLocation.Items.Add("")
-                LoadComboBox(frmAddLab.cboLabLocation, "cboLabLocation", 0)
+                LoadLabCombo(frmAddLab.cboLabLocation, "cboLabLocation", 0)
                 frmAddLab.cboLabLocation.SelectedIndex = 0
             End If
 
 
         Catch ex As Exception
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
@@ -220,29 +290,28 @@ Public Class frmLabLocation
         Dim locationID As Long
         Dim locationName As String = Trim(txtLocation.Text)
 
-        locationID = CType(cboLabLocation.SelectedItem, ClassLabLocationLink).Value
+        locationID = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
 
         Try
             Dim cmdText As String = "SELECT count(*) FROM LabLocations WHERE LabLocation =@LabLocationName AND " & _
                                 "LabLocationID != @LabLocationID"
-            Dim cmd As New SqlCommand(cmdText, gdatMainConnection)
-            cmd.CommandType = CommandType.StoredProcedure
+            Dim cmd As New SqlCommand(cmdText, gConnection)
             Dim paramName As SqlParameter = cmd.Parameters.AddWithValue("@LabLocationName", locationName)
             Dim paramLabID As SqlParameter = cmd.Parameters.AddWithValue("@LabLocationID", locationID)
 
             ' OPEN DATABASE...
-            If gdatMainConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
 
             ' The count converts to True for any value above zero, e.g. 1 or 2, and to False for
             ' 0.
             Success = CBool(cmd.ExecuteScalar)
 
             cmd = Nothing
-            gdatMainConnection.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            gdatMainConnection.Close()
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return Success
@@ -289,7 +358,7 @@ Public Class frmLabLocation
     Sub SearchForLabLocationInfo()
 
 
-        Dim locationID As Long = CType(cboLabLocation.SelectedItem, ClassLabLocationLink).Value
+        Dim locationID As Long = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
         Dim phone1 As String
         Dim phone2 As String
         Dim zipcode As String = ""
@@ -307,25 +376,25 @@ Public Class frmLabLocation
         da.MissingSchemaAction = MissingSchemaAction.AddWithKey
         ' A fresh command on each call keeps @LabLocationID from being added twice to the same
         ' parameter list.
-        da.SelectCommand = New SqlCommand("[usp_Get_LabLocation_Information_By_LabLocation_or_LabID]", gdatMainConnection)
+        da.SelectCommand = New SqlCommand("[usp_Get_LabLocation_Information_By_LabLocation_or_LabID]", gConnection)
 
         Try
 
-            If Not gdatMainConnection.State = System.Data.ConnectionState.Open Then gdatMainConnection.Open()
+            If Not gConnection.State = System.Data.ConnectionState.Open Then gConnection.Open()
             With da
                 .SelectCommand.CommandType = CommandType.StoredProcedure
                 .SelectCommand.Parameters.AddWithValue("@LabLocationID", locationID)
             End With
         Catch ex As Exception
-            gdatMainConnection.Close()
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
         ' Fill runs outside the Try, so a failing procedure call raises to the caller.
         Dim rows As Integer = da.Fill(ds, "LabLocations")
         da.Dispose()
-        gdatMainConnection.Close()
+        gConnection.Close()
 
         dt = ds.Tables("LabLocations")
 
@@ -395,7 +464,7 @@ Public Class frmLabLocation
 
     Function UpdateLabLocationInfo() As Boolean
 
-        Dim locationID As Long = CType(cboLabLocation.SelectedItem, ClassLabLocationLink).Value
+        Dim locationID As Long = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
         ' Relies on the row SearchForLabLocationInfo loaded for the selected ID. With no row,
         ' Rows(0) throws here, outside the Try.
         Dim dr As DataRow = ds.Tables("LabLocations").Rows(0)
@@ -425,7 +494,7 @@ Public Class frmLabLocation
         Try
             '---- prepare the audit information
             strMessage = CreateUpdateAudit(ds, "LabLocations", "")
-            Dim updateText As String = GetUpdateStatement(ds, "LabLocations", "LabLocationID", locationID)
+            Dim updateText As String = BuildUpdateSql(ds, "LabLocations", "LabLocationID", locationID)
 
             updateText1 = Microsoft.VisualBasic.Strings.Right(updateText, 4)
             ' An update text ending in " or " is taken to mean no column changed. The edited row
@@ -435,11 +504,11 @@ Public Class frmLabLocation
                 success = False
                 Exit Function
             Else
-                If Not gdatMainConnection.State = System.Data.ConnectionState.Open Then gdatMainConnection.Open()
+                If Not gConnection.State = System.Data.ConnectionState.Open Then gConnection.Open()
             End If
 
             With da
-                .UpdateCommand = gdatMainConnection.CreateCommand
+                .UpdateCommand = gConnection.CreateCommand
                 .UpdateCommand.CommandText = updateText
             End With
 
@@ -448,20 +517,20 @@ Public Class frmLabLocation
             ' key itself.
             Dim RowCount As Integer = da.Update(ds, "LabLocations")
             ' now write the audits that were prepared
-            WriteAuditRecord(auditID, strMessage, locationID)
+            InsertAudit(auditID, strMessage, locationID)
 
         Catch ex As Exception
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             success = False
         End Try
 
         da.Dispose()
-        gdatMainConnection.Close()
+        gConnection.Close()
         Return success
     End Function
 
     Sub UpdateLocationInfoOverride()
-        Dim locationID As Long = CType(cboLabLocation.SelectedItem, ClassLabLocationLink).Value
+        Dim locationID As Long = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
         Dim dr As DataRow = ds.Tables("Lab_LocationZips").Rows(0)
         Dim strMessage As String
         Dim result2 As String
@@ -476,31 +545,31 @@ Public Class frmLabLocation
 
         Try
             strMessage = CreateUpdateAudit(ds, "Lab_LocationZips", "")
-            Dim updateText As String = UpdateLabLocationZipinfo(ds, "Lab_LocationZips", "ZipCodeID", locationID)
+            Dim updateText As String = BuildUpdateSql(ds, "Lab_LocationZips", "ZipCodeID", locationID)
 
-            If Not gdatMainConnection.State = System.Data.ConnectionState.Open Then gdatMainConnection.Open()
+            If Not gConnection.State = System.Data.ConnectionState.Open Then gConnection.Open()
 
             With da
-                .UpdateCommand = gdatMainConnection.CreateCommand
+                .UpdateCommand = gConnection.CreateCommand
                 .UpdateCommand.CommandText = updateText
             End With
 
             da.Update(ds, "Lab_LocationZips")
 
             ' now write the audits that were prepared
-            WriteAuditRecord(auditID, strMessage, locationID)
+            InsertAudit(auditID, strMessage, locationID)
 
         Catch ex As Exception
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         da.Dispose()
-        gdatMainConnection.Close()
+        gConnection.Close()
 
         cboLabLocation.Items.Clear()
         result2 = "--Add--"
-        cboLabLocation.Items.Add(New ClassLabLocationLink(zipcodeID, result2))
-        LoadComboBox(cboLabLocation, "Value", 0)
+        cboLabLocation.Items.Add(New Combo_Item(zipcodeID, result2))
+        LoadLabCombo(cboLabLocation, "Value", 0)
         cboLabLocation.SelectedIndex = 0
 
         Me.Refresh()
@@ -608,11 +677,12 @@ Public Class frmLabLocation
         Dim cmdText As String = "Create_LabLocationInfo"
 
         Try
-            If gdatMainConnection.State = ConnectionState.Closed Then
-                gdatMainConnection.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
 
-            Dim cmd As New SqlCommand(cmdText, gdatMainConnection)
+            Dim cmd As New SqlCommand(cmdText, gConnection)
+            cmd.CommandType = CommandType.StoredProcedure
             Dim param As SqlParameter = cmd.Parameters.AddWithValue("@LabLocation", FixNull(LocationName))
             Dim param2 As SqlParameter = cmd.Parameters.AddWithValue("@Address1", FixNull(LabAddr1))
             Dim param3 As SqlParameter = cmd.Parameters.AddWithValue("@Address2", FixNull(LabAddr2))
@@ -631,13 +701,13 @@ Public Class frmLabLocation
             cmd.Dispose()
 
             ' The audit entry is written only when the insert returned without error.
-            WriteAuditRecord(auditID, mess, LabLocationID)
+            InsertAudit(auditID, mess, LabLocationID)
 
         Catch ex As Exception
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
-        gdatMainConnection.Close()
+        gConnection.Close()
         ' LabLocationID holds the new ID only long enough to write the audit entry, and it is
         ' reset whether or not the insert succeeded.
         LabLocationID = 0
@@ -687,11 +757,11 @@ Public Class frmLabLocation
         Dim cmd As SqlCommand
 
         Try
-            cmd = New SqlCommand(cmdText, gdatMainConnection)
+            cmd = New SqlCommand(cmdText, gConnection)
             Dim param As SqlParameter = cmd.Parameters.AddWithValue("@Zip", Me.txtZipCode.Text)
             cmd.CommandType = CommandType.StoredProcedure
 
-            If gdatMainConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
 
             reader = cmd.ExecuteReader()
             ' Result columns are read by position, 7 for the city and 3 for the state, so the
@@ -704,10 +774,10 @@ Public Class frmLabLocation
             reader.Close()
 
         Catch ex As Exception
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
-        gdatMainConnection.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub txtlocationRemarks_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLocationRemarks.GotFocus
@@ -863,7 +933,7 @@ Public Class frmLabLocation
         Dim result As DialogResult
         ' Nothing is reloaded afterwards; a zip added there shows up in cboCity only after the zip
         ' box runs its lookup again.
-        result = frmAddZipCode.ShowDialog
+        result = frmZipCodes.ShowDialog
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
@@ -884,8 +954,8 @@ Public Class frmLabLocation
 
             cboLabLocation.Items.Clear()
             result = "--Add--"
-            cboLabLocation.Items.Add(New ClassLabLocationLink(zipCodeID, result))
-            LoadComboBox(cboLabLocation, "cboLabLocation", 0)
+            cboLabLocation.Items.Add(New Combo_Item(zipCodeID, result))
+            LoadLabCombo(cboLabLocation, "cboLabLocation", 0)
             cboLabLocation.SelectedIndex = 0
 
             txtLocation.Focus()
@@ -900,22 +970,22 @@ Public Class frmLabLocation
     Private Sub AddCallUpdateZipCodeInfo()
         Try
             Dim cmd As SqlCommand
-            Dim zipcodeID As Long = CType(cboLabLocation.SelectedItem, ClassLabLocationLink).Value
+            Dim zipcodeID As Long = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
             Dim updateLink As String = "$/usp_Update_ZipCodeIDInfo/?& ID=" & zipcodeID & "&& Member ='LabLocationID' && Object ='ZipCodeID' && Property ='BF'"
 
-            cmd = New SqlCommand(updateLink, gdatMainConnection)
+            cmd = New SqlCommand(updateLink, gConnection)
 
-            If gdatMainConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
             Dim RowsAffected As Integer = cmd.ExecuteNonQuery()
 
-            gdatMainConnection.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            gdatMainConnection.Close()
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -924,22 +994,22 @@ Public Class frmLabLocation
     Private Sub AddCallUpdateStateCodeInfo()
         Try
             Dim cmd As SqlCommand
-            Dim stateCodeID As Long = CType(cboLabLocation.SelectedItem, ClassLabLocationLink).Value
+            Dim stateCodeID As Long = CType(cboLabLocation.SelectedItem, Combo_Item).Item_Value
             Dim updateLink As String = "$/usp_Update_StateCodeIDInfo/?& ID=" & stateCodeID & "&& Member ='LabLocationID' && Object ='ZipCodeID' && Property ='BF'"
 
-            cmd = New SqlCommand(updateLink, gdatMainConnection)
+            cmd = New SqlCommand(updateLink, gConnection)
 
-            If gdatMainConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
             Dim RowsAffected As Integer = cmd.ExecuteNonQuery()
 
-            gdatMainConnection.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            gdatMainConnection.Close()
-            DisplayError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub

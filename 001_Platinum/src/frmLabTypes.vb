@@ -11,6 +11,54 @@ Public Class frmLabTypes
     ''' </summary>
     Dim lngNewLabTypeID As Long
 
+    ' Messages of the save, duplicate and unsaved-changes prompts.
+    Private Const InsertedMSGHdr As String = "Lab Type"
+    Private Const NotSavedMSG As String = "Do you want to save your changes?"
+    Private Const SaveMSGHdr As String = "Save Changes"
+    Private Const DuplicateKeyCode As String = "2627"
+    Private Const DuplicateKeyHDR As String = "Duplicate Entry"
+    Private Const DuplicateKeyMSG4 As String = "This Lab Type already exists.  Please try a different one."
+    ' The text of the box being edited when it got focus; Escape puts it back.
+    Private EventLogLastActivity As String = ""
+
+    Private Function CheckDBNull(ByVal Value As Object) As String
+        If Value Is Nothing OrElse IsDBNull(Value) Then Return ""
+        Return Value.ToString
+    End Function
+
+    Private Sub CommonEditBox(ByVal txt As TextBox, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then txt.Text = EventLogLastActivity
+    End Sub
+
+    Private Function CheckDataEntered(ByVal txt As TextBox, ByVal Caption As String) As Boolean
+        Return basic_Validate.sub_Text_Box(txt, Caption)
+    End Function
+
+    Private Function CheckLabTypeNameExists(ByVal LabTypeName As String) As Boolean
+        Dim cmd As New SqlCommand("Modalities_Get_By_Name", gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        cmd.Parameters.AddWithValue("@LabTypeName", LabTypeName)
+        cmd.Parameters.AddWithValue("@LabTypeID", 0)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Return CInt(cmd.ExecuteScalar()) > 0
+        Finally
+            gConnection.Close()
+        End Try
+    End Function
+
+    Private Sub EventLog_Entry(ByVal Message As String)
+        InsertAudit(InsertedMSGHdr, Message, 0)
+    End Sub
+
+    Private Sub EventLog_MultiField(ByVal Header As String, ByVal Changes As String, ByVal LabTypeID As Long)
+        InsertAudit(Header, Changes, LabTypeID)
+    End Sub
+
+    Private Sub ShowMessage(ByVal Message As String, ByVal Title As String)
+        MsgBox(Message, MsgBoxStyle.Exclamation, Title)
+    End Sub
+
 #Region " Windows Form Designer generated code "
 
     Public Sub New()
@@ -21,7 +69,7 @@ Public Class frmLabTypes
 
     Private Sub frmLabTypes_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim lngLabTypeID As Long 'LabTypeID
-        lngLabTypeID = CType(cboLabType.SelectedItem, MyComboBoxItem).Value
+        lngLabTypeID = CType(cboLabType.SelectedItem, Combo_Item).Item_Value
         Dim MsgResult As Object
         If LabTypeDirty() = True Then
             MsgResult = MsgBox(NotSavedMSG, MsgBoxStyle.YesNo, SaveMSGHdr)
@@ -42,14 +90,14 @@ Public Class frmLabTypes
         Dim strLabType As String = ""
         Try
             strLabType = "Select A New Lab..."
-            cboLabType.Items.Add(New MyComboBoxItem(lngLabTypeID, strLabType))
+            cboLabType.Items.Add(New Combo_Item(lngLabTypeID, strLabType))
             ' Setting SelectedIndex raises SelectedIndexChanged, which loads ID 0 and clears the
             ' fields.
-            SelectCboItemByName(cboLabType, "cboLabType", 0)
+            LoadLabCombo(cboLabType, "cboLabType", 0)
             cboLabType.SelectedIndex = 0
             Dim MyResult As Boolean = txtType.Focus()
         Catch ex As Exception
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -97,7 +145,7 @@ Bye:
     End Sub
 
     Public Sub btnUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
-        Dim lngLabTypeID As Long = CType(cboLabType.SelectedItem, MyComboBoxItem).Value 'LabTypeID
+        Dim lngLabTypeID As Long = CType(cboLabType.SelectedItem, Combo_Item).Item_Value 'LabTypeID
         Dim CurrLabTypeID As Long = 0
         Dim strCurrLabTypeName As String = ""
         Dim newLabName As String = Trim(txtType.Text)
@@ -116,7 +164,7 @@ Bye:
             Else
                 If CheckLabTypeExisting() = True Then
                     ShowMessage("This Lab Type already exists.  Please try a different one.", "Duplicate Entry")
-                    cnctn.Close()
+                    gConnection.Close()
                     Exit Sub
                 End If
                 If UpdateLabTypeInfo() = False Then Exit Sub
@@ -127,19 +175,19 @@ Bye:
             ' clears the fields, so LabTypeDirty reports clean afterwards.
             cboLabType.Items.Clear()
             strCurrLabTypeName = "Select A New Lab..."
-            cboLabType.Items.Add(New MyComboBoxItem(CurrLabTypeID, strCurrLabTypeName))
-            SelectCboItemByName(cboLabType, "cboLabType", 0)
+            cboLabType.Items.Add(New Combo_Item(CurrLabTypeID, strCurrLabTypeName))
+            LoadLabCombo(cboLabType, "cboLabType", 0)
             cboLabType.SelectedIndex = 0
             ' The hidden txtSource holds "NEWLAB" when frmAddLab's lab type combo must be reset to
             ' one blank entry.
             If txtSource.Text = "NEWLAB" Then
                 frmAddLab.cboLabType.Items.Clear()
                 frmAddLab.cboLabType.Items.Add("")
-                SelectCboItemByName(frmAddLab.cboLabType, "cboLabType", 0)
+                LoadLabCombo(frmAddLab.cboLabType, "cboLabType", 0)
                 frmAddLab.cboLabType.SelectedIndex = 0
             End If
         Catch ex As Exception
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         Me.Refresh()
         EventLog_Entry("Updated Lab Info in frmLabTypes")
@@ -150,23 +198,23 @@ Bye:
         Dim lngLabTypeID As Long
         Dim SQLString As String
         Dim strLabType As String = Trim(txtType.Text)
-        lngLabTypeID = CType(cboLabType.SelectedItem, MyComboBoxItem).Value 'LabTypeID
+        lngLabTypeID = CType(cboLabType.SelectedItem, Combo_Item).Item_Value 'LabTypeID
         Try
             SQLString = "Modalities_Get_By_Name"
-            Dim cmd As New SqlCommand(SQLString, cnctn)
+            Dim cmd As New SqlCommand(SQLString, gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             ' Both the name and the current ID are passed, unlike the insert path, which checks by
             ' name only.
             Dim prmLabTypeName As SqlParameter = cmd.Parameters.AddWithValue("@LabTypeName", strLabType)
             Dim prmLabTypeID As SqlParameter = cmd.Parameters.AddWithValue("@LabTypeID", lngLabTypeID)
-            If cnctn.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             ' An empty result converts to False. On any error MyRetVal keeps its default False.
             MyRetVal = cmd.ExecuteScalar
             cmd = Nothing
-            cnctn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnctn.Close()
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         Return MyRetVal
     End Function
@@ -193,29 +241,29 @@ Bye:
     End Sub
 
     Private Sub fill_dsLabType()
-        Dim lngLabTypeID As Long = CType(cboLabType.SelectedItem, MyComboBoxItem).Value 'LabTypeID
+        Dim lngLabTypeID As Long = CType(cboLabType.SelectedItem, Combo_Item).Item_Value 'LabTypeID
         dsLabType.Clear() 'navigator will try to update changes vs the DB
         dsLabType.Dispose() 'so we have to clear the dataset first
 
         ' AddWithKey brings the primary key into the table schema along with the columns.
         daLabType.MissingSchemaAction = MissingSchemaAction.AddWithKey
         ' A new command is built on every call, so @LabTypeID is added only once per fill.
-        daLabType.SelectCommand = New SqlClient.SqlCommand("Modalities_Get_Info", cnctn)
+        daLabType.SelectCommand = New SqlClient.SqlCommand("Modalities_Get_Info", gConnection)
 
         Try
-            If cnctn.State <> ConnectionState.Open Then cnctn.Open()
+            If gConnection.State <> ConnectionState.Open Then gConnection.Open()
             daLabType.SelectCommand.CommandType = CommandType.StoredProcedure
             daLabType.SelectCommand.Parameters.AddWithValue("@LabTypeID", lngLabTypeID)
         Catch ex As Exception
-            cnctn.Close()
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
         'fill the dataset
         daLabType.Fill(dsLabType, "tblLabTypes")
         daLabType.Dispose()
-        cnctn.Close()
+        gConnection.Close()
 
         'always populate fields with values from row zero
         Dim dt As DataTable = dsLabType.Tables("tblLabTypes")
@@ -230,7 +278,7 @@ Bye:
 
     Public Function UpdateLabTypeInfo() As Boolean
         Dim dr As DataRow
-        Dim lngLabTypeID As Long = CType(cboLabType.SelectedItem, MyComboBoxItem).Value 'LabTypeID
+        Dim lngLabTypeID As Long = CType(cboLabType.SelectedItem, Combo_Item).Item_Value 'LabTypeID
         dr = dsLabType.Tables("tblLabTypes").Rows(0)
         Dim ChangesMade As String
         Dim CheckCode As String = ""
@@ -250,7 +298,7 @@ Bye:
             ' The audit text is built before daLabType.Update, which accepts the row changes and
             ' leaves the row unchanged.
             ChangesMade = CreateUpdateAudit(dsLabType, "tblLabTypes", "")
-            strReturnMessage = UpdateDatabaseTable(dsLabType, "tblLabTypes", "Modalities_Update_Info", lngLabTypeID)
+            strReturnMessage = BuildUpdateSql(dsLabType, "tblLabTypes", "LabTypeID", lngLabTypeID)
             ' A result whose last four characters equal DuplicateKeyCode marks a duplicate, and
             ' Exit Function then returns False. Any other result becomes the UpdateCommand text
             ' below.
@@ -260,19 +308,19 @@ Bye:
                 Success = False
                 Exit Function
             End If
-            If cnctn.State <> ConnectionState.Open Then
-                cnctn.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
-            daLabType.UpdateCommand = cnctn.CreateCommand
+            daLabType.UpdateCommand = gConnection.CreateCommand
             daLabType.UpdateCommand.CommandText = strReturnMessage
             RowsAffected = daLabType.Update(dsLabType, "tblLabTypes")
             EventLog_MultiField(RetMsgHdr, ChangesMade, lngLabTypeID)
         Catch ex As Exception
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Success = False
         End Try
         daLabType.Dispose()
-        cnctn.Close()
+        gConnection.Close()
         Return Success
     End Function
 
@@ -287,17 +335,17 @@ Bye:
         ' ExecuteScalar returns the new ID.
         SQLString = "Modalities_Add_New @LabTypeName, @Remarks"
         Try
-            If cnctn.State = ConnectionState.Closed Then cnctn.Open()
-            Dim cmd As New SqlCommand(SQLString, cnctn)
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim cmd As New SqlCommand(SQLString, gConnection)
             Dim LabTypeNameParam As SqlParameter = cmd.Parameters.AddWithValue("@LabTypeName", CheckDBNull(strLabTypeName))
             cmd.Parameters.AddWithValue("@Remarks", CheckDBNull(strRemarks))
             lngNewLabTypeID = cmd.ExecuteScalar
             cmd.Dispose()
             EventLog_MultiField(RetMsgHdr, LabTypeAdded, lngNewLabTypeID)
         Catch ex As Exception
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
-        cnctn.Close()
+        gConnection.Close()
         lngNewLabTypeID = 0
     End Sub
 
@@ -343,8 +391,8 @@ Bye:
         strLabTypeName = "Select A New Lab..."
         ' lngLabTypeID is never assigned, so the placeholder keeps the value 0 that marks "no
         ' record".
-        cboLabType.Items.Add(New MyComboBoxItem(lngLabTypeID, strLabTypeName))
-        SelectCboItemByName(cboLabType, "cboLabType", 0)
+        cboLabType.Items.Add(New Combo_Item(lngLabTypeID, strLabTypeName))
+        LoadLabCombo(cboLabType, "cboLabType", 0)
         cboLabType.SelectedIndex = 0
         Dim MyResult As Boolean = txtType.Focus()
         Me.Cursor = Cursors.Default
@@ -353,16 +401,16 @@ Bye:
 
     Private Sub DeleteLabType()
         Try
-            Dim lngLabTypeID As Long = CType(cboLabType.SelectedItem, MyComboBoxItem).Value 'LabTypeID
+            Dim lngLabTypeID As Long = CType(cboLabType.SelectedItem, Combo_Item).Item_Value 'LabTypeID
             Dim SQLString As String = "DELETE FROM tblLabTypes " & _
                                       "WHERE  tblLabTypes.LabTypeID=" & lngLabTypeID & ";"
-            Dim cmd As New SqlCommand(SQLString, cnctn)
-            If cnctn.State = ConnectionState.Closed Then cmd.Connection.Open()
+            Dim cmd As New SqlCommand(SQLString, gConnection)
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             cmd.ExecuteNonQuery()
-            cnctn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnctn.Close()
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

@@ -4,6 +4,7 @@ Partial Public Class frmLocations
     Inherits System.Windows.Forms.Form
 
     Private dsLocations As DataSet
+    Private isUK As Boolean
     Private sdaLocations As SqlDataAdapter
     Private _dirty As Boolean
     Friend WithEvents txtAddressCountry As System.Windows.Forms.TextBox
@@ -24,7 +25,7 @@ Partial Public Class frmLocations
     Private Sub frmLocations_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.FormClosing
         ' SelectedItem must be a ListObjectString, or DirectCast throws. Key 0 is the new-location
         ' entry.
-        Dim selectedLocation As Long = DirectCast(cmbLocation.SelectedItem, ListObjectString).Key
+        Dim selectedLocation As Long = DirectCast(cmbLocation.SelectedItem, Combo_Item).Item_Value
 
         ' A true flag means the last save was refused as a duplicate name. That skips the
         ' unsaved-changes prompt once and clears the flag.
@@ -67,8 +68,8 @@ Partial Public Class frmLocations
             locationName = GetResourceString(60093)
             ' The new-location entry is always added first at index 0 with key 0, so key 0 means
             ' insert throughout the form.
-            Dim lsIndex As Integer = cmbLocation.Items.Add(New ListObjectString(idx, locationName))
-            SetDefaultCombo(cmbLocation, GetResourceString(54198), 0)
+            Dim lsIndex As Integer = cmbLocation.Items.Add(New Combo_Item(idx, locationName))
+            FillComboBox(cmbLocation, GetResourceString(54198), 0)
 
             ' The postcode length is capped at 7 characters for the UK and 5 elsewhere.
             If isUK Then
@@ -84,7 +85,7 @@ Partial Public Class frmLocations
             Call txtLocationName.Focus()
 
         Catch ex As Exception
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -108,14 +109,14 @@ Partial Public Class frmLocations
 
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click, cmdCancelSub.Click
         Me.Close()
     End Sub
 
     Private Sub mtbTelephoneNumber_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles mtbTelephoneNumber.GotFocus
         ' Selecting all the text means the first keystroke replaces the whole number.
         mtbTelephoneNumber.SelectAll()
-        regVal = mtbTelephoneNumber.Text
+        OldValue = mtbTelephoneNumber.Text
     End Sub
 
     Private Sub mtbTelephoneNumber_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mtbTelephoneNumber.TextChanged
@@ -129,7 +130,7 @@ Partial Public Class frmLocations
 
     Private Sub mtbFaxNumber_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles mtbFaxNumber.GotFocus
         mtbFaxNumber.SelectAll()
-        regVal = mtbFaxNumber.Text
+        OldValue = mtbFaxNumber.Text
     End Sub
 
     Private Sub mtbFaxNumber_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mtbFaxNumber.TextChanged
@@ -148,7 +149,7 @@ Partial Public Class frmLocations
             Exit Sub
         End If
 
-        selectedLocation = DirectCast(cmbLocation.SelectedItem, ListObjectString).Key
+        selectedLocation = DirectCast(cmbLocation.SelectedItem, Combo_Item).Item_Value
         idx = 0
         locationName = ""
 
@@ -157,7 +158,7 @@ Partial Public Class frmLocations
         ' lets the next Enter or Closing skip its prompt.
         _dirty = False
 
-        If Not Validation.CheckTextInputFields(txtLocationName, GetResourceString(41529)) Then Return
+        If Not Basic_Validation_Module.basic_Validate.sub_Text_Box(txtLocationName, GetResourceString(41529)) Then Return
 
 
         Try
@@ -168,7 +169,7 @@ Partial Public Class frmLocations
 
                 If CheckLocationExists(newInfo) Then
                     _dirty = True
-                    ShowMessage(GetResourceString(107844), GetResourceString(105081)) ' the location already exists
+                    ShowAlert(GetResourceString(107844), GetResourceString(105081)) ' the location already exists
                     Exit Sub
 
                 Else
@@ -176,8 +177,8 @@ Partial Public Class frmLocations
                     cmbLocation.Items.Clear()
                     cmbLocation.Refresh()
                     locationName = GetResourceString(60093)
-                    Dim lsIndex As Integer = cmbLocation.Items.Add(New ListObjectString(idx, locationName))
-                    SetDefaultCombo(cmbLocation, GetResourceString(54198), 0)
+                    Dim lsIndex As Integer = cmbLocation.Items.Add(New Combo_Item(idx, locationName))
+                    FillComboBox(cmbLocation, GetResourceString(54198), 0)
 
                 End If
 
@@ -186,8 +187,8 @@ Partial Public Class frmLocations
                 '#Region "Update Location"
                 If CheckLocationNameExisting() Then
                     _dirty = True
-                    ShowMessage(GetResourceString(107844), GetResourceString(105081)) ' the location already exists
-                    sqlCon.Close()
+                    ShowAlert(GetResourceString(107844), GetResourceString(105081)) ' the location already exists
+                    gConnection.Close()
                     Exit Sub
 
                 Else
@@ -201,16 +202,16 @@ Partial Public Class frmLocations
             ' form returns to a blank new-location entry.
             cmbLocation.Items.Clear()
             locationName = GetResourceString(60093)
-            cmbLocation.Items.Add(New ListObjectString(idx, locationName))
-            SetDefaultCombo(cmbLocation, GetResourceString(54198), 0)
+            cmbLocation.Items.Add(New Combo_Item(idx, locationName))
+            FillComboBox(cmbLocation, GetResourceString(54198), 0)
             cmbLocation.SelectedIndex = 0
 
         Catch ex As Exception
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         Me.Refresh()
-        ShowInformation(GetResourceString(41343))
+        FadeMessageBox(GetResourceString(41343))
 
     End Sub
 
@@ -219,12 +220,12 @@ Partial Public Class frmLocations
         CheckLocationNameExisting = False
 
         Dim newInfo As String = Trim(txtLocationName.Text)
-        selectedLocation = DirectCast(cmbLocation.SelectedItem, ListObjectString).Key
+        selectedLocation = DirectCast(cmbLocation.SelectedItem, Combo_Item).Item_Value
 
         Try
 
             Dim sqlProc As String = "mpsCheckIfLocationIsExisting"
-            Dim cmdLocation As SqlCommand = New SqlCommand(sqlProc, sqlCon)
+            Dim cmdLocation As SqlCommand = New SqlCommand(sqlProc, gConnection)
             cmdLocation.CommandType = CommandType.StoredProcedure
 
             cmdLocation.Parameters.AddWithValue("@LocationName", newInfo)
@@ -233,18 +234,18 @@ Partial Public Class frmLocations
 
             ' The connection is opened only if it is closed, and it is always closed again
             ' afterwards.
-            If sqlCon.State = ConnectionState.Closed Then cmdLocation.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmdLocation.Connection.Open()
 
             ' If ExecuteScalar returns Nothing, CBool gives False, so the name counts as free. The
             ' same False is returned after an error.
             CheckLocationNameExisting = CBool(cmdLocation.ExecuteScalar)
 
             cmdLocation = Nothing
-            sqlCon.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            sqlCon.Close()
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Function
@@ -284,7 +285,7 @@ Partial Public Class frmLocations
 
     Private Sub LoadLocation()
 
-        Dim locationId As Long = DirectCast(cmbLocation.SelectedItem, ListObjectString).Key
+        Dim locationId As Long = DirectCast(cmbLocation.SelectedItem, Combo_Item).Item_Value
 
         Dim county As String
         Dim telephone As String
@@ -299,26 +300,26 @@ Partial Public Class frmLocations
         ' With AddWithKey, Fill also creates primary-key information on the Locations table.
         sdaLocations.MissingSchemaAction = MissingSchemaAction.AddWithKey
 
-        sdaLocations.SelectCommand = New SqlCommand("mpsFetchLocation", sqlCon)
+        sdaLocations.SelectCommand = New SqlCommand("mpsFetchLocation", gConnection)
 
         Try
 
-            If sqlCon.State <> ConnectionState.Open Then
-                sqlCon.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
 
             sdaLocations.SelectCommand.CommandType = CommandType.StoredProcedure
             sdaLocations.SelectCommand.Parameters.AddWithValue("@LocationID", locationId)
 
         Catch ex As Exception
-            sqlCon.Close()
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Return
         End Try
 
         Dim recLocations As Integer = sdaLocations.Fill(dsLocations, "Locations")
         sdaLocations.Dispose()
-        sqlCon.Close()
+        gConnection.Close()
 
         Dim dtLocations As DataTable = dsLocations.Tables("Locations")
 
@@ -389,5 +390,72 @@ Partial Public Class frmLocations
         End If
         dtLocations = Nothing
 
+    End Sub
+    Private Function ValidateFields() As Boolean
+        If txtDefaultDuration.Text <> "" AndAlso Not Basic_Validation_Module.basic_Validate.check_if_Numerical_Zero(txtDefaultDuration, "Default Duration") Then Return False
+        If txtSurchargePercent.Text <> "" AndAlso Not Basic_Validation_Module.basic_Validate.check_if_Numerical(txtSurchargePercent, "Surcharge Percent") Then Return False
+        Return True
+    End Function
+
+    Private Function CheckLocationExists(ByVal locationName As String) As Boolean
+        ' The same check as CheckLocationNameExisting, against every location (no ID is excluded).
+        Dim cmdLocation As New SqlCommand("mpsCheckIfLocationIsExisting", gConnection)
+        cmdLocation.CommandType = CommandType.StoredProcedure
+        cmdLocation.Parameters.AddWithValue("@LocationName", locationName)
+        cmdLocation.Parameters.AddWithValue("@LocationID", 0)
+        Try
+            If gConnection.State = ConnectionState.Closed Then cmdLocation.Connection.Open()
+            CheckLocationExists = CBool(cmdLocation.ExecuteScalar)
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Function
+
+    Private Sub InsertLocationInfo()
+        Dim sql As String = "INSERT INTO Locations (Name, Line1, Line2, City, County, PostalCode, Telephone, Fax, DefaultDuration, SurchargePercent, TaxCode, Country, IsDefault) " & _
+            "VALUES (@Name, @Line1, @Line2, @City, @County, @PostalCode, @Telephone, @Fax, @DefaultDuration, @SurchargePercent, @TaxCode, @Country, @IsDefault)"
+        Dim cmd As New SqlCommand(sql, gConnection)
+        With cmd.Parameters
+            .AddWithValue("@Name", Trim(txtLocationName.Text))
+            .AddWithValue("@Line1", Trim(txtAddressLine1.Text))
+            .AddWithValue("@Line2", Trim(txtAddressLine2.Text))
+            .AddWithValue("@City", Trim(txtAddressCity.Text))
+            .AddWithValue("@County", Trim(cmbAddressCounty.Text))
+            .AddWithValue("@PostalCode", Trim(txtAddressPostalCode.Text))
+            .AddWithValue("@Telephone", Trim(mtbTelephoneNumber.Text))
+            .AddWithValue("@Fax", Trim(mtbFaxNumber.Text))
+            .AddWithValue("@DefaultDuration", NullIfEmpty(txtDefaultDuration.Text))
+            .AddWithValue("@SurchargePercent", NullIfEmpty(txtSurchargePercent.Text))
+            .AddWithValue("@TaxCode", Trim(txtTaxCode.Text))
+            .AddWithValue("@Country", Trim(txtAddressCountry.Text))
+            .AddWithValue("@IsDefault", chkIsDefaultLocation.Checked)
+        End With
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Sub LookupPostalCode(ByVal cboCounty As ComboBox, ByVal txtCity As TextBox, ByVal postalCode As String)
+        ' Fills the county list with the states of the code and shows the code's city.
+        cboCounty.Items.Clear()
+        Dim cmd As New SqlCommand("SELECT City, State FROM CityStateZip WHERE ZipCode = @ZipCode", gConnection)
+        cmd.Parameters.AddWithValue("@ZipCode", postalCode)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                txtCity.Text = "" & reader.GetValue(0)
+                cboCounty.Items.Add("" & reader.GetValue(1))
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
     End Sub
 End Class

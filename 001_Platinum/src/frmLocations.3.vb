@@ -2,6 +2,7 @@ Partial Public Class frmLocations
     Inherits System.Windows.Forms.Form
 
     Private adcLocal As SqlClient.SqlDataAdapter
+    Private AppUsesFacilityID As String = ""
     Friend WithEvents txtMailingZip As System.Windows.Forms.TextBox
     Friend WithEvents txtMailingState As System.Windows.Forms.TextBox
     Friend WithEvents txtMailingCity As System.Windows.Forms.TextBox
@@ -19,7 +20,7 @@ Partial Public Class frmLocations
 
         ' Needs a selected facility. This runs before the Try, so a failed cast or empty selection
         ' reaches the caller instead of ErrorHandler.
-        Dim FacilityID As Long = CType(cboFacility.SelectedItem, ComboHelper.ComboItem).ItemData
+        Dim FacilityID As Long = CType(cboFacility.SelectedItem, Combo_Item).Item_Value
         Dim sMessageEnding As String
         Dim sMessage As String
         sMessage = "vcAreaCode"
@@ -54,28 +55,28 @@ Partial Public Class frmLocations
             '
             sSQL = "EXEC mpLocationsUpd " & FacilityID
             '
-            If CnLocal.State = ConnectionState.Closed Then CnLocal.Open()
-            cmdCmd = New SqlClient.SqlCommand(sSQL, CnLocal)
-            cmdCmd.Parameters.AddWithValue("@vcAreaCode", SQLString(sName))
-            Dim pAddress As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcStreetAddress", SQLString(sAddress))
-            cmdCmd.Parameters.AddWithValue("@vcCity", SQLString(sCity))
-            cmdCmd.Parameters.AddWithValue("@vcState", SQLString(sState))
-            Dim pZip As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcZipCode", SQLString(sZip))
-            Dim pCountyCode As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcCountyCode", SQLString(sCounty))
-            Dim pPhone As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcPhoneNumber", SQLString(sPhone))
-            cmdCmd.Parameters.AddWithValue("@vcFaxNumber", SQLString(sFax))
-            Dim pMailingAddress As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcMailingAddress", SQLString(sMailingAddress))
-            cmdCmd.Parameters.AddWithValue("@vcMailingCity", SQLString(sMailingCity))
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmdCmd = New SqlClient.SqlCommand(sSQL, gConnection)
+            cmdCmd.Parameters.AddWithValue("@vcAreaCode", NullIfEmpty(sName))
+            Dim pAddress As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcStreetAddress", NullIfEmpty(sAddress))
+            cmdCmd.Parameters.AddWithValue("@vcCity", NullIfEmpty(sCity))
+            cmdCmd.Parameters.AddWithValue("@vcState", NullIfEmpty(sState))
+            Dim pZip As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcZipCode", NullIfEmpty(sZip))
+            Dim pCountyCode As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcCountyCode", NullIfEmpty(sCounty))
+            Dim pPhone As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcPhoneNumber", NullIfEmpty(sPhone))
+            cmdCmd.Parameters.AddWithValue("@vcFaxNumber", NullIfEmpty(sFax))
+            Dim pMailingAddress As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcMailingAddress", NullIfEmpty(sMailingAddress))
+            cmdCmd.Parameters.AddWithValue("@vcMailingCity", NullIfEmpty(sMailingCity))
             ' Only the EDI flag is passed as a Boolean; every text value goes through SQLString.
             cmdCmd.Parameters.AddWithValue("@vcEDIEnabled", bEDIEnabled)
-            Dim pMailingState As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcMailingState", SQLString(sMailingState))
-            Dim pMailingZip As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcMailingZipCode", SQLString(sMailingZip))
+            Dim pMailingState As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcMailingState", NullIfEmpty(sMailingState))
+            Dim pMailingZip As SqlClient.SqlParameter = cmdCmd.Parameters.AddWithValue("@vcMailingZipCode", NullIfEmpty(sMailingZip))
             '
             Dim RowsAffected As Object = cmdCmd.ExecuteScalar()
             cmdCmd.Dispose()
             '
-            CnLocal.Close()
-            LogEnter(sMessage, sMessageEnding, FacilityID)
+            gConnection.Close()
+            InsertAudit(sMessage, sMessageEnding, FacilityID)
             My.Forms.frmMain.cboLocations.Properties.Items.Clear()
             '
             If AppUsesFacilityID = "Y" Then
@@ -86,17 +87,17 @@ Partial Public Class frmLocations
             '
             My.Forms.frmMain.cboLocations.SelectedIndex = 0
         Catch ex As Exception
-            ErrorHandler(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             UpdateLocationInfo = False
             ' Close on a closed connection has no effect, so this holds whether the failure came
             ' before or after the open.
-            CnLocal.Close()
+            gConnection.Close()
         End Try
     End Function
 
     Sub UpdateLocationInfoOverride()
 
-        Dim FacilityID As Long = CType(cboFacility.SelectedItem, ComboHelper.ComboItem).ItemData
+        Dim FacilityID As Long = CType(cboFacility.SelectedItem, Combo_Item).Item_Value
         Dim facilityRow As DataRow
         ' Requires at least one Facilities row. This runs before the Try, so an empty table throws
         ' to the caller.
@@ -113,36 +114,36 @@ Partial Public Class frmLocations
             ' The audit is built before adcLocal.Update, which by default accepts the row's
             ' changes and resets its original values.
             sbUpdateAudit = CreateUpdateAudit(dsLocations, "Facilities", "") ' create the audit here
-            sUpdateCommand = CreateUpdateCommand(dsLocations, "Facilities", "vcFacilityID", FacilityID)
+            sUpdateCommand = BuildUpdateSql(dsLocations, "Facilities", "vcFacilityID", FacilityID)
             'Send the queries
-            If CnLocal.State <> ConnectionState.Open Then CnLocal.Open()
+            If gConnection.State <> ConnectionState.Open Then gConnection.Open()
             '
             ' Update the DB from the UpdateCommand
-            adcLocal.UpdateCommand = CnLocal.CreateCommand()
+            adcLocal.UpdateCommand = gConnection.CreateCommand()
             adcLocal.UpdateCommand.CommandText = sUpdateCommand
             Dim RowsUpdated As Integer = adcLocal.Update(dsLocations, "Facilities")
             ' Update the auditing table
-            LogEnter(sMessage, sbUpdateAudit, FacilityID)
+            InsertAudit(sMessage, sbUpdateAudit, FacilityID)
             '
         Catch ex As System.Data.DBConcurrencyException
             ' A concurrency failure skips LogEnter, so no audit entry is written for an update
             ' that affected no rows.
             HandleUpdateError()
         Catch ex As Exception
-            ErrorHandler(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         adcLocal.Dispose()
-        CnLocal.Close()
+        gConnection.Close()
         cboFacility.Items.Clear()
         '
         Dim powerUserAllFacilitiesString As String
         powerUserAllFacilitiesString = "All Facilities"
         '
-        Dim index As Integer = cboFacility.Items.Add(New ComboHelper.ComboItem(facilityUID, powerUserAllFacilitiesString))
-        SetComboItem(cboFacility, "IsDefaultItem", 0)
+        Dim index As Integer = cboFacility.Items.Add(New Combo_Item(facilityUID, powerUserAllFacilitiesString))
+        FillComboBox(cboFacility, "IsDefaultItem", 0)
         cboFacility.SelectedIndex = 0
         Refresh()
-        ShowStatusMessage("Location updated.")
+        FadeMessageBox("Location updated.")
     End Sub
 
     Function LocationDirty() As Boolean
@@ -231,5 +232,17 @@ Partial Public Class frmLocations
         If sMailingZip <> ("" & txtMailingZip.Text) Then _
         LocationDirty = True
     End Function
+
+    Private Sub HandleUpdateError()
+        ' Shows the saved, edited and current values of each Facilities column so the user can
+        ' decide whether to overwrite.
+        Dim row As DataRow = dsLocations.Tables("Facilities").Rows(0)
+        frmConcurrency.dgvConcurrency.Rows.Clear()
+        For Each col As DataColumn In dsLocations.Tables("Facilities").Columns
+            frmConcurrency.dgvConcurrency.Rows.Add(col.ColumnName, "" & row(col, DataRowVersion.Original).ToString, "" & row(col, DataRowVersion.Current).ToString)
+        Next
+        frmConcurrency.txtUpdate.Text = "Location"
+        frmConcurrency.ShowDialog()
+    End Sub
 
 End Class

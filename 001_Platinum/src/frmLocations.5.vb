@@ -11,29 +11,31 @@ Partial Public Class frmLocations
     Friend WithEvents cboLetterhead As System.Windows.Forms.ComboBox
     Friend WithEvents txtContact As System.Windows.Forms.TextBox
     Friend WithEvents cboGaugeGroup As System.Windows.Forms.ComboBox
+    ' No customer search form stands in the program, so the dialog opens empty.
+    Private searchWindow As New Form
 
     Private Sub cboLetterhead_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboLetterhead.GotFocus
-        Location_New = cboLetterhead.SelectedIndex
+        OldValue = cboLetterhead.SelectedIndex
     End Sub
 
     Private Sub cboLetterhead_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboLetterhead.KeyDown
-        cbo_down_key_handler(cboLetterhead, e)
+        RestoreIndexOnEscape(cboLetterhead, e)
     End Sub
 
     Private Sub txtBaseRate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBaseRate.KeyDown
-        down_key_handler(txtBaseRate, e)
+        RestoreTextOnEscape(txtBaseRate, e)
     End Sub
 
     Private Sub txtAdditionalRate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAdditionalRate.KeyDown
-        down_key_handler(txtAdditionalRate, e)
+        RestoreTextOnEscape(txtAdditionalRate, e)
     End Sub
 
     Private Sub txtName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.GotFocus
-        Location_New = txtName.Text
+        OldValue = txtName.Text
     End Sub
 
     Private Sub txtName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtName.KeyDown
-        down_key_handler(txtName, e)
+        RestoreTextOnEscape(txtName, e)
         ' Enter runs the same lookup as leaving the field. The Leave handler still runs again when
         ' focus actually moves.
         If e.KeyCode = Keys.Enter Then
@@ -49,10 +51,10 @@ Partial Public Class frmLocations
         Dim sql = Rs(53349)
         Dim comma As SqlCommand
         Try
-            comma = New SqlCommand(sql, cnn)
+            comma = New SqlCommand(sql, gConnection)
             comma.Parameters.AddWithValue(Rs(53390), txtName.Text)
             comma.CommandType = CommandType.StoredProcedure
-            If cnn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 comma.Connection.Open()
             End If
             line = comma.ExecuteReader()
@@ -64,11 +66,11 @@ Partial Public Class frmLocations
             End While
             line.Close()
         Catch ex As Exception
-            errmsg(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' This runs after the Catch as well, so the connection is closed even when the lookup
         ' fails.
-        cnn.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub txtName_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.Validated
@@ -88,11 +90,11 @@ Partial Public Class frmLocations
     End Sub
 
 
-    Private Sub cmdSelectCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelectCustomer.Click
+    Private Sub cmdSelectCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Dim dr = searchWindow.ShowDialog
     End Sub
 
-    Private Sub cmdsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+    Private Sub cmdsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOKSub.Click
         Dim loc_id As Int64
         Dim location_to_be_saved As String
         Dim msg As String
@@ -127,25 +129,25 @@ Partial Public Class frmLocations
             update_tbl_system()
             SaveLocationInfo()
 
-            frmInfo.cboLocation.Properties.Items.Clear()
-            If Locationid = Rs(112051) Then
-                frmInfo.LoadLocations(True)
+            My.Forms.frmMain.cboLocations.Properties.Items.Clear()
+            If AppUsesFacilityID = Rs(112051) Then
+                My.Forms.frmMain.LoadLocations(True)
             Else
-                frmInfo.LoadLocations(False)
+                My.Forms.frmMain.LoadLocations(False)
             End If
-            frmInfo.cboLocation.SelectedIndex = 0
+            My.Forms.frmMain.cboLocations.SelectedIndex = 0
 
             cboGaugeGroup.Items.Clear()
             location_to_be_saved = Rs(60093)
-            cboGaugeGroup.Items.Add(New ComboItem(loc_id, location_to_be_saved))
-            cboSetItem(cboGaugeGroup, Rs(54198), 0)
+            cboGaugeGroup.Items.Add(New Combo_Item(loc_id, location_to_be_saved))
+            FillComboBox(cboGaugeGroup, Rs(54198), 0)
             cboGaugeGroup.SelectedIndex = 0
 
             Dim boo As Boolean = txtContact.Focus()
 
             Me.Cursor = System.Windows.Forms.Cursors.Default
 
-            errmsg1(Rs(41343))
+            FadeMessageBox(Rs(41343))
 
 
         End If
@@ -157,39 +159,47 @@ Partial Public Class frmLocations
             Dim sqlcommand As SqlCommand
             ' If nothing is selected, reading intID throws. The Catch below reports that error and
             ' nothing is written.
-            Dim intLoc As Int64 = CType(cboGaugeGroup.SelectedItem, ComboItem).intID
+            Dim intLoc As Int64 = CType(cboGaugeGroup.SelectedItem, Combo_Item).Item_Value
             Dim sql = Rs(109530) & intLoc & Rs(68543)
-            sqlcommand = New SqlCommand(sql, cnn)
-            If cnn.State = ConnectionState.Closed Then
+            sqlcommand = New SqlCommand(sql, gConnection)
+            If gConnection.State = ConnectionState.Closed Then
                 sqlcommand.Connection.Open()
             End If
             sqlcommand.ExecuteNonQuery()
-            cnn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnn.Close()
-            errmsg(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
     Private Sub SaveLocationInfo()
         Try
             Dim sqlcommand As SqlCommand
-            Dim intLoc As Int64 = CType(cboGaugeGroup.SelectedItem, ComboItem).intID
+            Dim intLoc As Int64 = CType(cboGaugeGroup.SelectedItem, Combo_Item).Item_Value
             Dim updt = Rs(113566) & intLoc & Rs(68543)
-            sqlcommand = New SqlCommand(updt, cnn)
-            If cnn.State = ConnectionState.Closed Then
+            sqlcommand = New SqlCommand(updt, gConnection)
+            If gConnection.State = ConnectionState.Closed Then
                 sqlcommand.Connection.Open()
             End If
             Dim rst4_updated As Integer = sqlcommand.ExecuteNonQuery()
-            cnn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnn.Close()
-            errmsg(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
     Private Sub txtName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.TextChanged
 
     End Sub
+
+    Private Function Validinput_ok(ByVal zipCode As String) As Boolean
+        Return zipCode.Trim.All(AddressOf Char.IsDigit)
+    End Function
+
+    Private Function txt_chk() As Boolean
+        Return Trim(txtName.Text) <> "" AndAlso Trim(txtContact.Text) <> ""
+    End Function
 
 End Class

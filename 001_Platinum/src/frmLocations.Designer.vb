@@ -40,6 +40,53 @@ Partial Class frmLocations
         Me.btnAdd = New DevExpress.XtraEditors.SimpleButton
         Me.cmdCancelSub = New System.Windows.Forms.Button
         Me.cmdOKSub = New System.Windows.Forms.Button
+        Me.cmbLocation = New System.Windows.Forms.ComboBox()
+        Me.txtLocationName = New System.Windows.Forms.TextBox()
+        Me.txtAddressLine1 = New System.Windows.Forms.TextBox()
+        Me.txtAddressLine2 = New System.Windows.Forms.TextBox()
+        Me.txtAddressCity = New System.Windows.Forms.TextBox()
+        Me.cmbAddressCounty = New System.Windows.Forms.ComboBox()
+        Me.txtAddressPostalCode = New System.Windows.Forms.TextBox()
+        Me.mtbTelephoneNumber = New System.Windows.Forms.MaskedTextBox()
+        Me.mtbFaxNumber = New System.Windows.Forms.MaskedTextBox()
+        Me.txtDefaultDuration = New System.Windows.Forms.TextBox()
+        Me.txtSurchargePercent = New System.Windows.Forms.TextBox()
+        Me.txtTaxCode = New System.Windows.Forms.TextBox()
+        Me.txtAddressCountry = New System.Windows.Forms.TextBox()
+        Me.chkIsDefaultLocation = New System.Windows.Forms.CheckBox()
+        Me.btnUpdate = New System.Windows.Forms.Button()
+        Me.cboFacility = New System.Windows.Forms.ComboBox()
+        Me.txtName = New System.Windows.Forms.TextBox()
+        Me.txtAddress = New System.Windows.Forms.TextBox()
+        Me.txtCity = New System.Windows.Forms.TextBox()
+        Me.cboState = New System.Windows.Forms.ComboBox()
+        Me.txtCounty = New System.Windows.Forms.TextBox()
+        Me.txtPhone = New System.Windows.Forms.MaskedTextBox()
+        Me.txtMailingAddress = New System.Windows.Forms.TextBox()
+        Me.txtMailingCity = New System.Windows.Forms.TextBox()
+        Me.txtMailingState = New System.Windows.Forms.TextBox()
+        Me.txtMailingZip = New System.Windows.Forms.TextBox()
+        Me.chkEDIEnabled = New System.Windows.Forms.CheckBox()
+        Me.cboGaugeGroup = New System.Windows.Forms.ComboBox()
+        Me.cboLetterhead = New System.Windows.Forms.ComboBox()
+        Me.txtContact = New System.Windows.Forms.TextBox()
+        Me.txtBaseRate = New System.Windows.Forms.MaskedTextBox()
+        Me.txtAdditionalRate = New System.Windows.Forms.MaskedTextBox()
+        Me.cboLocation = New System.Windows.Forms.ComboBox()
+        Me.txtLocation = New System.Windows.Forms.TextBox()
+        Me.txtAddr1 = New System.Windows.Forms.TextBox()
+        Me.txtAddr2 = New System.Windows.Forms.TextBox()
+        Me.cboCity = New System.Windows.Forms.ComboBox()
+        Me.txtState = New System.Windows.Forms.TextBox()
+        Me.txtLocationPhone1 = New System.Windows.Forms.MaskedTextBox()
+        Me.txtLocationPhone2 = New System.Windows.Forms.MaskedTextBox()
+        Me.txtLocationContact = New System.Windows.Forms.TextBox()
+        Me.ckActive = New System.Windows.Forms.CheckBox()
+        Me.ErrorProviderLocation = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.txtNewLocMrc = New System.Windows.Forms.TextBox()
+        Me.txtNewLocContact2 = New System.Windows.Forms.TextBox()
+        Me.txtNewLocFax = New System.Windows.Forms.TextBox()
+        Me.txtNewLocEmail = New System.Windows.Forms.TextBox()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -435,6 +482,7 @@ Partial Class frmLocations
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(365, 394)
+        Me.AutoScroll = True
         Me.Controls.Add(Me.cmdOK)
         Me.Controls.Add(Me.btnAdd)
         Me.Controls.Add(Me.txtPhoneNumber)
@@ -474,6 +522,290 @@ Partial Class frmLocations
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Locations"
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
+        '
+        'cmbLocation
+        '
+        Me.cmbLocation.Location = New System.Drawing.Point(8, 402)
+        Me.cmbLocation.Name = "cmbLocation"
+        '
+        'txtLocationName
+        '
+        Me.txtLocationName.Location = New System.Drawing.Point(137, 402)
+        Me.txtLocationName.Name = "txtLocationName"
+        '
+        'txtAddressLine1
+        '
+        Me.txtAddressLine1.Location = New System.Drawing.Point(245, 402)
+        Me.txtAddressLine1.Name = "txtAddressLine1"
+        '
+        'txtAddressLine2
+        '
+        Me.txtAddressLine2.Location = New System.Drawing.Point(353, 402)
+        Me.txtAddressLine2.Name = "txtAddressLine2"
+        '
+        'txtAddressCity
+        '
+        Me.txtAddressCity.Location = New System.Drawing.Point(461, 402)
+        Me.txtAddressCity.Name = "txtAddressCity"
+        '
+        'cmbAddressCounty
+        '
+        Me.cmbAddressCounty.Location = New System.Drawing.Point(8, 429)
+        Me.cmbAddressCounty.Name = "cmbAddressCounty"
+        '
+        'txtAddressPostalCode
+        '
+        Me.txtAddressPostalCode.Location = New System.Drawing.Point(137, 429)
+        Me.txtAddressPostalCode.Name = "txtAddressPostalCode"
+        '
+        'mtbTelephoneNumber
+        '
+        Me.mtbTelephoneNumber.Location = New System.Drawing.Point(245, 429)
+        Me.mtbTelephoneNumber.Name = "mtbTelephoneNumber"
+        '
+        'mtbFaxNumber
+        '
+        Me.mtbFaxNumber.Location = New System.Drawing.Point(353, 429)
+        Me.mtbFaxNumber.Name = "mtbFaxNumber"
+        '
+        'txtDefaultDuration
+        '
+        Me.txtDefaultDuration.Location = New System.Drawing.Point(461, 429)
+        Me.txtDefaultDuration.Name = "txtDefaultDuration"
+        '
+        'txtSurchargePercent
+        '
+        Me.txtSurchargePercent.Location = New System.Drawing.Point(8, 456)
+        Me.txtSurchargePercent.Name = "txtSurchargePercent"
+        '
+        'txtTaxCode
+        '
+        Me.txtTaxCode.Location = New System.Drawing.Point(116, 456)
+        Me.txtTaxCode.Name = "txtTaxCode"
+        '
+        'txtAddressCountry
+        '
+        Me.txtAddressCountry.Location = New System.Drawing.Point(224, 456)
+        Me.txtAddressCountry.Name = "txtAddressCountry"
+        '
+        'chkIsDefaultLocation
+        '
+        Me.chkIsDefaultLocation.Location = New System.Drawing.Point(332, 456)
+        Me.chkIsDefaultLocation.Name = "chkIsDefaultLocation"
+        Me.chkIsDefaultLocation.Text = "IsDefaultLocation"
+        '
+        'btnUpdate
+        '
+        Me.btnUpdate.Location = New System.Drawing.Point(444, 456)
+        Me.btnUpdate.Name = "btnUpdate"
+        Me.btnUpdate.Text = "Update"
+        '
+        'cboFacility
+        '
+        Me.cboFacility.Location = New System.Drawing.Point(527, 456)
+        Me.cboFacility.Name = "cboFacility"
+        '
+        'txtName
+        '
+        Me.txtName.Location = New System.Drawing.Point(8, 486)
+        Me.txtName.Name = "txtName"
+        '
+        'txtAddress
+        '
+        Me.txtAddress.Location = New System.Drawing.Point(116, 486)
+        Me.txtAddress.Name = "txtAddress"
+        '
+        'txtCity
+        '
+        Me.txtCity.Location = New System.Drawing.Point(224, 486)
+        Me.txtCity.Name = "txtCity"
+        '
+        'cboState
+        '
+        Me.cboState.Location = New System.Drawing.Point(332, 486)
+        Me.cboState.Name = "cboState"
+        '
+        'txtCounty
+        '
+        Me.txtCounty.Location = New System.Drawing.Point(461, 486)
+        Me.txtCounty.Name = "txtCounty"
+        '
+        'txtPhone
+        '
+        Me.txtPhone.Location = New System.Drawing.Point(8, 513)
+        Me.txtPhone.Name = "txtPhone"
+        '
+        'txtMailingAddress
+        '
+        Me.txtMailingAddress.Location = New System.Drawing.Point(116, 513)
+        Me.txtMailingAddress.Name = "txtMailingAddress"
+        '
+        'txtMailingCity
+        '
+        Me.txtMailingCity.Location = New System.Drawing.Point(224, 513)
+        Me.txtMailingCity.Name = "txtMailingCity"
+        '
+        'txtMailingState
+        '
+        Me.txtMailingState.Location = New System.Drawing.Point(332, 513)
+        Me.txtMailingState.Name = "txtMailingState"
+        '
+        'txtMailingZip
+        '
+        Me.txtMailingZip.Location = New System.Drawing.Point(440, 513)
+        Me.txtMailingZip.Name = "txtMailingZip"
+        '
+        'chkEDIEnabled
+        '
+        Me.chkEDIEnabled.Location = New System.Drawing.Point(548, 513)
+        Me.chkEDIEnabled.Name = "chkEDIEnabled"
+        Me.chkEDIEnabled.Text = "EDIEnabled"
+        '
+        'cboGaugeGroup
+        '
+        Me.cboGaugeGroup.Location = New System.Drawing.Point(8, 543)
+        Me.cboGaugeGroup.Name = "cboGaugeGroup"
+        '
+        'cboLetterhead
+        '
+        Me.cboLetterhead.Location = New System.Drawing.Point(137, 543)
+        Me.cboLetterhead.Name = "cboLetterhead"
+        '
+        'txtContact
+        '
+        Me.txtContact.Location = New System.Drawing.Point(266, 543)
+        Me.txtContact.Name = "txtContact"
+        '
+        'txtBaseRate
+        '
+        Me.txtBaseRate.Location = New System.Drawing.Point(374, 543)
+        Me.txtBaseRate.Name = "txtBaseRate"
+        '
+        'txtAdditionalRate
+        '
+        Me.txtAdditionalRate.Location = New System.Drawing.Point(482, 543)
+        Me.txtAdditionalRate.Name = "txtAdditionalRate"
+        '
+        'cboLocation
+        '
+        Me.cboLocation.Location = New System.Drawing.Point(8, 570)
+        Me.cboLocation.Name = "cboLocation"
+        '
+        'txtLocation
+        '
+        Me.txtLocation.Location = New System.Drawing.Point(137, 570)
+        Me.txtLocation.Name = "txtLocation"
+        '
+        'txtAddr1
+        '
+        Me.txtAddr1.Location = New System.Drawing.Point(245, 570)
+        Me.txtAddr1.Name = "txtAddr1"
+        '
+        'txtAddr2
+        '
+        Me.txtAddr2.Location = New System.Drawing.Point(353, 570)
+        Me.txtAddr2.Name = "txtAddr2"
+        '
+        'cboCity
+        '
+        Me.cboCity.Location = New System.Drawing.Point(461, 570)
+        Me.cboCity.Name = "cboCity"
+        '
+        'txtState
+        '
+        Me.txtState.Location = New System.Drawing.Point(8, 597)
+        Me.txtState.Name = "txtState"
+        '
+        'txtLocationPhone1
+        '
+        Me.txtLocationPhone1.Location = New System.Drawing.Point(116, 597)
+        Me.txtLocationPhone1.Name = "txtLocationPhone1"
+        '
+        'txtLocationPhone2
+        '
+        Me.txtLocationPhone2.Location = New System.Drawing.Point(224, 597)
+        Me.txtLocationPhone2.Name = "txtLocationPhone2"
+        '
+        'txtLocationContact
+        '
+        Me.txtLocationContact.Location = New System.Drawing.Point(332, 597)
+        Me.txtLocationContact.Name = "txtLocationContact"
+        '
+        'ckActive
+        '
+        Me.ckActive.Location = New System.Drawing.Point(440, 597)
+        Me.ckActive.Name = "ckActive"
+        Me.ckActive.Text = "Active"
+        '
+        'ErrorProviderLocation
+        '
+        Me.ErrorProviderLocation.ContainerControl = Me
+        '
+        'txtNewLocMrc
+        '
+        Me.txtNewLocMrc.Location = New System.Drawing.Point(552, 597)
+        Me.txtNewLocMrc.Name = "txtNewLocMrc"
+        '
+        'txtNewLocContact2
+        '
+        Me.txtNewLocContact2.Location = New System.Drawing.Point(8, 627)
+        Me.txtNewLocContact2.Name = "txtNewLocContact2"
+        '
+        'txtNewLocFax
+        '
+        Me.txtNewLocFax.Location = New System.Drawing.Point(116, 627)
+        Me.txtNewLocFax.Name = "txtNewLocFax"
+        '
+        'txtNewLocEmail
+        '
+        Me.txtNewLocEmail.Location = New System.Drawing.Point(224, 627)
+        Me.txtNewLocEmail.Name = "txtNewLocEmail"
+        Me.Controls.Add(Me.cmbLocation)
+        Me.Controls.Add(Me.txtLocationName)
+        Me.Controls.Add(Me.txtAddressLine1)
+        Me.Controls.Add(Me.txtAddressLine2)
+        Me.Controls.Add(Me.txtAddressCity)
+        Me.Controls.Add(Me.cmbAddressCounty)
+        Me.Controls.Add(Me.txtAddressPostalCode)
+        Me.Controls.Add(Me.mtbTelephoneNumber)
+        Me.Controls.Add(Me.mtbFaxNumber)
+        Me.Controls.Add(Me.txtDefaultDuration)
+        Me.Controls.Add(Me.txtSurchargePercent)
+        Me.Controls.Add(Me.txtTaxCode)
+        Me.Controls.Add(Me.txtAddressCountry)
+        Me.Controls.Add(Me.chkIsDefaultLocation)
+        Me.Controls.Add(Me.btnUpdate)
+        Me.Controls.Add(Me.cboFacility)
+        Me.Controls.Add(Me.txtName)
+        Me.Controls.Add(Me.txtAddress)
+        Me.Controls.Add(Me.txtCity)
+        Me.Controls.Add(Me.cboState)
+        Me.Controls.Add(Me.txtCounty)
+        Me.Controls.Add(Me.txtPhone)
+        Me.Controls.Add(Me.txtMailingAddress)
+        Me.Controls.Add(Me.txtMailingCity)
+        Me.Controls.Add(Me.txtMailingState)
+        Me.Controls.Add(Me.txtMailingZip)
+        Me.Controls.Add(Me.chkEDIEnabled)
+        Me.Controls.Add(Me.cboGaugeGroup)
+        Me.Controls.Add(Me.cboLetterhead)
+        Me.Controls.Add(Me.txtContact)
+        Me.Controls.Add(Me.txtBaseRate)
+        Me.Controls.Add(Me.txtAdditionalRate)
+        Me.Controls.Add(Me.cboLocation)
+        Me.Controls.Add(Me.txtLocation)
+        Me.Controls.Add(Me.txtAddr1)
+        Me.Controls.Add(Me.txtAddr2)
+        Me.Controls.Add(Me.cboCity)
+        Me.Controls.Add(Me.txtState)
+        Me.Controls.Add(Me.txtLocationPhone1)
+        Me.Controls.Add(Me.txtLocationPhone2)
+        Me.Controls.Add(Me.txtLocationContact)
+        Me.Controls.Add(Me.ckActive)
+        Me.Controls.Add(Me.txtNewLocMrc)
+        Me.Controls.Add(Me.txtNewLocContact2)
+        Me.Controls.Add(Me.txtNewLocFax)
+        Me.Controls.Add(Me.txtNewLocEmail)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -511,4 +843,8 @@ Partial Class frmLocations
     Private WithEvents btnAdd As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cmdCancelSub As System.Windows.Forms.Button
     Friend WithEvents cmdOKSub As System.Windows.Forms.Button
+    Friend WithEvents txtNewLocMrc As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewLocContact2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewLocFax As System.Windows.Forms.TextBox
+    Friend WithEvents txtNewLocEmail As System.Windows.Forms.TextBox
 End Class

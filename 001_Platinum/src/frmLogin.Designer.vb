@@ -24,6 +24,8 @@ Partial Class frmLogin
     Friend WithEvents txtPassword As System.Windows.Forms.TextBox
     Friend WithEvents OK As System.Windows.Forms.Button
     Friend WithEvents Cancel As System.Windows.Forms.Button
+    Friend WithEvents cboUserName As System.Windows.Forms.ComboBox
+    Friend WithEvents chkCheckLicense As System.Windows.Forms.CheckBox
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -35,6 +37,8 @@ Partial Class frmLogin
         Me.txtPassword = New System.Windows.Forms.TextBox
         Me.OK = New System.Windows.Forms.Button
         Me.Cancel = New System.Windows.Forms.Button
+        Me.cboUserName = New System.Windows.Forms.ComboBox
+        Me.chkCheckLicense = New System.Windows.Forms.CheckBox
         Me.LogoPictureBox = New System.Windows.Forms.PictureBox
         CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -89,6 +93,23 @@ Partial Class frmLogin
         Me.Cancel.TabIndex = 5
         Me.Cancel.Text = "&Cancel"
         '
+        'cboUserName (read by the licence user routines; this login takes the name in txtUserName)
+        '
+        Me.cboUserName.Location = New System.Drawing.Point(150, 33)
+        Me.cboUserName.Name = "cboUserName"
+        Me.cboUserName.Size = New System.Drawing.Size(171, 21)
+        Me.cboUserName.TabStop = False
+        Me.cboUserName.Visible = False
+        '
+        'chkCheckLicense
+        '
+        Me.chkCheckLicense.Location = New System.Drawing.Point(150, 112)
+        Me.chkCheckLicense.Name = "chkCheckLicense"
+        Me.chkCheckLicense.Size = New System.Drawing.Size(171, 20)
+        Me.chkCheckLicense.TabStop = False
+        Me.chkCheckLicense.Text = "Check license"
+        Me.chkCheckLicense.Visible = False
+        '
         'LogoPictureBox
         '
         Me.LogoPictureBox.Image = Global.Platinum.My.Resources.Resources.syrimexLogo
@@ -113,6 +134,8 @@ Partial Class frmLogin
         Me.Controls.Add(Me.PasswordLabel)
         Me.Controls.Add(Me.UsernameLabel)
         Me.Controls.Add(Me.LogoPictureBox)
+        Me.Controls.Add(Me.cboUserName)
+        Me.Controls.Add(Me.chkCheckLicense)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False

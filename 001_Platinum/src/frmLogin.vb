@@ -12,8 +12,8 @@ Public Class frmLogin
         Password = Trim(txtPassword.Text)
 
         User = New clsUser
-        If Not clsGeneralFunctions.SetFocusToBlankTextBox(txtUserName, "User Name cannot be blank") Then Exit Sub
-        If Not clsGeneralFunctions.SetFocusToBlankTextBox(txtPassword, "Password cannot be blank") Then Exit Sub
+        If Not basic_Validate.sub_Text_Box(txtUserName, "User Name") Then Exit Sub
+        If Not basic_Validate.sub_Text_Box(txtPassword, "Password") Then Exit Sub
         If txtPassword.Text = "password" Then
             SatisfyChange()
             MsgBox("Your password has expired. " & _
@@ -25,7 +25,7 @@ Public Class frmLogin
             MsgBox("Invalid login", MsgBoxStyle.Exclamation, "Platinum")
         Else
             If LoginName <> LCase(User.LoginName) Or _
-               Password <> clsSecurity.DecryptString(User.Password, General.PasswordKey) Then
+               Password <> clsSecurity.DecryptString(User.Password, gEncryptionKey) Then
                 MsgBox("Invalid login", MsgBoxStyle.Exclamation, "Platinum")
             Else
                 If Password = "password" Then
@@ -47,14 +47,14 @@ Public Class frmLogin
                     End If
                 End If
 
-                General.LoginName = LoginName
-                General.UserId = User.UserId
+                gUserName = LoginName
+                gLoginID = User.UserId
 
-                If General.EnableProviderSecureSignatures Then
-                    intUserId = ReturnUserId(General.UserId)
-                    strUserFullName = ReturnUserFullName(General.UserId)
-                    frmSignatureCapture.SaveUserProfileInitial(intUserId, strUserFullName, General.UserId)
-                    frmSignatureCapture.SaveUserProfileProvidersInitial(strUserFullName, General.UserId)
+                If EnableProviderSecureSignatures Then
+                    intUserId = ReturnUserId(gLoginID)
+                    strUserFullName = ReturnUserFullName(gLoginID)
+                    frmSignatureCapture.SaveUserProfileInitial(intUserId, strUserFullName, gLoginID)
+                    frmSignatureCapture.SaveUserProfileProvidersInitial(strUserFullName, gLoginID)
                 End If
 
                 Me.Close()
@@ -65,38 +65,38 @@ Public Class frmLogin
         Dim strCommand As String
         strCommand = "select UserId from lUsers where UserNum = " & intUserNum
         Try
-            If General.Connection.State = ConnectionState.Closed Then
-                General.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim cmd As New SqlClient.SqlCommand(strCommand, General.Connection)
+            Dim cmd As New SqlClient.SqlCommand(strCommand, gConnection)
             cmd.CommandType = CommandType.Text
             ReturnUserId = cmd.ExecuteScalar
 
             cmd = Nothing
-            General.Connection.Close()
+            gConnection.Close()
         Catch ex As Exception
             ReturnUserId = 0
-            General.Connection.Close()
-            Call General.ErrorHandler(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
     Private Function ReturnUserFullName(ByVal intUserNum As Integer) As String
         Dim strCommand As String
         strCommand = "select UserFullName from lUsers where UserNum = " & intUserNum
         Try
-            If General.Connection.State = ConnectionState.Closed Then
-                General.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim cmd As New SqlClient.SqlCommand(strCommand, General.Connection)
+            Dim cmd As New SqlClient.SqlCommand(strCommand, gConnection)
             cmd.CommandType = CommandType.Text
             ReturnUserFullName = "" & cmd.ExecuteScalar
 
             cmd = Nothing
-            General.Connection.Close()
+            gConnection.Close()
         Catch ex As Exception
             ReturnUserFullName = ""
-            General.Connection.Close()
-            Call General.ErrorHandler(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
@@ -108,22 +108,22 @@ Public Class frmLogin
         Dim UserId As String
         Dim Password As String
         UserId = "" & txtUserName.Text
-        Password = clsSecurity.EncryptString("password", General.PasswordKey)
-        Dim cmd As New SqlClient.SqlCommand("spSatisfyChange", General.Connection)
+        Password = clsSecurity.EncryptString("password", gEncryptionKey)
+        Dim cmd As New SqlClient.SqlCommand("spSatisfyChange", gConnection)
         Try
-            If Not General.Connection.State = ConnectionState.Open Then
-                General.Connection.Open()
+            If Not gConnection.State = ConnectionState.Open Then
+                gConnection.Open()
             End If
             Dim param As SqlClient.SqlParameter
             param = cmd.Parameters.AddWithValue("@UserId", UserId)
             cmd.Parameters.AddWithValue("@Password", Password)
             cmd.CommandType = CommandType.StoredProcedure
             Dim obj As Object = cmd.ExecuteScalar
-            General.Connection.Close()
+            gConnection.Close()
             cmd.Dispose()
         Catch ex As Exception
-            General.Connection.Close()
-            Call General.ErrorHandler(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub

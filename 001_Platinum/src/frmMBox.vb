@@ -4,6 +4,6 @@
 Public Class frmMBox
 
     Private Sub frmMBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        SetTheme(Me, "")
+        FormatForm(Me)
     End Sub
 End Class

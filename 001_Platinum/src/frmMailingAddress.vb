@@ -6,6 +6,35 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class frmMailingAddress
 
+    ' Seven-character ZIP codes.
+    Private HospaceEnabled As Boolean
+
+    ''' <summary>
+    ''' Drops control characters and single quotes from a field before it is saved.
+    ''' </summary>
+    Private Function RemoveInvalidChars(ByVal text As String) As String
+        Return New String(text.Where(Function(c) Not Char.IsControl(c) AndAlso c <> "'"c).ToArray())
+    End Function
+
+    ''' <summary>
+    ''' The NumberValue of the clinic's SYSTEM_DEFAULTS row, 0 when it has none.
+    ''' </summary>
+    Private Function GetSystemFlag(ByVal ClinicId As Integer) As Integer
+        Dim cmd As New SqlCommand("SELECT NumberValue FROM SYSTEM_DEFAULTS WHERE NumberID = @NumberID", gConnection)
+        cmd.Parameters.AddWithValue("@NumberID", ClinicId)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim Value As Object = cmd.ExecuteScalar()
+            Return If(Value Is Nothing OrElse IsDBNull(Value), 0, CInt(Value))
+        Finally
+            gConnection.Close()
+        End Try
+    End Function
+
+    Private Sub CloseForm(ByVal Action As String)
+        Me.Close()
+    End Sub
+
     Private Sub frmMailingAddress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If (HospaceEnabled) Then
             ' When HospaceEnabled is set, the ZIP box takes 7 characters instead of 5.
@@ -27,11 +56,10 @@ Public Class frmMailingAddress
         cboPatientCity.Items.Clear()
         sQuery = "SELECT * from ZipCodes WHERE ZipCode = @ZipCode"
         Try
-            command = New SqlCommand(sQuery, LocalConnect)
+            command = New SqlCommand(sQuery, gConnection)
             command.Parameters.AddWithValue("@ZipCode", txtZipCode.Text)
-            command.CommandType = CommandType.StoredProcedure
 
-            If (LocalConnect.State = ConnectionState.Closed) Then
+            If (gConnection.State = ConnectionState.Closed) Then
                 command.Connection.Open()
             End If
             reader = command.ExecuteReader
@@ -44,10 +72,10 @@ Public Class frmMailingAddress
             End While
             reader.Close()
         Catch ex As Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' Runs whether or not the lookup threw.
-        LocalConnect.Close()
+        gConnection.Close()
         If Trim(txtZipCode.Text) = "" Then
             txtPatientState.Text = ""
         End If
@@ -68,10 +96,10 @@ Public Class frmMailingAddress
                        "'" + CStr(i)
         Dim command As SqlClient.SqlCommand
         Try
-            If (LocalConnect.State = ConnectionState.Closed) Then
-                LocalConnect.Open()
+            If (gConnection.State = ConnectionState.Closed) Then
+                gConnection.Open()
             End If
-            command = New SqlCommand(silentSQLStr, LocalConnect)
+            command = New SqlCommand(silentSQLStr, gConnection)
             command.Parameters.AddWithValue("@Address1", RemoveInvalidChars(txtAddress1.Text))
             command.Parameters.AddWithValue("@Address2", RemoveInvalidChars(txtAddress2.Text))
             command.Parameters.AddWithValue("@City", RemoveInvalidChars(cboPatientCity.Text))
@@ -83,20 +111,20 @@ Public Class frmMailingAddress
         Catch ex As Exception
             ' On failure, stop before the audit entry and before the patient screen is updated.
             Me.Cursor = Cursors.Default
-            LocalConnect.Close()
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
-        AddAuditViewVal(sQuery, sAuditDescription, CLng(txtPatientId.Text))
-        LocalConnect.Close()
-        ' The clinic selected on frmPatient must be a ComboBoxItem, or the cast throws.
-        Dim MailId As Long = CLng(DirectCast(frmPatient.cboClinic.SelectedItem, Logic.ComboBoxItem).Value)
+        InsertAudit(sQuery, sAuditDescription, CLng(txtPatientId.Text))
+        gConnection.Close()
+        ' The clinic selected on frmMain must be a Combo_Item, or the cast throws.
+        Dim MailId As Long = CLng(DirectCast(frmMain.cboClinic.SelectedItem, Combo_Item).Item_Value)
         If GetSystemFlag(CInt(MailId)) > 0 Then
-            frmPatient.txtSilentMedCallSQL.Text = "Silent Meditech-Patient Field Update Triggered"
-            frmPatient.txtSilentMedCallSQL.ForeColor = Color.DarkBlue
+            frmMain.txtSilentMedCallSQL.Text = "Silent Meditech-Patient Field Update Triggered"
+            frmMain.txtSilentMedCallSQL.ForeColor = Color.DarkBlue
         Else
-            frmPatient.txtSilentMedCallSQL.Text = "Silent Meditech-Patient Field update trigger failed"
-            frmPatient.txtSilentMedCallSQL.ForeColor = Color.Black
+            frmMain.txtSilentMedCallSQL.Text = "Silent Meditech-Patient Field update trigger failed"
+            frmMain.txtSilentMedCallSQL.ForeColor = Color.Black
         End If
         Me.Cursor = Cursors.Default
         CloseForm("&Update")

@@ -14,6 +14,8 @@ Partial Public Class frmMain
     Friend WithEvents rbExFSaunders As System.Windows.Forms.RadioButton
     Friend WithEvents rbExFMasText As System.Windows.Forms.RadioButton
     Friend WithEvents txtExFName As System.Windows.Forms.TextBox
+    Friend WithEvents btnExFFile As System.Windows.Forms.Button
+    Friend WithEvents btnExFCopySign As System.Windows.Forms.Button
 
     ''' <summary>
     ''' Runs on the file button click. The first checked option decides the form type. If none is

@@ -22,6 +22,19 @@ Imports DevExpress.Data.Filtering
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents lblFirstName As System.Windows.Forms.Label
+    Friend WithEvents txtMother As System.Windows.Forms.TextBox
+    Friend WithEvents lblMother As System.Windows.Forms.Label
+    Friend WithEvents txtFather As System.Windows.Forms.TextBox
+    Friend WithEvents lblFather As System.Windows.Forms.Label
+    Friend WithEvents txtBirthday As System.Windows.Forms.TextBox
+    Friend WithEvents lblBirthday As System.Windows.Forms.Label
+    Friend WithEvents txtAge As System.Windows.Forms.TextBox
+    Friend WithEvents txtDeathDate As System.Windows.Forms.TextBox
+    Friend WithEvents lblDeathDate As System.Windows.Forms.Label
+    Friend WithEvents lblLastName As System.Windows.Forms.Label
+    Friend WithEvents txtTemp As System.Windows.Forms.TextBox
+
 #Region " Private storage "
 
 

@@ -9,6 +9,8 @@ Imports DevExpress.XtraGrid.Views.Grid
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents btnDefaultValues As System.Windows.Forms.Button
+
     ''' <summary>
     ''' Resets and hides one field per confirmation. The target is the control the fields context
     ''' menu was shown on, which need not be the control that has focus.

@@ -12,6 +12,7 @@ Partial Public Class frmMain
 
     Friend WithEvents c867c3009586439e3b1033766cd9179b9 As System.Windows.Forms.ComboBox
     Friend WithEvents c9ff7c6afe38fbbb0e384d941bfc88ff5 As System.Windows.Forms.ComboBox
+    Friend WithEvents c0d3a88826dbcf5bcf47779b9899e407a As System.Windows.Forms.ContextMenuStrip
 
     Private Sub ComboMenuOpening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c0d3a88826dbcf5bcf47779b9899e407a.Opening
         If c867c3009586439e3b1033766cd9179b9.Visible = False And c9ff7c6afe38fbbb0e384d941bfc88ff5.Visible = False Then

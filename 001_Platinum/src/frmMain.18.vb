@@ -4,7 +4,7 @@ Imports A.TabOrderHelper
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub mnuChangeTabIndex_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuChangeTabIndex.Click
+    Private Sub mnuChangeTabIndex_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabOrder.Click
         ' Any statement that throws is skipped and the next one runs, so a failed reorder still
         ' lets the assignment after it run, and a rejected TabIndex value leaves the control
         ' unchanged without any message.
@@ -12,17 +12,17 @@ Partial Public Class frmMain
 
         ' The prompt is pre-filled with the clicked control's current tab position. SourceControl
         ' is the control the context menu was opened on.
-        Dim s As String = InputBox(GetString(143278), GetString(142623), cmsTabIndex.SourceControl.TabIndex)
+        Dim s As String = InputBox(GetString(143278), GetString(142623), cmsUserDefined.SourceControl.TabIndex)
 
         ' Cancel returns an empty string, which is not numeric, so the prompt comes back. The loop
         ' ends only on a numeric entry. A decimal entry passes the check and is rounded when
         ' assigned, so "3.6" becomes 4.
         Do While Not IsNumeric(s)
-            s = InputBox(GetString(143278), GetString(142623), cmsTabIndex.SourceControl.TabIndex)
+            s = InputBox(GetString(143278), GetString(142623), cmsUserDefined.SourceControl.TabIndex)
         Loop
 
         ' A control whose name matches none of these cases falls through without any change.
-        Select Case cmsTabIndex.SourceControl.Name
+        Select Case cmsUserDefined.SourceControl.Name
             ' ReorderTabIndex runs first with the requested position, and only then does the
             ' control take that position itself.
             Case GetString(136504) : ReorderTabIndex(s, Me, txtEntry1) : txtEntry1.TabIndex = s

@@ -9,12 +9,12 @@ Partial Public Class frmMain
         Dim SaveString As String = ClsLibrary.UserName
         ' The user name is joined straight onto the first name with no separator. For example,
         ' user "admin", first "Jane", last "Doe" gives "adminJane Doe".
-        Dim CaseLogString As String = "" & ClsLibrary.UserName & "" & tbxFirstName.Text & Chr(32) & tbxLastName.Text
+        Dim CaseLogString As String = "" & ClsLibrary.UserName & "" & txtFirstName.Text & Chr(32) & txtLastName.Text
         Dim transaction As SqlClient.SqlTransaction = Nothing
         ' Names are trimmed, and the title is appended only when it is non-blank after trimming.
         ' The appended title itself is not trimmed. For example, " Jane ", "Doe", "Dr" gives "Jane
         ' Doe Dr", and a blank title gives "Jane Doe".
-        Dim ActivityString As String = (Trim(tbxFirstName.Text) & Chr(32) & Trim(tbxLastName.Text)) + IIf(Trim(tbxTitle.Text) <> "", " " & tbxTitle.Text, "")
+        Dim ActivityString As String = (Trim(txtFirstName.Text) & Chr(32) & Trim(txtLastName.Text)) + IIf(Trim(txtTitle.Text) <> "", " " & txtTitle.Text, "")
 
         Dim strSQL As String
         Dim PatientNumber As String
@@ -37,9 +37,9 @@ Partial Public Class frmMain
         If programoptions.AutoGeneratePatientNumbers = True Then
             ' Concatenating with "" turns a Nothing result into an empty string, so PatientNumber
             ' is never Nothing.
-            PatientNumber = "" & ClsLibrary.GeneratePatientNumber(LegacyDBString(tbxFirstName.Text))
+            PatientNumber = "" & ClsLibrary.GeneratePatientNumber(LegacyDBString(txtFirstName.Text))
         Else
-            PatientNumber = "" & LegacyDBString(tbxPatNo.Text)
+            PatientNumber = "" & LegacyDBString(txtPatientNumber.Text)
         End If
 
         'Insert new patient
@@ -96,14 +96,14 @@ Partial Public Class frmMain
             cmdInsert.Parameters.AddWithValue("@BatchFlag", chxBatchFlag.Checked)
             ' The patient number from the option check above goes into the Password column.
             cmdInsert.Parameters.AddWithValue("@Password", PatientNumber)
-            cmdInsert.Parameters.AddWithValue("@Lastname", DBString(tbxLastName.Text))
-            cmdInsert.Parameters.AddWithValue("@Firstname", DBString(tbxFirstName.Text))
-            cmdInsert.Parameters.AddWithValue("@Title", DBString(tbxTitle.Text))
+            cmdInsert.Parameters.AddWithValue("@Lastname", DBString(txtLastName.Text))
+            cmdInsert.Parameters.AddWithValue("@Firstname", DBString(txtFirstName.Text))
+            cmdInsert.Parameters.AddWithValue("@Title", DBString(txtTitle.Text))
             cmdInsert.Parameters.AddWithValue("@ProfessionID", DBString(tbxProfession.Text))
-            cmdInsert.Parameters.AddWithValue("@Work", DBString(tbxWork.Text))
-            cmdInsert.Parameters.AddWithValue("@Home", DBString(tbxHome.Text))
-            cmdInsert.Parameters.AddWithValue("@Mobile", DBString(tbxMobile.Text))
-            cmdInsert.Parameters.AddWithValue("@Email", DBString(tbxEmail.Text))
+            cmdInsert.Parameters.AddWithValue("@Work", DBString(txtWorkPhone.Text))
+            cmdInsert.Parameters.AddWithValue("@Home", DBString(txtHomePhone.Text))
+            cmdInsert.Parameters.AddWithValue("@Mobile", DBString(txtMobilePhone.Text))
+            cmdInsert.Parameters.AddWithValue("@Email", DBString(txtEmail.Text))
             cmdInsert.Parameters.AddWithValue("@Counselling", DBString(tbxCounselling.Text))
             cmdInsert.Parameters.AddWithValue("@Couns", DBString(tbxCouns.Text))
             cmdInsert.Parameters.AddWithValue("@Rebate", DBString(tbxRebate.Text))
@@ -124,8 +124,8 @@ Partial Public Class frmMain
 
             ' Index 0 is treated like no selection, and so is -1. Either one stores NULL instead
             ' of a list item's value.
-            If ddlReferrer.SelectedIndex > 0 Then
-                cmdInsert.Parameters.AddWithValue("@ReferrerID", CType(ddlReferrer.SelectedItem, naGrd).ItemDataMember)
+            If cboReferringProvider.SelectedIndex > 0 Then
+                cmdInsert.Parameters.AddWithValue("@ReferrerID", CType(cboReferringProvider.SelectedItem, naGrd).ItemDataMember)
             Else
                 cmdInsert.Parameters.AddWithValue("@ReferrerID", DBNull.Value)
             End If
@@ -241,17 +241,17 @@ Partial Public Class frmMain
             End If
             ' The new identity ties the UPDATE to the row the INSERT just created.
             cmdInsert.Parameters.AddWithValue("@PatientID", NewPatientID)
-            cmdInsert.Parameters.AddWithValue("@AddressLine1", DBString(tbxAddressLine1.Text))
-            cmdInsert.Parameters.AddWithValue("@AddressLine2", DBString(tbxAddressLine2.Text))
-            cmdInsert.Parameters.AddWithValue("@Suburb", DBString(tbxAddressSuburb.Text))
-            cmdInsert.Parameters.AddWithValue("@Postcode", DBString(tbxAddressPostcode.Text))
-            cmdInsert.Parameters.AddWithValue("@State", DBString(tbxAddressState.Text))
+            cmdInsert.Parameters.AddWithValue("@AddressLine1", DBString(txtAddress1.Text))
+            cmdInsert.Parameters.AddWithValue("@AddressLine2", DBString(txtAddress2.Text))
+            cmdInsert.Parameters.AddWithValue("@Suburb", DBString(txtCity.Text))
+            cmdInsert.Parameters.AddWithValue("@Postcode", DBString(txtZipCode.Text))
+            cmdInsert.Parameters.AddWithValue("@State", DBString(txtState.Text))
             cmdInsert.Parameters.AddWithValue("@CorrespondenceAddressLine1", DBString(tbxCorrespondenceAddressLine1.Text))
             cmdInsert.Parameters.AddWithValue("@CorrespondenceAddressLine2", DBString(tbxCorrespondenceAddressLine2.Text))
             cmdInsert.Parameters.AddWithValue("@CorrespondenceSuburb", DBString(tbxCorrespondenceSuburb.Text))
             cmdInsert.Parameters.AddWithValue("@CorrespondencePostcode", DBString(tbxCorrespondencePostcode.Text))
             cmdInsert.Parameters.AddWithValue("@CorrespondenceState", DBString(tbxCorrespondenceState.Text))
-            cmdInsert.Parameters.AddWithValue("@Gender", DBString(cbxGender.Text))
+            cmdInsert.Parameters.AddWithValue("@Gender", DBString(cboGender.Text))
             cmdInsert.Parameters.AddWithValue("@LocationID", DBString(tbxLocationDesc.Text))
             cmdInsert.Parameters.AddWithValue("@ClientTypeID", DBString(tbxClientTypeDesc.Text))
             cmdInsert.Parameters.AddWithValue("@TypeOfClient", DBString(tbxTypeOfClient.Text))
@@ -284,7 +284,7 @@ Partial Public Class frmMain
             cmdInsert.Parameters.AddWithValue("@ACDPaymentProfileID", DBString(tbxACDType.Text))
             cmdInsert.Parameters.AddWithValue("@DNRComment", DBString(tbxDNRComments.Text))
 
-            cmdInsert.Parameters.AddWithValue("@DateOfBirth", DBDate(tbxDateOfBirth.Text))
+            cmdInsert.Parameters.AddWithValue("@DateOfBirth", DBDate(txtDOB.Text))
             cmdInsert.Parameters.AddWithValue("@InitialContactDate", DBDate(tbxInitialContactDate.Text))
             cmdInsert.Parameters.AddWithValue("@AppointmentDate", DBDate(tbxApptDate.Text))
             cmdInsert.Parameters.AddWithValue("@LastWorkoverCostContainmentDate", DBDate(tbxLastWorkoverCostContainmentDate.Text))
@@ -332,15 +332,15 @@ Partial Public Class frmMain
 
         ' The list is cleared before refilling, so the new patient appears once rather than being
         ' added to the old entries.
-        cbxPatient.Items.Clear()
+        cboPatients.Items.Clear()
         FillPatientComboBox()
 
-        With cbxPatient.Items
+        With cboPatients.Items
             ' This selects the entry whose value is the new patient's ID. If none matches, the
             ' selection is left as FillPatientComboBox set it.
-            For intCounter = 0 To cbxPatient.Items.Count - 1
-                If CType(cbxPatient.Items(intCounter), naGrd).ItemDataMember = NewPatientID Then
-                    cbxPatient.SelectedIndex = intCounter
+            For intCounter = 0 To cboPatients.Items.Count - 1
+                If CType(cboPatients.Items(intCounter), naGrd).ItemDataMember = NewPatientID Then
+                    cboPatients.SelectedIndex = intCounter
                     Exit For
                 End If
             Next

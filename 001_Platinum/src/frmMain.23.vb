@@ -44,7 +44,7 @@ Partial Public Class frmMain
     End Function
 
 #Region "Patient Ledger"
-    Private Sub btnNewPatient_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNewPatient.Click
+    Private Sub btnNewPatient_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddPatient.Click
         If PatientDirty() Then
             If MsgBox("There are unsaved changes to this " & PatientLabel & ". Save Changes?", MsgBoxStyle.YesNo, PatientLabel & " Save Work") = MsgBoxResult.Yes Then
                 ' The save must run before ClearChk below, which empties the fields; answering No
@@ -56,6 +56,18 @@ Partial Public Class frmMain
         ' This needs at least one item in the list, or setting index 0 throws.
         cbCustLedger.SelectedIndex = 0
         txtLastName.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the patient on the tabs: a new patient while none is picked in cboPatient, else the
+    ''' picked one.
+    ''' </summary>
+    Private Sub btnSaveChk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUpdate.Click, btnUpdate2.Click, btnUpdate3.Click, btnUpdate4.Click, btnUpdate5.Click
+        If cboPatient.SelectedItem Is Nothing Then
+            SaveNewPatient()
+        Else
+            UpdatePatient()
+        End If
     End Sub
 
     Private Sub txtLastName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtLastName.GotFocus

@@ -135,7 +135,7 @@ Partial Public Class frmMain
             If Trim(txtFirstName.Text) <> "" Then
                 PatientDirty = True
             End If
-            If Trim(txtMiddleName.Text) <> "" Then
+            If Trim(txtMI.Text) <> "" Then
                 PatientDirty = True
             End If
             If Trim(txtAddress1.Text) <> "" Then
@@ -168,7 +168,7 @@ Partial Public Class frmMain
             If Trim(txtWorkPhone.Text) <> "" Then
                 PatientDirty = True
             End If
-            If Trim(txtCellPhone.Text) <> "" Then
+            If Trim(txtMobilePhone.Text) <> "" Then
                 PatientDirty = True
             End If
             If Trim(txtEmail.Text) <> "" Then
@@ -182,7 +182,7 @@ Partial Public Class frmMain
             End If
             ' A date box counts as empty only when its text equals EMPTY_DATE_MASK exactly, with
             ' no Trim applied. Any other text, even partly typed, counts as entered.
-            If txtDateOfBirth.Text <> EMPTY_DATE_MASK Then
+            If txtDOB.Text <> EMPTY_DATE_MASK Then
                 PatientDirty = True
             End If
             If Trim(txtNickname.Text) <> "" Then
@@ -572,7 +572,7 @@ Partial Public Class frmMain
             If strFirstName <> "" & txtFirstName.Text Then
                 PatientDirty = True
             End If
-            If strMiddleName <> "" & txtMiddleName.Text Then
+            If strMiddleName <> "" & txtMI.Text Then
                 PatientDirty = True
             End If
             If strAddress1 <> "" & txtAddress1.Text Then
@@ -596,7 +596,7 @@ Partial Public Class frmMain
             If strWorkPhone <> "" & txtWorkPhone.Text Then
                 PatientDirty = True
             End If
-            If strCellPhone <> "" & txtCellPhone.Text Then
+            If strCellPhone <> "" & txtMobilePhone.Text Then
                 PatientDirty = True
             End If
             If strEmail <> "" & txtEmail.Text Then
@@ -611,9 +611,9 @@ Partial Public Class frmMain
             ' screen is empty and a stored date is present, that is a change. If both are empty,
             ' there is no change. A stored value counts as absent whenever DateOrDBNull returns
             ' DBNull for it, not only when the column is null.
-            If txtDateOfBirth.Text <> EMPTY_DATE_MASK Then
+            If txtDOB.Text <> EMPTY_DATE_MASK Then
                 If Not IsDBNull(DateOrDBNull(strBirthDate)) Then
-                    If DateOrDBNull(strBirthDate) <> DateOrDBNull(txtDateOfBirth.Text) Then
+                    If DateOrDBNull(strBirthDate) <> DateOrDBNull(txtDOB.Text) Then
                         PatientDirty = True
                     End If
                 Else

@@ -12,6 +12,43 @@ Imports DevExpress.XtraGrid
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dgList As System.Windows.Forms.DataGridView
+    Friend WithEvents cmbLastName As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbFirstName As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbClinician As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbMiddleName As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbEthnicity As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSex As System.Windows.Forms.ComboBox
+    Friend WithEvents txtTitle As System.Windows.Forms.TextBox
+    Friend WithEvents txtPreviousName As System.Windows.Forms.TextBox
+    Friend WithEvents txtKnownAs As System.Windows.Forms.TextBox
+    Friend WithEvents cmbRefClinician As System.Windows.Forms.ComboBox
+    Friend WithEvents txtNationality As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTown As System.Windows.Forms.TextBox
+    Friend WithEvents txtPostcode As System.Windows.Forms.TextBox
+    Friend WithEvents txtHomePhone As System.Windows.Forms.TextBox
+    Friend WithEvents txtWorkPhone As System.Windows.Forms.TextBox
+    Friend WithEvents txtMobilePhone As System.Windows.Forms.TextBox
+    Friend WithEvents txtOccupation As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployer As System.Windows.Forms.TextBox
+    Friend WithEvents txtNextOfKin As System.Windows.Forms.TextBox
+    Friend WithEvents txtNOKRelationship As System.Windows.Forms.TextBox
+    Friend WithEvents txtNOKPhone As System.Windows.Forms.TextBox
+    Friend WithEvents txtNOKAddress As System.Windows.Forms.TextBox
+    Friend WithEvents txtInsurer As System.Windows.Forms.TextBox
+    Friend WithEvents txtPolicyNumber As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuthorisationCode As System.Windows.Forms.TextBox
+    Friend WithEvents txtSchemeName As System.Windows.Forms.TextBox
+    Friend WithEvents txtComments As System.Windows.Forms.TextBox
+    Friend WithEvents cmbRefGP As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbGPPractice As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbReferralSource As System.Windows.Forms.ComboBox
+
     ''' <summary>
     ''' Both the Save button and the Save menu item pass Me as the sender to cmdSaveNotes_Click, so
     ''' all saving runs through that one handler.

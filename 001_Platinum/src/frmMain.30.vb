@@ -15,6 +15,27 @@ Imports DevExpress.XtraRichEdit
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents txtJobTitle_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOccupation_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEmployerName_1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddressLine1_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddressLine2_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddressLine3_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddressLine4_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRemarks1_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPost3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtYearsOfService As System.Windows.Forms.TextBox
+    Friend WithEvents txtYearsOfService1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtYearsOfService2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtYearOfServiece As System.Windows.Forms.TextBox
+    Friend WithEvents txtYearOfServiece2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtYearOfServieceRank As System.Windows.Forms.TextBox
+    Friend WithEvents txtYearOfServieceRank2 As System.Windows.Forms.TextBox
+    Friend WithEvents mtbExpiryDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents dtpLTADecisionDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents dtpRegistrationDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents dtpIssueDate As System.Windows.Forms.MaskedTextBox
+
 
 #Region " Handles"
     Private Sub txtJobTitle_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtJobTitle_1.KeyDown

@@ -12,6 +12,24 @@ Imports Microsoft.Office.Interop.Excel
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents txtREGPM_NUM As System.Windows.Forms.TextBox
+    Friend WithEvents txtPRI_PERM_ISSUED_DATE As System.Windows.Forms.TextBox
+    Friend WithEvents txtPRI_PERM_PRINTED_DATE As System.Windows.Forms.TextBox
+    Friend WithEvents txtPRI_PERM_ISSUED_CANCELLED_DATE As System.Windows.Forms.TextBox
+    Friend WithEvents txtPRI_PERM_APPROVED_DATE As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDate12 As System.Windows.Forms.TextBox
+
     ''' <summary>
     ''' Number field rule: blank or whitespace-only text passes, and anything else must be exactly
     ''' 10 characters and numeric. Cancelling keeps focus in the box, and Validated then does not

@@ -1,6 +1,44 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents ClientName As System.Windows.Forms.TextBox
+    Friend WithEvents AttorneyName As System.Windows.Forms.TextBox
+    Friend WithEvents CaseName As System.Windows.Forms.TextBox
+    Friend WithEvents SCACERTIFYBY As System.Windows.Forms.TextBox
+    Friend WithEvents SCACLNAME As System.Windows.Forms.TextBox
+    Friend WithEvents SCANOTE As System.Windows.Forms.TextBox
+    Friend WithEvents SCACMD As System.Windows.Forms.TextBox
+    Friend WithEvents SCACMN As System.Windows.Forms.TextBox
+    Friend WithEvents SCADVR As System.Windows.Forms.TextBox
+    Friend WithEvents SCADFR As System.Windows.Forms.TextBox
+    Friend WithEvents SCACITY As System.Windows.Forms.TextBox
+    Friend WithEvents SCASTATE As System.Windows.Forms.TextBox
+    Friend WithEvents SCARESPONCE As System.Windows.Forms.TextBox
+    Friend WithEvents CASENAME_DOER As System.Windows.Forms.TextBox
+    Friend WithEvents CASENAME_ALIAS As System.Windows.Forms.TextBox
+    Friend WithEvents CBPLC_TXT As System.Windows.Forms.ComboBox
+    Friend WithEvents SCATIME As System.Windows.Forms.TextBox
+    Friend WithEvents SCAREQUESTTIME As System.Windows.Forms.TextBox
+    Friend WithEvents OUTTIME As System.Windows.Forms.TextBox
+    Friend WithEvents SCARETURNTIME As System.Windows.Forms.TextBox
+    Friend WithEvents SCAMH As System.Windows.Forms.TextBox
+    Friend WithEvents SCAWEIGHT As System.Windows.Forms.TextBox
+    Friend WithEvents SCUSERNAME As System.Windows.Forms.TextBox
+    Friend WithEvents SCADESCRIPTION As System.Windows.Forms.TextBox
+    Friend WithEvents DocomentLink As System.Windows.Forms.TextBox
+    Friend WithEvents SCAPREPAREWHERE As System.Windows.Forms.TextBox
+    Friend WithEvents VALUVIA As System.Windows.Forms.TextBox
+    Friend WithEvents VALUREF As System.Windows.Forms.TextBox
+    Friend WithEvents CBNewAdd3 As System.Windows.Forms.ComboBox
+    Friend WithEvents NewAdd1_TXT As System.Windows.Forms.TextBox
+    Friend WithEvents NewAdd2_TXT As System.Windows.Forms.TextBox
+    Friend WithEvents NewAdd3_TXT As System.Windows.Forms.TextBox
+    Friend WithEvents CBNewAdd4 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBNewAdd5 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBNewAdd6 As System.Windows.Forms.ComboBox
+    Friend WithEvents NewAdd4_TXT As System.Windows.Forms.TextBox
+    Friend WithEvents CBNewAdd7 As System.Windows.Forms.ComboBox
+
     ''' <summary>
     ''' Validated fires only after Validating finishes without cancelling, so the error icon is
     ''' removed only once the value has been accepted. Passing "" to SetError is how ErrorProvider

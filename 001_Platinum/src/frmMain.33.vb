@@ -1,6 +1,50 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents cc0c478f3b075f9330156646f5c097397 As System.Windows.Forms.TextBox
+    Friend WithEvents c95b73cff5888961ecc695a902bd3dd66 As System.Windows.Forms.TextBox
+    Friend WithEvents c14d82730fb4541b5c438b288770168eb As System.Windows.Forms.ComboBox
+    Friend WithEvents cf086c666c01f645bfd3cc3ca71ff2f78 As System.Windows.Forms.ComboBox
+    Friend WithEvents c1ed27dad5e89ba1fc31131f818d7a3a2 As System.Windows.Forms.TextBox
+    Friend WithEvents c1501672a0633d25d88e15df984cd0263 As System.Windows.Forms.TextBox
+    Friend WithEvents c925734ea5c216ecf18a4aaa696831eaf As System.Windows.Forms.TextBox
+    Friend WithEvents cc73ece06d27336210f4b08e2b383f175 As System.Windows.Forms.TextBox
+    Friend WithEvents ca92b9d4fbb20a637b0bfc2f27456887e As System.Windows.Forms.TextBox
+    Friend WithEvents c03b846222cbdbca86fd312e3388ebbd8 As System.Windows.Forms.TextBox
+    Friend WithEvents c75be9af9ee554bcc864a2e9c21e5b4ff As System.Windows.Forms.TextBox
+    Friend WithEvents c7068be09512fd9f7311de38aa97d8629 As System.Windows.Forms.TextBox
+    Friend WithEvents c13a48c7b21bdfd7ce11b6fc6084c11a9 As System.Windows.Forms.TextBox
+    Friend WithEvents c335da8495c49607729042ec91876cfdb As System.Windows.Forms.TextBox
+    Friend WithEvents c44d28c87455182df39f59268a51cc9ee As System.Windows.Forms.TextBox
+    Friend WithEvents c98b92358f86e8433f8696f9a955275f5 As System.Windows.Forms.TextBox
+    Friend WithEvents cfbebf8bb60146707f92897c0d423d6d5 As System.Windows.Forms.TextBox
+    Friend WithEvents cce1aac2c3a375f29ac22e094f8b9bd32 As System.Windows.Forms.TextBox
+    Friend WithEvents cd32be723c5249226ee469d353248108c As System.Windows.Forms.TextBox
+    Friend WithEvents c2e3941a440fff32e35900bdb818ad8b4 As System.Windows.Forms.TextBox
+    Friend WithEvents ccd84e71ca9549ec5d34c3475424df077 As System.Windows.Forms.TextBox
+    Friend WithEvents cc15da071fd2c599b2a559cce58abc80c As System.Windows.Forms.TextBox
+    Friend WithEvents cb621ed541e95775a37b63b5b80f9b354 As System.Windows.Forms.ComboBox
+    Friend WithEvents c3cb2f6303b70cb2611ca26bb8c10c77b As System.Windows.Forms.TextBox
+    Friend WithEvents c992ed520f7345f8894c539387eb18b2f As System.Windows.Forms.TextBox
+    Friend WithEvents ce0093949bae27159b4396824aac4d889 As System.Windows.Forms.TextBox
+    Friend WithEvents c8c29fc356218ad9ed9472ca5ddb21abf As System.Windows.Forms.TextBox
+    Friend WithEvents c912a976fa2afc1917379e0569f08acb2 As System.Windows.Forms.TextBox
+    Friend WithEvents c172885795715f1c8bc2c0065a10f27cb As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents c9d3c9fcbb17f25776cb81b2d2c428334 As System.Windows.Forms.TextBox
+    Friend WithEvents c347c1635ee859e3d71d3db48b444621f As System.Windows.Forms.TextBox
+    Friend WithEvents cad5224780b928b52ae1c1057f748d946 As System.Windows.Forms.TextBox
+    Friend WithEvents cdb46d695c82ee271f68f3b4ab0d9d132 As System.Windows.Forms.TextBox
+    Friend WithEvents cb12134e4680eb3b0d5160aa7d8f176bd As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents c2bd1e7507c91a682f3e096de664765fb As System.Windows.Forms.TextBox
+    Friend WithEvents c8dee520d7bd7300d8ef2135d83876b3f As System.Windows.Forms.TextBox
+    Friend WithEvents cdbf4841d2428706e39d1870c9b6fb83a As System.Windows.Forms.TextBox
+    Friend WithEvents cfd49960ab9c4ee650f3ddeff9fe6e84d As System.Windows.Forms.TextBox
+    Friend WithEvents c69bd428ff565aa862030af8a4acbd4e1 As System.Windows.Forms.TextBox
+    Friend WithEvents cf99956ac4c6a7f094aad9e69d65c35eb As System.Windows.Forms.TextBox
+    Friend WithEvents c189e8237191bb090a0c82259566664d6 As System.Windows.Forms.TextBox
+    Friend WithEvents cbfe3539faca313942413b911e37d5251 As System.Windows.Forms.ComboBox
+    Friend WithEvents c7b144a161865b76c649456b302c26810 As System.Windows.Forms.TextBox
+
 
     ''' <summary>
     ''' The fields that remember a selection index, and this one, send key presses to
@@ -295,20 +339,19 @@ Partial Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Has no Handles clause, so it runs only when attached with AddHandler. It always forwards
-    ''' c509bc69ffe4396359569030421dccd61 rather than sender, so attaching it to any other control
-    ''' would still make the helper act on c509bc69ffe4396359569030421dccd61.
+    ''' It always forwards c509bc69ffe4396359569030421dccd61 rather than sender, so attaching it to
+    ''' any other control would still make the helper act on c509bc69ffe4396359569030421dccd61.
     ''' </summary>
-    Private Sub cdacf320702df066c6a181b544370b9c9(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cdacf320702df066c6a181b544370b9c9(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c509bc69ffe4396359569030421dccd61.KeyDown
         A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c509bc69ffe4396359569030421dccd61, e)
 
     End Sub
 
     ''' <summary>
-    ''' Same wiring rule as the handler above: it runs only if attached with AddHandler, and it
-    ''' always acts on c3a0574cba669a998a856c7b3fe76f833 rather than on sender.
+    ''' Same rule as the handler above: it always acts on c3a0574cba669a998a856c7b3fe76f833 rather
+    ''' than on sender.
     ''' </summary>
-    Private Sub cdd5ef45c2d0bdc52e79100490bc05912(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cdd5ef45c2d0bdc52e79100490bc05912(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c3a0574cba669a998a856c7b3fe76f833.KeyDown
         A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c3a0574cba669a998a856c7b3fe76f833, e)
 
     End Sub
@@ -369,19 +412,17 @@ Partial Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Runs only when attached with AddHandler, since there is no Handles clause. It always passes
-    ''' c33348d5776c694000eaf1027e7bdf961, whichever control raised the event.
+    ''' It always passes c33348d5776c694000eaf1027e7bdf961, whichever control raised the event.
     ''' </summary>
-    Private Sub c7e013062364ab4a8f2e53f98a24862d9(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub c7e013062364ab4a8f2e53f98a24862d9(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c33348d5776c694000eaf1027e7bdf961.KeyDown
         A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c33348d5776c694000eaf1027e7bdf961, e)
 
     End Sub
 
     ''' <summary>
-    ''' Runs only when attached with AddHandler. It always passes c29aea637187cf9c7ada714f97cb395d8
-    ''' rather than sender.
+    ''' It always passes c29aea637187cf9c7ada714f97cb395d8 rather than sender.
     ''' </summary>
-    Private Sub c139bd49a36550a1d1c8689e5a553db9b(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub c139bd49a36550a1d1c8689e5a553db9b(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c29aea637187cf9c7ada714f97cb395d8.KeyDown
         A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c29aea637187cf9c7ada714f97cb395d8, e)
 
     End Sub

@@ -53,15 +53,15 @@ Partial Public Class frmMain
         lngKey = 0
         strItemCity = ""
         strPhone = ""
-        grdSearchItems.Rows.Clear()
+        dgvSearch.Rows.Clear()
 
         Select Case pMode
             Case LS_PATIENTS
                 ' Set grid columns
-                grdSearchItems.Columns(1).HeaderText = LoadResString(7982)
-                grdSearchItems.Columns(1).Width = 70
-                grdSearchItems.Columns(2).HeaderText = LoadResString(3410)
-                grdSearchItems.Columns(2).Width = 70
+                dgvSearch.Columns(1).HeaderText = LoadResString(7982)
+                dgvSearch.Columns(1).Width = 70
+                dgvSearch.Columns(2).HeaderText = LoadResString(3410)
+                dgvSearch.Columns(2).Width = 70
 
                 strParam1 = txtSurname.Text
                 strParam2 = txtOtherNames.Text
@@ -76,10 +76,10 @@ Partial Public Class frmMain
 
             Case LS_PATIENT_NAME
                 ' Set grid columns
-                grdSearchItems.Columns(1).HeaderText = LoadResString(7982)
-                grdSearchItems.Columns(1).Width = 70
-                grdSearchItems.Columns(2).HeaderText = LoadResString(3410)
-                grdSearchItems.Columns(2).Width = 70
+                dgvSearch.Columns(1).HeaderText = LoadResString(7982)
+                dgvSearch.Columns(1).Width = 70
+                dgvSearch.Columns(2).HeaderText = LoadResString(3410)
+                dgvSearch.Columns(2).Width = 70
 
                 strName = "" & Trim(AutoComplete1.Text)
                 ' Only the text before the first comma is searched, so "Smith, John" searches
@@ -94,10 +94,10 @@ Partial Public Class frmMain
 
             Case LS_REFERRING_PROVIDER
                 ' Set grid columns
-                grdSearchItems.Columns(1).HeaderText = LoadResString(3410)
-                grdSearchItems.Columns(1).Width = 70
-                grdSearchItems.Columns(2).HeaderText = LoadResString(7982)
-                grdSearchItems.Columns(2).Width = 70
+                dgvSearch.Columns(1).HeaderText = LoadResString(3410)
+                dgvSearch.Columns(1).Width = 70
+                dgvSearch.Columns(2).HeaderText = LoadResString(7982)
+                dgvSearch.Columns(2).Width = 70
 
                 ' LIKE @Param1 + '%' is a prefix match, so empty text matches every row up to the
                 ' Top 500 cap. A % or _ typed by the user acts as a wildcard.
@@ -115,10 +115,10 @@ Partial Public Class frmMain
 
             Case LS_INSURANCE_COMPANY
                 ' Set grid columns
-                grdSearchItems.Columns(1).HeaderText = g_strWordClinic & LoadResString(7982)
-                grdSearchItems.Columns(1).Width = 100
-                grdSearchItems.Columns(2).HeaderText = LoadResString(3410)
-                grdSearchItems.Columns(2).Width = 120
+                dgvSearch.Columns(1).HeaderText = g_strWordClinic & LoadResString(7982)
+                dgvSearch.Columns(1).Width = 100
+                dgvSearch.Columns(2).HeaderText = LoadResString(3410)
+                dgvSearch.Columns(2).Width = 120
 
                 strParam1 = Trim(AutoComplete1.Text)
                 strWhere = "Top 500 CompanyCode, " & _
@@ -134,12 +134,12 @@ Partial Public Class frmMain
 
             Case LS_INSURANCE_COMPANY_CLINIC
                 ' Set grid columns
-                grdSearchItems.Columns(1).HeaderText = LoadResString(LANG_WORD_CLINIC)
-                grdSearchItems.Columns(1).Width = 80
-                grdSearchItems.Columns(2).HeaderText = LoadResString(7982)
-                grdSearchItems.Columns(2).Width = 70
-                grdSearchItems.Columns(3).HeaderText = LoadResString(3410)
-                grdSearchItems.Columns(3).Width = 70
+                dgvSearch.Columns(1).HeaderText = LoadResString(LANG_WORD_CLINIC)
+                dgvSearch.Columns(1).Width = 80
+                dgvSearch.Columns(2).HeaderText = LoadResString(7982)
+                dgvSearch.Columns(2).Width = 70
+                dgvSearch.Columns(3).HeaderText = LoadResString(3410)
+                dgvSearch.Columns(3).Width = 70
 
         End Select
 
@@ -220,7 +220,7 @@ Partial Public Class frmMain
                 ' Each mode places the same fields in different grid columns, with the key always
                 ' in column 0.
                 If pMode = LS_INSURANCE_COMPANY Then
-                    With grdSearchItems
+                    With dgvSearch
                         .Rows.Add(lngKey, _
                            strPhone, _
                            strItemCode & ", " & strItemDescription, _
@@ -230,7 +230,7 @@ Partial Public Class frmMain
                     End With
 
                 ElseIf pMode = LS_PATIENT_NAME Then
-                    With grdSearchItems
+                    With dgvSearch
                         .Rows.Add(lngKey, _
                            strItemDescription, _
                            Trim(strItemCode & ", " & strItemCity), _
@@ -240,7 +240,7 @@ Partial Public Class frmMain
                     End With
 
                 ElseIf pMode = LS_REFERRING_PROVIDER Then
-                    With grdSearchItems
+                    With dgvSearch
                         .Rows.Add(lngKey, _
                            Trim(strItemCode & ", " & strItemCity), _
                            strItemDescription, _
@@ -250,7 +250,7 @@ Partial Public Class frmMain
                     End With
 
                 ElseIf pMode = LS_INSURANCE_COMPANY_CLINIC Then
-                    With grdSearchItems
+                    With dgvSearch
                         .Rows.Add(lngKey, _
                                   strItemProvince, _
                                   strItemDescription, _
@@ -411,15 +411,15 @@ Partial Public Class frmMain
         ' Disabling the timer makes each start fire only once.
         tmrTool.Enabled = False
         ' The patient information button is toggled so its state matches the now hidden panel.
-        If pIsPatientInformationDisplayed Then barPatientInformation.PerformClick()
+        If pIsPatientInformationDisplayed Then bbPatientInformation.PerformClick()
     End Sub
 
-    Private Sub pnlPatientInfo_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnlPatientInfo.MouseHover
+    Private Sub pnlPatientInfo_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles grpPatient.MouseHover
         ' Used to determine whether to hide the info panel.
         tmrTool.Enabled = False
     End Sub
 
-    Private Sub pnlPatientInfo_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnlPatientInfo.MouseLeave
+    Private Sub pnlPatientInfo_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles grpPatient.MouseLeave
         ' Used to determine whether to hide the info panel.
         If Not pIsAvailabilityDisplayed Then
             ' After the mouse leaves, the panel hides after 2 seconds instead of the initial 5.
@@ -444,25 +444,25 @@ Partial Public Class frmMain
 #Region "Setup the Workweek view"
 
     Private Sub DayRangeCompressedBarButtonItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
-        ctlMainView.WorkWeekView.ShowFullWeek = False
+        SchedulerControl1.WorkWeekView.ShowFullWeek = False
     End Sub
 
 #End Region
 
 #Region "Scheduler Validation"
-    Private Sub ctlMainView_AppointmentDrag(ByVal sender As Object, ByVal e As DevExpress.XtraScheduler.AppointmentDragEventArgs) Handles ctlMainView.AppointmentDrag
+    Private Sub ctlMainView_AppointmentDrag(ByVal sender As Object, ByVal e As DevExpress.XtraScheduler.AppointmentDragEventArgs) Handles SchedulerControl1.AppointmentDrag
         ' The flag stays True from the start of a drag or resize until the storage raises a
         ' changed, inserted or deleted event, or the resize finishes.
         blnChangingAnAppointment = True
 
     End Sub
 
-    Private Sub ctlMainView_AppointmentResized(ByVal sender As Object, ByVal e As DevExpress.XtraScheduler.AppointmentResizeEventArgs) Handles ctlMainView.AppointmentResized
+    Private Sub ctlMainView_AppointmentResized(ByVal sender As Object, ByVal e As DevExpress.XtraScheduler.AppointmentResizeEventArgs) Handles SchedulerControl1.AppointmentResized
         blnChangingAnAppointment = False
 
     End Sub
 
-    Private Sub ctlMainView_AppointmentResizing(ByVal sender As Object, ByVal e As DevExpress.XtraScheduler.AppointmentResizeEventArgs) Handles ctlMainView.AppointmentResizing
+    Private Sub ctlMainView_AppointmentResizing(ByVal sender As Object, ByVal e As DevExpress.XtraScheduler.AppointmentResizeEventArgs) Handles SchedulerControl1.AppointmentResizing
         blnChangingAnAppointment = True
     End Sub
 #End Region

@@ -8,7 +8,7 @@ Partial Public Class frmMain
     ''' Runs before the scheduler's built-in editor opens. Every exit path sets e.Handled, so only
     ''' frmAppointmentCustom is ever shown.
     ''' </summary>
-    Private Sub schedulerControl_EditAppointmentFormShowing(ByVal sender As Object, ByVal e As AppointmentFormEventArgs) Handles schedulerControl.EditAppointmentFormShowing
+    Private Sub schedulerControl_EditAppointmentFormShowing(ByVal sender As Object, ByVal e As AppointmentFormEventArgs) Handles SchedulerControl1.EditAppointmentFormShowing
 
         LoadAllFiles()
 
@@ -54,11 +54,11 @@ Partial Public Class frmMain
         ' The dialog result goes back to the scheduler so it knows whether the edit was accepted.
         e.DialogResult = frmAppt.ShowDialog()
 
-        schedulerControl.Refresh()
+        SchedulerControl1.Refresh()
         e.Handled = True
     End Sub
 
-    Private Sub schedulerControl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles schedulerControl.MouseMove
+    Private Sub schedulerControl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SchedulerControl1.MouseMove
         Dim mApp As clsAppointment
         Dim dteDate As Date
 
@@ -119,40 +119,40 @@ Partial Public Class frmMain
         frmAppointments.Show()
     End Sub
 
-    Private Sub cmdReferringProviders_Click(sender As System.Object, e As System.EventArgs) Handles cmdReferringProviders.Click
+    Private Sub cmdReferringProviders_Click(sender As System.Object, e As System.EventArgs) Handles btnReferredBy.Click
         LoadForm(frmReferringProvider, False)
         frmReferringProvider.Show()
         If cboReferringProvider.Text <> "" Then frmReferringProvider.cboLookup.Text = cboReferringProvider.Text
     End Sub
 
-    Private Sub cmdInsuranceCompanies2_Click(sender As System.Object, e As System.EventArgs) Handles cmdInsuranceCompanies2.Click
+    Private Sub cmdInsuranceCompanies2_Click(sender As System.Object, e As System.EventArgs) Handles btnSecondaryInsuranceCompany.Click
         LoadForm(frmInsuranceCompany, False)
         frmInsuranceCompany.Show()
-        If cboInsuranceName2.Text <> "" Then frmInsuranceCompany.txtInsuranceCompany.Text = cboInsuranceName2.Text
+        If cboSecondaryInsuranceCompany.Text <> "" Then frmInsuranceCompany.txtInsuranceCompany.Text = cboSecondaryInsuranceCompany.Text
     End Sub
 
-    Private Sub cmdInsuranceCompanies_Click(sender As System.Object, e As System.EventArgs) Handles cmdInsuranceCompanies.Click
+    Private Sub cmdInsuranceCompanies_Click(sender As System.Object, e As System.EventArgs) Handles btnInsuranceCompany.Click
         LoadForm(frmInsuranceCompany, False)
         frmInsuranceCompany.Show()
-        If cboInsuranceName.Text <> "" Then frmInsuranceCompany.txtInsuranceCompany.Text = cboInsuranceName.Text
+        If cboPrimaryInsuranceCompany.Text <> "" Then frmInsuranceCompany.txtInsuranceCompany.Text = cboPrimaryInsuranceCompany.Text
     End Sub
 
-    Private Sub chkAutoHide0815_Click(sender As System.Object, e As System.EventArgs) Handles chkAutoHide0815.Click
+    Private Sub chkAutoHide0815_Click(sender As System.Object, e As System.EventArgs) Handles btnCalendarPin.Click
 
         If tmrAutoHide.Enabled Then
             tmrAutoHide.Enabled = False      'unpin screen
             blnPinClicked = True
-            chkAutoHide0815.Image = My.Resources.pin_black
+            btnCalendarPin.Image = My.Resources.pin_black
 
         Else
             tmrAutoHide.Enabled = True      'pin screen
             blnPinClicked = False
-            chkAutoHide0815.Image = My.Resources.unpin1616
+            btnCalendarPin.Image = My.Resources.unpin1616
         End If
 
     End Sub
 
-    Private Sub schedulerControl_keydown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles schedulerControl.KeyDown
+    Private Sub schedulerControl_keydown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles SchedulerControl1.KeyDown
         Try
             If e.KeyCode = System.Windows.Forms.Keys.F2 Then
 
@@ -167,15 +167,15 @@ Partial Public Class frmMain
                     If blnOptionsEnableDrag Then
                         ' Custom rather than All, so each move is still decided per appointment by
                         ' the scheduler's custom checks.
-                        schedulerControl.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.Custom
+                        SchedulerControl1.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.Custom
                     End If
                     If blnOptionsEnableDragAcrossLocations Then
-                        schedulerControl.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.Custom
+                        SchedulerControl1.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.Custom
                     End If
                     If blnOptionsEnableResize Then
-                        schedulerControl.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.Custom
+                        SchedulerControl1.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.Custom
                     End If
-                    schedulerControl.Refresh()
+                    SchedulerControl1.Refresh()
                 End If
 
 
@@ -187,17 +187,17 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub schedulerControl_keyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles schedulerControl.KeyUp
+    Private Sub schedulerControl_keyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles SchedulerControl1.KeyUp
         Try
             ' Any released key ends the F2 freeze, not only F2.
             blnFreezePatientInformation = False
             If e.KeyCode = System.Windows.Forms.Keys.F4 Then '>>Disable Drag Resize For Appointments
                 If blnOptionChangeLocation Then
-                    schedulerControl.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.None
-                    schedulerControl.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.None
-                    schedulerControl.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.None
+                    SchedulerControl1.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.None
+                    SchedulerControl1.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.None
+                    SchedulerControl1.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.None
 
-                    schedulerControl.Refresh()
+                    SchedulerControl1.Refresh()
                 End If
 
             End If
@@ -216,12 +216,12 @@ Partial Public Class frmMain
         splcPatientInformation.Panel1Collapsed = True
     End Sub
 
-    Private Sub barDisplayPatientInfo_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barDisplayPatientInfo.ItemClick
+    Private Sub barDisplayPatientInfo_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbOptions.ItemClick, bbOutOfOffice.ItemClick
         LoadForm(frmOptions, False)
         frmOptions.Show()
     End Sub
 
-    Private Sub barMaximizeAppointments_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barMaximizeAppointments.ItemClick
+    Private Sub barMaximizeAppointments_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbPatientSideBar.ItemClick
         Call LoadAllFiles()
         If IsReadOnly() Then
             End
@@ -242,16 +242,16 @@ Partial Public Class frmMain
 
         ' The literal caption is matched as well as gRestoreAppointmentViewText, so either label
         ' counts as the restored state.
-        If barMaximizeAppointments.Caption = gRestoreAppointmentViewText Or barMaximizeAppointments.Caption = "Restore Appt View" Then
-            barMaximizeAppointments.Caption = gMaximizeAppointmentViewText
-            barMaximizeAppointments.Glyph = My.Resources.Period_16x16
-            barMaximizeAppointments.SuperTip.Items.Clear()
-            Dim SuperToolTipItem1 As DevExpress.Utils.ToolTipItem = barMaximizeAppointments.SuperTip.Items.Add("Maximize Appointment View")
+        If bbPatientSideBar.Caption = gRestoreAppointmentViewText Or bbPatientSideBar.Caption = "Restore Appt View" Then
+            bbPatientSideBar.Caption = gMaximizeAppointmentViewText
+            bbPatientSideBar.Glyph = My.Resources.Period_16x16
+            bbPatientSideBar.SuperTip.Items.Clear()
+            Dim SuperToolTipItem1 As DevExpress.Utils.ToolTipItem = bbPatientSideBar.SuperTip.Items.Add("Maximize Appointment View")
         Else
-            barMaximizeAppointments.Glyph = My.Resources.Persons
-            barMaximizeAppointments.SuperTip.Items.Clear()
-            Dim SuperToolTipItem1 As DevExpress.Utils.ToolTipItem = barMaximizeAppointments.SuperTip.Items.Add(gRestoreAppointmentViewText & " to View " & gViewPatientInformationText)
-            barMaximizeAppointments.Caption = gViewPatientInformationText
+            bbPatientSideBar.Glyph = My.Resources.Persons
+            bbPatientSideBar.SuperTip.Items.Clear()
+            Dim SuperToolTipItem1 As DevExpress.Utils.ToolTipItem = bbPatientSideBar.SuperTip.Items.Add(gRestoreAppointmentViewText & " to View " & gViewPatientInformationText)
+            bbPatientSideBar.Caption = gViewPatientInformationText
 
             ' Reopens the patient panel only if it was showing before, as recorded in
             ' pIsPatientInformationDisplayed.
@@ -273,10 +273,10 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Handles barViewPatientInformation. Sets pIsPatientInformationDisplayed, which the restore
+    ''' Handles bbPatientInformation. Sets pIsPatientInformationDisplayed, which the restore
     ''' path above reads.
     ''' </summary>
-    Private Sub barMaximizeAppointments_ItemClick_OLD(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barViewPatientInformation.ItemClick
+    Private Sub barMaximizeAppointments_ItemClick_OLD(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbPatientInformation.ItemClick
         Call LoadAllFiles()
 
         If panelLeft.Panel2Collapsed = False Then
@@ -291,21 +291,37 @@ Partial Public Class frmMain
         pIsPatientInformationDisplayed = True
     End Sub
 
-    Private Sub barLocations_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barLocations.ItemClick
+    Private Sub barLocations_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbLocations.ItemClick
         LoadForm(frmLocations, False)
         Me.Cursor = Cursors.WaitCursor
         frmLocations.Show()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub barProviders_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barProviders.ItemClick
+    Private Sub bbProviderColors_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbColors.ItemClick, bbProviderColors.ItemClick
+        frmProviderColors.Show()
+    End Sub
+
+    Private Sub bbDataImport_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbDataImport.ItemClick
+        frmImport.Show()
+    End Sub
+
+    Private Sub mnuReminderCallList_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuReminderCallList.ItemClick
+        frmAppointmentReminders.Show()
+    End Sub
+
+    Private Sub bbFormLetters_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbFormLetters.ItemClick
+        frmFormLetters.Show()
+    End Sub
+
+    Private Sub barProviders_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbResources.ItemClick
         LoadForm(frmProviders, False)
         Me.Cursor = Cursors.WaitCursor
         frmProviders.Show()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub barUsers_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barUsers.ItemClick
+    Private Sub barUsers_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbUsers.ItemClick
         ' Here the wait cursor covers both LoadForm and Show.
         Me.Cursor = Cursors.WaitCursor
         LoadForm(frmUsers, False)
@@ -314,7 +330,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub barReferringProvider_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barReferringProvider.ItemClick
+    Private Sub barReferringProvider_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbReferringResources.ItemClick
         Me.Cursor = Cursors.WaitCursor
         LoadForm(frmReferringProvider, False)
         frmReferringProvider.Show()
@@ -322,7 +338,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub barInsuranceCompany_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barInsuranceCompany.ItemClick
+    Private Sub barInsuranceCompany_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbInsuranceCompanies.ItemClick
         Me.Cursor = Cursors.WaitCursor
         LoadForm(frmInsuranceCompany, False)
         frmInsuranceCompany.Show()

@@ -31,7 +31,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' End stops the process at once without raising form closing events.
     ''' </summary>
-    Private Sub mbtnClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mbtnClose.ItemClick
+    Private Sub mbtnClose_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbExit.ItemClick
         End
     End Sub
 

@@ -241,7 +241,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnTimeLine_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
-        Handles btnTimeLine.ItemClick
+        Handles bbCalendar.ItemClick
         conn.ShowThatCalendar()
         ' The calendar layout is changed only while splitContainer2's second panel is collapsed.
         If Not splitContainer2.Panel2Collapsed Then Exit Sub
@@ -261,7 +261,7 @@ Partial Public Class frmMain
 
     Private Sub bbiSkinBlue_ItemClick(ByVal sender As System.Object, _
                                       ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
-        Handles bbiSkinBlue.ItemClick
+        Handles bbThemeColorBlue.ItemClick
         defaultLookAndFeel1.LookAndFeel.SkinName = EncodedStrings.GetString(120340)
         gSkinStyle = EncodedStrings.GetString(120340)
         ' gsetStyle runs after gSkinStyle is set, because it reads the new value, and setSkinStyle
@@ -272,7 +272,7 @@ Partial Public Class frmMain
 
     Private Sub bbiSkinBlack_ItemClick(ByVal sender As System.Object, _
                                        ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
-        Handles bbiSkinBlack.ItemClick
+        Handles bbThemeBlack.ItemClick
         defaultLookAndFeel1.LookAndFeel.SkinName = EncodedStrings.GetString(47348)
         gSkinStyle = EncodedStrings.GetString(80043)
         Call gsetStyle()
@@ -286,5 +286,11 @@ Partial Public Class frmMain
         frmCalendar.Show()
     End Sub
 
+
+    Private Sub bbShowDateNav_ItemClick(ByVal sender As System.Object, _
+                                        ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
+        Handles bbShowDateNav.ItemClick, bbDateNav.ItemClick
+        DateNavigator1.Visible = Not DateNavigator1.Visible
+    End Sub
 
 End Class

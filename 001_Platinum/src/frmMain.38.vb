@@ -73,7 +73,7 @@ Partial Public Class frmMain
             e.Menu.RemoveMenuItem(SchedulerMenuItemId.StatusSubMenu)
             e.Menu.RemoveMenuItem(SchedulerMenuItemId.DeleteAppointment)
             e.Menu.RemoveMenuItem(SchedulerMenuItemId.DefaultMenu)
-            SchedulerControl1.ContextMenuStrip = ContextMenuStrip2
+            SchedulerControl1.ContextMenuStrip = menustripAppts
         Else
             e.Menu.RemoveMenuItem(SchedulerMenuItemId.AppointmentDragMenu)
             e.Menu.RemoveMenuItem(SchedulerMenuItemId.AppointmentDragCopy)

@@ -87,7 +87,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tsmiCheckedOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiCheckedOut.Click
+    Private Sub tsmiCheckedOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiCheckedOut.Click, CompleteToolStripMenuItem.Click
         Try
             ChangeAppointmentStatus(aptID, 4)
             blnCategoryChanged = True
@@ -99,7 +99,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub AppointmentStatusMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiAppointmentStatus.DropDownOpened
+    Private Sub AppointmentStatusMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAppointmentStatus.DropDownOpened
         Dim selectedApt As clsAppointment
         Try
             selectedApt = New clsAppointment
@@ -274,7 +274,7 @@ Partial Public Class frmMain
         Return strDescription
     End Function
 
-    Private Sub ToolStripComboBox1_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiCategory.DropDownOpened
+    Private Sub ToolStripComboBox1_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles AppointmentTypeToolStripMenuItem.DropDownOpened
         Try
             Dim apt As New clsAppointment
             apt.GetAppointmentByUniqueID(aptID)
@@ -291,7 +291,7 @@ Partial Public Class frmMain
 
 #Region "Edit Appointment"
 
-    Private Sub ttsmiEditAppointmentOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiEditAppointmentOpen.Click
+    Private Sub ttsmiEditAppointmentOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenAppointmentToolStripMenuItem.Click
         Try
             ' Item(0) throws when no appointment is selected, and the Catch shows the failure
             ' message.
@@ -311,7 +311,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Delete Appointment"
-    Private Sub DeleteAppointment(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiDeleteAppointment.Click
+    Private Sub DeleteAppointment(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteAppointmentToolStripMenuItem.Click, btnDeleteAppt.Click
         If Not PromptAppointmentDeletion() Then
             Exit Sub
         End If

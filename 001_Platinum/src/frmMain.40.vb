@@ -13,7 +13,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Any failure while building the popup is shown to the user as the same patient message.
     ''' </summary>
-    Private Sub btnAppointmentPopupInformation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAppointmentPopupInformation.Click
+    Private Sub btnAppointmentPopupInformation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SnapshotToolStripMenuItem.Click
         Try
             GetAppointmentInformationPopUp()
         Catch ex As Exception
@@ -22,7 +22,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub btnViewApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewPatient.Click
+    Private Sub btnViewApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewPatientInformationToolStripMenuItem.Click, bbViewPatients.ItemClick
         Try
             Dim i As Integer = 0
             Dim found As Boolean = False
@@ -44,10 +44,10 @@ Partial Public Class frmMain
 
             ' The caption is set before DisableButtons runs, because that method reads it; this
             ' caption disables all note buttons.
-            btnViewApp.Caption = "View Patient Dashboard"
-            btnViewApp.Glyph = My.Resources.Period_16x16
-            btnViewApp.SuperTip.Items.Clear()
-            btnViewApp.SuperTip.Items.Add("View Patient Dashboard")
+            bbViewPatients.Caption = "View Patient Dashboard"
+            bbViewPatients.Glyph = My.Resources.Period_16x16
+            bbViewPatients.SuperTip.Items.Clear()
+            bbViewPatients.SuperTip.Items.Add("View Patient Dashboard")
             DisableButtons()
             scMainSplit.Refresh()
         Catch ex As Exception
@@ -61,7 +61,7 @@ Partial Public Class frmMain
     ''' "Back"; any other caption disables all of them.
     ''' </summary>
     Sub DisableButtons()
-        If btnViewApp.Caption = "Back To Scheduler" Or btnViewApp.Caption = "Back" Then
+        If bbViewPatients.Caption = "Back To Scheduler" Or bbViewPatients.Caption = "Back" Then
             Me.btnNewPatientFile.Enabled = True
             Me.btnNewClinicalNote.Enabled = True
             Me.btnPrepareMedication.Enabled = True
@@ -94,7 +94,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnLegacy_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnLegacy.ItemClick
+    Private Sub btnLegacy_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbPatientNotesFreeform.ItemClick
         ' The form is loaded first, so its controls exist before they are used below.
         frm_Loader.LoadForm(frmNotesBasic, False)
         Me.Cursor = Cursors.WaitCursor
@@ -105,7 +105,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub btnLoadDirectory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadDirectory.Click
+    Private Sub btnLoadDirectory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPatientNotesBasic.Click
         Dim oAppointment As clsAppointment
         Dim fileName As String
         Dim foundFile As String
@@ -207,14 +207,14 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub btnLegacy1_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnLegacy1.ItemClick
+    Private Sub btnLegacy1_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbPatientNotesLegacy.ItemClick
         frm_Loader.LoadForm(frmNotesLegacy1, False)
         Me.Cursor = Cursors.WaitCursor
         frmNotesLegacy1.Show()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub btnViewSavedNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewSavedNotes.Click
+    Private Sub btnViewSavedNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPatientNotesLegacy.Click
         Dim oAppointment As clsAppointment
         Dim found As Boolean
 
@@ -255,7 +255,7 @@ Partial Public Class frmMain
         Dim report As DevExpress.XtraScheduler.Reporting.XtraSchedulerReport
         report = New rptSchedulerMonth()
         ' Create and initialize a monthly print adapter.
-        adapter = New SchedulerControlPrintAdapter(Me.schApp)
+        adapter = New SchedulerControlPrintAdapter(Me.SchedulerControl1)
 
         ' Assign an adapter to the report.
         report.SchedulerAdapter = adapter
@@ -272,7 +272,7 @@ Partial Public Class frmMain
         Dim report As DevExpress.XtraScheduler.Reporting.XtraSchedulerReport
         report = New RptSchedulerWeek()
         ' Create and initialize a print adapter.
-        adapter = New SchedulerControlPrintAdapter(Me.schApp)
+        adapter = New SchedulerControlPrintAdapter(Me.SchedulerControl1)
 
         ' Assign an adapter to the report.
         report.SchedulerAdapter = adapter
@@ -289,7 +289,7 @@ Partial Public Class frmMain
         Dim report As DevExpress.XtraScheduler.Reporting.XtraSchedulerReport
         report = New RptSchedulerDay()
         ' Create and initialize a print adapter.
-        adapter = New SchedulerControlPrintAdapter(Me.schApp)
+        adapter = New SchedulerControlPrintAdapter(Me.SchedulerControl1)
 
         ' Assign an adapter to the report.
         report.SchedulerAdapter = adapter
@@ -301,20 +301,20 @@ Partial Public Class frmMain
         report.ShowPreview()
     End Sub
 
-    Private Sub btnPrintReportView_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPrintReportView.ItemClick
+    Private Sub btnPrintReportView_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPrintScheduleCurrentView.ItemClick, mnuReportCurrentView.ItemClick
         ' WorkWeek shares the week report; any other view type prints nothing.
-        If Me.schApp.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Day Then
+        If Me.SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Day Then
             ShowDayReport()
-        ElseIf Me.schApp.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Week Then
+        ElseIf Me.SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Week Then
             ShowWeekReport()
-        ElseIf Me.schApp.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.WorkWeek Then
+        ElseIf Me.SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.WorkWeek Then
             ShowWeekReport()
-        ElseIf Me.schApp.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Month Then
+        ElseIf Me.SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Month Then
             ShowMonthReport()
         End If
     End Sub
 
-    Private Sub btnAppearance_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnAppearance.ItemClick
+    Private Sub btnAppearance_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbTheme.ItemClick
         ' The skin and theme colour are set before the screenshot is taken and the settings dialog
         ' opens, so both steps see these values.
         DefaultLookAndFeel1.LookAndFeel.SkinName = "Coffee"
@@ -348,6 +348,14 @@ Partial Public Class frmMain
             btnPin.Tag = "btnUnPinned"
             btnPin.Image = My.Resources.pin_black
         End If
+    End Sub
+
+    Private Sub mnuScheduleReportDayView_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuScheduleReportDayView.ItemClick
+        ShowDayReport()
+    End Sub
+
+    Private Sub mnuScheduleReportWeek_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuScheduleReportWeek.ItemClick
+        ShowWeekReport()
     End Sub
 
 #End Region

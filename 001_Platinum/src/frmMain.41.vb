@@ -69,7 +69,7 @@ Partial Public Class frmMain
         OptimizeDevXColors(Me)
     End Sub
 
-    Private Sub btnBlueRoyaleLookAndFeel_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barBlueGlossLookAndFeel.ItemClick
+    Private Sub btnBlueRoyaleLookAndFeel_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbThemeBlue2.ItemClick
         DefaultLookAndFeel1.LookAndFeel.SkinName = "Blue"
         gstrDefaultSkin = "Blue" 'set default skin
         SaveDefaultSkin() 'default skin
@@ -97,7 +97,7 @@ Partial Public Class frmMain
         OptimizeDevXColors(Me)
     End Sub
 
-    Private Sub btnZipCodes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barZipCodes.ItemClick
+    Private Sub btnZipCodes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbZipCodes.ItemClick
         ' frmZipCodes is shown modeless here. The ShowDialog calls below throw
         ' InvalidOperationException if it is still open from this item.
         SetupChildForm(frmZipCodes, False)
@@ -106,7 +106,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub btnPatientTrackingAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barPatientTrackingAlerts.ItemClick
+    Private Sub btnPatientTrackingAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsAppointments.ItemClick
         ' All four alert items reuse frmAlerts. Each rewrites lblTitle and LabelControl1 and loads
         ' its own list, so the last item clicked decides what the form shows.
         SetupChildForm(frmAlerts, True)
@@ -118,7 +118,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub btnPatientClinicalAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barPatientClinicalAlerts.ItemClick
+    Private Sub btnPatientClinicalAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsPatient.ItemClick
         SetupChildForm(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
@@ -132,7 +132,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnGeneralAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barGeneralAlerts.ItemClick
+    Private Sub btnGeneralAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsGeneral.ItemClick
         SetupChildForm(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
@@ -142,7 +142,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub btnUserAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barUserAlerts.ItemClick
+    Private Sub btnUserAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsUser.ItemClick
 
         SetupChildForm(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
@@ -310,14 +310,24 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub btnZipLookup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnZipLookup.Click
+    Private Sub btnZipLookup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddZipCode.Click
         ' Modal. The same frmZipCodes instance is opened from the Zip Codes menu item with Show.
         Dim dr As DialogResult = frmZipCodes.ShowDialog()
     End Sub
 
 
-    Private Sub btnSchool_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSchool.Click
+    Private Sub btnSchool_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
         frmZipCodes.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' The skin items carry the skin's name as their caption.
+    ''' </summary>
+    Private Sub bbThemeSkin_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbPlatinum.ItemClick, bbThemeAsphalt.ItemClick, bbThemeCaramel.ItemClick, bbThemeDefault.ItemClick, bbThemeImaginary.ItemClick, bbThemeLillian.ItemClick
+        DefaultLookAndFeel1.LookAndFeel.SkinName = e.Item.Caption
+        gstrDefaultSkin = e.Item.Caption 'set default skin
+        SaveDefaultSkin() 'default skin
+        OptimizeDevXColors(Me)
     End Sub
 
 End Class

@@ -18,7 +18,7 @@ Partial Public Class frmMain
     ''' Opens the alerts screen on expired alerts. The wait cursor is shown on this form only while
     ''' they load.
     ''' </summary>
-    Private Sub AlertsToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnAlerts.ItemClick
+    Private Sub AlertsToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsExpired.ItemClick
         Helper.OpenForm(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
@@ -35,7 +35,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Appointment History"
-    Private Sub btnAppointmentHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnApointmentHistory.Click
+    Private Sub btnAppointmentHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AppointmentHistoryToolStripMenuItem.Click
         Helper.OpenForm(frmAppointmentHistory, True)
         Me.Cursor = Cursors.WaitCursor
         Dim oAppointment As New clsAppointment
@@ -53,7 +53,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Appointment History(Doctor)"
-    Private Sub btnAppointmentHistoryDr_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnAppointmentHistoryDr.ItemClick
+    Private Sub btnAppointmentHistoryDr_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbAppointmentHistory.ItemClick
         Helper.OpenForm(frmAppointmentHistory, True)
         Me.Cursor = Cursors.WaitCursor
         frmAppointmentHistory.Show()
@@ -67,7 +67,7 @@ Partial Public Class frmMain
 
 #Region "New Patient"
 
-    Private Sub NewPatientToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnNewPatient.ItemClick
+    Private Sub NewPatientToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles NewPatientToolStripMenuItem.ItemClick
         frmPatient.Show()
         frmPatient.lblCaption.Text = "New Patient"
     End Sub
@@ -75,7 +75,7 @@ Partial Public Class frmMain
 
 #Region "Patient Alerts"
 
-    Private Sub barbtnPatientAlerts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnPatientAlerts.Click
+    Private Sub barbtnPatientAlerts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PatientAlertsToolStripMenuItem.Click, bbPatientAlerts.ItemClick
         Helper.OpenForm(frmPatientAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         Dim oAppointment As New clsAppointment
@@ -89,7 +89,7 @@ Partial Public Class frmMain
 
 #Region "Patient Header Report"
 
-    Private Sub barbtnPatientHeaderReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnPatientHeaderReport.Click
+    Private Sub barbtnPatientHeaderReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PatientHeaderToolStripMenuItem.Click, mnuPatientHeader.ItemClick
         Dim objAppointment As New clsAppointment
         objAppointment.GetAppointmentByUniqueID(_HotID)
         Dim _PatientId As Integer = objAppointment.PatientId
@@ -190,7 +190,7 @@ Partial Public Class frmMain
 
 #Region "Diagnosis Add"
 
-    Private Sub barbtnPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnPatientDiagnosisAdd.Click
+    Private Sub barbtnPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbAddDiagnosis.ItemClick
         Dim Id As Long
         ' Reads the group ID from the selected cboDoctors item, which must be a GroupInfo. Any
         ' other item type makes the cast throw before the form is opened.
@@ -217,7 +217,7 @@ Partial Public Class frmMain
 
 #Region "Delete Diagnosis"
 
-    Private Sub barbtnPatientDiagnosisDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barbtnPatientDiagnosisDelete.Click
+    Private Sub barbtnPatientDiagnosisDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbDeleteDiagnosis.ItemClick, btnDeleteDiagnosis.Click
         Dim DiagnosisDesc As String
         Dim _PatientDiagnosisCode As Integer
         Dim temprow As DataRow
@@ -261,10 +261,23 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Data Center"
-    Private Sub barbtnDataCenter_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnDataCenter.ItemClick
+    Private Sub barbtnDataCenter_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbDataCentr.ItemClick
         Me.Cursor = Cursors.WaitCursor
         Helper.OpenForm(frmDataCenter, True)
         frmDataCenter.Show()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub mnuTodaysApptsAll_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTodaysApptsAll.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        ShowTodaysApptsAllResources()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub mnuActivePatientAlertsRpt_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuActivePatientAlertsRpt.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        ' The key ShowPatientAlertsReport fills the active alerts for.
+        ShowPatientAlertsReport(StringResources.GetString(52141))
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -80,7 +80,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub bbiAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAlerts.ItemClick
+    Private Sub bbiAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbViewAlerts.ItemClick
         frmAlertsList.Show()
     End Sub
 
@@ -140,7 +140,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub bbiScanImage_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiScanImage.ItemClick
+    Private Sub bbiScanImage_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuScanDocss.ItemClick
         ' Image scanning stops here when no patient is selected, before the options are read.
         If Not IsPatientSelected() Then Exit Sub
         Dim f1 As clsProgramOptions = New clsProgramOptions()
@@ -205,7 +205,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ButtonPrescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPrescription.Click
+    Private Sub ButtonPrescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddPrescription.Click
         ' The ID stays 0 both when nothing is selected and when the selected item's value is 0.
         ' Either case shows the message below.
         Dim PrescriptionID As Long = 0

@@ -15,7 +15,7 @@ Partial Public Class frmMain
     Friend WithEvents cboPatientProceduresSelect As System.Windows.Forms.ComboBox
     Friend WithEvents cmdPatientProcedures As System.Windows.Forms.Button
 
-    Private Sub cmdPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientDiagnosisAdd.Click
+    Private Sub cmdPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDiagnosis.Click
         ' A list item whose Item is 0 stands for "no patient", so the diagnosis form is never
         ' opened without a patient.
         Dim PatientID As Long = CLng(CType(cboSelectPatients.SelectedItem, modListItems.ListItem).Item)
@@ -34,7 +34,7 @@ Partial Public Class frmMain
         FormInstances.objfrmAddProcedure.ShowDialog()
     End Sub
 
-    Private Sub cmdDeletePrescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeletePrescription.Click
+    Private Sub cmdDeletePrescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePrescription.Click, mnuDeletePrescription.ItemClick
         Dim strText As String
         Dim intPrescriptionID As Integer
         ' Column 0 of the focused row is the prescription ID and column 1 is the text shown in the
@@ -63,7 +63,7 @@ Partial Public Class frmMain
         GetPatientPrescriptions()
     End Sub
 
-    Private Sub cmdDeleteProcedure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteProcedure.Click
+    Private Sub cmdDeleteProcedure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteProcedure.Click, mnuDeleteProcedure.ItemClick, mnuDeleteProcedures.ItemClick
         Dim strText As String
         Dim intProcedureID As Integer
         ' Column 0 of the focused row is the procedure ID and column 1 is the text shown in the
@@ -90,11 +90,11 @@ Partial Public Class frmMain
         GetPatientProcedures()
     End Sub
 
-    Private Sub cmdPatientDiagnosis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientDiagnosis.Click
+    Private Sub cmdPatientDiagnosis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewPatientDiagInfo.Click, bbDiagnosis.ItemClick
         ShowPatientDiagnosis(Me, e)
     End Sub
 
-    Private Sub lblPatientDiagnosis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblPatientDiagnosis.Click
+    Private Sub lblPatientDiagnosis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDiagnosis.Click
         ShowPatientDiagnosis(Me, e)
     End Sub
 
@@ -103,12 +103,12 @@ Partial Public Class frmMain
        FormInstances.objfrmPatientOpportunity.Show()
     End Sub
 
-    Private Sub mnuAddNewPatient_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddNewPatient.ItemClick
+    Private Sub mnuAddNewPatient_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbWaitingList.ItemClick
         LoadForm(FormInstances.objfrmWaitingList, True)
         FormInstances.objfrmWaitingList.Show()
     End Sub
 
-    Private Sub cmdPatientWaitingList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPatientWaitingList.Click
+    Private Sub cmdPatientWaitingList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAddToWaitingList.Click
         Dim objAppointment As New clsAppointment
         ' The patient comes from the appointment currently held in AppointmentID, not from the
         ' patient combo on this form.
@@ -161,11 +161,11 @@ Partial Public Class frmMain
         PopulatePatientPage(cboPatientProceduresSelect, tabPatientProcedures)
     End Sub
 
-    Private Sub mnuPatientPrescriptions_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPatientPrescriptions.ItemClick
+    Private Sub mnuPatientPrescriptions_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddPrescription.ItemClick
         FormInstances.objfrmPrescriptions.Show()
     End Sub
 
-    Private Sub cmdScanDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdScanDocs.Click
+    Private Sub cmdScanDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuScanDocs.Click, bbScanDocs.ItemClick
         ' Scanning needs a valid appointment because the patient is taken from it.
         If ValidateAppointment() = False Then Exit Sub
         Dim objAppointment As clsAppointment
@@ -191,7 +191,7 @@ Partial Public Class frmMain
         FormInstances.objfrmScanDocs.cboSelectPatients.Enabled = False
     End Sub
 
-    Private Sub mnuCategoriesImages_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuCategoriesImages.ItemClick
+    Private Sub mnuCategoriesImages_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddDocCategory.ItemClick
         ' InputBox returns an empty string on Cancel as well as on a blank entry, so both go to
         ' the empty branch.
         Dim strImageCategories As String = InputBox("Please enter new Image category", "User Image Categories", "")
@@ -241,14 +241,14 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub mnuUserDeleteImageCategory_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuUserDeleteImageCategory.ItemClick
+    Private Sub mnuUserDeleteImageCategory_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuDeleteCategory.ItemClick
         LoadForm(FormInstances.objfrmDeleteImageCategory, True)
         Me.Cursor = Cursors.WaitCursor
         FormInstances.objfrmDeleteImageCategory.Show()
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub mnuToothCategories_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuCategoriesTeeth.ItemClick
+    Private Sub mnuToothCategories_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAnnotation.ItemClick
         Dim objProgramOptions As New clsProgramOptions
         objProgramOptions.GetProgramOptions()
 

@@ -19,7 +19,7 @@ Partial Public Class frmMain
     Friend WithEvents tmrMenuTimer As System.Windows.Forms.Timer
     Friend WithEvents cboPatientID As System.Windows.Forms.ComboBox
 
-    Private Sub PDFEditProperties_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles PDFEditProperties.ItemClick
+    Private Sub PDFEditProperties_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPDFProperties.ItemClick
         CheckFormOpen(frmPDFProperties, True)
         Me.Cursor = Cursors.WaitCursor
         frmPDFProperties.Show()
@@ -28,7 +28,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
+    Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewDocs.Click
         Dim l As Integer
         Dim PatientName As String
 
@@ -255,7 +255,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub cmdMailingAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMailingAddress.Click
+    Private Sub cmdMailingAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMailingAddr.Click
 
         Dim UniqueID As Long = CLng(CType(cboPatient.SelectedItem, ListItem).Value)
         frmMailingAddress.Show()
@@ -286,7 +286,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub mnuEmailReminders_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuEmailReminders.ItemClick
+    Private Sub mnuEmailReminders_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuSendEmailReminders.ItemClick
         Dim StartDate As DateTime
         Dim EndDate As DateTime
         Dim EmailOptions As New clsEmailOptions
@@ -329,11 +329,11 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub mnuScheduler_Closed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs) Handles mnuScheduler.Closed
+    Private Sub mnuScheduler_Closed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs) Handles menustripAppts.Closed
         frmMainFormIsActive = False
     End Sub
 
-    Private Sub mnuScheduler_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnuScheduler.Opening
+    Private Sub mnuScheduler_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles menustripAppts.Opening
         frmMainFormIsActive = True
         ' The appointment is captured when the menu opens, and mnuOpen uses this ID.
         AppointmentID = GetSelectedAppointmentID()

@@ -25,7 +25,7 @@ Partial Public Class frmMain
     Friend WithEvents ceHeightWeight As DevExpress.XtraEditors.PopupContainerEdit
     Friend WithEvents cmbPatientIDs As System.Windows.Forms.ComboBox
 
-    Private Sub SendPatientReminderEmailToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles SendPatientReminderEmailToolStripMenuItem.ItemClick
+    Private Sub SendPatientReminderEmailToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuReSendReminderEmails.ItemClick
         PrepareForm(frmReportDates, True)
         frmReportDates.Show()
         frmReportDates.ceTo.Visible = True
@@ -41,7 +41,7 @@ Partial Public Class frmMain
         frmReportDates.lblTitle.Text = GetLocalResourceObject("str_Todaysreminders")
     End Sub
 
-    Private Sub sendEmailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendEmailToolStripMenuItem.Click
+    Private Sub sendEmailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailRemindersToolStripMenuItem.Click, mnuEmailRemindersReport.ItemClick
         PrepareForm(frmPatientEmailReminders, True)
         frmPatientEmailReminders.Show()
         frmPatientEmailReminders.lblTitle.Text = GetLocalResourceObject("str_SendPatientEmail")
@@ -94,7 +94,7 @@ Partial Public Class frmMain
         MsgBox(strValue, MsgBoxStyle.OkOnly)
     End Sub
 
-    Private Sub AddHeightWeightSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddHeightWeightSaveButton.Click
+    Private Sub AddHeightWeightSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddHeightWeight.Click
         Dim intPatientID As Long
         ' An ItemData of 0 marks the entry that is not a patient, so the entry form opens only for
         ' a real patient.
@@ -108,7 +108,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub AddVitalsSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddVitalsSaveButton.Click
+    Private Sub AddVitalsSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddVitals.Click
         Dim intPatientID As Long
         intPatientID = CType(cmbPatients.SelectedItem, clsComboBoxItem).ItemData
         If intPatientID = 0 Then

@@ -112,7 +112,7 @@ Partial Public Class frmMain
 
 #Region "Button Clicks"
 
-    Private Sub btnLoadNotesAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadNotesAll.Click
+    Private Sub btnLoadNotesAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApptHistory.Click
         Dim intPatient As Integer
 
         'check for patient selected
@@ -142,7 +142,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub btnLoadNotesBasic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadNotesBasic.Click
+    Private Sub btnLoadNotesBasic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesBasic.Click
         Dim intPatient As Integer
         Dim strPatient As String
         Dim strFile As String
@@ -266,7 +266,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnLoadNotesProgress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadNotesProgress.Click
+    Private Sub btnLoadNotesProgress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesLegacy.Click
         Dim bolCheckLetters As Boolean
         Dim intPatientID As Integer
         Dim intPatient As Integer

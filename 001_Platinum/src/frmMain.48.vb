@@ -80,7 +80,7 @@ Partial Public Class frmMain
     ''' The same action is used by btnWaitingList2 to btnWaitingList5. It does nothing while no
     ''' assessor is chosen or the box shows the text GetSQL(60093).
     ''' </summary>
-    Private Sub btnWaitingList1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList1.Click
+    Private Sub btnWaitingList1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddWaitingList.Click
 
         If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
             Exit Sub
@@ -118,7 +118,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnScanDocs1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs1.Click
+    Private Sub btnScanDocs1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScan.Click
 
         If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
             Exit Sub
@@ -148,7 +148,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnViewer1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer1.Click
+    Private Sub btnViewer1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewDocs.Click
 
         ' EmailValid is checked before the assessor, so its outcome decides even when no assessor
         ' is chosen.
@@ -179,7 +179,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnReports1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports1.Click
+    Private Sub btnReports1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientReports.Click, ReportsToolStripMenuItem.Click
 
         If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
             Exit Sub
@@ -209,131 +209,131 @@ Partial Public Class frmMain
     ''' These forwarders pass Me as sender, so the shared handler cannot tell which tab's button was
     ''' clicked.
     ''' </summary>
-    Private Sub btnNotes2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes2.Click
-        btnNotes1_Click(Me, e)
+    Private Sub btnNotes2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesBasic2.Click
+        btnLoadNotesBasic_Click(Me, e)
     End Sub
 
-    Private Sub btnNotes3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes3.Click
-        btnNotes1_Click(Me, e)
+    Private Sub btnNotes3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesBasic3.Click
+        btnLoadNotesBasic_Click(Me, e)
     End Sub
 
-    Private Sub btnNotes4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes4.Click
-        btnNotes1_Click(Me, e)
+    Private Sub btnNotes4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesBasic4.Click
+        btnLoadNotesBasic_Click(Me, e)
     End Sub
 
-    Private Sub btnNotes5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNotes5.Click
-        btnNotes1_Click(Me, e)
+    Private Sub btnNotes5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesBasic5.Click
+        btnLoadNotesBasic_Click(Me, e)
     End Sub
 
-    Private Sub btnTickle2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTickle2.Click
-        btnTickle1_Click(Me, e)
+    Private Sub btnTickle2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientAlerts2.Click
+        btnPatientAlerts_Click(Me, e)
     End Sub
 
-    Private Sub btnTickle3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTickle3.Click
-        btnTickle1_Click(Me, e)
+    Private Sub btnTickle3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientAlerts3.Click
+        btnPatientAlerts_Click(Me, e)
     End Sub
 
-    Private Sub btnTickle4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTickle4.Click
-        btnTickle1_Click(Me, e)
+    Private Sub btnTickle4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientAlerts4.Click
+        btnPatientAlerts_Click(Me, e)
     End Sub
 
-    Private Sub btnTickle5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTickle5.Click
-        btnTickle1_Click(Me, e)
+    Private Sub btnTickle5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientAlerts5.Click
+        btnPatientAlerts_Click(Me, e)
     End Sub
 
-    Private Sub btnHistory2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory2.Click
-        btnHistory1_Click(Me, e)
+    Private Sub btnHistory2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApptHistory2.Click
+        btnLoadNotesAll_Click(Me, e)
     End Sub
 
-    Private Sub btnHistory3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory3.Click
-        btnHistory1_Click(Me, e)
+    Private Sub btnHistory3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApptHistory3.Click
+        btnLoadNotesAll_Click(Me, e)
     End Sub
 
-    Private Sub btnHistory4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory4.Click
-        btnHistory1_Click(Me, e)
+    Private Sub btnHistory4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApptHistory4.Click
+        btnLoadNotesAll_Click(Me, e)
     End Sub
 
-    Private Sub btnHistory5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHistory5.Click
-        btnHistory1_Click(Me, e)
+    Private Sub btnHistory5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApptHistory5.Click
+        btnLoadNotesAll_Click(Me, e)
     End Sub
 
-    Private Sub btnFollowUp2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUp2.Click
-        btnFollowUp1_Click(Me, e)
+    Private Sub btnFollowUp2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesLegacy2.Click
+        btnLoadNotesProgress_Click(Me, e)
     End Sub
 
-    Private Sub btnFollowUp3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUp3.Click
-        btnFollowUp1_Click(Me, e)
+    Private Sub btnFollowUp3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesLegacy3.Click
+        btnLoadNotesProgress_Click(Me, e)
     End Sub
 
-    Private Sub btnFollowUp4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUp4.Click
-        btnFollowUp1_Click(Me, e)
+    Private Sub btnFollowUp4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesLegacy4.Click
+        btnLoadNotesProgress_Click(Me, e)
     End Sub
 
-    Private Sub btnFollowUp5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFollowUp5.Click
-        btnFollowUp1_Click(Me, e)
+    Private Sub btnFollowUp5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNotesLegacy5.Click
+        btnLoadNotesProgress_Click(Me, e)
     End Sub
 
-    Private Sub btnWaitingList2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList2.Click
+    Private Sub btnWaitingList2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddWaitingList2.Click
         btnWaitingList1_Click(Me, e)
     End Sub
 
-    Private Sub btnWaitingList3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList3.Click
+    Private Sub btnWaitingList3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddWaitingList3.Click
         btnWaitingList1_Click(Me, e)
     End Sub
 
-    Private Sub btnWaitingList4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList4.Click
+    Private Sub btnWaitingList4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddWaitingList4.Click
         btnWaitingList1_Click(Me, e)
     End Sub
 
-    Private Sub btnWaitingList5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWaitingList5.Click
+    Private Sub btnWaitingList5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddWaitingList5.Click
         btnWaitingList1_Click(Me, e)
     End Sub
 
-    Private Sub btnScanDocs2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs2.Click
+    Private Sub btnScanDocs2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScan2.Click
         btnScanDocs1_Click(Me, e)
     End Sub
 
-    Private Sub btnScanDocs3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs3.Click
+    Private Sub btnScanDocs3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScan3.Click
         btnScanDocs1_Click(Me, e)
     End Sub
 
-    Private Sub btnScanDocs4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs4.Click
+    Private Sub btnScanDocs4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScan4.Click
         btnScanDocs1_Click(Me, e)
     End Sub
 
-    Private Sub btnScanDocs5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanDocs5.Click
+    Private Sub btnScanDocs5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScan5.Click
         btnScanDocs1_Click(Me, e)
     End Sub
 
-    Private Sub btnViewer2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer2.Click
+    Private Sub btnViewer2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewDocs2.Click
         btnViewer1_Click(Me, e)
     End Sub
 
-    Private Sub btnViewer3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer3.Click
+    Private Sub btnViewer3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewDocs3.Click
         btnViewer1_Click(Me, e)
     End Sub
 
-    Private Sub btnViewer4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer4.Click
+    Private Sub btnViewer4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewDocs4.Click
         btnViewer1_Click(Me, e)
     End Sub
 
-    Private Sub btnViewer5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewer5.Click
+    Private Sub btnViewer5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewDocs5.Click
         btnViewer1_Click(Me, e)
     End Sub
 
-    Private Sub btnReports2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports2.Click
+    Private Sub btnReports2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientReports2.Click
         btnReports1_Click(Me, e)
     End Sub
 
-    Private Sub btnReports3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports3.Click
+    Private Sub btnReports3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientReports3.Click
         btnReports1_Click(Me, e)
     End Sub
 
-    Private Sub btnReports4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports4.Click
+    Private Sub btnReports4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientReports4.Click
         btnReports1_Click(Me, e)
     End Sub
 
-    Private Sub btnReports5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports5.Click
+    Private Sub btnReports5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientReports5.Click
         btnReports1_Click(Me, e)
     End Sub
 

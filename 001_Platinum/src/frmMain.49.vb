@@ -23,7 +23,7 @@ Partial Public Class frmMain
 
 #Region " Labs "
 
-    Private Sub OptionsToolStripItem_Click(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles OptionsToolStripItem.ItemClick
+    Private Sub OptionsToolStripItem_Click(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles bbRefreshOptions.ItemClick, bbRefreshOption.ItemClick
         ' The wait cursor is shown only while the options load and is reset before the message box
         ' appears.
         Me.Cursor = Cursors.WaitCursor
@@ -51,7 +51,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub LabTypesToolStripItem_Click(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles LabTypesToolStripItem.ItemClick
+    Private Sub LabTypesToolStripItem_Click(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles bbViewDocs.ItemClick, mnuViewDocss.ItemClick
         ' Without the view role, nothing else in this handler runs.
         If Not CheckForViewRole() Then Exit Sub
 
@@ -76,7 +76,7 @@ Partial Public Class frmMain
         End With
     End Sub
 
-    Private Sub ViewReports(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles LabReportPreview.ItemClick
+    Private Sub ViewReports(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles mnuLabLocation.ItemClick
         Dim F = My.Forms
         CloseAForm(F.frmLabLocation, False)
 
@@ -86,7 +86,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub LabTemplates_Click(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles LabTemplates.ItemClick
+    Private Sub LabTemplates_Click(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles mnuLabTypes.ItemClick
         Dim F = My.Forms
         CloseAForm(F.frmLabTypes, False)
 
@@ -96,7 +96,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub mnuList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuList.Click
+    Private Sub mnuList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddLab.Click
         Dim F = My.Forms
         ' A ValueMember of 0 means no real lab is selected, so the form is not opened.
         Dim test As Long = CType(cbLabNames.SelectedItem, ComboBoxHelper.ComboItem).ValueMember
@@ -120,7 +120,7 @@ Partial Public Class frmMain
         F.frmAddLab.ShowDialog()
     End Sub
 
-    Private Sub EditLabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditLabToolStripMenuItem.Click
+    Private Sub EditLabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditLab.Click
 
         Dim CurrentRowText As String
         Dim myIndex As Integer
@@ -219,7 +219,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub RemoveLabToolStitem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveLabToolStitem.Click
+    Private Sub RemoveLabToolStitem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteLab.Click
         Dim value As String
         Dim labIdx As Integer
         Dim DR As DataRow

@@ -6,7 +6,7 @@ Partial Public Class frmMain
     Friend WithEvents txtPhone As System.Windows.Forms.TextBox
     Friend WithEvents cmbEstimateQuickClick As System.Windows.Forms.ComboBox
 
-    Private Sub btnNewTreatmentPlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewTreatmentPlan.Click
+    Private Sub btnNewTreatmentPlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTreatmentPlan.Click
         If (cmbEstimateQuickClick.Text = "" Or cmbEstimateQuickClick.Text = "Select Patient") Then
             Exit Sub
         End If

@@ -94,7 +94,7 @@ Partial Public Class frmMain
         Return True
     End Function
 
-    Private Sub barTreatmentManagement_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles barTreatmentManagement.Click
+    Private Sub barTreatmentManagement_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateTreatmentPlanToolStripMenuItem.Click
 
         PrepareForm(Patients.frmTreatmentPlan, True)
 
@@ -120,7 +120,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub brEmailMember_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles brEmailMember.ItemClick
+    Private Sub brEmailMember_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuCreateEmailCampaign.ItemClick
 
         PrepareForm(frmEmailCampaign, True)
 
@@ -131,7 +131,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnProspectEmail_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnProspectEmail.ItemClick
+    Private Sub btnProspectEmail_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuEditEmailCampaign.ItemClick
 
         PrepareForm(frmEmailCampaign, True)
 

@@ -77,15 +77,15 @@ Partial Public Class frmMain
             '--- load user profile 
             Settings.GetUserProfile(Initialisation.UserID)
 
-            cboLocation.SelectedText = Settings.Location
+            ccLocation.SelectedText = Settings.Location
             ' With no saved location, the first list entry is used. Otherwise the loop below
             ' selects the first entry whose text exactly matches the saved location.
             If Settings.Location = Nothing Then
-                cboLocation.SelectedIndex = 0
+                ccLocation.SelectedIndex = 0
                 txtLocationSearch.SelectAll()
             End If
 
-            With cboLocation
+            With ccLocation
                 For i = 0 To .Properties.Items.Count - 1
                     If .Properties.Items.Item(i).ToString() = Settings.Location Then
                         .SelectedIndex = i
@@ -139,9 +139,9 @@ Partial Public Class frmMain
                 i = 0
                 ' i tracks the position of the current page and only moves on when a page is kept,
                 ' so it stays aligned after a removal.
-                For Each individualTab As Object In tabControlDetails.TabPages
+                For Each individualTab As Object In tabPatientInformation.TabPages
                     If individualTab.Name = "tabPagePathology" Or individualTab.Name = "tabPageRadiology" Then
-                        tabControlDetails.Controls.Remove(tabControlDetails.TabPages(i))
+                        tabPatientInformation.Controls.Remove(tabPatientInformation.TabPages(i))
                     Else
                         i = i + 1
                     End If
@@ -258,7 +258,7 @@ Partial Public Class frmMain
             panelBookingDetails.Visible = False
             panelPatientDetails.Visible = False
             panelAppointmentList.Visible = False
-            cboLocation.Visible = False
+            ccLocation.Visible = False
             txtLocationSearch.Visible = False
             lblSchedulerOnly.Visible = True
 

@@ -307,7 +307,7 @@ Partial Public Class frmMain
 
 #Region " Class Scoped Events & Methods "
 
-	Private Sub mnuHelpAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub mnuHelpAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbAbout.ItemClick
 		My.Forms.frmAbout.Show()
 	End Sub
 

@@ -7,10 +7,11 @@ Imports DevExpress.XtraRichEdit.API.Native
 Partial Public Class frmNotesBasic
     Inherits Global.DevExpress.XtraEditors.XtraForm
 
-    Dim customDictionary As SpellCheckerCustomDictionary
+    Dim customDictionary As New SpellCheckerCustomDictionary
     Dim strNotesDirectory As String
+    Dim hasFormChanged As Boolean
+    Dim isFormLoading As Boolean
 
-    Friend WithEvents rtfText As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents SpellChecker1 As DevExpress.XtraSpellChecker.SpellChecker
     Friend WithEvents lstNotes As System.Windows.Forms.ListBox
     Friend WithEvents cboPatients As System.Windows.Forms.ComboBox
@@ -19,27 +20,36 @@ Partial Public Class frmNotesBasic
 
 #Region "Properties and Functions"
 
+    Private Sub frmNotesBasic_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FillNotesComboBoxBasic()
+    End Sub
+
+    ''' <summary>A patient's notes folder under the notes directory, e.g. "42\" for patient 42.</summary>
+    Private Function GetPatientFolder(ByVal intPatientId As Integer) As String
+        Return intPatientId & "\"
+    End Function
+
     Private Sub SavePatientNoteBasic(ByVal strFilename As String)
 
         Try
 
             Dim strSQL As String = cSQLQueries.GetSQL(1006)
-            Dim command As SqlCommand = New SqlCommand(strSQL, conn)
+            Dim command As SqlCommand = New SqlCommand(strSQL, gConnection)
             Dim param1 As SqlParameter = command.Parameters.AddWithValue("@file_name", strFilename)
 
             ' The shared connection is closed after each query, so each caller opens it only when
             ' it is closed.
-            If conn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 command.Connection.Open()
             End If
 
             command.ExecuteNonQuery()
-            conn.Close()
+            gConnection.Close()
 
         Catch ex As Exception
 
-            conn.Close()
-            ShowErrorDialog(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
@@ -51,13 +61,13 @@ Partial Public Class frmNotesBasic
         Dim dr As SqlDataReader
         Dim strName As String
         Dim strSQL As String = cSQLQueries.GetSQL(1005)
-        command = New SqlCommand(strSQL, conn)
+        command = New SqlCommand(strSQL, gConnection)
 
         Try
 
             command.CommandType = CommandType.StoredProcedure
 
-            If conn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 command.Connection.Open()
             End If
 
@@ -79,13 +89,13 @@ Partial Public Class frmNotesBasic
 
         Catch ex As Exception
 
-            ShowErrorDialog(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
         command = Nothing
 
-        conn.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -95,7 +105,7 @@ Partial Public Class frmNotesBasic
         ' piling up words from earlier checks.
         customDictionary.Clear()
         customDictionary.AddWords(lstNotes.Items)
-        SpellChecker1.Check(rtfText)
+        SpellChecker1.Check(RichEditControl1)
 
     End Sub
 
@@ -105,17 +115,18 @@ Partial Public Class frmNotesBasic
             Try
 
                 Dim intPat As Integer
-                intPat = CType(cboPatients.SelectedItem, clsComboValue).Id
+                intPat = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
                 ' Parts are joined with no separator, so the directory and GetPatientFolder must
                 ' supply their own. Example: patient 42 gives a file name ending in
                 ' "42PatientNote.rtf".
                 Dim strSaveString As String = strNotesDirectory & GetPatientFolder(intPat) & intPat & "PatientNote.rtf"
-                rtfText.SaveDocument(strSaveString, DocumentFormat.Rtf)
+                RichEditControl1.SaveDocument(strSaveString, DocumentFormat.Rtf)
+                SavePatientNoteBasic(strSaveString)
                 hasFormChanged = False
                 Dim answer As MsgBoxResult = MsgBox("Note has been saved.", MsgBoxStyle.Information, "Note Saved.")
 
             Catch ex As Exception
-                ShowErrorDialog(Me, ex.StackTrace, ex.Message, True, "")
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
             End Try
         End If
@@ -130,13 +141,13 @@ Partial Public Class frmNotesBasic
         Try
             cboPatients.Items.Clear()
             cboOrders.Items.Clear()
-            Dim comm As SqlCommand = New SqlCommand(strSQL, conn)
+            Dim comm As SqlCommand = New SqlCommand(strSQL, gConnection)
             ' With All set, no @ClinicianID parameter is sent.
             If Not All Then
                 Dim param As SqlParameter = comm.Parameters.AddWithValue("@ClinicianID", intPatientId)
             End If
             comm.CommandType = CommandType.StoredProcedure
-            If conn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 comm.Connection.Open()
             End If
 
@@ -144,7 +155,7 @@ Partial Public Class frmNotesBasic
             Dim strLastName As String = ""
             ' The blank first entry has id 0 and empty text, so choosing it is ignored by the load
             ' and save handlers, which test for empty text.
-            cboPatients.Items.Add(New clsComboValue(id, strLastName))
+            cboPatients.Items.Add(New Combo_Item(id, strLastName))
             While dr.Read
                 If Not dr.IsDBNull(0) Then
                     strLastName = "" & dr.GetString(1)
@@ -161,25 +172,25 @@ Partial Public Class frmNotesBasic
 
 
                 id = CLng(dr.GetValue(0))
-                cboPatients.Items.Add(New clsComboValue(id, strLastName))
+                cboPatients.Items.Add(New Combo_Item(id, strLastName))
                 cboOrders.Items.Add(id)
             End While
 
 
             dr.Close()
             comm = Nothing
-            conn.Close()
+            gConnection.Close()
 
         Catch ex As Exception
 
-            conn.Close()
-            ShowErrorDialog(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
     End Sub
 
-    Private Sub rtfText_ContentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtfText.ContentChanged
+    Private Sub rtfText_ContentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RichEditControl1.ContentChanged
         If Not isFormLoading Then
             hasFormChanged = True
 
@@ -199,7 +210,7 @@ Partial Public Class frmNotesBasic
                 ' mark the note as edited.
                 isFormLoading = True
                 LoadNoteRTF()
-                rtfText.Enabled = True
+                RichEditControl1.Enabled = True
                 hasFormChanged = False
             End If
         End If
@@ -214,6 +225,7 @@ Partial Public Class frmNotesBasic
             Dim prog As New clsProgramOptions
             prog.GetProgramOptions()
             strClinicPath = prog.NotesPath
+            strNotesDirectory = strClinicPath
 
             ' Returns before the editor is cleared, so the previous patient's note stays on
             ' screen.
@@ -226,12 +238,12 @@ Partial Public Class frmNotesBasic
             End If
 
             Me.Cursor = Cursors.WaitCursor
-            With Me.rtfText
+            With Me.RichEditControl1
                 .ResetText()
             End With
 
             Dim intpatID As Integer
-            intpatID = CType(cboPatients.SelectedItem, clsComboValue).Id
+            intpatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
             Dim strPatientNoteFolder As String
             strPatientNoteFolder = strClinicPath & GetPatientFolder(intpatID)
 
@@ -247,7 +259,7 @@ Partial Public Class frmNotesBasic
             ' A new note gets only a header with the patient's name; nothing is written to disk
             ' until Save is pressed.
             If IO.File.Exists(strFilePath) = False Then
-                Dim doc As Document = rtfText.Document
+                Dim doc As Document = RichEditControl1.Document
                 Dim sectionPage As Section = doc.Sections(0)
                 Dim subDoc As SubDocument = sectionPage.BeginUpdateHeader(HeaderFooterType.Primary)
                 subDoc.InsertText(subDoc.CreatePosition(0), GetPatientName(intpatID))
@@ -260,17 +272,17 @@ Partial Public Class frmNotesBasic
                 characterProperties1.UnderlineColor = Color.Black
                 subDoc.EndUpdateCharacters(characterProperties1)
                 sectionPage.EndUpdateHeader(subDoc)
-                rtfText.Document.Sections(0).EndUpdateHeader(subDoc)
+                RichEditControl1.Document.Sections(0).EndUpdateHeader(subDoc)
 
             Else
-                rtfText.LoadDocument(strFilePath, DocumentFormat.Rtf)
+                RichEditControl1.LoadDocument(strFilePath, DocumentFormat.Rtf)
             End If
 
             isFormLoading = True
             hasFormChanged = False
 
         Catch ex As Exception
-            ShowErrorDialog(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' Runs after the Try as well, so the note is treated as unchanged even when loading
         ' failed.
@@ -292,10 +304,10 @@ Partial Public Class frmNotesBasic
             ' only the first row's name is read. Returns an empty string when no row comes back or
             ' the query fails.
             strSQL = cSQLQueries.GetSQL(1008)
-            command = New SqlCommand(strSQL, conn)
+            command = New SqlCommand(strSQL, gConnection)
             Dim param As SqlParameter = command.Parameters.AddWithValue("@ClinicianID", intPatientId)
             command.CommandType = CommandType.StoredProcedure
-            If conn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 command.Connection.Open()
             End If
 
@@ -308,12 +320,12 @@ Partial Public Class frmNotesBasic
             End If
             dr.Close()
             command = Nothing
-            conn.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            ShowErrorDialog(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
-            conn.Close()
+            gConnection.Close()
             PatientName = ""
 
         End Try

@@ -1,10 +1,13 @@
 Imports System.Data.SqlClient
 Public Class frmNotesLegacy1
 
+    ' "Search" turns the list into a patient chooser.
+    Private CaptureMode As String = ""
+
     Private Sub frmNotes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Fill patient combobox
         FillPatientComboBoxNotes(True, 0)
-        If General.CaptureMode = "Search" Then
+        If CaptureMode = "Search" Then
             Me.Text = " - Click a row to change that patient"
             lblPatient.Text = "Change Patient:"
         End If
@@ -19,7 +22,7 @@ Public Class frmNotesLegacy1
         Try
             cboPatient.Items.Clear()
             cboPatientIndex.Items.Clear()
-            cmd = New SqlCommand(strSql, General.con)
+            cmd = New SqlCommand(strSql, gConnection)
 
             ' When All is True no @Id is sent, so the procedure runs with its own parameter
             ' default.
@@ -28,9 +31,9 @@ Public Class frmNotesLegacy1
             End If
 
             cmd.CommandType = CommandType.StoredProcedure
-            ' General.con is shared, so it is opened only when closed and is closed again on both
+            ' gConnection is shared, so it is opened only when closed and is closed again on both
             ' the success and the error path.
-            If General.con.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             myreader = cmd.ExecuteReader
@@ -53,7 +56,7 @@ Public Class frmNotesLegacy1
                     End If
                 End If
                 longPatientId = myreader.GetValue(0)
-                cboPatient.Items.Add(New clsComboBoxPatientItem(longPatientId, strPatientComboboxName))
+                cboPatient.Items.Add(New Combo_Item(longPatientId, strPatientComboboxName))
 
                 ' Keeps cboPatientIndex in step with cboPatient, so the same index in both lists
                 ' refers to the same patient.
@@ -61,10 +64,10 @@ Public Class frmNotesLegacy1
             Loop
             myreader.Close()
             cmd = Nothing
-            con.Close()
+            gConnection.Close()
         Catch ex As Exception
-            con.Close()
-            errorlog(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -73,8 +76,8 @@ Public Class frmNotesLegacy1
     End Sub
 
     Public Sub GetPatientNotesLegacy()
-        ' Needs a selected item; every item added above is a clsComboBoxPatientItem.
-        Dim intThisPatientId As Integer = DirectCast(cboPatient.SelectedItem, clsComboBoxPatientItem).ComboId
+        ' Needs a selected item; every item added above is a Combo_Item.
+        Dim intThisPatientId As Integer = DirectCast(cboPatient.SelectedItem, Combo_Item).Item_Value
         Dim dbdr As SqlDataReader
         Dim cmd As SqlCommand
         Dim strSql As String = "uspRetrieveLegacyNotes"
@@ -84,10 +87,10 @@ Public Class frmNotesLegacy1
         Dim strNote As String
         Try
             Me.dgvNotes.Rows.Clear()
-            cmd = New SqlCommand(strSql, General.con)
+            cmd = New SqlCommand(strSql, gConnection)
             cmd.Parameters.AddWithValue("@Id", intThisPatientId)
             cmd.CommandType = CommandType.StoredProcedure
-            If con.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             dbdr = cmd.ExecuteReader
@@ -101,12 +104,12 @@ Public Class frmNotesLegacy1
             Loop
             dbdr.Close()
         Catch ex As Exception
-            errorlog(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
         ' Runs after the Try, so the connection is closed whether or not the read failed.
-        General.con.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
@@ -117,10 +120,10 @@ Public Class frmNotesLegacy1
         ' Empty text means no patient is chosen, so nothing opens.
         If cboPatient.Text = "" Then
         Else
-            Dim intThisPatientId As Integer = DirectCast(cboPatient.SelectedItem, clsComboBoxPatientItem).ComboId
-            PrepareForm(frmNotesLegacyAdd, False)
+            Dim intThisPatientId As Integer = DirectCast(cboPatient.SelectedItem, Combo_Item).Item_Value
+            FormAlreadyOpen(frmNotesLegacyAdd, False)
             frmNotesLegacyAdd.Show()
-            frmNotesLegacyAdd.txtPatientId.Text = intThisPatientId
+            frmNotesLegacyAdd.lblPatientId.Text = intThisPatientId
 
             Dim oAppointment As clsAppointment = New clsAppointment
             oAppointment.GetAppointmentByID(intThisPatientId)
@@ -137,16 +140,16 @@ Public Class frmNotesLegacy1
         Try
             intRowIndex = Me.dgvNotes.CurrentCellAddress.Y
             intColIndex = Me.dgvNotes.CurrentCellAddress.X
-            PrepareForm(frmNotesLegacyAdd, False)
+            FormAlreadyOpen(frmNotesLegacyAdd, False)
             frmNotesLegacyAdd.Show()
             Dim intPatientId As Integer
 
-            intPatientId = DirectCast(cboPatient.SelectedItem, clsComboBoxPatientItem).ComboId
+            intPatientId = DirectCast(cboPatient.SelectedItem, Combo_Item).Item_Value
 
 
-            frmNotesLegacyAdd.txtPatientId.Text = intPatientId
+            frmNotesLegacyAdd.lblPatientId.Text = intPatientId
             ' Column 0 is the hidden Id and column 2 is the note; the date is not passed on.
-            frmNotesLegacyAdd.txtNoteId.Text = Me.dgvNotes(0, intRowIndex).Value
+            frmNotesLegacyAdd.lblNoteId.Text = Me.dgvNotes(0, intRowIndex).Value
             frmNotesLegacyAdd.txtNote.Text = Me.dgvNotes(2, intRowIndex).Value
 
             Dim oAppointment As clsAppointment = New clsAppointment

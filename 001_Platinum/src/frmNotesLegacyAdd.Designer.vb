@@ -81,7 +81,7 @@ Partial Class frmNotesLegacyAdd
         'btnCancel
         '
         Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnCancel.Image = Global.Platinum.My.Resources.ApplicationIcons.Button_Cancel
+        Me.btnCancel.Image = Global.Platinum.My.Resources.Button_Cancel
         Me.btnCancel.Location = New System.Drawing.Point(721, 612)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(86, 30)
@@ -91,7 +91,7 @@ Partial Class frmNotesLegacyAdd
         'btnUpdate
         '
         Me.btnUpdate.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnUpdate.Image = Global.Platinum.My.Resources.ApplicationIcons.Button_Accept
+        Me.btnUpdate.Image = Global.Platinum.My.Resources.Button_Accept
         Me.btnUpdate.Location = New System.Drawing.Point(596, 612)
         Me.btnUpdate.Name = "btnUpdate"
         Me.btnUpdate.Size = New System.Drawing.Size(86, 30)
@@ -101,7 +101,7 @@ Partial Class frmNotesLegacyAdd
         'btnDeleteNote
         '
         Me.btnDeleteNote.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnDeleteNote.Image = Global.Platinum.My.Resources.ApplicationIcons.Button_Cancel
+        Me.btnDeleteNote.Image = Global.Platinum.My.Resources.Button_Cancel
         Me.btnDeleteNote.Location = New System.Drawing.Point(224, 612)
         Me.btnDeleteNote.Name = "btnDeleteNote"
         Me.btnDeleteNote.Size = New System.Drawing.Size(98, 30)

@@ -4,6 +4,9 @@ Imports DevExpress.XtraEditors.Repository
 
 Public Class frmNotesLegacyAdd
 
+    ' "False" opens the note read-only as "View Note".
+    Private EditMode As String = ""
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
@@ -16,7 +19,7 @@ Public Class frmNotesLegacyAdd
         Dim textToSave As String
 
         sqlStr = ""
-        cmd = New SqlCommand(sqlStr, DBCon)
+        cmd = New SqlCommand(sqlStr, gConnection)
         localNoteId = 0
         newNoteError = 0
 
@@ -49,20 +52,20 @@ Public Class frmNotesLegacyAdd
 
             ' State 0 is Closed. The connection is opened only if it is closed, and it is closed
             ' again on either path.
-            If DBCon.State = 0 Then
-                DBCon.Open()
+            If gConnection.State = 0 Then
+                gConnection.Open()
             End If
 
             cmd.ExecuteScalar()
-            DBCon.Close()
+            gConnection.Close()
         Catch ex As Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            DBCon.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
 
         ' This runs even after a failed save, so the overview refreshes and the dialog closes
         ' either way.
-        cGlobal.cApp.cPatientOverviewObj.cPatientView.GetPatientNotesLegacy()
+        frmNotesLegacy1.GetPatientNotesLegacy()
 
         Me.Close()
 
@@ -83,20 +86,20 @@ Public Class frmNotesLegacyAdd
 
         ' Deletes the note from the list
         sqlStr = "DELETE from PatientsNotesLegacy where NoteId = " & CInt(lblNoteId.Text)
-        cmd = New SqlCommand(sqlStr, DBCon)
+        cmd = New SqlCommand(sqlStr, gConnection)
         Try
             cmd.CommandType = Data.CommandType.Text
             cmd.CommandText = sqlStr
-            If DBCon.State = 0 Then
-                DBCon.Open()
+            If gConnection.State = 0 Then
+                gConnection.Open()
             End If
             cmd.ExecuteScalar()
-            DBCon.Close()
+            gConnection.Close()
         Catch ex As Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            DBCon.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
-        cGlobal.cApp.cPatientOverviewObj.cPatientView.GetPatientNotesLegacy()
+        frmNotesLegacy1.GetPatientNotesLegacy()
         Me.Close()
 
 

@@ -5,26 +5,13 @@ Partial Public Class frmOptions
     Dim LoadingForm As Boolean
     Private WithEvents oSMTP As SMTPSession
 
-    Friend WithEvents txtCompanyAddress As System.Windows.Forms.TextBox
     Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents ckMonthlyRotaVisits As System.Windows.Forms.CheckBox
     Friend WithEvents btnMaintenanceTypes As System.Windows.Forms.Button
     Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
     Friend WithEvents ckAllPeriodicals As System.Windows.Forms.CheckBox
-    Friend WithEvents cmbDaysSecond As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cmbDaysFirst As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ckEmailEnabled As System.Windows.Forms.CheckBox
-    Friend WithEvents txtEmailWorkstation As System.Windows.Forms.TextBox
-    Friend WithEvents txtEmailSignature As System.Windows.Forms.TextBox
-    Friend WithEvents txtEmailMessage As System.Windows.Forms.TextBox
-    Friend WithEvents txtEmailSubject As System.Windows.Forms.TextBox
-    Friend WithEvents txtEmailDisclaimer As System.Windows.Forms.TextBox
-    Friend WithEvents teSendTime As DevExpress.XtraEditors.TimeEdit
-    Friend WithEvents txtReplyAddress As System.Windows.Forms.TextBox
-    Friend WithEvents lblResourceCodeReference As System.Windows.Forms.Label
-    Friend WithEvents lblLiveScan As System.Windows.Forms.Label
 
-    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
 
@@ -32,7 +19,7 @@ Partial Public Class frmOptions
         ' This drops only the form's reference to the mail session. It does not call anything on
         ' the session itself.
         oSMTP = Nothing
-        ' This is cleared on every close, whether from btnClose or any other route.
+        ' This is cleared on every close, whether from btnCancel or any other route.
         ActivateSystemOptions = False
     End Sub
 
@@ -59,7 +46,7 @@ Partial Public Class frmOptions
 
         'Company Details
         txtCompanyName.Text = Name
-        txtCompanyAddress.Text = Address
+        txtCompanyAddr.Text = Address
         txtCompanyPhone.Text = Phone
 
 
@@ -76,18 +63,18 @@ Partial Public Class frmOptions
         'Email Options
         EmailOptions = New clsEmailOptions
         EmailOptions.GetEmailOptions()
-        ckEmailEnabled.Checked = EmailOptions.EmailEnabled
-        teSendTime.Time = EmailOptions.SendTime
-        txtEmailWorkstation.Text = EmailOptions.Workstation
-        cmbDaysFirst.EditValue = EmailOptions.DaysFirst
-        cmbDaysSecond.EditValue = EmailOptions.DaysSecond
+        ckEmailsEnabled.Checked = EmailOptions.EmailEnabled
+        teSendEmails.Time = EmailOptions.SendTime
+        txtWorkstation.Text = EmailOptions.Workstation
+        cboFirstEmailDays.EditValue = EmailOptions.DaysFirst
+        cboSecondEmailDays.EditValue = EmailOptions.DaysSecond
         txtEmailLicense.Text = EmailOptions.EmailLicense
-        txtEmailSubject.Text = EmailOptions.Subject
-        txtEmailMessage.Text = EmailOptions.Message
-        txtEmailSignature.Text = EmailOptions.Signature
-        txtEmailDisclaimer.Text = EmailOptions.Disclaimer
+        txtSubject.Text = EmailOptions.Subject
+        txtMessage.Text = EmailOptions.Message
+        txtSignature.Text = EmailOptions.Signature
+        txtDisclaimer.Text = EmailOptions.Disclaimer
         ckAllowReply.Checked = EmailOptions.AllowReply
-        txtReplyAddress.Text = EmailOptions.ReplyAddress
+        txtReplyEmailAddress.Text = EmailOptions.ReplyAddress
         ckIncludeResource.Checked = EmailOptions.IncludeResource
         ' This is only reached if every assignment above succeeds. If one throws, LoadingForm
         ' stays True.
@@ -97,7 +84,7 @@ Partial Public Class frmOptions
         ' These captions change only for this client version. Because they are set after
         ' TranslateAllControls, they override the translated text. Other versions keep the
         ' translated text.
-        If clientVersion = CustomText(49065) Then
+        If gVersion = CustomText(49065) Then
             btnMaintenanceTypes.Text = CustomText(181545)
             GroupControl5.Text = CustomText(181596)
             ckMonthlyRotaVisits.Text = CustomText(181629)
@@ -105,18 +92,18 @@ Partial Public Class frmOptions
             CheckBox10.Text = CustomText(181779)
         End If
 
-        lblResourceCodeReference.Text = CStr(CodeCaption)
+        lblLocations.Text = CStr(gintLocations)
 
-        lblResources.Text = CStr(ResourcesCaption)
-        lblUsers.Text = CStr(UsersCaption)
-        lblScanners.Text = CStr(ScannersCaption)
-        lblViewers.Text = CStr(ViewersCaption)
+        lblResources.Text = CStr(gintResources)
+        lblUsers.Text = CStr(gintUsers)
+        lblScanners.Text = CStr(gintScanners)
+        lblViewers.Text = CStr(gintViewers)
 
         ' IIf evaluates both CustomText calls every time. A status of 0 gives text 316 and any
         ' other value gives text 309. The same rule applies to the SMS and LiveScan labels.
-        lblEmailReminders.Text = IIf(EmailRemindersStatus = 0, CustomText(316), CustomText(309))
-        lblSMS.Text = IIf(SMSStatus = 0, CustomText(316), CustomText(309))
-        lblLiveScan.Text = IIf(LiveScanStatus = 0, CustomText(316), CustomText(309))
+        lblEmailReminders.Text = IIf(gintAlerts = 0, CustomText(316), CustomText(309))
+        lblSMS.Text = IIf(gintSMS = 0, CustomText(316), CustomText(309))
+        lblTele.Text = IIf(gintCalls = 0, CustomText(316), CustomText(309))
     End Sub
 
 End Class

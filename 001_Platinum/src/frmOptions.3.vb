@@ -114,17 +114,17 @@ Partial Public Class frmOptions
     ''' Every check returns before any save runs, so a rejected entry writes nothing to the
     ''' database.
     ''' </summary>
-    Private Sub cmdOkay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOkay.Click
+    Private Sub cmdOkay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Dim lngPosition As Long = 0
         Dim intPos As Integer
-        If Not modValidate.Entry.IsValid(txtSystemName, "System Name") Then
+        If Not basic_Validate.sub_Text_Box(txtSystemName, "System Name") Then
             'Do nothing
             Exit Sub
         End If
-        If Not modValidate.Entry.IsValid(txtRingTime, "Ring Time") Then
+        If Not basic_Validate.sub_Text_Box(txtRingTime, "Ring Time") Then
             Exit Sub
         End If
-        If Not modValidate.Entry.IsValid(txtStamp, "Stamp") Then
+        If Not basic_Validate.sub_Text_Box(txtStamp, "Stamp") Then
             Exit Sub
         End If
         ' InStr is 1-based and returns 0 when the apostrophe is absent, so any non-zero result
@@ -153,7 +153,7 @@ Partial Public Class frmOptions
         End If
         ' The reload comes after all four saves. SaveProgramOptions and saveRoomOptions catch and
         ' report their own errors, so the reload still runs after either update fails.
-        DataModule.RefreshOptions()
+        frmMain.RefreshOptions()
         CenterForm(gstrFormTitle)
     End Sub
 
@@ -184,10 +184,10 @@ Partial Public Class frmOptions
         Try
             ' The connection is opened only when it is closed. It is closed again after the Try,
             ' so each save leaves it closed for the next one.
-            If gdbPlatinumConnection.State = ConnectionState.Closed Then
-                gdbPlatinumConnection.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim cmdUpdate As New SqlCommand(strQuery, gdbPlatinumConnection)
+            Dim cmdUpdate As New SqlCommand(strQuery, gConnection)
             cmdUpdate.Parameters.AddWithValue("@SystemName", strSystemName)
             cmdUpdate.Parameters.AddWithValue("@SearchPath", strSearchPath)
             cmdUpdate.Parameters.AddWithValue("@MobileAlert", strMobileAlert)
@@ -197,10 +197,10 @@ Partial Public Class frmOptions
             Dim n As Integer = cmdUpdate.ExecuteNonQuery()
             cmdUpdate.Dispose()
         Catch ex As Exception
-            ShowError(Me, "Login.SaveContent", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "Login.SaveContent", ex.Message, True, "")
         End Try
         ' This sits outside the Try, so it also runs after a failed update.
-        gdbPlatinumConnection.Close()
+        gConnection.Close()
     End Sub
 
     ''' <summary>
@@ -246,7 +246,7 @@ Partial Public Class frmOptions
 
             ' SqlClient binds these parameters by name, so the order of the AddWithValue calls
             ' does not have to match the SET list. Boolean values are sent as bit.
-            Dim cmdUpdate As New SqlCommand(strQuery, gdbPlatinumConnection)
+            Dim cmdUpdate As New SqlCommand(strQuery, gConnection)
             Dim oParam1 As SqlParameter = cmdUpdate.Parameters.AddWithValue("@T1", blnCheck)
             Dim oParam2 As SqlParameter = cmdUpdate.Parameters.AddWithValue("@T2", strStartupTime)
             Dim oParam3 As SqlParameter = cmdUpdate.Parameters.AddWithValue("@T3", strRoomName)
@@ -261,18 +261,18 @@ Partial Public Class frmOptions
             Dim oParam12 As SqlParameter = cmdUpdate.Parameters.AddWithValue("@T12", strSearchResults)
             cmdUpdate.Parameters.AddWithValue("@T13", blnEligibility)
 
-            ' cmdUpdate.Connection is the same object as gdbPlatinumConnection, so this opens the
+            ' cmdUpdate.Connection is the same object as gConnection, so this opens the
             ' shared connection.
-            If gdbPlatinumConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmdUpdate.Connection.Open()
             End If
             Dim n As Integer = cmdUpdate.ExecuteNonQuery()
         Catch ex As Exception
-            ShowError(Me, "Login.saveOptions", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "Login.saveOptions", ex.Message, True, "")
         End Try
         ' This runs whether or not the update succeeded, which leaves the shared connection closed
         ' on return.
-        gdbPlatinumConnection.Close()
+        gConnection.Close()
     End Sub
 
 #End Region

@@ -172,28 +172,28 @@ Partial Public Class frmOptions
             ' written and the form is only refreshed.
             strWord = Strings.Right(strUpdateClause, 4)
             If strWord = PassChanged Then Me.Refresh() : Exit Sub
-            InsertIntoCashierAudit(strTableName, strCashierAudit, 0)
+            InsertAudit(strTableName, strCashierAudit, 0)
             ' Opened only when needed, because calling Open on a connection that is already open
             ' throws.
-            If Conn.State <> Data.ConnectionState.Open Then Conn.Open()
+            If gConnection.State <> Data.ConnectionState.Open Then gConnection.Open()
             ' The generated clause replaces the update command on every save. Update runs it for
             ' the changed rows of this table only.
-            setsDA.UpdateCommand = Conn.CreateCommand
+            setsDA.UpdateCommand = gConnection.CreateCommand
             setsDA.UpdateCommand.CommandText = strUpdateClause
             setsDA.Update(setsDS, TableName)
 
-            InsertIntoCashierAudit(strTableName, strCashierAudit, 0)
+            InsertAudit(strTableName, strCashierAudit, 0)
 
         Catch ex As Exception
             ' Any failure is reported and the method returns at once, so the connection stays as
             ' it was and the adapter and dataset are not disposed.
-            ShowCustomMessageBox(Me, MessageHeader, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, MessageHeader, ex.Message, True, "")
             Exit Sub
         End Try
 
         ' Reached only after a successful update.
         setsDA.Dispose()
-        Conn.Close()
+        gConnection.Close()
         setsDS.Dispose()
 
         Me.Refresh()

@@ -5,15 +5,15 @@ Partial Public Class frmOptions
         Dim daysnum As String = ""
         dtpatlim20_clear.Clear()
         dtpatlim20_clear.Dispose()
-        da20.SelectCommand = New SqlClient.SqlCommand(SQL.getmod20days, sql0)
+        da20.SelectCommand = New SqlClient.SqlCommand(SQL.getmod20days, gConnection)
         Try
-            If (sql0.State <> ConnectionState.Open) Then
-                sql0.Open()
+            If (gConnection.State <> ConnectionState.Open) Then
+                gConnection.Open()
             End If
             da20.SelectCommand.CommandType = CommandType.StoredProcedure
             Dim Records0 As Integer = da20.Fill(dtpatlim20_clear, SQL.dtp)
             da20.Dispose()
-            sql0.Close()
+            gConnection.Close()
             Dim dt As DataTable = dtpatlim20_clear.Tables(SQL.dtp)
             ' Only the first row is used. An empty result leaves every control as it was.
             If dt.Rows.Count > 0 Then
@@ -157,7 +157,7 @@ Partial Public Class frmOptions
             dt = Nothing
 
         Catch ex As Exception
-            dx.errmsg(Me, Me.Name, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, Me.Name, ex.Message, True, "")
         End Try
 
     End Sub

@@ -4,23 +4,12 @@ Imports System.Xml
 Partial Public Class frmOptions
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents c57a5a0483d366f6d49d3a450a1016741 As System.Windows.Forms.ComboBox
-    Friend WithEvents c84953f7f0c22dcea942bb00d6190c121 As System.Windows.Forms.TextBox
-    Friend WithEvents c00f453598c1d7d64cc017eab9b7fe020 As System.Windows.Forms.TextBox
-    Friend WithEvents cc25d048806bb64caa261759c68becda4 As System.Windows.Forms.TextBox
-    Friend WithEvents c039384fda7403fa6cb2993ea0c9bc1ee As System.Windows.Forms.Label
-    Friend WithEvents cf68d09048f5cb78b53495818caa3c107 As System.Windows.Forms.TextBox
-    Friend WithEvents ce4f1344b2c8b6306870bd9c5d22107c9 As DevExpress.XtraEditors.ColorEdit
-    Friend WithEvents c3a9eb6f2f22f48b8350c6b4f7feece7c As System.Windows.Forms.TextBox
-    Friend WithEvents cbd83cb0db59eef54e680b0ff9f7390f5 As System.Windows.Forms.ComboBox
-    Friend WithEvents cd34c3633844cb6232314d87bfa46787a As System.Windows.Forms.Button
-    Friend WithEvents cdae0e84ea54ed463d21044c9e722cd92 As System.Windows.Forms.ComboBox
-    Friend WithEvents c2bfb7f9378f496e239582c872e5afa64 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCategoryPermission As System.Windows.Forms.CheckBox
 
-    Private Sub caf26393d297d9692b223081ca46cb041(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c57a5a0483d366f6d49d3a450a1016741.SelectedIndexChanged
+    Private Sub caf26393d297d9692b223081ca46cb041(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboServers.SelectedIndexChanged
         ' Clearing first makes the TextChanged event fire even when the chosen item matches the
         ' text already in the box.
-        cc25d048806bb64caa261759c68becda4.Text = "" : cc25d048806bb64caa261759c68becda4.Text = c57a5a0483d366f6d49d3a450a1016741.Text
+        txtAssignedServer.Text = "" : txtAssignedServer.Text = cboServers.Text
     End Sub
     ''' <summary>
     ''' Writes the three connection fields to the XML file, replacing any existing file. Each value
@@ -34,9 +23,9 @@ Partial Public Class frmOptions
         Dim ce0737cec9b5e7198a41b159655b94433 As XmlWriter = XmlWriter.Create(c3a487311cd059f5b11a0bb9dd2631bc2, c46e27548bf0417541bdb46829303b1e3)
         ce0737cec9b5e7198a41b159655b94433.WriteStartDocument()
         ce0737cec9b5e7198a41b159655b94433.WriteStartElement(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(70646))
-        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(70691), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.cc25d048806bb64caa261759c68becda4.Text)))
-        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(57309), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.c84953f7f0c22dcea942bb00d6190c121.Text)))
-        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(67523), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.c00f453598c1d7d64cc017eab9b7fe020.Text)))
+        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(70691), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.txtAssignedServer.Text)))
+        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(57309), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.txtLoginUser.Text)))
+        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(67523), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.txtLoginPassword.Text)))
         ce0737cec9b5e7198a41b159655b94433.WriteEndElement()
         ' Close flushes the writer and releases the file; without it the file can be left empty or
         ' partly written.
@@ -47,27 +36,27 @@ Partial Public Class frmOptions
     ''' Searches the network for SQL Server instances only while the list is empty, so repeated
     ''' clicks neither repeat the slow search nor add duplicate entries.
     ''' </summary>
-    Private Sub c52b8cfda18b404a941dd70d28b7800d9(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ca757cf22627a5dfa2ac493143b7f8727.Click
+    Private Sub c52b8cfda18b404a941dd70d28b7800d9(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetSQLServers.Click
         Dim c2f6108307b7355365fb099af331f461f As DataTable = Nothing
         Me.Cursor = Cursors.WaitCursor
         Try
-            If Me.c57a5a0483d366f6d49d3a450a1016741.Items.Count = 0 Then
+            If Me.cboServers.Items.Count = 0 Then
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
                 'Retrieve the enumerator instance and then the data
-                c2f6108307b7355365fb099af331f461f = Sql.SqlDataSourceEnumerator.Instance.GetDataSources()
+                c2f6108307b7355365fb099af331f461f = System.Data.Sql.SqlDataSourceEnumerator.Instance.GetDataSources()
                 'Populate the ComboBox
                 For Each r As System.Data.DataRow In c2f6108307b7355365fb099af331f461f.Rows
                     ' When the column looked up here is empty, only the other column's value is
                     ' listed; otherwise the two are joined with a separator string.
                     If r(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69928)).ToString() = "" Then
-                        Dim idx As Integer = Me.c57a5a0483d366f6d49d3a450a1016741.Items.Add(r(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69953)))
+                        Dim idx As Integer = Me.cboServers.Items.Add(r(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69953)))
                     Else
-                        Dim idx As Integer = Me.c57a5a0483d366f6d49d3a450a1016741.Items.Add(r(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69953)).ToString() + A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69974) + r(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69928)).ToString())
+                        Dim idx As Integer = Me.cboServers.Items.Add(r(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69953)).ToString() + A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69974) + r(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(69928)).ToString())
                     End If
                 Next r
             End If
         Catch ex As Exception
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(185735), ex.Message, True, "")
+            CreateErrorEMailMessage(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(185735), ex.Message, True, "")
         Finally
             System.Windows.Forms.Cursor.Current = Cursors.Default
             If Not c2f6108307b7355365fb099af331f461f Is Nothing Then
@@ -82,21 +71,21 @@ Partial Public Class frmOptions
         MsgBox(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(185780), MsgBoxStyle.Information, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(185837))
     End Sub
 
-    Private Sub c9b76d25eb3fbd14abe93fbe602fab65d(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cd70a5c9711fcfafb864903a0fc02690c.Click
+    Private Sub c9b76d25eb3fbd14abe93fbe602fab65d(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientNumbers.Click
         ' ShowDialog throws on a form that is already visible, so the shared form is hidden first.
-        A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.ce716ae6ef6d543f77b07462171f86a36.Visible = False
+        My.Forms.frmPatientNumberPattern.Visible = False
         ' Preselects one of three options from this label's text. Any unmatched text falls back to
         ' the same option as the first case.
-        If Me.c039384fda7403fa6cb2993ea0c9bc1ee.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(45492) Then
-            A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.ce716ae6ef6d543f77b07462171f86a36.ca63540577d434b8bb3f119cbf4af0452.Checked = True
-        ElseIf Me.c039384fda7403fa6cb2993ea0c9bc1ee.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(45495) Then
-            A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.ce716ae6ef6d543f77b07462171f86a36.c0b0b66757c613e338fae07eefaf9839d.Checked = True
-        ElseIf Me.c039384fda7403fa6cb2993ea0c9bc1ee.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(45498) Then
-            A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.ce716ae6ef6d543f77b07462171f86a36.c164c331ce0a673c9812539e95874502a.Checked = True
+        If Me.lblPatientNumberPattern.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(45492) Then
+            My.Forms.frmPatientNumberPattern.optTwoDigitYr.Checked = True
+        ElseIf Me.lblPatientNumberPattern.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(45495) Then
+            My.Forms.frmPatientNumberPattern.optFourDigitYear.Checked = True
+        ElseIf Me.lblPatientNumberPattern.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(45498) Then
+            My.Forms.frmPatientNumberPattern.optLastYearNumber.Checked = True
         Else
-            A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.ce716ae6ef6d543f77b07462171f86a36.ca63540577d434b8bb3f119cbf4af0452.Checked = True
+            My.Forms.frmPatientNumberPattern.optTwoDigitYr.Checked = True
         End If
-        Dim c29455ac04e1d4918ea20d3ad8a499bcc As DialogResult = A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.ce716ae6ef6d543f77b07462171f86a36.ShowDialog()
+        Dim c29455ac04e1d4918ea20d3ad8a499bcc As DialogResult = My.Forms.frmPatientNumberPattern.ShowDialog()
     End Sub
 
     ''' <summary>
@@ -104,10 +93,10 @@ Partial Public Class frmOptions
     ''' failure in opening or running the command shows one generic message, and the exception text
     ''' is not shown.
     ''' </summary>
-    Private Sub cd982b3261363347d94a1a8cf27e54dda(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c99acdd522b1808820ee29cd558e0afbd.Click
-        Dim c8f98f9377b3593f23ad59c4b73f6f117 As String = Me.cc25d048806bb64caa261759c68becda4.Text
-        Dim c7cf3ba0dd8e82da108b62ff35fd9d11f As String = Me.c84953f7f0c22dcea942bb00d6190c121.Text
-        Dim c975f5b48a795201fdae01f5bdfd5ecc2 As String = Me.c00f453598c1d7d64cc017eab9b7fe020.Text
+    Private Sub cd982b3261363347d94a1a8cf27e54dda(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTestLogin.Click
+        Dim c8f98f9377b3593f23ad59c4b73f6f117 As String = Me.txtAssignedServer.Text
+        Dim c7cf3ba0dd8e82da108b62ff35fd9d11f As String = Me.txtLoginUser.Text
+        Dim c975f5b48a795201fdae01f5bdfd5ecc2 As String = Me.txtLoginPassword.Text
         Dim c9f8f2af83b94b3c108dc7a60374b075d As String = ""
         c9f8f2af83b94b3c108dc7a60374b075d = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(185850) + c8f98f9377b3593f23ad59c4b73f6f117 + A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(185875) + c7cf3ba0dd8e82da108b62ff35fd9d11f + A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(185936) + c975f5b48a795201fdae01f5bdfd5ecc2
         Dim c2dfdeec5da2893283350b858113ef227 As New SqlConnection(c9f8f2af83b94b3c108dc7a60374b075d)
@@ -154,18 +143,18 @@ Partial Public Class frmOptions
         End If
         ce71ad9daf17a9d7dce5c3770574be0cd.Clear()
         ce71ad9daf17a9d7dce5c3770574be0cd.Dispose()
-        c4e6689241de8c82be2eefdd4da314b17.SelectCommand = New SqlCommand(c0ddb0016d38faddd7caa32beb2634252, A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e)
+        c4e6689241de8c82be2eefdd4da314b17.SelectCommand = New SqlCommand(c0ddb0016d38faddd7caa32beb2634252, gConnection)
         c4e6689241de8c82be2eefdd4da314b17.SelectCommand.CommandType = CommandType.Text
         Me.Cursor = Cursors.WaitCursor
         Try
-            If A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.State <> ConnectionState.Open Then
-                A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
             Dim c62b6de943f6d745bc25e6bada7fae32d As Integer = c4e6689241de8c82be2eefdd4da314b17.Fill(ce71ad9daf17a9d7dce5c3770574be0cd, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186228))
             c4e6689241de8c82be2eefdd4da314b17.Dispose()
             ' The shared connection is closed before the loop because each row update opens it
             ' again if closed and closes it afterwards.
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            gConnection.Close()
             With ce71ad9daf17a9d7dce5c3770574be0cd.Tables(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186228))
                 ' With no rows the loop is skipped and the success message still shows.
                 For c0c4d4cdffb80bb6e81aed53bf34fde70 = 0 To .Rows.Count - 1
@@ -180,8 +169,8 @@ Partial Public Class frmOptions
                 Next
             End With
         Catch ex As Exception
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186259), ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186259), ex.Message, True, "")
             Me.Cursor = Cursors.Default
             ' Leaves without the success message once an error has been reported.
             Exit Sub
@@ -204,25 +193,25 @@ Partial Public Class frmOptions
         c6bbc772cd76110b945221e37386d7c03 += A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186474)
         c6bbc772cd76110b945221e37386d7c03 &= cc3220330525907f1bac6a250caf22a92
         Try
-            If (A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed) Then
-                A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Open()
+            If (gConnection.State = ConnectionState.Closed) Then
+                gConnection.Open()
             End If
 
-            Dim c4c0ba76b3e81fbb1dc17c5d5b39c3fe6 As New SqlCommand(c6bbc772cd76110b945221e37386d7c03, A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e)
+            Dim c4c0ba76b3e81fbb1dc17c5d5b39c3fe6 As New SqlCommand(c6bbc772cd76110b945221e37386d7c03, gConnection)
             Dim c736abbff121a430d6bbee3501b0d38bc As Integer = c4c0ba76b3e81fbb1dc17c5d5b39c3fe6.ExecuteNonQuery()
             c4c0ba76b3e81fbb1dc17c5d5b39c3fe6.Dispose()
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.c55ffeccfc6474ff85e535f74f32f9337(c452cd1fc7ee3fd09085d7a3493caaab4, ca89938d94af6f675da4855d4f9cf36fc, cc3220330525907f1bac6a250caf22a92)
+            InsertAudit(c452cd1fc7ee3fd09085d7a3493caaab4, ca89938d94af6f675da4855d4f9cf36fc, cc3220330525907f1bac6a250caf22a92)
         Catch ce14b1f673a49e1d0f9c9e8b1eba70c53 As Exception
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186515), ce14b1f673a49e1d0f9c9e8b1eba70c53.Message, True, "")
+            CreateErrorEMailMessage(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186515), ce14b1f673a49e1d0f9c9e8b1eba70c53.Message, True, "")
         End Try
 
         ' Runs after success and after a reported error, leaving the shared connection closed in
         ' both cases.
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+        gConnection.Close()
 
     End Sub
 
-    Private Sub c9d974ba68341dccb4caf1317d0f54f38(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c62dec95ea30c2479d884052f48a952e8.Click
+    Private Sub c9d974ba68341dccb4caf1317d0f54f38(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn.Click
         ' Answering No to the first question ends here. Next, Yes and No choose the direction of
         ' the conversion, and Cancel or closing the box does nothing.
         If MsgBox(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(159254) + A.c1a5f6184e573d28d1024ab8c9e47e98c.c2d7462517119a19ab366d48dac5a15d0 + A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186564) + A.c1a5f6184e573d28d1024ab8c9e47e98c.c2d7462517119a19ab366d48dac5a15d0 + A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186607), MsgBoxStyle.YesNo, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(159254) + A.c1a5f6184e573d28d1024ab8c9e47e98c.c2d7462517119a19ab366d48dac5a15d0 + A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(186644)) = MsgBoxResult.No Then Exit Sub
@@ -236,13 +225,13 @@ Partial Public Class frmOptions
             cad937bc2ecc191ca1945d400c378938b(False)
         End If
     End Sub
-    Private Sub ce38e88c356b0adcbaa2245b016a89362(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ce4f1344b2c8b6306870bd9c5d22107c9.EditValueChanged
+    Private Sub ce38e88c356b0adcbaa2245b016a89362(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboColor.EditValueChanged
         ' An ARGB of 0 is transparent black, the value Color.Empty also gives, so the preview
         ' shows white instead.
-        If Me.ce4f1344b2c8b6306870bd9c5d22107c9.Color.ToArgb = 0 Then
-            Me.cf68d09048f5cb78b53495818caa3c107.BackColor = Color.White
+        If Me.cboColor.Color.ToArgb = 0 Then
+            Me.txtName.BackColor = Color.White
         Else
-            Me.cf68d09048f5cb78b53495818caa3c107.BackColor = Me.ce4f1344b2c8b6306870bd9c5d22107c9.Color
+            Me.txtName.BackColor = Me.cboColor.Color
         End If
     End Sub
     ''' <summary>
@@ -251,20 +240,20 @@ Partial Public Class frmOptions
     ''' </summary>
     Private Sub cda64151c11a6eb2f6293456c86c4a711()
         Dim c9788f4ffd8fe761128af02e31c03272b As Integer
-        c9788f4ffd8fe761128af02e31c03272b = CInt(Me.c3a9eb6f2f22f48b8350c6b4f7feece7c.Text)
+        c9788f4ffd8fe761128af02e31c03272b = CInt(Me.txtAppointmentCategoryId.Text)
         Dim cdb3db89c388f4a9190f2446138710d0c As Boolean = False
         ' Concatenating a Boolean inserts the text "False" into the SQL.
         Dim c3643f201d23d7aa517892c9035b279f7 As String = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187212) & cdb3db89c388f4a9190f2446138710d0c & A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(68543)
         Try
-            If A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed Then
-                A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim c4c0ba76b3e81fbb1dc17c5d5b39c3fe6 As New SqlCommand(c3643f201d23d7aa517892c9035b279f7, A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e)
+            Dim c4c0ba76b3e81fbb1dc17c5d5b39c3fe6 As New SqlCommand(c3643f201d23d7aa517892c9035b279f7, gConnection)
             Dim ccd9a4dd099a04d033ea835ef7c8fd374 As Integer = c4c0ba76b3e81fbb1dc17c5d5b39c3fe6.ExecuteNonQuery()
             c4c0ba76b3e81fbb1dc17c5d5b39c3fe6.Dispose()
         Catch ccab72249aba7ee32d68940118eb0a0dd As Exception
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187319), ccab72249aba7ee32d68940118eb0a0dd.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187319), ccab72249aba7ee32d68940118eb0a0dd.Message, True, "")
         End Try
     End Sub
 
@@ -273,9 +262,9 @@ Partial Public Class frmOptions
     ''' is refused with a warning. The two statements below run as separate commands with no shared
     ''' transaction.
     ''' </summary>
-    Private Sub c5337802bdc5de49d1795b2ae4d32f488(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cef37736350c32259b997d09243da0c2e.Click
-        If Trim(Me.cf68d09048f5cb78b53495818caa3c107.Text) = "" Then Exit Sub
-        If Me.cdae0e84ea54ed463d21044c9e722cd92.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(182018) And Me.cbd83cb0db59eef54e680b0ff9f7390f5.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(181866) Then
+    Private Sub c5337802bdc5de49d1795b2ae4d32f488(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddColor.Click
+        If Trim(Me.txtName.Text) = "" Then Exit Sub
+        If Me.cboCategoryHours.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(182018) And Me.cboCategoryMinutes.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(181866) Then
             MsgBox(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187368), MsgBoxStyle.Exclamation, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(42007))
 
             Exit Sub
@@ -286,22 +275,22 @@ Partial Public Class frmOptions
         cda64151c11a6eb2f6293456c86c4a711()
         Me.cd3eef9f9c0207756e7e08244886d3292()
 
-        Me.c3a9eb6f2f22f48b8350c6b4f7feece7c.Text = ""
-        Me.cf68d09048f5cb78b53495818caa3c107.Text = ""
-        Me.cf68d09048f5cb78b53495818caa3c107.BackColor = Color.White
-        Me.c2bfb7f9378f496e239582c872e5afa64.Checked = False
-        Me.cf68d09048f5cb78b53495818caa3c107.Enabled = False
+        Me.txtAppointmentCategoryId.Text = ""
+        Me.txtName.Text = ""
+        Me.txtName.BackColor = Color.White
+        Me.chkCategoryPermission.Checked = False
+        Me.txtName.Enabled = False
         ' Resetting to index 0 throws if a combo box has no items, so both lists must stay
         ' non-empty.
-        Me.cbd83cb0db59eef54e680b0ff9f7390f5.SelectedIndex = 0
-        Me.cd34c3633844cb6232314d87bfa46787a.Enabled = False
-        Me.cdae0e84ea54ed463d21044c9e722cd92.SelectedIndex = 0
+        Me.cboCategoryMinutes.SelectedIndex = 0
+        Me.btnDelete.Enabled = False
+        Me.cboCategoryHours.SelectedIndex = 0
 
-        Me.c0e5412408fd13882afea889bfd87a279()
+        Me.load_UserOptions()
         ' Reloads the category colours and the context menu on the main form so the new category
         ' appears there.
-        A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.ca461133f06c5de79fceea5b1480af864.LoadCategoryColors()
-        A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.ca461133f06c5de79fceea5b1480af864.LoadCategoryColorsToContextMenu()
+        frmMain.LoadCategoryColors()
+        frmMain.LoadCategoryColorsToContextMenu()
 
     End Sub
     ''' <summary>
@@ -312,34 +301,34 @@ Partial Public Class frmOptions
         Dim cd6cc73d5459732187c815ef96ef79d53 As String = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187450)
         Dim c9788f4ffd8fe761128af02e31c03272b As Integer
         ' Outside the Try, so non-numeric text throws to the caller.
-        c9788f4ffd8fe761128af02e31c03272b = CInt(Me.c3a9eb6f2f22f48b8350c6b4f7feece7c.Text)
+        c9788f4ffd8fe761128af02e31c03272b = CInt(Me.txtAppointmentCategoryId.Text)
         Dim c59ec00a1747b76b97cd721cab9d77068 As String
-        c59ec00a1747b76b97cd721cab9d77068 = ("" + Me.cf68d09048f5cb78b53495818caa3c107.Text).Replace("'", "''")
+        c59ec00a1747b76b97cd721cab9d77068 = ("" + Me.txtName.Text).Replace("'", "''")
         Dim c9826888cf59043f0996587277e14b2c7 As Integer
         ' Stored as a signed 32-bit ARGB value; for example, opaque red FF0000 gives -65536.
-        c9826888cf59043f0996587277e14b2c7 = Me.ce4f1344b2c8b6306870bd9c5d22107c9.Color.ToArgb()
+        c9826888cf59043f0996587277e14b2c7 = Me.cboColor.Color.ToArgb()
         ' Both combo texts must start with two digits; a shorter text makes Substring throw and
         ' non-digits make CInt throw.
-        Dim c75bf45b08a4e5818b8374f36eb9a6b02 As String = Me.cdae0e84ea54ed463d21044c9e722cd92.Text.Substring(0, 2)
-        Dim ccd48856979d47c2fd109e5f92bc019a6 As String = Me.cbd83cb0db59eef54e680b0ff9f7390f5.Text.Substring(0, 2)
+        Dim c75bf45b08a4e5818b8374f36eb9a6b02 As String = Me.cboCategoryHours.Text.Substring(0, 2)
+        Dim ccd48856979d47c2fd109e5f92bc019a6 As String = Me.cboCategoryMinutes.Text.Substring(0, 2)
         Dim c23d3cceeea7a1c8676c4c6790b7d0cc9 As Integer = 0
-        Dim cff5119799f6df26cbae81ce79ee011cf As Boolean = Me.c2bfb7f9378f496e239582c872e5afa64.Checked
+        Dim cff5119799f6df26cbae81ce79ee011cf As Boolean = Me.chkCategoryPermission.Checked
         ' The duration is in minutes: hours × 60 + minutes, so "01" and "30" give 90.
         c23d3cceeea7a1c8676c4c6790b7d0cc9 = CInt(c75bf45b08a4e5818b8374f36eb9a6b02) * 60 + CInt(ccd48856979d47c2fd109e5f92bc019a6)
         ' The Boolean is inserted as the text "True" or "False". The name already has its quotes
         ' doubled.
         Dim c09af6fda696164727230e2d8539353d2 As String = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187507) & c59ec00a1747b76b97cd721cab9d77068 & A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187600) & c9826888cf59043f0996587277e14b2c7 & A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187625) & c23d3cceeea7a1c8676c4c6790b7d0cc9 & A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187654) & cff5119799f6df26cbae81ce79ee011cf & A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187699) & c9788f4ffd8fe761128af02e31c03272b
         Try
-            If A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed Then
-                A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim c5537d8c0d7450c73285bbcc3f2b9707c As New SqlCommand(c09af6fda696164727230e2d8539353d2, A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e)
+            Dim c5537d8c0d7450c73285bbcc3f2b9707c As New SqlCommand(c09af6fda696164727230e2d8539353d2, gConnection)
             Dim ce7af6bea69e919e81c0bb7ff0a3ecb50 As Integer = c5537d8c0d7450c73285bbcc3f2b9707c.ExecuteNonQuery()
             c5537d8c0d7450c73285bbcc3f2b9707c.Dispose()
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.c55ffeccfc6474ff85e535f74f32f9337(c0271059025a7ad080aef311d8408d0b2, cd6cc73d5459732187c815ef96ef79d53, c9788f4ffd8fe761128af02e31c03272b)
+            InsertAudit(c0271059025a7ad080aef311d8408d0b2, cd6cc73d5459732187c815ef96ef79d53, c9788f4ffd8fe761128af02e31c03272b)
         Catch c549f471995a98d7e4e3836c6d4640007 As Exception
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187764), c549f471995a98d7e4e3836c6d4640007.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187764), c549f471995a98d7e4e3836c6d4640007.Message, True, "")
         End Try
     End Sub
 

@@ -23,15 +23,15 @@ Partial Public Class frmOptions
         Dim sPermission As String = ""
 
         Try
-            dgAppointmentCategories.Rows.Clear()
-            Dim oCMD As New SqlCommand(sSQL, clsADO.ConnectionObject)
+            dgvCategories.Rows.Clear()
+            Dim oCMD As New SqlCommand(sSQL, gConnection)
             oCMD.CommandType = CommandType.Text
 
-            If clsADO.ConnectionObject.State = ConnectionState.Closed Then oCMD.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then oCMD.Connection.Open()
             Dim reader As SqlDataReader = oCMD.ExecuteReader()
             While reader.Read()
                 Dim txtCell As New DataGridViewTextBoxCell
-                Dim textColumn As DataGridViewColumn = dgAppointmentCategories.Columns(1)
+                Dim textColumn As DataGridViewColumn = dgvCategories.Columns(1)
                 blnDataExists = True
                 iResourceId = CType(reader.GetValue(0), Long)
                 strResource = "" & reader.GetString(1)
@@ -69,22 +69,22 @@ Partial Public Class frmOptions
                 ' cell (column 1) gets that row's colour. Cells in other columns keep the default
                 ' style.
                 textColumn.CellTemplate = txtCell
-                dgAppointmentCategories.Rows.Add(iResourceId, strResource, strIconExtra, sPermission)
+                dgvCategories.Rows.Add(iResourceId, strResource, strIconExtra, sPermission)
             End While
             reader.Close()
             oCMD = Nothing
-            clsADO.ConnectionObject.Close()
+            gConnection.Close()
             ' Guarded because Rows(0) does not exist when the query returned no rows.
             If blnDataExists Then
 
                 ' Setting a current cell and then clearing the selection leaves the grid
                 ' positioned on the first row with nothing shown as selected.
-                dgAppointmentCategories.CurrentCell = dgAppointmentCategories.Rows(0).Cells(2)
-                dgAppointmentCategories.ClearSelection()
+                dgvCategories.CurrentCell = dgvCategories.Rows(0).Cells(2)
+                dgvCategories.ClearSelection()
             End If
         Catch ex As Exception
-            clsADO.ConnectionObject.Close()
-            clsADO.LogException(Me, My.Resources.frmOptions_03, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, My.Resources.frmOptions_03, ex.Message, True, "")
         End Try
 
     End Sub
@@ -93,49 +93,49 @@ Partial Public Class frmOptions
     ''' Copies the double-clicked row into the edit fields, using the current cell's row rather than
     ''' e.RowIndex.
     ''' </summary>
-    Private Sub dgAppointmentCategories_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgAppointmentCategories.CellDoubleClick
+    Private Sub dgAppointmentCategories_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvCategories.CellDoubleClick
         Dim Column As Integer
         Dim Row As Integer
         Dim strHours As String = ""
         Dim strAvailability As String = ""
 
 
-        Row = dgAppointmentCategories.CurrentCellAddress.Y
-        Column = dgAppointmentCategories.CurrentCellAddress.X
+        Row = dgvCategories.CurrentCellAddress.Y
+        Column = dgvCategories.CurrentCellAddress.X
         ' Id
-        cboResourceId.Text = CType(dgAppointmentCategories.Item(0, Row).Value, String)
+        txtAppointmentCategoryId.Text = CType(dgvCategories.Item(0, Row).Value, String)
         ' Availability
-        cboCategoryName.Text = "" & dgAppointmentCategories.Item(1, Row).Value
+        txtName.Text = "" & dgvCategories.Item(1, Row).Value
         ' The colour is read from the current cell. Only column 1 cells were given the category
         ' colour during loading.
-        cboCategoryName.BackColor = dgAppointmentCategories.CurrentCell.Style.BackColor
-        colorPicker.Color = cboCategoryName.BackColor
+        txtName.BackColor = dgvCategories.CurrentCell.Style.BackColor
+        cboColor.Color = txtName.BackColor
 
         ' The duration text is split at a fixed position: the first five characters are treated as
         ' the hours part and the rest as the minutes part. Text shorter than five characters makes
         ' Substring throw.
-        strHours = CType(dgAppointmentCategories.Item(2, Row).Value, String)
+        strHours = CType(dgvCategories.Item(2, Row).Value, String)
         strHours = Trim(strHours.Substring(0, 5))
 
-        strAvailability = CType(dgAppointmentCategories.Item(2, Row).Value, String)
+        strAvailability = CType(dgvCategories.Item(2, Row).Value, String)
         strAvailability = Trim(strAvailability.Substring(5, Len(strAvailability) - 5))
 
 
-        TextBox1.Text = strHours
-        ComboBox3.Text = strAvailability
+        cboCategoryHours.Text = strHours
+        cboCategoryMinutes.Text = strAvailability
 
         ' permission string
 
-        If dgAppointmentCategories.Item(3, Row).Value = My.Resources.frm_Options_Number_02 Then
+        If dgvCategories.Item(3, Row).Value = My.Resources.frm_Options_Number_02 Then
             chkCategoryPermission.Checked = True
         Else
             chkCategoryPermission.Checked = False
         End If
 
-        btnSaveCategories.Text = My.Resources.frmOptions_02
+        btnAddColor.Text = My.Resources.frmOptions_02
         btnDelete.Enabled = True
 
-        cboCategoryName.Enabled = True
+        txtName.Enabled = True
     End Sub
 
 
@@ -144,15 +144,15 @@ Partial Public Class frmOptions
     End Sub
 
 
-    Private Sub btnClearCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearCategory.Click
+    Private Sub btnClearCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
 
 
-        cboResourceId.Text = ""
-        cboCategoryName.Text = ""
-        cboCategoryName.BackColor = Color.White
-        ComboBox3.SelectedIndex = 0
+        txtAppointmentCategoryId.Text = ""
+        txtName.Text = ""
+        txtName.BackColor = Color.White
+        cboCategoryMinutes.SelectedIndex = 0
         btnDelete.Enabled = False
-        TextBox1.SelectedIndex = 0
+        cboCategoryHours.SelectedIndex = 0
 
     End Sub
 
@@ -167,40 +167,40 @@ Partial Public Class frmOptions
         Dim strProc As String = My.Resources.System_ProcScheduleCategories
 
         strParameters = My.Resources.frmOptions_05
-        iResourceId = CType(cboResourceId.Text, Integer)
+        iResourceId = CType(txtAppointmentCategoryId.Text, Integer)
         ' The id has already been converted to Integer, so only digits are appended to the command
         ' text.
         strTimeLength = My.Resources.System_TimeLength & iResourceId
         Try
-            If clsADO.ConnectionObject.State = ConnectionState.Closed Then clsADO.ConnectionObject.Open()
-            Dim sqlDelete As New SqlCommand(strTimeLength, clsADO.ConnectionObject)
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim sqlDelete As New SqlCommand(strTimeLength, gConnection)
             Dim irowcount As Integer = sqlDelete.ExecuteNonQuery
             sqlDelete.Dispose()
-            clsADO.ResourceNameUpdate(strProc, strParameters, iResourceId)
+            ResourceNameUpdate(strProc, strParameters, iResourceId)
         Catch ex As Exception
-            clsADO.ConnectionObject.Close()
-            clsADO.LogException(Me, My.Resources.frmOptions_04, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, My.Resources.frmOptions_04, ex.Message, True, "")
         End Try
 
         ' The fields are reset and the grid reloaded whether or not the delete succeeded.
-        cboResourceId.Text = ""
-        cboCategoryName.Text = ""
-        cboCategoryName.BackColor = Color.White
-        ComboBox3.SelectedIndex = 0
-        btnSaveCategories.Text = My.Resources.frmOptions_06
+        txtAppointmentCategoryId.Text = ""
+        txtName.Text = ""
+        txtName.BackColor = Color.White
+        cboCategoryMinutes.SelectedIndex = 0
+        btnAddColor.Text = My.Resources.frmOptions_06
         btnDelete.Enabled = False
-        TextBox1.SelectedIndex = 0
+        cboCategoryHours.SelectedIndex = 0
         load_UserOptions()
 
     End Sub
 
     Private Sub chkOutOfOffice_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOutOfOffice.CheckedChanged
         If chkOutOfOffice.Checked Then
-            txtReplyAddress.Enabled = True
+            txtReplyEmailAddress.Enabled = True
             txtSubject.Enabled = True
             txtBody.Enabled = True
         Else
-            txtReplyAddress.Enabled = False
+            txtReplyEmailAddress.Enabled = False
             txtSubject.Enabled = False
             txtBody.Enabled = False
         End If
@@ -235,11 +235,11 @@ Partial Public Class frmOptions
     ''' </summary>
     Private Sub LoadConsolidationInfo()
         Dim sSQL = My.Resources.frmOptions_11
-        Dim ocmd As New SqlCommand(sSQL, clsADO.ConnectionObject)
+        Dim ocmd As New SqlCommand(sSQL, gConnection)
         ocmd.CommandType = CommandType.Text
 
         Try
-            If clsADO.ConnectionObject.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 ocmd.Connection.Open()
             End If
             Dim oreader As SqlDataReader = ocmd.ExecuteReader
@@ -253,11 +253,11 @@ Partial Public Class frmOptions
             End If
             oreader.Close()
         Catch ex As Exception
-            clsADO.LogException(Me, My.Resources.frmOptions_18, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, My.Resources.frmOptions_18, ex.Message, True, "")
         End Try
         ocmd = Nothing
         ' Runs on both the success and the failure path.
-        clsADO.ConnectionObject.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub txtConsolidationMobileTo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConsolidationMobileTo.TextChanged
@@ -287,7 +287,7 @@ Partial Public Class frmOptions
             If Not Len(txtConsolidationMobileTo.Text) = 10 Or Not IsNumeric(txtConsolidationMobileTo.Text) Then
                 e.Cancel = True
                 txtConsolidationMobileTo.SelectAll()
-                validationProvider.SetError(txtConsolidationMobileTo, My.Resources.frm_Options_Number_03)
+                ErrorProviderOptions.SetError(txtConsolidationMobileTo, My.Resources.frm_Options_Number_03)
             End If
         End If
     End Sub
@@ -297,7 +297,7 @@ Partial Public Class frmOptions
     ''' an accepted value.
     ''' </summary>
     Private Sub txtConsolidationMobileTo_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConsolidationMobileTo.Validated
-        validationProvider.SetError(txtConsolidationMobileTo, "")
+        ErrorProviderOptions.SetError(txtConsolidationMobileTo, "")
     End Sub
 
     Private Sub txtConsolidationMobileFrom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtConsolidationMobileFrom.Validating
@@ -305,13 +305,13 @@ Partial Public Class frmOptions
             If Not Len(txtConsolidationMobileFrom.Text) = 10 Or Not IsNumeric(txtConsolidationMobileFrom.Text) Then
                 e.Cancel = True
                 txtConsolidationMobileFrom.SelectAll()
-                validationProvider.SetError(txtConsolidationMobileFrom, My.Resources.frm_Options_Number_03)
+                ErrorProviderOptions.SetError(txtConsolidationMobileFrom, My.Resources.frm_Options_Number_03)
             End If
         End If
     End Sub
 
     Private Sub txtConsolidationMobileFrom_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConsolidationMobileFrom.Validated
-        validationProvider.SetError(txtConsolidationMobileFrom, "")
+        ErrorProviderOptions.SetError(txtConsolidationMobileFrom, "")
     End Sub
 
     ''' <summary>
@@ -325,7 +325,7 @@ Partial Public Class frmOptions
     End Sub
 
     Private Sub txtConsolidationArea_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConsolidationArea.Validated
-        validationProvider.SetError(txtConsolidationArea, "")
+        ErrorProviderOptions.SetError(txtConsolidationArea, "")
     End Sub
 
 
@@ -338,11 +338,11 @@ Partial Public Class frmOptions
             If Not IsNumeric(txtConsolidationArea.Text) Then
                 e.Cancel = True
                 txtConsolidationArea.SelectAll()
-                validationProvider.SetError(txtConsolidationArea, My.Resources.frmOptions_12)
+                ErrorProviderOptions.SetError(txtConsolidationArea, My.Resources.frmOptions_12)
             ElseIf CDbl(txtConsolidationArea.Text) < 1 Then
                 e.Cancel = True
                 txtConsolidationArea.SelectAll()
-                validationProvider.SetError(txtConsolidationArea, My.Resources.frmOptions_13)
+                ErrorProviderOptions.SetError(txtConsolidationArea, My.Resources.frmOptions_13)
             End If
         Else
             txtConsolidationArea.Text = CStr(1)
@@ -370,10 +370,10 @@ Partial Public Class frmOptions
     ''' <summary>
     ''' Sends a test message to the typed address using the stored mail settings.
     ''' </summary>
-    Private Sub btnTestEmailAddress_Click(sender As Object, e As EventArgs) Handles btnTestEmailAddress.Click
+    Private Sub btnTestEmailAddress_Click(sender As Object, e As EventArgs) Handles btnTestSettings.Click
 
         ' set up the email
-        objSMTP = New SMTPSession
+        oSMTP = New SMTPSession
         Dim blnReply As Boolean
         Dim blnResource As Boolean
         Dim strEmailOptions() As String
@@ -391,11 +391,11 @@ Partial Public Class frmOptions
         clsOptions.GetEmailOptions()
         ' The decrypted text holds server, port, user name and password, separated by "|" in that
         ' order.
-        Dim data As String = ("" & clsSecurity.DecryptString(clsOptions.EmailLicense, clsADO.License))
+        Dim data As String = ("" & clsSecurity.DecryptString(clsOptions.EmailLicense, gEncryptionKey))
         ' just to start we update the status
 
-        frmEmailOption.Show()
-        frmEmailOption.Refresh()
+        frmWait.Show()
+        frmWait.Refresh()
         strEmailOptions = data.Split(CChar("|"))
         ' If fewer than four fields are present, the missing ones stay empty. An empty port then
         ' fails CInt in the send block, which reports the failure message.
@@ -425,7 +425,7 @@ Partial Public Class frmOptions
         End If
 
         Try
-            With objSMTP
+            With oSMTP
                 .Server = strServer
                 .MailFrom = strReplyAddress
                 .SendTo = txtTestEmailAddress.Text
@@ -440,9 +440,9 @@ Partial Public Class frmOptions
                 .SendEmail()
             End With
             ' The status form is closed on both the success and the failure path.
-            frmEmailOption.Close()
+            frmWait.Close()
         Catch
-            frmEmailOption.Close()
+            frmWait.Close()
             MsgBox(My.Resources.frmOptions_14, MsgBoxStyle.Exclamation, My.Resources.frmOptions_15)
             Exit Sub
         End Try

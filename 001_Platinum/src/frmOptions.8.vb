@@ -8,11 +8,14 @@ Partial Public Class frmOptions
     Friend WithEvents chkSchedule As System.Windows.Forms.CheckBox
     Friend WithEvents btnTestExpiry As System.Windows.Forms.Button
     Friend WithEvents chkTestExpiry As System.Windows.Forms.CheckBox
+    Friend WithEvents btnChangeSchedule As System.Windows.Forms.Button
+    Friend WithEvents btnResetStudies As System.Windows.Forms.Button
+    Friend WithEvents btnDBInfo As System.Windows.Forms.Button
 
     Private Sub ProcessingComplete(ByVal S As Integer, ByVal M As String)
         Dim Msg As MsgBoxResult
 
-        frm97.Close()
+        Me.Close()
         Msg = MsgBox(cPROCESSING_ERRORS, vbExclamation, cCAPTION)
     End Sub
 
@@ -112,8 +115,8 @@ Partial Public Class frmOptions
             If MsgBox("There are currently forms open that needs to be closed before we can proceed with the master data synchronization. Do you want proceed any way?", MsgBoxStyle.YesNo, cCAPTION) = MsgBoxResult.No Then Exit Sub
         End If
 
-        frm97.Show()
-        frm97.Refresh()
+        Me.Show()
+        Me.Refresh()
 
         Dim strFile As String = cDEFDB
 
@@ -152,7 +155,7 @@ Partial Public Class frmOptions
 
         Dim strQuery As String = "ATTACH DATABASE '" + strnewdb + "' as m1;"
 
-        Dim cmd As New SqlClient.SqlCommand(strQuery, cDBCONN)
+        Dim cmd As New SqlClient.SqlCommand(strQuery, gConnection)
 
         cmd.CommandType = CommandType.Text
         ' A timeout of 0 means the command never times out.
@@ -162,24 +165,24 @@ Partial Public Class frmOptions
 
             ' The connection is opened only if closed, and it is closed again on both the success
             ' and the error path.
-            If cDBCONN.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             cmd.ExecuteScalar()
 
             cmd = Nothing
 
-            cDBCONN.Close()
+            gConnection.Close()
 
         Catch ex As Exception
             cmd = Nothing
-            cDBCONN.Close()
+            gConnection.Close()
             Dim x As MsgBoxResult
             x = MsgBox(ex.Message, 0, Nothing)
         End Try
 
         ' The progress form is closed whichever path the attach took.
-        frm97.Close()
+        Me.Close()
 
         Dim y As MsgBoxResult
         y = MsgBox("Nothing updated.", 0, Nothing)
@@ -211,9 +214,9 @@ Partial Public Class frmOptions
         Dim dtDDNList As DataTable
         Dim intCount As Integer = 0
 
-        frm97.Show()
-        frm97.lblProgress.Text = "Starting..."
-        frm97.Refresh()
+        Me.Show()
+        Me.lblProgress.Text = "Starting..."
+        Me.Refresh()
 
 
         Dim StrFile As String = "AppUpdate.mdb"
@@ -246,30 +249,30 @@ Partial Public Class frmOptions
 
             InsertPreTx(strTeeth, strSet, strCode, strDate)
             intCount += 1
-            frm97.lblProgress.Text = intCount & " records processed."
+            Me.lblProgress.Text = intCount & " records processed."
             ' The loop runs on the UI thread, so Refresh is needed to repaint the progress count.
-            frm97.Refresh()
+            Me.Refresh()
 
         Next
 
 
         'close connection
-        cDBCONN.Close()
-        frm97.Close()
+        gConnection.Close()
+        Me.Close()
 
         MsgBox("Nothing updated.")
 
     End Sub
 
     ''' <summary>
-    ''' Opens cDBCONN only if it is closed and leaves it open. updateteeth closes it after the last
+    ''' Opens gConnection only if it is closed and leaves it open. updateteeth closes it after the last
     ''' row.
     ''' </summary>
     Private Sub InsertPreTx(ByVal tooth As String, ByVal [set] As String, ByVal code As String, ByVal pdate As String)
         On Error Resume Next
         'insert the data to data teeth
         Dim strSQL As String = "INSERT INTO Teeth ([Teeth], [Set], [Codes], [Date]) VALUES(@Teeth, @Set, @Codes,@Date);"
-        Dim command As New SqlClient.SqlCommand(strSQL, cDBCONN)
+        Dim command As New SqlClient.SqlCommand(strSQL, gConnection)
 
 
         With command.Parameters
@@ -281,7 +284,7 @@ Partial Public Class frmOptions
             .AddWithValue("@Set3", [set])
         End With
 
-        If cDBCONN.State = ConnectionState.Closed Then
+        If gConnection.State = ConnectionState.Closed Then
             command.Connection.Open()
         End If
 

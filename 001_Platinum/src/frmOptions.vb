@@ -67,6 +67,7 @@ Partial Public Class frmOptions
     Friend WithEvents cboExpireDays As System.Windows.Forms.ComboBox
     Friend WithEvents btnPatientNumbers As System.Windows.Forms.Button
     Friend WithEvents lblPatientNumberPattern As System.Windows.Forms.Label
+    Friend WithEvents txtPatientNumberPattern As System.Windows.Forms.TextBox
     Friend WithEvents btn As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents gcUserDefined As DevExpress.XtraEditors.GroupControl

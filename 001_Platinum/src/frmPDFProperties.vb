@@ -2,6 +2,10 @@ Imports System.Data.SqlClient
 
 Public Class frmPDFProperties
 
+    Private Sub DisplayMessage(ByVal Message As String)
+        MsgBox(Message.Replace("&", ""), MsgBoxStyle.Information, Me.Text)
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
@@ -20,7 +24,7 @@ Public Class frmPDFProperties
 
             ' No WHERE clause, so every row in the table receives these five values.
             _Query = "Update SMT_PDF_PRINT_CONTROL Set  PDF_Author = @P1 , PDF_Creator  = @P2 , PDF_Producer  = @P3 , PDF_Title  = @P4 , PDF_Subject  = @P5"
-            _mySqlCommand = New SqlCommand(_Query, Temptables.myConnection)
+            _mySqlCommand = New SqlCommand(_Query, gConnection)
             _mySqlCommand.Parameters.AddWithValue("@P1", p_Author)
             _mySqlCommand.Parameters.AddWithValue("@P2", p_Creator)
             _mySqlCommand.Parameters.AddWithValue("@P3", p_Producer)
@@ -30,13 +34,13 @@ Public Class frmPDFProperties
 
             ' The connection is shared through Temptables; it is opened only if closed, and closed
             ' afterwards either way.
-            If Temptables.myConnection.State = ConnectionState.Closed Then _mySqlCommand.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then _mySqlCommand.Connection.Open()
             _mySqlCommand.ExecuteNonQuery()
-            Temptables.myConnection.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            Temptables.ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
-            Temptables.myConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
             ' Returning here skips the confirmation and keeps the dialog open with the entered
             ' values.
             Exit Sub

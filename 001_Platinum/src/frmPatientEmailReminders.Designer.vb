@@ -36,6 +36,17 @@ Partial Class frmPatientEmailReminders
         Me.btnPrint = New DevExpress.XtraEditors.SimpleButton
         Me.btnCancel = New DevExpress.XtraEditors.SimpleButton
         Me.cboPatientIndex = New System.Windows.Forms.ComboBox
+        Me.lblTitle = New System.Windows.Forms.Label
+        Me.txtPatientId = New System.Windows.Forms.TextBox
+        Me.cboPatientMerge = New System.Windows.Forms.ComboBox
+        Me.btnPatientSelectMerge = New DevExpress.XtraEditors.SimpleButton
+        Me.btnNew = New DevExpress.XtraEditors.SimpleButton
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton
+        Me.btnDelete = New DevExpress.XtraEditors.SimpleButton
+        Me.btnAppointmentEmailSelection = New DevExpress.XtraEditors.SimpleButton
+        Me.lblGroup = New System.Windows.Forms.Label
+        Me.cmbGroups = New System.Windows.Forms.ComboBox
+        Me.SendEmailButton = New DevExpress.XtraEditors.SimpleButton
         CType(Me.gcEmailReminders, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.gvEmailReminders, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.deFrom.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -176,12 +187,100 @@ Partial Class frmPatientEmailReminders
         Me.cboPatientIndex.TabIndex = 70
         Me.cboPatientIndex.Visible = False
         '
+        'lblTitle
+        '
+        Me.lblTitle.AutoSize = True
+        Me.lblTitle.Location = New System.Drawing.Point(12, 4)
+        Me.lblTitle.Name = "lblTitle"
+        '
+        'txtPatientId
+        '
+        Me.txtPatientId.Location = New System.Drawing.Point(21, 460)
+        Me.txtPatientId.Name = "txtPatientId"
+        Me.txtPatientId.Size = New System.Drawing.Size(113, 20)
+        Me.txtPatientId.Visible = False
+        '
+        'cboPatientMerge
+        '
+        Me.cboPatientMerge.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboPatientMerge.Location = New System.Drawing.Point(12, 506)
+        Me.cboPatientMerge.Name = "cboPatientMerge"
+        Me.cboPatientMerge.Size = New System.Drawing.Size(250, 21)
+        Me.cboPatientMerge.TabIndex = 71
+        '
+        'btnPatientSelectMerge
+        '
+        Me.btnPatientSelectMerge.Location = New System.Drawing.Point(268, 504)
+        Me.btnPatientSelectMerge.Name = "btnPatientSelectMerge"
+        Me.btnPatientSelectMerge.Size = New System.Drawing.Size(86, 25)
+        Me.btnPatientSelectMerge.Text = "Select"
+        '
+        'btnNew
+        '
+        Me.btnNew.Location = New System.Drawing.Point(360, 504)
+        Me.btnNew.Name = "btnNew"
+        Me.btnNew.Size = New System.Drawing.Size(86, 25)
+        Me.btnNew.Text = "New"
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(452, 504)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(86, 25)
+        Me.btnSave.Text = "Save"
+        '
+        'btnDelete
+        '
+        Me.btnDelete.Location = New System.Drawing.Point(544, 504)
+        Me.btnDelete.Name = "btnDelete"
+        Me.btnDelete.Size = New System.Drawing.Size(86, 25)
+        Me.btnDelete.Text = "Delete"
+        '
+        'btnAppointmentEmailSelection
+        '
+        Me.btnAppointmentEmailSelection.Location = New System.Drawing.Point(636, 504)
+        Me.btnAppointmentEmailSelection.Name = "btnAppointmentEmailSelection"
+        Me.btnAppointmentEmailSelection.Size = New System.Drawing.Size(86, 25)
+        Me.btnAppointmentEmailSelection.Text = "Appointments"
+        '
+        'lblGroup
+        '
+        Me.lblGroup.AutoSize = True
+        Me.lblGroup.Location = New System.Drawing.Point(732, 509)
+        Me.lblGroup.Name = "lblGroup"
+        Me.lblGroup.Text = "Group:"
+        '
+        'cmbGroups
+        '
+        Me.cmbGroups.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbGroups.Location = New System.Drawing.Point(776, 506)
+        Me.cmbGroups.Name = "cmbGroups"
+        Me.cmbGroups.Size = New System.Drawing.Size(120, 21)
+        '
+        'SendEmailButton
+        '
+        Me.SendEmailButton.Location = New System.Drawing.Point(819, 504)
+        Me.SendEmailButton.Name = "SendEmailButton"
+        Me.SendEmailButton.Size = New System.Drawing.Size(86, 25)
+        Me.SendEmailButton.Text = "Send Email"
+        '
         'frmPatientEmailReminders
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(937, 505)
+        Me.ClientSize = New System.Drawing.Size(937, 540)
         Me.Controls.Add(Me.cboPatientIndex)
+        Me.Controls.Add(Me.lblTitle)
+        Me.Controls.Add(Me.txtPatientId)
+        Me.Controls.Add(Me.cboPatientMerge)
+        Me.Controls.Add(Me.btnPatientSelectMerge)
+        Me.Controls.Add(Me.btnNew)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.btnDelete)
+        Me.Controls.Add(Me.btnAppointmentEmailSelection)
+        Me.Controls.Add(Me.lblGroup)
+        Me.Controls.Add(Me.cmbGroups)
+        Me.Controls.Add(Me.SendEmailButton)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.txtSource)
@@ -220,4 +319,15 @@ Partial Class frmPatientEmailReminders
     Friend WithEvents btnPrint As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cboPatientIndex As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents txtPatientId As System.Windows.Forms.TextBox
+    Friend WithEvents cboPatientMerge As System.Windows.Forms.ComboBox
+    Friend WithEvents btnPatientSelectMerge As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnNew As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDelete As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAppointmentEmailSelection As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblGroup As System.Windows.Forms.Label
+    Friend WithEvents cmbGroups As System.Windows.Forms.ComboBox
+    Friend WithEvents SendEmailButton As DevExpress.XtraEditors.SimpleButton
 End Class

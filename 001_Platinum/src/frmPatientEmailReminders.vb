@@ -1,6 +1,17 @@
 Imports Devexpress.XtraReports.UI
 Public Class frmPatientEmailReminders
 
+    ''' <summary>
+    ''' Days before the appointment that the first reminder goes out, from the email options.
+    ''' </summary>
+    Private ReadOnly Property AppointmentReminder() As Integer
+        Get
+            Dim options As New clsEmailOptions
+            options.GetEmailOptions()
+            Return options.DaysFirst
+        End Get
+    End Property
+
     Private Sub SendEmail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FillPatientComboBox()
@@ -19,20 +30,20 @@ Public Class frmPatientEmailReminders
 
         Try
 
-            cmd = New SqlClient.SqlCommand(strTextQuery, cnnDB)
+            cmd = New SqlClient.SqlCommand(strTextQuery, gConnection)
 
             'Load Blank Patient
             cboPatient.Items.Clear()
             cboPatientIndex.Items.Clear()
             intPtSqlID = 0
-            cboPatient.Items.Add(New clsCboInt(intPtSqlID, "Clear Selection"))
+            cboPatient.Items.Add(New Combo_Item(intPtSqlID, "Clear Selection"))
 
             cmd.CommandType = CommandType.StoredProcedure
 
 
             ' The shared connection is opened only when closed and is closed again once reading
             ' ends.
-            If cnnDB.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
 
             SQLReader = cmd.ExecuteReader
 
@@ -52,7 +63,7 @@ Public Class frmPatientEmailReminders
                 End If
                 intPtSqlID = CLng(SQLReader.GetValue(0))
 
-                Dim intItemIndex As Integer = cboPatient.Items.Add(New clsCboInt(intPtSqlID, strName))
+                Dim intItemIndex As Integer = cboPatient.Items.Add(New Combo_Item(intPtSqlID, strName))
                 ' cboPatientIndex has no "Clear Selection" entry, so its indexes run one behind
                 ' cboPatient's.
                 Dim intPatIndex As Integer = cboPatientIndex.Items.Add(intPtSqlID)
@@ -62,7 +73,7 @@ Public Class frmPatientEmailReminders
 
             cmd = Nothing
 
-            cnnDB.Close()
+            gConnection.Close()
 
             ' Setting the index raises SelectedIndexChanged, so the grid is first filled here,
             ' before Load sets the dates.
@@ -70,15 +81,15 @@ Public Class frmPatientEmailReminders
 
         Catch ex As Exception
 
-            cnnDB.Close()
-            WriteErrorLog(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
     End Sub
     Private Sub fillEmailReminders()
 
-        Dim intPatientID As Long = CLng(CType(cboPatient.SelectedItem, clsCboInt).cboIntValues)
+        Dim intPatientID As Long = CLng(CType(cboPatient.SelectedItem, Combo_Item).Item_Value)
 
         Dim da As SqlClient.SqlDataAdapter
         Dim ds As DataSet
@@ -116,9 +127,9 @@ Public Class frmPatientEmailReminders
         ds.Clear()
 
         Try
-            If cnnDB.State <> ConnectionState.Open Then cnnDB.Open()
+            If gConnection.State <> ConnectionState.Open Then gConnection.Open()
 
-            da.SelectCommand = New SqlClient.SqlCommand(strSQLString, cnnDB)
+            da.SelectCommand = New SqlClient.SqlCommand(strSQLString, gConnection)
             da.SelectCommand.CommandType = CommandType.Text
             ' All three parameters are always sent; a query that doesn't name one ignores it.
             da.SelectCommand.Parameters.AddWithValue("@PatientID", CStr(intPatientID))
@@ -127,7 +138,7 @@ Public Class frmPatientEmailReminders
             Dim intRecordCount = da.Fill(ds, "Email Reminders")
 
             da.Dispose()
-            cnnDB.Close()
+            gConnection.Close()
 
 
             dt = ds.Tables("Email Reminders")
@@ -156,8 +167,8 @@ Public Class frmPatientEmailReminders
             gvEmailReminders.Columns("FldStage").Width = 150
 
         Catch ex As Exception
-            cnnDB.Close()
-            WriteErrorLog(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub

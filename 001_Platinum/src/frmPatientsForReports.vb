@@ -148,27 +148,27 @@ Public Class frmPatientsForReports
             rdsPreviousAppointment.Value = frmReports.dsPreviousAppt.vAppointmentHistoryReportPrevAppt
 
             'Fill dataset
-            frmReports.tblCompanyTableAdapter1.Fill(frmReports.dsCompanyInformation.tblCompany)
-            frmReports.vPatientEncounterHeaderReportTableAdapter1.FillByPatientId(frmReports.dsEncounterHeader.vPatientEncounterHeaderReport, intPatientID)
-            frmReports.vAppointmentHistoryReportTableAdapter1.FillByNextAppointment(frmReports.dsAppointmentHistory.vAppointmentHistoryReport, intPatientID)
-            frmReports.vAppointmentHistoryReportPrevApptTableAdapter1.Fill(frmReports.dsPreviousAppt.vAppointmentHistoryReportPrevAppt, intPatientID)
+            frmReports.TblCompanyTableAdapter.Fill(frmReports.dsCompanyInformation.tblCompany)
+            frmReports.vPatientEncounterHeaderReportTableAdapter.FillByPatientId(frmReports.dsEncounterHeader.vPatientEncounterHeaderReport, intPatientID)
+            frmReports.vAppointmentHistoryReportTableAdapter.FillByNextAppointment(frmReports.dsAppointmentHistory.vAppointmentHistoryReport, intPatientID)
+            frmReports.VAppointmentHistoryReportPrevApptTableAdapter.Fill(frmReports.dsPreviousAppt.vAppointmentHistoryReportPrevAppt, intPatientID)
 
             'Clear report
-            frmReports.rvZoom.LocalReport.DataSources.Clear()
+            frmReports.ReportViewer1.LocalReport.DataSources.Clear()
 
             'First datasource - Patient Encountered Header
 
-            frmReports.rvZoom.LocalReport.DataSources.Add(rdsEncounterHeader)
+            frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsEncounterHeader)
             ' The list is cleared first, so a reused frmReports holds just these four sources and
             ' not repeats from earlier runs.
-            frmReports.rvZoom.LocalReport.DataSources.Add(rdsCompany)
-            frmReports.rvZoom.LocalReport.DataSources.Add(rdsAppointmentHistory)
-            frmReports.rvZoom.LocalReport.DataSources.Add(rdsPreviousAppointment)
+            frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsCompany)
+            frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsAppointmentHistory)
+            frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsPreviousAppointment)
 
             'Set path location 
-            frmReports.rvZoom.LocalReport.ReportEmbeddedResource = "Platinum.frmReports.rdlc"
-            frmReports.rvZoom.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
-            frmReports.rvZoom.RefreshReport()
+            frmReports.ReportViewer1.LocalReport.ReportEmbeddedResource = "Platinum.frmReports.rdlc"
+            frmReports.ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
+            frmReports.ReportViewer1.RefreshReport()
 
 
         Catch ex As Exception

@@ -17,7 +17,7 @@ Public Class frmPrintForm
         lblEmail.Text = company.CompanyEmail
         lblDate.Text = Today()
         lblPatient.Text = frmTreatmentPlan.lblPatient.Caption
-        lblPlanName.Text = PlanName
+        lblPlanName.Text = frmTreatmentPlan.SelectedPlanName
 
         Me.gridTreatment.RowCount = frmTreatmentPlan.gridTreatment.RowCount
         For i As Integer = 0 To frmTreatmentPlan.gridTreatment.RowCount - 1

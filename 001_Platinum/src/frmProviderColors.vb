@@ -52,12 +52,32 @@ Public Class frmProviderColors
     End Sub
 
     ''' <summary>
+    ''' Fills the combo with the locations, as frmMain's location list is filled.
+    ''' </summary>
+    Private Sub LoadLocationCombo(ByVal cbo As ComboBox, ByVal controlName As String, ByVal clinicID As Long)
+        Dim cmd As New SqlCommand("sp_GetCCLocations", gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        If clinicID <> 0 Then cmd.Parameters.AddWithValue("pClinicID", clinicID)
+        Try
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
+            Dim r As SqlDataReader = cmd.ExecuteReader
+            While r.Read
+                If Not r.IsDBNull(0) Then cbo.Items.Add(New Combo_Item(CLng(r.GetValue(0)), "" & r.GetString(1)))
+            End While
+            r.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(controlName, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    ''' <summary>
     ''' Fills the grid for the selected location. Each reader row gives ID, colour (ARGB), ordinal
     ''' and name. It needs a selected location item.
     ''' </summary>
     Private Sub LoadProviderColors()
         Dim sqlproc As String = "selProviderColor"
-        Dim LoctionID As Long = CLng(CType(cboLocation.SelectedItem, dtnValueList).ID)
+        Dim LoctionID As Long = CLng(CType(cboLocation.SelectedItem, Combo_Item).Item_Value)
         Dim ccolor As Color
         Dim r As SqlDataReader
         Dim a As Integer
@@ -70,12 +90,12 @@ Public Class frmProviderColors
 
         dgvProviders.Rows.Clear()
 
-        Dim cmd As New SqlCommand(sqlproc, sSQLConnection)
+        Dim cmd As New SqlCommand(sqlproc, gConnection)
         Dim l As SqlParameter = cmd.Parameters.AddWithValue("@LocationID", LoctionID)
 
         Try
             cmd.CommandType = CommandType.StoredProcedure
-            If sSQLConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             r = cmd.ExecuteReader
@@ -95,10 +115,10 @@ Public Class frmProviderColors
             Loop
             r.Close()
         Catch ex As Exception
-            DisplayMsgBoxError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         cmd = Nothing
-        sSQLConnection.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub cboLocation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLocation.SelectedIndexChanged
@@ -152,22 +172,22 @@ Public Class frmProviderColors
                 o = dgvProviders.Rows(p).Cells(2).Value()
                 sqlupdate = "Update tOrganization Set Color = @Color, Ordinal = @Ordinal Where ID = @ID"
                 Try
-                    If sSQLConnection.State = ConnectionState.Closed Then
-                        sSQLConnection.Open()
+                    If gConnection.State = ConnectionState.Closed Then
+                        gConnection.Open()
                     End If
-                    cmd = New SqlClient.SqlCommand(sqlupdate, sSQLConnection)
+                    cmd = New SqlClient.SqlCommand(sqlupdate, gConnection)
                     cmd.Parameters.AddWithValue("@Color", c)
                     cmd.Parameters.AddWithValue("@Ordinal", o)
                     cmd.Parameters.AddWithValue("@ID", s)
                     Dim i As Integer = cmd.ExecuteNonQuery()
                     cmd.Dispose()
                 Catch ex As Exception
-                    DisplayMsgBoxError(Me, ex.StackTrace, ex.Message, True, "")
+                    CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                     Return
                 End Try
             Next
         End With
-        sSQLConnection.Close()
+        gConnection.Close()
         ' The main schedule is refreshed only after every row has been written.
         My.Forms.frmMain.RefreshSchedulerData()
         Me.Close()

@@ -17,6 +17,103 @@ Partial Public Class frmProviders
     Dim sOrgListLocation() As String
     Dim IsSaved As Boolean
     Dim bAddNewProvider As Boolean
+    ' Zip codes take 7 characters when set.
+    Dim bFlagNewProviderID As Boolean
+
+    ''' <summary>
+    ''' Fills a combo from the stored procedure named: column 0 the key, column 1 the text.
+    ''' </summary>
+    Private Sub LoadComboBox(ByVal cbo As ComboBox, ByVal procName As String, ByVal userId As Long)
+        Dim cmd As New SqlCommand(procName, gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        If userId <> 0 Then cmd.Parameters.AddWithValue("@user_id", userId)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                cbo.Items.Add(New Combo_Item(reader.GetValue(0), "" & reader.GetValue(1)))
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Sub LoadCheckedListBox(ByVal lst As CheckedListBox, ByVal procName As String)
+        Dim cmd As New SqlCommand(procName, gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                lst.Items.Add(New Combo_Item(reader.GetValue(0), "" & reader.GetValue(1)))
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Puts the entry controls of the form in view mode (read only); EnableEntryScreens opens them.
+    ''' </summary>
+    Private Sub SetToolBarsForView(ByVal frm As Form, ByVal caller As String)
+        SetEntryControls(frm, False)
+    End Sub
+
+    Private Sub EnableEntryScreens(ByVal frm As Form)
+        SetEntryControls(frm, True)
+    End Sub
+
+    Private Sub SetEntryControls(ByVal parent As Control, ByVal enabled As Boolean)
+        For Each ctl As Control In parent.Controls
+            If TypeOf ctl Is TextBoxBase OrElse TypeOf ctl Is ComboBox OrElse TypeOf ctl Is CheckBox OrElse TypeOf ctl Is ListBox Then
+                ctl.Enabled = enabled
+            Else
+                SetEntryControls(ctl, enabled)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A provider can be saved only with a scope entry chosen.
+    ''' </summary>
+    Private Function ChkProviderProfile() As Boolean
+        If cboScope.SelectedItem Is Nothing Then
+            MsgBox("Select the scope of service.", MsgBoxStyle.Exclamation, "Providers")
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub LogMessage(ByVal message As String, ByVal category As String)
+        MsgBox(message, MsgBoxStyle.Exclamation, category)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the provider (scope entry 0) or renames the one chosen, then snapshots the locations.
+    ''' </summary>
+    Private Sub SaveProviderProfile()
+        Dim cmd As SqlCommand
+        If bAddNewProvider Then
+            cmd = New SqlCommand("INSERT INTO Providers (ProviderName) VALUES (@ProviderName)", gConnection)
+        Else
+            cmd = New SqlCommand("UPDATE Providers SET ProviderName = @ProviderName WHERE ProviderID = @ProviderID", gConnection)
+            cmd.Parameters.AddWithValue("@ProviderID", CType(cboScope.SelectedItem, Combo_Item).Item_Value)
+        End If
+        cmd.Parameters.AddWithValue("@ProviderName", Trim(txtProviderName.Text))
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmd.ExecuteNonQuery()
+            IsSaved = True
+            CollectProviderLocations()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
 
     Private Sub CollectProviderLocations()
         On Error Resume Next
@@ -59,12 +156,12 @@ Partial Public Class frmProviders
 Warning:
     End Function
 #Region "Control Events"
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click, btnAddNew.Click
         Me.Close()
     End Sub
 
     Private Sub frmProviders_FormClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.FormClosing
-        Dim iScopeSelected As Long = CType(cboScope.SelectedItem, ComboItem).Value
+        Dim iScopeSelected As Long = CType(cboScope.SelectedItem, Combo_Item).Item_Value
         ' IsSaved skips the unsaved-changes prompt. The flag is reset here so the next close asks
         ' again.
         If IsSaved = True Then
@@ -97,7 +194,7 @@ Warning:
                 End If
             Next
             'scope of service
-            cboScope.Items.Add(New ComboItem(ProviderScopeListID, ProviderScopeListDesc))
+            cboScope.Items.Add(New Combo_Item(ProviderScopeListID, ProviderScopeListDesc))
             LoadComboBox(cboScope, "ProviderScopeList_sp", 0)
             LoadCheckedListBox(lstLocationWorksAt, "spIS_GetLocationList")
             ' Every location starts checked.
@@ -110,7 +207,7 @@ Warning:
             cboScope.SelectedIndex = 0
             txtProviderName.Focus()
         Catch ex As System.Exception
-            LogException(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Private Sub lstLocationWorksAt_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstLocationWorksAt.LostFocus
@@ -122,11 +219,11 @@ Warning:
         Dim sqlCmd As SqlCommand
         Dim reader As SqlDataReader
         Try
-            sqlCmd = New SqlCommand(sSQL, cnADO)
+            sqlCmd = New SqlCommand(sSQL, gConnection)
             ' Passes the zip code text as typed, including an empty string.
             sqlCmd.Parameters.AddWithValue("@zipcode", txtZipCode.Text)
             sqlCmd.CommandType = CommandType.StoredProcedure
-            If cnADO.State = ConnectionState.Closed Then sqlCmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then sqlCmd.Connection.Open()
             reader = sqlCmd.ExecuteReader
             While reader.Read
                 cboProviderLocationCode.Items.Add("" + reader.GetValue(7))
@@ -135,10 +232,10 @@ Warning:
             End While
             reader.Close()
         Catch ex As Exception
-            LogException(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' Runs even after an exception, so the shared connection always ends closed.
-        cnADO.Close()
+        gConnection.Close()
     End Sub
     Private Sub rdoActive_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoActive.CheckedChanged
         If rdoActive.Checked = True Then
@@ -156,14 +253,14 @@ Warning:
             grpActive.Enabled = False
         End If
     End Sub
-    Private Sub btnSaveProvider_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSaveProvider_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUnassign.Click
         If ChkProviderProfile() = False Then Exit Sub
-        Dim iScopeSelected As Long = CType(cboScope.SelectedItem, ComboItem).Value
+        Dim iScopeSelected As Long = CType(cboScope.SelectedItem, Combo_Item).Item_Value
         Dim LocationID As Long = 0
         Dim ScopeDesc As String = ""
         Dim ProviderName As String = Trim(txtProviderName.Text)
         IsSaved = False
-        If ValidateData(txtProviderName, "Provider Name") = False Then Exit Sub
+        If Basic_Validation_Module.basic_Validate.sub_Text_Box(txtProviderName, "Provider Name") = False Then Exit Sub
         ' A scope ID of 0 is the add path, and the name is checked on its own. Any other ID is the
         ' update path, and the name is checked together with that scope ID.
         If iScopeSelected = 0 Then
@@ -174,7 +271,7 @@ Warning:
                 ' rejected entry.
                 IsSaved = True
                 LogMessage("Add new Provider name  already exist", "Data Entry")
-                cnADO.Close()
+                gConnection.Close()
                 Exit Sub
             Else
                 SaveProviderProfile()
@@ -185,7 +282,7 @@ Warning:
             If CheckProviderNameExisting() = True Then
                 IsSaved = True
                 LogMessage("Provider name already exist", "Data Entry")
-                cnADO.Close()
+                gConnection.Close()
                 Exit Sub
             Else
                 'Update provider table
@@ -193,26 +290,26 @@ Warning:
             End If
         End If
         ' Reruns the main menu's location handler so its list shows the saved provider.
-        My.Forms.frmMainMenu.cboLocations_SelectedIndexChanged(sender, e)
+        My.Forms.frmMain.RefreshSchedulerData()
     End Sub
     Public Function CheckProviderNameExisting() As Boolean
         Dim StrProviderName As String = "" & Trim(txtProviderName.Text)
-        Dim IntProvider As Long = CType(cboScope.SelectedItem, ComboItem).Value
+        Dim IntProvider As Long = CType(cboScope.SelectedItem, Combo_Item).Item_Value
         Try
             Dim sProviderExisting As String = "SEL_Plat_CHECK_existing_PROVIDER_spi"
-            Dim Sqlcmd As New SqlCommand(sProviderExisting, cnADO)
+            Dim Sqlcmd As New SqlCommand(sProviderExisting, gConnection)
             Sqlcmd.CommandType = CommandType.StoredProcedure
             Dim nrp As SqlParameter = Sqlcmd.Parameters.AddWithValue("@providername", StrProviderName)
             Dim tp As SqlParameter = Sqlcmd.Parameters.AddWithValue("@ProviderScopeListID", IntProvider)
-            If cnADO.State = ConnectionState.Closed Then Sqlcmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then Sqlcmd.Connection.Open()
             ' The scalar result is converted to Boolean. If an exception occurs, the function
             ' returns False.
             CheckProviderNameExisting = Sqlcmd.ExecuteScalar
             Sqlcmd = Nothing
         Catch ex As Exception
-            LogException(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
-        cnADO.Close()
+        gConnection.Close()
     End Function
 #End Region
 End Class

@@ -2,6 +2,10 @@ Imports System.Data.SqlClient
 Partial Public Class frmProviders
     Inherits System.Windows.Forms.Form
 
+    ' The affiliation saved last, and whether a previous credential check asked for a new provider.
+    Private lng_ProviderID As Long
+    Private bln_PrevCredCheck As Boolean
+
     Private Sub cmdAddAffiliation_Click()
         Dim str_LevelName As String = "" & Trim(txtAffiliationName.Text)
         Dim str_Address As String = "" & Trim(txtAffiliationAddress.Text)
@@ -87,7 +91,7 @@ Partial Public Class frmProviders
 
 
         Dim str_SQL As String = ""
-        Dim lng_AffiliationID As Long = CType(Me.cboAffiliation.SelectedItem, clsCombo.clsComboBoxItem).dbid
+        Dim lng_AffiliationID As Long = CType(Me.cboAffiliation.SelectedItem, Combo_Item).Item_Value
         Dim str_FilterField As String = clsGeneral.DisplayFieldNameOfMaster(54497)
         Dim lng_NewProviderID As Long = 0
 
@@ -110,28 +114,28 @@ Partial Public Class frmProviders
             str_AddTo = clsGeneral.DisplayFieldNameOfMaster(199150) & lng_AffiliationID
         End If
         Try
-            If gcon_MMSMain.State = ConnectionState.Closed Then
-                gcon_MMSMain.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim scm_AddCollection As New SqlCommand(str_AddTo, gcon_MMSMain)
-            Dim parAddName As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(104049), clsGeneric.Convert2Nothing2(str_LevelName))
-            Dim parAddAddress As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(201992), clsGeneric.Convert2Nothing2(str_Address))
-            Dim parAddState As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(202011), clsGeneric.Convert2Nothing2(str_State))
-            Dim parAddZip As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(53011), clsGeneric.Convert2Nothing2(str_Zip))
-            Dim parAddPhone As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(53022), clsGeneric.Convert2Nothing2(str_Phone))
-            Dim parAddFax As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(53035), clsGeneric.Convert2Nothing2(str_Fax))
+            Dim scm_AddCollection As New SqlCommand(str_AddTo, gConnection)
+            Dim parAddName As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(104049), NullIfEmpty(str_LevelName))
+            Dim parAddAddress As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(201992), NullIfEmpty(str_Address))
+            Dim parAddState As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(202011), NullIfEmpty(str_State))
+            Dim parAddZip As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(53011), NullIfEmpty(str_Zip))
+            Dim parAddPhone As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(53022), NullIfEmpty(str_Phone))
+            Dim parAddFax As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(53035), NullIfEmpty(str_Fax))
             Dim parAddIsActive As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(52903), bit_isActive)
-            Dim parAddContact As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106844), clsGeneric.Convert2Nothing2(str_Contact))
-            Dim parAddContactTitle = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106774), clsGeneric.Convert2Nothing2(str_ContactTitle))
+            Dim parAddContact As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106844), NullIfEmpty(str_Contact))
+            Dim parAddContactTitle = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106774), NullIfEmpty(str_ContactTitle))
 
-            Dim parAddEmail As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(99999), clsGeneric.Convert2Nothing2(str_Email))
-            Dim parAddNotes As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106799), clsGeneric.Convert2Nothing2(str_Notes))
-            Dim parAddAgreementType As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106814), clsGeneric.Convert2Nothing2(str_AgreementType))
-            Dim parAddContractType As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106829), clsGeneric.Convert2Nothing2(str_AffiliationContractType))
+            Dim parAddEmail As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(99999), NullIfEmpty(str_Email))
+            Dim parAddNotes As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106799), NullIfEmpty(str_Notes))
+            Dim parAddAgreementType As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106814), NullIfEmpty(str_AgreementType))
+            Dim parAddContractType As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(106829), NullIfEmpty(str_AffiliationContractType))
 
-            Dim parAddCity As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(53157), clsGeneric.Convert2Nothing2(str_City))
-            Dim parAddStaffRatio As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(57787), clsGeneric.Convert2Nothing2(str_StaffRatio))
-            Dim parAddStatus As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(202030), clsGeneric.Convert2Nothing2(str_ProviderLevel))
+            Dim parAddCity As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(53157), NullIfEmpty(str_City))
+            Dim parAddStaffRatio As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(57787), NullIfEmpty(str_StaffRatio))
+            Dim parAddStatus As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(202030), NullIfEmpty(str_ProviderLevel))
             Dim parAddCritic As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(202065), bit_Critic)
             Dim parAddConsumer As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(202074), bit_Consumer)
             Dim parAddTraveler As SqlParameter = scm_AddCollection.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(202083), bit_Traveler)
@@ -198,7 +202,7 @@ Partial Public Class frmProviders
 
 
         Catch ex As Exception
-            udtGenx_ErnExcp(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         If bln_PrevCredCheck = False Then
@@ -208,28 +212,28 @@ Partial Public Class frmProviders
             udt_SaveAffiliationGeneric(lng_ProviderID)
         End If
 
-        gcon_MMSMain.Close()
+        gConnection.Close()
 
 
         lng_ProviderID = 0
         Call udtUtil_EmptyText()
         Me.cboAffiliation.Items.Clear()
         str_ProviderType = clsGeneral.DisplayFieldNameOfMaster(60093)
-        Dim int_AddedAlphaIndex As Integer = Me.cboAffiliation.Items.Add(New clsCombo.clsComboBoxItem(lng_NewProviderID, str_ProviderType))
-        udtUtil_ComboFill(Me.cboAffiliation, clsGeneral.DisplayFieldNameOfMaster(141453), 0)
+        Dim int_AddedAlphaIndex As Integer = Me.cboAffiliation.Items.Add(New Combo_Item(lng_NewProviderID, str_ProviderType))
+        LoadComboBox(Me.cboAffiliation, clsGeneral.DisplayFieldNameOfMaster(141453), 0)
         Me.cboAffiliation.SelectedIndex = 0
 
         Me.tabControlNewProvider.SelectedTab = tabProviderDemographic
         Me.Refresh()
 
-        clsGeneric.udtGenx_SuccessMessage(clsGeneral.DisplayFieldNameOfMaster(41343))
+        FadeMessageBox(clsGeneral.DisplayFieldNameOfMaster(41343))
     End Sub
 
     Private Sub udt_SaveAffiliationGeneric(ByVal Id As Object)
 
         Dim str_ProviderType As String = ""
         For Each objItem As Object In Me.clbAffiliationGeneric.CheckedItems
-            Dim lng_GenericID As Long = CType(objItem, clsCombo.clsComboBoxItem).dbid
+            Dim lng_GenericID As Long = CType(objItem, Combo_Item).Item_Value
             udtUtil_newCollections(Id, lng_GenericID)
         Next
 
@@ -238,10 +242,10 @@ Partial Public Class frmProviders
     Private Sub udtUtil_newCollections(ByVal prmld_Id As Object, ByVal prmld_GenericID As Object)
         Dim str_Sql As String = clsGeneral.DisplayFieldNameOfMaster(102730)
         Try
-            If gcon_MMSMain.State = ConnectionState.Closed Then
-                gcon_MMSMain.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim scm_NewCollections As New SqlCommand(str_Sql, gcon_MMSMain)
+            Dim scm_NewCollections As New SqlCommand(str_Sql, gConnection)
             Dim parAffiliationID As SqlParameter = scm_NewCollections.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(102950), prmld_Id)
             Dim parGenericID As SqlParameter = scm_NewCollections.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(46849), prmld_GenericID)
             Dim parSubmit As SqlParameter = scm_NewCollections.Parameters.AddWithValue(clsGeneral.DisplayFieldNameOfMaster(102973), -657931)
@@ -250,10 +254,45 @@ Partial Public Class frmProviders
             scm_NewCollections.Dispose()
 
         Catch ex As System.Exception
-            gcon_MMSMain.Close()
-            udtGenx_ErnExcp(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
 
+
+    ''' <summary>
+    ''' Runs the statement built for a new entry, with the entry's ID under the filter field.
+    ''' </summary>
+    Private Sub udtUtil_NewEntriesInGeneric(ByVal filterField As String, ByVal sql As String, ByVal id As Long)
+        If Trim(sql) = "" OrElse Trim(filterField) = "" Then Exit Sub
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim cmd As New SqlCommand(sql, gConnection)
+            cmd.Parameters.AddWithValue("@" & filterField, id)
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds a provider row under the affiliation's name, to be completed on the provider tab.
+    ''' </summary>
+    Private Sub udt_CreateNewEmptyProviderRecord(ByVal affiliationID As Long)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim cmd As New SqlCommand("INSERT INTO Providers (ProviderName) VALUES (@ProviderName)", gConnection)
+            cmd.Parameters.AddWithValue("@ProviderName", Trim(txtAffiliationName.Text))
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+    End Sub
+
+    Private Sub udtUtil_EmptyText()
+        For Each ctl As Control In tabProviderDemographic.Controls
+            If TypeOf ctl Is TextBox Then ctl.Text = ""
+        Next
+    End Sub
 End Class

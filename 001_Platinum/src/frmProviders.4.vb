@@ -3,6 +3,11 @@ Imports System.Data.SqlClient
 Partial Public Class frmProviders
     Inherits System.Windows.Forms.Form
 
+    Private dsProvider As New DataSet
+    Private daProvider As New SqlDataAdapter
+    ' Set to let the next Enter of the provider list pass without the save prompt.
+    Private intNoFire As Boolean
+
     ''' <summary>
     ''' Returns the stored procedure's scalar result converted to Boolean. If the call fails, the
     ''' error is logged and the function returns False.
@@ -12,12 +17,12 @@ Partial Public Class frmProviders
 
             Dim stpSelect As String = "_WEB_SEL_Provider_Check"
 
-            Dim oCmd As New SqlClient.SqlCommand(stpSelect, oCon)
+            Dim oCmd As New SqlClient.SqlCommand(stpSelect, gConnection)
             oCmd.CommandType = CommandType.StoredProcedure
 
             Dim oParam2 As SqlClient.SqlParameter = oCmd.Parameters.AddWithValue("@Provider", strProvider)
 
-            If oCon.State = ConnectionState.Closed Then oCmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then oCmd.Connection.Open()
 
             CheckProviderName = oCmd.ExecuteScalar()
 
@@ -25,11 +30,11 @@ Partial Public Class frmProviders
 
         Catch ex As Exception
 
-            Call CreateNewErrorLog(Me, ex.StackTrace, ex.Message, True, "")
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
-        oCon.Close()
+        gConnection.Close()
 
     End Function
 
@@ -83,7 +88,7 @@ Partial Public Class frmProviders
             strMsg = MsgBox("The current provider has unsaved changes. Do you want to save them?", MsgBoxStyle.YesNo, "Provider Change")
 
             If strMsg = MsgBoxResult.Yes Then
-                Call btnUpdateProvider_Click(Me, e)
+                Call btnSaveProvider_Click(Me, e)
             Else
                 Call ClearProviderForm()
                 ' Index 0 is the placeholder item. Selecting it raises SelectedIndexChanged, which
@@ -118,7 +123,7 @@ Partial Public Class frmProviders
 
         ' The selected item must be a GenComboItem. Its Id becomes @ProvID, including when the
         ' placeholder is selected.
-        Dim intProvID As Long = CLng(CType(cboProvider.SelectedItem, GenComboItem).Id)
+        Dim intProvID As Long = CLng(CType(cboProvider.SelectedItem, Combo_Item).Item_Value)
 
         Dim prvName As String = ""
 
@@ -127,23 +132,23 @@ Partial Public Class frmProviders
         dsProvider.Dispose()
         ' Fill also loads the table's primary key information.
         daProvider.MissingSchemaAction = MissingSchemaAction.AddWithKey
-        daProvider.SelectCommand = New SqlClient.SqlCommand("_WEB_SEL_ProviderInfo", oCon)
+        daProvider.SelectCommand = New SqlClient.SqlCommand("_WEB_SEL_ProviderInfo", gConnection)
 
         Try
 
-            If Not oCon.State = ConnectionState.Open Then oCon.Open()
+            If Not gConnection.State = ConnectionState.Open Then gConnection.Open()
 
             daProvider.SelectCommand.CommandType = CommandType.StoredProcedure
             Dim getVal As SqlParameter = daProvider.SelectCommand.Parameters.AddWithValue("@ProvID", intProvID)
 
         Catch ex As Exception
-            oCon.Close()
-            Call CreateNewErrorLog(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
         daProvider.Fill(dsProvider, "ProviderInfo")
         daProvider.Dispose()
-        oCon.Close()
+        gConnection.Close()
 
         With dsProvider.Tables("ProviderInfo")
 
@@ -263,4 +268,45 @@ Partial Public Class frmProviders
 
     End Sub
 
+
+    Private Sub ReviewProviderGroups()
+        ReviewGroups(clbProviderGroups)
+    End Sub
+
+    Private Sub ReviewTransactionGroups()
+        ReviewGroups(clbAffiliationGeneric)
+    End Sub
+
+    ''' <summary>
+    ''' Ticks each group that the loaded provider row marks True in the column of the group's name.
+    ''' </summary>
+    Private Sub ReviewGroups(ByVal lst As CheckedListBox)
+        If dsProvider.Tables("ProviderInfo") Is Nothing OrElse dsProvider.Tables("ProviderInfo").Rows.Count = 0 Then Exit Sub
+        Dim row As DataRow = dsProvider.Tables("ProviderInfo").Rows(0)
+        For i As Integer = 0 To lst.Items.Count - 1
+            Dim col As String = lst.Items(i).ToString
+            If row.Table.Columns.Contains(col) AndAlso Not IsDBNull(row(col)) Then lst.SetItemChecked(i, CBool(row(col)))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lists the insurance companies whose name starts with the text given and shows the payer ID.
+    ''' </summary>
+    Private Sub LoadComboBoxWithPayersByName(ByVal cbo As ComboBox, ByVal txtPayerID As TextBox, ByVal payerName As String)
+        cbo.Items.Clear()
+        Dim cmd As New SqlCommand("SELECT tblInsuranceCo, insco_payer_id FROM tblInsuranceCo WHERE tblInsuranceCo LIKE @name", gConnection)
+        cmd.Parameters.AddWithValue("@name", payerName & "%")
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                cbo.Items.Add("" & reader.GetValue(0))
+                txtPayerID.Text = "" & reader.GetValue(1)
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
 End Class

@@ -12,13 +12,19 @@ Imports DevExpress.XtraRichEdit
 Partial Public Class frmProviders
     Inherits System.Windows.Forms.Form
 
+    ' The selected provider's Providers row, as Load_Provider_Doctors reads it.
+    Private ds As New DataSet
+    Private sqlProviders As New SqlDataAdapter
+    Private Const DTproviders As String = "Providers"
+    Private Const msgAdd As String = "Provider saved."
+
 
     Public Function UpdateProviderInfo() As Boolean
         Dim newItemID As Long = 0
         Dim dr As DataRow
         ' Throws if nothing is selected or the item is not a ProviderItem; this runs outside the
         ' Try, so the error is not reported here.
-        Dim providerID As Long = CType(cboProviders.SelectedItem, ProviderItem).ID
+        Dim providerID As Long = CType(cboProviders.SelectedItem, Combo_Item).Item_Value
         ' Only the first row is edited, so the table must hold just the selected provider's row.
         dr = ds.Tables(DTproviders).Rows(0)
         Dim AuditRec, userLine As String
@@ -106,9 +112,9 @@ Partial Public Class frmProviders
         Try
             ' Built before Update runs, because a successful Update accepts the changes and
             ' Original then equals Current.
-            AuditRec = SELRABEX1.CreateUpdateAudit(ds, DTproviders, "ProviderID")
+            AuditRec = CreateUpdateAudit(ds, DTproviders, "ProviderID")
 
-            Audit = SELRABEX1.OptimisticLockingCommand(ds, DTproviders, "ProviderID", providerID)
+            Audit = BuildConcurrentUpdateSql(ds, DTproviders, "ProviderID", providerID)
 
 
             ' A result ending in "None" means no field of the row changed; any other result is the
@@ -123,7 +129,7 @@ Partial Public Class frmProviders
                     debug = False
                     sqlProviders.Dispose()
                     ds.Dispose()
-                    SELRABEX1.LiveSql.Close()
+                    gConnection.Close()
                     Return debug
 
                 Else
@@ -131,28 +137,28 @@ Partial Public Class frmProviders
                     Call Load_Provider_Doctors(providerID)
 
                     AuditRec = "Provider Updated"
-                    SELRABEX1.Trail(strSource, AuditRec, providerID)
+                    InsertAudit(strSource, AuditRec, providerID)
                     sqlProviders.Dispose()
                     ds.Dispose()
-                    SELRABEX1.LiveSql.Close()
+                    gConnection.Close()
                     cboProviders.SelectedIndex = 0
                     tctProviders.SelectedTab = ProviderTab
                     Me.Refresh()
-                    SetMessage(msgAdd)
+                    FadeMessageBox(msgAdd)
                     Return debug
                 End If
             Else
-                If SELRABEX1.LiveSql.State <> ConnectionState.Open Then
-                    SELRABEX1.LiveSql.Open()
+                If gConnection.State <> ConnectionState.Open Then
+                    gConnection.Open()
                 End If
                 ' A fresh command on the shared connection replaces any earlier UpdateCommand, so
                 ' only this concurrency-checked statement runs.
-                sqlProviders.UpdateCommand = SELRABEX1.LiveSql.CreateCommand()
+                sqlProviders.UpdateCommand = gConnection.CreateCommand()
                 sqlProviders.UpdateCommand.CommandText = Audit
                 ' When the command affects zero rows, Update raises DBConcurrencyException, which
                 ' is handled below.
                 Dim i As Integer = sqlProviders.Update(ds, DTproviders)
-                SELRABEX1.Trail(strSource, AuditRec, providerID)
+                InsertAudit(strSource, AuditRec, providerID)
 
             End If
 
@@ -166,7 +172,7 @@ Partial Public Class frmProviders
         Catch ex As Exception
             ' After reporting, execution falls through to the list refresh below, and False is
             ' returned.
-            SELRABEX1.ErrorReport(Me, ex.StackTrace, ex.Message, True)
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             debug = False
         End Try
 
@@ -175,26 +181,26 @@ Partial Public Class frmProviders
         If Dirty_Provider_Locations() = True Then
 
             AuditRec = "Provider Updated"
-            SELRABEX1.Trail(strSource, AuditRec, providerID)
+            InsertAudit(strSource, AuditRec, providerID)
             Call Load_Provider_Locations(providerID)
             Call Load_Provider_Doctors(providerID)
         End If
 
-        SELRABEX1.LiveSql.Close()
+        gConnection.Close()
         cboProviders.Items.Clear()
         userLine = "To Add New, scroll below"
         ' The placeholder with ID 0 always sits at index 0, which the SelectedIndex = 0 below
         ' selects.
-        cboProviders.Items.Add(New ProviderItem(newItemID, userLine))
+        cboProviders.Items.Add(New Combo_Item(newItemID, userLine))
 
-        SELRABEX1.FillcboPlus(cboProviders)
+        FillComboBox(cboProviders, DTproviders, 0)
         cboProviders.SelectedIndex = 0
 
         tctProviders.SelectedTab = ProviderTab
 
         ds.Dispose()
         Me.Refresh()
-        SetMessage(msgAdd)
+        FadeMessageBox(msgAdd)
 
         Return debug
 
@@ -207,11 +213,11 @@ Partial Public Class frmProviders
     Private Sub ConcurrencyError()
         Dim dr As DataRow = ds.Tables(DTproviders).Rows(0)
         Dim myTable As DataTable
-        Dim providerid As Long = CType(cboProviders.SelectedItem, ProviderItem).ID
+        Dim providerid As Long = CType(cboProviders.SelectedItem, Combo_Item).Item_Value
 
         Try
 
-            frmConflict.dgConflict.Rows.Clear()
+            frmConcurrency.dgvConcurrency.Rows.Clear()
             myTable = ds.Tables(DTproviders)
 
 
@@ -226,21 +232,62 @@ Partial Public Class frmProviders
                     strCurVal = String.Format("{0:t}", TimeValue(strCurVal))
                     strOrigVal = String.Format("{0:t}", TimeValue(strOrigVal))
                     ' Grid columns are, in order: name, original value, current value.
-                    frmConflict.dgConflict.Rows.Add(myTable.Columns(i).ToString, strOrigVal, strCurVal)
+                    frmConcurrency.dgvConcurrency.Rows.Add(myTable.Columns(i).ToString, strOrigVal, strCurVal)
                 Else
-                    frmConflict.dgConflict.Rows.Add(myTable.Columns(i).ToString, strOrigVal, strCurVal)
+                    frmConcurrency.dgvConcurrency.Rows.Add(myTable.Columns(i).ToString, strOrigVal, strCurVal)
                 End If
             Next
 
             GetCurrentDBValues()
-            frmConflict.lblInstruct.Text = "The red fields below have been changed. Please scroll through to make sure you have all of the information required."
+            frmConcurrency.txtMessage.Text = "The red fields below have been changed. Please scroll through to make sure you have all of the information required."
             Dim result As System.Windows.Forms.DialogResult = _
-            frmConflict.ShowDialog()
+            frmConcurrency.ShowDialog()
 
             myTable.Dispose()
         Catch ex As Exception
-            SELRABEX1.ErrorReport(Me, ex.StackTrace, ex.Message, True)
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Ticks the provider's locations in the location list and snapshots them for the dirty check.
+    ''' </summary>
+    Private Sub Load_Provider_Locations(ByVal providerID As Long)
+        Dim locations As New List(Of Long)
+        Dim cmd As New SqlCommand("spDALVIRENGetProvLocs", gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        cmd.Parameters.AddWithValue("@piProviderID", providerID)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                locations.Add(CLng(reader.GetValue(2)))
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        For i As Integer = 0 To lstLocationWorksAt.Items.Count - 1
+            lstLocationWorksAt.SetItemChecked(i, locations.Contains(CLng(CType(lstLocationWorksAt.Items(i), Combo_Item).Item_Value)))
+        Next
+        CollectProviderLocations()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the provider's row into the DataSet that UpdateProviderInfo edits.
+    ''' </summary>
+    Private Sub Load_Provider_Doctors(ByVal providerID As Long)
+        ds = New DataSet
+        sqlProviders = New SqlDataAdapter("SELECT * FROM Providers WHERE ProviderID = @ProviderID", gConnection)
+        sqlProviders.SelectCommand.Parameters.AddWithValue("@ProviderID", providerID)
+        sqlProviders.MissingSchemaAction = MissingSchemaAction.AddWithKey
+        Try
+            sqlProviders.Fill(ds, DTproviders)
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
     End Sub
 End Class

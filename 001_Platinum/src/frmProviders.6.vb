@@ -5,6 +5,7 @@ Partial Public Class frmProviders
 
     Dim cd5119414a60d6634004f27ce3beeb832 As DataSet
     Dim c743ff0417df490432a866f248778c7c6 As SqlDataAdapter
+    Private Const gsNAMEPROVLOCCHILDTABLE As String = "DALVIRENSysProviderLocations"
 
     Friend WithEvents c7b5a92e30f930a2e26e60d9f052ff771 As System.Windows.Forms.TabControl
     Friend WithEvents ca8b89685c1ebb435e30cd94a66a1afd0 As System.Windows.Forms.TabPage
@@ -31,7 +32,7 @@ Partial Public Class frmProviders
 
         ' The key is parsed from the selected item's DisplayValue. This runs outside the Try, so a
         ' non-numeric value throws to the caller before any database work starts.
-        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, NameValuePair).DisplayValue)
+        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, Combo_Item).Item_Value)
 
         dtsProviderDetail = New Data.DataSet
         cmdProviderDetail = New SqlDataAdapter
@@ -46,17 +47,17 @@ Partial Public Class frmProviders
         ' and types.
         cmdProviderDetail.MissingSchemaAction = MissingSchemaAction.AddWithKey
         cmdProviderDetail.SelectCommand = _
-                New SqlCommand("spDALVIRENGetProviderDetails", gADOCon)
+                New SqlCommand("spDALVIRENGetProviderDetails", gConnection)
 
         Try
-            If gADOCon.State <> ConnectionState.Open Then
-                gADOCon.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
 
             cmdProviderDetail.SelectCommand.CommandType = CommandType.StoredProcedure
             cmdProviderDetail.SelectCommand.Parameters.AddWithValue("@piProviderID", lngProviderKey)
         Catch ex As System.Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
@@ -65,7 +66,7 @@ Partial Public Class frmProviders
             ' The DataSet already holds the result, so the adapter and connection are released
             ' before the grid is written.
             cmdProviderDetail.Dispose()
-            gADOCon.Close()
+            gConnection.Close()
 
             With dtsProviderDetail.Tables("ProviderDetail")
                 ' Get the value of each record
@@ -76,7 +77,7 @@ Partial Public Class frmProviders
                     ' procedure's column order and there must be at least as many rows as columns.
                     ' Only the first result row is shown. Cell 3 is the value column.
                     For iLoop = 0 To dtsProviderDetail.Tables("ProviderDetail").Columns.Count - 1
-                        With My.Forms.frmEntityDetails.grdEntity
+                        With My.Forms.frmConcurrency.dgvConcurrency
                             objFieldType = dtsProviderDetail.Tables("ProviderDetail").Columns(iLoop).DataType
                             ' DateTime columns are shown as time only. The "hh" format is the
                             ' 12-hour clock, so 14:30 shows as "02:30".
@@ -94,7 +95,7 @@ Partial Public Class frmProviders
                 End If
             End With
         Catch ex As System.Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
@@ -111,7 +112,7 @@ Partial Public Class frmProviders
         Dim objChangedRecord As DataRow
         Dim strTempData As String
 
-        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, NameValuePair).DisplayValue)
+        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, Combo_Item).Item_Value)
         objChangedRecord = cd5119414a60d6634004f27ce3beeb832.Tables("tmpProviderDetail").Rows(0)
 
         Dim strAuditString As String = ""
@@ -125,14 +126,14 @@ Partial Public Class frmProviders
             '   Update details of the selected provider
             strAudit = CreateUpdateAudit(cd5119414a60d6634004f27ce3beeb832, "tmpProviderDetail", "ProviderTable")
 
-            strUpdateStatement = CreateUpdateString(cd5119414a60d6634004f27ce3beeb832, "tmpProviderDetail", "StaffKey = ", lngProviderKey)
+            strUpdateStatement = BuildUpdateSql(cd5119414a60d6634004f27ce3beeb832, "tmpProviderDetail", "StaffKey = ", lngProviderKey)
 
             '   Try and run the update statement
-            If gADOCon.State <> ConnectionState.Open Then
-                gADOCon.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
 
-            c743ff0417df490432a866f248778c7c6.UpdateCommand = gADOCon.CreateCommand
+            c743ff0417df490432a866f248778c7c6.UpdateCommand = gConnection.CreateCommand
             c743ff0417df490432a866f248778c7c6.UpdateCommand.CommandText = strUpdateStatement
 
             ' Update runs the command only for changed rows. If the command affects no rows, it
@@ -140,12 +141,12 @@ Partial Public Class frmProviders
             c743ff0417df490432a866f248778c7c6.Update(cd5119414a60d6634004f27ce3beeb832, "tmpProviderDetail")
 
             ' The audit record is written only when Update did not throw.
-            WriteAuditRecord(strTableName, strAudit, lngProviderKey)
+            InsertAudit(strTableName, strAudit, lngProviderKey)
 
         Catch objException As DBConcurrencyException
             ConcurrencyError()
         Catch ex As System.Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         c743ff0417df490432a866f248778c7c6.Dispose()
@@ -153,7 +154,7 @@ Partial Public Class frmProviders
         ' The location step runs even when the provider update above failed.
         If Dirty_Provider_Locations() = True Then
             strAudit = "Provider locations amended"
-            WriteAuditRecord(strTableName, strAudit, lngProviderKey)
+            InsertAudit(strTableName, strAudit, lngProviderKey)
 
             'Remove the existing provider locations
             Call UpdateProviderLocations(lngProviderKey)
@@ -161,21 +162,21 @@ Partial Public Class frmProviders
             Call SaveProviderLocations(lngProviderKey)
         End If
 
-        gADOCon.Close()
+        gConnection.Close()
 
         ' The list is rebuilt with "(None)" (key 0) at index 0, and that entry is selected, so no
         ' provider stays selected after saving.
         Me.c7cb28528a14467c8316e7432630ff6d3.Items.Clear()
         strTempData = "(None)"
-        c7cb28528a14467c8316e7432630ff6d3.Items.Add(New NameValuePair(lngTableID, strTempData))
-        PopulateComboBox(c7cb28528a14467c8316e7432630ff6d3, "spDALVIRENGetProviderList", 0)
+        c7cb28528a14467c8316e7432630ff6d3.Items.Add(New Combo_Item(lngTableID, strTempData))
+        LoadComboBox(c7cb28528a14467c8316e7432630ff6d3, "spDALVIRENGetProviderList", 0)
         c7b5a92e30f930a2e26e60d9f052ff771.SelectedTab = ca8b89685c1ebb435e30cd94a66a1afd0
         c7cb28528a14467c8316e7432630ff6d3.SelectedIndex = 0
         ' The DataSet is disposed here, so the next edit needs a freshly loaded one.
         cd5119414a60d6634004f27ce3beeb832.Dispose()
         Me.Refresh()
 
-        UpdateStatusBar("Ready")
+        FadeMessageBox("Ready")
 
     End Sub
 
@@ -190,18 +191,18 @@ Partial Public Class frmProviders
         strSQL = "DELETE FROM DALVIRENSysProviderLocations WHERE ProviderID = @piProviderID"
 
         Try
-            If gADOCon.State = ConnectionState.Closed Then
-                gADOCon.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
             Dim objDAO As SqlCommand
-            objDAO = New SqlCommand(strSQL, gADOCon)
+            objDAO = New SqlCommand(strSQL, gConnection)
             objDAO.Parameters.AddWithValue("@piProviderID", p_lngProviderID)
             Dim iRecordsAffected As Integer
             iRecordsAffected = objDAO.ExecuteNonQuery()
             objDAO.Dispose()
         Catch ex As System.Exception
-            gADOCon.Close()
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -212,7 +213,7 @@ Partial Public Class frmProviders
         Dim arrCurrentLocations() As Long
         Dim lngProviderKey As Long
 
-        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, NameValuePair).DisplayValue)
+        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, Combo_Item).Item_Value)
         ' This gives 1001 slots (indexes 0 to 1000). A provider with more links overflows the
         ' array, and the Catch then stops loading. Unused slots stay 0, so a list item whose key
         ' is 0 is always ticked.
@@ -227,10 +228,10 @@ Partial Public Class frmProviders
         Dim intLoopCounter As Integer
 
         Try
-            cmdProvLocs = New SqlCommand(strSQL, gADOCon)
+            cmdProvLocs = New SqlCommand(strSQL, gConnection)
             cmdProvLocs.Parameters.AddWithValue("@piProviderID", lngProviderKey)
             cmdProvLocs.CommandType = CommandType.StoredProcedure
-            If gADOCon.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmdProvLocs.Connection.Open()
             End If
             rsTemp = cmdProvLocs.ExecuteReader
@@ -242,14 +243,14 @@ Partial Public Class frmProviders
             Loop
             rsTemp.Close()
         Catch ex As System.Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' The connection is closed whether or not the read succeeded.
-        gADOCon.Close()
+        gConnection.Close()
 
         With Me.c31edc88884c69371d6975d846a96ae1c
             For intLoopCounter = 0 To Me.c31edc88884c69371d6975d846a96ae1c.Items.Count - 1
-                lngCurrentLocation = CType(c31edc88884c69371d6975d846a96ae1c.Items(intLoopCounter), NameValuePair).DisplayValue
+                lngCurrentLocation = CType(c31edc88884c69371d6975d846a96ae1c.Items(intLoopCounter), Combo_Item).Item_Value
                 ' Each item is ticked if it is assigned and unticked if not, so ticks left from a
                 ' previous provider are cleared.
                 Me.c31edc88884c69371d6975d846a96ae1c.SetItemChecked(intLoopCounter, ProvLocs(lngCurrentLocation, arrCurrentLocations))
@@ -287,7 +288,7 @@ Partial Public Class frmProviders
 
         ' The shared global takes the text of whichever field last got focus, overwriting the
         ' previous value.
-        gsSCMinimumUserCriteria = (cbbe464355e6451e56a27b21d08b83a25.Text)
+        OldValue = (cbbe464355e6451e56a27b21d08b83a25.Text)
 
     End Sub
 
@@ -305,7 +306,7 @@ Partial Public Class frmProviders
 
         cf4912f7d48cf0f78323e603b386bb7e6.SelectAll()
 
-        gsSCMinimumUserCriteria = (cf4912f7d48cf0f78323e603b386bb7e6.Text)
+        OldValue = (cf4912f7d48cf0f78323e603b386bb7e6.Text)
 
     End Sub
 
@@ -323,7 +324,7 @@ Partial Public Class frmProviders
 
         c233723b2bdfca0a3a3d1d0cf7385d86f.SelectAll()
 
-        gsSCMinimumUserCriteria = (c233723b2bdfca0a3a3d1d0cf7385d86f.Text)
+        OldValue = (c233723b2bdfca0a3a3d1d0cf7385d86f.Text)
 
     End Sub
 
@@ -339,7 +340,7 @@ Partial Public Class frmProviders
 
         ce38624b37cdb6ec5a8ff4e2139b8b35f.SelectAll()
 
-        gsSCMinimumUserCriteria = (ce38624b37cdb6ec5a8ff4e2139b8b35f.Text)
+        OldValue = (ce38624b37cdb6ec5a8ff4e2139b8b35f.Text)
 
     End Sub
 
@@ -355,7 +356,7 @@ Partial Public Class frmProviders
 
         c636045057bdf995133fff3634ca91d80.SelectAll()
 
-        gsSCMinimumUserCriteria = (c636045057bdf995133fff3634ca91d80.Text)
+        OldValue = (c636045057bdf995133fff3634ca91d80.Text)
 
     End Sub
 
@@ -367,4 +368,21 @@ Partial Public Class frmProviders
 
     End Sub
 
+
+    ''' <summary>
+    ''' Adds a location row for each location ticked for the provider.
+    ''' </summary>
+    Private Sub SaveProviderLocations(ByVal p_lngProviderID As Long)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            For Each item As Object In c31edc88884c69371d6975d846a96ae1c.CheckedItems
+                Dim cmd As New SqlCommand("INSERT INTO DALVIRENSysProviderLocations (ProviderID, LocationID) VALUES (@piProviderID, @piLocationID)", gConnection)
+                cmd.Parameters.AddWithValue("@piProviderID", p_lngProviderID)
+                cmd.Parameters.AddWithValue("@piLocationID", CType(item, Combo_Item).Item_Value)
+                cmd.ExecuteNonQuery()
+            Next
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+    End Sub
 End Class

@@ -6,6 +6,75 @@ Partial Public Class frmProviders
     Inherits Form
 
     ''' <summary>
+    ''' Column names of the Providers row that ProviderDirty compares with the screen.
+    ''' </summary>
+    Private Class strSQL
+        Public Class Table
+            Public Class Providers
+                Public Class Field
+                    Public Const Active As String = "Active"
+                    Public Const Cell As String = "Cell"
+                    Public Const Company As String = "Company"
+                    Public Const Degree As String = "Degree"
+                    Public Const Dept As String = "Dept"
+                    Public Const Email As String = "Email"
+                    Public Const ExamPassed As String = "ExamPassed"
+                    Public Const FirstName As String = "FirstName"
+                    Public Const FriBTime As String = "FriBTime"
+                    Public Const FriBreak As String = "FriBreak"
+                    Public Const FriETime As String = "FriETime"
+                    Public Const FriSTime As String = "FriSTime"
+                    Public Const FriTime As String = "FriTime"
+                    Public Const FriWork As String = "FriWork"
+                    Public Const Home_Tel As String = "Home_Tel"
+                    Public Const LastName As String = "LastName"
+                    Public Const MonBTime As String = "MonBTime"
+                    Public Const MonBreak As String = "MonBreak"
+                    Public Const MonETime As String = "MonETime"
+                    Public Const MonSTime As String = "MonSTime"
+                    Public Const MonTime As String = "MonTime"
+                    Public Const MonWork As String = "MonWork"
+                    Public Const NPI As String = "NPI"
+                    Public Const OtherInformation As String = "OtherInformation"
+                    Public Const SatBTime As String = "SatBTime"
+                    Public Const SatBreak As String = "SatBreak"
+                    Public Const SatETime As String = "SatETime"
+                    Public Const SatSTime As String = "SatSTime"
+                    Public Const SatTime As String = "SatTime"
+                    Public Const SatWork As String = "SatWork"
+                    Public Const Specialty As String = "Specialty"
+                    Public Const SunBTime As String = "SunBTime"
+                    Public Const SunBreak As String = "SunBreak"
+                    Public Const SunETime As String = "SunETime"
+                    Public Const SunSTime As String = "SunSTime"
+                    Public Const SunTime As String = "SunTime"
+                    Public Const SunWork As String = "SunWork"
+                    Public Const ThuBTime As String = "ThuBTime"
+                    Public Const ThuBreak As String = "ThuBreak"
+                    Public Const ThuETime As String = "ThuETime"
+                    Public Const ThuSTime As String = "ThuSTime"
+                    Public Const ThuTime As String = "ThuTime"
+                    Public Const ThuWork As String = "ThuWork"
+                    Public Const Title As String = "Title"
+                    Public Const TueBTime As String = "TueBTime"
+                    Public Const TueBreak As String = "TueBreak"
+                    Public Const TueETime As String = "TueETime"
+                    Public Const TueSTime As String = "TueSTime"
+                    Public Const TueTime As String = "TueTime"
+                    Public Const TueWork As String = "TueWork"
+                    Public Const WedBTime As String = "WedBTime"
+                    Public Const WedBreak As String = "WedBreak"
+                    Public Const WedETime As String = "WedETime"
+                    Public Const WedSTime As String = "WedSTime"
+                    Public Const WedTime As String = "WedTime"
+                    Public Const WedWork As String = "WedWork"
+                    Public Const Work_Tel As String = "Work_Tel"
+                End Class
+            End Class
+        End Class
+    End Class
+
+    ''' <summary>
     ''' Returns True when the screen differs from the stored provider row, when there is no stored
     ''' row and any listed text box holds text, or when Dirty_Provider_Locations reports a change.
     ''' </summary>
@@ -19,7 +88,7 @@ Partial Public Class frmProviders
 
             ' This read only probes for a stored row: a missing table or an empty Rows collection
             ' throws and sends control to the Catch, which treats the screen as a new provider.
-            row = ds.Tables(TableName).Rows(0)
+            row = ds.Tables(DTproviders).Rows(0)
 
         Catch
 
@@ -49,7 +118,7 @@ Partial Public Class frmProviders
 
             ' The probe above has already shown that row 0 exists, so this read is expected to
             ' succeed.
-            row = ds.Tables(TableName).Rows(0)
+            row = ds.Tables(DTproviders).Rows(0)
 
             With row
 
@@ -209,7 +278,7 @@ Partial Public Class frmProviders
 
             ' Execution continues to LeaveFunction after the error is reported, so the caller gets
             ' a result rather than an exception.
-            modMain.HandleErr(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 

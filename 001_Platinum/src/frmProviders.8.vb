@@ -24,69 +24,69 @@ Partial Public Class frmProviders
     ''' field gained focus last.
     ''' </summary>
     Private Sub ProfileText1_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c1fe1e4ba48e1f0e40369b96abe505575.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c1fe1e4ba48e1f0e40369b96abe505575.Text
+        OldValue = c1fe1e4ba48e1f0e40369b96abe505575.Text
     End Sub
     Private Sub ProfileText1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c1fe1e4ba48e1f0e40369b96abe505575.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c1fe1e4ba48e1f0e40369b96abe505575, e)
+        RestoreTextOnEscape(c1fe1e4ba48e1f0e40369b96abe505575, e)
     End Sub
     Private Sub ProfileText1_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c1fe1e4ba48e1f0e40369b96abe505575.Leave
         ' Concatenating with "" gives an empty string when the call returns Nothing.
-        c1fe1e4ba48e1f0e40369b96abe505575.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c1fe1e4ba48e1f0e40369b96abe505575.Text)
+        c1fe1e4ba48e1f0e40369b96abe505575.Text = "" & NullIfEmpty(c1fe1e4ba48e1f0e40369b96abe505575.Text)
     End Sub
     Private Sub ProfileText2_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = ce871cdf0bd92df09f4362ca5ae988f95.Text
+        OldValue = ce871cdf0bd92df09f4362ca5ae988f95.Text
     End Sub
     Private Sub ProfileText2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(ce871cdf0bd92df09f4362ca5ae988f95, e)
+        RestoreTextOnEscape(ce871cdf0bd92df09f4362ca5ae988f95, e)
     End Sub
     Private Sub ProfileText3_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c9c7edd44119043ea5def849f2a468ec5.Text
+        OldValue = c9c7edd44119043ea5def849f2a468ec5.Text
     End Sub
     Private Sub ProfileText3_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c9c7edd44119043ea5def849f2a468ec5, e)
+        RestoreTextOnEscape(c9c7edd44119043ea5def849f2a468ec5, e)
     End Sub
     Private Sub ProfileText2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.Leave
-        ce871cdf0bd92df09f4362ca5ae988f95.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(ce871cdf0bd92df09f4362ca5ae988f95.Text)
+        ce871cdf0bd92df09f4362ca5ae988f95.Text = "" & NullIfEmpty(ce871cdf0bd92df09f4362ca5ae988f95.Text)
     End Sub
     Private Sub ProfileText3_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.Leave
-        c9c7edd44119043ea5def849f2a468ec5.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c9c7edd44119043ea5def849f2a468ec5.Text)
+        c9c7edd44119043ea5def849f2a468ec5.Text = "" & NullIfEmpty(c9c7edd44119043ea5def849f2a468ec5.Text)
     End Sub
     Private Sub ProfileText4_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c467f22cc4153fac0e5bde48d041b135c.Text
+        OldValue = c467f22cc4153fac0e5bde48d041b135c.Text
     End Sub
     Private Sub ProfileText4_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c467f22cc4153fac0e5bde48d041b135c, e)
+        RestoreTextOnEscape(c467f22cc4153fac0e5bde48d041b135c, e)
     End Sub
     Private Sub ProfileText4_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.Leave
-        c467f22cc4153fac0e5bde48d041b135c.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c467f22cc4153fac0e5bde48d041b135c.Text)
+        c467f22cc4153fac0e5bde48d041b135c.Text = "" & NullIfEmpty(c467f22cc4153fac0e5bde48d041b135c.Text)
     End Sub
     Private Sub ProfileText5_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c0b431ec5c82dbab684ed9a2292a5f3e7.Text
+        OldValue = c0b431ec5c82dbab684ed9a2292a5f3e7.Text
     End Sub
     Private Sub ProfileText5_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c0b431ec5c82dbab684ed9a2292a5f3e7, e)
+        RestoreTextOnEscape(c0b431ec5c82dbab684ed9a2292a5f3e7, e)
     End Sub
     Private Sub ProfileText5_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.Leave
         ' The reformatting runs first, so both the blank test and the validity check below see the
         ' reformatted text.
-        c0b431ec5c82dbab684ed9a2292a5f3e7.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c0b431ec5c82dbab684ed9a2292a5f3e7.Text)
+        c0b431ec5c82dbab684ed9a2292a5f3e7.Text = "" & NullIfEmpty(c0b431ec5c82dbab684ed9a2292a5f3e7.Text)
         If c0b431ec5c82dbab684ed9a2292a5f3e7.Text <> "" Then
             ' A failed check here only shows a message; unlike the phone and code boxes, focus
             ' moves on and the text is kept.
-            If Not A.c1a5f6184e573d28d1024ab8c9e47e98c.cc6b1e079a4c8c5c967dd39df988d5a1c(c0b431ec5c82dbab684ed9a2292a5f3e7.Text) Then
+            If Not IsDigitsOnly(c0b431ec5c82dbab684ed9a2292a5f3e7.Text) Then
                 Dim result As MsgBoxResult
                 result = MsgBox(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(152407))
             End If
         End If
     End Sub
     Private Sub ProfileText6_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = c7685420b28fa883bbb386230b3b2c233.Text
+        OldValue = c7685420b28fa883bbb386230b3b2c233.Text
     End Sub
     Private Sub ProfileText6_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c7685420b28fa883bbb386230b3b2c233.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c7685420b28fa883bbb386230b3b2c233, e)
+        RestoreTextOnEscape(c7685420b28fa883bbb386230b3b2c233, e)
     End Sub
     Private Sub ProfileText6_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.Leave
-        c7685420b28fa883bbb386230b3b2c233.Text = "" & A.cec63ae265886c4000f4a1e8b997257c5.c9c76f47698e7d4abc8eb54bc355db55d(c7685420b28fa883bbb386230b3b2c233.Text)
+        c7685420b28fa883bbb386230b3b2c233.Text = "" & NullIfEmpty(c7685420b28fa883bbb386230b3b2c233.Text)
     End Sub
 #Region "Validating"
     ''' <summary>
@@ -169,33 +169,33 @@ Partial Public Class frmProviders
     Private Sub CityCombo_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c06abaa8602996480fbfe77fabeaaa8ea.GotFocus
         ' The combo stores its SelectedIndex as text rather than its displayed text, so a combo
         ' with nothing selected is stored as "-1".
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = CStr(c06abaa8602996480fbfe77fabeaaa8ea.SelectedIndex)
+        OldValue = CStr(c06abaa8602996480fbfe77fabeaaa8ea.SelectedIndex)
     End Sub
     Private Sub CityCombo_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c06abaa8602996480fbfe77fabeaaa8ea.KeyDown
         ' Keys in the combo go to a different shared handler than the one used by the text and
         ' phone boxes.
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c21fb7c9f955f30497a96e825f49c8d08(c06abaa8602996480fbfe77fabeaaa8ea, e)
+        RestoreIndexOnEscape(c06abaa8602996480fbfe77fabeaaa8ea, e)
     End Sub
     Private Sub Phone1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cbbe464355e6451e56a27b21d08b83a25, e)
+        RestoreTextOnEscape(cbbe464355e6451e56a27b21d08b83a25, e)
     End Sub
     Private Sub Phone2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cf4912f7d48cf0f78323e603b386bb7e6, e)
+        RestoreTextOnEscape(cf4912f7d48cf0f78323e603b386bb7e6, e)
     End Sub
     Private Sub Phone3_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c233723b2bdfca0a3a3d1d0cf7385d86f, e)
+        RestoreTextOnEscape(c233723b2bdfca0a3a3d1d0cf7385d86f, e)
     End Sub
     Private Sub Phone4_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(ce38624b37cdb6ec5a8ff4e2139b8b35f, e)
+        RestoreTextOnEscape(ce38624b37cdb6ec5a8ff4e2139b8b35f, e)
     End Sub
     Private Sub Phone5_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c636045057bdf995133fff3634ca91d80.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c636045057bdf995133fff3634ca91d80, e)
+        RestoreTextOnEscape(c636045057bdf995133fff3634ca91d80, e)
     End Sub
     Private Sub ZipText_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = cbb39bf5d13ec75bef7990bd4e6f3d73d.Text
+        OldValue = cbb39bf5d13ec75bef7990bd4e6f3d73d.Text
     End Sub
     Private Sub ZipText_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cbb39bf5d13ec75bef7990bd4e6f3d73d, e)
+        RestoreTextOnEscape(cbb39bf5d13ec75bef7990bd4e6f3d73d, e)
         ' Enter runs the lookup at once without moving focus. The shared key handler has already
         ' run by this point. Leaving the field later runs the lookup a second time.
         If e.KeyCode = Keys.Enter Then ZipText_Leave(sender, e)
@@ -217,13 +217,13 @@ Partial Public Class frmProviders
         Dim sql As String
         sql = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53349)
         Try
-            Dim command = New SqlClient.SqlCommand(sql, A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e)
+            Dim command = New SqlClient.SqlCommand(sql, gConnection)
             ' The text is passed untrimmed, so any surrounding spaces reach the stored procedure.
             command.Parameters.AddWithValue(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53390), cbb39bf5d13ec75bef7990bd4e6f3d73d.Text)
             command.CommandType = CommandType.StoredProcedure
             ' Only a Closed connection is opened here; one that is already open is reused as it
             ' is.
-            If A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed Then command.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then command.Connection.Open()
             Dim reader As SqlClient.SqlDataReader
             reader = command.ExecuteReader
             ' Each row adds its column 7 value to the list, while column 3 is overwritten on every
@@ -235,12 +235,12 @@ Partial Public Class frmProviders
             End While
             reader.Close()
         Catch ex As Exception
-            A.c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' This Close runs after a successful read and after a caught exception alike, and it
         ' closes the shared connection even when the connection was already open before this
         ' handler ran.
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+        gConnection.Close()
     End Sub
     Private Sub ZipText_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validated
         c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, "")
@@ -249,7 +249,7 @@ Partial Public Class frmProviders
         If Trim(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) <> "" Then
             ' Blank text passes. Otherwise the result of the check on the raw text decides, and a
             ' failure keeps focus in the box just as the phone boxes do.
-            If Not A.c1a5f6184e573d28d1024ab8c9e47e98c.cf20f499649b314493bb50695f5e9c465(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) Then
+            If Not IsDigitsOnly(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) Then
                 e.Cancel = True
                 cbb39bf5d13ec75bef7990bd4e6f3d73d.SelectAll()
                 c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53407))
@@ -260,6 +260,21 @@ Partial Public Class frmProviders
     Private Sub OpenDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles c695d85bb78c3dddc817559b091e663f6.Click
         Dim result As DialogResult
         ' ShowDialog is modal, so this handler does not continue until the dialog closes.
-        result = A.cdeb4beee72894e16a4e41727a64cd6b2.cf000c84a659b5408c63b89ab9b0f8eda.c843c0ef6ae4b451618f8d2247fb78979.ShowDialog()
+        result = My.Forms.frmZipCodes.ShowDialog()
+    End Sub
+
+    Private Function IsDigitsOnly(ByVal value As String) As Boolean
+        Return value <> "" AndAlso value.All(AddressOf Char.IsDigit)
+    End Function
+
+    ''' <summary>
+    ''' A full box moves on to the location list, as the masked boxes before it do.
+    ''' </summary>
+    Private Sub ProfileText5_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.TextChanged
+        If c0b431ec5c82dbab684ed9a2292a5f3e7.TextLength = c0b431ec5c82dbab684ed9a2292a5f3e7.MaxLength Then c31edc88884c69371d6975d846a96ae1c.Focus()
+    End Sub
+
+    Private Sub LocationList_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c31edc88884c69371d6975d846a96ae1c.LostFocus
+        c31edc88884c69371d6975d846a96ae1c.ClearSelected()
     End Sub
 End Class

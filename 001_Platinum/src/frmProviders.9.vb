@@ -7,6 +7,10 @@ Partial Public Class frmProviders
     Friend WithEvents txtName As System.Windows.Forms.TextBox
     Friend WithEvents cmbLocation As System.Windows.Forms.ComboBox
 
+    ' The resource library the locations belong to, and whether the 18 resources are entered.
+    Private gResourceLibrary As String = ""
+    Private gEnter18Resources As Boolean
+
     Private Sub btnChangeLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeLocation.Click
         Dim sLocationID As Long
         Dim sSelection As String
@@ -49,7 +53,7 @@ Partial Public Class frmProviders
 
                 ' A clsComboList item must be selected. This read, and the helpers' own reads,
                 ' must happen before the combo is cleared below.
-                sLocationID = CLng(CType(cmbLocation.SelectedItem, WindowsApplication.clsComboList).Value)
+                sLocationID = CLng(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
 
                 ' Providers were already deleted through a subquery on this location's Resources
                 ' rows, so that step runs while those rows still exist.
@@ -72,9 +76,9 @@ Partial Public Class frmProviders
                 ResName = "<Add New Location>"
                 ' PID is never assigned, so the placeholder gets ID 0 and index 0, which is what
                 ' SelectedIndex = 0 selects.
-                cmbLocation.Items.Add(New WindowsApplication.clsComboList(PID, ResName))
+                cmbLocation.Items.Add(New Combo_Item(PID, ResName))
                 cboTempPopulate = cmbLocation
-                PopulateComboBox(cboTempPopulate, "", 0L)
+                LoadComboBox(cboTempPopulate, "", 0L)
                 cmbLocation = cboTempPopulate
                 cmbLocation.SelectedIndex = 0
 
@@ -90,49 +94,80 @@ Partial Public Class frmProviders
     Private Sub DeleteLocationProviders()
         Try
             Dim cmd As SqlCommand
-            Dim sLocationID As Long = CLng(CType(cmbLocation.SelectedItem, WindowsApplication.clsComboList).Value)
+            Dim sLocationID As Long = CLng(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
 
             Dim strDelete As String = "DELETE FROM Providers" _
                                     & " WHERE Resource_ID IN (SELECT Resource_ID FROM Resources" _
                                     & " WHERE Location_ID = " & "@LocationID" & " AND Disabled = 0)"
-            cmd = New SqlCommand(strDelete, cnSchedules)
+            cmd = New SqlCommand(strDelete, gConnection)
             cmd.Parameters.AddWithValue("@LocationID", sLocationID)
             ' The shared connection is opened only if it is closed, and it is always closed
             ' afterwards.
-            If cnSchedules.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             cmd.ExecuteNonQuery()
-            cnSchedules.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnSchedules.Close()
-            MyHandler(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
     Private Sub DeleteProvider()
         Try
             Dim cmd As SqlCommand
-            Dim sLocationID As Long = CLng(CType(cmbLocation.SelectedItem, WindowsApplication.clsComboList).Value)
+            Dim sLocationID As Long = CLng(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
 
             Dim strDelete As String = "DELETE FROM Providers" _
                                     & " WHERE Resource_ID IN (SELECT Resource_ID FROM Resources" _
                                     & " WHERE Location_ID = " & "@LocationID" & " AND Disabled = 0)"
-            cmd = New SqlCommand(strDelete, cnSchedules)
+            cmd = New SqlCommand(strDelete, gConnection)
             cmd.Parameters.AddWithValue("@LocationID", sLocationID)
-            If cnSchedules.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             cmd.ExecuteNonQuery()
-            cnSchedules.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnSchedules.Close()
-            MyHandler(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
     Private Sub txtProviderName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtProviderName.TextChanged
 
+    End Sub
+
+    ''' <summary>
+    ''' True when the selected location holds fewer than 18 active resources.
+    ''' </summary>
+    Private Function CheckLocations() As Boolean
+        Dim cmd As New SqlCommand("SELECT COUNT(*) FROM Resources WHERE Location_ID = @LocationID AND Disabled = 0", gConnection)
+        cmd.Parameters.AddWithValue("@LocationID", CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            CheckLocations = CInt(cmd.ExecuteScalar()) < 18
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Function
+
+    Private Sub DeleteResourceByLocation(ByVal resourceLibrary As String, ByVal locationID As Integer)
+        Dim cmd As New SqlCommand("DELETE FROM Resources WHERE Location_ID = @LocationID AND Disabled = 0", gConnection)
+        cmd.Parameters.AddWithValue("@LocationID", locationID)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(resourceLibrary, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Sub enableEmployeeButtons(ByVal enter18Resources As Boolean)
+        btnChangeLocation.Enabled = Not enter18Resources
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Partial Public Class frmRecurrenceCustom
     Friend WithEvents cmbMonth As System.Windows.Forms.TextBox
     Friend WithEvents txtBillingType As System.Windows.Forms.TextBox
 
-    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK1.Click
         ' A zero schedule id means no schedule is chosen, so the method returns without a message.
         If UserScheduleId = 0 Then
             Exit Sub
@@ -99,51 +99,51 @@ Partial Public Class frmRecurrenceCustom
             ' cmdName and cmdText only feed the UserMessage log after the save and are never sent
             ' to the database.
             cmdName = "spinsertBillingDaily"
-            cmdText = "INSERT INTO billingDate VALUES(" & CurrentUserName
+            cmdText = "INSERT INTO billingDate VALUES(" & gUserName
 
             ' The procedure name is also set as CommandText below; the parameter names added next
             ' must match the chosen procedure.
-            Dim SqlComm As New SqlClient.SqlCommand(RecurrenceStoredProc, ActiveSqlConnection)
+            Dim SqlComm As New SqlClient.SqlCommand(RecurrenceStoredProc, gConnection)
             Try
                 'Open sql connection
-                If ActiveSqlConnection.State <> ConnectionState.Open Then ActiveSqlConnection.Open()
+                If gConnection.State <> ConnectionState.Open Then gConnection.Open()
 
                 'Add parameters to the sql command
                 If rbDay.Checked Then
                     ' Daily is the only recurrence keyed by customer id; the others pass the
                     ' schedule id.
                     Dim sqlParam As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldCustomerId", UserCustomerId)
-                    cmdText = "INSERT INTO billingDate VALUES(" & CurrentUserName
+                    cmdText = "INSERT INTO billingDate VALUES(" & gUserName
                 End If
 
                 If rbWeek.Checked Then
                     Dim sqlParam As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldScheduleId", UserScheduleId)
-                    cmdText = "INSERT INTO billingDate VALUES(" & CurrentUserName
+                    cmdText = "INSERT INTO billingDate VALUES(" & gUserName
                 End If
 
                 If rbMonth.Checked Then
                     Dim sqlParam As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldScheduleId", UserScheduleId)
                     Dim sqlparam1 As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldmonth", CDate(cmbMonth.Text))
-                    cmdText = "INSERT INTO billingDate VALUES(" & CStr(CDate(dtpFirst.Text)) & ", " & CurrentUserName
+                    cmdText = "INSERT INTO billingDate VALUES(" & CStr(CDate(dtpFirst.Text)) & ", " & gUserName
                 End If
 
                 If rbQuarter.Checked Then
                     If cbkRolling.Checked Then
                         Dim sqlParam As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldScheduleId", UserScheduleId)
                         Dim sqlParam3 As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldmonth", CDate(dtpFirst.Text))
-                        cmdText = "INSERT INTO billingDate VALUES(" & CStr(CDate(dtpFirst.Text)) & ", " & CurrentUserName
+                        cmdText = "INSERT INTO billingDate VALUES(" & CStr(CDate(dtpFirst.Text)) & ", " & gUserName
                     Else
                         Dim sqlParam As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldScheduleId", UserScheduleId)
                         Dim sqlParam2 As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldmonth", CDate(dtpFirst.Text))
                         Dim sqlParam3 As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldquarterEnd", CDate(dtpSecond.Text & "1900"))
-                        cmdText = "INSERT INTO billingDate VALUES(" & CStr(CDate(dtpFirst.Text)) & ", " & CStr(CDate(dtpSecond.Text)) & ", " & CurrentUserName
+                        cmdText = "INSERT INTO billingDate VALUES(" & CStr(CDate(dtpFirst.Text)) & ", " & CStr(CDate(dtpSecond.Text)) & ", " & gUserName
                     End If
                 End If
 
                 ' Bill type and user id go to every procedure, after the recurrence-specific
                 ' parameters.
                 Dim SqlParam4 As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldBillType", txtBillingType.Text)
-                Dim SqlParam5 As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldUserID", CurrentUserID)
+                Dim SqlParam5 As SqlClient.SqlParameter = SqlComm.Parameters.AddWithValue("@fldUserID", gLoginID)
 
                 'Specify command type
                 SqlComm.CommandType = CommandType.StoredProcedure
@@ -151,29 +151,29 @@ Partial Public Class frmRecurrenceCustom
 
                 ' The scalar result is not used; only success or an exception matters.
                 SqlComm.ExecuteScalar()
-                ActiveSqlConnection.Close()
+                gConnection.Close()
                 SqlComm.Dispose()
             Catch ex As Exception
                 ' On any failure the connection is closed, the error is shown and the method
                 ' returns before logging or refreshing, so this form stays open.
-                ActiveSqlConnection.Close()
-                formError(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Exit Sub
             End Try
 
             ' The log entry is written only after the procedure succeeds.
-            UserMessage(cmdName, cmdText, UserCustomerId)
+            InsertAudit(cmdName, cmdText, UserCustomerId)
 
             Me.Refresh()
 
             UserAppChange = True
             'Refresh the schedule in the appointment manager
-            frmApptMgrCustomers.calRecurringSeries.RefreshSchedulerData()
+            frmMain.RefreshSchedulerData()
             clsFormsLibrary.frmApptCust.Close()
             ' Dispose does not end this method, so the line after it must not touch this form's
             ' controls.
             Me.Dispose()
-            AuditLog.Record("Recurring billing schedule saved")
+            InsertAudit("Recurring billing schedule saved", "", UserCustomerId)
 
         End If
     End Sub

@@ -18,12 +18,16 @@ Partial Public Class frmRecurrenceCustom
     Friend WithEvents optMonthlyEvery As System.Windows.Forms.RadioButton
     Friend WithEvents gcDelete As DevExpress.XtraEditors.GroupControl
 
+    ' Set by the caller before the dialog opens; OK sets CancelButtonClicked.
+    Public SelectedAppointmentID, UserScheduleId, UserCustomerId As Integer
+    Public CancelButtonClicked, UserAppChange As Boolean
+
     ''' <summary>
     ''' Checks run in order and only the first failure shows a message; the dialog stays open
     ''' until every check passes.
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
-        If Not ValidationHelper.Validator.IsRequiredFilled(dteStartDate, "") Then
+        If Not basic_Validate.check_if_DateTime_date_time_Picker(dteStartDate, "") Then
         ElseIf Not optDaily.Checked And Not optWeekly.Checked And Not optMonthly.Checked And Not optYearly.Checked Then
             MsgBox("", MsgBoxStyle.OkOnly)
         ElseIf Not optEndAfter.Checked And Not optEndBy.Checked And Not optNoEndDate.Checked Then
@@ -128,7 +132,7 @@ Partial Public Class frmRecurrenceCustom
         End If
     End Sub
 
-    Private Sub btnCancelDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancelDelete.Click
+    Private Sub btnCancelDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancelRec.Click
         gcDelete.Visible = False
 
         ' Dismissing the delete panel re-enables the three buttons that Remove disabled.

@@ -60,8 +60,8 @@ Partial Public Class frmReferringProvider
 
             txtProviderName.Focus()
         Catch Ex As Exception
-            g_CurrentConnection.Close()
-            ErrorMessage(Me, Ex.StackTrace, Ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, Ex.StackTrace, Ex.Message, True, "")
         End Try
         Exit Sub
     End Sub
@@ -122,11 +122,11 @@ Partial Public Class frmReferringProvider
         refProvdataAdapter.MissingSchemaAction = MissingSchemaAction.AddWithKey
 
 
-        refProvdataAdapter.SelectCommand = New SqlClient.SqlCommand("GetReferringProviders", g_CurrentConnection)
+        refProvdataAdapter.SelectCommand = New SqlClient.SqlCommand("GetReferringProviders", gConnection)
 
         Try
-            If g_CurrentConnection.State <> ConnectionState.Open Then
-                g_CurrentConnection.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
 
             refProvdataAdapter.SelectCommand.CommandType = CommandType.StoredProcedure
@@ -134,8 +134,8 @@ Partial Public Class frmReferringProvider
             refProvdataAdapter.SelectCommand.Parameters.AddWithValue("@pResourceNumber", iEnteredID)
 
         Catch Ex As Exception
-            g_CurrentConnection.Close()
-            ErrorMessage(Me, Ex.StackTrace, Ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, Ex.StackTrace, Ex.Message, True, "")
             Exit Sub
         End Try
 
@@ -143,7 +143,7 @@ Partial Public Class frmReferringProvider
 
         refProvdataAdapter.Dispose()
 
-        g_CurrentConnection.Close()
+        gConnection.Close()
 
         With refProvDataSet.Tables("ReferringProviders")
 
@@ -203,7 +203,7 @@ Partial Public Class frmReferringProvider
         If cboProviders.SelectedIndex = 0 Then
             If iExistingResources > 0 Then
                 ShowErrorMessage("Duplicate Referring Provider", "This name already exists in the database!")
-                g_CurrentConnection.Close()
+                gConnection.Close()
                 Exit Sub
             End If
         Else
@@ -214,7 +214,7 @@ Partial Public Class frmReferringProvider
             If Trim(txtProviderName.Text) = cboProviders.Text Then
                 If iExistingResources > 1 Then
                     ShowErrorMessage("Duplicate Referring Provider", "This name already exists in the database!")
-                    g_CurrentConnection.Close()
+                    gConnection.Close()
                     Exit Sub
                 End If
             Else
@@ -222,7 +222,7 @@ Partial Public Class frmReferringProvider
                 ' another provider already uses it.
                 If iExistingResources > 0 Then
                     ShowErrorMessage("Duplicate Referring Provider", "This name already exists in the database!")
-                    g_CurrentConnection.Close()
+                    gConnection.Close()
                     Exit Sub
                 End If
             End If

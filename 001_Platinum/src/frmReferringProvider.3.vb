@@ -106,9 +106,9 @@ Partial Public Class frmReferringProvider
                     " Where ReferringProviderID = " & CStr(intTitleCode)
         End If
         Try
-            If cnDB.State = ConnectionState.Closed Then cnDB.Open()
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
 
-            Dim cmdDb As New SqlCommand(strSQL, cnDB)
+            Dim cmdDb As New SqlCommand(strSQL, gConnection)
 
             ' SqlClient matches parameters by name, so their order here does not matter. Each name
             ' must still appear in both statements. Every field except the active flag is passed
@@ -145,13 +145,13 @@ Partial Public Class frmReferringProvider
 
             ' The connection is closed again after the Try, so the list refresh below also runs
             ' after a failed save.
-            cnDB.Close()
+            gConnection.Close()
 
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
-        cnDB.Close()
+        gConnection.Close()
 
         ' Cleared so the next save cannot reuse this identity.
         IntCurrentReferringProvId = 0
@@ -188,24 +188,24 @@ Partial Public Class frmReferringProvider
 
             strSQL = "spCheckRefProvName"
 
-            cmdDB = New SqlCommand(strSQL, cnDB)
+            cmdDB = New SqlCommand(strSQL, gConnection)
             cmdDB.CommandType = CommandType.StoredProcedure
 
             Dim parm As SqlParameter = cmdDB.Parameters.AddWithValue("@ReferringProvFName", strRefProvFName)
 
             ' This call opens the shared connection if it is closed and then closes it at the end.
             ' It does this whether or not this call opened it.
-            If cnDB.State = ConnectionState.Closed Then cmdDB.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmdDB.Connection.Open()
             intUniqueRefProvId = cmdDB.ExecuteScalar()
 
             cmdDB = Nothing
         Catch ex As Exception
 
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
-        cnDB.Close()
+        gConnection.Close()
 
         Return intUniqueRefProvId
 

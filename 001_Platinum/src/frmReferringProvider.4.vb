@@ -53,8 +53,8 @@ Partial Public Class frmReferringProvider
         lngIndex = Cbo_Provider.SelectedIndex
 
         ' Open Saved Connection
-        If _cnnWCF.State <> ConnectionState.Open Then
-            _cnnWCF.Open()
+        If gConnection.State <> ConnectionState.Open Then
+            gConnection.Open()
         End If
 
         ' Set Cursor to Wait Cursor
@@ -111,7 +111,7 @@ Partial Public Class frmReferringProvider
 
             End If
             ' The generated text becomes the update command for every modified row in the table.
-            _adpReferringProvider.UpdateCommand = _cnnWCF.CreateCommand
+            _adpReferringProvider.UpdateCommand = gConnection.CreateCommand
             _adpReferringProvider.UpdateCommand.CommandText = strMessage
 
             ' If the command reports zero rows affected, ADO.NET raises DBConcurrencyException and
@@ -129,7 +129,7 @@ Partial Public Class frmReferringProvider
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            DisplayErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
 
         End Try
@@ -165,7 +165,7 @@ Partial Public Class frmReferringProvider
 
 
         ' Close our SQL connection
-        _cnnWCF.Close()
+        gConnection.Close()
 
         ' Reset our cursor
         Me.Cursor = Cursors.Default
@@ -240,12 +240,12 @@ Partial Public Class frmReferringProvider
             .MissingSchemaAction = MissingSchemaAction.AddWithKey
 
             ' Populate our Select SQL Statement
-            .SelectCommand = New SqlCommand(RESX.SP_getHistoryReferringProviders, _cnnWCF)
+            .SelectCommand = New SqlCommand(RESX.SP_getHistoryReferringProviders, gConnection)
             Try
 
                 ' Open our connection to the SQL Server
-                If _cnnWCF.State <> ConnectionState.Open Then
-                    _cnnWCF.Open()
+                If gConnection.State <> ConnectionState.Open Then
+                    gConnection.Open()
                 End If
 
                 ' Our SQL Statement is a Stored Procedure
@@ -255,8 +255,8 @@ Partial Public Class frmReferringProvider
                 .SelectCommand.Parameters.AddWithValue(FN.RefPrvID.ColumnName, lngRefPrvID)
 
             Catch ex As Exception
-                _cnnWCF.Close()
-                DisplayErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Return
 
             End Try
@@ -270,7 +270,7 @@ Partial Public Class frmReferringProvider
                 .Dispose()
 
                 ' Close our Connection to the SQL Server
-                _cnnWCF.Close()
+                gConnection.Close()
 
                 ' Access the table in the DataSet.
                 dtbHistoryReferringProviders = dstHistoryReferringProviders.Tables(RESX.HistoryReferringProviders)
@@ -288,8 +288,8 @@ Partial Public Class frmReferringProvider
 
 
             Catch ex As Exception
-                _cnnWCF.Close()
-                DisplayErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Return
 
             End Try

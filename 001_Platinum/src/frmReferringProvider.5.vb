@@ -190,10 +190,10 @@ Partial Public Class frmReferringProvider
             ' exist.
             Call CheckBoxSet("ADDREFPROVCHECK", CInt(adrnewrefProv))
 
-            sqlCmd = New System.Data.SqlClient.SqlCommand("[spINSERT_AdditionalReferringPhys]", PM.PatientConnection)
+            sqlCmd = New System.Data.SqlClient.SqlCommand("[spINSERT_AdditionalReferringPhys]", gConnection)
             Try
-                If PM.PatientConnection.State <> ConnectionState.Open Then
-                    PM.PatientConnection.Open()
+                If gConnection.State <> ConnectionState.Open Then
+                    gConnection.Open()
                 End If
 
                 sqlCmd.Parameters.AddWithValue("@ADDREFPROVCHECK", adrnewrefProv)
@@ -201,11 +201,11 @@ Partial Public Class frmReferringProvider
                 ' A scalar of 1 means the stored procedure found an existing provider.
                 cRow = sqlCmd.ExecuteScalar
                 ' The connection is closed here, so the duplicate exit below leaves it closed.
-                PM.PatientConnection.Close()
+                gConnection.Close()
                 sqlCmd.Dispose()
 
                 If cRow = 1 Then
-                    ShowErrorMessage(Me, "Referring provider already exists. " & vbCrLf & vbCrLf & "Cursor moved to referring provider and name loaded in the referring provider dropdown. ", "Referring provider already exists. " & vbCrLf & vbCrLf & "Cursor moved to referring provider and name loaded in the referring provider dropdown. ", False, "Referring Provider Exists")
+                    CreateErrorEMailMessage(Me, "Referring provider already exists. " & vbCrLf & vbCrLf & "Cursor moved to referring provider and name loaded in the referring provider dropdown. ", "Referring provider already exists. " & vbCrLf & vbCrLf & "Cursor moved to referring provider and name loaded in the referring provider dropdown. ", False, "Referring Provider Exists")
                     Exit Sub
                 End If
 
@@ -213,8 +213,8 @@ Partial Public Class frmReferringProvider
             Catch ex As Exception
                 ' Closes the connection on failure too, then stops before any address is
                 ' requested.
-                PM.PatientConnection.Close()
-                ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Exit Sub
             End Try
 
@@ -298,10 +298,10 @@ Partial Public Class frmReferringProvider
         Dim SqlStmt As String = "spLKUP_REFERRINGPROVIDER"
         Dim sqlCmd As System.Data.SqlClient.SqlCommand
         Try
-            sqlCmd = New System.Data.SqlClient.SqlCommand(SqlStmt, PM.PatientConnection)
+            sqlCmd = New System.Data.SqlClient.SqlCommand(SqlStmt, gConnection)
             Dim sp1 As SqlParameter = sqlCmd.Parameters.AddWithValue("@REFERRINGPROVIDERNAME", ReferringProviderSearchTextBox.Text)
             sqlCmd.CommandType = CommandType.StoredProcedure
-            If PM.PatientConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 sqlCmd.Connection.Open()
             End If
             RefProviderReader = sqlCmd.ExecuteReader()
@@ -314,10 +314,10 @@ Partial Public Class frmReferringProvider
             End While
             RefProviderReader.Close()
         Catch ex As Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' Runs after success or error alike.
-        PM.PatientConnection.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub ReferringProviderSearchTextBox_Validated(sender As Object, e As EventArgs) Handles ReferringProviderSearchTextBox.Validated

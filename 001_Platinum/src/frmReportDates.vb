@@ -44,13 +44,13 @@ Public Class frmReportDates
         ' Clearing first stops a repeat run from adding its rows to the rows already loaded.
         dsData.Clear()
         dsData.Dispose()
-        daData.SelectCommand = New SqlClient.SqlCommand("rs_Charity", CS.Connection)
+        daData.SelectCommand = New SqlClient.SqlCommand("rs_Charity", gConnection)
 
         Dim intMonth As Integer = GetMonthNumber(cboMonth.Text)
 
         Try
-            If CS.Connection.State <> ConnectionState.Open Then
-                CS.Connection.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
             daData.SelectCommand.CommandType = CommandType.StoredProcedure
 
@@ -58,7 +58,7 @@ Public Class frmReportDates
 
             daData.Fill(dsData, "CHARITY")
             daData.Dispose()
-            CS.Connection.Close()
+            gConnection.Close()
 
             Dim xrReport As New Labels
             xrReport.DataSource = dsData

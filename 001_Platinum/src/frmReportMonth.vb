@@ -24,6 +24,6 @@ Public Class frmReportMonth
     End Sub
 
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
-        frmMDI.ShowMonthReport()
+        My.Forms.frmMain.ShowMonthReport()
     End Sub
 End Class

@@ -88,7 +88,7 @@ Public Class frmReportSelector
             End If
 
         Catch ex As Exception
-            WindowsUtilities.ExceptionFound(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub

@@ -3,8 +3,46 @@ Partial Public Class frmScanDocs
     Inherits DevExpress.XtraEditors.XtraForm
 
     Dim UNCImagePath As String
+
+    ''' <summary>
+    ''' Texts of the category and import actions.
+    ''' </summary>
+    Private Class Dictionary
+        Public Const msgEnterCategoryName As String = "Enter the name of the new category."
+        Public Const msgTitleEnterCategoryName As String = "New Category"
+        Public Const msgNothingEnteredAbort As String = "Nothing was entered; nothing was added."
+        Public Const msgTitleInputError As String = "Input Error"
+        Public Const msgCategoryAdded As String = "Category added"
+        Public Const msgDeletePage As String = "Delete the page shown?"
+        Public Const msgTitleConfirmation As String = "Confirm"
+        Public Const msgSelectCategory As String = "Category"
+        Public Const msgSelectSubject As String = "Subject"
+        Public Const msgFileSavingError As String = "The image path could not be saved."
+        Public Const msgErrorSavingImage As String = "The image could not be saved."
+        Public Const msgTitleError As String = "Error"
+        Public Const cccError As String = "Error"
+        Public Const cccPage As String = "Pages: "
+        Public Const cccOf As String = "   Page:"
+        Public Const cccFileExtensionMark As String = "."
+
+        Public Shared Sub LogThis(ByVal Message As String)
+            InsertAudit("Scan Documents", Message, 0)
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' The subject's folder name: its code as four digits and a separator, e.g. 7 gives "0007\".
+    ''' </summary>
+    Private Function PadCode(ByVal Code As Integer) As String
+        Return Format(Code, "0000") & IO.Path.DirectorySeparatorChar
+    End Function
+
+    Private Function DoesSubjectExist(ByVal FolderPath As String) As Boolean
+        If IO.Directory.Exists(FolderPath) Then Return True
+        MsgBox("The folder " & FolderPath & " does not exist.", MsgBoxStyle.Exclamation, Me.Text)
+        Return False
+    End Function
     Friend WithEvents cboSubjects_Field As System.Windows.Forms.ComboBox
-    Friend WithEvents AxScanner1 As AxSCANNERLib.AxScanner
     Friend WithEvents lblPresentPage As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents lblPage As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents txtFilePath As System.Windows.Forms.TextBox
@@ -24,58 +62,58 @@ Partial Public Class frmScanDocs
         End If
         Try
             Dim sqlQuery As String
-            sqlQuery = Queries.CSettings.insertCategory
-            Dim sqlCommand = New SqlCommand(sqlQuery, DbCon.myConnection)
+            sqlQuery = "INSERT INTO ImagesCategory (ImagesCategoryName) VALUES (@Category)"
+            Dim sqlCommand = New SqlCommand(sqlQuery, gConnection)
             sqlCommand.Parameters.AddWithValue("Category", myCategory)
             ' The connection is shared, so it is opened only if it is not already open.
-            If DbCon.myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 sqlCommand.Connection.Open()
             End If
             Dim insertCategory As Integer
             insertCategory = sqlCommand.ExecuteNonQuery()
-            DbCon.myConnection.Close()
+            gConnection.Close()
             FillCategoryComboBox() 'Refreshes the Category combobox with new category
             Dictionary.LogThis(Dictionary.msgCategoryAdded)
         Catch ex As Exception
-            HandleException(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' This also runs after the Catch, so the shared connection is closed on failure too.
-        DbCon.myConnection.Close()
+        gConnection.Close()
     End Sub
 
-    Private Sub AxScanner1_EndScan(sender As Object, e As EventArgs)
-        lblPage.Caption = Dictionary.cccPage & CType(AxScanner1.TotalPage, String) & Dictionary.cccOf
-        lblPresentPage.Caption = CType(AxScanner1.GetActivePageNo(), String)
+    Private Sub AxScanner1_EndScan(sender As Object, e As EventArgs) Handles scnDocs.EndScan
+        lblPage.Caption = Dictionary.cccPage & CType(scnDocs.TotalPage, String) & Dictionary.cccOf
+        lblPresentPage.Caption = CType(scnDocs.GetActivePageNo(), String)
     End Sub
 
     Private Sub btnPreviousPage_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
         ' Page numbers start at 1; these guards keep the active page within 1 to TotalPage.
-        If AxScanner1.GetActivePageNo > 1 Then
-            AxScanner1.SetActivePageNo(CShort(AxScanner1.GetActivePageNo() - 1))
-            lblPresentPage.Caption = CType(AxScanner1.GetActivePageNo(), String)
+        If scnDocs.GetActivePageNo > 1 Then
+            scnDocs.SetActivePageNo(CShort(scnDocs.GetActivePageNo() - 1))
+            lblPresentPage.Caption = CType(scnDocs.GetActivePageNo(), String)
         End If
     End Sub
 
     Private Sub btnNextPage_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
-        If AxScanner1.GetActivePageNo() < AxScanner1.TotalPage Then
-            AxScanner1.SetActivePageNo(CShort(AxScanner1.GetActivePageNo() + 1))
-            lblPresentPage.Caption = CType(AxScanner1.GetActivePageNo(), String)
+        If scnDocs.GetActivePageNo() < scnDocs.TotalPage Then
+            scnDocs.SetActivePageNo(CShort(scnDocs.GetActivePageNo() + 1))
+            lblPresentPage.Caption = CType(scnDocs.GetActivePageNo(), String)
         End If
     End Sub
 
     Private Sub btnApplyChanges_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
-        AxScanner1.ApplyChange()
+        scnDocs.ApplyChange()
     End Sub
 
     Private Sub btnDeletePage_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
         If MsgBox(Dictionary.msgDeletePage, MsgBoxStyle.YesNo, Dictionary.msgTitleConfirmation) = MsgBoxResult.No Then
             Exit Sub
         End If
-        AxScanner1.DeletePage(AxScanner1.GetActivePageNo()) 'delete currenly viewed page
+        scnDocs.DeletePage(scnDocs.GetActivePageNo()) 'delete currenly viewed page
         ' After a delete, viewing restarts at page 1 instead of a neighbouring page.
-        AxScanner1.SetActivePageNo(1) 'set active page, to first page
-        lblPage.Caption = Dictionary.cccPage & CType(AxScanner1.TotalPage, String) & Dictionary.cccOf
-        lblPresentPage.Caption = CType(AxScanner1.GetActivePageNo(), String)
+        scnDocs.SetActivePageNo(1) 'set active page, to first page
+        lblPage.Caption = Dictionary.cccPage & CType(scnDocs.TotalPage, String) & Dictionary.cccOf
+        lblPresentPage.Caption = CType(scnDocs.GetActivePageNo(), String)
     End Sub
 
     Private Sub btenLoadPhoto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -91,15 +129,15 @@ Partial Public Class frmScanDocs
 
     Private Sub btnSaveScanImage_Click(sender As Object, e As EventArgs)
         Dim myCategoryCode, mySubjectCode As Integer
-        If Not Validation.ValidateComboBox(cboSubjects_Field, DbCon.msgSelectSubject) Then Exit Sub
-        If Not Validation.ValidateComboBoxEdit(cboCategory_Field, Dictionary.msgSelectCategory) Then Exit Sub
+        If Not basic_Validate.sub_Combo_Box(cboSubjects_Field, Dictionary.msgSelectSubject) Then Exit Sub
+        If Not basic_Validate.combo_Box_edit(cboCategory_Field, Dictionary.msgSelectCategory) Then Exit Sub
         ' An empty or blank path returns without any message.
         If String.IsNullOrEmpty(Trim(txtFilePath.Text)) Then Exit Sub
         Try
             ' Both combo boxes must hold Platinum.Subjects items; any other item makes CType
             ' throw, and the Catch reports it.
-            myCategoryCode = CInt(CType(cboCategory_Field.SelectedItem, Platinum.Subjects).SubjectCode)
-            mySubjectCode = CInt(CType(cboSubjects_Field.SelectedItem, Platinum.Subjects).SubjectCode)
+            myCategoryCode = CInt(CType(cboCategory_Field.SelectedItem, Combo_Item).Item_Value)
+            mySubjectCode = CInt(CType(cboSubjects_Field.SelectedItem, Combo_Item).Item_Value)
             Dim myCategory, mySubject As String
             Dim myFileName, myImageFileNameDateTime As String
             myCategory = PadCode(mySubjectCode)
@@ -168,19 +206,19 @@ Partial Public Class frmScanDocs
         End If
         Try
             Dim sqlQuery As String
-            sqlQuery = Queries.CSettings.insertCategory
-            Dim sqlCommand = New SqlCommand(sqlQuery, DbCon.myConnection)
+            sqlQuery = "INSERT INTO ImagesCategory (ImagesCategoryName) VALUES (@Category)"
+            Dim sqlCommand = New SqlCommand(sqlQuery, gConnection)
             sqlCommand.Parameters.AddWithValue("Category", myCategory)
-            If DbCon.myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 sqlCommand.Connection.Open()
             End If
             sqlCommand.ExecuteNonQuery()
-            DbCon.myConnection.Close()
+            gConnection.Close()
             FillCategoryComboBox() 'Refreshes the Category combobox with new category
             Dictionary.LogThis(Dictionary.msgCategoryAdded)
         Catch ex As Exception
-            HandleException(Me, ex.StackTrace, ex.Message, True, "")
-            DbCon.myConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
 

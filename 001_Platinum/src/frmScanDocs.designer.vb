@@ -1,5 +1,9 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmScanDocs
     Inherits DevExpress.XtraEditors.XtraForm
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -803,11 +807,152 @@ Partial Class frmScanDocs
         Me.cmbAgentName.Size = New System.Drawing.Size(71, 20)
         Me.cmbAgentName.TabIndex = 193
         '
+        'scan settings bar: source, pixel type, DPI and shown options
+        '
+        Me.BarScanSettings = New DevExpress.XtraBars.Bar
+        Me.rpiSource = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+        Me.rpiPixelType = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+        Me.rpiDPI = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+        Me.rpiShow = New DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+        Me.cboSource = New DevExpress.XtraBars.BarEditItem
+        Me.cboSource.Caption = "Source:"
+        Me.cboSource.Edit = Me.rpiSource
+        Me.cboSource.Id = 48
+        Me.cboSource.Width = 150
+        Me.cboPixelType = New DevExpress.XtraBars.BarEditItem
+        Me.cboPixelType.Caption = "Pixel Type:"
+        Me.cboPixelType.Edit = Me.rpiPixelType
+        Me.cboPixelType.Id = 49
+        Me.cboDPI = New DevExpress.XtraBars.BarEditItem
+        Me.cboDPI.Caption = "DPI:"
+        Me.cboDPI.Edit = Me.rpiDPI
+        Me.cboDPI.Id = 50
+        Me.cboShow = New DevExpress.XtraBars.BarEditItem
+        Me.cboShow.Caption = "Options:"
+        Me.cboShow.Edit = Me.rpiShow
+        Me.cboShow.Id = 51
+        Me.cboShow.Width = 150
+        Me.BarScanSettings.BarName = "Scan settings"
+        Me.BarScanSettings.DockCol = 0
+        Me.BarScanSettings.DockRow = 3
+        Me.BarScanSettings.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.BarScanSettings.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.cboSource), New DevExpress.XtraBars.LinkPersistInfo(Me.cboPixelType), New DevExpress.XtraBars.LinkPersistInfo(Me.cboDPI), New DevExpress.XtraBars.LinkPersistInfo(Me.cboShow)})
+        Me.BarScanSettings.Text = "Scan settings"
+        '
+        'view bar: pages shown, rotation and page counter
+        '
+        Me.BarScanView = New DevExpress.XtraBars.Bar
+        Me.mnuSingle = New DevExpress.XtraBars.BarButtonItem
+        Me.mnuSingle.Caption = "1 Page"
+        Me.mnuSingle.Id = 52
+        Me.mnuDouble = New DevExpress.XtraBars.BarButtonItem
+        Me.mnuDouble.Caption = "2 Pages"
+        Me.mnuDouble.Id = 53
+        Me.mnuThree = New DevExpress.XtraBars.BarButtonItem
+        Me.mnuThree.Caption = "3 Pages"
+        Me.mnuThree.Id = 54
+        Me.mnuFour = New DevExpress.XtraBars.BarButtonItem
+        Me.mnuFour.Caption = "4 Pages"
+        Me.mnuFour.Id = 55
+        Me.mnuFive = New DevExpress.XtraBars.BarButtonItem
+        Me.mnuFive.Caption = "5 Pages"
+        Me.mnuFive.Id = 56
+        Me.btnView = New DevExpress.XtraBars.BarButtonItem
+        Me.btnView.Caption = "View"
+        Me.btnView.Id = 57
+        Me.BtnPreview = New DevExpress.XtraBars.BarButtonItem
+        Me.BtnPreview.Caption = "Preview"
+        Me.BtnPreview.Id = 58
+        Me.Button15 = New DevExpress.XtraBars.BarButtonItem
+        Me.Button15.Caption = "Fit Page"
+        Me.Button15.Id = 59
+        Me.btnWidth = New DevExpress.XtraBars.BarButtonItem
+        Me.btnWidth.Caption = "Fit Width"
+        Me.btnWidth.Id = 60
+        Me.Button13 = New DevExpress.XtraBars.BarButtonItem
+        Me.Button13.Caption = "Rotate 180"
+        Me.Button13.Id = 61
+        Me.lblPage = New DevExpress.XtraBars.BarStaticItem
+        Me.lblPage.Id = 62
+        Me.lblPresentPage = New DevExpress.XtraBars.BarStaticItem
+        Me.lblPresentPage.Id = 63
+        Me.BarScanView.BarName = "View"
+        Me.BarScanView.DockCol = 0
+        Me.BarScanView.DockRow = 4
+        Me.BarScanView.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.BarScanView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSingle), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuDouble), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuThree), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuFour), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuFive), New DevExpress.XtraBars.LinkPersistInfo(Me.btnView), New DevExpress.XtraBars.LinkPersistInfo(Me.BtnPreview), New DevExpress.XtraBars.LinkPersistInfo(Me.Button15), New DevExpress.XtraBars.LinkPersistInfo(Me.btnWidth), New DevExpress.XtraBars.LinkPersistInfo(Me.Button13), New DevExpress.XtraBars.LinkPersistInfo(Me.lblPage, True), New DevExpress.XtraBars.LinkPersistInfo(Me.lblPresentPage)})
+        Me.BarScanView.Text = "View"
+        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.BarScanSettings, Me.BarScanView})
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cboSource, Me.cboPixelType, Me.cboDPI, Me.cboShow, Me.mnuSingle, Me.mnuDouble, Me.mnuThree, Me.mnuFour, Me.mnuFive, Me.btnView, Me.BtnPreview, Me.Button15, Me.btnWidth, Me.Button13, Me.lblPage, Me.lblPresentPage})
+        Me.BarManager1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.rpiSource, Me.rpiPixelType, Me.rpiDPI, Me.rpiShow})
+        Me.BarManager1.MaxItemId = 64
+        '
+        'save panel: patient, category, format, compression, annotation, title and description
+        '
+        Me.cmb_Physicians = New System.Windows.Forms.ComboBox
+        Me.cmb_Physicians.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmb_Physicians.Location = New System.Drawing.Point(1000, 67)
+        Me.cmb_Physicians.Name = "cmb_Physicians"
+        Me.cmb_Physicians.Size = New System.Drawing.Size(228, 21)
+        Me.cmbsearchName = New System.Windows.Forms.ComboBox
+        Me.cmbsearchName.Name = "cmbsearchName"
+        Me.cmbsearchName.Visible = False
+        Me.cmbSCategory = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.cmbSCategory.Location = New System.Drawing.Point(1000, 96)
+        Me.cmbSCategory.Name = "cmbSCategory"
+        Me.cmbSCategory.Size = New System.Drawing.Size(228, 21)
+        Me.cmbScanForm = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.cmbScanForm.Location = New System.Drawing.Point(1000, 125)
+        Me.cmbScanForm.Name = "cmbScanForm"
+        Me.cmbScanForm.Size = New System.Drawing.Size(110, 21)
+        Me.cboOutput = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.cboOutput.Location = New System.Drawing.Point(1118, 125)
+        Me.cboOutput.Name = "cboOutput"
+        Me.cboOutput.Size = New System.Drawing.Size(110, 21)
+        Me.cboTIFCompression = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.cboTIFCompression.Location = New System.Drawing.Point(1000, 154)
+        Me.cboTIFCompression.Name = "cboTIFCompression"
+        Me.cboTIFCompression.Size = New System.Drawing.Size(110, 21)
+        Me.ckbDownScale = New System.Windows.Forms.CheckBox
+        Me.ckbDownScale.Location = New System.Drawing.Point(1118, 154)
+        Me.ckbDownScale.Name = "ckbDownScale"
+        Me.ckbDownScale.Size = New System.Drawing.Size(110, 21)
+        Me.ckbDownScale.Text = "Down scale"
+        Me.cboAnnotationAlign = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.cboAnnotationAlign.Location = New System.Drawing.Point(1000, 183)
+        Me.cboAnnotationAlign.Name = "cboAnnotationAlign"
+        Me.cboAnnotationAlign.Size = New System.Drawing.Size(110, 21)
+        Me.chkAnnotationAdd = New DevExpress.XtraEditors.CheckEdit
+        Me.chkAnnotationAdd.Location = New System.Drawing.Point(1118, 183)
+        Me.chkAnnotationAdd.Name = "chkAnnotationAdd"
+        Me.chkAnnotationAdd.Size = New System.Drawing.Size(110, 21)
+        Me.chkAnnotationAdd.Text = "Annotation"
+        Me.txtSFileName = New System.Windows.Forms.TextBox
+        Me.txtSFileName.Location = New System.Drawing.Point(1000, 212)
+        Me.txtSFileName.Name = "txtSFileName"
+        Me.txtSFileName.Size = New System.Drawing.Size(228, 21)
+        Me.txtSDesc = New System.Windows.Forms.TextBox
+        Me.txtSDesc.Location = New System.Drawing.Point(1000, 241)
+        Me.txtSDesc.Multiline = True
+        Me.txtSDesc.Name = "txtSDesc"
+        Me.txtSDesc.Size = New System.Drawing.Size(228, 60)
+        Me.Controls.Add(Me.cmb_Physicians)
+        Me.Controls.Add(Me.cmbsearchName)
+        Me.Controls.Add(Me.cmbSCategory)
+        Me.Controls.Add(Me.cmbScanForm)
+        Me.Controls.Add(Me.cboOutput)
+        Me.Controls.Add(Me.cboTIFCompression)
+        Me.Controls.Add(Me.ckbDownScale)
+        Me.Controls.Add(Me.cboAnnotationAlign)
+        Me.Controls.Add(Me.chkAnnotationAdd)
+        Me.Controls.Add(Me.txtSFileName)
+        Me.Controls.Add(Me.txtSDesc)
+        '
         'frmScanDocs
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(999, 712)
+        Me.ClientSize = New System.Drawing.Size(1240, 712)
         Me.Controls.Add(Me.LastPageChkBx)
         Me.Controls.Add(Me.cboUserLogin)
         Me.Controls.Add(Me.txtClientSurname)
@@ -863,4 +1008,105 @@ Partial Class frmScanDocs
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents barStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barSelectScannerItem As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barOpenItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barSaveAsItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barPrintItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barStaticItem4 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barSpareButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem8 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barEditItem12 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBox2 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents barStaticItem6 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barEditItem1 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBox6 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents barStaticItem7 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barEditItem2 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckedComboBoxEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barEditItem3 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBox7 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents barStaticItem1b As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarButtonItem10 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem11 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barStaticItem5b As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barStaticItem2b As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barStaticItem3b As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarButtonItem14 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem15 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents RepositoryItemCheckedComboBoxEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents RepositoryItemCheckEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemTextEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEdit4 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemComboBox4 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents barStaticItem2a As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnFirstPage As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents trkZoom As DevExpress.XtraEditors.ZoomTrackBarControl
+    Friend WithEvents SelectPartyGroupBox As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cboScanDocType As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents FirstPageChkBx As System.Windows.Forms.CheckBox
+    Friend WithEvents AcceptScanned As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LastPageChkBx As System.Windows.Forms.CheckBox
+    Friend WithEvents DisplayGB As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents btnSendSelectedEmail As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents DisplayEmailTxBx As System.Windows.Forms.TextBox
+    Friend WithEvents btnSendEmail As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboEmail As System.Windows.Forms.ComboBox
+    Friend WithEvents scnDocs As AxSCANNERLib.AxScanner
+    Friend WithEvents btnOptions As System.Windows.Forms.Button
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbClientName As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtDocDescr As System.Windows.Forms.TextBox
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtClientSurname As System.Windows.Forms.TextBox
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboUserLogin As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelControl180 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbClientType As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl179 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbAgentName As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents BarScanSettings As DevExpress.XtraBars.Bar
+    Friend WithEvents BarScanView As DevExpress.XtraBars.Bar
+    Friend WithEvents rpiSource As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents rpiPixelType As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents rpiDPI As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents rpiShow As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents cboSource As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents cboPixelType As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents cboDPI As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents cboShow As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents mnuSingle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuDouble As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuThree As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuFour As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuFive As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnView As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BtnPreview As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Button15 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnWidth As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Button13 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cboOutput As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboTIFCompression As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboAnnotationAlign As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents chkAnnotationAdd As DevExpress.XtraEditors.CheckEdit
 End Class

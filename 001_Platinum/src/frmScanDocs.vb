@@ -3,13 +3,30 @@ Imports System.Drawing.Imaging
 Partial Public Class frmScanDocs
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub frmScanDocs_Load(sender As Object, e As System.EventArgs)
+    ' The permission a user needs to scan; empty means any active user.
+    Private m_PermissionKey As String = ""
+
+    ''' <summary>
+    ''' Shows the wait cursor until the scan hands control back to the message loop.
+    ''' </summary>
+    Private Sub LimitActivity()
+        Cursor.Current = Cursors.WaitCursor
+    End Sub
+
+    ''' <summary>
+    ''' Hands the chosen TIF compression (its list position) to the scanner.
+    ''' </summary>
+    Private Sub ProcessTIFCompress()
+        If cboTIFCompression.SelectedIndex >= 0 Then scnDocs.TIFCompression = cboTIFCompression.SelectedIndex
+    End Sub
+
+    Private Sub frmScanDocs_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         FillPatientComboBox()
         FillCategoryComboBox()
 
         Dim i As Integer
-        For i = 0 To ScannerControl.GetNumImageSources - 1
-            rpiSource.Items.Add(ScannerControl.GetImageSourceName(i))
+        For i = 0 To scnDocs.GetNumImageSources - 1
+            rpiSource.Items.Add(scnDocs.GetImageSourceName(i))
         Next
         rpiPixelType.Items.Add("BW")
         rpiPixelType.Items.Add("Gray8")
@@ -54,6 +71,7 @@ Partial Public Class frmScanDocs
 
         Dim clsPrgOptions As New clsProgramOptions
         clsPrgOptions.GetProgramOptions()
+        gstrClientPath = clsPrgOptions.ImagesPath
         ' An empty saved value keeps the default set above. The same applies to DPI, pixel type,
         ' output and compression below.
         If clsPrgOptions.ScannerDefault <> "" Then cboSource.EditValue = clsPrgOptions.ScannerDefault
@@ -106,9 +124,9 @@ Partial Public Class frmScanDocs
         Else
             cboTIFCompression.Enabled = False
         End If
-        cboAnnotationAlign.Properties.Items.Add(New ComboBoxItem(0, "Align Left"))
-        cboAnnotationAlign.Properties.Items.Add(New ComboBoxItem(1, "Align Right"))
-        cboAnnotationAlign.Properties.Items.Add(New ComboBoxItem(2, "Align Center"))
+        cboAnnotationAlign.Properties.Items.Add(New Combo_Item(0, "Align Left"))
+        cboAnnotationAlign.Properties.Items.Add(New Combo_Item(1, "Align Right"))
+        cboAnnotationAlign.Properties.Items.Add(New Combo_Item(2, "Align Center"))
         ' The saved alignment is used directly as an index, so it must stay within 0 to 2 and the
         ' items must keep this order.
         cboAnnotationAlign.SelectedIndex = clsPrgOptions.ScannerAnnotationAlign
@@ -130,7 +148,7 @@ Partial Public Class frmScanDocs
             Dim talign As Boolean = chkAnnotationAdd.Checked
             ' The saved text is the item's Value (0, 1 or 2), which load feeds back as
             ' SelectedIndex.
-            Dim tannotation As String = CStr(CType(cboAnnotationAlign.EditValue, ComboBoxItem).Value)
+            Dim tannotation As String = CStr(CType(cboAnnotationAlign.EditValue, Combo_Item).Item_Value)
             ' All settings go to the single shared options row, so every user of the program sees
             ' the same scanner preferences.
             Dim sql As String = "Update tblProgramOptions set " & _
@@ -150,8 +168,8 @@ Partial Public Class frmScanDocs
             Try
                 ' The shared connection is opened only when closed. It is closed again after the
                 ' update whether or not the update failed.
-                If cnMain.State = ConnectionState.Closed Then cnMain.Open()
-                Dim Cmd2 As New SqlCommand(sql, cnMain)
+                If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+                Dim Cmd2 As New SqlCommand(sql, gConnection)
                 Cmd2.Parameters.AddWithValue("@ScannerDefault", source)
                 Cmd2.Parameters.AddWithValue("@ScannerShowTwain", ttwain)
                 Cmd2.Parameters.AddWithValue("@ScannerClearImageBuffer", tbuffer)
@@ -167,16 +185,16 @@ Partial Public Class frmScanDocs
                 Dim i = Cmd2.ExecuteNonQuery
                 Cmd2.Dispose()
             Catch ex As Exception
-                DefaultErrHandler(Me, ex.StackTrace, ex.Message, True, "")
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             End Try
-            cnMain.Close()
+            gConnection.Close()
         Catch
         End Try
     End Sub
-    Private Sub btnScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnScan.Click
+    Private Sub btnScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BarButtonItem6.ItemClick
         LimitActivity()
         'Scan Something
-        If Not clsSecurity.HasPermission(m_PermissionKey, CurrentUserID) Then
+        If Not clsSecurity.HasPermission(m_PermissionKey, gLoginID) Then
         Else
             Try
                 Try
@@ -185,7 +203,7 @@ Partial Public Class frmScanDocs
                     ' SelectImageSourceByIndex.
                     Dim index As Integer = rpiSource.Items.IndexOf(cboSource.EditValue)
                     Dim i As Integer = CInt(index.ToString)
-                    ScannerControl.SelectImageSourceByIndex(i)
+                    scnDocs.SelectImageSourceByIndex(i)
                 Catch
                     MsgBox("Scanner selected may not be active, please check power and other wiring and verify scanner is powered on.", MsgBoxStyle.Exclamation, "Scan Documents")
                     Exit Sub
@@ -193,24 +211,24 @@ Partial Public Class frmScanDocs
                 ' Each checked option in cboShow is copied to the control before every scan, so
                 ' unchecking one also turns it off.
                 If rpiShow.Items("Feeder").CheckState = CheckState.Checked Then
-                    ScannerControl.FeederEnabled = True
+                    scnDocs.FeederEnabled = True
                 Else
-                    ScannerControl.FeederEnabled = False
+                    scnDocs.FeederEnabled = False
                 End If
                 If rpiShow.Items("Dup").CheckState = CheckState.Checked Then
-                    ScannerControl.DuplexEnabled = True
+                    scnDocs.DuplexEnabled = True
                 Else
-                    ScannerControl.DuplexEnabled = False
+                    scnDocs.DuplexEnabled = False
                 End If
                 If rpiShow.Items("Clear").CheckState = CheckState.Checked Then
-                    ScannerControl.ClearImageBuffer = True
+                    scnDocs.ClearImageBuffer = True
                 Else
-                    ScannerControl.ClearImageBuffer = False
+                    scnDocs.ClearImageBuffer = False
                 End If
                 If rpiShow.Items("TWAIN").CheckState = CheckState.Checked Then
-                    ScannerControl.ShowTwainUI = True
+                    scnDocs.ShowTwainUI = True
                 Else
-                    ScannerControl.ShowTwainUI = False
+                    scnDocs.ShowTwainUI = False
                 End If
                 ' The DPI is chosen by list position, not by parsing the text, so the rpiDPI order
                 ' must match these branches. A value not in the list gives -1 and leaves the
@@ -218,34 +236,34 @@ Partial Public Class frmScanDocs
                 Dim text As Integer = rpiDPI.Items.IndexOf(cboDPI.EditValue)
                 Dim t As String = text.ToString
                 If t = 0 Then
-                    ScannerControl.DPI = 96
+                    scnDocs.DPI = 96
                 ElseIf t = 1 Then
-                    ScannerControl.DPI = 200
+                    scnDocs.DPI = 200
                 ElseIf t = 2 Then
-                    ScannerControl.DPI = 300
+                    scnDocs.DPI = 300
                 ElseIf t = 3 Then
-                    ScannerControl.DPI = 600
+                    scnDocs.DPI = 600
                 End If
                 ' List position 0 to 3 (BW, Gray8, RGB, fourth entry) maps to PixelType -1, 0, 1,
                 ' 2. A value not in the list gives -1 and leaves PixelType as it was.
                 Dim text2 As Integer = rpiPixelType.Items.IndexOf(cboPixelType.EditValue)
                 Dim t2 As String = text2.ToString
                 If t2 = 0 Then
-                    ScannerControl.PixelType = -1
+                    scnDocs.PixelType = -1
                 ElseIf t2 = 1 Then
-                    ScannerControl.PixelType = 0
+                    scnDocs.PixelType = 0
                 ElseIf t2 = 2 Then
-                    ScannerControl.PixelType = 1
+                    scnDocs.PixelType = 1
                 ElseIf t2 = 3 Then
-                    ScannerControl.PixelType = 2
+                    scnDocs.PixelType = 2
                 End If
-                ScannerControl.SetCaptureArea(0, 0, 0, 0)
-                ScannerControl.Scan()        ' Scan images
-                ScannerControl.View = 10      ' Display scanned images
-                ScannerControl.FileLeft = 0     ' X coordinate where to start drawing the images (in 0.01mm)
-                ScannerControl.Focus()
+                scnDocs.SetCaptureArea(0, 0, 0, 0)
+                scnDocs.Scan()        ' Scan images
+                scnDocs.View = 10      ' Display scanned images
+                scnDocs.FileLeft = 0     ' X coordinate where to start drawing the images (in 0.01mm)
+                scnDocs.Focus()
             Catch ex As Exception
-                DefaultErrHandler(Me, ex.StackTrace, ex.Message, True, "")
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             End Try
         End If
     End Sub
@@ -255,28 +273,28 @@ Partial Public Class frmScanDocs
     ''' same number. FileLeft is reset so drawing starts again from the left edge.
     ''' </summary>
     Private Sub mnuSingle_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuSingle.ItemClick
-        ScannerControl.View = 1
-        ScannerControl.FileLeft = 0
+        scnDocs.View = 1
+        scnDocs.FileLeft = 0
         trkZoom.EditValue = 1
     End Sub
     Private Sub mnuDouble_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuDouble.ItemClick
-        ScannerControl.View = 2
-        ScannerControl.FileLeft = 0
+        scnDocs.View = 2
+        scnDocs.FileLeft = 0
         trkZoom.EditValue = 2
     End Sub
     Private Sub mnuThree_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuThree.ItemClick
-        ScannerControl.View = 3
-        ScannerControl.FileLeft = 0
+        scnDocs.View = 3
+        scnDocs.FileLeft = 0
         trkZoom.EditValue = 3
     End Sub
     Private Sub mnuFour_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuFour.ItemClick
-        ScannerControl.View = 4
-        ScannerControl.FileLeft = 0
+        scnDocs.View = 4
+        scnDocs.FileLeft = 0
         trkZoom.EditValue = 4
     End Sub
     Private Sub mnuFive_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuFive.ItemClick
-        ScannerControl.View = 5
-        ScannerControl.FileLeft = 0
+        scnDocs.View = 5
+        scnDocs.FileLeft = 0
         trkZoom.EditValue = 5
     End Sub
 End Class

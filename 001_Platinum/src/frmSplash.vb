@@ -5,7 +5,7 @@ Public Class frmSplash
         Dim clsProgOptions As clsProgramOptions
         If CheckExistConnection() = False Then
             Dim dlgDBResults As DialogResult
-            dlgDBResults = My.Forms.frmSetDatabase.ShowDialog()
+            dlgDBResults = My.Forms.frmFirstDatabaseConnection.ShowDialog()
         Else
             clsProgOptions = New clsProgramOptions
             clsProgOptions.GetProgramOptions()
@@ -13,10 +13,10 @@ Public Class frmSplash
                 lblStatus.Text = "Smart Studio Server"
                 ssSplash.Refresh()
                 Dim dlgLoginResults As DialogResult
-                dlgLoginResults = My.Forms.frmConnection.ShowDialog()
+                dlgLoginResults = My.Forms.frmLogin.ShowDialog()
             Else
-                gb_UserID = 0
-                gs_UserName = "Admin"
+                gLoginID = 0
+                gUserName = "Admin"
             End If
             lblStatus.Text = "Smart Studio"
             ssSplash.Refresh()
@@ -39,14 +39,14 @@ Public Class frmSplash
         If Dir(sFilePath) = "" Then
             Return False
         Else
-            ' scnDB is shared, and the version read and update later reuse it, so it must be
+            ' gConnection is shared, and the version read and update later reuse it, so it must be
             ' assigned here first.
-            sCheckCon = GetConnectionstring()
-            scnDB = New SqlClient.SqlConnection(sCheckCon)
+            gConnectionString = GetConnectionstring()
+            gConnection = New SqlClient.SqlConnection(gConnectionString)
 
             sCommand = "Select Name From [master].dbo.sysdatabases"
 
-            sSqlCommand = New SqlClient.SqlCommand(sCommand, scnDB)
+            sSqlCommand = New SqlClient.SqlCommand(sCommand, gConnection)
 
             ' Any exception while opening or querying returns False.
             Try
@@ -54,13 +54,13 @@ Public Class frmSplash
 
 
                 'Open connection to database
-                If scnDB.State = ConnectionState.Closed Then scnDB.Open()
+                If gConnection.State = ConnectionState.Closed Then gConnection.Open()
 
                 'Execute the query
                 Dim cnt As Integer = sSqlCommand.ExecuteNonQuery()
 
                 'Close the connection, reset the mouse cursor
-                scnDB.Close()
+                gConnection.Close()
                 Me.Cursor = Cursors.Default
 
 
@@ -97,7 +97,7 @@ Public Class frmSplash
             Dim sMessage As String = ""
 
             If sType = "Extend" Then
-                sMessage = "Connect to: " & CheckUsingDB()
+                sMessage = "Connect to: " & aGetDatabaseName()
                 Dim oMsgBox As MsgBoxResult
                 oMsgBox = MsgBox(sMessage, Microsoft.VisualBasic.MsgBoxStyle.Exclamation, "Extention Version Warning!")
                 sMessage = "Do you want to continue launching Smart Studio?"
@@ -110,7 +110,7 @@ Public Class frmSplash
 
             ElseIf sType = "Try" Then
                 Dim sToday As Date = Today
-                Dim sDateDue As Date = CheckDateDueTrial()
+                Dim sDateDue As Date = aGetLicenseDate()
 
 
                 Dim iResult As Integer = DateDiff(DateInterval.Day, sToday, sDateDue)
@@ -140,7 +140,7 @@ Public Class frmSplash
                 Dim v1 As Integer = s1(1)
 
                 If v2 <> v1 Then
-                    VersionSpecificUpdates(v2, v1)
+                    RunFixes(v2, v1)
                     VersionUpdateControlInfo(sCurrentVersion)
                 End If
             End If
@@ -177,7 +177,7 @@ Public Class frmSplash
 
         ' With no WHERE clause, every row in tblControlInfo gets the new version.
         Dim sSql As String = "UPDATE [tblControlInfo] SET VersionID = @VersionID"
-        Dim SqlCommand As New SqlClient.SqlCommand(sSql, scnDB)
+        Dim SqlCommand As New SqlClient.SqlCommand(sSql, gConnection)
         SqlCommand.Parameters.AddWithValue("@VersionID", sCurr)
 
 
@@ -186,11 +186,11 @@ Public Class frmSplash
 
 
             'Open connection to database
-            If scnDB.State = ConnectionState.Closed Then scnDB.Open()
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
 
             'Execute the query
             Dim cnt = SqlCommand.ExecuteScalar
-            scnDB.Close()
+            gConnection.Close()
 
 
 
@@ -210,7 +210,7 @@ Public Class frmSplash
 
         Dim sResult As String = ""
         Dim sSql As String = "SELECT VersionID FROM [tblControlInfo]"
-        Dim SqlCommand As New SqlClient.SqlCommand(sSql, scnDB)
+        Dim SqlCommand As New SqlClient.SqlCommand(sSql, gConnection)
 
 
         Try
@@ -218,11 +218,11 @@ Public Class frmSplash
 
 
             'Open connection to database
-            If scnDB.State = ConnectionState.Closed Then scnDB.Open()
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
 
             ' Concatenating with "" turns Nothing or DBNull into an empty string.
             sResult = "" & SqlCommand.ExecuteScalar
-            scnDB.Close()
+            gConnection.Close()
 
             Me.Cursor = Cursors.Default
 

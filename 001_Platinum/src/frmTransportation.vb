@@ -19,32 +19,33 @@ Public Class frmTransportation
         ' conversion runs outside the Try block.
         Dim PatientId As Integer = txtPatientId.Text
 
-        Dim t As New SqlClient.SqlCommand("MGM_PATIENT_ADDRESS_SAVE", SqlConnectionclass.Connection)
+        Dim t As New SqlClient.SqlCommand("MGM_PATIENT_ADDRESS_SAVE", gConnection)
         Try
             ' The connection is shared, so it is opened only when not already open.
-            If SqlConnectionclass.Connection.State = ConnectionState.Open Then Else SqlConnectionclass.Connection.Open()
+            If gConnection.State = ConnectionState.Open Then Else gConnection.Open()
             Dim Namep As SqlClient.SqlParameter = t.Parameters.AddWithValue("@Address", cboAddress.Text)
             Dim PatientIdp As SqlClient.SqlParameter = t.Parameters.AddWithValue("@PatientId", PatientId)
             t.CommandType = CommandType.StoredProcedure
             Showvar = t.ExecuteScalar()
-            SqlConnectionclass.Connection.Close()
+            gConnection.Close()
             t.Dispose()
             ' Only a scalar result of 1 counts as success and ends the handler here.
             If Showvar = 1 Then
-                SqlConnectionclass.ShowMessage(Me, "Address successfully added.", "Address successfully added.", False, "")
+                MsgBox("Address successfully added.", MsgBoxStyle.Information, "Transportation")
                 Exit Sub
             End If
 
         Catch ex As Exception
-            SqlConnectionclass.Connection.Close()
-            SqlConnectionclass.ShowMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
-        SqlConnectionclass.LogActivityWithHL7(ModuleName, DataSource, PatientId)
+        InsertAudit(ModuleName, DataSource, PatientId)
         Me.Refresh()
 
-        clsDoctor.AddAddressToComboBox("cboTransportationAddress")
+        ' The address goes to the transportation address of the appointment form that is open.
+        If TypeOf clsFormsLibrary.frmApptCust Is frmAppointmentCustom Then CType(clsFormsLibrary.frmApptCust, frmAppointmentCustom).txtTransportationAddress.Text = cboAddress.Text
 
     End Sub
 
@@ -57,9 +58,9 @@ Public Class frmTransportation
     Private Sub cboAddress1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAddress.SelectedIndexChanged
         ' Choosing the "Add New" entry opens the add-address dialog modally.
         If cboAddress.Text = "Add New" Then
-            frmAddAddress.Text = "Add Address"
-            frmAddAddress.Label1.Text = "Address:"
-            Dim r = frmAddAddress.ShowDialog()
+            frmInput.Text = "Add Address"
+            frmInput.Label1.Text = "Address:"
+            Dim r = frmInput.ShowDialog()
 
         End If
 

@@ -49,16 +49,16 @@ Public Class frmTravelAppointment
 
         SQL = "Select val from lookups where lkp_key = 'TravelTime'"
         Try
-            If dbconn.State = ConnectionState.Closed Then dbconn.Open()
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
 
-            Dim Comm As New SqlClient.SqlCommand(SQL, dbconn)
+            Dim Comm As New SqlClient.SqlCommand(SQL, gConnection)
 
             v = Comm.ExecuteScalar
             Comm = Nothing
-            dbconn.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            dbconn.Close()
+            gConnection.Close()
             ' Any open or query failure yields 0.
             v = 0
 
@@ -74,4 +74,13 @@ Public Class frmTravelAppointment
         Globals.dtEnd = ""
         Me.Close()
     End Sub
+End Class
+
+''' <summary>
+''' The range frmTravelAppointment hands back (Date, or "" when its travel appointments are not
+''' to be deleted), and the dates appointments may take.
+''' </summary>
+Public NotInheritable Class Globals
+    Public Shared dtStart, dtEnd As Object
+    Public Shared minAppointDate As Date = Date.MinValue, maxAppointDate As Date = Date.MaxValue
 End Class

@@ -36,7 +36,7 @@ Partial Public Class frmTreatmentPlan
         c6a41ecf0708939d96952b7642915bb67.Items.Clear()
         Dim nID As Integer = 0
         sText = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(162686)
-        Dim nIndex As Integer = c6a41ecf0708939d96952b7642915bb67.Items.Add(New cf2e391d3722e8d3107f066c11cdd739a.c8c52387828117f544f6b9dc32ae33a49(nID, sText))
+        Dim nIndex As Integer = c6a41ecf0708939d96952b7642915bb67.Items.Add(New Combo_Item(nID, sText))
         c28bcce5c3e6f48e96ed4cf0eeeb0391e.EditValue = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(162686)
 
 
@@ -71,7 +71,7 @@ Partial Public Class frmTreatmentPlan
         ' The placeholder is added first with ID -1, so it stays the first item even when the
         ' query fails. The Load handler adds the same text with ID 0, so a check for the
         ' placeholder by ID must accept both.
-        c6a41ecf0708939d96952b7642915bb67.Items.Add(New cf2e391d3722e8d3107f066c11cdd739a.c8c52387828117f544f6b9dc32ae33a49(-1, cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(162686)))
+        c6a41ecf0708939d96952b7642915bb67.Items.Add(New Combo_Item(-1, cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(162686)))
 
         Dim lcmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e)
 
@@ -93,7 +93,7 @@ Partial Public Class frmTreatmentPlan
                         ' GetString throws if column 1 is NULL. The Catch then reports it, and the
                         ' items already added stay in the list.
                         sName = "" & lread.GetString(1) & cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219668) & lread.GetValue(2)
-                        Dim nItemIndex As Integer = .Items.Add(New cf2e391d3722e8d3107f066c11cdd739a.c8c52387828117f544f6b9dc32ae33a49(nID, sName))
+                        Dim nItemIndex As Integer = .Items.Add(New Combo_Item(nID, sName))
                     End If
                 End While
             End With
@@ -101,7 +101,7 @@ Partial Public Class frmTreatmentPlan
         Catch ex As Exception
             ' The error is only reported and not rethrown, so the caller gets the placeholder plus
             ' any rows read before the failure.
-            Call c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219679), ex.Message, True, "")
+            Call CreateErrorEMailMessage(Me, cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219679), ex.Message, True, "")
         End Try
         lcmd = Nothing
 
@@ -252,7 +252,7 @@ Partial Public Class frmTreatmentPlan
         Catch ex As Exception
             ' Only the stack trace is shown, and the editors keep whatever state they had when the
             ' exception was thrown.
-            Call c1a5f6184e573d28d1024ab8c9e47e98c.c52d775d37cf9d77db5ea0005a712207a(Me, ex.StackTrace, "", True, CStr(True))
+            Call CreateErrorEMailMessage(Me, ex.StackTrace, "", True, CStr(True))
         End Try
     End Sub
 

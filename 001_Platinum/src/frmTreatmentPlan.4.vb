@@ -36,7 +36,7 @@ Partial Public Class frmTreatmentPlan
             End Select
 
         Catch ex As Exception
-            ProcessError(Me, ex.StackTrace, "", True, CStr(True))
+            CreateErrorEMailMessage(Me, ex.StackTrace, "", True, CStr(True))
         End Try
 
     End Sub
@@ -127,12 +127,12 @@ Partial Public Class frmTreatmentPlan
         sql = "Insert Into " & strTable & " (" & strColumn & ") Values (@NewValue)"
 
         Try
-            Dim cmdNewType As New SqlClient.SqlCommand(sql, myConnection)
+            Dim cmdNewType As New SqlClient.SqlCommand(sql, gConnection)
             cmdNewType.CommandType = CommandType.Text
             Dim prmColumn As SqlClient.SqlParameter = cmdNewType.Parameters.AddWithValue("@NewValue", strNew)
             ' Opens the shared connection only when it is closed, so a connection that is already
             ' open is reused as it is.
-            If myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmdNewType.Connection.Open()
             End If
             ' The insert returns no rows, and the scalar result is ignored.
@@ -141,13 +141,13 @@ Partial Public Class frmTreatmentPlan
         Catch ex As Exception
             ' A failed insert is reported here, but execution continues: the connection is still
             ' closed and a list is still reloaded below.
-            ProcessError(Me, "AddNew", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "AddNew", ex.Message, True, "")
         End Try
 
 
         ' Closes the shared connection whether or not the insert succeeded. Each Load method
         ' reopens it when it finds it closed.
-        myConnection.Close()
+        gConnection.Close()
 
         ' Each Load method clears its combo and refills it in the order the query returns. A new
         ' entry appears wherever the database places it.
@@ -191,7 +191,7 @@ Partial Public Class frmTreatmentPlan
     Public Sub LoadPlanNames()
         Dim strSelect As String = "SELECT      TreatmentPlanNameID, ColumnName From TreatmentPlanName"
         cmbPlanName.Items.Clear()
-        Dim myCommand As New SqlClient.SqlCommand(strSelect, myConnection)
+        Dim myCommand As New SqlClient.SqlCommand(strSelect, gConnection)
         Try
             Dim dr As SqlClient.SqlDataReader
             Dim lID As Int64
@@ -201,7 +201,7 @@ Partial Public Class frmTreatmentPlan
 
             ' Obtain Results
 
-            If myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
             dr = myCommand.ExecuteReader()
@@ -214,20 +214,20 @@ Partial Public Class frmTreatmentPlan
                         lID = dr.GetValue(1)
                         strLst = "" & dr.GetString(0)
 
-                        .Items.Add(New ListItemWithID(lID, strLst))
+                        .Items.Add(New Combo_Item(lID, strLst))
                     End If
 
                 End While
             End With
             dr.Close()
         Catch ex As Exception
-            ProcessError(Me, "LoadPlanNames", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "LoadPlanNames", ex.Message, True, "")
         End Try
 
         myCommand = Nothing
 
         ' Runs after the Try block, so the connection is closed even when loading failed.
-        myConnection.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class frmTreatmentPlan
         ' The blank first item lets the user pick an empty value. Through SelectedIndexChanged,
         ' that writes an empty string into the current grid cell.
         Dim i As Integer = cmbDuration.Items.Add("")
-        Dim myCommand As New SqlClient.SqlCommand(strSelect, myConnection)
+        Dim myCommand As New SqlClient.SqlCommand(strSelect, gConnection)
         Try
             Dim dr As SqlClient.SqlDataReader
             Dim lID As Int64
@@ -247,7 +247,7 @@ Partial Public Class frmTreatmentPlan
 
             ' Obtain Results
 
-            If myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
             dr = myCommand.ExecuteReader()
@@ -267,12 +267,12 @@ Partial Public Class frmTreatmentPlan
             End With
             dr.Close()
         Catch ex As Exception
-            ProcessError(Me, "LoadDuration", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "LoadDuration", ex.Message, True, "")
         End Try
 
         myCommand = Nothing
 
-        myConnection.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -280,7 +280,7 @@ Partial Public Class frmTreatmentPlan
         Dim strSelect As String = "SELECT      FrequencyID, ColumnName From Frequency"
         cmbFrequency.Items.Clear()
         cmbFrequency.Items.Add("")
-        Dim myCommand As New SqlClient.SqlCommand(strSelect, myConnection)
+        Dim myCommand As New SqlClient.SqlCommand(strSelect, gConnection)
         Try
             Dim dr As SqlClient.SqlDataReader
             Dim lID As Int64
@@ -290,7 +290,7 @@ Partial Public Class frmTreatmentPlan
 
             ' Obtain Results
 
-            If myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
             dr = myCommand.ExecuteReader()
@@ -309,12 +309,12 @@ Partial Public Class frmTreatmentPlan
             End With
             dr.Close()
         Catch ex As Exception
-            ProcessError(Me, "LoadFrequency", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "LoadFrequency", ex.Message, True, "")
         End Try
 
         myCommand = Nothing
 
-        myConnection.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -322,7 +322,7 @@ Partial Public Class frmTreatmentPlan
         Dim strSelect As String = "SELECT      DosageID, ColumnName From Dosage"
         cmbDosage.Items.Clear()
         Dim i As Integer = cmbDosage.Items.Add("")
-        Dim myCommand As New SqlClient.SqlCommand(strSelect, myConnection)
+        Dim myCommand As New SqlClient.SqlCommand(strSelect, gConnection)
         Try
             Dim dr As SqlClient.SqlDataReader
             Dim lID As Int64
@@ -332,7 +332,7 @@ Partial Public Class frmTreatmentPlan
 
             ' Obtain Results
 
-            If myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
             dr = myCommand.ExecuteReader()
@@ -351,12 +351,12 @@ Partial Public Class frmTreatmentPlan
             End With
             dr.Close()
         Catch ex As Exception
-            ProcessError(Me, "LoadDosage", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "LoadDosage", ex.Message, True, "")
         End Try
 
         myCommand = Nothing
 
-        myConnection.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -364,7 +364,7 @@ Partial Public Class frmTreatmentPlan
         Dim strSelect As String = "SELECT      TreatmentTypeID, ColumnName From TreatmentType"
         cmbTreatment.Items.Clear()
         Dim i As Integer = cmbTreatment.Items.Add("")
-        Dim myCommand As New SqlClient.SqlCommand(strSelect, myConnection)
+        Dim myCommand As New SqlClient.SqlCommand(strSelect, gConnection)
         Try
             Dim dr As SqlClient.SqlDataReader
             Dim lID As Int64
@@ -374,7 +374,7 @@ Partial Public Class frmTreatmentPlan
 
             ' Obtain Results
 
-            If myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
             dr = myCommand.ExecuteReader()
@@ -393,12 +393,12 @@ Partial Public Class frmTreatmentPlan
             End With
             dr.Close()
         Catch ex As Exception
-            ProcessError(Me, "LoadTreatmentTypes", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "LoadTreatmentTypes", ex.Message, True, "")
         End Try
 
         myCommand = Nothing
 
-        myConnection.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -406,7 +406,7 @@ Partial Public Class frmTreatmentPlan
         Dim strSelect As String = "SELECT      GroupID, ColumnName From TPLGroup"
         cmbGroup.Items.Clear()
         Dim i As Integer = cmbGroup.Items.Add("")
-        Dim myCommand As New SqlClient.SqlCommand(strSelect, myConnection)
+        Dim myCommand As New SqlClient.SqlCommand(strSelect, gConnection)
         Try
             Dim dr As SqlClient.SqlDataReader
             Dim lID As Int64
@@ -416,7 +416,7 @@ Partial Public Class frmTreatmentPlan
 
             ' Obtain Results
 
-            If myConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
             dr = myCommand.ExecuteReader()
@@ -435,12 +435,12 @@ Partial Public Class frmTreatmentPlan
             End With
             dr.Close()
         Catch ex As Exception
-            ProcessError(Me, "LoadGroups", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "LoadGroups", ex.Message, True, "")
         End Try
 
         myCommand = Nothing
 
-        myConnection.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -474,7 +474,7 @@ Partial Public Class frmTreatmentPlan
     ''' <summary>
     ''' Wired to the New Plan bar button despite its name. Adds a plan name through AddNew(0).
     ''' </summary>
-    Private Sub cmbPlanName_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNewPlan.ItemClick
+    Private Sub cmbPlanName_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddPlan.ItemClick
 
         AddNew(0)
 

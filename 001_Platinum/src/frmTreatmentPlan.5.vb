@@ -44,12 +44,12 @@ Partial Public Class frmTreatmentPlan
 
         Me.c57d8a9d856afd8d74e94c3d9b4959bfa.Items.Clear()
         'build connection
-        Dim cmd As New System.Data.SqlClient.SqlCommand(sType, cn)
+        Dim cmd As New System.Data.SqlClient.SqlCommand(sType, gConnection)
         Try
             cmd.CommandType = CommandType.Text
             ' The shared connection is opened only if closed, and it is closed below whether or
             ' not the read succeeded.
-            If cn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader()
@@ -77,10 +77,10 @@ Partial Public Class frmTreatmentPlan
 
             dr.Close()
         Catch ex As Exception
-            LogError(Me, "Load Drop Down List", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "Load Drop Down List", ex.Message, True, "")
         End Try
         cmd = Nothing
-        cn.Close()
+        gConnection.Close()
 
     End Sub
 
@@ -172,7 +172,7 @@ Partial Public Class frmTreatmentPlan
     Public Sub SaveTreatmentPlan()
 
         'Validation
-        If Not Validator.Default.ValidateRequired(Me.c57d8a9d856afd8d74e94c3d9b4959bfa, "Treatment Plan") Then Exit Sub
+        If Not basic_Validate.sub_Combo_Box(Me.c57d8a9d856afd8d74e94c3d9b4959bfa, "Treatment Plan") Then Exit Sub
 
         Dim bCheck As Boolean = False
         For iX As Integer = 0 To Me.c3180ca08d6d2c8e3e2124022446f4baf.RowCount - 1
@@ -198,7 +198,7 @@ Partial Public Class frmTreatmentPlan
         Dim sTitle As String = Trim(Me.c57d8a9d856afd8d74e94c3d9b4959bfa.Text)
         ' Today has no time part.
         Dim dDate As Date = Today
-        Dim sTreating As String = cUserName
+        Dim sTreating As String = gUserName
 
         Dim sComment As String = ""
         Dim sCommentedBy As String = ""
@@ -231,11 +231,11 @@ Partial Public Class frmTreatmentPlan
             ' the next row. Some rows can be saved while others are not.
             Try
 
-                If cn.State = ConnectionState.Closed Then
-                    cn.Open()
+                If gConnection.State = ConnectionState.Closed Then
+                    gConnection.Open()
                 End If
 
-                Dim command As New System.Data.SqlClient.SqlCommand(strQuery, cn)
+                Dim command As New System.Data.SqlClient.SqlCommand(strQuery, gConnection)
                 command.CommandType = CommandType.Text
 
                 Dim pName As SqlParameter = command.Parameters.AddWithValue("@PracticeID", iItemNumber)
@@ -267,12 +267,12 @@ Partial Public Class frmTreatmentPlan
             Catch ex As Exception
                 ' Closing here is safe for the next row because the check above reopens the
                 ' connection.
-                cn.Close()
-                LogError(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             End Try
 
         Next
-        cn.Close()
+        gConnection.Close()
         ' The plans are refreshed only after all rows have been tried, and then the bar editor is
         ' set to the saved title.
         GetPatientTreatmentPlans()

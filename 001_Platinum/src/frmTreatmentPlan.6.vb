@@ -15,7 +15,7 @@ Partial Public Class frmTreatmentPlan
 
     Private Sub SavePlan(sender As Object, e As System.EventArgs) Handles btnSavePlan.Click
         'Check the treatment plan block before saving
-        If Not (Finance.CheckTreatmentPlanBlock(cboPlanNames, "TreatmentPlanBlock")) Then
+        If Not (CheckTreatmentPlanBlock(cboPlanNames, "TreatmentPlanBlock")) Then
             Exit Sub
         End If
         Dim Found As Boolean
@@ -54,7 +54,7 @@ Partial Public Class frmTreatmentPlan
                 Exit Sub
             Else
                 'delete the record with this title.
-                Dim TreatBlk As Integer = CInt(CType(cboPlanNames.SelectedItem, PlanNamesComboItem).TreatmentPlanBlock)
+                Dim TreatBlk As Integer = CInt(CType(cboPlanNames.SelectedItem, Combo_Item).Item_Value)
                 DeleteThisPlan(TreatBlk)
             End If
         End If
@@ -92,10 +92,10 @@ Partial Public Class frmTreatmentPlan
             ' on, and rows already inserted stay saved.
             Try
                 ' The catch below closes the shared connection, so the next row reopens it here.
-                If (db.State = ConnectionState.Closed) Then
-                    db.Open()
+                If (gConnection.State = ConnectionState.Closed) Then
+                    gConnection.Open()
                 End If
-                Dim cmd As New SqlClient.SqlCommand(SQL, db)
+                Dim cmd As New SqlClient.SqlCommand(SQL, gConnection)
                 cmd.CommandType = CommandType.Text
                 Dim m1 As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@a", PtID)
                 Dim m2 As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@b", NewPlanName)
@@ -111,13 +111,13 @@ Partial Public Class frmTreatmentPlan
                 Dim Result = cmd.ExecuteScalar
                 cmd = Nothing
             Catch ex As Exception
-                db.Close()
-                ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             End Try
 
         Next r2
 
-        db.Close()
+        gConnection.Close()
 
         Dim qq As MsgBoxResult
         qq = (MsgBox("Successfully Saved", MsgBoxStyle.OkOnly))
@@ -135,15 +135,15 @@ Partial Public Class frmTreatmentPlan
         Try
             ' Removes every Notes row whose Date column holds this block number.
             SQL = "Delete from Notes where Date = @a1"
-            Dim Com As New SqlClient.SqlCommand(SQL, db)
+            Dim Com As New SqlClient.SqlCommand(SQL, gConnection)
             Dim Param As SqlClient.SqlParameter = Com.Parameters.AddWithValue("@a1", TreatBlk)
-            If db.State = ConnectionState.Closed Then Com.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then Com.Connection.Open()
             Dim RowCount As Integer = Com.ExecuteNonQuery
-            db.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            db.Close()
-            ShowErrorMessage(Me, "DeleteThisPlan", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "DeleteThisPlan", ex.Message, True, "")
         End Try
     End Sub
 
@@ -153,7 +153,7 @@ Partial Public Class frmTreatmentPlan
         Try
             ' The stored name is the part before the first "|". Any failure, such as no selected
             ' item or a plain string value, leaves the name empty.
-            Sp = CType(barPlansToolBar.EditValue, PlanNamesComboItem).PlanName.Split("|")
+            Sp = CType(barPlansToolBar.EditValue, Combo_Item).Item_Text.Split("|")
             SelectedPlanName = Sp(0)
         Catch
             SelectedPlanName = ""
@@ -162,7 +162,7 @@ Partial Public Class frmTreatmentPlan
         ' With no toolbar plan, the typed plan name is used, but only after the block check
         ' passes.
         If SelectedPlanName = "" Then
-            If Not ((Finance.CheckTreatmentPlanBlock(cboPlanNames, "TreatmentPlanBlock"))) Then Exit Sub
+            If Not ((CheckTreatmentPlanBlock(cboPlanNames, "TreatmentPlanBlock"))) Then Exit Sub
             SelectedPlanName = cboPlanNames.Text
         End If
 
@@ -187,13 +187,13 @@ Partial Public Class frmTreatmentPlan
             Exit Sub
         End If
 
-        My.Forms.subPrintTreatmentPlanPreview.Show()
+        My.Forms.frmPrintForm.Show()
     End Sub
 
     Private Sub barPlansToolBar_EditValueChanged(sender As Object, e As EventArgs) Handles barPlansToolBar.EditValueChanged
         Dim PlanIndex As Integer
         Try
-            PlanIndex = CInt(CType(barPlansToolBar.EditValue, PlanNamesComboItem).TreatmentPlanBlock)
+            PlanIndex = CInt(CType(barPlansToolBar.EditValue, Combo_Item).Item_Value)
             ' A block of -1 starts a blank sheet that can be edited and saved.
             If PlanIndex = -1 Then
                 lblPlanNameLabel.Visible = True
@@ -243,9 +243,9 @@ Partial Public Class frmTreatmentPlan
         Try
             ' The grid is cleared first, so a failed read leaves it empty or partly filled.
             gridNotes.Rows.Clear()
-            Dim com As SqlClient.SqlCommand = New SqlClient.SqlCommand(SQL, db)
+            Dim com As SqlClient.SqlCommand = New SqlClient.SqlCommand(SQL, gConnection)
             com.CommandType = CommandType.Text
-            If db.State = ConnectionState.Closed Then com.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then com.Connection.Open()
             dr = com.ExecuteReader()
             While dr.Read
                 Dim Seq As String
@@ -280,10 +280,10 @@ Partial Public Class frmTreatmentPlan
             End While
             dr.Close()
         Catch ex As Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' The connection is closed whether or not the read succeeded.
-        db.Close()
+        gConnection.Close()
         cboPlanComboBoxEdit.Visible = False
     End Sub
 
@@ -301,9 +301,9 @@ Partial Public Class frmTreatmentPlan
     Private Sub AddRowAutomatically()
         Dim PlanIndex As Integer
         Try
-            ' A typed name or no selection is not a PlanNamesComboItem. The cast then fails and
+            ' A typed name or no selection is not a Combo_Item. The cast then fails and
             ' the grid resets to one blank row.
-            PlanIndex = CInt(CType(cboPlanNames.SelectedItem, PlanNamesComboItem).TreatmentPlanBlock)
+            PlanIndex = CInt(CType(cboPlanNames.SelectedItem, Combo_Item).Item_Value)
         Catch
             gridNotes.Rows.Clear()
             gridNotes.Rows.Add()
@@ -321,9 +321,9 @@ Partial Public Class frmTreatmentPlan
         Dim Notes As String
         Try
             gridNotes.Rows.Clear()
-            Dim com As SqlClient.SqlCommand = New SqlClient.SqlCommand(SQL, db)
+            Dim com As SqlClient.SqlCommand = New SqlClient.SqlCommand(SQL, gConnection)
             com.CommandType = CommandType.Text
-            If db.State = ConnectionState.Closed Then com.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then com.Connection.Open()
             dr = com.ExecuteReader()
             While dr.Read
                 Seq = "" & dr("Sequence").ToString
@@ -337,9 +337,9 @@ Partial Public Class frmTreatmentPlan
             End While
             dr.Close()
         Catch ex As Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
-        db.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub cboPlanNames_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPlanNames.SelectedIndexChanged

@@ -16,21 +16,21 @@ Partial Public Class frmTreatmentPlan
             Exit Sub
         End If
         ' EditValue must hold a RecordIdItems here; this cast sits outside the Try.
-        Dim recId As Integer = DirectCast(bbiEdit.EditValue, RecordIdItems).RecordId
+        Dim recId As Integer = DirectCast(bbiEdit.EditValue, Combo_Item).Item_Value
         Dim query As String = ""
         Try
             query = "sp_DeletePlanName"
-            Dim cmd As New SqlCommand(query, conn)
+            Dim cmd As New SqlCommand(query, gConnection)
             cmd.Parameters.AddWithValue("@RecordID", recId)
             ' An already open connection is reused, then closed on both success and failure.
-            If conn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             cmd.ExecuteNonQuery()
-            conn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            conn.Close()
-            DiaErrorMessage(Me, "UPDATE GROUPS ERROR", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "UPDATE GROUPS ERROR", ex.Message, True, "")
         End Try
         ' Runs even after a reported error, so the lists always reload.
         GetPatientTreatmentPlans()

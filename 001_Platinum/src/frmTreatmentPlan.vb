@@ -106,6 +106,70 @@ Partial Public Class frmTreatmentPlan
     Private m_patientId As Integer
     Private m_headerAdded As Boolean
 
+    ' The obfuscated grid editors: the flag is set when a cell is edited; the text is the value of
+    ' the cell an editor was laid over.
+    Private c361911c491ac11e4e043b815e68f9a4e As Boolean
+    Private c148c9843dec08a57e875dcc66945dc63 As String
+    ' The plan chosen for printing, read by frmPrintForm.
+    Friend SelectedPlanName As String = ""
+
+    ''' <summary>
+    ''' Starts the grid with every inline editor hidden.
+    ''' </summary>
+    Private Sub c03e6ba96f020d149eb36f56c867685b6()
+        cfd816ebcefe13648c0b79476f6187f1d.Visible = False
+        c871b9fe1224fe3bea4209de453ffa928.Visible = False
+        c57373b6614a76ee4623600b6fb824c4a.Visible = False
+        ca4dd3df77b8058435a57af72f5f00f45.Visible = False
+        cb732044657de607c3bb52987003b8c32.Visible = False
+        c4db4dc8b1460e274b329ec768687a9ac.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Moves to the given column of the current row.
+    ''' </summary>
+    Private Sub SelectOption(ByVal Column As Integer)
+        With c3180ca08d6d2c8e3e2124022446f4baf
+            If .CurrentCellAddress.Y >= 0 AndAlso Column < .ColumnCount Then .CurrentCell = .Rows(.CurrentCellAddress.Y).Cells(Column)
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' One more than the highest reference number saved.
+    ''' </summary>
+    Private Function GetReferenceNo() As Integer
+        Dim cmd As New SqlClient.SqlCommand("SELECT MAX(recReferenceNo) FROM tblTreatmentPlans", gConnection)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim Value As Object = cmd.ExecuteScalar()
+            Return If(IsDBNull(Value) OrElse Value Is Nothing, 0, CInt(Val(Value))) + 1
+        Finally
+            gConnection.Close()
+        End Try
+    End Function
+
+    Private Function GetCurrentPatientID() As Integer
+        Return CInt(Val(cd043e0c2c88c3a13f40a8d97783121e2.Caption))
+    End Function
+
+    Private Function PlanNameExists(ByVal PlanName As String) As Boolean
+        Dim cmd As New SqlClient.SqlCommand("SELECT COUNT(*) FROM Notes WHERE Record = @Record", gConnection)
+        cmd.Parameters.AddWithValue("@Record", PlanName)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Return CInt(cmd.ExecuteScalar()) > 0
+        Finally
+            gConnection.Close()
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' A plan name is needed before a plan is saved or printed.
+    ''' </summary>
+    Private Function CheckTreatmentPlanBlock(ByVal cbo As ComboBox, ByVal Caption As String) As Boolean
+        Return basic_Validate.sub_Combo_Box(cbo, Caption)
+    End Function
+
 #End Region
 
 End Class

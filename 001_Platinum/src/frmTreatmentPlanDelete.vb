@@ -37,37 +37,38 @@ Public Class frmTreatmentPlanDelete
                     deleteString = "sp_DeletePlanDur"
 
             End Select
-            Dim cmd As New SqlCommand(deleteString, conn)
+            Dim cmd As New SqlCommand(deleteString, gConnection)
+            cmd.CommandType = CommandType.StoredProcedure
             ' The selected entry's display text, not a numeric id, is sent as @RecordID.
             Dim param As SqlParameter = cmd.Parameters.AddWithValue("@RecordID", deleteItem)
             ' Opened here only if closed; closed again on both paths before the lists reload.
-            If conn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             Dim recs As Integer = cmd.ExecuteNonQuery()
-            conn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            conn.Close()
-            DiaErrorMessage(Me, "UPDATE GROUPS ERROR", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "UPDATE GROUPS ERROR", ex.Message, True, "")
         End Try
 
         ' Runs even if the delete failed, refreshing only the list this dialog edited.
         Select Case recordId
             Case "Names"
-                Treatment_Plan.LoadPlanNames()
+                frmTreatmentPlan.LoadPlanNames()
                 ' Deleting a plan name leaves the edit grid with one empty row.
-                Treatment_Plan.dgvEditGroup.Rows.Clear()
-                Dim rows2 As Integer = Treatment_Plan.dgvEditGroup.Rows.Add()
+                frmTreatmentPlan.dgvEditGroup.Rows.Clear()
+                Dim rows2 As Integer = frmTreatmentPlan.dgvEditGroup.Rows.Add()
             Case "Groups"
-                Treatment_Plan.LoadGroups()
+                frmTreatmentPlan.LoadGroups()
             Case "TreatmentTypes"
-                Treatment_Plan.LoadTreatmentTypes()
+                frmTreatmentPlan.LoadTreatmentTypes()
             Case "Dosage"
-                Treatment_Plan.LoadDosage()
+                frmTreatmentPlan.LoadDosage()
             Case "Frequency"
-                Treatment_Plan.LoadFrequency()
+                frmTreatmentPlan.LoadFrequency()
             Case "Duration"
-                Treatment_Plan.LoadDuration()
+                frmTreatmentPlan.LoadDuration()
         End Select
         Me.Close()
     End Sub

@@ -14,7 +14,7 @@ Partial Class frmUsers
     Friend WithEvents TFINI As System.Windows.Forms.MaskedTextBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents txtComentarios As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents TEXT As System.Windows.Forms.TextBox
+    Friend WithEvents TEXT1 As System.Windows.Forms.TextBox
     Friend WithEvents TNumEmpleado As System.Windows.Forms.TextBox
     Friend WithEvents Label31 As System.Windows.Forms.Label
     Friend WithEvents Label107 As System.Windows.Forms.Label

@@ -33,21 +33,28 @@ Partial Public Class frmUsers
     Friend WithEvents clmnUserGroup As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents lblCount As DevExpress.XtraEditors.LabelControl
 
+    ' Set to close without the save prompt.
+    Private UserDirty1 As Boolean
+    ' Sign-on codes take 7 characters when set.
+    Private gLongSignOn As Boolean
+    Private Const CLR016 As String = "Do you wish to save the information for this User?"
+    Private Const CLR286 As String = "Users"
+
     Private Sub frmUsers_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Dim Response As Object
         Dim val_UserID As Long
         ' This needs a selected item in cbo_UserGroup, or .Value is read from Nothing. Load gives
         ' it one by selecting index 0.
-        val_UserID = CLng(CType(cbo_UserGroup.SelectedItem, ccellsAndValues).Value)
+        val_UserID = CLng(CType(cbo_UserGroup.SelectedItem, Combo_Item).Item_Value)
 
         ' When UserDirty1 is set, the form closes without asking to save. The flag is cleared
         ' before the data objects are disposed.
         If UserDirty1 = True Then
 
             UserDirty1 = False
-            Me.AdoUserGroups.Dispose()
-            Me.AdoUsers.Dispose()
+            Me.myData.Dispose()
+            Me.da.Dispose()
 
         Else
 
@@ -59,14 +66,14 @@ Partial Public Class frmUsers
                     ' Cancelling keeps the form open, and tab_UserGroup_Click is called to save
                     ' the changes. Answering No lets the form close with the changes discarded.
                     e.Cancel = True
-                    tab_UserGroup_Click(Me, e)
+                    cmdSave_Click(Me, e)
 
                 End If
 
             End If
 
-            Me.AdoUserGroups.Dispose()
-            Me.AdoUsers.Dispose()
+            Me.myData.Dispose()
+            Me.da.Dispose()
 
         End If
 
@@ -92,10 +99,10 @@ Partial Public Class frmUsers
             End Select
 
             ' This entry has value 0 and is added before the fill.
-            Dim CmbItem28a As New ccellsAndValues(val_UserID, sqlUserGroupName)
+            Dim CmbItem28a As New Combo_Item(val_UserID, sqlUserGroupName)
             cbo_UserGroup.Items.Add(CmbItem28a)
 
-            FillAComboBoxWithMRUAndValue(cbo_UserGroup, "", 0)
+            FillComboBox(cbo_UserGroup, "", 0)
 
             'Fill CHECKBOX WITH VALUES
             FillControl(chkOffices, "")
@@ -121,13 +128,38 @@ Partial Public Class frmUsers
 
         Catch ex As Exception
             ' A failure skips the rest of the setup, so later controls may be left unfilled.
-            DisplayFormLevelErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         ' This sits outside the Try, so it runs even when the setup above fails, and its own
         ' errors are not passed to DisplayFormLevelErrors.
         GetLoggedInUsers()
 
+    End Sub
+
+
+    Private Sub AddDeleteBtn(ByVal frm As Form)
+        btnDelete.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Fills a checked list from the stored procedure named, column 0 the key and column 1 the text.
+    ''' </summary>
+    Private Sub FillControl(ByVal lst As CheckedListBox, ByVal procName As String)
+        If procName = "" Then Exit Sub
+        Dim cmd As New SqlClient.SqlCommand(procName, gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                lst.Items.Add(New Combo_Item(reader.GetValue(0), "" & reader.GetValue(1)))
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
     End Sub
 
 End Class

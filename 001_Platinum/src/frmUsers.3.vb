@@ -30,30 +30,30 @@ Partial Public Class frmUsers
     Friend WithEvents txtMiddlename As System.Windows.Forms.TextBox
     Friend WithEvents txtMobile As System.Windows.Forms.TextBox
 
-    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Dim i As Long
         Dim userIDX As Long
         Dim userName As String
 
-        i = CLng(CType(cboGroup.SelectedItem, CHMS.clsListItem).ListItemData)
+        i = CLng(CType(cboGroup.SelectedItem, Combo_Item).Item_Value)
         userIDX = 0
         userName = ""
         bSaveNew = False
 
-        If Not CHMS.clsCHMSmod.CheckFieldNotEmpty(txtUsername, modTranslator.Translate(20)) Then Exit Sub
-        If Not CHMS.clsCHMSmod.CheckFieldNotEmpty(txtLastname, modTranslator.Translate(4)) Then Exit Sub
-        If Not CHMS.clsCHMSmod.CheckFieldNotEmpty(txtMiddlename, modTranslator.Translate(31)) Then Exit Sub
+        If Not Basic_Validation_Module.basic_Validate.sub_Text_Box(txtUsername, modTranslator.Translate(20)) Then Exit Sub
+        If Not Basic_Validation_Module.basic_Validate.sub_Text_Box(txtLastname, modTranslator.Translate(4)) Then Exit Sub
+        If Not Basic_Validation_Module.basic_Validate.sub_Text_Box(txtMiddlename, modTranslator.Translate(31)) Then Exit Sub
 
         If i = 0 Then
             bNewUser = True
             If CheckUserName() Then
                 bSaveNew = True
                 UserAlreadyExistMsg(modTranslator.Translate(25), modTranslator.Translate(28))
-                goCN.Close()
+                gConnection.Close()
             ElseIf CheckLoginName() Then
                 bSaveNew = True
                 UserAlreadyExistMsg(modTranslator.Translate(330), modTranslator.Translate(28))
-                goCN.Close()
+                gConnection.Close()
             Else
                 SaveRecord()
             End If
@@ -62,11 +62,11 @@ Partial Public Class frmUsers
             If CheckUserNameExisting() Then
                 bSaveNew = True
                 UserAlreadyExistMsg(modTranslator.Translate(25), modTranslator.Translate(28))
-                goCN.Close()
+                gConnection.Close()
             ElseIf CheckLoginNameExisting() Then
                 bSaveNew = True
                 UserAlreadyExistMsg(modTranslator.Translate(330), modTranslator.Translate(28))
-                goCN.Close()
+                gConnection.Close()
             Else
                 SaveRecord()
             End If
@@ -93,10 +93,10 @@ Partial Public Class frmUsers
         Dim zip As String = "" & Trim(txtZip.Text)
         Dim branch As String = "" & Trim(txtBranch.Text)
         Dim provinceState As String = "" & Trim(txtProvince.Text)
-        Dim loginPassword As String = clsSecurity.EncryptString("DEFAULT_PASSWORD", gsEncryptionKey)
+        Dim loginPassword As String = clsSecurity.EncryptString("DEFAULT_PASSWORD", gstrEncryptionKey)
         Dim dateregistered As Date = Today()
         Dim mobile As String = "" & Trim(txtMobile.Text)
-        Dim groupID As Long = CLng(CType(cboGroup.SelectedItem, CHMS.clsListItem).ListItemData)
+        Dim groupID As Long = CLng(CType(cboGroup.SelectedItem, Combo_Item).Item_Value)
         Dim historyType As String = modTranslator.Translate(120)
         Dim sDescription As String = "New user: " & userName & " " & lastName
 
@@ -179,9 +179,9 @@ Partial Public Class frmUsers
         Try
             ' ------- Connection for SQL -------------------------------------------------------------
 
-            If goCN.State = ConnectionState.Closed Then goCN.Open()
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
 
-            Dim cmd As New SqlCommand(sSQL, goCN)
+            Dim cmd As New SqlCommand(sSQL, gConnection)
 
             With cmd
                 .Parameters.AddWithValue("@usersName", RemoveInjection(userName))
@@ -212,11 +212,11 @@ Partial Public Class frmUsers
             cmd.Dispose()
 
             If bNewUser = True Then
-                UpdateHistoryXML(historyType, sDescription, lngNewUserID)
+                InsertAudit(historyType, sDescription, lngNewUserID)
                 UpdateUserLevel(lngNewUserID)
                 subSaveGroupAccess(lngNewUserID)
             Else
-                UpdateHistoryXML(historyType, sDescription, groupID)
+                InsertAudit(historyType, sDescription, groupID)
                 InsertUserAccess(groupID)
                 UpdateUserLevel(groupID)
                 subSaveBranchAccess(groupID)
@@ -224,10 +224,10 @@ Partial Public Class frmUsers
             End If
 
         Catch ex As Exception
-            showErrorException(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
-        goCN.Close()
+        gConnection.Close()
 
         lngNewUserID = 0 ' resets the global variable.
 
@@ -236,9 +236,9 @@ Partial Public Class frmUsers
         cboGroup.Items.Clear()
 
         sQuery = modTranslator.Translate(559)
-        Dim iRow As Integer = cboGroup.Items.Add(New CHMS.clsListItem(userIDX, sQuery))
+        Dim iRow As Integer = cboGroup.Items.Add(New Combo_Item(userIDX, sQuery))
 
-        SetComboBoxValue(cboGroup, "" & "", 0)
+        FillComboBox(cboGroup, "" & "", 0)
 
         cboGroup.SelectedIndex = 0
 
@@ -311,7 +311,7 @@ Partial Public Class frmUsers
         Try
 
             sQuery = goCH.LoadSQLCodeFromLibrary(503)
-            mCmd = New SqlCommand(sQuery, goCN)
+            mCmd = New SqlCommand(sQuery, gConnection)
 
             mCmd.CommandType = CommandType.StoredProcedure
 
@@ -319,7 +319,7 @@ Partial Public Class frmUsers
             mCmd.Parameters.AddWithValue("@usersLname", lastName)
             mCmd.Parameters.AddWithValue("@usersFname", firstName)
 
-            If goCN.State = ConnectionState.Closed Then 'if the connection is close, open the connection again. 
+            If gConnection.State = ConnectionState.Closed Then 'if the connection is close, open the connection again. 
                 mCmd.Connection.Open()
             End If
 
@@ -334,10 +334,10 @@ Partial Public Class frmUsers
             mCmd = Nothing
 
         Catch ex As Exception
-            showErrorException(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
-        goCN.Close()
+        gConnection.Close()
 
     End Function
 
@@ -349,7 +349,7 @@ Partial Public Class frmUsers
         Dim lastName As String = "" & Trim(txtLastname.Text)
         Dim firstName As String = "" & Trim(txtFirstname.Text)
 
-        Dim iGroup As Long = CLng(CType(cboGroup.SelectedItem, CHMS.clsListItem).ListItemData)
+        Dim iGroup As Long = CLng(CType(cboGroup.SelectedItem, Combo_Item).Item_Value)
 
         Dim mCmd As SqlCommand
         Dim sSql As String
@@ -357,7 +357,7 @@ Partial Public Class frmUsers
         Try
 
             sSql = goCH.LoadSQLCodeFromLibraryEx39(202)
-            mCmd = New SqlCommand(sSql, goCN)
+            mCmd = New SqlCommand(sSql, gConnection)
 
             mCmd.CommandType = CommandType.StoredProcedure
 
@@ -366,7 +366,7 @@ Partial Public Class frmUsers
             mCmd.Parameters.AddWithValue("@usersFname", firstName)
             mCmd.Parameters.AddWithValue("@usersID", iGroup)
 
-            If goCN.State = ConnectionState.Closed Then 'if the connection is close, open the connection again. 
+            If gConnection.State = ConnectionState.Closed Then 'if the connection is close, open the connection again. 
                 mCmd.Connection.Open()
             End If
 
@@ -381,10 +381,79 @@ Partial Public Class frmUsers
             mCmd = Nothing
 
         Catch ex As Exception
-            showErrorException(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
-        goCN.Close()
+        gConnection.Close()
 
     End Function
+
+    Private Sub UserAlreadyExistMsg(ByVal message As String, ByVal title As String)
+        MsgBox(message, MsgBoxStyle.Exclamation, title)
+    End Sub
+
+    ''' <summary>
+    ''' Drops quotes, statement separators and comment dashes from a value before it is saved.
+    ''' </summary>
+    Private Function RemoveInjection(ByVal value As String) As String
+        Return value.Replace("'", "").Replace(";", "").Replace("--", "")
+    End Function
+
+    ''' <summary>
+    ''' Runs one statement with the user's idx as @idx, and @name when a name is given.
+    ''' </summary>
+    Private Sub ExecuteAccessSql(ByVal sql As String, ByVal userID As Long, Optional ByVal name As String = Nothing)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim cmd As New SqlCommand(sql, gConnection)
+            cmd.Parameters.AddWithValue("@idx", userID)
+            If name IsNot Nothing Then cmd.Parameters.AddWithValue("@name", name)
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Clears the user's group access, so that subSaveGroupAccess sets it again from the list.
+    ''' </summary>
+    Private Sub UpdateUserLevel(ByVal userID As Long)
+        ExecuteAccessSql("DELETE FROM usergroupaccess WHERE userIdx = @idx", userID)
+    End Sub
+
+    Private Sub subSaveGroupAccess(ByVal userID As Long)
+        For Each item As Object In clstListGroupAccess.CheckedItems
+            ExecuteAccessSql("INSERT INTO usergroupaccess (userIdx, groupName) VALUES (@idx, @name)", userID, item.ToString)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Replaces the user's branch access with the branch chosen in the combo.
+    ''' </summary>
+    Private Sub InsertUserAccess(ByVal userID As Long)
+        ExecuteAccessSql("DELETE FROM userbranchaccess WHERE userIdx = @idx", userID)
+        If Trim(cbbBranchAccess.Text) <> "" Then ExecuteAccessSql("INSERT INTO userbranchaccess (userIdx, branchName) VALUES (@idx, @name)", userID, Trim(cbbBranchAccess.Text))
+    End Sub
+
+    Private Sub subSaveBranchAccess(ByVal userID As Long)
+        For Each item As Object In clstListBranchAccess.CheckedItems
+            ExecuteAccessSql("INSERT INTO userbranchaccess (userIdx, branchName) VALUES (@idx, @name)", userID, item.ToString)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows every userlist row in the users grid, whatever list type is asked for.
+    ''' </summary>
+    Private Sub LoadUserlistGrid(ByVal listType As String)
+        Dim da As New SqlDataAdapter("SELECT idx, usersName, usersLname, usersFname, loginName FROM userlist", gConnection)
+        Dim dt As New DataTable
+        Try
+            da.Fill(dt)
+            dgvUsers.DataSource = dt
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
 End Class

@@ -4,6 +4,37 @@ Partial Public Class frmUsers
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "
+    ' Table and column names of the users row edited on this tab.
+    Private Const STR_USERS_TABLE_NAME As String = "Users"
+    Private Const STR_USERS_AUDIT_KEY As String = "User_ID"
+    Private Const Macro_Base As String = "User_ID"
+    Private Const USER_ID As String = "User_ID"
+    Private Const USER_LAST_NAME As String = "User_Last_Name"
+    Private Const USER_MIDDLE_INITIAL As String = "User_Middle_Initial"
+    Private Const USER_LOGIN_NAME As String = "User_Login_Name"
+    Private Const USER_PROFILE_NAME As String = "User_Profile_Name"
+    Private Const USER_PASSWORD As String = "User_Password"
+    Private Const USER_TITLE As String = "User_Title"
+    Private Const USER_NOTES As String = "User_Notes"
+    Private Const USER_EMAIL_ADDRESS As String = "User_Email_Address"
+    Private Const USER_CERTIFICATION As String = "User_Certification"
+    Private Const USER_SPECIALTY As String = "User_Specialty"
+    Private Const USER_LAST_NPI As String = "User_Last_NPI"
+    Private Const USER_FIRST_NPI As String = "User_First_NPI"
+    Private Const USER_CURRENTLY_ACTIVE As String = "User_Currently_Active"
+    Private Const USER_GROUP_NPI As String = "User_Group_NPI"
+    Private Const USER_TEXT As String = "User_Text"
+    Private Const USER_SELECT As String = "<Select a User>"
+    Private Const msg_DIRTY_FUNCTION_NAME As String = "UpdateUserInfo"
+    Private Const msg_LOCATION_CHANGED As String = "User locations changed"
+    Private Const msg_PROVIDER_CHANGED As String = "User providers changed"
+    Private Const msg_USER_UPDATE_SUCCESS As String = "User updated."
+    Private Const msg_NO_DATA_HAS_CHANGED_FOR_UPDATE As String = "No data has changed."
+    Private Const msgbox_INFORMATION As String = "Information"
+    Private Const DATETIME_STRING As String = "DateTime"
+    Private Const PERCENT_DATE_FORMAT As String = "{0:HH:mm}"
+    Private Const REFRESHED_RECORD As String = "The record was changed by another user. The current values are shown in the last column."
+
     Dim c46f72d788ec94c3ae7cc08388905eb49 As DataSet
     Dim c22425b9f70383822c8e34d4ba4ae0a8f As SqlDataAdapter
 
@@ -38,17 +69,17 @@ Partial Public Class frmUsers
         Dim myParam As SqlParameter
         Dim sqlText As String = ""
         Dim uname As String = "" & Trim(Me.cc30714d3d77098d643641fbcc831b032.Text)
-        Dim id As Long = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, ItemX).Value
+        Dim id As Long = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value
 
 
         Try
 
             sqlText = ResourceSQL.IDR_USER_LOGIN_NAME_DUPES_UPDATE
-            sqlCmd = New SqlCommand(sqlText, CMacroDBConnection)
+            sqlCmd = New SqlCommand(sqlText, gConnection)
             sqlCmd.CommandType = System.Data.CommandType.StoredProcedure
             myParam = sqlCmd.Parameters.AddWithValue("@login_name", uname)
             myParam = sqlCmd.Parameters.AddWithValue("@User_ID", id)
-            If (CMacroDBConnection.State = ConnectionState.Closed) Then
+            If (gConnection.State = ConnectionState.Closed) Then
                 sqlCmd.Connection.Open()
             End If
 
@@ -56,11 +87,11 @@ Partial Public Class frmUsers
 
             sqlCmd = Nothing
         Catch oExcept As Exception
-            SharedMethods.ShowError(Me, oExcept.StackTrace, oExcept.Message, True, "")
+            CreateErrorEMailMessage(Me, oExcept.StackTrace, oExcept.Message, True, "")
 
 
         End Try
-        CMacroDBConnection.Close()
+        gConnection.Close()
     End Function
     Public Function CheckLoginName() As Boolean
         Dim sqlCmd As SqlCommand
@@ -71,10 +102,10 @@ Partial Public Class frmUsers
 
         Try
             sqlText = ResourceSQL.IDR_USER_LOGIN_NAME_DUPES
-            sqlCmd = New SqlCommand(sqlText, CMacroDBConnection)
+            sqlCmd = New SqlCommand(sqlText, gConnection)
             sqlCmd.CommandType = System.Data.CommandType.StoredProcedure
             myParam = sqlCmd.Parameters.AddWithValue("@login_name", uname)
-            If (CMacroDBConnection.State = ConnectionState.Closed) Then
+            If (gConnection.State = ConnectionState.Closed) Then
                 sqlCmd.Connection.Open()
             End If
 
@@ -88,25 +119,25 @@ Partial Public Class frmUsers
 
             sqlCmd = Nothing
         Catch oExcept As Exception
-            SharedMethods.ShowError(Me, oExcept.StackTrace, oExcept.Message, True, "")
+            CreateErrorEMailMessage(Me, oExcept.StackTrace, oExcept.Message, True, "")
 
         End Try
-        CMacroDBConnection.Close()
+        gConnection.Close()
     End Function
 
     Private Sub UserEmail_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        Global_Unsaved_Data = cbb39bf5d13ec75bef7990bd4e6f3d73d.Text
+        OldValue = cbb39bf5d13ec75bef7990bd4e6f3d73d.Text
     End Sub
 
     Private Sub UserEmail_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        Global_AutoCompleteTextBoxKeyUp(cbb39bf5d13ec75bef7990bd4e6f3d73d, e)
+        RestoreTextOnEscape(cbb39bf5d13ec75bef7990bd4e6f3d73d, e)
     End Sub
 
     Private Sub DeleteUserProviders(ByVal pUserId As Object)
         Dim drSelect As Object
         Dim i As Long
         For Each drSelect In c01f3c7689231d652ad9426f5ee2e578e.CheckedItems
-            i = CType(drSelect, ItemX).Value
+            i = CType(drSelect, Combo_Item).Item_Value
 
             DeleteUserProvider(pUserId, i)
 
@@ -121,15 +152,15 @@ Partial Public Class frmUsers
         strProc = ResourceSQL.IDR_USER_PROVIDERS_DELETE
 
         Try
-            If (CMacroDBConnection.State = ConnectionState.Closed) Then
-                CMacroDBConnection.Open()
+            If (gConnection.State = ConnectionState.Closed) Then
+                gConnection.Open()
             End If
 
 
             Dim cmd As SqlCommand
 
 
-            cmd = New SqlCommand(strProc, CMacroDBConnection)
+            cmd = New SqlCommand(strProc, gConnection)
 
             Dim myParam As SqlParameter
             myParam = cmd.Parameters.AddWithValue("@User_ID", pUserId)
@@ -141,15 +172,15 @@ Partial Public Class frmUsers
             cmd.Dispose()
         Catch eox As Exception
 
-            SharedMethods.ShowError(Me, eox.StackTrace, eox.Message, True, "")
+            CreateErrorEMailMessage(Me, eox.StackTrace, eox.Message, True, "")
 
         End Try
 
-        CMacroDBConnection.Close()
+        gConnection.Close()
     End Sub
     Public Function UpdateUserInfo() As Boolean
         Dim selectItemId As Long
-        Dim myUserId As Long = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, ItemX).Value
+        Dim myUserId As Long = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value
 
         Dim drCurrent As DataRow
 
@@ -191,7 +222,7 @@ Partial Public Class frmUsers
 
         Try
             UserText = CreateUpdateAudit(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME, STR_USERS_AUDIT_KEY)
-            sqlInsertCommand = CreateInsertStatement(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME, Macro_Base, myUserId)
+            sqlInsertCommand = BuildUpdateSql(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME, Macro_Base, myUserId)
             controlId = Microsoft.VisualBasic.Strings.Right(sqlInsertCommand, 4)
             If controlId = msg_DIRTY_FUNCTION_NAME Then
 
@@ -205,7 +236,7 @@ Partial Public Class frmUsers
                     Me.c22425b9f70383822c8e34d4ba4ae0a8f.Dispose()
                     Me.c46f72d788ec94c3ae7cc08388905eb49.Dispose()
 
-                    CMacroDBConnection.Close()
+                    gConnection.Close()
                     Return retval
 
                 Else
@@ -214,7 +245,7 @@ Partial Public Class frmUsers
                         UpdateUserLocations(myUserId)
                         DeleteLocationsForUser(myUserId)
                         UserText = msg_LOCATION_CHANGED
-                        AuditChange(functionName, UserText, myUserId)
+                        InsertAudit(functionName, UserText, myUserId)
                     End If
 
                     If Dirty_User_Providers() = True Then
@@ -223,19 +254,19 @@ Partial Public Class frmUsers
                         DeleteUserProviders(myUserId)
 
                         UserText = msg_PROVIDER_CHANGED
-                        AuditChange(functionName, UserText, myUserId)
+                        InsertAudit(functionName, UserText, myUserId)
                     End If
 
 
                     Me.c22425b9f70383822c8e34d4ba4ae0a8f.Dispose()
                     Me.c46f72d788ec94c3ae7cc08388905eb49.Dispose()
 
-                    CMacroDBConnection.Close()
+                    gConnection.Close()
 
                     Me.c5c6cf339327a87b85958159bc401bb84.SelectedIndex = 0
                     Me.cbb22de21c94682e460a5bedda4313962.SelectedTab = Me.ca8b89685c1ebb435e30cd94a66a1afd0
                     Me.Refresh()
-                    CMsgBoxWrapper.Show(msg_USER_UPDATE_SUCCESS)
+                    MsgBox(msg_USER_UPDATE_SUCCESS)
                     Return retval
 
                 End If
@@ -243,16 +274,16 @@ Partial Public Class frmUsers
 
             End If
 
-            If (CMacroDBConnection.State <> ConnectionState.Open) Then
-                CMacroDBConnection.Open()
+            If (gConnection.State <> ConnectionState.Open) Then
+                gConnection.Open()
             End If
 
-            Me.c22425b9f70383822c8e34d4ba4ae0a8f.UpdateCommand = CMacroDBConnection.CreateCommand
+            Me.c22425b9f70383822c8e34d4ba4ae0a8f.UpdateCommand = gConnection.CreateCommand
             Me.c22425b9f70383822c8e34d4ba4ae0a8f.UpdateCommand.CommandText = sqlInsertCommand
 
             Dim rowsaffected As Integer = Me.c22425b9f70383822c8e34d4ba4ae0a8f.Update(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME)
 
-            AuditChange(functionName, UserText, myUserId)
+            InsertAudit(functionName, UserText, myUserId)
         Catch dbx As DBConcurrencyException
             retval = False
             Call ConcurrencyError()
@@ -260,7 +291,7 @@ Partial Public Class frmUsers
 
         Catch oExcept As Exception
 
-            SharedMethods.ShowError(Me, oExcept.StackTrace, oExcept.Message, True, "")
+            CreateErrorEMailMessage(Me, oExcept.StackTrace, oExcept.Message, True, "")
             retval = False
 
         End Try
@@ -269,7 +300,7 @@ Partial Public Class frmUsers
 
         If Dirty_User_Locations() = True Then
             UserText = msg_LOCATION_CHANGED
-            AuditChange(functionName, UserText, myUserId)
+            InsertAudit(functionName, UserText, myUserId)
 
             UpdateUserLocations(myUserId)
             DeleteLocationsForUser(myUserId)
@@ -277,29 +308,29 @@ Partial Public Class frmUsers
 
         If Dirty_User_Providers() = True Then
             UserText = msg_PROVIDER_CHANGED
-            AuditChange(functionName, UserText, myUserId)
+            InsertAudit(functionName, UserText, myUserId)
 
             UpdateUserProvider(myUserId)
             DeleteLocationsForUser(myUserId)
         End If
   
-        CMacroDBConnection.Close()
+        gConnection.Close()
 
         Dim newItem As String
         Me.c5c6cf339327a87b85958159bc401bb84.Items.Clear()
         newItem = USER_SELECT
         ' Add the Select an Item entry with an Id of zero
 
-        Dim itmx As New ItemX(selectItemId, newItem)
+        Dim itmx As New Combo_Item(selectItemId, newItem)
         Dim count As Integer = Me.c5c6cf339327a87b85958159bc401bb84.Items.Add(itmx)
-        PopulateComboBox(Me.c5c6cf339327a87b85958159bc401bb84, "Users", 0)
+        FillComboBox(Me.c5c6cf339327a87b85958159bc401bb84, "Users", 0)
 
         Me.c5c6cf339327a87b85958159bc401bb84.SelectedIndex = 0
         Me.cbb22de21c94682e460a5bedda4313962.SelectedTab = Me.ca8b89685c1ebb435e30cd94a66a1afd0
 
         Me.c46f72d788ec94c3ae7cc08388905eb49.Dispose()
         Me.Refresh()
-        CMsgBoxWrapper.Show(msg_USER_UPDATE_SUCCESS)
+        MsgBox(msg_USER_UPDATE_SUCCESS)
 
         Return retval
 
@@ -313,11 +344,11 @@ Partial Public Class frmUsers
         Dim dt As DataTable
 
         Dim myId As Long
-        myId = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, ItemX).Value
+        myId = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value
 
 
         Try
-            My.Forms.CDataGridView11.CreateGrid.Rows.Clear()
+            My.Forms.frmConcurrency.dgvConcurrency.Rows.Clear()
 
             dt = Me.c46f72d788ec94c3ae7cc08388905eb49.Tables(STR_USERS_TABLE_NAME)
 
@@ -332,12 +363,12 @@ Partial Public Class frmUsers
                 Dim origVal As String = "" & drCurrent(dt.Columns(col.Ordinal()), DataRowVersion.Original).ToString
 
                 If dColumn.Name <> DATETIME_STRING Then
-                    My.Forms.CDataGridView11.CreateGrid.Rows.Add(dt.Columns(col.Ordinal()).ToString(), origVal, currVal)
+                    My.Forms.frmConcurrency.dgvConcurrency.Rows.Add(dt.Columns(col.Ordinal()).ToString(), origVal, currVal)
                 Else
                     currVal = String.Format(PERCENT_DATE_FORMAT, TimeValue(currVal))
                     origVal = String.Format(PERCENT_DATE_FORMAT, TimeValue(origVal))
 
-                    My.Forms.CDataGridView11.CreateGrid.Rows.Add(dt.Columns(col.Ordinal()).ToString(), origVal, currVal)
+                    My.Forms.frmConcurrency.dgvConcurrency.Rows.Add(dt.Columns(col.Ordinal()).ToString(), origVal, currVal)
                 End If
 
             Next
@@ -345,9 +376,9 @@ Partial Public Class frmUsers
        
             GetCurrentDBValues()
 
-            My.Forms.CDataGridView11.RefreshedRecord.Text = REFRESHED_RECORD
+            My.Forms.frmConcurrency.txtMessage.Text = REFRESHED_RECORD
 
-            Dim result = My.Forms.CDataGridView11.ShowDialog()
+            Dim result = My.Forms.frmConcurrency.ShowDialog()
 
 
 
@@ -355,10 +386,282 @@ Partial Public Class frmUsers
             dt.Dispose()
 
         Catch oex As Exception
-            SharedMethods.ShowError(Me, oex.StackTrace, oex.Message, True, "")
+            CreateErrorEMailMessage(Me, oex.StackTrace, oex.Message, True, "")
         End Try
 
     End Sub
 
    
+    ''' <summary>
+    ''' Saves the checked locations for the user.
+    ''' </summary>
+    Private Sub UpdateUserLocations(ByVal pUserId As Object)
+        UpdateLawyerLocs(pUserId)
+    End Sub
+
+    ''' <summary>
+    ''' Removes the user's rows for the locations left unchecked.
+    ''' </summary>
+    Private Sub DeleteLocationsForUser(ByVal pUserId As Object)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            For i As Integer = 0 To lbxLocs.Items.Count - 1
+                If Not lbxLocs.GetItemChecked(i) Then
+                    Dim cmd As New SqlCommand("DELETE FROM User_Locations WHERE Key_value = @key AND Location = @location", gConnection)
+                    cmd.Parameters.AddWithValue("@key", pUserId)
+                    cmd.Parameters.AddWithValue("@location", CType(lbxLocs.Items(i), Combo_Item).Item_Value)
+                    cmd.ExecuteNonQuery()
+                End If
+            Next
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Adds a row for each checked provider of the user.
+    ''' </summary>
+    Private Sub UpdateUserProvider(ByVal pUserId As Object)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            For Each item As Object In c01f3c7689231d652ad9426f5ee2e578e.CheckedItems
+                Dim cmd As New SqlCommand("INSERT INTO User_Providers (User_ID, Provider_ID) VALUES (@User_ID, @Provider_ID)", gConnection)
+                cmd.Parameters.AddWithValue("@User_ID", pUserId)
+                cmd.Parameters.AddWithValue("@Provider_ID", CType(item, Combo_Item).Item_Value)
+                cmd.ExecuteNonQuery()
+            Next
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+
+#Region "Profile Tab Events"
+    Private Sub UserID_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.GotFocus
+        OldValue = c0b431ec5c82dbab684ed9a2292a5f3e7.Text
+    End Sub
+    Private Sub UserID_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.KeyDown
+        RestoreTextOnEscape(c0b431ec5c82dbab684ed9a2292a5f3e7, e)
+    End Sub
+    Private Sub UserID_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.Leave
+        c0b431ec5c82dbab684ed9a2292a5f3e7.Text = "" & FormatText(c0b431ec5c82dbab684ed9a2292a5f3e7.Text)
+    End Sub
+    Private Sub MiddleInitial_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c128c2b71d94718d99c9644caec965509.GotFocus
+        OldValue = c128c2b71d94718d99c9644caec965509.Text
+    End Sub
+    Private Sub MiddleInitial_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c128c2b71d94718d99c9644caec965509.KeyDown
+        RestoreTextOnEscape(c128c2b71d94718d99c9644caec965509, e)
+    End Sub
+    Private Sub MiddleInitial_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c128c2b71d94718d99c9644caec965509.Leave
+        c128c2b71d94718d99c9644caec965509.Text = "" & FormatText(c128c2b71d94718d99c9644caec965509.Text)
+    End Sub
+    Private Sub FirstName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c151a271fefb74f1be851bed4dd79379c.GotFocus
+        OldValue = c151a271fefb74f1be851bed4dd79379c.Text
+    End Sub
+    Private Sub FirstName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c151a271fefb74f1be851bed4dd79379c.KeyDown
+        RestoreTextOnEscape(c151a271fefb74f1be851bed4dd79379c, e)
+    End Sub
+    Private Sub FirstName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c151a271fefb74f1be851bed4dd79379c.Leave
+        c151a271fefb74f1be851bed4dd79379c.Text = "" & FormatText(c151a271fefb74f1be851bed4dd79379c.Text)
+    End Sub
+    Private Sub Role_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.GotFocus
+        OldValue = c467f22cc4153fac0e5bde48d041b135c.Text
+    End Sub
+    Private Sub Role_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.KeyDown
+        RestoreTextOnEscape(c467f22cc4153fac0e5bde48d041b135c, e)
+    End Sub
+    Private Sub Role_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.Leave
+        c467f22cc4153fac0e5bde48d041b135c.Text = "" & FormatText(c467f22cc4153fac0e5bde48d041b135c.Text)
+    End Sub
+    Private Sub LastName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c5f840d50ed4d0952c8eb429d3e75831c.GotFocus
+        OldValue = c5f840d50ed4d0952c8eb429d3e75831c.Text
+    End Sub
+    Private Sub LastName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c5f840d50ed4d0952c8eb429d3e75831c.KeyDown
+        RestoreTextOnEscape(c5f840d50ed4d0952c8eb429d3e75831c, e)
+    End Sub
+    Private Sub LastName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c5f840d50ed4d0952c8eb429d3e75831c.Leave
+        c5f840d50ed4d0952c8eb429d3e75831c.Text = "" & FormatText(c5f840d50ed4d0952c8eb429d3e75831c.Text)
+    End Sub
+    Private Sub UserText_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.GotFocus
+        OldValue = c7685420b28fa883bbb386230b3b2c233.Text
+    End Sub
+    Private Sub UserText_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c7685420b28fa883bbb386230b3b2c233.KeyDown
+        RestoreTextOnEscape(c7685420b28fa883bbb386230b3b2c233, e)
+    End Sub
+    Private Sub UserText_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.Leave
+        c7685420b28fa883bbb386230b3b2c233.Text = "" & FormatText(c7685420b28fa883bbb386230b3b2c233.Text)
+    End Sub
+    Private Sub Password_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.GotFocus
+        OldValue = c9c7edd44119043ea5def849f2a468ec5.Text
+    End Sub
+    Private Sub Password_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.KeyDown
+        RestoreTextOnEscape(c9c7edd44119043ea5def849f2a468ec5, e)
+    End Sub
+    Private Sub Password_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.Leave
+        c9c7edd44119043ea5def849f2a468ec5.Text = "" & FormatText(c9c7edd44119043ea5def849f2a468ec5.Text)
+    End Sub
+    Private Sub LoginName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cc30714d3d77098d643641fbcc831b032.GotFocus
+        OldValue = cc30714d3d77098d643641fbcc831b032.Text
+    End Sub
+    Private Sub LoginName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cc30714d3d77098d643641fbcc831b032.KeyDown
+        RestoreTextOnEscape(cc30714d3d77098d643641fbcc831b032, e)
+    End Sub
+    Private Sub LoginName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cc30714d3d77098d643641fbcc831b032.Leave
+        cc30714d3d77098d643641fbcc831b032.Text = "" & FormatText(cc30714d3d77098d643641fbcc831b032.Text)
+    End Sub
+    Private Sub ProfileName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
+        OldValue = ce871cdf0bd92df09f4362ca5ae988f95.Text
+    End Sub
+    Private Sub ProfileName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.KeyDown
+        RestoreTextOnEscape(ce871cdf0bd92df09f4362ca5ae988f95, e)
+    End Sub
+    Private Sub ProfileName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.Leave
+        ce871cdf0bd92df09f4362ca5ae988f95.Text = "" & FormatText(ce871cdf0bd92df09f4362ca5ae988f95.Text)
+    End Sub
+    Private Sub FirstName_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles c151a271fefb74f1be851bed4dd79379c.MouseClick
+        c151a271fefb74f1be851bed4dd79379c.SelectAll()
+    End Sub
+    Private Sub LastNPI_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.GotFocus
+        c233723b2bdfca0a3a3d1d0cf7385d86f.SelectAll()
+        OldValue = c233723b2bdfca0a3a3d1d0cf7385d86f.Text
+    End Sub
+    Private Sub LastNPI_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.KeyDown
+        RestoreTextOnEscape(c233723b2bdfca0a3a3d1d0cf7385d86f, e)
+    End Sub
+    Private Sub LastNPI_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.TextChanged
+        If c233723b2bdfca0a3a3d1d0cf7385d86f.MaskCompleted Then c636045057bdf995133fff3634ca91d80.Focus()
+    End Sub
+    Private Sub LastNPI_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validated
+        ErrorProvider1.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, "")
+    End Sub
+    Private Sub LastNPI_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validating
+        If Trim(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) <> "" AndAlso (Len(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) <> 10 Or Not IsNumeric(c233723b2bdfca0a3a3d1d0cf7385d86f.Text)) Then
+            e.Cancel = True
+            c233723b2bdfca0a3a3d1d0cf7385d86f.SelectAll()
+            ErrorProvider1.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, "Enter 10 digits")
+        End If
+    End Sub
+    Private Sub GroupNPI_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.GotFocus
+        c636045057bdf995133fff3634ca91d80.SelectAll()
+        OldValue = c636045057bdf995133fff3634ca91d80.Text
+    End Sub
+    Private Sub GroupNPI_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c636045057bdf995133fff3634ca91d80.KeyDown
+        RestoreTextOnEscape(c636045057bdf995133fff3634ca91d80, e)
+    End Sub
+    Private Sub GroupNPI_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.TextChanged
+        If c636045057bdf995133fff3634ca91d80.MaskCompleted Then c0b431ec5c82dbab684ed9a2292a5f3e7.Focus()
+    End Sub
+    Private Sub GroupNPI_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.Validated
+        ErrorProvider1.SetError(c636045057bdf995133fff3634ca91d80, "")
+    End Sub
+    Private Sub GroupNPI_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c636045057bdf995133fff3634ca91d80.Validating
+        If Trim(c636045057bdf995133fff3634ca91d80.Text) <> "" AndAlso (Len(c636045057bdf995133fff3634ca91d80.Text) <> 10 Or Not IsNumeric(c636045057bdf995133fff3634ca91d80.Text)) Then
+            e.Cancel = True
+            c636045057bdf995133fff3634ca91d80.SelectAll()
+            ErrorProvider1.SetError(c636045057bdf995133fff3634ca91d80, "Enter 10 digits")
+        End If
+    End Sub
+    Private Sub Certification_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.GotFocus
+        cbbe464355e6451e56a27b21d08b83a25.SelectAll()
+        OldValue = cbbe464355e6451e56a27b21d08b83a25.Text
+    End Sub
+    Private Sub Certification_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.KeyDown
+        RestoreTextOnEscape(cbbe464355e6451e56a27b21d08b83a25, e)
+    End Sub
+    Private Sub Certification_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.TextChanged
+        If cbbe464355e6451e56a27b21d08b83a25.MaskCompleted Then c467f22cc4153fac0e5bde48d041b135c.Focus()
+    End Sub
+    Private Sub Certification_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.Validated
+        ErrorProvider1.SetError(cbbe464355e6451e56a27b21d08b83a25, "")
+    End Sub
+    Private Sub Certification_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.Validating
+        If Trim(cbbe464355e6451e56a27b21d08b83a25.Text) <> "" AndAlso (Len(cbbe464355e6451e56a27b21d08b83a25.Text) <> 10 Or Not IsNumeric(cbbe464355e6451e56a27b21d08b83a25.Text)) Then
+            e.Cancel = True
+            cbbe464355e6451e56a27b21d08b83a25.SelectAll()
+            ErrorProvider1.SetError(cbbe464355e6451e56a27b21d08b83a25, "Enter 10 digits")
+        End If
+    End Sub
+    Private Sub FirstNPI_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.GotFocus
+        ce38624b37cdb6ec5a8ff4e2139b8b35f.SelectAll()
+        OldValue = ce38624b37cdb6ec5a8ff4e2139b8b35f.Text
+    End Sub
+    Private Sub FirstNPI_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.KeyDown
+        RestoreTextOnEscape(ce38624b37cdb6ec5a8ff4e2139b8b35f, e)
+    End Sub
+    Private Sub FirstNPI_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.TextChanged
+        If ce38624b37cdb6ec5a8ff4e2139b8b35f.MaskCompleted Then c636045057bdf995133fff3634ca91d80.Focus()
+    End Sub
+    Private Sub FirstNPI_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.Validated
+        ErrorProvider1.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, "")
+    End Sub
+    Private Sub FirstNPI_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.Validating
+        If Trim(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) <> "" AndAlso (Len(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) <> 10 Or Not IsNumeric(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text)) Then
+            e.Cancel = True
+            ce38624b37cdb6ec5a8ff4e2139b8b35f.SelectAll()
+            ErrorProvider1.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, "Enter 10 digits")
+        End If
+    End Sub
+    Private Sub Specialty_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.GotFocus
+        cf4912f7d48cf0f78323e603b386bb7e6.SelectAll()
+        OldValue = cf4912f7d48cf0f78323e603b386bb7e6.Text
+    End Sub
+    Private Sub Specialty_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.KeyDown
+        RestoreTextOnEscape(cf4912f7d48cf0f78323e603b386bb7e6, e)
+    End Sub
+    Private Sub Specialty_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.TextChanged
+        If cf4912f7d48cf0f78323e603b386bb7e6.MaskCompleted Then c233723b2bdfca0a3a3d1d0cf7385d86f.Focus()
+    End Sub
+    Private Sub Specialty_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.Validated
+        ErrorProvider1.SetError(cf4912f7d48cf0f78323e603b386bb7e6, "")
+    End Sub
+    Private Sub Specialty_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.Validating
+        If Trim(cf4912f7d48cf0f78323e603b386bb7e6.Text) <> "" AndAlso (Len(cf4912f7d48cf0f78323e603b386bb7e6.Text) <> 10 Or Not IsNumeric(cf4912f7d48cf0f78323e603b386bb7e6.Text)) Then
+            e.Cancel = True
+            cf4912f7d48cf0f78323e603b386bb7e6.SelectAll()
+            ErrorProvider1.SetError(cf4912f7d48cf0f78323e603b386bb7e6, "Enter 10 digits")
+        End If
+    End Sub
+    Private Sub Email_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.KeyDown
+        RestoreTextOnEscape(cbb39bf5d13ec75bef7990bd4e6f3d73d, e)
+    End Sub
+    Private Sub Email_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Leave
+        cbb39bf5d13ec75bef7990bd4e6f3d73d.Text = "" & FormatText(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text)
+    End Sub
+    Private Sub Email_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validated
+        ErrorProvider1.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, "")
+    End Sub
+    Private Sub Email_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validating
+        If Trim(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) <> "" AndAlso Not cbb39bf5d13ec75bef7990bd4e6f3d73d.Text.Contains("@") Then
+            e.Cancel = True
+            cbb39bf5d13ec75bef7990bd4e6f3d73d.SelectAll()
+            ErrorProvider1.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, "Enter an e-mail address")
+        End If
+    End Sub
+    Private Sub Title_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c06abaa8602996480fbfe77fabeaaa8ea.GotFocus
+        OldValue = CStr(c06abaa8602996480fbfe77fabeaaa8ea.SelectedIndex)
+    End Sub
+    Private Sub Title_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c06abaa8602996480fbfe77fabeaaa8ea.KeyDown
+        RestoreIndexOnEscape(c06abaa8602996480fbfe77fabeaaa8ea, e)
+    End Sub
+    Private Sub UserList_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles c5c6cf339327a87b85958159bc401bb84.Enter
+        OldValue = CStr(c5c6cf339327a87b85958159bc401bb84.SelectedIndex)
+    End Sub
+    Private Sub UserList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c5c6cf339327a87b85958159bc401bb84.SelectedIndexChanged
+        ' Reads the chosen user's row, which UpdateUserInfo edits and saves.
+        If c5c6cf339327a87b85958159bc401bb84.SelectedItem Is Nothing Then Exit Sub
+        Me.c46f72d788ec94c3ae7cc08388905eb49 = New DataSet
+        Me.c22425b9f70383822c8e34d4ba4ae0a8f = New SqlDataAdapter("SELECT * FROM " & STR_USERS_TABLE_NAME & " WHERE " & USER_ID & " = @User_ID", gConnection)
+        Me.c22425b9f70383822c8e34d4ba4ae0a8f.SelectCommand.Parameters.AddWithValue("@User_ID", CType(c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value)
+        Me.c22425b9f70383822c8e34d4ba4ae0a8f.MissingSchemaAction = MissingSchemaAction.AddWithKey
+        Try
+            Me.c22425b9f70383822c8e34d4ba4ae0a8f.Fill(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME)
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+#End Region
+
 End Class

@@ -17,23 +17,23 @@ Partial Public Class frmUsers
     Dim mdaGen As SqlDataAdapter
     Dim lngKey As Long
 
-    lngKey = CType(Me.cbxUsers.SelectedItem, structID).lngID
+    lngKey = CType(Me.cbxUsers.SelectedItem, Combo_Item).Item_Value
     mdsGen = New DataSet
     mdaGen = New SqlDataAdapter
     mdsGen.Dispose()
 
     mdaGen.MissingSchemaAction = MissingSchemaAction.AddWithKey
-    mdaGen.SelectCommand = New SqlCommand("sp_User_Info", mcnESQA)
+    mdaGen.SelectCommand = New SqlCommand("sp_User_Info", gConnection)
 
     Try
-      If mcnESQA.State <> ConnectionState.Open Then
-        mcnESQA.Open()
+      If gConnection.State <> ConnectionState.Open Then
+        gConnection.Open()
       End If
       mdaGen.SelectCommand.CommandType = CommandType.StoredProcedure
       mdaGen.SelectCommand.Parameters.AddWithValue("@key", lngKey)
     Catch exSQL As Exception
-      ShowErrorMessage(Me, exSQL.StackTrace, exSQL.Message, True, "")
-      mcnESQA.Close()
+      CreateErrorEMailMessage(Me, exSQL.StackTrace, exSQL.Message, True, "")
+      gConnection.Close()
       Return
 
     End Try
@@ -43,14 +43,14 @@ Partial Public Class frmUsers
       mdaGen.Dispose()
 
       ' now close the connection ready for use by the fill table handlers.
-      mcnESQA.Close()
+      gConnection.Close()
       ' Only the first returned row is used. Column i is written to row i of the preferences grid,
       ' so that grid needs at least as many rows as the table has columns.
       With mdsGen.Tables("Users")
         If .Rows.Count > 0 Then
           ' get each column of the row returned from Executive table
           For i As Integer = 0 To mdsGen.Tables("Users").Columns.Count - 1
-            With My.Forms.frmPreferences.DataGridView1
+            With My.Forms.frmConcurrency.dgvConcurrency
               Dim dt As Type = mdsGen.Tables("Users").Columns(i).DataType
               If dt.Name <> "Boolean" Then
                 .Rows(i).Cells(3).Value = mdsGen.Tables("Users").Rows(0)(mdsGen.Tables("Users").Columns(i).ToString)
@@ -67,8 +67,8 @@ Partial Public Class frmUsers
         End If
       End With
     Catch exSQL As Exception
-      ShowErrorMessage(Me, exSQL.StackTrace, exSQL.Message, True, "")
-      mcnESQA.Close()
+      CreateErrorEMailMessage(Me, exSQL.StackTrace, exSQL.Message, True, "")
+      gConnection.Close()
       Return
     End Try
 
@@ -80,7 +80,7 @@ Partial Public Class frmUsers
   Private Sub UpdateLawyerLocs(ByVal lngKey As Object)
     ' for each location in the list,
     For Each item As Object In Me.lbxLocs.CheckedItems
-      Dim lngLocation As Long = CType(item, structID).lngID
+      Dim lngLocation As Long = CType(item, Combo_Item).Item_Value
       mSetLocation(lngKey, lngLocation)
     Next
   End Sub
@@ -89,10 +89,10 @@ Partial Public Class frmUsers
     Dim strSQL As String = "Update user_Locations set Location=@location where Key_value=@key "
     Try
       ' On success the connection stays open, and only the error path closes it.
-      If mcnESQA.State = ConnectionState.Closed Then
-        mcnESQA.Open()
+      If gConnection.State = ConnectionState.Closed Then
+        gConnection.Open()
       End If
-      Dim conn As New SqlCommand(strSQL, mcnESQA)
+      Dim conn As New SqlCommand(strSQL, gConnection)
       '   add params 
       conn.Parameters.AddWithValue("@key", lngKey)
       conn.Parameters.AddWithValue("@location", lngLocation)
@@ -101,8 +101,8 @@ Partial Public Class frmUsers
       Dim iret As Object = conn.ExecuteScalar
       conn.Dispose()
     Catch exsql As Exception
-      mcnESQA.Close()
-      ShowErrorMessage(Me, exsql.StackTrace, exsql.Message, True, "")
+      gConnection.Close()
+      CreateErrorEMailMessage(Me, exsql.StackTrace, exsql.Message, True, "")
     End Try
 
   End Sub
@@ -111,10 +111,10 @@ Partial Public Class frmUsers
     ' Adds one User_Locations row per call and has no duplicate check in this method.
     Dim strSQL As String = "Insert Into User_Locations(Key_value, Location) Values(@key, @Location)"
     Try
-      If mcnESQA.State = ConnectionState.Closed Then
-        mcnESQA.Open()
+      If gConnection.State = ConnectionState.Closed Then
+        gConnection.Open()
       End If
-      Dim conn As New SqlCommand(strSQL, mcnESQA)
+      Dim conn As New SqlCommand(strSQL, gConnection)
       '   add params
       conn.Parameters.AddWithValue("@key", lngKey)
       conn.Parameters.AddWithValue("@Location", strLoc)
@@ -122,40 +122,40 @@ Partial Public Class frmUsers
       conn.ExecuteScalar()
       conn.Dispose()
     Catch exsql As Exception
-      ShowErrorMessage(Me, exsql.StackTrace, exsql.Message, True, "")
-      mcnESQA.Close()
+      CreateErrorEMailMessage(Me, exsql.StackTrace, exsql.Message, True, "")
+      gConnection.Close()
     End Try
   End Sub
 
   Private Sub ExecuteUserSql1(ByVal UserKey As Object)
     Dim strSQL As String = "" & UserKey
     Try
-      If mcnESQA.State = ConnectionState.Closed Then
-        mcnESQA.Open()
+      If gConnection.State = ConnectionState.Closed Then
+        gConnection.Open()
       End If
-      Dim conn As New SqlCommand(strSQL, mcnESQA)
+      Dim conn As New SqlCommand(strSQL, gConnection)
 
       Dim iret As Integer = conn.ExecuteNonQuery()
       conn.Dispose()
     Catch exsql As Exception
-      mcnESQA.Close()
-      ShowErrorMessage(Me, exsql.StackTrace, exsql.Message, True, "")
+      gConnection.Close()
+      CreateErrorEMailMessage(Me, exsql.StackTrace, exsql.Message, True, "")
     End Try
   End Sub
 
   Private Sub ExecuteUserSql2(ByVal UserKey As Object)
     Dim strSQL As String = "" & UserKey
     Try
-      If mcnESQA.State = ConnectionState.Closed Then
-        mcnESQA.Open()
+      If gConnection.State = ConnectionState.Closed Then
+        gConnection.Open()
       End If
-      Dim conn As New SqlCommand(strSQL, mcnESQA)
+      Dim conn As New SqlCommand(strSQL, gConnection)
 
       Dim iret As Integer = conn.ExecuteNonQuery()
       conn.Dispose()
     Catch exsql As Exception
-      mcnESQA.Close()
-      ShowErrorMessage(Me, exsql.StackTrace, exsql.Message, True, "")
+      gConnection.Close()
+      CreateErrorEMailMessage(Me, exsql.StackTrace, exsql.Message, True, "")
     End Try
   End Sub
 
@@ -213,7 +213,7 @@ Error_Handler:
 
     Dirty_User_Providers = False
   End Function
-  Private Sub Exitbtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Exitbtn.Click
+  Private Sub Exitbtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
     Me.Close()
   End Sub
 
@@ -228,7 +228,7 @@ Error_Handler:
     If Me.UserDirty = True Then
       res = MsgBox("Do you wish to save the information for this User?", MsgBoxStyle.YesNo, "")
       If res = MsgBoxResult.Yes Then
-        btnSave_Click(Me, e)
+        cmdSave_Click(Me, e)
       Else
         Clear_app_variables()
         ' Choosing No selects index 0, which raises SelectedIndexChanged and reloads the lists.
@@ -259,7 +259,7 @@ Error_Handler:
   End Sub
 
   Private Sub Fill_useroloc_list()
-    Dim lngKey As Long = CType(Me.cbxUsers.SelectedItem, structID).lngID
+    Dim lngKey As Long = CType(Me.cbxUsers.SelectedItem, Combo_Item).Item_Value
     Dim lngLocs(1000) As Long
     Dim iCtr As Integer = 0
     Dim LocationKey As Long
@@ -267,10 +267,10 @@ Error_Handler:
     Dim strSQL As String = ""
     Dim cmd As SqlCommand
     Try
-      cmd = New SqlCommand(strSQL, mcnESQA)
+      cmd = New SqlCommand(strSQL, gConnection)
       cmd.Parameters.AddWithValue("@key", lngKey)
       cmd.CommandType = CommandType.StoredProcedure
-      If mcnESQA.State = ConnectionState.Closed Then
+      If gConnection.State = ConnectionState.Closed Then
         cmd.Connection.Open()
       End If
       dtr = cmd.ExecuteReader()
@@ -283,13 +283,13 @@ Error_Handler:
       End While
       dtr.Close()
     Catch exsql As Exception
-      ShowErrorMessage(Me, exsql.StackTrace, exsql.Message, True, "")
+      CreateErrorEMailMessage(Me, exsql.StackTrace, exsql.Message, True, "")
     End Try
     ' Closes the connection on both the success and error paths.
-    mcnESQA.Close()
+    gConnection.Close()
     With lbxLocs
       For i As Integer = 0 To lbxLocs.Items.Count - 1
-        LocationKey = CType(Me.lbxLocs.Items.Item(i), structID).lngID
+        LocationKey = CType(Me.lbxLocs.Items.Item(i), Combo_Item).Item_Value
 
         ' Unfilled array slots hold 0 and are scanned too, so an item whose lngID is 0 always
         ' counts as checked.
@@ -298,7 +298,7 @@ Error_Handler:
     End With
   End Sub
   Private Sub Fill_userprov_list()
-    Dim lngKey As Long = CType(Me.cbxUsers.SelectedItem, structID).lngID
+    Dim lngKey As Long = CType(Me.cbxUsers.SelectedItem, Combo_Item).Item_Value
     Dim lngProvs(1000) As Long
     Dim iCtr As Integer = 0
     Dim LocationKey As Long
@@ -306,10 +306,10 @@ Error_Handler:
     Dim strSQL As String = ""
     Dim cmd As SqlCommand
     Try
-      cmd = New SqlCommand(strSQL, mcnESQA)
+      cmd = New SqlCommand(strSQL, gConnection)
       cmd.Parameters.AddWithValue("@key", lngKey)
       cmd.CommandType = CommandType.StoredProcedure
-      If mcnESQA.State = ConnectionState.Closed Then
+      If gConnection.State = ConnectionState.Closed Then
         cmd.Connection.Open()
       End If
       dtr = cmd.ExecuteReader()
@@ -322,12 +322,12 @@ Error_Handler:
       End While
       dtr.Close()
     Catch exsql As Exception
-      ShowErrorMessage(Me, exsql.StackTrace, exsql.Message, True, "")
+      CreateErrorEMailMessage(Me, exsql.StackTrace, exsql.Message, True, "")
     End Try
-    mcnESQA.Close()
+    gConnection.Close()
     With lbxQualifers
       For i As Integer = 0 To lbxQualifers.Items.Count - 1
-        LocationKey = CType(Me.lbxQualifers.Items.Item(i), structID).lngID
+        LocationKey = CType(Me.lbxQualifers.Items.Item(i), Combo_Item).Item_Value
 
         lbxQualifers.SetItemChecked(i, UserProvs(LocationKey, lngProvs))
       Next
@@ -396,5 +396,24 @@ Error_Handler:
 
   End Sub
 
+
+
+  ''' <summary>
+  ''' Forgets the location and provider snapshots and the one-shot prompt flag.
+  ''' </summary>
+  Private Sub Clear_app_variables()
+    mstrucUTLA = New String(1000) {}
+    mstrucUPRIV = New String(1000) {}
+    mblnratetxt = False
+  End Sub
+
+  Private Sub mReset_User_Apps()
+    For i As Integer = 0 To lbxLocs.Items.Count - 1
+      lbxLocs.SetItemChecked(i, False)
+    Next
+    For i As Integer = 0 To lbxQualifers.Items.Count - 1
+      lbxQualifers.SetItemChecked(i, False)
+    Next
+  End Sub
 
 End Class

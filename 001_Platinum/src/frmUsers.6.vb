@@ -5,6 +5,7 @@ Partial Public Class frmUsers
 
     Private myDS_UControl As DataSet
     Private myDA_UControl As SqlDataAdapter
+    Private gstrNetworkID As String = Environment.UserName
 
     Friend WithEvents TabControl3 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
@@ -31,7 +32,7 @@ Partial Public Class frmUsers
     Private Sub PopulateMyInfo()
 
         ' The selected provider's combo value is what gets sent as @ClinicID.
-        Dim clinicID As Long = CLng(CType(cbProviders.SelectedItem, MyComboItem).ComboValue)
+        Dim clinicID As Long = CLng(CType(cbProviders.SelectedItem, Combo_Item).Item_Value)
         Dim strLocation As String
         Dim strPhone As String
         Dim strLocPhone As String
@@ -52,10 +53,10 @@ Partial Public Class frmUsers
         myDA_UControl.MissingSchemaAction = MissingSchemaAction.AddWithKey
 
         ' A new command each load, so only one @ClinicID parameter is ever attached.
-        myDA_UControl.SelectCommand = New SqlCommand("procGetClinicInfo", myConnectionPHI)
+        myDA_UControl.SelectCommand = New SqlCommand("procGetClinicInfo", gConnection)
 
         Try
-            If Not myConnectionPHI.State = ConnectionState.Open Then myConnectionPHI.Open()
+            If Not gConnection.State = ConnectionState.Open Then gConnection.Open()
 
             myDA_UControl.SelectCommand.CommandType = CommandType.StoredProcedure
 
@@ -64,8 +65,8 @@ Partial Public Class frmUsers
         Catch ex As Exception
             ' Only opening and command setup are guarded; on failure the form keeps its previous
             ' values.
-            myConnectionPHI.Close()
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message)
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
@@ -73,7 +74,7 @@ Partial Public Class frmUsers
         myDA_UControl.Fill(myDS_UControl, "ClinicInfo")
         myDA_UControl.Dispose()
         ' Fill leaves an already-open connection open, so it is closed here.
-        myConnectionPHI.Close()
+        gConnection.Close()
 
         ' Get the ClinicInfo table
         clinicDT = myDS_UControl.Tables("ClinicInfo")
@@ -133,7 +134,7 @@ Partial Public Class frmUsers
 
     Public Sub UpdateUserInfoOverride()
 
-        Dim providerID As Long = CLng(CType(cbProviders.SelectedItem, MyComboItem).ComboValue)
+        Dim providerID As Long = CLng(CType(cbProviders.SelectedItem, Combo_Item).Item_Value)
         ' Needs a ClinicInfo row loaded by PopulateMyInfo; with no row, Rows(0) throws here,
         ' outside the Try.
         Dim thisDR As DataRow = myDS_UControl.Tables("ClinicInfo").Rows(0)
@@ -156,23 +157,23 @@ Partial Public Class frmUsers
             ' Call on the audit function to log the audit string
             auditString = CreateUpdateAudit(myDS_UControl, "ClinicInfo", "tbl_Provider")
 
-            updateString = CREATE_UPDATE_String(myDS_UControl, "ClinicInfo", "ProviderID", providerID)
+            updateString = BuildUpdateSql(myDS_UControl, "ClinicInfo", "ProviderID", providerID)
 
-            If Not myConnectionPHI.State = ConnectionState.Open Then myConnectionPHI.Open()
+            If Not gConnection.State = ConnectionState.Open Then gConnection.Open()
 
-            myDA_UControl.UpdateCommand = myConnectionPHI.CreateCommand()
+            myDA_UControl.UpdateCommand = gConnection.CreateCommand()
             myDA_UControl.UpdateCommand.CommandText = updateString
 
             ' Now execute the command
             Dim rowsAffected As Integer = myDA_UControl.Update(myDS_UControl, "ClinicInfo")
             ' Logged only when Update did not throw.
-            LogSystemDetail(auditTitle, auditString, providerID)
+            InsertAudit(auditTitle, auditString, providerID)
 
         Catch ex As DBConcurrencyException
             ' Raised when the update command affects no rows for a modified row.
             ConcurrencyError()
         Catch ex As Exception
-            ShowErrorMessage(Me, ex.StackTrace, ex.Message)
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
         End Try
 
@@ -188,7 +189,7 @@ Partial Public Class frmUsers
         If Dirty_User_Locations() Then
 
             auditString = "ProviderLocations"
-            LogSystemDetail(auditTitle, auditString, providerID)
+            InsertAudit(auditTitle, auditString, providerID)
 
             SaveProviderLocations(providerID)
 
@@ -201,7 +202,7 @@ Partial Public Class frmUsers
         If Dirty_User_Providers() Then
 
             auditString = "ProviderCoverages"
-            LogSystemDetail(auditTitle, auditString, providerID)
+            InsertAudit(auditTitle, auditString, providerID)
 
             SaveProviderCoverages(providerID)
 
@@ -212,14 +213,14 @@ Partial Public Class frmUsers
         End If
 
         ' Closed only after both pick-list saves have run.
-        myConnectionPHI.Close()
+        gConnection.Close()
 
         ' Reload everything
         cbProviders.Items.Clear()
         allReps = "All Providers"
 
         ' The "All Providers" entry goes in first with ID 0, so SelectedIndex 0 below picks it.
-        cbProviders.Items.Add(New MyComboItem(ClinicID, allReps))
+        cbProviders.Items.Add(New Combo_Item(ClinicID, allReps))
 
         AddComboString(cbProviders, "procGetProviders", 0)
 
@@ -230,7 +231,7 @@ Partial Public Class frmUsers
         Me.Refresh()
 
 
-        ChangeInfoStatus("Provider Info Saved Successfully")
+        FadeMessageBox("Provider Info Saved Successfully")
 
     End Sub
 
@@ -242,18 +243,18 @@ Partial Public Class frmUsers
     Private Sub txtClinicPhone_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtClinicPhone.GotFocus
         txtClinicPhone.SelectAll()
         ' Keeps the value the box had on entry.
-        strTempData = txtClinicPhone.Text
+        OldValue = txtClinicPhone.Text
 
     End Sub
 
     Private Sub txtCAQHLoginID_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCAQHLoginID.GotFocus
         txtCAQHLoginID.SelectAll()
-        strTempData = txtCAQHLoginID.Text
+        OldValue = txtCAQHLoginID.Text
 
     End Sub
 
     Private Sub txtCAQHLoginID_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCAQHLoginID.KeyDown
-        ComboKeys(txtCAQHLoginID, e)
+        RestoreTextOnEscape(txtCAQHLoginID, e)
 
     End Sub
 
@@ -271,4 +272,68 @@ Partial Public Class frmUsers
 
 #End Region
 
+
+    ''' <summary>
+    ''' Fills the location list of a utilization number from CityStateZip and shows its state.
+    ''' </summary>
+    Private Sub PopulateComboBox(ByVal cbo As ComboBox, ByVal txtStateBox As TextBox, ByVal utilization As String)
+        cbo.Items.Clear()
+        Dim cmd As New SqlCommand("SELECT City, State FROM CityStateZip WHERE ZipCode = @ZipCode", gConnection)
+        cmd.Parameters.AddWithValue("@ZipCode", utilization)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                cbo.Items.Add("" & reader.GetValue(0))
+                txtStateBox.Text = "" & reader.GetValue(1)
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Sub SaveProviderLocations(ByVal providerID As Long)
+        UpdateUserLocations(providerID)
+        DeleteLocationsForUser(providerID)
+    End Sub
+
+    Private Sub SaveProviderCoverages(ByVal providerID As Long)
+        UpdateUserProvider(providerID)
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the user group list after a provider's lists changed.
+    ''' </summary>
+    Private Sub UpdateGroupCombos(ByVal providerID As Long)
+        cbo_UserGroup.Items.Clear()
+        cbo_UserGroup.Items.Add(New Combo_Item(0, "UserGroup_Name"))
+        FillComboBox(cbo_UserGroup, "", 0)
+        cbo_UserGroup.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Adds the rows of the stored procedure to the combo: column 0 the key, column 1 the text.
+    ''' </summary>
+    Private Sub AddComboString(ByVal cbo As ComboBox, ByVal procName As String, ByVal userId As Long)
+        Dim cmd As New SqlCommand(procName, gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        If userId <> 0 Then cmd.Parameters.AddWithValue("@user_id", userId)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                cbo.Items.Add(New Combo_Item(reader.GetValue(0), "" & reader.GetValue(1)))
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Function Clean_Phone_Fax(ByVal value As String) As String
+        Return New String(value.Where(AddressOf Char.IsDigit).ToArray())
+    End Function
 End Class

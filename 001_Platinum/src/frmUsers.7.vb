@@ -6,6 +6,44 @@ Imports DevExpress.XtraRichEdit.API.Native
 Partial Public Class frmUsers
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Column names of the users row compared by UserDirty.
+    ''' </summary>
+    Private Class FIELDS
+        Public Const FIRST_NAME As String = "FIRST_NAME"
+        Public Const LAST_NAME As String = "LAST_NAME"
+        Public Const SOCIAL_SECURITY As String = "SOCIAL_SECURITY"
+        Public Const MIDDLE_INITIAL As String = "MIDDLE_INITIAL"
+        Public Const TITLE As String = "TITLE"
+        Public Const GENDER As String = "GENDER"
+        Public Const GRADUATED As String = "GRADUATED"
+        Public Const SCHOOL As String = "SCHOOL"
+        Public Const LICENSE As String = "LICENSE"
+        Public Const CERTIFICATE As String = "CERTIFICATE"
+        Public Const BIRTH_DATE As String = "BIRTH_DATE"
+        Public Const LICENSE_STATE As String = "LICENSE_STATE"
+        Public Const CERTIFICATE_EXPIRE As String = "CERTIFICATE_EXPIRE"
+        Public Const LICENSE_EXPIRE As String = "LICENSE_EXPIRE"
+        Public Const USERFIELD1 As String = "USERFIELD1"
+        Public Const USERFIELD2 As String = "USERFIELD2"
+        Public Const USERFIELD3 As String = "USERFIELD3"
+        Public Const ShowEnrollmentInvite As String = "ShowEnrollmentInvite"
+        Public Const IpadNo As String = "IpadNo"
+        Public Const TERMINATION As String = "TERMINATION"
+    End Class
+
+    Private Class ACTIONS
+        Public Const UPDATE As String = "Update"
+    End Class
+
+    Private Class SELECT_ITEMS
+        Public Const PROVIDERS As String = "Providers"
+    End Class
+
+    Private Function ProperCase(ByVal value As String) As String
+        Return StrConv(Trim(value), VbStrConv.ProperCase)
+    End Function
+
 #Region "User Specific"
 
 
@@ -48,7 +86,7 @@ Partial Public Class frmUsers
         Try
             ' When no user row is loaded, any non-blank field counts as a change and the
             ' comparisons below are skipped.
-            dr = gDataSet.Tables(TABLES.Users).Rows(0)
+            dr = myData.Tables(STR_USERS_TABLE_NAME).Rows(0)
         Catch
             If Trim(tbFNAME.Text) <> "" Then bReturn = True
             If Trim(tbLNAME.Text) <> "" Then bReturn = True
@@ -73,7 +111,7 @@ Partial Public Class frmUsers
         End Try
 
         Try
-            dr = gDataSet.Tables(TABLES.Users).Rows(0)
+            dr = myData.Tables(STR_USERS_TABLE_NAME).Rows(0)
 
             ' Prefixing "" turns a DBNull column into an empty string, so a null value matches an
             ' empty control.
@@ -130,7 +168,7 @@ Partial Public Class frmUsers
 
         Catch ex As Exception
             ' On failure, the result still holds whatever changes were found before the error.
-            PostError(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
 
@@ -142,14 +180,14 @@ Partial Public Class frmUsers
 
     Private Sub tbFNAME_GotFocus(sender As System.Object, e As System.EventArgs) Handles tbFNAME.GotFocus
 
-        ' Keeps the field's text from when it gained focus in the shared glb_MaskDirty.
-        glb_MaskDirty = tbFNAME.Text
+        ' Keeps the field's text from when it gained focus in the shared OldValue.
+        OldValue = tbFNAME.Text
 
     End Sub
 
     Private Sub tbFNAME_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles tbFNAME.KeyDown
 
-        ProcessKeyDown(tbFNAME, e)
+        RestoreTextOnEscape(tbFNAME, e)
 
     End Sub
 
@@ -163,7 +201,7 @@ Partial Public Class frmUsers
 
     Private Sub tbLNAME_GotFocus(sender As System.Object, e As System.EventArgs) Handles tbLNAME.GotFocus
 
-        glb_MaskDirty = tbLNAME.Text
+        OldValue = tbLNAME.Text
 
     End Sub
 
@@ -180,7 +218,7 @@ Partial Public Class frmUsers
         ' Selecting everything lets the new input replace the old value instead of being inserted
         ' into the mask.
         tbUSERFIELD3.SelectAll()
-        glb_MaskDirty = tbUSERFIELD3.Text
+        OldValue = tbUSERFIELD3.Text
 
     End Sub
 
@@ -195,7 +233,7 @@ Partial Public Class frmUsers
     Private Sub tbLICENSE_EXPIRE_GotFocus(sender As System.Object, e As System.EventArgs) Handles tbLICENSE_EXPIRE.GotFocus
 
         tbLICENSE_EXPIRE.SelectAll()
-        glb_MaskDirty = tbLICENSE_EXPIRE.Text
+        OldValue = tbLICENSE_EXPIRE.Text
 
     End Sub
 
@@ -210,7 +248,7 @@ Partial Public Class frmUsers
     Private Sub tbUSERFIELD1_GotFocus(sender As System.Object, e As System.EventArgs) Handles tbUSERFIELD1.GotFocus
 
         tbUSERFIELD1.SelectAll()
-        glb_MaskDirty = tbUSERFIELD1.Text
+        OldValue = tbUSERFIELD1.Text
 
     End Sub
 
@@ -225,7 +263,7 @@ Partial Public Class frmUsers
     Private Sub tbUSERFIELD2_GotFocus(sender As System.Object, e As System.EventArgs) Handles tbUSERFIELD2.GotFocus
 
         tbUSERFIELD2.SelectAll()
-        glb_MaskDirty = tbUSERFIELD2.Text
+        OldValue = tbUSERFIELD2.Text
 
     End Sub
 
@@ -240,12 +278,12 @@ Partial Public Class frmUsers
 #Region "Providers"
 
 
-    Private Sub btnNewProvider_Click(sender As System.Object, e As System.EventArgs) Handles btnNewProvider.Click
+    Private Sub btnNewProvider_Click(sender As System.Object, e As System.EventArgs) Handles btnAddNew.Click
 
         Dim msg As String = "This will make " + tbFNAME.Text + " " + tbLNAME.Text + " a Provider." + vbCrLf _
                      + "Do you wish to continue ?"
         ' Needs a ComboBoxItem selected in cboProviders; with no selection this cast throws.
-        Dim userid As Long = CType(cboProviders.SelectedItem, ComboBoxItem).Value
+        Dim userid As Long = CType(cboProviders.SelectedItem, Combo_Item).Item_Value
         Dim retVal As String = "" : Dim provider As Long = 0
         Dim action As String = ACTIONS.UPDATE
         Dim msg2 As String = "Made " + tbFNAME.Text + " " + tbLNAME.Text + " a Provider"
@@ -255,36 +293,36 @@ Partial Public Class frmUsers
 
             If MsgBox(msg, MsgBoxStyle.YesNo, "Add Provider") = MsgBoxResult.No Then Exit Sub
 
-            Dim rCmd As New SqlCommand("cp_provider_create", gCnSQL)
+            Dim rCmd As New SqlCommand("cp_provider_create", gConnection)
             Try
                 ' The shared connection is opened only if it is closed, and it is closed again on
                 ' both success and failure.
-                If Not gCnSQL.State = ConnectionState.Open Then gCnSQL.Open()
+                If Not gConnection.State = ConnectionState.Open Then gConnection.Open()
                 Dim rParm As SqlParameter = rCmd.Parameters.AddWithValue("@userid", userid)
                 rCmd.CommandType = CommandType.StoredProcedure
                 rCmd.ExecuteNonQuery()
-                gCnSQL.Close()
+                gConnection.Close()
                 rCmd.Dispose()
 
             Catch ex As Exception
-                gCnSQL.Close()
-                PostError(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 ' Leaving here on failure means no audit entry is written for a provider that was
                 ' not created.
                 Exit Sub
             End Try
 
-            AuditData(action, msg2, provider)
+            InsertAudit(action, msg2, provider)
 
             ' The list is cleared and rebuilt so it reflects the stored procedure's change, and
             ' the first entry is then selected.
             cboProviders.Items.Clear()
             retVal = "Providers"
-            Dim idx As Integer = cboProviders.Items.Add(New ComboBoxItem(provider, retVal))
+            Dim idx As Integer = cboProviders.Items.Add(New Combo_Item(provider, retVal))
 
             With cboProviders
 
-                LoadComboWithSelectItem(cboProviders, SELECT_ITEMS.PROVIDERS, 0)
+                FillComboBox(cboProviders, SELECT_ITEMS.PROVIDERS, 0)
                 .SelectedIndex = 0
 
             End With
@@ -294,49 +332,49 @@ Partial Public Class frmUsers
             tabbedUsers.SelectedTab = tbpgProvider
             Me.Refresh()
 
-            gMessageForm.ShowMessageForm("Update Complete !")
+            FadeMessageBox("Update Complete !")
 
         End If
 
     End Sub
 
-    Private Sub btnProviderDelete_Click(sender As System.Object, e As System.EventArgs) Handles btnProviderDelete.Click
+    Private Sub btnProviderDelete_Click(sender As System.Object, e As System.EventArgs) Handles btnDelete.Click
 
-        Dim userid As Long = CType(cboProviders.SelectedItem, ComboBoxItem).Value
+        Dim userid As Long = CType(cboProviders.SelectedItem, Combo_Item).Item_Value
         Dim action As String = ACTIONS.UPDATE
         Dim msg2 As String = "This user is no longer a Provider"
-        ' The status is sent to the procedure encrypted with gEncryptKey, not as plain text.
-        Dim provStatus As String = clsSecurity.EncryptString("Un-Selected", gEncryptKey)
+        ' The status is sent to the procedure encrypted with gstrEncryptionKey, not as plain text.
+        Dim provStatus As String = clsSecurity.EncryptString("Un-Selected", gstrEncryptionKey)
 
         If userid <> 0 Then
 
             If MsgBox("This will remove " + tbFNAME.Text + " " + tbLNAME.Text + "'s Provider status." + vbCrLf _
                        + "Do you wish to continue ?", MsgBoxStyle.YesNo, "Remove Provider") = MsgBoxResult.No Then Exit Sub
-            Dim rCmd As New SqlCommand("cp_provider_delete", gCnSQL)
+            Dim rCmd As New SqlCommand("cp_provider_delete", gConnection)
 
             Try
-                If Not gCnSQL.State = ConnectionState.Open Then gCnSQL.Open()
+                If Not gConnection.State = ConnectionState.Open Then gConnection.Open()
                 rCmd.Parameters.AddWithValue("@userid", userid)
                 Dim rparmprov As SqlParameter = rCmd.Parameters.AddWithValue("@prov", provStatus)
                 rCmd.CommandType = CommandType.StoredProcedure
                 ' The procedure runs through ExecuteScalar, but its return value is not used
                 ' afterwards.
                 Dim rRet As Object = rCmd.ExecuteScalar
-                gCnSQL.Close()
+                gConnection.Close()
                 rCmd.Dispose()
             Catch ex As Exception
-                gCnSQL.Close()
-                PostError(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Exit Sub
             End Try
 
             ' The audit entry is written against the user id, and only after the procedure
             ' succeeds.
-            AuditData(action, msg2, userid)
+            InsertAudit(action, msg2, userid)
 
             Me.Refresh()
 
-            gMessageForm.ShowMessageForm("Update Complete !")
+            FadeMessageBox("Update Complete !")
 
         End If
 

@@ -6,8 +6,30 @@ Imports DevExpress.XtraGrid.Views.Base
 Partial Public Class frmUsers
     Inherits System.Windows.Forms.Form
 
+    ' The licence and logged-in user procedures' names, parameter and result columns are not in
+    ' the source.
+    Private Const CommandLoadName As String = ""
+    Private Const paramStateAuthID As String = "@StateAuthID"
+    Private Const LoggedInUsers As String = ""
+    Private Const table As String = "LoggedInUsers"
+    Private Const dblAut As String = "dblAut"
+    Private Const DateLoggedIN As String = "DateLoggedIN"
+    Private Const TimeLoggedIn As String = "TimeLoggedIn"
+    Private Const TimeLoggedOut As String = "TimeLoggedOut"
+
+    Private Function FormatText(ByVal value As String) As String
+        Return Trim(value)
+    End Function
+
+    ''' <summary>
+    ''' True when the text is a date.
+    ''' </summary>
+    Private Function checarData(ByVal value As String) As Boolean
+        Return IsDate(value)
+    End Function
+
     Private Sub txtFirstName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFirstName.KeyDown
-        PressedKey(txtFirstName, e)
+        RestoreTextOnEscape(txtFirstName, e)
     End Sub
 
     Private Sub txtFirstName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFirstName.Leave
@@ -21,43 +43,43 @@ Partial Public Class frmUsers
     '    '* Adiciona foco em caixa de texto 
     Private Sub txtMiddleName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMiddleName.GotFocus
         ' The value is kept when focus arrives, before any edit is made.
-        SaveText = txtMiddleName.Text
+        OldValue = txtMiddleName.Text
     End Sub
     Private Sub txtLastName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLastName.GotFocus
         txtLastName.SelectAll()
-        SaveText = txtLastName.Text
+        OldValue = txtLastName.Text
     End Sub
     Private Sub txtName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.GotFocus
         txtName.SelectAll()
-        SaveText = txtName.Text
+        OldValue = txtName.Text
     End Sub
-    Private Sub txtPassword_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPassword.GotFocus
-        SaveText = txtPassword.Text
+    Private Sub txtPassword_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Password.GotFocus
+        OldValue = txt_Password.Text
     End Sub
     Private Sub txtConfirmPwd_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConfirmPwd.GotFocus
-        SaveText = txtConfirmPwd.Text
+        OldValue = txtConfirmPwd.Text
     End Sub
     Private Sub txtReportHead_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReportHead.GotFocus
-        SaveText = txtReportHead.Text
+        OldValue = txtReportHead.Text
     End Sub
     '    '***********************************************************************
     Private Sub txtName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtName.KeyDown
-        PressedKey(txtName, e)
+        RestoreTextOnEscape(txtName, e)
     End Sub
     Private Sub txtMiddleName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMiddleName.KeyDown
-        PressedKey(txtMiddleName, e)
+        RestoreTextOnEscape(txtMiddleName, e)
     End Sub
     Private Sub txtLastName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLastName.KeyDown
-        PressedKey(txtLastName, e)
+        RestoreTextOnEscape(txtLastName, e)
     End Sub
-    Private Sub txtPassword_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPassword.KeyDown
-        PressedKey(txtPassword, e)
+    Private Sub txtPassword_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_Password.KeyDown
+        RestoreTextOnEscape(txt_Password, e)
     End Sub
     Private Sub txtConfirmPwd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtConfirmPwd.KeyDown
-        PressedKey(txtConfirmPwd, e)
+        RestoreTextOnEscape(txtConfirmPwd, e)
     End Sub
     Private Sub txtReportHead_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtReportHead.KeyDown
-        PressedKey(txtReportHead, e)
+        RestoreTextOnEscape(txtReportHead, e)
     End Sub
     Private Sub txtMiddleName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMiddleName.Leave
         txtMiddleName.Text = "" & FormatText(txtMiddleName.Text)
@@ -68,10 +90,10 @@ Partial Public Class frmUsers
     Private Sub txtName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.Leave
         txtName.Text = "" & FormatText(txtName.Text)
     End Sub
-    Private Sub txtPassword_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPassword.Leave
+    Private Sub txtPassword_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Password.Leave
         ' Passwords go through the same FormatText as names. The confirm box is treated the same
         ' way so both values are changed alike before they are compared.
-        txtPassword.Text = "" & FormatText(txtPassword.Text)
+        txt_Password.Text = "" & FormatText(txt_Password.Text)
     End Sub
     Private Sub txtConfirmPwd_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConfirmPwd.Leave
         txtConfirmPwd.Text = "" & FormatText(txtConfirmPwd.Text)
@@ -87,50 +109,50 @@ Partial Public Class frmUsers
         txtCity.Text = "" & FormatText(txtCity.Text)
     End Sub
 
-    Private Sub txtWorkPhone_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtWorkPhone.Validating
-        If Trim(txtWorkPhone.Text) = "" Then
+    Private Sub txtWorkPhone_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOfficePhone.Validating
+        If Trim(txtOfficePhone.Text) = "" Then
         Else
             ' Len counts the untrimmed text, so spaces count toward the ten. Any ten-character
             ' text that IsNumeric accepts passes, including a sign or a decimal point. Blank or
             ' all-space input skips the check, and Validated then clears the error.
-            If Len(txtWorkPhone.Text) <> 10 Or Not IsNumeric(txtWorkPhone.Text) Then
+            If Len(txtOfficePhone.Text) <> 10 Or Not IsNumeric(txtOfficePhone.Text) Then
                 ' Cancelling keeps focus in the box until the value passes or is cleared.
                 e.Cancel = True
-                txtWorkPhone.SelectAll()
-                ErrorProvider1.SetError(txtWorkPhone, "$Name_1")
+                txtOfficePhone.SelectAll()
+                ErrorProvider1.SetError(txtOfficePhone, "$Name_1")
             End If
         End If
     End Sub
-    Private Sub txtWorkPhone_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWorkPhone.Validated
+    Private Sub txtWorkPhone_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOfficePhone.Validated
         ' all validation is ok, so clear the error
-        ErrorProvider1.SetError(txtWorkPhone, "")
+        ErrorProvider1.SetError(txtOfficePhone, "")
     End Sub
 
-    Private Sub txtCellPhone_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCellPhone.Validated
+    Private Sub txtCellPhone_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCPhone.Validated
         ' all validation is ok, so clear the error
-        ErrorProvider1.SetError(txtCellPhone, "")
+        ErrorProvider1.SetError(txtCPhone, "")
     End Sub
-    Private Sub txtCellPhone_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtCellPhone.Validating
-        If Trim(txtCellPhone.Text) = "" Then
+    Private Sub txtCellPhone_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtCPhone.Validating
+        If Trim(txtCPhone.Text) = "" Then
         Else
-            If Len(txtCellPhone.Text) <> 10 Or Not IsNumeric(txtCellPhone.Text) Then
+            If Len(txtCPhone.Text) <> 10 Or Not IsNumeric(txtCPhone.Text) Then
                 e.Cancel = True
-                txtCellPhone.SelectAll()
-                ErrorProvider1.SetError(txtCellPhone, "$Name_1")
+                txtCPhone.SelectAll()
+                ErrorProvider1.SetError(txtCPhone, "$Name_1")
             End If
         End If
     End Sub
-    Private Sub txtHousePhone_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHousePhone.Validated
+    Private Sub txtHousePhone_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHPhone.Validated
         ' all validation is ok, so clear the error
-        ErrorProvider1.SetError(txtHousePhone, "")
+        ErrorProvider1.SetError(txtHPhone, "")
     End Sub
-    Private Sub txtHousePhone_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtHousePhone.Validating
-        If Trim(txtHousePhone.Text) = "" Then
+    Private Sub txtHousePhone_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtHPhone.Validating
+        If Trim(txtHPhone.Text) = "" Then
         Else
-            If Len(txtHousePhone.Text) <> 10 Or Not IsNumeric(txtHousePhone.Text) Then
+            If Len(txtHPhone.Text) <> 10 Or Not IsNumeric(txtHPhone.Text) Then
                 e.Cancel = True
-                txtHousePhone.SelectAll()
-                ErrorProvider1.SetError(txtHousePhone, "$Name_1")
+                txtHPhone.SelectAll()
+                ErrorProvider1.SetError(txtHPhone, "$Name_1")
             End If
         End If
     End Sub
@@ -168,31 +190,31 @@ Partial Public Class frmUsers
 
     Private Sub cboRegisteredName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboRegisteredName.GotFocus
         ' This stores the index, not the text, so it is -1 when nothing is selected.
-        SaveText = CStr(cboRegisteredName.SelectedIndex)
+        OldValue = CStr(cboRegisteredName.SelectedIndex)
     End Sub
 
     Private Sub cboRegisteredName_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboRegisteredName.KeyDown
-        PressedCbo(cboRegisteredName, e)
+        RestoreIndexOnEscape(cboRegisteredName, e)
     End Sub
 
     Private Sub txtFax_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFax.KeyDown
-        PressedKey(txtFax, e)
+        RestoreTextOnEscape(txtFax, e)
     End Sub
 
-    Private Sub txtWorkPhone_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtWorkPhone.KeyDown
-        PressedKey(txtWorkPhone, e)
+    Private Sub txtWorkPhone_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOfficePhone.KeyDown
+        RestoreTextOnEscape(txtOfficePhone, e)
     End Sub
 
-    Private Sub txtHousePhone_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtHousePhone.KeyDown
-        PressedKey(txtHousePhone, e)
+    Private Sub txtHousePhone_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtHPhone.KeyDown
+        RestoreTextOnEscape(txtHPhone, e)
     End Sub
 
     Private Sub txtPager_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPager.KeyDown
-        PressedKey(txtPager, e)
+        RestoreTextOnEscape(txtPager, e)
     End Sub
 
-    Private Sub txtCellPhone_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCellPhone.KeyDown
-        PressedKey(txtCellPhone, e)
+    Private Sub txtCellPhone_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCPhone.KeyDown
+        RestoreTextOnEscape(txtCPhone, e)
     End Sub
 
     Private Sub cboAreaLicence_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboAreaLicence.KeyDown
@@ -214,12 +236,12 @@ Partial Public Class frmUsers
         Dim myreader As SqlDataReader
         sel = CommandLoadName
         Try
-            Dim cmd As New SqlCommand(sel, ConexDB)
+            Dim cmd As New SqlCommand(sel, gConnection)
             Dim para As SqlParameter = cmd.Parameters.AddWithValue(paramStateAuthID, cboAreaLicence.Text)
             cmd.CommandType = CommandType.StoredProcedure
             ' The connection is opened only when it is Closed. A connection in any other state is
             ' used as it is.
-            If ConexDB.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             myreader = cmd.ExecuteReader
             Do While myreader.Read = True
                 ' Columns are read by ordinal (7 for the name, 3 for the licence), so reordering
@@ -231,11 +253,11 @@ Partial Public Class frmUsers
             Loop
             myreader.Close()
         Catch ex As Exception
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' This closes the shared connection on every path, even when it was already open before
-        ' this call, so callers cannot expect ConexDB to stay open afterwards.
-        ConexDB.Close()
+        ' this call, so callers cannot expect gConnection to stay open afterwards.
+        gConnection.Close()
     End Sub
 
     Private Sub cboAreaLicence_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboAreaLicence.Validating
@@ -256,7 +278,7 @@ Partial Public Class frmUsers
     End Sub
     Private Sub btnOpenConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenConfig.Click
         ' This opens the dialog modally and blocks this form until it is closed.
-        frmConfigUser.ShowDialog()
+        My.Forms.frmOptions.ShowDialog()
     End Sub
     Sub GetLoggedInUsers()
         'Check when user logged in and log out. That can help in case someone delegates something
@@ -268,30 +290,30 @@ Partial Public Class frmUsers
         ' Old columns are removed so the grid builds new ones from the returned table. The lines
         ' below look those columns up by field name, so each name must exist in the result or the
         ' error goes to the Catch.
-        GridView5.Columns.Clear()
+        gvUserLogout.Columns.Clear()
         dt.Clear()
         ds.Clear()
         Try
-            If ConexDB.State <> ConnectionState.Open Then ConexDB.Open()
-            da.SelectCommand = New SqlCommand(sel, ConexDB)
+            If gConnection.State <> ConnectionState.Open Then gConnection.Open()
+            da.SelectCommand = New SqlCommand(sel, gConnection)
             da.SelectCommand.CommandType = CommandType.StoredProcedure
             Dim num As Integer = da.Fill(ds, table)
             da.Dispose()
             ' The connection can close before binding because the DataTable holds its rows without
             ' a connection.
-            ConexDB.Close()
+            gConnection.Close()
             dt = ds.Tables(table)
-            GridControl1.DataSource = dt
-            Me.GridView5.Columns(dblAut).Width = 140
-            Me.GridView5.Columns(DateLoggedIN).Width = 179
-            Me.GridView5.Columns(TimeLoggedIn).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-            Me.GridView5.Columns(TimeLoggedOut).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-            Me.GridView5.Columns(TimeLoggedIn).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-            Me.GridView5.Columns(TimeLoggedOut).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+            gridUserLogout.DataSource = dt
+            Me.gvUserLogout.Columns(dblAut).Width = 140
+            Me.gvUserLogout.Columns(DateLoggedIN).Width = 179
+            Me.gvUserLogout.Columns(TimeLoggedIn).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+            Me.gvUserLogout.Columns(TimeLoggedOut).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+            Me.gvUserLogout.Columns(TimeLoggedIn).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+            Me.gvUserLogout.Columns(TimeLoggedOut).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Catch ex As Exception
             ' The connection is closed here too, so a failed fill does not leave it open.
-            ConexDB.Close()
-            ShowErrors(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 End Class

@@ -20,15 +20,14 @@ Imports DevExpress.XtraEditors.Repository
 Partial Public Class frmUsers
 Inherits System.Windows.Forms.Form
 
-Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
 
-Private Sub GridView2_DoubleClick(sender As Object, e As EventArgs) Handles GridControl2.DoubleClick
+Private Sub GridView2_DoubleClick(sender As Object, e As EventArgs) Handles dgvUsers.DoubleClick
 Dim username As String
 Dim CurrentDatarow As DataRow
 Try
 ' GetDataRow gives Nothing when the focused handle is not a data row, such as a group row or an
 ' empty grid. Reading it then throws, and the handler returns without prompting.
-CurrentDatarow = GridView2.GetDataRow(GridView2.FocusedRowHandle)
+CurrentDatarow = dgvwUsers.GetDataRow(dgvwUsers.FocusedRowHandle)
 username = CurrentDatarow(1)
 Catch
 Exit Sub
@@ -44,24 +43,24 @@ Try
 ' Both id and name must match, so a row whose name changed since loading updates nothing and
 ' action stays zero.
 sql = "UPDATE usr SET ustatus = 'inact' where id= @id and usrnam= @usrnam"
-sqlcomm = New SqlCommand(sql, cn.Conn)
+sqlcomm = New SqlCommand(sql, gConnection)
 sqlcomm.Parameters.AddWithValue("@id", itemID)
 sqlcomm.Parameters.AddWithValue("@usrnam", Vdescript)
 ' Opened only when closed. It is closed again on both the success and error paths.
-If cn.Conn.State = ConnectionState.Closed Then
+If gConnection.State = ConnectionState.Closed Then
 sqlcomm.Connection.Open()
 End If
 action = sqlcomm.ExecuteNonQuery
-cn.Conn.Close()
+gConnection.Close()
 
 Catch ex As Exception
-cn.Conn.Close()
-cn.showerror(Me, ex.StackTrace, ex.Message, True, "")
+gConnection.Close()
+CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 End Try
 
-Dim changes As String = "User - Active Client = " & itemID & ",User logged = " & cn.Currentuser
+Dim changes As String = "User - Active Client = " & itemID & ",User logged = " & gUserName
 
-cn.audit("Active User", changes, 0L)
+InsertAudit("Active User", changes, 0L)
 
 GetLoggedInUsers()
 

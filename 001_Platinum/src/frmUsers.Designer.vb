@@ -68,6 +68,122 @@ Partial Public Class frmUsers
         Me.btnAddNew = New System.Windows.Forms.Button
         Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl
+        Me.tabMain = New System.Windows.Forms.TabControl()
+        Me.tab1 = New System.Windows.Forms.TabPage()
+        Me.tab2 = New System.Windows.Forms.TabPage()
+        Me.txtUsername = New System.Windows.Forms.TextBox()
+        Me.txtLastname = New System.Windows.Forms.TextBox()
+        Me.txtFirstname = New System.Windows.Forms.TextBox()
+        Me.txtMiddlename = New System.Windows.Forms.TextBox()
+        Me.txtSignature = New System.Windows.Forms.TextBox()
+        Me.txtLoginName = New System.Windows.Forms.TextBox()
+        Me.cbbBranchAccess = New System.Windows.Forms.ComboBox()
+        Me.txtEmail = New System.Windows.Forms.TextBox()
+        Me.txtPass = New System.Windows.Forms.MaskedTextBox()
+        Me.txtEmployeeID = New System.Windows.Forms.MaskedTextBox()
+        Me.txtcityTown = New System.Windows.Forms.MaskedTextBox()
+        Me.txtHouseStreet = New System.Windows.Forms.MaskedTextBox()
+        Me.chkStatus = New System.Windows.Forms.CheckBox()
+        Me.txtBarangay = New System.Windows.Forms.MaskedTextBox()
+        Me.txtZip = New System.Windows.Forms.TextBox()
+        Me.txtBranch = New System.Windows.Forms.TextBox()
+        Me.txtProvince = New System.Windows.Forms.TextBox()
+        Me.txtMobile = New System.Windows.Forms.TextBox()
+        Me.txtFax = New System.Windows.Forms.MaskedTextBox()
+        Me.cboGroup = New System.Windows.Forms.ComboBox()
+        Me.clstListGroupAccess = New System.Windows.Forms.CheckedListBox()
+        Me.clstListBranchAccess = New System.Windows.Forms.CheckedListBox()
+        Me.tabUnit = New System.Windows.Forms.TabControl()
+        Me.tab_User = New System.Windows.Forms.TabPage()
+        Me.tab_Users = New System.Windows.Forms.TabPage()
+        Me.cbo_UserGroup = New System.Windows.Forms.ComboBox()
+        Me.chk_OnSchedule = New System.Windows.Forms.CheckedListBox()
+        Me.txtSign_on = New System.Windows.Forms.TextBox()
+        Me.txt_Password = New System.Windows.Forms.TextBox()
+        Me.dgvUsers = New DevExpress.XtraGrid.GridControl()
+        Me.dgvwUsers = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.cbb22de21c94682e460a5bedda4313962 = New System.Windows.Forms.TabControl()
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0 = New System.Windows.Forms.TabPage()
+        Me.c0b431ec5c82dbab684ed9a2292a5f3e7 = New System.Windows.Forms.TextBox()
+        Me.c636045057bdf995133fff3634ca91d80 = New System.Windows.Forms.MaskedTextBox()
+        Me.ce38624b37cdb6ec5a8ff4e2139b8b35f = New System.Windows.Forms.MaskedTextBox()
+        Me.c233723b2bdfca0a3a3d1d0cf7385d86f = New System.Windows.Forms.MaskedTextBox()
+        Me.c7685420b28fa883bbb386230b3b2c233 = New System.Windows.Forms.TextBox()
+        Me.c467f22cc4153fac0e5bde48d041b135c = New System.Windows.Forms.TextBox()
+        Me.cf4912f7d48cf0f78323e603b386bb7e6 = New System.Windows.Forms.MaskedTextBox()
+        Me.cbbe464355e6451e56a27b21d08b83a25 = New System.Windows.Forms.MaskedTextBox()
+        Me.c508b95378d786e83faaeb01da080861b = New System.Windows.Forms.CheckBox()
+        Me.c06abaa8602996480fbfe77fabeaaa8ea = New System.Windows.Forms.ComboBox()
+        Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e = New System.Windows.Forms.TextBox()
+        Me.c5f840d50ed4d0952c8eb429d3e75831c = New System.Windows.Forms.TextBox()
+        Me.c9c7edd44119043ea5def849f2a468ec5 = New System.Windows.Forms.TextBox()
+        Me.ce871cdf0bd92df09f4362ca5ae988f95 = New System.Windows.Forms.TextBox()
+        Me.c5c6cf339327a87b85958159bc401bb84 = New System.Windows.Forms.ComboBox()
+        Me.c01f3c7689231d652ad9426f5ee2e578e = New System.Windows.Forms.CheckedListBox()
+        Me.c128c2b71d94718d99c9644caec965509 = New System.Windows.Forms.TextBox()
+        Me.c151a271fefb74f1be851bed4dd79379c = New System.Windows.Forms.TextBox()
+        Me.cc30714d3d77098d643641fbcc831b032 = New System.Windows.Forms.TextBox()
+        Me.cbb39bf5d13ec75bef7990bd4e6f3d73d = New System.Windows.Forms.TextBox()
+        Me.TabControl3 = New System.Windows.Forms.TabControl()
+        Me.TabPage4 = New System.Windows.Forms.TabPage()
+        Me.txtClinicName = New System.Windows.Forms.TextBox()
+        Me.txtClinicArea = New System.Windows.Forms.MaskedTextBox()
+        Me.txtClinicFax = New System.Windows.Forms.MaskedTextBox()
+        Me.txtLocPhone = New System.Windows.Forms.MaskedTextBox()
+        Me.txtAddress = New System.Windows.Forms.TextBox()
+        Me.txtCity = New System.Windows.Forms.TextBox()
+        Me.txtState = New System.Windows.Forms.TextBox()
+        Me.txtClinicZip = New System.Windows.Forms.MaskedTextBox()
+        Me.txtClinicPhone = New System.Windows.Forms.MaskedTextBox()
+        Me.chkUseLocGroup = New System.Windows.Forms.CheckBox()
+        Me.cbLocation = New System.Windows.Forms.ComboBox()
+        Me.txtNPI = New System.Windows.Forms.TextBox()
+        Me.txtTaxonomy = New System.Windows.Forms.TextBox()
+        Me.txtMedLicNum = New System.Windows.Forms.TextBox()
+        Me.cbProviders = New System.Windows.Forms.ComboBox()
+        Me.txtMedLicExp = New System.Windows.Forms.TextBox()
+        Me.txtCAQHLoginID = New System.Windows.Forms.TextBox()
+        Me.txtCAQHExp = New System.Windows.Forms.TextBox()
+        Me.txtCAZUtil = New System.Windows.Forms.TextBox()
+        Me.tabbedUsers = New System.Windows.Forms.TabControl()
+        Me.tbpgProvider = New System.Windows.Forms.TabPage()
+        Me.tbFNAME = New System.Windows.Forms.TextBox()
+        Me.tbLNAME = New System.Windows.Forms.TextBox()
+        Me.tbSSN = New System.Windows.Forms.TextBox()
+        Me.tbINITIALS = New System.Windows.Forms.TextBox()
+        Me.tbGRADUATED = New System.Windows.Forms.TextBox()
+        Me.tbSCHOOL = New System.Windows.Forms.TextBox()
+        Me.tbLICENSE = New System.Windows.Forms.TextBox()
+        Me.tbCERTIFICATE = New System.Windows.Forms.TextBox()
+        Me.tbBIRTHDATE = New System.Windows.Forms.TextBox()
+        Me.tbLICENSE_STATE = New System.Windows.Forms.MaskedTextBox()
+        Me.tbCERTIFICATE_EXPIRE = New System.Windows.Forms.MaskedTextBox()
+        Me.tbUSERFIELD3 = New System.Windows.Forms.MaskedTextBox()
+        Me.tbLICENSE_EXPIRE = New System.Windows.Forms.MaskedTextBox()
+        Me.tbUSERFIELD1 = New System.Windows.Forms.MaskedTextBox()
+        Me.tbUSERFIELD2 = New System.Windows.Forms.MaskedTextBox()
+        Me.tbIpadNo = New System.Windows.Forms.MaskedTextBox()
+        Me.tbTerminationDate = New System.Windows.Forms.TextBox()
+        Me.cboGENDER = New System.Windows.Forms.ComboBox()
+        Me.chkShowEnrollmentInvite = New System.Windows.Forms.CheckBox()
+        Me.cboProviders = New System.Windows.Forms.ComboBox()
+        Me.cbxUsers = New System.Windows.Forms.ComboBox()
+        Me.txtLogon = New System.Windows.Forms.TextBox()
+        Me.lbxLocs = New System.Windows.Forms.CheckedListBox()
+        Me.lbxQualifers = New System.Windows.Forms.CheckedListBox()
+        Me.gridUserLogout = New DevExpress.XtraGrid.GridControl()
+        Me.gvUserLogout = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.txtFind = New System.Windows.Forms.TextBox()
+        Me.chkOffices = New System.Windows.Forms.CheckedListBox()
+        Me.txtLicence = New System.Windows.Forms.TextBox()
+        Me.txtName = New System.Windows.Forms.TextBox()
+        Me.txtConfirmPwd = New System.Windows.Forms.TextBox()
+        Me.txtReportHead = New System.Windows.Forms.TextBox()
+        Me.txtPager = New System.Windows.Forms.TextBox()
+        Me.cboRegisteredName = New System.Windows.Forms.ComboBox()
+        Me.cboAreaLicence = New System.Windows.Forms.ComboBox()
+        Me.btnOpenConfig = New System.Windows.Forms.Button()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
@@ -787,6 +903,7 @@ Partial Public Class frmUsers
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(684, 539)
+        Me.AutoScroll = True
         Me.Controls.Add(Me.LabelControl1)
         Me.Controls.Add(Me.btnAddNew)
         Me.Controls.Add(Me.btnUpdate)
@@ -810,7 +927,807 @@ Partial Public Class frmUsers
         CType(Me.uixGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.uixView, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
+        '
+        'tabMain
+        '
+        Me.tabMain.Location = New System.Drawing.Point(8, 547)
+        Me.tabMain.Name = "tabMain"
+        Me.tabMain.Size = New System.Drawing.Size(640, 150)
+        '
+        'tab1
+        '
+        Me.tab1.Name = "tab1"
+        Me.tab1.Text = "1"
+        '
+        'tab2
+        '
+        Me.tab2.Name = "tab2"
+        Me.tab2.Text = "2"
+        '
+        'txtUsername
+        '
+        Me.txtUsername.Location = New System.Drawing.Point(8, 6)
+        Me.txtUsername.Name = "txtUsername"
+        '
+        'txtLastname
+        '
+        Me.txtLastname.Location = New System.Drawing.Point(116, 6)
+        Me.txtLastname.Name = "txtLastname"
+        '
+        'txtFirstname
+        '
+        Me.txtFirstname.Location = New System.Drawing.Point(224, 6)
+        Me.txtFirstname.Name = "txtFirstname"
+        '
+        'txtMiddlename
+        '
+        Me.txtMiddlename.Location = New System.Drawing.Point(332, 6)
+        Me.txtMiddlename.Name = "txtMiddlename"
+        '
+        'txtSignature
+        '
+        Me.txtSignature.Location = New System.Drawing.Point(440, 6)
+        Me.txtSignature.Name = "txtSignature"
+        '
+        'txtLoginName
+        '
+        Me.txtLoginName.Location = New System.Drawing.Point(8, 32)
+        Me.txtLoginName.Name = "txtLoginName"
+        '
+        'cbbBranchAccess
+        '
+        Me.cbbBranchAccess.Location = New System.Drawing.Point(116, 32)
+        Me.cbbBranchAccess.Name = "cbbBranchAccess"
+        '
+        'txtEmail
+        '
+        Me.txtEmail.Location = New System.Drawing.Point(245, 32)
+        Me.txtEmail.Name = "txtEmail"
+        '
+        'txtPass
+        '
+        Me.txtPass.Location = New System.Drawing.Point(353, 32)
+        Me.txtPass.Name = "txtPass"
+        '
+        'txtEmployeeID
+        '
+        Me.txtEmployeeID.Location = New System.Drawing.Point(461, 32)
+        Me.txtEmployeeID.Name = "txtEmployeeID"
+        '
+        'txtcityTown
+        '
+        Me.txtcityTown.Location = New System.Drawing.Point(8, 59)
+        Me.txtcityTown.Name = "txtcityTown"
+        '
+        'txtHouseStreet
+        '
+        Me.txtHouseStreet.Location = New System.Drawing.Point(116, 59)
+        Me.txtHouseStreet.Name = "txtHouseStreet"
+        '
+        'chkStatus
+        '
+        Me.chkStatus.Location = New System.Drawing.Point(224, 59)
+        Me.chkStatus.Name = "chkStatus"
+        Me.chkStatus.Text = "Status"
+        '
+        'txtBarangay
+        '
+        Me.txtBarangay.Location = New System.Drawing.Point(336, 59)
+        Me.txtBarangay.Name = "txtBarangay"
+        '
+        'txtZip
+        '
+        Me.txtZip.Location = New System.Drawing.Point(444, 59)
+        Me.txtZip.Name = "txtZip"
+        '
+        'txtBranch
+        '
+        Me.txtBranch.Location = New System.Drawing.Point(8, 89)
+        Me.txtBranch.Name = "txtBranch"
+        '
+        'txtProvince
+        '
+        Me.txtProvince.Location = New System.Drawing.Point(116, 89)
+        Me.txtProvince.Name = "txtProvince"
+        '
+        'txtMobile
+        '
+        Me.txtMobile.Location = New System.Drawing.Point(224, 89)
+        Me.txtMobile.Name = "txtMobile"
+        '
+        'txtFax
+        '
+        Me.txtFax.Location = New System.Drawing.Point(332, 89)
+        Me.txtFax.Name = "txtFax"
+        '
+        'cboGroup
+        '
+        Me.cboGroup.Location = New System.Drawing.Point(440, 89)
+        Me.cboGroup.Name = "cboGroup"
+        '
+        'clstListGroupAccess
+        '
+        Me.clstListGroupAccess.Location = New System.Drawing.Point(8, 6)
+        Me.clstListGroupAccess.Name = "clstListGroupAccess"
+        Me.clstListGroupAccess.Size = New System.Drawing.Size(140, 94)
+        '
+        'clstListBranchAccess
+        '
+        Me.clstListBranchAccess.Location = New System.Drawing.Point(156, 6)
+        Me.clstListBranchAccess.Name = "clstListBranchAccess"
+        Me.clstListBranchAccess.Size = New System.Drawing.Size(140, 94)
+        '
+        'tabUnit
+        '
+        Me.tabUnit.Location = New System.Drawing.Point(8, 703)
+        Me.tabUnit.Name = "tabUnit"
+        Me.tabUnit.Size = New System.Drawing.Size(640, 236)
+        '
+        'tab_User
+        '
+        Me.tab_User.Name = "tab_User"
+        Me.tab_User.Text = "User"
+        '
+        'tab_Users
+        '
+        Me.tab_Users.Name = "tab_Users"
+        Me.tab_Users.Text = "Users"
+        '
+        'cbo_UserGroup
+        '
+        Me.cbo_UserGroup.Location = New System.Drawing.Point(8, 6)
+        Me.cbo_UserGroup.Name = "cbo_UserGroup"
+        '
+        'chk_OnSchedule
+        '
+        Me.chk_OnSchedule.Location = New System.Drawing.Point(137, 6)
+        Me.chk_OnSchedule.Name = "chk_OnSchedule"
+        Me.chk_OnSchedule.Size = New System.Drawing.Size(140, 94)
+        '
+        'txtSign_on
+        '
+        Me.txtSign_on.Location = New System.Drawing.Point(285, 6)
+        Me.txtSign_on.Name = "txtSign_on"
+        '
+        'txt_Password
+        '
+        Me.txt_Password.Location = New System.Drawing.Point(393, 6)
+        Me.txt_Password.Name = "txt_Password"
+        '
+        'dgvUsers
+        '
+        Me.dgvUsers.Location = New System.Drawing.Point(8, 6)
+        Me.dgvUsers.Name = "dgvUsers"
+        Me.dgvUsers.Size = New System.Drawing.Size(600, 190)
+        Me.dgvUsers.MainView = Me.dgvwUsers
+        '
+        'dgvwUsers
+        '
+        Me.dgvwUsers.Name = "dgvwUsers"
+        '
+        'cbb22de21c94682e460a5bedda4313962
+        '
+        Me.cbb22de21c94682e460a5bedda4313962.Location = New System.Drawing.Point(8, 945)
+        Me.cbb22de21c94682e460a5bedda4313962.Name = "cbb22de21c94682e460a5bedda4313962"
+        Me.cbb22de21c94682e460a5bedda4313962.Size = New System.Drawing.Size(640, 223)
+        '
+        'ca8b89685c1ebb435e30cd94a66a1afd0
+        '
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Name = "ca8b89685c1ebb435e30cd94a66a1afd0"
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Text = "ca8b89685c1ebb435e30cd94a66a1afd0"
+        '
+        'c0b431ec5c82dbab684ed9a2292a5f3e7
+        '
+        Me.c0b431ec5c82dbab684ed9a2292a5f3e7.Location = New System.Drawing.Point(8, 6)
+        Me.c0b431ec5c82dbab684ed9a2292a5f3e7.Name = "c0b431ec5c82dbab684ed9a2292a5f3e7"
+        '
+        'c636045057bdf995133fff3634ca91d80
+        '
+        Me.c636045057bdf995133fff3634ca91d80.Location = New System.Drawing.Point(116, 6)
+        Me.c636045057bdf995133fff3634ca91d80.Name = "c636045057bdf995133fff3634ca91d80"
+        '
+        'ce38624b37cdb6ec5a8ff4e2139b8b35f
+        '
+        Me.ce38624b37cdb6ec5a8ff4e2139b8b35f.Location = New System.Drawing.Point(224, 6)
+        Me.ce38624b37cdb6ec5a8ff4e2139b8b35f.Name = "ce38624b37cdb6ec5a8ff4e2139b8b35f"
+        '
+        'c233723b2bdfca0a3a3d1d0cf7385d86f
+        '
+        Me.c233723b2bdfca0a3a3d1d0cf7385d86f.Location = New System.Drawing.Point(332, 6)
+        Me.c233723b2bdfca0a3a3d1d0cf7385d86f.Name = "c233723b2bdfca0a3a3d1d0cf7385d86f"
+        '
+        'c7685420b28fa883bbb386230b3b2c233
+        '
+        Me.c7685420b28fa883bbb386230b3b2c233.Location = New System.Drawing.Point(440, 6)
+        Me.c7685420b28fa883bbb386230b3b2c233.Name = "c7685420b28fa883bbb386230b3b2c233"
+        '
+        'c467f22cc4153fac0e5bde48d041b135c
+        '
+        Me.c467f22cc4153fac0e5bde48d041b135c.Location = New System.Drawing.Point(8, 32)
+        Me.c467f22cc4153fac0e5bde48d041b135c.Name = "c467f22cc4153fac0e5bde48d041b135c"
+        '
+        'cf4912f7d48cf0f78323e603b386bb7e6
+        '
+        Me.cf4912f7d48cf0f78323e603b386bb7e6.Location = New System.Drawing.Point(116, 32)
+        Me.cf4912f7d48cf0f78323e603b386bb7e6.Name = "cf4912f7d48cf0f78323e603b386bb7e6"
+        '
+        'cbbe464355e6451e56a27b21d08b83a25
+        '
+        Me.cbbe464355e6451e56a27b21d08b83a25.Location = New System.Drawing.Point(224, 32)
+        Me.cbbe464355e6451e56a27b21d08b83a25.Name = "cbbe464355e6451e56a27b21d08b83a25"
+        '
+        'c508b95378d786e83faaeb01da080861b
+        '
+        Me.c508b95378d786e83faaeb01da080861b.Location = New System.Drawing.Point(332, 32)
+        Me.c508b95378d786e83faaeb01da080861b.Name = "c508b95378d786e83faaeb01da080861b"
+        Me.c508b95378d786e83faaeb01da080861b.Text = "c508b95378d786e83faaeb01da080861b"
+        '
+        'c06abaa8602996480fbfe77fabeaaa8ea
+        '
+        Me.c06abaa8602996480fbfe77fabeaaa8ea.Location = New System.Drawing.Point(444, 32)
+        Me.c06abaa8602996480fbfe77fabeaaa8ea.Name = "c06abaa8602996480fbfe77fabeaaa8ea"
+        '
+        'c1a0e2e7c6f57544ea0ae6e6fd220c05e
+        '
+        Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e.Location = New System.Drawing.Point(8, 62)
+        Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e.Name = "c1a0e2e7c6f57544ea0ae6e6fd220c05e"
+        '
+        'c5f840d50ed4d0952c8eb429d3e75831c
+        '
+        Me.c5f840d50ed4d0952c8eb429d3e75831c.Location = New System.Drawing.Point(116, 62)
+        Me.c5f840d50ed4d0952c8eb429d3e75831c.Name = "c5f840d50ed4d0952c8eb429d3e75831c"
+        '
+        'c9c7edd44119043ea5def849f2a468ec5
+        '
+        Me.c9c7edd44119043ea5def849f2a468ec5.Location = New System.Drawing.Point(224, 62)
+        Me.c9c7edd44119043ea5def849f2a468ec5.Name = "c9c7edd44119043ea5def849f2a468ec5"
+        '
+        'ce871cdf0bd92df09f4362ca5ae988f95
+        '
+        Me.ce871cdf0bd92df09f4362ca5ae988f95.Location = New System.Drawing.Point(332, 62)
+        Me.ce871cdf0bd92df09f4362ca5ae988f95.Name = "ce871cdf0bd92df09f4362ca5ae988f95"
+        '
+        'c5c6cf339327a87b85958159bc401bb84
+        '
+        Me.c5c6cf339327a87b85958159bc401bb84.Location = New System.Drawing.Point(440, 62)
+        Me.c5c6cf339327a87b85958159bc401bb84.Name = "c5c6cf339327a87b85958159bc401bb84"
+        '
+        'c01f3c7689231d652ad9426f5ee2e578e
+        '
+        Me.c01f3c7689231d652ad9426f5ee2e578e.Location = New System.Drawing.Point(8, 89)
+        Me.c01f3c7689231d652ad9426f5ee2e578e.Name = "c01f3c7689231d652ad9426f5ee2e578e"
+        Me.c01f3c7689231d652ad9426f5ee2e578e.Size = New System.Drawing.Size(140, 94)
+        '
+        'c128c2b71d94718d99c9644caec965509
+        '
+        Me.c128c2b71d94718d99c9644caec965509.Location = New System.Drawing.Point(156, 89)
+        Me.c128c2b71d94718d99c9644caec965509.Name = "c128c2b71d94718d99c9644caec965509"
+        '
+        'c151a271fefb74f1be851bed4dd79379c
+        '
+        Me.c151a271fefb74f1be851bed4dd79379c.Location = New System.Drawing.Point(264, 89)
+        Me.c151a271fefb74f1be851bed4dd79379c.Name = "c151a271fefb74f1be851bed4dd79379c"
+        '
+        'cc30714d3d77098d643641fbcc831b032
+        '
+        Me.cc30714d3d77098d643641fbcc831b032.Location = New System.Drawing.Point(372, 89)
+        Me.cc30714d3d77098d643641fbcc831b032.Name = "cc30714d3d77098d643641fbcc831b032"
+        '
+        'cbb39bf5d13ec75bef7990bd4e6f3d73d
+        '
+        Me.cbb39bf5d13ec75bef7990bd4e6f3d73d.Location = New System.Drawing.Point(480, 89)
+        Me.cbb39bf5d13ec75bef7990bd4e6f3d73d.Name = "cbb39bf5d13ec75bef7990bd4e6f3d73d"
+        '
+        'TabControl3
+        '
+        Me.TabControl3.Location = New System.Drawing.Point(8, 1174)
+        Me.TabControl3.Name = "TabControl3"
+        Me.TabControl3.Size = New System.Drawing.Size(640, 149)
+        '
+        'TabPage4
+        '
+        Me.TabPage4.Name = "TabPage4"
+        Me.TabPage4.Text = "TabPage4"
+        '
+        'txtClinicName
+        '
+        Me.txtClinicName.Location = New System.Drawing.Point(8, 6)
+        Me.txtClinicName.Name = "txtClinicName"
+        '
+        'txtClinicArea
+        '
+        Me.txtClinicArea.Location = New System.Drawing.Point(116, 6)
+        Me.txtClinicArea.Name = "txtClinicArea"
+        '
+        'txtClinicFax
+        '
+        Me.txtClinicFax.Location = New System.Drawing.Point(224, 6)
+        Me.txtClinicFax.Name = "txtClinicFax"
+        '
+        'txtLocPhone
+        '
+        Me.txtLocPhone.Location = New System.Drawing.Point(332, 6)
+        Me.txtLocPhone.Name = "txtLocPhone"
+        '
+        'txtAddress
+        '
+        Me.txtAddress.Location = New System.Drawing.Point(440, 6)
+        Me.txtAddress.Name = "txtAddress"
+        '
+        'txtCity
+        '
+        Me.txtCity.Location = New System.Drawing.Point(8, 32)
+        Me.txtCity.Name = "txtCity"
+        '
+        'txtState
+        '
+        Me.txtState.Location = New System.Drawing.Point(116, 32)
+        Me.txtState.Name = "txtState"
+        '
+        'txtClinicZip
+        '
+        Me.txtClinicZip.Location = New System.Drawing.Point(224, 32)
+        Me.txtClinicZip.Name = "txtClinicZip"
+        '
+        'txtClinicPhone
+        '
+        Me.txtClinicPhone.Location = New System.Drawing.Point(332, 32)
+        Me.txtClinicPhone.Name = "txtClinicPhone"
+        '
+        'chkUseLocGroup
+        '
+        Me.chkUseLocGroup.Location = New System.Drawing.Point(440, 32)
+        Me.chkUseLocGroup.Name = "chkUseLocGroup"
+        Me.chkUseLocGroup.Text = "UseLocGroup"
+        '
+        'cbLocation
+        '
+        Me.cbLocation.Location = New System.Drawing.Point(8, 62)
+        Me.cbLocation.Name = "cbLocation"
+        '
+        'txtNPI
+        '
+        Me.txtNPI.Location = New System.Drawing.Point(137, 62)
+        Me.txtNPI.Name = "txtNPI"
+        '
+        'txtTaxonomy
+        '
+        Me.txtTaxonomy.Location = New System.Drawing.Point(245, 62)
+        Me.txtTaxonomy.Name = "txtTaxonomy"
+        '
+        'txtMedLicNum
+        '
+        Me.txtMedLicNum.Location = New System.Drawing.Point(353, 62)
+        Me.txtMedLicNum.Name = "txtMedLicNum"
+        '
+        'cbProviders
+        '
+        Me.cbProviders.Location = New System.Drawing.Point(461, 62)
+        Me.cbProviders.Name = "cbProviders"
+        '
+        'txtMedLicExp
+        '
+        Me.txtMedLicExp.Location = New System.Drawing.Point(8, 89)
+        Me.txtMedLicExp.Name = "txtMedLicExp"
+        '
+        'txtCAQHLoginID
+        '
+        Me.txtCAQHLoginID.Location = New System.Drawing.Point(116, 89)
+        Me.txtCAQHLoginID.Name = "txtCAQHLoginID"
+        '
+        'txtCAQHExp
+        '
+        Me.txtCAQHExp.Location = New System.Drawing.Point(224, 89)
+        Me.txtCAQHExp.Name = "txtCAQHExp"
+        '
+        'txtCAZUtil
+        '
+        Me.txtCAZUtil.Location = New System.Drawing.Point(332, 89)
+        Me.txtCAZUtil.Name = "txtCAZUtil"
+        '
+        'tabbedUsers
+        '
+        Me.tabbedUsers.Location = New System.Drawing.Point(8, 1329)
+        Me.tabbedUsers.Name = "tabbedUsers"
+        Me.tabbedUsers.Size = New System.Drawing.Size(640, 148)
+        '
+        'tbpgProvider
+        '
+        Me.tbpgProvider.Name = "tbpgProvider"
+        Me.tbpgProvider.Text = "Provider"
+        '
+        'tbFNAME
+        '
+        Me.tbFNAME.Location = New System.Drawing.Point(8, 6)
+        Me.tbFNAME.Name = "tbFNAME"
+        '
+        'tbLNAME
+        '
+        Me.tbLNAME.Location = New System.Drawing.Point(116, 6)
+        Me.tbLNAME.Name = "tbLNAME"
+        '
+        'tbSSN
+        '
+        Me.tbSSN.Location = New System.Drawing.Point(224, 6)
+        Me.tbSSN.Name = "tbSSN"
+        '
+        'tbINITIALS
+        '
+        Me.tbINITIALS.Location = New System.Drawing.Point(332, 6)
+        Me.tbINITIALS.Name = "tbINITIALS"
+        '
+        'tbGRADUATED
+        '
+        Me.tbGRADUATED.Location = New System.Drawing.Point(440, 6)
+        Me.tbGRADUATED.Name = "tbGRADUATED"
+        '
+        'tbSCHOOL
+        '
+        Me.tbSCHOOL.Location = New System.Drawing.Point(8, 32)
+        Me.tbSCHOOL.Name = "tbSCHOOL"
+        '
+        'tbLICENSE
+        '
+        Me.tbLICENSE.Location = New System.Drawing.Point(116, 32)
+        Me.tbLICENSE.Name = "tbLICENSE"
+        '
+        'tbCERTIFICATE
+        '
+        Me.tbCERTIFICATE.Location = New System.Drawing.Point(224, 32)
+        Me.tbCERTIFICATE.Name = "tbCERTIFICATE"
+        '
+        'tbBIRTHDATE
+        '
+        Me.tbBIRTHDATE.Location = New System.Drawing.Point(332, 32)
+        Me.tbBIRTHDATE.Name = "tbBIRTHDATE"
+        '
+        'tbLICENSE_STATE
+        '
+        Me.tbLICENSE_STATE.Location = New System.Drawing.Point(440, 32)
+        Me.tbLICENSE_STATE.Name = "tbLICENSE_STATE"
+        '
+        'tbCERTIFICATE_EXPIRE
+        '
+        Me.tbCERTIFICATE_EXPIRE.Location = New System.Drawing.Point(8, 58)
+        Me.tbCERTIFICATE_EXPIRE.Name = "tbCERTIFICATE_EXPIRE"
+        '
+        'tbUSERFIELD3
+        '
+        Me.tbUSERFIELD3.Location = New System.Drawing.Point(116, 58)
+        Me.tbUSERFIELD3.Name = "tbUSERFIELD3"
+        '
+        'tbLICENSE_EXPIRE
+        '
+        Me.tbLICENSE_EXPIRE.Location = New System.Drawing.Point(224, 58)
+        Me.tbLICENSE_EXPIRE.Name = "tbLICENSE_EXPIRE"
+        '
+        'tbUSERFIELD1
+        '
+        Me.tbUSERFIELD1.Location = New System.Drawing.Point(332, 58)
+        Me.tbUSERFIELD1.Name = "tbUSERFIELD1"
+        '
+        'tbUSERFIELD2
+        '
+        Me.tbUSERFIELD2.Location = New System.Drawing.Point(440, 58)
+        Me.tbUSERFIELD2.Name = "tbUSERFIELD2"
+        '
+        'tbIpadNo
+        '
+        Me.tbIpadNo.Location = New System.Drawing.Point(8, 84)
+        Me.tbIpadNo.Name = "tbIpadNo"
+        '
+        'tbTerminationDate
+        '
+        Me.tbTerminationDate.Location = New System.Drawing.Point(116, 84)
+        Me.tbTerminationDate.Name = "tbTerminationDate"
+        '
+        'cboGENDER
+        '
+        Me.cboGENDER.Location = New System.Drawing.Point(224, 84)
+        Me.cboGENDER.Name = "cboGENDER"
+        '
+        'chkShowEnrollmentInvite
+        '
+        Me.chkShowEnrollmentInvite.Location = New System.Drawing.Point(353, 84)
+        Me.chkShowEnrollmentInvite.Name = "chkShowEnrollmentInvite"
+        Me.chkShowEnrollmentInvite.Text = "ShowEnrollmentInvite"
+        '
+        'cboProviders
+        '
+        Me.cboProviders.Location = New System.Drawing.Point(465, 84)
+        Me.cboProviders.Name = "cboProviders"
+        '
+        'cbxUsers
+        '
+        Me.cbxUsers.Location = New System.Drawing.Point(8, 1483)
+        Me.cbxUsers.Name = "cbxUsers"
+        '
+        'txtLogon
+        '
+        Me.txtLogon.Location = New System.Drawing.Point(137, 1483)
+        Me.txtLogon.Name = "txtLogon"
+        '
+        'lbxLocs
+        '
+        Me.lbxLocs.Location = New System.Drawing.Point(245, 1483)
+        Me.lbxLocs.Name = "lbxLocs"
+        Me.lbxLocs.Size = New System.Drawing.Size(140, 94)
+        '
+        'lbxQualifers
+        '
+        Me.lbxQualifers.Location = New System.Drawing.Point(393, 1483)
+        Me.lbxQualifers.Name = "lbxQualifers"
+        Me.lbxQualifers.Size = New System.Drawing.Size(140, 94)
+        '
+        'gridUserLogout
+        '
+        Me.gridUserLogout.Location = New System.Drawing.Point(8, 1583)
+        Me.gridUserLogout.Name = "gridUserLogout"
+        Me.gridUserLogout.Size = New System.Drawing.Size(640, 120)
+        Me.gridUserLogout.MainView = Me.gvUserLogout
+        '
+        'gvUserLogout
+        '
+        Me.gvUserLogout.Name = "gvUserLogout"
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Location = New System.Drawing.Point(8, 1709)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Text = "Cancel"
+        '
+        'txtFind
+        '
+        Me.txtFind.Location = New System.Drawing.Point(91, 1709)
+        Me.txtFind.Name = "txtFind"
+        '
+        'chkOffices
+        '
+        Me.chkOffices.Location = New System.Drawing.Point(199, 1709)
+        Me.chkOffices.Name = "chkOffices"
+        Me.chkOffices.Size = New System.Drawing.Size(140, 94)
+        '
+        'txtLicence
+        '
+        Me.txtLicence.Location = New System.Drawing.Point(347, 1709)
+        Me.txtLicence.Name = "txtLicence"
+        '
+        'txtName
+        '
+        Me.txtName.Location = New System.Drawing.Point(455, 1709)
+        Me.txtName.Name = "txtName"
+        '
+        'txtConfirmPwd
+        '
+        Me.txtConfirmPwd.Location = New System.Drawing.Point(8, 1809)
+        Me.txtConfirmPwd.Name = "txtConfirmPwd"
+        '
+        'txtReportHead
+        '
+        Me.txtReportHead.Location = New System.Drawing.Point(116, 1809)
+        Me.txtReportHead.Name = "txtReportHead"
+        '
+        'txtPager
+        '
+        Me.txtPager.Location = New System.Drawing.Point(224, 1809)
+        Me.txtPager.Name = "txtPager"
+        '
+        'cboRegisteredName
+        '
+        Me.cboRegisteredName.Location = New System.Drawing.Point(332, 1809)
+        Me.cboRegisteredName.Name = "cboRegisteredName"
+        '
+        'cboAreaLicence
+        '
+        Me.cboAreaLicence.Location = New System.Drawing.Point(461, 1809)
+        Me.cboAreaLicence.Name = "cboAreaLicence"
+        '
+        'btnOpenConfig
+        '
+        Me.btnOpenConfig.Location = New System.Drawing.Point(8, 1836)
+        Me.btnOpenConfig.Name = "btnOpenConfig"
+        Me.btnOpenConfig.Text = "OpenConfig"
+        Me.Controls.Add(Me.tabMain)
+        Me.tabMain.Controls.Add(Me.tab1)
+        Me.tabMain.Controls.Add(Me.tab2)
+        Me.tab1.Controls.Add(Me.txtUsername)
+        Me.tab1.Controls.Add(Me.txtLastname)
+        Me.tab1.Controls.Add(Me.txtFirstname)
+        Me.tab1.Controls.Add(Me.txtMiddlename)
+        Me.tab1.Controls.Add(Me.txtSignature)
+        Me.tab1.Controls.Add(Me.txtLoginName)
+        Me.tab1.Controls.Add(Me.cbbBranchAccess)
+        Me.tab1.Controls.Add(Me.txtEmail)
+        Me.tab1.Controls.Add(Me.txtPass)
+        Me.tab1.Controls.Add(Me.txtEmployeeID)
+        Me.tab1.Controls.Add(Me.txtcityTown)
+        Me.tab1.Controls.Add(Me.txtHouseStreet)
+        Me.tab1.Controls.Add(Me.chkStatus)
+        Me.tab1.Controls.Add(Me.txtBarangay)
+        Me.tab1.Controls.Add(Me.txtZip)
+        Me.tab1.Controls.Add(Me.txtBranch)
+        Me.tab1.Controls.Add(Me.txtProvince)
+        Me.tab1.Controls.Add(Me.txtMobile)
+        Me.tab1.Controls.Add(Me.txtFax)
+        Me.tab1.Controls.Add(Me.cboGroup)
+        Me.tab2.Controls.Add(Me.clstListGroupAccess)
+        Me.tab2.Controls.Add(Me.clstListBranchAccess)
+        Me.Controls.Add(Me.tabUnit)
+        Me.tabUnit.Controls.Add(Me.tab_User)
+        Me.tabUnit.Controls.Add(Me.tab_Users)
+        Me.tab_User.Controls.Add(Me.cbo_UserGroup)
+        Me.tab_User.Controls.Add(Me.chk_OnSchedule)
+        Me.tab_User.Controls.Add(Me.txtSign_on)
+        Me.tab_User.Controls.Add(Me.txt_Password)
+        Me.tab_Users.Controls.Add(Me.dgvUsers)
+        Me.Controls.Add(Me.cbb22de21c94682e460a5bedda4313962)
+        Me.cbb22de21c94682e460a5bedda4313962.Controls.Add(Me.ca8b89685c1ebb435e30cd94a66a1afd0)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c0b431ec5c82dbab684ed9a2292a5f3e7)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c636045057bdf995133fff3634ca91d80)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.ce38624b37cdb6ec5a8ff4e2139b8b35f)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c233723b2bdfca0a3a3d1d0cf7385d86f)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c7685420b28fa883bbb386230b3b2c233)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c467f22cc4153fac0e5bde48d041b135c)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cf4912f7d48cf0f78323e603b386bb7e6)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cbbe464355e6451e56a27b21d08b83a25)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c508b95378d786e83faaeb01da080861b)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c06abaa8602996480fbfe77fabeaaa8ea)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c5f840d50ed4d0952c8eb429d3e75831c)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c9c7edd44119043ea5def849f2a468ec5)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.ce871cdf0bd92df09f4362ca5ae988f95)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c5c6cf339327a87b85958159bc401bb84)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c01f3c7689231d652ad9426f5ee2e578e)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c128c2b71d94718d99c9644caec965509)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c151a271fefb74f1be851bed4dd79379c)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cc30714d3d77098d643641fbcc831b032)
+        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cbb39bf5d13ec75bef7990bd4e6f3d73d)
+        Me.Controls.Add(Me.TabControl3)
+        Me.TabControl3.Controls.Add(Me.TabPage4)
+        Me.TabPage4.Controls.Add(Me.txtClinicName)
+        Me.TabPage4.Controls.Add(Me.txtClinicArea)
+        Me.TabPage4.Controls.Add(Me.txtClinicFax)
+        Me.TabPage4.Controls.Add(Me.txtLocPhone)
+        Me.TabPage4.Controls.Add(Me.txtAddress)
+        Me.TabPage4.Controls.Add(Me.txtCity)
+        Me.TabPage4.Controls.Add(Me.txtState)
+        Me.TabPage4.Controls.Add(Me.txtClinicZip)
+        Me.TabPage4.Controls.Add(Me.txtClinicPhone)
+        Me.TabPage4.Controls.Add(Me.chkUseLocGroup)
+        Me.TabPage4.Controls.Add(Me.cbLocation)
+        Me.TabPage4.Controls.Add(Me.txtNPI)
+        Me.TabPage4.Controls.Add(Me.txtTaxonomy)
+        Me.TabPage4.Controls.Add(Me.txtMedLicNum)
+        Me.TabPage4.Controls.Add(Me.cbProviders)
+        Me.TabPage4.Controls.Add(Me.txtMedLicExp)
+        Me.TabPage4.Controls.Add(Me.txtCAQHLoginID)
+        Me.TabPage4.Controls.Add(Me.txtCAQHExp)
+        Me.TabPage4.Controls.Add(Me.txtCAZUtil)
+        Me.Controls.Add(Me.tabbedUsers)
+        Me.tabbedUsers.Controls.Add(Me.tbpgProvider)
+        Me.tbpgProvider.Controls.Add(Me.tbFNAME)
+        Me.tbpgProvider.Controls.Add(Me.tbLNAME)
+        Me.tbpgProvider.Controls.Add(Me.tbSSN)
+        Me.tbpgProvider.Controls.Add(Me.tbINITIALS)
+        Me.tbpgProvider.Controls.Add(Me.tbGRADUATED)
+        Me.tbpgProvider.Controls.Add(Me.tbSCHOOL)
+        Me.tbpgProvider.Controls.Add(Me.tbLICENSE)
+        Me.tbpgProvider.Controls.Add(Me.tbCERTIFICATE)
+        Me.tbpgProvider.Controls.Add(Me.tbBIRTHDATE)
+        Me.tbpgProvider.Controls.Add(Me.tbLICENSE_STATE)
+        Me.tbpgProvider.Controls.Add(Me.tbCERTIFICATE_EXPIRE)
+        Me.tbpgProvider.Controls.Add(Me.tbUSERFIELD3)
+        Me.tbpgProvider.Controls.Add(Me.tbLICENSE_EXPIRE)
+        Me.tbpgProvider.Controls.Add(Me.tbUSERFIELD1)
+        Me.tbpgProvider.Controls.Add(Me.tbUSERFIELD2)
+        Me.tbpgProvider.Controls.Add(Me.tbIpadNo)
+        Me.tbpgProvider.Controls.Add(Me.tbTerminationDate)
+        Me.tbpgProvider.Controls.Add(Me.cboGENDER)
+        Me.tbpgProvider.Controls.Add(Me.chkShowEnrollmentInvite)
+        Me.tbpgProvider.Controls.Add(Me.cboProviders)
+        Me.Controls.Add(Me.cbxUsers)
+        Me.Controls.Add(Me.txtLogon)
+        Me.Controls.Add(Me.lbxLocs)
+        Me.Controls.Add(Me.lbxQualifers)
+        Me.Controls.Add(Me.gridUserLogout)
+        Me.Controls.Add(Me.btnCancel)
+        Me.Controls.Add(Me.txtFind)
+        Me.Controls.Add(Me.chkOffices)
+        Me.Controls.Add(Me.txtLicence)
+        Me.Controls.Add(Me.txtName)
+        Me.Controls.Add(Me.txtConfirmPwd)
+        Me.Controls.Add(Me.txtReportHead)
+        Me.Controls.Add(Me.txtPager)
+        Me.Controls.Add(Me.cboRegisteredName)
+        Me.Controls.Add(Me.cboAreaLicence)
+        Me.Controls.Add(Me.btnOpenConfig)
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents cmdClearPwd As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtUsrPassword As System.Windows.Forms.TextBox
+    Friend WithEvents btnSignature As System.Windows.Forms.Button
+    Friend WithEvents txtTelExt As System.Windows.Forms.TextBox
+    Friend WithEvents txtUsrID As System.Windows.Forms.TextBox
+    Friend WithEvents txtUsrDesignation As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents chlstDb As System.Windows.Forms.CheckedListBox
+    Friend WithEvents chlstSBU As System.Windows.Forms.CheckedListBox
+    Friend WithEvents ctxtMRes2BankAcc As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents ctxtMRes2PhoneOff As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents ctxtMRes1PhoneOff As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents ctxtMZoneCode As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents ctxtMAddr1 As System.Windows.Forms.TextBox
+    Friend WithEvents ctxtMCivicNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents ctxtMUnitNo As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents ctxtMLevelNo As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents chkSame As System.Windows.Forms.CheckBox
+    Friend WithEvents cboMCity As System.Windows.Forms.ComboBox
+    Friend WithEvents txtMZip As System.Windows.Forms.TextBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents ctxtMRes2PhoneMobile As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents txtMRes2Email As System.Windows.Forms.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents txtRem As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents uixGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents uixView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents clmBankIDNew As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents clmBankNew As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents clmBankAccNoNew As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents clmBankAccNameNew As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents tmpBankID As System.Windows.Forms.ComboBox
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnAddNew As System.Windows.Forms.Button
+    Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents tabUnit As System.Windows.Forms.TabControl
+    Friend WithEvents tabbedUsers As System.Windows.Forms.TabControl
+    Friend WithEvents tbpgProvider As System.Windows.Forms.TabPage
+    Friend WithEvents tbFNAME As System.Windows.Forms.TextBox
+    Friend WithEvents tbLNAME As System.Windows.Forms.TextBox
+    Friend WithEvents tbSSN As System.Windows.Forms.TextBox
+    Friend WithEvents tbINITIALS As System.Windows.Forms.TextBox
+    Friend WithEvents tbGRADUATED As System.Windows.Forms.TextBox
+    Friend WithEvents tbSCHOOL As System.Windows.Forms.TextBox
+    Friend WithEvents tbLICENSE As System.Windows.Forms.TextBox
+    Friend WithEvents tbCERTIFICATE As System.Windows.Forms.TextBox
+    Friend WithEvents tbBIRTHDATE As System.Windows.Forms.TextBox
+    Friend WithEvents tbLICENSE_STATE As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbCERTIFICATE_EXPIRE As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbUSERFIELD3 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbLICENSE_EXPIRE As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbUSERFIELD1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbUSERFIELD2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbIpadNo As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents tbTerminationDate As System.Windows.Forms.TextBox
+    Friend WithEvents cboGENDER As System.Windows.Forms.ComboBox
+    Friend WithEvents chkShowEnrollmentInvite As System.Windows.Forms.CheckBox
+    Friend WithEvents cboProviders As System.Windows.Forms.ComboBox
+    Friend WithEvents txtFind As System.Windows.Forms.TextBox
+    Friend WithEvents chkOffices As System.Windows.Forms.CheckedListBox
+    Friend WithEvents txtLicence As System.Windows.Forms.TextBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents txtConfirmPwd As System.Windows.Forms.TextBox
+    Friend WithEvents txtReportHead As System.Windows.Forms.TextBox
+    Friend WithEvents txtPager As System.Windows.Forms.TextBox
+    Friend WithEvents cboRegisteredName As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAreaLicence As System.Windows.Forms.ComboBox
+    Friend WithEvents btnOpenConfig As System.Windows.Forms.Button
 End Class

@@ -1,8 +1,6 @@
 Partial Class frmViewer
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents ImageViewer1 As AxSCRIBBLELib.AxImageViewer
-    Friend WithEvents Tree As DevExpress.XtraTreeList.TreeList
     Friend WithEvents TypeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
     Friend WithEvents BarImage As DevExpress.XtraBars.Bar

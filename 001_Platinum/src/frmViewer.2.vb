@@ -9,8 +9,6 @@ Imports System.Net.Mail
 Partial Public Class frmViewer
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents tdlTree As DevExpress.XtraTreeList.TreeList
-    Friend WithEvents cboIndexes As System.Windows.Forms.ComboBox
 
     Private categoryIndex As Integer()
 
@@ -21,7 +19,7 @@ Partial Public Class frmViewer
 
     Private Sub frmViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillPatientComboBoxViewer()
-        Me.SetupTreeColumns(tdlTree)
+        Me.SetupTreeColumns(treeImage)
         cboOutputType.Properties.Items.Add("")
         cboOutputType.Properties.Items.Add("")
         cboOutputType.Properties.Items.Add("")
@@ -76,18 +74,18 @@ Partial Public Class frmViewer
         Dim Index As Integer = 0
         ' This runs before the Try, so an empty patient selection throws here and is not reported
         ' through ShowError.
-        Dim t As Integer = CInt(CType(cboIndexes.SelectedItem, cls_indexes).patientid)
+        Dim t As Integer = CInt(CType(cboPatient.SelectedItem, Combo_Item).Item_Value)
 
         ' The tree is cleared before the query, so a failed load leaves it empty rather than
         ' showing the previous patient.
-        Me.tdlTree.ClearNodes()
+        Me.treeImage.ClearNodes()
         Try
             Dim sql As String = "sp_get_tree_parent_nodes_categories"
-            Dim cmd As New SqlCommand(sql, con)
+            Dim cmd As New SqlCommand(sql, gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             cmd.Parameters.AddWithValue("@category_type_id", t)
 
-            If con.State = ConnectionState.Closed Then con.Open()
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
 
             Dim dr As SqlDataReader = cmd.ExecuteReader()
             Dim nodeParent As DevExpress.XtraTreeList.Nodes.TreeListNode = Nothing
@@ -108,10 +106,10 @@ Partial Public Class frmViewer
             Dim index2 As Integer = 0
             ' Node appends are batched until EndUnboundLoad, so the tree is not redrawn once per
             ' row.
-            Me.tdlTree.BeginUnboundLoad()
+            Me.treeImage.BeginUnboundLoad()
 
             While dr.Read
-                With Me.tdlTree
+                With Me.treeImage
 
                     grandParentIdFromSQL = CInt(dr.GetValue(0))
                     ' Columns 6 and 2 may be NULL and become "". Columns 3, 4, 5 and 7 are read
@@ -137,7 +135,7 @@ Partial Public Class frmViewer
                     ' as several nodes.
                     If Not dr.GetString(7) = grandParentDescriptionFromSQL Then
 
-                        nodeGrandParent = tdlTree.AppendNode(New Object() { _
+                        nodeGrandParent = treeImage.AppendNode(New Object() { _
                         dr.GetString(7)}, Nothing)
 
 
@@ -153,7 +151,7 @@ Partial Public Class frmViewer
 
                     ' Values map by position onto the six columns made in SetupTreeColumns. These
                     ' are description, id, file id, date, user and contact number.
-                    nodeParent = tdlTree.AppendNode(New Object() { _
+                    nodeParent = treeImage.AppendNode(New Object() { _
                     GrandParentDescription, grandParentIdFromSQL, _
                     PatientFileId, _
                     GrandParentCreatedDate, GrandParentUsername, GrandParentContactNo}, nodeGrandParent)
@@ -166,17 +164,39 @@ Partial Public Class frmViewer
             End While
 
 
-            Me.tdlTree.EndUnboundLoad()
+            Me.treeImage.EndUnboundLoad()
             dr.Close()
-            con.Close()
+            gConnection.Close()
 
 
         Catch ex As Exception
-            con.Close()
-            ShowError(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
 
+
+    Private Sub btnClose_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnClose.ItemClick
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Lets go of the image the viewer holds before the form closes.
+    ''' </summary>
+    Private Sub ReleaseViewer()
+        AxImageViewer1.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A broken shared connection is closed so the next query can open it again.
+    ''' </summary>
+    Private Sub CheckDatabaseConnection()
+        If gConnection.State = ConnectionState.Broken Then gConnection.Close()
+    End Sub
+
+    Private Sub ShowStatusTextOnViewer(ByVal text As String)
+        lblTimeDate.Caption = text
+    End Sub
 
 End Class

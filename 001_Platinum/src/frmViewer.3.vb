@@ -9,10 +9,8 @@ Partial Public Class frmViewer
     Dim NodesList() As Integer
     Dim ImageVal As String
 
-    Friend WithEvents ComboBoxEdit1 As System.Windows.Forms.ComboBox
     Friend WithEvents RepositoryItemComboBox6 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
     Friend WithEvents DescSearchCombo As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ExportFormatCombo As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents ImageDescLabel As System.Windows.Forms.Label
     Friend WithEvents lblTitle As System.Windows.Forms.Label
     Friend WithEvents ImageCategoryLabel As System.Windows.Forms.Label
@@ -31,10 +29,10 @@ Partial Public Class frmViewer
             Dim ComboSQL As String = GetSystemMessage(141501)
             Dim SelectedValue As String = ""
 
-            Dim SqlCommand As New SqlClient.SqlCommand(ComboSQL, DemographicsBL.Con)
+            Dim SqlCommand As New SqlClient.SqlCommand(ComboSQL, gConnection)
 
             'Clear Combo
-            ComboBoxEdit1.Items.Clear()
+            cboPatient.Items.Clear()
             DescSearchCombo.Properties.Items.Clear()
             ImagePatientLabel.Items.Clear()
 
@@ -42,7 +40,7 @@ Partial Public Class frmViewer
 
             ' The connection is opened only when closed. It is closed again after the read and in
             ' the error handler, so each fill starts from a closed connection.
-            If DemographicsBL.Con.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 SqlCommand.Connection.Open()
             End If
 
@@ -72,9 +70,9 @@ Partial Public Class frmViewer
 
                 Dim ComboValue As Long = SqlDataReader.GetValue(0)
 
-                ComboBoxEdit1.Items.Add(New ValueDescriptionPair(ComboValue, DropDownItem))
-                RepositoryItemComboBox6.Items.Add(New ValueDescriptionPair(ComboValue, DropDownItem))
-                DescSearchCombo.Properties.Items.Add(New ValueDescriptionPair(ComboValue, DropDownItem))
+                cboPatient.Items.Add(New Combo_Item(ComboValue, DropDownItem))
+                RepositoryItemComboBox6.Items.Add(New Combo_Item(ComboValue, DropDownItem))
+                DescSearchCombo.Properties.Items.Add(New Combo_Item(ComboValue, DropDownItem))
 
                 ' All four lists get one item per row in the same order, so an index means the
                 ' same patient in each of them.
@@ -84,10 +82,10 @@ Partial Public Class frmViewer
 
             SqlDataReader.Close()
             SqlCommand = Nothing
-            DemographicsBL.Con.Close()
+            gConnection.Close()
         Catch ex As Exception
-            WriteIntoEventViewerErrorLogFile(Me, ex.StackTrace, ex.Message, True, "")
-            DemographicsBL.Con.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
         End Try
 
     End Sub
@@ -99,21 +97,21 @@ Partial Public Class frmViewer
     ''' <summary>
     ''' The connection is checked before the tree is rebuilt for the newly chosen patient.
     ''' </summary>
-    Private Sub ComboBoxEdit1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxEdit1.SelectedIndexChanged
+    Private Sub ComboBoxEdit1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboPatient.SelectedIndexChanged
         CheckDatabaseConnection()
         GetTreeParentNodesCategories()
     End Sub
 
     Private Sub DescSearchCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescSearchCombo.SelectedIndexChanged
         ' This index copy works only because both combos were filled in the same row order.
-        ComboBoxEdit1.SelectedIndex = DescSearchCombo.SelectedIndex
+        cboPatient.SelectedIndex = DescSearchCombo.SelectedIndex
         DescSearchCombo.Focus()
     End Sub
 
     Private Sub BarButtonItem1_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnRotate.ItemClick
         On Error Resume Next
 
-        ImageViewer1.Rotate180()
+        AxImageViewer1.Rotate180()
 
     End Sub
 
@@ -124,31 +122,31 @@ Partial Public Class frmViewer
         ' unchanged.
         Select Case ZoomTrackBarControl1.EditValue
             Case 1
-                ImageViewer1.View = 1
+                AxImageViewer1.View = 1
 
             Case 2
-                ImageViewer1.View = 2
+                AxImageViewer1.View = 2
 
             Case 3
-                ImageViewer1.View = 3
+                AxImageViewer1.View = 3
 
             Case 4
-                ImageViewer1.View = 4
+                AxImageViewer1.View = 4
 
             Case 5
-                ImageViewer1.View = 5
+                AxImageViewer1.View = 5
 
             Case 6
-                ImageViewer1.View = 6
+                AxImageViewer1.View = 6
 
             Case 7
-                ImageViewer1.View = 7
+                AxImageViewer1.View = 7
 
         End Select
 
     End Sub
 
-    Private Sub TreeList1_BeforeFocusNode(sender As System.Object, e As DevExpress.XtraTreeList.BeforeFocusNodeEventArgs) Handles TreeList1.BeforeFocusNode
+    Private Sub TreeList1_BeforeFocusNode(sender As System.Object, e As DevExpress.XtraTreeList.BeforeFocusNodeEventArgs) Handles treeImage.BeforeFocusNode
         'Do not allow to select main nodes
         For i As Integer = 0 To NodesList.Length - 1
             ' IDs in NodesList cannot take focus, so their nodes can never become the current
@@ -160,12 +158,12 @@ Partial Public Class frmViewer
         Next
     End Sub
 
-    Private Sub TreeView1_NodeMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TreeList1.DoubleClick
+    Private Sub TreeView1_NodeMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles treeImage.DoubleClick
         'Capture mouse double click
         On Error Resume Next
 
         ' Level 0 nodes are categories. Only child nodes are opened.
-        If TreeList1.FocusedNode.Level > 0 Then 'Must be a child item
+        If treeImage.FocusedNode.Level > 0 Then 'Must be a child item
 
             Me.Cursor = Cursors.WaitCursor
 
@@ -177,7 +175,7 @@ Partial Public Class frmViewer
             'Retrieve Images Path
             ProgramOp.GetProgramOptions()
             ' Column 4 holds the file part that is appended to the configured images path.
-            ImageVal = ProgramOp.ImagesPath & TreeList1.FocusedNode.GetValue(4)
+            ImageVal = ProgramOp.ImagesPath & treeImage.FocusedNode.GetValue(4)
 
             'Open Image in another screen
             Process.Start(ImageVal)
@@ -187,12 +185,12 @@ Partial Public Class frmViewer
 
     End Sub
 
-    Private Sub TreeView1_NodeMouseClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraTreeList.FocusedNodeChangedEventArgs) Handles TreeList1.FocusedNodeChanged
+    Private Sub TreeView1_NodeMouseClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraTreeList.FocusedNodeChangedEventArgs) Handles treeImage.FocusedNodeChanged
         On Error Resume Next
 
         ' Only child nodes load an image. Focusing a category leaves the previous image and labels
         ' in place.
-        If TreeList1.FocusedNode.Level > 0 Then 'Must be a child item
+        If treeImage.FocusedNode.Level > 0 Then 'Must be a child item
 
             Me.Cursor = Cursors.WaitCursor
 
@@ -201,13 +199,13 @@ Partial Public Class frmViewer
 
             'Retrieve Images Path
             ProgramOp.GetProgramOptions()
-            ImageVal = ProgramOp.ImagesPath & TreeList1.FocusedNode.GetValue(4)
+            ImageVal = ProgramOp.ImagesPath & treeImage.FocusedNode.GetValue(4)
 
             Dim ImageText As String, ImageDesc As String
 
-            Dim ImageCaption As String = TreeList1.FocusedNode.GetValue(5)
-            ImageText = TreeList1.FocusedNode.GetValue(3)
-            ImageDesc = TreeList1.FocusedNode.GetValue(2)
+            Dim ImageCaption As String = treeImage.FocusedNode.GetValue(5)
+            ImageText = treeImage.FocusedNode.GetValue(3)
+            ImageDesc = treeImage.FocusedNode.GetValue(2)
 
             'Display Image Text
             ImageDescLabel.Text = ImageCaption
@@ -216,7 +214,7 @@ Partial Public Class frmViewer
 
             'Load Image 
             If ImageVal.Substring(Len(ImageVal) - 3, 3) = GetSystemMessage(214468) Or ImageVal.Substring(Len(ImageVal) - 3, 3) = GetSystemMessage(214461) Then
-                ImageViewer1.LoadMultiPage(ImageVal, 1)
+                AxImageViewer1.LoadMultiPage(ImageVal, 1)
             ElseIf ImageVal.Substring(Len(ImageVal) - 3, 3) = GetSystemMessage(232192) Or ImageVal.Substring(Len(ImageVal) - 3, 3) = GetSystemMessage(232199) Then
                 ' The Excel instance is shown and left open for the user. No reference to it is
                 ' kept after this handler.
@@ -234,13 +232,13 @@ Partial Public Class frmViewer
                 doc = app.Documents.Open(fn, miss, miss, miss, miss, miss, miss, miss, miss, miss, miss, miss, miss, miss, miss, miss)
                 ImageVal = fn
             Else
-                ImageViewer1.FileName = ImageVal
+                AxImageViewer1.FileName = ImageVal
             End If
 
             ' The page counter restarts at 1 for every newly focused node. The total comes from
             ' whatever the viewer now holds.
             BarStaticItem1.Caption = 1
-            BarStaticItem2.Caption = ImageViewer1.GetTotalPage
+            BarStaticItem2.Caption = AxImageViewer1.GetTotalPage
 
             Me.Cursor = Cursors.Default
 
@@ -248,14 +246,14 @@ Partial Public Class frmViewer
 
     End Sub
 
-    Private Sub BarButtonItemNext_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNext.ItemClick
+    Private Sub BarButtonItemNext_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNextPage.ItemClick
         ' The caption text is compared with the page count, so Next stops on the last page.
-        If BarStaticItem1.Caption <> ImageViewer1.GetTotalPage Then
+        If BarStaticItem1.Caption <> AxImageViewer1.GetTotalPage Then
             Me.Cursor = Cursors.WaitCursor
 
             ' ImageVal must still be the file from the last focus or double-click, otherwise
             ' paging reads another file.
-            ImageViewer1.LoadMultiPage(ImageVal, CInt(BarStaticItem1.Caption) + 1)
+            AxImageViewer1.LoadMultiPage(ImageVal, CInt(BarStaticItem1.Caption) + 1)
 
             BarStaticItem1.Caption = CInt(BarStaticItem1.Caption) + 1
 
@@ -266,7 +264,7 @@ Partial Public Class frmViewer
     Private Sub BarButtonItemFirst_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFirst.ItemClick
         Me.Cursor = Cursors.WaitCursor
 
-        Dim ImageNumber As Short = ImageViewer1.LoadMultiPage(ImageVal, 1)
+        Dim ImageNumber As Short = AxImageViewer1.LoadMultiPage(ImageVal, 1)
         BarStaticItem1.Caption = 1
 
         Me.Cursor = Cursors.Default
@@ -275,19 +273,19 @@ Partial Public Class frmViewer
     Private Sub BarButtonItemLast_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnLast.ItemClick
         Me.Cursor = Cursors.WaitCursor
 
-        Dim ImageNumber As Short = ImageViewer1.LoadMultiPage(ImageVal, ImageViewer1.GetTotalPage)
+        Dim ImageNumber As Short = AxImageViewer1.LoadMultiPage(ImageVal, AxImageViewer1.GetTotalPage)
         ' The last-page number is taken from the total label, not asked from the viewer again.
         BarStaticItem1.Caption = BarStaticItem2.Caption
 
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub BarButtonItemPrev_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPrev.ItemClick
+    Private Sub BarButtonItemPrev_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPrevPage.ItemClick
         ' Prev does nothing on page 1.
         If BarStaticItem1.Caption <> 1.0 Then
             Me.Cursor = Cursors.WaitCursor
 
-            Dim ImageNumber As Short = ImageViewer1.LoadMultiPage(ImageVal, CInt(BarStaticItem1.Caption) - 1)
+            Dim ImageNumber As Short = AxImageViewer1.LoadMultiPage(ImageVal, CInt(BarStaticItem1.Caption) - 1)
 
             BarStaticItem1.Caption = CInt(BarStaticItem1.Caption) - 1
 
@@ -296,29 +294,29 @@ Partial Public Class frmViewer
     End Sub
 
     Private Sub BarButtonItemZoomIn_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoomIn.ItemClick
-        ImageViewer1.ZoomIn()
+        AxImageViewer1.ZoomIn()
     End Sub
 
     Private Sub BarButtonItemZoomOut_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnZoomOut.ItemClick
-        ImageViewer1.ZoomOut()
+        AxImageViewer1.ZoomOut()
     End Sub
 
     Private Sub BarButtonItemPercentSize_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFitToPage.ItemClick
-        ImageViewer1.View = 10
+        AxImageViewer1.View = 10
     End Sub
 
     Private Sub BarButtonItemWinSize_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFitToWindow.ItemClick
-        ImageViewer1.View = 11
+        AxImageViewer1.View = 11
     End Sub
 
     Private Sub BarButtonItemPrint_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPrint.ItemClick
-        ImageViewer1.PrintImage(True)
+        AxImageViewer1.PrintImage(True)
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles btnExportAction.Click
+    Private Sub ToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles btnSaveImage.ItemClick
         Try
             'Check if export to is selected
-            If ComboValidation.CheckEmptyCombo(ExportFormatCombo, GetSystemMessage(232220)) = False Then Exit Sub
+            If basic_Validate.combo_Box_edit(cboOutputType, GetSystemMessage(232220)) = False Then Exit Sub
 
             'Setup the image to save as the desktop
             Dim sDirectory As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
@@ -337,7 +335,7 @@ Partial Public Class frmViewer
             sDirectory = sDirectory & GetSystemMessage(69974) & sFileName
 
             'Save the image as a picture
-            Dim SaveImage As Object = ImageViewer1.Save(sDirectory, ExportFormatCombo.EditValue)
+            Dim SaveImage As Object = AxImageViewer1.Save(sDirectory, cboOutputType.EditValue)
 
 
             ' The viewer reports success as 1. Any other return shows the warning.
@@ -355,21 +353,21 @@ Partial Public Class frmViewer
 
     Private Sub ToolStripMenuCopyToClip_Click(sender As System.Object, e As System.EventArgs) Handles btnCopyToClipboard.Click
         'Copy to Clipboard
-        Dim CheckImage As Object = ImageViewer1.FileName
+        Dim CheckImage As Object = AxImageViewer1.FileName
 
         ' With no file loaded, nothing is copied and no message is shown.
         If CheckImage = Nothing Then
         Else
-            ImageViewer1.Copy2Clipboard()
+            AxImageViewer1.Copy2Clipboard()
             MsgBox(GetSystemMessage(232518))
         End If
 
     End Sub
 
-    Private Sub SelectImageCategoriesFromViewer(sender As System.Object, e As System.EventArgs) Handles btnSelectImageCategory.Click
+    Private Sub SelectImageCategoriesFromViewer(sender As System.Object, e As System.EventArgs) Handles EditImageNameDescriptionToolStripMenuItem.Click
         Try
 
-            Dim SelectedNodeID As Integer = TreeList1.FocusedNode.GetValue(1)
+            Dim SelectedNodeID As Integer = treeImage.FocusedNode.GetValue(1)
 
             ' A value of 0 in column 1 gives nothing to look up, so the search screen is not
             ' opened.
@@ -381,24 +379,24 @@ Partial Public Class frmViewer
             CurrentImage.GetImageInfo(SelectedNodeID)
 
             'Update Image Labels
-            frmSearch.cbImageCategory.Text = CurrentImage.CategoryName
-            frmSearch.txtCategoryID.Text = SelectedNodeID
-            frmSearch.txtTitle.Text = CurrentImage.ImageName
-            frmSearch.txtDescription.Text = CurrentImage.Description
-            frmSearch.txtImagePatientID.Text = CurrentImage.PatientId
-            frmSearch.txtPath.Text = CurrentImage.Path
+            frmEditImageInfo.cboCategory.Text = CurrentImage.CategoryName
+            frmEditImageInfo.txtImageId.Text = SelectedNodeID
+            frmEditImageInfo.txtImageName.Text = CurrentImage.ImageName
+            frmEditImageInfo.txtRemarks.Text = CurrentImage.Description
+            frmEditImageInfo.txtPatientId.Text = CurrentImage.PatientId
+            frmEditImageInfo.txtPath.Text = CurrentImage.Path
 
             'Show Info
-            frmSearch.Show()
+            frmEditImageInfo.Show()
 
             'Select the Image Category
             Dim ImageLoopVar As Integer
 
             ' The category is selected after Show by matching display text. The first item with
             ' that text wins.
-            For ImageLoopVar = 0 To frmSearch.cbImageCategory.Properties.Items.Count - 1
-                If frmSearch.cbImageCategory.Properties.Items(ImageLoopVar).ToString = CurrentImage.CategoryName Then
-                    frmSearch.cbImageCategory.SelectedIndex = ImageLoopVar
+            For ImageLoopVar = 0 To frmEditImageInfo.cboCategory.Properties.Items.Count - 1
+                If frmEditImageInfo.cboCategory.Properties.Items(ImageLoopVar).ToString = CurrentImage.CategoryName Then
+                    frmEditImageInfo.cboCategory.SelectedIndex = ImageLoopVar
                     Exit For
                 End If
             Next

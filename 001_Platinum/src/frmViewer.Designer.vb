@@ -652,6 +652,101 @@ Partial Class frmViewer
         Me.cboVersions.Tag = "skipMe"
         Me.cboVersions.Visible = False
         '
+        'cboPatient
+        '
+        Me.cboPatient = New System.Windows.Forms.ComboBox
+        Me.cboPatient.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboPatient.Location = New System.Drawing.Point(12, 50)
+        Me.cboPatient.Name = "cboPatient"
+        Me.cboPatient.Size = New System.Drawing.Size(262, 21)
+        '
+        'DescSearchCombo
+        '
+        Me.DescSearchCombo = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.RepositoryItemComboBox6 = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+        Me.DescSearchCombo.Location = New System.Drawing.Point(289, 50)
+        Me.DescSearchCombo.Name = "DescSearchCombo"
+        Me.DescSearchCombo.Size = New System.Drawing.Size(262, 21)
+        '
+        'ImagePatientLabel
+        '
+        Me.ImagePatientLabel = New System.Windows.Forms.ComboBox
+        Me.ImagePatientLabel.Name = "ImagePatientLabel"
+        Me.ImagePatientLabel.Visible = False
+        '
+        'cboOutputType
+        '
+        Me.cboOutputType = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.cboOutputType.Location = New System.Drawing.Point(565, 50)
+        Me.cboOutputType.Name = "cboOutputType"
+        Me.cboOutputType.Size = New System.Drawing.Size(120, 21)
+        '
+        'btnCopyToClipboard
+        '
+        Me.btnCopyToClipboard = New DevExpress.XtraEditors.SimpleButton
+        Me.btnCopyToClipboard.Location = New System.Drawing.Point(700, 49)
+        Me.btnCopyToClipboard.Name = "btnCopyToClipboard"
+        Me.btnCopyToClipboard.Size = New System.Drawing.Size(120, 23)
+        Me.btnCopyToClipboard.Text = "Copy to Clipboard"
+        '
+        'lblTitle, ImageCategoryLabel, ImageDescLabel
+        '
+        Me.lblTitle = New System.Windows.Forms.Label
+        Me.lblTitle.AutoSize = True
+        Me.lblTitle.Location = New System.Drawing.Point(12, 495)
+        Me.lblTitle.Name = "lblTitle"
+        Me.ImageCategoryLabel = New System.Windows.Forms.Label
+        Me.ImageCategoryLabel.AutoSize = True
+        Me.ImageCategoryLabel.Location = New System.Drawing.Point(12, 515)
+        Me.ImageCategoryLabel.Name = "ImageCategoryLabel"
+        Me.ImageDescLabel = New System.Windows.Forms.Label
+        Me.ImageDescLabel.AutoSize = True
+        Me.ImageDescLabel.Location = New System.Drawing.Point(12, 535)
+        Me.ImageDescLabel.Name = "ImageDescLabel"
+        '
+        'EditImageNameDescriptionToolStripMenuItem
+        '
+        Me.EditImageNameDescriptionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditImageNameDescriptionToolStripMenuItem.Name = "EditImageNameDescriptionToolStripMenuItem"
+        Me.EditImageNameDescriptionToolStripMenuItem.Text = "Edit image name / description"
+        Me.cmsTree.Items.Add(Me.EditImageNameDescriptionToolStripMenuItem)
+        '
+        'page counter and page / view buttons
+        '
+        Me.BarStaticItem1 = New DevExpress.XtraBars.BarStaticItem
+        Me.BarStaticItem1.Caption = "0"
+        Me.BarStaticItem1.Id = 34
+        Me.BarStaticItem2 = New DevExpress.XtraBars.BarStaticItem
+        Me.BarStaticItem2.Caption = "0"
+        Me.BarStaticItem2.Id = 35
+        Me.btnFirst = New DevExpress.XtraBars.BarButtonItem
+        Me.btnFirst.Caption = "First page"
+        Me.btnFirst.Id = 36
+        Me.btnLast = New DevExpress.XtraBars.BarButtonItem
+        Me.btnLast.Caption = "Last page"
+        Me.btnLast.Id = 37
+        Me.btnRotate = New DevExpress.XtraBars.BarButtonItem
+        Me.btnRotate.Caption = "Rotate"
+        Me.btnRotate.Id = 38
+        Me.btnFitToPage = New DevExpress.XtraBars.BarButtonItem
+        Me.btnFitToPage.Caption = "Fit to page"
+        Me.btnFitToPage.Id = 39
+        Me.btnFitToWindow = New DevExpress.XtraBars.BarButtonItem
+        Me.btnFitToWindow.Caption = "Fit to window"
+        Me.btnFitToWindow.Id = 40
+        Me.barManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarStaticItem1, Me.BarStaticItem2, Me.btnFirst, Me.btnLast, Me.btnRotate, Me.btnFitToPage, Me.btnFitToWindow})
+        Me.barManager1.MaxItemId = 41
+        Me.bar2.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnFirst), New DevExpress.XtraBars.LinkPersistInfo(Me.btnLast), New DevExpress.XtraBars.LinkPersistInfo(Me.btnRotate), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFitToPage), New DevExpress.XtraBars.LinkPersistInfo(Me.btnFitToWindow)})
+        Me.bar3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarStaticItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.BarStaticItem2)})
+        Me.Controls.Add(Me.cboPatient)
+        Me.Controls.Add(Me.DescSearchCombo)
+        Me.Controls.Add(Me.ImagePatientLabel)
+        Me.Controls.Add(Me.cboOutputType)
+        Me.Controls.Add(Me.btnCopyToClipboard)
+        Me.Controls.Add(Me.lblTitle)
+        Me.Controls.Add(Me.ImageCategoryLabel)
+        Me.Controls.Add(Me.ImageDescLabel)
+        '
         'frmViewer
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -697,4 +792,57 @@ Partial Class frmViewer
 
     End Sub
 
+    Friend WithEvents AxImageViewer1 As AxSCRIBBLELib.AxImageViewer
+    Friend WithEvents treeImage As DevExpress.XtraTreeList.TreeList
+    Friend WithEvents cmsTree As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuDeleteImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cboTechnician2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblPatientName As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnPatientHistory As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnOpenImage As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSaveImage As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblTechnician As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnPrevTest As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNextTest As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPrevExam As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNextExam As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPrevImage As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNextImage As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomIn As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomOut As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPrevPage As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNextPage As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnClose As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblPatientTitle As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnCustomPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblTimeDate As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnProperties As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bsAge As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblAge As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bsSex As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblSex As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents lblPH As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents lblHPI As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents lblGI As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents lblPE As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents cboTechnician1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lbl1 As System.Windows.Forms.Label
+    Friend WithEvents cboPhysicians As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Button1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Button2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblImages As System.Windows.Forms.Label
+    Friend WithEvents lblSOAP As System.Windows.Forms.Label
+    Friend WithEvents lblGeneralExam As System.Windows.Forms.Label
+    Friend WithEvents lblExamDetail As System.Windows.Forms.Label
+    Friend WithEvents lblResults As System.Windows.Forms.Label
+    Friend WithEvents lblTests As System.Windows.Forms.Label
+    Friend WithEvents cboVersions As System.Windows.Forms.ComboBox
+    Friend WithEvents btnFirst As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnLast As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRotate As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFitToPage As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFitToWindow As DevExpress.XtraBars.BarButtonItem
 End Class

@@ -5,7 +5,6 @@ Partial Public Class frmViewer
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents TreeList1 As DevExpress.XtraTreeList.TreeList
     Friend WithEvents cboPatient As System.Windows.Forms.ComboBox
     Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
     Friend WithEvents Bar2 As DevExpress.XtraBars.Bar

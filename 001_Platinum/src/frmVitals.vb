@@ -1,4 +1,9 @@
 Public Class frmVitals
+
+    ' True while the dialog is open.
+    Private VitalsFormOpen As Boolean
+    ' The database behind the shared connection.
+    Private g_DbType As String = "SQL"
     Private Sub frmVitals_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         VitalsFormOpen = False
     End Sub
@@ -28,7 +33,7 @@ Public Class frmVitals
         Dim sBloodPressure As String
 
         'Validate form
-        If cGlobals.Validation.ValidateDate(Me.deRecordDate, "Date") = False Then Exit Sub
+        If basic_Validate.check_if_DateTime_date_time_Picker(Me.deRecordDate, "Date") = False Then Exit Sub
         ' At least one vital is required; text made only of spaces counts as empty.
         If Trim$(txtBloodPressure.Text) = "" And _
             Trim$(txtHeartRate.Text) = "" And _
@@ -39,7 +44,7 @@ Public Class frmVitals
         End If
 
         'Get variables
-        iPnrSid = CType(frmPatientInformation.cmbPatients.SelectedItem, cGlobals.PNR).SynPnrsid
+        iPnrSid = CType(frmMain.cmbPatients.SelectedItem, Combo_Item).Item_Value
         ' The date is set to Today at load, which is midnight, so adding the time of day gives the
         ' full timestamp; for example midnight plus 09:30:00 gives 09:30:00 on that day.
         dtRecordDate = deRecordDate.DateTime + teTime.Time.TimeOfDay
@@ -51,7 +56,7 @@ Public Class frmVitals
         'Attempt to add the record
         Try
             Dim sSql As String = "insert into pnrpvs(pnrsid, createddate, status, changedorig, changednew, changedprompt) values(?, ?, 1, ?, ?, ?)"
-            Dim oCmd As New SqlClient.SqlCommand(sSql, g_sqlConn)
+            Dim oCmd As New SqlClient.SqlCommand(sSql, gConnection)
             oCmd.Parameters.AddWithValue("pnrsid", iPnrSid)
             oCmd.Parameters.AddWithValue("createddate", dtRecordDate)
             oCmd.Parameters.AddWithValue("changednew", sHeartRate)
@@ -60,12 +65,12 @@ Public Class frmVitals
 
             ' The shared connection is opened only when closed, and is closed again after the
             ' insert.
-            If g_sqlConn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 oCmd.Connection.Open()
             End If
 
             oCmd.ExecuteNonQuery()
-            g_sqlConn.Close()
+            gConnection.Close()
         Catch ex As Exception
             ' Error number 5 gets a message naming the database type from g_DbType; every other
             ' error goes to ErrorHandler. Both paths close the shared connection and leave before
@@ -75,25 +80,25 @@ Public Class frmVitals
                 Dim sTool As String = IIf(g_DbType = "SQL", "SQL Server Management Studio", "MySQL")
                 Dim sError As String = "Cannot add data to " & sServer & "." & vbCr & "Ensure the logged in user can change the database using " & sTool
                 MsgBox(sError, MsgBoxStyle.Exclamation, "Database Error")
-                g_sqlConn.Close()
+                gConnection.Close()
                 Exit Sub
             Else
-                g_sqlConn.Close()
-                ErrorHandler(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Exit Sub
             End If
         End Try
 
         'Refresh the patient's vitals list
-        frmPatientInformation.GetVitals(iPnrSid)
+        frmMain.GetVitals(iPnrSid)
 
         'Set the most recent vitals
-        If frmPatientInformation.dgvPatientVitals.RowCount > 0 Then
+        If frmMain.dgvVitals.RowCount > 0 Then
             ' Row 0 fills the summary: cell 1 as MM/dd/yyyy, then cells 2 and 3 joined by " / ",
             ' then cell 4.
-            frmPatientInformation.txtRecentVitals.Text = Format(frmPatientInformation.dgvPatientVitals.Rows(0).Cells(1).Value, "MM/dd/yyyy") & "                  " + frmPatientInformation.dgvPatientVitals.Rows(0).Cells(2).Value & " / " & frmPatientInformation.dgvPatientVitals.Rows(0).Cells(3).Value & "                  " & frmPatientInformation.dgvPatientVitals.Rows(0).Cells(4).Value
+            frmMain.ceVitals.Text = Format(frmMain.dgvVitals.Rows(0).Cells(1).Value, "MM/dd/yyyy") & "                  " + frmMain.dgvVitals.Rows(0).Cells(2).Value & " / " & frmMain.dgvVitals.Rows(0).Cells(3).Value & "                  " & frmMain.dgvVitals.Rows(0).Cells(4).Value
         Else
-            frmPatientInformation.txtRecentVitals.Text = "<<No Vitals Found>>"
+            frmMain.ceVitals.Text = "<<No Vitals Found>>"
         End If
 
         Me.Dispose()

@@ -1,28 +1,49 @@
 Imports System.Data.SqlClient
 ''' <summary>
-''' Waiting-list screen. Every database call here shares gc_Conn, opens it only when it is closed,
+''' Waiting-list screen. Every database call here shares gConnection, opens it only when it is closed,
 ''' and closes it again afterwards, so the next call can reopen it.
 ''' </summary>
 Public Class frmWaitingList
 
     Private intLastFocused As Integer
+    ' The patient of the row under the mouse, shown in the quick-view panel.
+    Private mv_WaitingListAppID As Integer
+    ' The waiting-list statements are not in the source.
+    Private Const gc_ReportRunSWaitingList As String = "", gc_UpdateDeleteWaitingList As String = ""
+    Private Const gc_SelectUserNameById As String = "", gc_GetAppointmentByid As String = ""
+
+    ''' <summary>
+    ''' The number of entries on the waiting list; 0 when it cannot be read.
+    ''' </summary>
+    Public Shared Function GetWaitingListCount() As Integer
+        Dim cmd As New SqlCommand("SELECT COUNT(*) FROM Schedule_WaitingList", gConnection)
+        Dim intCount As Integer = 0
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            intCount = CInt(cmd.ExecuteScalar())
+        Catch ex As Exception
+            CreateErrorEMailMessage("GetWaitingListCount", ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        Return intCount
+    End Function
 
 
     Private Sub frmWaitingList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim intRecords As Integer = GetWaitingListCount()
-        frmAppointmentBook.frmWaiting_List.Caption = "Waiting List (" & intRecords
+        frmMain.bbWaitingList.Caption = "Waiting List (" & intRecords
 
         If intRecords > 0 Then
-            If gv_Skin = "Black" Then
-                frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.Yellow
+            If DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Black" Then
+                frmMain.bbWaitingList.Appearance.ForeColor = Color.Yellow
             Else
-                frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.DarkBlue
+                frmMain.bbWaitingList.Appearance.ForeColor = Color.DarkBlue
             End If
         Else
-            If gv_Skin = "Black" Then
-                frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.White
+            If DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Black" Then
+                frmMain.bbWaitingList.Appearance.ForeColor = Color.White
             Else
-                frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.Black
+                frmMain.bbWaitingList.Appearance.ForeColor = Color.Black
             End If
         End If
 
@@ -52,17 +73,17 @@ Public Class frmWaitingList
         dt.Clear()
         ds.Clear()
         Try
-            If gc_Conn.State <> ConnectionState.Open Then
-                gc_Conn.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
-            da.SelectCommand = New SqlCommand(strSql, gc_Conn)
+            da.SelectCommand = New SqlCommand(strSql, gConnection)
             da.SelectCommand.CommandType = CommandType.StoredProcedure
 
             Dim rows As Integer = da.Fill(ds, "WaitingList")
 
             da.Dispose()
 
-            gc_Conn.Close()
+            gConnection.Close()
 
             dt = ds.Tables("WaitingList")
 
@@ -87,8 +108,8 @@ Public Class frmWaitingList
             gvWaitingList.Columns(9).Visible = False
 
         Catch ex As Exception
-            gc_Conn.Close()
-            RecordErrorD(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -118,16 +139,16 @@ Public Class frmWaitingList
         Else
             Try
                 Dim strQuery As String = gc_UpdateDeleteWaitingList & recid
-                Dim cmd As New SqlCommand(strQuery, gc_Conn)
-                If gc_Conn.State = ConnectionState.Closed Then
+                Dim cmd As New SqlCommand(strQuery, gConnection)
+                If gConnection.State = ConnectionState.Closed Then
                     cmd.Connection.Open()
                 End If
                 Dim iCount As Integer = cmd.ExecuteNonQuery
-                gc_Conn.Close()
+                gConnection.Close()
 
             Catch ex As Exception
-                gc_Conn.Close()
-                RecordErrorD(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             End Try
 
             ' Runs after the Try, so the grid and the calendar counter refresh whether or not the
@@ -135,21 +156,21 @@ Public Class frmWaitingList
             GetReport()
 
             Dim intRecords As Integer = GetWaitingListCount()
-            frmAppointmentBook.frmWaiting_List.Caption = "Waiting List (" & intRecords
+            frmMain.bbWaitingList.Caption = "Waiting List (" & intRecords
 
             ' A non-zero count highlights the calendar's waiting-list item, yellow on the Black
             ' skin and dark blue otherwise. Zero restores the normal text colour.
             If intRecords > 0 Then
-                If gv_Skin = "Black" Then
-                    frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.Yellow
+                If DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Black" Then
+                    frmMain.bbWaitingList.Appearance.ForeColor = Color.Yellow
                 Else
-                    frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.DarkBlue
+                    frmMain.bbWaitingList.Appearance.ForeColor = Color.DarkBlue
                 End If
             Else
-                If gv_Skin = "Black" Then
-                    frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.White
+                If DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = "Black" Then
+                    frmMain.bbWaitingList.Appearance.ForeColor = Color.White
                 Else
-                    frmAppointmentBook.frmWaiting_List.Appearance.ForeColor = Color.Black
+                    frmMain.bbWaitingList.Appearance.ForeColor = Color.Black
                 End If
             End If
 
@@ -159,11 +180,11 @@ Public Class frmWaitingList
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim dlgResult As DialogResult
-        dlgResult = frmWaitingListSettings.ShowDialog()
+        dlgResult = frmAddWaitingList.ShowDialog()
     End Sub
 
     Private Sub gcWaitingList_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles gcWaitingList.DragLeave
-        frmAppointmentBook.gcSched.Focus()
+        frmMain.SchedulerControl1.Focus()
     End Sub
 
     Private Sub gcWaitingList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gcWaitingList.MouseDown
@@ -228,7 +249,7 @@ Public Class frmWaitingList
         e.Effect = DragDropEffects.Move
         ' Both drag events move focus to the calendar's scheduler, the drop target named in the
         ' form's note.
-        frmAppointmentBook.gcSched.Focus()
+        frmMain.SchedulerControl1.Focus()
     End Sub
 
     Private Sub mnuCreateAppointment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCreateAppointment.Click
@@ -283,19 +304,19 @@ Public Class frmWaitingList
         Dim strQuery As String = gc_SelectUserNameById & intLocId
 
         Try
-            Dim cmd As New SqlCommand(strQuery, gc_Conn)
+            Dim cmd As New SqlCommand(strQuery, gConnection)
             cmd.CommandType = CommandType.Text
-            If gc_Conn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
 
             GetLocationById = "" & cmd.ExecuteScalar
 
             cmd = Nothing
-            gc_Conn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            gc_Conn.Close()
-            RecordErrorD(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return GetLocationById
@@ -323,8 +344,8 @@ Public Class frmWaitingList
         objDR = gvWaitingList.GetDataRow(gvWaitingList.FocusedRowHandle)
         strPatient = objDR(1)
         iApptId = objDR(0)
-        frmWaitingListSettings.Show()
-        frmWaitingListSettings.txtRecordID.Text = iApptId
+        frmAddWaitingList.Show()
+        frmAddWaitingList.txtWaitingId.Text = iApptId
 
         Dim s As Integer
         Dim strLocationId As String
@@ -335,7 +356,7 @@ Public Class frmWaitingList
         Dim x As Integer
 
         Dim strSql As String = gc_GetAppointmentByid & iApptId
-        Dim cmd As New SqlCommand(strSql, gc_Conn)
+        Dim cmd As New SqlCommand(strSql, gConnection)
 
         strLocationId = ""
         strResource = ""
@@ -344,7 +365,7 @@ Public Class frmWaitingList
 
         Try
             cmd.CommandType = CommandType.Text
-            If gc_Conn.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             Dim dr As SqlDataReader = cmd.ExecuteReader()
@@ -367,54 +388,54 @@ Public Class frmWaitingList
                 ' FindString matches a prefix without regard to case, so "12" can find "123". It
                 ' returns -1 when nothing matches. The index is applied to cmbPatient, so both
                 ' combos must list patients in the same order.
-                Dim index As Integer = frmWaitingListSettings.cmbPatientID.FindString(CStr(s))
-                frmWaitingListSettings.cmbPatient.SelectedIndex = index
+                Dim index As Integer = frmAddWaitingList.cbopatientIndex.FindString(CStr(s))
+                frmAddWaitingList.cboPatient.SelectedIndex = index
             Catch
                 'Enter try catch since cbo has not been populated with current pt name.
-                frmWaitingListSettings.cmbPatient.SelectedIndex = 0
+                frmAddWaitingList.cboPatient.SelectedIndex = 0
             End Try
 
             dr.Close()
             cmd = Nothing
-            gc_Conn.Close()
+            gConnection.Close()
 
-            Dim _cboT As ComboBox = frmWaitingListSettings.cmbType
+            Dim _cboT As ComboBox = frmAddWaitingList.cboApptType
             ' Each item is selected in turn, raising the combo's selection events for every step.
             ' When nothing matches, the last item stays selected. The provider and location loops
             ' behave the same way.
             For x = 0 To _cboT.Items.Count - 1
-                frmWaitingListSettings.cmbType.SelectedIndex = x
-                If strLocationId = CStr(CType(frmWaitingListSettings.cmbType.SelectedItem, AppointmentType).Name) Then
-                    frmWaitingListSettings.cmbType.SelectedIndex = x
+                frmAddWaitingList.cboApptType.SelectedIndex = x
+                If strLocationId = CStr(CType(frmAddWaitingList.cboApptType.SelectedItem, Combo_Item).Item_Value) Then
+                    frmAddWaitingList.cboApptType.SelectedIndex = x
                     Exit For
                 End If
             Next
 
             strResource = strResource.Substring(0, 4)
-            Dim _cboP As ComboBox = frmWaitingListSettings.cmbProvider
+            Dim _cboP As ComboBox = frmAddWaitingList.cboResource
             For x = 0 To _cboP.Items.Count - 1
-                frmWaitingListSettings.cmbProvider.SelectedIndex = x
-                If strResource = CStr(CType(frmWaitingListSettings.cmbProvider.SelectedItem, AppointmentType).Name) Then
-                    frmWaitingListSettings.cmbProvider.SelectedIndex = x
+                frmAddWaitingList.cboResource.SelectedIndex = x
+                If strResource = CStr(CType(frmAddWaitingList.cboResource.SelectedItem, Combo_Item).Item_Value) Then
+                    frmAddWaitingList.cboResource.SelectedIndex = x
                     Exit For
                 End If
             Next
 
-            Dim _cboL As ComboBox = frmWaitingListSettings.cmbLocation
-            frmWaitingListSettings.cmbLocation.SelectedIndex = 0
+            Dim _cboL As ComboBox = frmAddWaitingList.cboLocations
+            frmAddWaitingList.cboLocations.SelectedIndex = 0
             For x = 0 To _cboL.Items.Count - 1
                 _cboL.SelectedIndex = x
-                If strType = frmWaitingListSettings.cmbLocation.Text Then
-                    frmWaitingListSettings.cmbLocation.SelectedIndex = x
+                If strType = frmAddWaitingList.cboLocations.Text Then
+                    frmAddWaitingList.cboLocations.SelectedIndex = x
                     Exit For
                 End If
             Next
 
-            frmWaitingListSettings.Date1.DateTime = strStartDate
-            frmWaitingListSettings.txtDetail.Text = strDetail
+            frmAddWaitingList.deExpires.DateTime = strStartDate
+            frmAddWaitingList.txtRemarks.Text = strDetail
         Catch ex As Exception
-            gc_Conn.Close()
-            RecordError("EditRecord_Click", ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage("EditRecord_Click", ex.StackTrace, ex.Message, True, "")
         End Try
 
 

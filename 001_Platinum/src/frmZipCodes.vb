@@ -1,8 +1,18 @@
 ''' <summary>
-''' Edits the CityStateZip table, one row per zip and city. Each action opens the shared cnDB only
+''' Edits the CityStateZip table, one row per zip and city. Each action opens the shared gConnection only
 ''' if it is closed and closes it again afterwards.
 ''' </summary>
 Public Class frmZipCodes
+
+    Private USPS_User As Boolean
+
+    Private Function isDigitsOnly(ByVal text As String) As Boolean
+        Return text <> "" AndAlso text.All(AddressOf Char.IsDigit)
+    End Function
+
+    Private Sub ShowInfoMessage(ByVal message As String)
+        MsgBox(message, MsgBoxStyle.Information)
+    End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Dispose()
@@ -44,12 +54,12 @@ Public Class frmZipCodes
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim strCmd As String = "Insert into CityStateZip (ZipCode, State) VALUES (@0, @State)"
-            sSQLCmd = New SqlClient.SqlCommand(strCmd, cnDB)
+            sSQLCmd = New SqlClient.SqlCommand(strCmd, gConnection)
             sSQLCmd.Parameters.AddWithValue("@0", strZipText)
             sSQLCmd.Parameters.AddWithValue("@State", strStateText)
 
             ' A connection that is already open is reused rather than opened a second time.
-            If cnDB.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
             sSQLCmd.ExecuteNonQuery()
             sSQLCmd.Dispose()
 
@@ -60,7 +70,7 @@ Public Class frmZipCodes
              "CityAndState = @CityState " & _
              "WHERE (City = @City_OLD) AND (ZipCode = @Zip)"
 
-            sSQLCmd2 = New SqlClient.SqlCommand(strCmd2, cnDB)
+            sSQLCmd2 = New SqlClient.SqlCommand(strCmd2, gConnection)
             sSQLCmd2.Parameters.AddWithValue("@Zip", strZipText)
             ' City and City_OLD get the uppercased city, while CityAndState keeps the typed text,
             ' e.g. "Springfield" is stored as City "SPRINGFIELD" and CityAndState "Springfield".
@@ -68,17 +78,17 @@ Public Class frmZipCodes
             sSQLCmd2.Parameters.AddWithValue("@State", UCase(strStateText))
             sSQLCmd2.Parameters.AddWithValue("@City_OLD", UCase(strCityText))
             sSQLCmd2.Parameters.AddWithValue("@CityState", strCityText)
-            If cnDB.State = ConnectionState.Closed Then sSQLCmd2.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd2.Connection.Open()
             Dim InsertCount As Integer = CInt(sSQLCmd2.ExecuteNonQuery)
 
             sSQLCmd2.Dispose()
-            cnDB.Close()
+            gConnection.Close()
         Catch ex As Exception
             ' Exit Sub skips the cursor reset after the Try block, so it has to happen here as
             ' well.
             Me.Cursor = Cursors.Default
-            cnDB.Close()
-            SendCrashMessageToDB(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
@@ -132,20 +142,20 @@ Public Class frmZipCodes
              "ZipCode=@Zip, " & _
              "CityAndState = @CityState " & _
              "WHERE (City = @City_OLD) AND (ZipCode = @Zip)"
-            sSQLCmd2 = New SqlClient.SqlCommand(strCmd, cnDB)
+            sSQLCmd2 = New SqlClient.SqlCommand(strCmd, gConnection)
             sSQLCmd2.Parameters.AddWithValue("@Zip", strZipText)
             sSQLCmd2.Parameters.AddWithValue("@City", UCase(strCityText))
             sSQLCmd2.Parameters.AddWithValue("@State", UCase(strStateText))
             sSQLCmd2.Parameters.AddWithValue("@City_OLD", UCase(strCityText))
             sSQLCmd2.Parameters.AddWithValue("@CityState", strCityText)
-            If cnDB.State = ConnectionState.Closed Then sSQLCmd2.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd2.Connection.Open()
             sSQLCmd2.ExecuteNonQuery()
             sSQLCmd2.Dispose()
-            cnDB.Close()
+            gConnection.Close()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            cnDB.Close()
-            SendCrashMessageToDB(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
@@ -186,10 +196,9 @@ Public Class frmZipCodes
         Dim str As String = "Select * from CityStateZip where ZipCode=@0"
         Dim sSQLCmd As SqlClient.SqlCommand
         Try
-            sSQLCmd = New SqlClient.SqlCommand(str, cnDB)
+            sSQLCmd = New SqlClient.SqlCommand(str, gConnection)
             sSQLCmd.Parameters.AddWithValue("@0", txtZipCode.Text)
-            sSQLCmd.CommandType = CommandType.StoredProcedure
-            If cnDB.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
             rsT = sSQLCmd.ExecuteReader
             Do While rsT.Read
                 ' Columns are read by position from Select *, so a change in the table's column
@@ -200,10 +209,10 @@ Public Class frmZipCodes
             Loop
             rsT.Close()
         Catch ex As Exception
-            SendCrashMessageToDB(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         ' The close sits outside the Try, so it runs after a failure as well.
-        cnDB.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub cboCity_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -212,10 +221,10 @@ Public Class frmZipCodes
         Dim str As String = "Select * from CityStateZip where ZipCode=@0"
         Dim sSQLCmd As SqlClient.SqlCommand
         Try
-            sSQLCmd = New SqlClient.SqlCommand(str, cnDB)
+            sSQLCmd = New SqlClient.SqlCommand(str, gConnection)
             sSQLCmd.Parameters.AddWithValue("@0", txtZipCode.Text)
             sSQLCmd.CommandType = CommandType.StoredProcedure
-            If cnDB.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
             rsT = sSQLCmd.ExecuteReader
             Do While rsT.Read
                 cboCity.Items.Add("" + rsT.GetValue(7))
@@ -223,9 +232,9 @@ Public Class frmZipCodes
             Loop
             rsT.Close()
         Catch ex As Exception
-            SendCrashMessageToDB(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
-        cnDB.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub btnDeleteZipCode_Click(sender As System.Object, e As System.EventArgs) Handles btnDeleteZipCode.Click
@@ -252,22 +261,22 @@ Public Class frmZipCodes
             ' This removes every row for the zip, which means all of its cities.
             Dim strCmd As String = "DELETE FROM CityStateZip WHERE ZipCode='" & strZipText & "'"
             Dim sSQLCmd As SqlClient.SqlCommand
-            sSQLCmd = New SqlClient.SqlCommand(strCmd, cnDB)
-            If cnDB.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
+            sSQLCmd = New SqlClient.SqlCommand(strCmd, gConnection)
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
             sSQLCmd.ExecuteScalar()
             sSQLCmd.Dispose()
             '------------------------------------
             Dim strCmd2 As String = "SELECT ZipCode FROM ClientList WHERE ZipCode='" & strZipText & "'"
             Dim sSQLCmd2 As SqlClient.SqlCommand
-            sSQLCmd2 = New SqlClient.SqlCommand(strCmd2, cnDB)
-            If cnDB.State = ConnectionState.Closed Then sSQLCmd2.Connection.Open()
+            sSQLCmd2 = New SqlClient.SqlCommand(strCmd2, gConnection)
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd2.Connection.Open()
             Dim testZip As Object = sSQLCmd2.ExecuteScalar()
             sSQLCmd2.Dispose()
-            cnDB.Close()
+            gConnection.Close()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            cnDB.Close()
-            SendCrashMessageToDB(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
         txtZipCode.Text = ""
@@ -305,16 +314,16 @@ Public Class frmZipCodes
             Me.Cursor = Cursors.WaitCursor
             Dim strCmd As String = "SELECT ZipCode FROM ClientList WHERE ZipCode='" & strZipText & "' AND City=@City"
             Dim sSQLCmd As SqlClient.SqlCommand
-            sSQLCmd = New SqlClient.SqlCommand(strCmd, cnDB)
+            sSQLCmd = New SqlClient.SqlCommand(strCmd, gConnection)
             sSQLCmd.Parameters.AddWithValue("@City", strCityText)
-            If cnDB.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
             Dim testCity As Object = sSQLCmd.ExecuteScalar()
             sSQLCmd.Dispose()
-            cnDB.Close()
+            gConnection.Close()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            cnDB.Close()
-            SendCrashMessageToDB(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 

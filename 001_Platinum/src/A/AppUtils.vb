@@ -6,7 +6,11 @@ Partial Module AppUtils
     ''' Shared by every helper here. Each one opens it when closed and closes it on both success and
     ''' failure, so a caller never gets it back open.
     ''' </summary>
-    Public MainConnection As System.Data.SqlClient.SqlConnection
+    Public ReadOnly Property MainConnection As System.Data.SqlClient.SqlConnection
+        Get
+            Return gConnection
+        End Get
+    End Property
     Public TestDateFrom As String
     Public TestDateTo As String
 
@@ -110,7 +114,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(300102), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(300102), ex.StackTrace, ex.Message, True, "")
         End Try
 
         ' An empty result from no row, a NULL, or a failed query writes today's date but returns
@@ -185,7 +189,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(300303), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(300303), ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return LVResult
@@ -217,7 +221,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(300455), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(300455), ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return LVResult
@@ -261,7 +265,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(300455), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(300455), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -298,7 +302,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            ReportError(TextStore.GetText(302151), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(302151), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -322,7 +326,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(302400), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(302400), ex.StackTrace, ex.Message, True, "")
         End Try
         Return LVResult
     End Function
@@ -354,7 +358,7 @@ Partial Module AppUtils
 		Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(302655), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(302655), ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return False
@@ -395,7 +399,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(302866), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(302866), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -415,7 +419,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(303054), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(303054), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -443,7 +447,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(303280), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(303280), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -468,7 +472,7 @@ Partial Module AppUtils
         Catch ex As Exception
             MainConnection.Close()
 
-            LogError(TextStore.GetText(303280), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(TextStore.GetText(303280), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

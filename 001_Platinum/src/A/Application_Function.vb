@@ -25,8 +25,16 @@ Imports System.ComponentModel.TypeConverter
 Namespace Global.A
 Partial Module Application_Function
 #Region "License Checker"
-    Public SqlCon As SqlConnection
-    Public CurrentUser As String
+    Public ReadOnly Property SqlCon As SqlConnection
+        Get
+            Return gConnection
+        End Get
+    End Property
+    Public ReadOnly Property CurrentUser As String
+        Get
+            Return gUserName
+        End Get
+    End Property
     Public MaxUsers As Integer
     Public MaxConnections As Integer
 
@@ -44,17 +52,17 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(294892), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(294892), ex.StackTrace, ex.Message, True, "")
         End Try
         Return licenseCount
     End Function
 
     Public Function CheckLicense() As Boolean
-        If My.Forms.LoginForm.cboUser.Text = EncodedStrings.GetText(60093) Then
+        If My.Forms.frmLogin.cboUserName.Text = EncodedStrings.GetText(60093) Then
             Return CheckAdminLicense()
-        ElseIf My.Forms.LoginForm.cboUser.Text <> EncodedStrings.GetText(60093) And My.Forms.LoginForm.chkMultiUser.Checked = False Then
+        ElseIf My.Forms.frmLogin.cboUserName.Text <> EncodedStrings.GetText(60093) And My.Forms.frmLogin.chkCheckLicense.Checked = False Then
             Return True
-        ElseIf My.Forms.LoginForm.cboUser.Text <> EncodedStrings.GetText(60093) And My.Forms.LoginForm.chkMultiUser.Checked = True Then
+        ElseIf My.Forms.frmLogin.cboUserName.Text <> EncodedStrings.GetText(60093) And My.Forms.frmLogin.chkCheckLicense.Checked = True Then
             Return CheckMultiUserLicense()
         End If
     End Function
@@ -85,13 +93,13 @@ Partial Module Application_Function
             End If
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(295435), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(295435), ex.StackTrace, ex.Message, True, "")
             Return True
         End Try
     End Function
     Public Function IsUserLoggedIn() As Boolean
         Dim i As Integer
-        Dim userId As Long = DirectCast(My.Forms.LoginForm.cboUser.SelectedItem, ComboItems.ComboItem).ItemValue
+        Dim userId As Long = DirectCast(My.Forms.frmLogin.cboUserName.SelectedItem, Combo_Item).Item_Value
         Dim query As String = EncodedStrings.GetText(295498) & userId & EncodedStrings.GetText(295632)
         Try
             If SqlCon.State = ConnectionState.Closed Then
@@ -109,7 +117,7 @@ Partial Module Application_Function
             End If
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(295679), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(295679), ex.StackTrace, ex.Message, True, "")
             Return False
         End Try
     End Function
@@ -136,7 +144,7 @@ Partial Module Application_Function
             End If
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(295738), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(295738), ex.StackTrace, ex.Message, True, "")
             Return True
         End Try
     End Function
@@ -165,7 +173,7 @@ Partial Module Application_Function
 
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(295799), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(295799), ex.StackTrace, ex.Message, True, "")
             Return True
         End Try
     End Function
@@ -194,7 +202,7 @@ Partial Module Application_Function
 
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296323), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296323), ex.StackTrace, ex.Message, True, "")
             Return True
         End Try
     End Function
@@ -216,7 +224,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296600), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296600), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 #End Region
@@ -241,7 +249,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296756), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296756), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Public Sub StoreComputerByUser()
@@ -256,7 +264,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296926), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296926), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Public Sub UpdateComputerByMachine()
@@ -271,7 +279,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296756), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296756), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Public Sub UpdateComputerByUser()
@@ -286,7 +294,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296926), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296926), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Public Sub UpdateComputer()
@@ -315,7 +323,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296756), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296756), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Public Sub ReleaseComputerByUser()
@@ -330,7 +338,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296926), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296926), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Public Sub RemoveComputerByMachine()
@@ -345,7 +353,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296756), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296756), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Public Sub RemoveComputerByUser()
@@ -360,7 +368,7 @@ Partial Module Application_Function
             SqlCon.Close()
         Catch ex As Exception
             SqlCon.Close()
-            LogError(EncodedStrings.GetText(296926), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(EncodedStrings.GetText(296926), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
     Public Sub RemoveComputer()
@@ -372,9 +380,9 @@ Partial Module Application_Function
     End Sub
     Public Sub LogOutComputer()
         If CurrentUser = EncodedStrings.GetText(112051) Then
-            LogOutComputerByMachine()
+            ReleaseComputerByMachine()
         Else
-            LogOutComputerByUser()
+            ReleaseComputerByUser()
         End If
     End Sub
 #End Region

@@ -8,7 +8,11 @@ Partial Module CommonModule
     ''' This one connection is shared by every helper here. Each helper opens it as needed and
     ''' closes it before returning.
     ''' </summary>
-    Public SqlConn As SqlClient.SqlConnection
+    Public ReadOnly Property SqlConn As SqlClient.SqlConnection
+        Get
+            Return gConnection
+        End Get
+    End Property
     ''' <summary>
     ''' Callers set OldValue when a field is entered, so the Escape handlers can put it back.
     ''' </summary>
@@ -66,7 +70,7 @@ Partial Module CommonModule
                         ' The value is converted implicitly to Long, so the key column must be
                         ' numeric.
                         itemId = reader.GetValue(0)
-                        .Items.Add(New Tag(itemId, itemText))
+                        .Items.Add(New Combo_Item(itemId, itemText))
                     End If
                 End While
             End With
@@ -77,7 +81,7 @@ Partial Module CommonModule
             SqlConn.Close()
         Catch ex As Exception
             SqlConn.Close()
-            FINIX_ErrorMessage("FillComboBox", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("FillComboBox", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -101,7 +105,7 @@ Partial Module CommonModule
                     If Not reader.IsDBNull(0) Then
                         itemText = "" & reader.GetString(1)
                         itemId = reader.GetValue(0)
-                        .Items.Add(New Tag(itemId, itemText))
+                        .Items.Add(New Combo_Item(itemId, itemText))
                     End If
                 End While
             End With
@@ -110,7 +114,7 @@ Partial Module CommonModule
             SqlConn.Close()
         Catch ex As Exception
             SqlConn.Close()
-            FINIX_ErrorMessage("FillCheckedListBox", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("FillCheckedListBox", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -139,7 +143,7 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
                         If Not reader.IsDBNull(1) Then
                             itemText = "" & reader.GetString(1)
                             itemId = reader.GetValue(0)
-                            .Items.Add(New Tag(itemId, itemText))
+                            .Items.Add(New Combo_Item(itemId, itemText))
                         End If
                     End If
                 End While
@@ -149,7 +153,7 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
             SqlConn.Close()
         Catch ex As Exception
             SqlConn.Close()
-            FINIX_ErrorMessage("FillToolStripComboBox", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("FillToolStripComboBox", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -183,7 +187,7 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
             SqlConn.Close()
         Catch ex As Exception
             SqlConn.Close()
-            FINIX_ErrorMessage("SaveControlLayout", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("SaveControlLayout", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -241,7 +245,7 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
 
         Catch ex As Exception
             SqlConn.Close()
-            FINIX_ErrorMessage("LoadFormLayout", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("LoadFormLayout", ex.StackTrace, ex.Message, True, "")
 
         End Try
         SqlConn.Close()
@@ -269,7 +273,7 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
             SqlConn.Close()
         Catch ex As Exception
             SqlConn.Close()
-            FINIX_ErrorMessage("SetControlVisible", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("SetControlVisible", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -311,7 +315,7 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
             result = serverName & ";" & databaseName & ";" & userName
             fs.Close()
         Catch ex As Exception
-            FINIX_ErrorMessage("GetConnectionInfo", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("GetConnectionInfo", ex.StackTrace, ex.Message, True, "")
         End Try
         Return result
     End Function
@@ -338,7 +342,7 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
             existing = Dir(folderPath, FileAttribute.Directory)
             If existing = "" Then MkDir(folderPath)
         Catch ex As Exception
-            FINIX_ErrorMessage("CreateFolder", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("CreateFolder", ex.StackTrace, ex.Message, True, "")
             Return False
         End Try
         Return True

@@ -2,7 +2,7 @@ Imports Platinum
 Namespace Global.A
 ''' <summary>
 ''' Numbered one-off data-fix steps. Each statement runs in its own Try, so a failure is reported
-''' through db_conn.ShowMessage and the next statement still runs. No SqlTransaction is used, so
+''' through CreateErrorEMailMessage and the next statement still runs. No SqlTransaction is used, so
 ''' when a statement fails, the earlier statements of that step stay applied.
 ''' </summary>
 Module DataFixes
@@ -48,19 +48,19 @@ Private Sub RunFix(ByVal stepNo As Integer)
     End Select
 End Sub
     ''' <summary>
-    ''' Runs one stored statement on the shared db_conn.Conn and then closes that connection. Any
+    ''' Runs one stored statement on the shared gConnection and then closes that connection. Any
     ''' error is only shown to the user, and the function always returns False.
     ''' </summary>
     Public Function FixStep1() As Boolean
       Dim Sql As String
       Sql = StringTable.GetString(238072)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
          ' The connection is opened only when it is Closed, because opening a SqlConnection that
          ' is already open throws InvalidOperationException. Other states, such as Broken, are not
          ' reopened, so the execute below fails into the Catch.
-         If db_conn.Conn.State = ConnectionState.Closed Then
+         If gConnection.State = ConnectionState.Closed Then
             db.Connection.Open()
          End If
          ' ExecuteScalar still executes the whole statement text. Its value (first column of the
@@ -68,12 +68,12 @@ End Sub
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(238299), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(238299), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
       ' This Close is outside the Try, so it runs after a failure too. It closes the shared
       ' connection even if the connection was already open before the step began. Closing a
       ' connection that is already closed does nothing.
-      db_conn.Conn.Close()
+      gConnection.Close()
     End Function
 
     ''' <summary>
@@ -85,48 +85,48 @@ End Sub
       Sql = StringTable.GetString(238314)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(238299), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(238299), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(238516)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
          ' The state is read again right before opening because the previous block leaves the
          ' connection open. In the normal case Open is therefore skipped here.
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(238738), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(238738), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(238753)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(238738), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(238738), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
-      db_conn.Conn.Close()
+      gConnection.Close()
     End Function
 
     ''' <summary>
@@ -138,17 +138,17 @@ End Sub
       Sql = StringTable.GetString(238967)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         If db_conn.Conn.State = ConnectionState.Closed Then
+         If gConnection.State = ConnectionState.Closed Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(239217), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(239217), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
-      db_conn.Conn.Close()
+      gConnection.Close()
     End Function
 
     ''' <summary>
@@ -160,78 +160,78 @@ End Sub
       Sql = StringTable.GetString(239232)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(239501)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(239727)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(239945)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(240191)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(239486), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
-      db_conn.Conn.Close()
+      gConnection.Close()
     End Function
 
     ''' <summary>
@@ -243,38 +243,38 @@ End Sub
       Sql = ""
       Sql = StringTable.GetString(241095)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(245147), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(245147), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(245162)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(245147), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(245147), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       '更新轉入的共通車號存放部門，更改為替代資產
       Sql = StringTable.GetString(247798)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
@@ -283,23 +283,23 @@ End Sub
          Dim iTmp As Integer = db.ExecuteNonQuery()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(245147), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(245147), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(247930)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(245147), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(245147), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
-      db_conn.Conn.Close()
+      gConnection.Close()
     End Function
 
     ''' <summary>
@@ -315,137 +315,137 @@ End Sub
       Sql = StringTable.GetString(248148)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       '需排掉沒有入帳的 'AT','UK'
       Sql = StringTable.GetString(248913)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(249671)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(250433)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(251231)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(252017)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(253421)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(254919)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(255311)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
 
@@ -455,9 +455,9 @@ End Sub
       Sql = StringTable.GetString(255533)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
@@ -466,7 +466,7 @@ End Sub
          tResult = "" & db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       ' The statement at 255610 runs only when the lookup produced "". This includes the case
@@ -475,16 +475,16 @@ End Sub
          Sql = StringTable.GetString(255610)
 
          Try
-            Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+            Dim db As New SqlClient.SqlCommand(Sql, gConnection)
             db.CommandType = CommandType.Text
-            Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+            Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
             If eConnState Then
                db.Connection.Open()
             End If
             db.ExecuteScalar()
             db = Nothing
          Catch ex As Exception
-            db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+            CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
          End Try
 
       End If
@@ -493,229 +493,229 @@ End Sub
       Sql = StringTable.GetString(255693)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(256479)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(256891)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(257715)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
 
       Sql = StringTable.GetString(257949)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(264543), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(264543), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(264560)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(264543), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(264543), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(269026)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(264543), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(264543), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(270658)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(270868)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(271114)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(273590)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(273806)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(275970)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(277710)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(277946)
 
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
-      db_conn.Conn.Close()
+      gConnection.Close()
     End Function
     ''' <summary>
     ''' Both statements share one Try, so if the first fails, the second is skipped. The FixStep
@@ -726,9 +726,9 @@ End Sub
       Dim Sql As String
       Sql = StringTable.GetString(282892)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
@@ -736,31 +736,31 @@ End Sub
          db = Nothing
 
          Sql = StringTable.GetString(283024)
-         Dim db1 As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db1 As New SqlClient.SqlCommand(Sql, gConnection)
          db1.CommandType = CommandType.Text
          ' After the first statement the connection is normally still open, so this check usually
          ' skips Open.
-         Dim eConnState1 As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState1 As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState1 Then
             db1.Connection.Open()
          End If
          db1.ExecuteScalar()
          db1 = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(283810), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(283810), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
-      db_conn.Conn.Close()
+      gConnection.Close()
     End Sub
 
     ''' <summary>
-    ''' Uses its own new SqlConnection built from db_conn.GetConnString instead of db_conn.Conn. It
+    ''' Uses its own new SqlConnection built from GetConnectionString instead of gConnection. It
     ''' therefore neither needs the shared connection to be in any state nor closes it. Its error
     ''' title and message ids differ from those in the FixStep functions, and it always returns
     ''' False.
     ''' </summary>
     Public Function UpdateVoucherAmount() As Boolean
       Dim ConnStr As String = ""
-      ConnStr = db_conn.GetConnString()
+      ConnStr = GetConnectionString()
       Dim Connection As New SqlClient.SqlConnection(ConnStr)
       Dim sSql As String = StringTable.GetString(283845) ''修改金額為總傳票資料金額
 
@@ -775,7 +775,7 @@ End Sub
          db = Nothing
 
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(283942), StringTable.GetString(283981), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(283942), StringTable.GetString(283981), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
 
       End Try
       ' The Close is outside the Try, so the private connection is released after a failure as
@@ -794,44 +794,44 @@ End Sub
 
       Sql = StringTable.GetString(284004)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(248898), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(285020)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(285914), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(285914), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 
       Sql = StringTable.GetString(285929)
       Try
-         Dim db As New SqlClient.SqlCommand(Sql, db_conn.Conn)
+         Dim db As New SqlClient.SqlCommand(Sql, gConnection)
          db.CommandType = CommandType.Text
-         Dim eConnState As Boolean = db_conn.Conn.State = ConnectionState.Closed
+         Dim eConnState As Boolean = gConnection.State = ConnectionState.Closed
          If eConnState Then
             db.Connection.Open()
          End If
          Dim iTmp As Object = db.ExecuteScalar()
          db = Nothing
       Catch ex As Exception
-         db_conn.ShowMessage(StringTable.GetString(238262), StringTable.GetString(285914), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
+         CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(285914), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
 End Function
 End Module

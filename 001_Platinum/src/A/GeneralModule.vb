@@ -10,7 +10,11 @@ Namespace Global.A
 Partial Module Gen
 
 
-    Public dbCon As SqlConnection
+    Public ReadOnly Property dbCon As SqlConnection
+        Get
+            Return gConnection
+        End Get
+    End Property
     Public intFileCount As Integer
     Public intAddMonth As Integer
     Public strLicense As String
@@ -83,7 +87,7 @@ Partial Module Gen
         Catch ex As Exception
             dbCon.Close()
 
-            LogError("cls.GetDeviceServerSec", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("cls.GetDeviceServerSec", ex.StackTrace, ex.Message, True, "")
         End Try
         Return blnValid
     End Function
@@ -119,7 +123,7 @@ Partial Module Gen
         Catch ex As Exception
             dbCon.Close()
 
-            LogError("Mdl_Gen.SetDeviceidSec", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Mdl_Gen.SetDeviceidSec", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -145,7 +149,7 @@ Partial Module Gen
         Catch ex As Exception
             dbCon.Close()
 
-            LogError("Mdl_Gen.InsertDeviceid", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Mdl_Gen.InsertDeviceid", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -196,7 +200,7 @@ Partial Module Gen
         Catch ex As Exception
             dbCon.Close()
 
-            LogError("cls.GetPasswordLocal", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("cls.GetPasswordLocal", ex.StackTrace, ex.Message, True, "")
 
         End Try
         GetPassWordLocal = strPassWord
@@ -223,7 +227,7 @@ Partial Module Gen
         Catch ex As Exception
             dbCon.Close()
 
-            LogError("cls.GetPasswordLocal", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("cls.GetPasswordLocal", ex.StackTrace, ex.Message, True, "")
 
         End Try
         GetPasswordServer = strPassWord
@@ -402,7 +406,7 @@ Partial Module Gen
         Catch ex As Exception
             dbCon.Close()
 
-            LogError("Mdl_Gen.UpdateDeviceid", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Mdl_Gen.UpdateDeviceid", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -429,7 +433,7 @@ Partial Module Gen
         Catch ex As Exception
             dbCon.Close()
 
-            LogError("cls.GetExpireDate", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("cls.GetExpireDate", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -453,7 +457,7 @@ Partial Module Gen
         Catch ex As Exception
             dbCon.Close()
 
-            LogError("cls.GetFileCount", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("cls.GetFileCount", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 

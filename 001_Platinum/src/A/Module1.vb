@@ -13,7 +13,11 @@ Imports DevExpress.XtraEditors.Controls
 Namespace Global.A
 Partial Module Module1
 
-    Public gConString As SqlClient.SqlConnection
+    Public ReadOnly Property gConString As SqlClient.SqlConnection
+        Get
+            Return gConnection
+        End Get
+    End Property
     Public CurrentCiCoId As Long
 
     Public Function CheckReportFolder(ByVal foldername As String) As Boolean
@@ -29,7 +33,7 @@ Partial Module Module1
                 MkDir(foldername)
             End If
         Catch ex As Exception
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
             Return False
         End Try
         Return True
@@ -82,7 +86,7 @@ Partial Module Module1
                 End With
             End If
         Catch ex As Exception
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -126,7 +130,7 @@ Partial Module Module1
             End If
         Catch ex As Exception
             gConString.Close()
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -160,7 +164,7 @@ Partial Module Module1
 
         Catch ex As Exception
             gConString.Close()
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -209,7 +213,7 @@ Partial Module Module1
 
         Catch ex As Exception
             gConString.Close()
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -232,7 +236,7 @@ Partial Module Module1
 
         Catch ex As Exception
             gConString.Close()
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -254,7 +258,7 @@ Partial Module Module1
 
         Catch ex As Exception
             gConString.Close()
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -277,7 +281,7 @@ Partial Module Module1
 
         Catch ex As Exception
             gConString.Close()
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -301,7 +305,7 @@ Partial Module Module1
 
         Catch ex As Exception
             gConString.Close()
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -340,7 +344,7 @@ Partial Module Module1
 
         Catch ex As Exception
             gConString.Close()
-            ErrorLog("", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("", ex.StackTrace, ex.Message, True, "")
         End Try
         Return data
     End Function

@@ -6,8 +6,6 @@ Imports DevExpress.XtraScheduler
 Namespace Global.A
 Partial Module SchedulingHelpers
 
-    Public SqlConn As SqlConnection
-
     Public Enum LeadSources
         Referral = 1
         DirectMail = 2
@@ -68,7 +66,7 @@ Partial Module SchedulingHelpers
             SqlConn.Close()
         Catch ex As Exception
             SqlConn.Close()
-            FileLogger(My.Resources.Sync_Error, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(My.Resources.Sync_Error, ex.StackTrace, ex.Message, True, "")
         End Try
         Return isValid
     End Function

@@ -20,8 +20,8 @@ Module Text_File_Module
                     .CommandType = CommandType.Text
                     .CommandText = "DELETE FROM TEMP_FILES WHERE FILE_BASE_NAME = @File_Base_Name"
                     .Parameters.AddWithValue("@File_Base_Name", Base_Name)
-                    .Connection = SQLConnection
-                    SQLConnection.Open()
+                    .Connection = gConnection
+                    gConnection.Open()
                     Dim Record_Count As String = CStr(.ExecuteScalar)
                 End With
             End Using
@@ -29,7 +29,7 @@ Module Text_File_Module
             MsgBox("Error accessing delete Temp Files record from Data.", MsgBoxStyle.OkOnly)
         End Try
         ' Closed outside the Try, so it also runs when the delete fails.
-        SQLConnection.Close()
+        gConnection.Close()
     End Sub
 
 End Module

@@ -4,7 +4,11 @@ Imports System.IO
 Namespace Global.A
 Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
 
-    Public sESCon As SqlClient.SqlConnection
+    Public ReadOnly Property sESCon As SqlClient.SqlConnection
+        Get
+            Return gConnection
+        End Get
+    End Property
     Public sLicMod As String
     Public giMaxUsers As Integer
     Public gstrEncryptionKey As String
@@ -33,7 +37,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
         Catch ex As Exception
             'close the Connection
             sESCon.Close()
-            ShowErrorMessage(StringTable.GetString(297754), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(297754), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -60,7 +64,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
         Catch ex As Exception
             'close the Connection
             sESCon.Close()
-            ShowErrorMessage(StringTable.GetString(297888), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(297888), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -123,7 +127,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             'close the Connection
             aClientServerLic = False
             sESCon.Close()
-            ShowErrorMessage(StringTable.GetString(298205), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(298205), ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Function
@@ -160,7 +164,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             'close the Connection
             aNetLic = False
             sESCon.Close()
-            ShowErrorMessage(StringTable.GetString(298308), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(298308), ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Function
@@ -221,7 +225,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             'close the Connection
             blnResult = True
             sESCon.Close()
-            ShowErrorMessage(StringTable.GetString(298355), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(298355), ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return blnResult
@@ -231,7 +235,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
     Public Function aIsUserLoggedIn() As Boolean
         Dim iRowCount As Integer
         Dim blnResult As Boolean
-        Dim lngUserID As Long = CLng(CType(My.Forms.frmLogin.cboUserName.SelectedItem, clsListItems.ListItem).ItemValue)
+        Dim lngUserID As Long = CLng(CType(My.Forms.frmLogin.cboUserName.SelectedItem, Combo_Item).Item_Value)
         Dim strSQL As String = StringTable.GetString(298416) & lngUserID & StringTable.GetString(298550)
         Dim mySQLcmd As SqlClient.SqlCommand
         Try
@@ -257,7 +261,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             'close the Connection
             blnResult = False
             sESCon.Close()
-            ShowErrorMessage(StringTable.GetString(298581), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(298581), ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return blnResult
@@ -299,7 +303,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             'close the Connection
             blnResult = True
             sESCon.Close()
-            ShowErrorMessage(StringTable.GetString(298808), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(298808), ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return blnResult
@@ -340,7 +344,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
         Catch ex As Exception
             'close the Connection
             sESCon.Close()
-            ShowErrorMessage(StringTable.GetString(298990), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(298990), ex.StackTrace, ex.Message, True, "")
         End Try
 
         Return blnResult

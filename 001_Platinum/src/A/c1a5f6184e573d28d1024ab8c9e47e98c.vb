@@ -13,7 +13,11 @@ Imports Microsoft.VisualBasic.FileIO
 
 Namespace Global.A
 Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
-    Public cf632bf53a8b5dbd1f6e008fa3343fc6e As SqlConnection
+    Public ReadOnly Property cf632bf53a8b5dbd1f6e008fa3343fc6e As SqlConnection
+        Get
+            Return gConnection
+        End Get
+    End Property
     Public cf01c395a3c1a33f7ea05f9664c0f07e7 As Long
     ''' <summary>
     ''' Builds an UPDATE for the first row of the table only, setting just the columns whose current
@@ -78,7 +82,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
         Catch ex As Exception
             ' On failure the text built so far is returned. A row with no Original version throws
             ' here.
-            ca3d392574553d76d44a5530a0bc7b3ba("FB_RETURNEDAK_Upd", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("FB_RETURNEDAK_Upd", ex.StackTrace, ex.Message, True, "")
         End Try
         Return strSql
     End Function
@@ -122,7 +126,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
                 strSql += " WHERE " & keyColumn & " = " & keyValue
             End With
         Catch ex As Exception
-            ca3d392574553d76d44a5530a0bc7b3ba("FB_OTHER_Upd", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("FB_OTHER_Upd", ex.StackTrace, ex.Message, True, "")
         End Try
         Return strSql
     End Function
@@ -179,7 +183,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             ' partway. After an exception the text is returned without this cap.
             strAudit = Left(strAudit, 500)
         Catch ex As Exception
-            ca3d392574553d76d44a5530a0bc7b3ba("CreateUpdateAudit", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("CreateUpdateAudit", ex.StackTrace, ex.Message, True, "")
         End Try
         Return strAudit
     End Function
@@ -203,7 +207,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
 
         Catch ex As Exception
             cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
-            ca3d392574553d76d44a5530a0bc7b3ba("FB_AUDIT_INST", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("FB_AUDIT_INST", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -225,7 +229,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
         Catch ex As Exception
             cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
-            ca3d392574553d76d44a5530a0bc7b3ba("MJ_Inst_Check", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("MJ_Inst_Check", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
     Public Function HasCatCommHeaderBody(ByVal seqNo As String) As Boolean
@@ -241,7 +245,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
         Catch ex As Exception
             cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
-            ca3d392574553d76d44a5530a0bc7b3ba("CATCOMM_HEADER_BodySel", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("CATCOMM_HEADER_BodySel", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -259,7 +263,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
         Catch ex As Exception
             cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
-            ca3d392574553d76d44a5530a0bc7b3ba("NOD_FIELDS_Tgr", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("NOD_FIELDS_Tgr", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
     ''' <summary>
@@ -289,7 +293,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
             Next
 
         Catch ex As Exception
-            ca3d392574553d76d44a5530a0bc7b3ba("Form_AlreadyOpen", ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage("Form_AlreadyOpen", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

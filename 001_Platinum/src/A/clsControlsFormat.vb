@@ -271,7 +271,7 @@ Module clsControlsFormat
             End If
 
         Catch ex As Exception
-            LogError(StringTable.GetString(286222), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(286222), ex.StackTrace, ex.Message, True, "")
         End Try
         ' This runs after the Try whether or not it failed. SqlConn is therefore closed on return
         ' even if the caller had it open on entry.
@@ -339,7 +339,7 @@ Module clsControlsFormat
             End Select
 
         Catch ex As Exception
-            LogError(StringTable.GetString(286378), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(286378), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -358,7 +358,7 @@ Module clsControlsFormat
             End Select
 
         Catch ex As Exception
-            LogError(StringTable.GetString(286433), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(286433), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -374,7 +374,7 @@ Module clsControlsFormat
                     Return Color.FromArgb(214, 239, 216)
             End Select
         Catch ex As Exception
-            LogError(StringTable.GetString(286529), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(286529), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -541,7 +541,7 @@ Module clsControlsFormat
             SqlConn.Close()
         Catch ex As Exception
             SqlConn.Close()
-            LogError(StringTable.GetString(286688), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(StringTable.GetString(286688), ex.StackTrace, ex.Message, True, "")
         End Try
 
 
@@ -572,11 +572,11 @@ Module clsControlsFormat
         value = value.Replace(StringTable.GetString(286744), StringTable.GetString(430))
         result = IIf(Trim(value) = "", DBNull.Value, Trim(value))
         ' Only this test decides the result. Empty text gives DBNull, and anything else is trimmed
-        ' and encrypted with the shared EncryptionKey.
+        ' and encrypted with the shared gEncryptionKey.
         If value = "" Then
             result = DBNull.Value
         Else
-            result = Platinum.clsSecurity.EncryptString(Trim(value), EncryptionKey)
+            result = Platinum.clsSecurity.EncryptString(Trim(value), gEncryptionKey)
         End If
         Return result
     End Function

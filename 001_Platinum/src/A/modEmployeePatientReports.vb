@@ -198,7 +198,7 @@ Module modEmployeePatientReports
                 Case StringResources.GetString(136757)
                     ' CInt throws if CurrentUserID cannot be converted, and that lands in the
                     ' Catch below as a message box.
-                    frmReports.VAlertsTableAdapter.FillByUser(frmReports.DsAlerts.vAlerts, CInt(modGlobals.CurrentUserID), startDate, endDate)
+                    frmReports.VAlertsTableAdapter.FillByUser(frmReports.DsAlerts.vAlerts, CInt(gLoginID), startDate, endDate)
                 Case StringResources.GetString(211495)
                     frmReports.VAlertsTableAdapter.FillByGen(frmReports.DsAlerts.vAlerts, startDate, endDate)
                 Case StringResources.GetString(52141)

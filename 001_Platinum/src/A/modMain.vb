@@ -7,7 +7,11 @@ Partial Module modMain
     ''' Shared by every call in this module. Each method opens it if needed and closes it on success
     ''' and in its Catch, so callers cannot expect it to stay open afterwards.
     ''' </summary>
-    Public cnNew As SqlConnection
+    Public ReadOnly Property cnNew As SqlConnection
+        Get
+            Return gConnection
+        End Get
+    End Property
 
 #Region "Database Calls"
 
@@ -53,14 +57,14 @@ Partial Module modMain
                 ' end temp name
 
                 tID = dr.GetValue(0)
-                ctlcmb.Items.Add(New clsComboItem(tID, strTempName))
+                ctlcmb.Items.Add(New Combo_Item(tID, strTempName))
             End While
             dr.Close()
             SqlCmd = Nothing
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(290835), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(290835), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -92,7 +96,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(290884), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(290884), ex.StackTrace, ex.Message, True, "")
         End Try
         Return rtn
 
@@ -123,7 +127,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(291052), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(291052), ex.StackTrace, ex.Message, True, "")
         End Try
         Return rtn
     End Function
@@ -145,7 +149,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(291166), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(291166), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -165,7 +169,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(291292), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(291292), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -183,7 +187,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(291408), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(291408), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -229,7 +233,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(291526), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(291526), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -250,7 +254,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(291648), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(291648), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -273,7 +277,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(291788), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(291788), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -312,7 +316,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(291965), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(291965), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -332,7 +336,7 @@ Partial Module modMain
 
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(292071), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(292071), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -355,7 +359,7 @@ Partial Module modMain
 
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(292071), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(292071), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -376,7 +380,7 @@ Partial Module modMain
             cnNew.Close()
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(292238), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(292238), ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
 
@@ -398,7 +402,7 @@ Partial Module modMain
 
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(292415), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(292415), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -417,7 +421,7 @@ Partial Module modMain
 
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(292553), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(292553), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
@@ -437,11 +441,19 @@ Partial Module modMain
 
         Catch ex As Exception
             cnNew.Close()
-            OSSCatchError(Getsetting(292553), ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Getsetting(292553), ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
 #End Region
 
+
+    ''' <summary>
+    ''' The numbered look-up this module reads its SQL and texts through; the table is not in the
+    ''' source, so it returns "" (see cd671dbd84d95aafa0006cf54b7f6c778).
+    ''' </summary>
+    Private Function Getsetting(ByVal n As Integer) As String
+        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+    End Function
 End Module
 End Namespace

@@ -1,0 +1,252 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' The routines, flags and names frmOptions' other parts call and no file defined.
+''' </summary>
+Partial Public Class frmOptions
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>Cleared whenever the options form closes.</summary>
+    Public Shared ActivateSystemOptions As Boolean
+    ''' <summary>Set from chkDisableInsurance when the options are saved.</summary>
+    Public Shared gblFocusOnCalendar As Boolean
+    ''' <summary>Kept in step with the tax id the settings row is given.</summary>
+    Public Shared SODA_TaxFileNumber As String = ""
+
+    Private mobileTextChangedDoNothingFlag As Boolean
+    Private da20 As New SqlDataAdapter
+    Private dtpatlim20_clear As New DataSet
+
+    ' Settings row written by SaveSettings: its table, key column and one constant per column.
+    Private Const TableName As String = "Settings", SettingsKeyColumn As String = "SettingsID", CurrentBranchOnly As String = "CurrentBranchOnly"
+    Private Const FLAG_Surea As String = "Surea", FLAG_Array As String = "Array"
+    ''' <summary>The last four characters of an update clause that sets no column.</summary>
+    Private Const PassChanged As String = " SET"
+    Private Const COL_Flag As String = "Flag", COL_PostAfterClosing As String = "PostAfterClosing", COL_RoundFractionsTo As String = "RoundFractionsTo",
+        COL_TimeStart_Cash As String = "TimeStart_Cash", COL_TimeStart_Surea As String = "TimeStart_Surea", COL_TimeEnd_Surea As String = "TimeEnd_Surea",
+        COL_TimeEnd_Cash As String = "TimeEnd_Cash", COL_ServiceChargePercentageToApply As String = "ServiceChargePercentageToApply",
+        COL_InventoryAfterWeigh As String = "InventoryAfterWeigh", COL_DenyIfBalanceNegative As String = "DenyIfBalanceNegative",
+        COL_PurchaseDiscountWarning As String = "PurchaseDiscountWarning", COL_Anubanfie As String = "Anubanfie", COL_RoundFractions As String = "RoundFractions",
+        COL_ResetResolution As String = "ResetResolution", COL_ColoredTask As String = "ColoredTask",
+        COL_CustomColor0 As String = "CustomColor0", COL_CustomColor1 As String = "CustomColor1", COL_CustomColor2 As String = "CustomColor2",
+        COL_CustomColor3 As String = "CustomColor3", COL_CustomColor4 As String = "CustomColor4", COL_CustomColor5 As String = "CustomColor5",
+        COL_CustomColor6 As String = "CustomColor6", COL_CustomColor7 As String = "CustomColor7", COL_CustomColor8 As String = "CustomColor8",
+        COL_CustomColor9 As String = "CustomColor9", COL_CustomColor10 As String = "CustomColor10", COL_CustomColor11 As String = "CustomColor11",
+        COL_CustomColor12 As String = "CustomColor12", COL_CustomColor13 As String = "CustomColor13", COL_CustomColor14 As String = "CustomColor14",
+        COL_CustomColor15 As String = "CustomColor15", COL_PayrollClosedBefore As String = "PayrollClosedBefore", COL_PayrollClosedAfter As String = "PayrollClosedAfter",
+        COL_ConfirmEditing As String = "ConfirmEditing", COL_CompanyName As String = "CompanyName", COL_AllBranches As String = "AllBranches",
+        COL_AllowChangeHere As String = "AllowChangeHere", COL_WarnUnCheckedInventory As String = "WarnUnCheckedInventory",
+        COL_ShowInAllBranches As String = "ShowInAllBranches", COL_BigLogo As String = "BigLogo", COL_PromisLength As String = "PromisLength",
+        COL_SmallLogo As String = "SmallLogo", COL_FontSizeForDNotesAndItems As String = "FontSizeForDNotesAndItems", COL_Address As String = "Address",
+        COL_ForPrinting As String = "ForPrinting", COL_TEL01 As String = "TEL01", COL_TaxID As String = "TaxID", COL_EnableCard As String = "EnableCard",
+        COL_ActivateCard As String = "ActivateCard", COL_CardPurchaseDate As String = "CardPurchaseDate", COL_CardExpiryDate As String = "CardExpiryDate",
+        COL_BarcodeSerial As String = "BarcodeSerial", COL_MinialBarcode As String = "MinialBarcode"
+
+    ' Files of the application database synchronisation (btnTestExpiry) and the teeth update.
+    Private Const cDEFDB As String = "AppData.db", cDBTEMPL As String = "AppTemplate.zip", cDBUPDATEFILE As String = "AppUpdate",
+        cAPPUPDATEFILE As String = "AppUpdate\AppUpdate.db", cDBPROVIDER As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=",
+        cDBPASSWORD As String = ";Persist Security Info=False"
+    Private Const cPROCESSING_ERRORS As String = "Errors occurred while processing.", cCAPTION As String = "Options"
+    Private Const MessageHeader As String = "SaveSettings"
+
+    ''' <summary>The procedure and table name the "20" settings are read with.</summary>
+    Private NotInheritable Class SQL
+        Public Const getmod20days As String = "getmod20days", dtp As String = "dtp"
+    End Class
+
+    ''' <summary>The caption the form is given on Load.</summary>
+    Private ReadOnly Property gstrFormTitle() As String
+        Get
+            Return CustomText(120639)
+        End Get
+    End Property
+
+    Private ReadOnly Property gstrMessageTitle() As String
+        Get
+            Return Me.Text
+        End Get
+    End Property
+
+    Private Sub SetFormCaption(ByVal frm As Form, ByVal strCaption As String)
+        frm.Text = strCaption
+    End Sub
+
+    ''' <summary>
+    ''' The controls' captions come from the numbered string table, which is not in the source, so
+    ''' there is nothing to put in place of the captions they have.
+    ''' </summary>
+    Private Sub TranslateAllControls(ByVal frm As Form)
+    End Sub
+
+    Private Sub CenterForm(ByVal strTitle As String)
+        Me.Text = strTitle
+        Me.CenterToScreen()
+    End Sub
+
+    ''' <summary>The company's name, address and phone, separated by "|".</summary>
+    Private Function CompanyDetail() As String
+        Dim objCompany As New clsCompany
+        objCompany.GetCompanyInfo()
+        Return objCompany.CompanyName & "|" & objCompany.CompanyAddress & "|" & objCompany.CompanyPhone
+    End Function
+
+    Private Function RemoveNonPrintables(ByVal strText As String) As String
+        Return New String(("" & strText).Where(Function(c) Not Char.IsControl(c)).ToArray())
+    End Function
+
+    ''' <summary>
+    ''' Fills the controls that SaveProgramOptions and saveRoomOptions write from the stored
+    ''' maProgramOptions row; where both write one column, both controls get its value.
+    ''' </summary>
+    Private Sub GetDatabaseOptions()
+        Dim cmd As New SqlCommand("SELECT SystemName, SearchPath, MobileAlert, UserID, DBID, EncryptedPassword, CheckInsurance, StartupTime, RoomName, RoomSize, " &
+            "TrackingInterval, Stamp, SessionLength, CheckInsuranceBenefit, MaxResults, SearchResults, CheckEligibility FROM maProgramOptions", gConnection)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Using dr As SqlDataReader = cmd.ExecuteReader()
+                If dr.Read() Then
+                    txtSearchResults.Text = "" & dr("SystemName") : txtUserID.Text = txtSearchResults.Text
+                    txtRoomName.Text = "" & dr("SearchPath") : txtFolderPath.Text = txtRoomName.Text
+                    txtDateFormat.Text = "" & dr("MobileAlert")
+                    mskSessionStart.Text = "" & dr("UserID")
+                    mskSessionLength.Text = "" & dr("DBID")
+                    txtLetterBody.Text = "" & dr("EncryptedPassword")
+                    chkFocusOnCalendar.Checked = Not IsDBNull(dr("CheckInsurance")) AndAlso CBool(dr("CheckInsurance"))
+                    If IsDate(dr("StartupTime")) Then teStartup.Time = CDate(dr("StartupTime"))
+                    txtDisplayName.Text = "" & dr("RoomName")
+                    txtRoomCols.Text = "" & dr("RoomSize")
+                    teTrackingInterval.Text = "" & dr("TrackingInterval")
+                    txtDBID.Text = "" & dr("Stamp")
+                    txtDBPassword.Text = "" & dr("SessionLength")
+                    chkCheck.Checked = Not IsDBNull(dr("CheckInsuranceBenefit")) AndAlso CBool(dr("CheckInsuranceBenefit"))
+                    txtMobileAlert.Text = "" & dr("MaxResults")
+                    txtSearchPath.Text = "" & dr("SearchResults")
+                    chkDoctor.Checked = Not IsDBNull(dr("CheckEligibility")) AndAlso CBool(dr("CheckEligibility"))
+                End If
+            End Using
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, "GetDatabaseOptions", ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        txtLetterTitle.Text = GetSetting(applicationName, "Letters", "Title", "")
+    End Sub
+
+    Private Sub GetSessionOptions()
+        Dim Options As New clsProgramOptions
+        Options.GetProgramOptions()
+        ckUserMustLogin.Checked = Options.UsersMustLogin
+        ckPasswordExpires.Checked = Options.PasswordExpires
+        cboExpireDays.Text = CStr(Options.PasswordExpireDays)
+        ckAutoLogoutUsers.Checked = Options.AutoLogOutUsers
+        cboLogoutMinutes.Text = CStr(Options.LogOutMinutes)
+        ckAutoGeneratePatientNumbers.Checked = Options.AutoGeneratePatientNumbers
+        txtPatientNumberPattern.Text = CStr(Options.PatientNumberStyle)
+        ckEnableUserDefinedFields.Checked = Options.EnableUserDefinedFields
+    End Sub
+
+    Private Sub GetAppointmentOptions()
+        Dim Options As New clsProgramOptions
+        Options.GetProgramOptions()
+        dtpStart.Value = Options.GridStartTime
+        dtpEnd.Value = Options.GridEndTime
+        dtpWorkStart.Value = Options.WorkStartTime
+        dtpWorkEnd.Value = Options.WorkEndTime
+        cboInterval.Text = CStr(Options.AppointmentGridInterval)
+        ckEnforceAppointmentTypeDurations.Checked = Options.EnforcePatientTypeDurations
+        ckDragAppointments.Checked = Options.AllowDragging
+        ckDragAppointmentsResources.Checked = Options.AllowDraggingResources
+        ckAllowResizing.Checked = Options.AllowResizing
+        ckDisplayAddrOnAppt.Checked = Options.DisplayAddrOnAppt
+        ckDisplayPhoneOnAppt.Checked = Options.DisplayPhOnAppt
+        ckDisplayCategory.Checked = Options.DisplayApptTypeOnAppt
+        ckAlertCancelled.Checked = Options.AlertsCancelled
+        txtCancelAlert.Text = CStr(Options.AlertCancelledNum)
+        ckAlertNoShow.Checked = Options.AlertsNoShow
+        txtNoShowAlert.Text = CStr(Options.AlertsNoShowNum)
+        ckLunchSchedule.Checked = Options.LunchSchedule
+        ckTravelAppointments.Checked = Options.TravelAppointments
+        load_UserOptions()
+    End Sub
+
+    ''' <summary>
+    ''' The out-of-office, consolidation and backup controls follow their check boxes from the start.
+    ''' </summary>
+    Private Sub GetMailOptions()
+        chkOutOfOffice_CheckedChanged(chkOutOfOffice, EventArgs.Empty)
+        chkConsolidation_CheckedChanged(chkConsolidation, EventArgs.Empty)
+        chkAutoBackup_CheckedChanged(chkAutoBackup, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>The letter text and title are kept in the program's user settings.</summary>
+    Private Sub SaveLetterContent()
+        SaveSetting(applicationName, "Letters", "Body", "" & txtLetterBody.Text)
+    End Sub
+
+    Private Sub SaveLetterOptions()
+        SaveSetting(applicationName, "Letters", "Title", "" & txtLetterTitle.Text)
+    End Sub
+
+    ''' <summary>Runs the procedure with the id as its one parameter.</summary>
+    Private Sub ResourceNameUpdate(ByVal strProc As String, ByVal strParameter As String, ByVal lngId As Long)
+        Dim cmd As New SqlCommand(strProc, gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        cmd.Parameters.AddWithValue(strParameter, lngId)
+        If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+        cmd.ExecuteNonQuery()
+        gConnection.Close()
+    End Sub
+
+    ''' <summary>The value stored for the settings row, which this form does not change.</summary>
+    Private Function InventoryAfterWeigh() As Object
+        Return setsDS.Tables(TableName).Rows(0)(COL_InventoryAfterWeigh)
+    End Function
+
+    ''' <summary>
+    ''' "UPDATE table SET col = @col, ... WHERE key = @key" for the columns changed in the row; with no
+    ''' change the clause ends in PassChanged.
+    ''' </summary>
+    Private Function getUpdateClause(ByVal ds As DataSet, ByVal strTable As String, ByVal strKey As String, ByVal intRow As Integer) As String
+        Dim row As DataRow = ds.Tables(strTable).Rows(intRow)
+        Dim changed As New List(Of String)
+        For Each col As DataColumn In row.Table.Columns
+            If row.HasVersion(DataRowVersion.Original) AndAlso Not row(col, DataRowVersion.Original).Equals(row(col)) Then changed.Add("[" & col.ColumnName & "] = @" & col.ColumnName)
+        Next
+        If changed.Count = 0 Then Return "UPDATE [" & strTable & "]" & PassChanged
+        Return "UPDATE [" & strTable & "] SET " & String.Join(", ", changed) & " WHERE [" & strKey & "] = @" & strKey
+    End Function
+
+    ''' <summary>True while a form other than the main window and this one is open.</summary>
+    Private Function HasOpenChildForms() As Boolean
+        For Each frm As Form In My.Application.OpenForms
+            If frm IsNot Me AndAlso Not TypeOf frm Is frmMain Then Return True
+        Next
+        Return False
+    End Function
+
+    Private Sub TryCloseDBConnection()
+        Try
+            If gConnection IsNot Nothing Then gConnection.Close()
+        Catch
+        End Try
+    End Sub
+
+    Private Sub InitializeConnection()
+        gConnection = New SqlConnection(GetConnectionString())
+    End Sub
+
+    Private Sub RefreshDBConnection()
+        TryCloseDBConnection()
+        InitializeConnection()
+    End Sub
+
+    Private Function GetDBInfo() As String
+        Return "Server: " & gConnection.DataSource & vbCrLf & "Database: " & gConnection.Database
+    End Function
+
+End Class
+
+''' <summary>Flags of the reminder schedule.</summary>
+Public NotInheritable Class clsMarkertList
+    ''' <summary>Set while the reminder schedule is being changed from the options.</summary>
+    Public Shared ReminderSchedChange As Boolean
+End Class
