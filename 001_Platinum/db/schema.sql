@@ -190,11 +190,11 @@ CREATE TABLE tblProvidersTemp (
     ScheduleID int NULL, CalendarViewTypeID int NULL, ResourcesPerPage int NULL, WorkWeekResourcesPerPage int NULL,
     WeekResourcesPerPage int NULL, MonthResourcesPerPage int NULL, TimelineResourcesPerPage int NULL,
     SkinName nvarchar(50) NULL,
-    ProviderId bigint NULL, Provider nvarchar(100) NULL
+    ProviderId bigint IDENTITY(1,1) NOT NULL PRIMARY KEY, Provider nvarchar(50) NOT NULL DEFAULT ''
 )
 GO
 CREATE PROCEDURE sp_GetCommunitiesForProviders @UserId int AS
-SELECT UserID, ProviderId, Provider FROM tblProvidersTemp WHERE UserID = @UserId AND Provider IS NOT NULL;
+SELECT UserID, ProviderId, Provider FROM tblProvidersTemp WHERE UserID = @UserId AND Provider <> '';
 GO
 CREATE TABLE userlist (
     idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -239,6 +239,12 @@ CREATE TABLE Appointments (
     OrigStartDate datetime NULL, OrigEndDate datetime NULL, Alert bit NULL, AlertRemarks nvarchar(255) NULL, AlertActive bit NULL,
     Appt_id int NULL, Patient_id int NULL, PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL,
     PatientSurname nvarchar(50) NULL, Start datetime NULL, Published int NULL, ApptEntryTime datetime NULL, DoctorId int NULL
+)
+GO
+-- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...).
+CREATE TABLE AppointmentStatuses (
+    StatusID int NOT NULL PRIMARY KEY,
+    StatusName nvarchar(50) NULL
 )
 GO
 CREATE TABLE DOCTORS (
@@ -418,7 +424,7 @@ CREATE TABLE Patient (
     Address1 nvarchar(100) NULL, Address2 nvarchar(100) NULL, City nvarchar(50) NULL, State nvarchar(20) NULL, ZipCode nvarchar(20) NULL,
     MailingAddress1 nvarchar(100) NULL, MailingAddress2 nvarchar(100) NULL, MailingCity nvarchar(50) NULL,
     MailingState nvarchar(20) NULL, MailingZip nvarchar(20) NULL,
-    HomePhone nvarchar(20) NULL, CellPhone nvarchar(20) NULL, WorkPhone nvarchar(20) NULL,
+    HomePhone nvarchar(20) NULL, CellPhone nvarchar(20) NULL, WorkPhone nvarchar(20) NULL, WorkPhoneExt nvarchar(10) NULL,
     Email nvarchar(100) NULL, Email2 nvarchar(100) NULL, Active bit NOT NULL DEFAULT 1, XPos int NULL, YPos int NULL
 )
 GO
@@ -444,14 +450,21 @@ GO
 CREATE PROCEDURE sp_CheckDuplicatePatientNameByItem @FirstName nvarchar(50), @LastName nvarchar(50), @ItemID nvarchar(10) AS
 SELECT COUNT(*) FROM Patient WHERE FirstName = @FirstName AND LastName = @LastName AND Gender = @ItemID;
 GO
-CREATE PROCEDURE procAddToTablePatients @FirstName nvarchar(50), @LastName nvarchar(50), @Address1 nvarchar(100) = NULL,
-    @City nvarchar(50) = NULL, @State nvarchar(20) = NULL, @ZipCode nvarchar(20) = NULL, @HomePhone nvarchar(20) = NULL,
-    @PatientNumber nvarchar(20) = NULL AS
-INSERT INTO Patient (FirstName, LastName, Address1, City, State, ZipCode, HomePhone, PatientNumber)
-VALUES (@FirstName, @LastName, @Address1, @City, @State, @ZipCode, @HomePhone, @PatientNumber);
+-- frmAddPatientQuick: adds the patient and returns its ID; then runs procUpdatePatientXYPos with the same parameters and @PatientID.
+CREATE PROCEDURE procAddToTablePatients @AutoGeneratePatientNumber bit = 0, @PatientNumber nvarchar(20) = NULL,
+    @FirstName nvarchar(50), @LastName nvarchar(50), @MI nvarchar(50) = NULL, @Address nvarchar(100) = NULL, @City nvarchar(50) = NULL,
+    @State nvarchar(20) = NULL, @ZipCode nvarchar(20) = NULL, @Apt nvarchar(100) = NULL, @HPhone nvarchar(20) = NULL,
+    @CPhone nvarchar(20) = NULL, @WPhone nvarchar(20) = NULL, @WPhoneExt nvarchar(10) = NULL, @Email nvarchar(100) = NULL AS
+INSERT INTO Patient (PatientNumber, FirstName, LastName, MiddleName, Address1, Address2, City, State, ZipCode,
+    HomePhone, CellPhone, WorkPhone, WorkPhoneExt, Email)
+VALUES (@PatientNumber, @FirstName, @LastName, @MI, @Address, @Apt, @City, @State, @ZipCode, @HPhone, @CPhone, @WPhone, @WPhoneExt, @Email);
 SELECT SCOPE_IDENTITY();
 GO
-CREATE PROCEDURE procUpdatePatientXYPos @PatientID int, @XPos int, @YPos int AS
+CREATE PROCEDURE procUpdatePatientXYPos @PatientID int, @XPos int = 0, @YPos int = 0, @AutoGeneratePatientNumber bit = 0,
+    @PatientNumber nvarchar(20) = NULL, @FirstName nvarchar(50) = NULL, @LastName nvarchar(50) = NULL, @MI nvarchar(50) = NULL,
+    @Address nvarchar(100) = NULL, @City nvarchar(50) = NULL, @State nvarchar(20) = NULL, @ZipCode nvarchar(20) = NULL,
+    @Apt nvarchar(100) = NULL, @HPhone nvarchar(20) = NULL, @CPhone nvarchar(20) = NULL, @WPhone nvarchar(20) = NULL,
+    @WPhoneExt nvarchar(10) = NULL, @Email nvarchar(100) = NULL AS
 UPDATE Patient SET XPos = @XPos, YPos = @YPos WHERE PatientID = @PatientID;
 GO
 CREATE PROCEDURE MGM_PATIENT_ADDRESS_SAVE @PatientId int, @Address nvarchar(255) AS
@@ -523,21 +536,24 @@ CREATE VIEW vPatientEncounterHeaderReport AS
 SELECT p.FirstName + ' ' + p.LastName AS FullName, p.Address1 AS PatientAddress,
     p.City + ', ' + p.State + ' ' + p.ZipCode AS CityStateZip, p.PatientNumber, p.HomePhone AS HPhone, p.CellPhone AS CPhone,
     p.WorkPhone AS OPhone, p.WorkPhone AS WPhone, p.Email, p.Gender, p.DateOfBirth,
-    DATEDIFF(year, p.DateOfBirth, GETDATE()) AS age, NULL AS Spouse, NULL AS Parent,
+    DATEDIFF(year, p.DateOfBirth, GETDATE()) - CASE WHEN MONTH(p.DateOfBirth) * 100 + DAY(p.DateOfBirth)
+        > MONTH(GETDATE()) * 100 + DAY(GETDATE()) THEN 1 ELSE 0 END AS age, NULL AS Spouse, NULL AS Parent,
     NULL AS PatientRemarks, NULL AS CoPay, NULL AS Deductable, p.PatientID AS PatientId,
-    NULL AS InsuranceCompany, NULL AS PrimaryGroup, NULL AS PrimaryPolicy
+    '' AS InsuranceCompany, NULL AS PrimaryGroup, NULL AS PrimaryPolicy
 FROM Patient p
 GO
 CREATE VIEW vTransportationReport AS
 SELECT p.FirstName + ' ' + p.LastName AS FullName, p.Address1 AS PatientAddress,
     p.City + ', ' + p.State + ' ' + p.ZipCode AS CityStateZip, p.PatientNumber, p.HomePhone AS HPhone, p.CellPhone AS CPhone,
-    p.WorkPhone AS OPhone, p.WorkPhone AS WPhone, a.TransportationAddress, a.TransportationRemarks, a.StartDate, r.Provider
+    p.WorkPhone AS OPhone, p.WorkPhone AS WPhone, a.TransportationAddress, a.TransportationRemarks, a.StartDate, ISNULL(r.Provider, '') AS Provider
 FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId LEFT JOIN providers r ON r.Resource_ID = a.ResourceID
 WHERE a.Transportation = 1
 GO
 CREATE VIEW vTodaysApptsAllResourcesReport AS
-SELECT a.Subject, a.StartDate, a.EndDate, a.Label, a.Status, r.Provider, a.AlertRemarks, c.Category, NULL AS StatusName
+SELECT a.Subject, a.StartDate, a.EndDate, a.Label, a.Status, ISNULL(r.Provider, '') AS Provider, a.AlertRemarks,
+    ISNULL(c.Category, '') AS Category, ISNULL(s.StatusName, '') AS StatusName
 FROM Appointments a LEFT JOIN providers r ON r.Resource_ID = a.ResourceID LEFT JOIN AppointmentCategories c ON c.CategoryID = a.Label
+LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status
 WHERE CAST(a.StartDate AS date) = CAST(GETDATE() AS date)
 GO
 
@@ -746,36 +762,34 @@ SELECT COUNT(*) FROM Insurance_Plan WHERE iCompany = @iCompany;
 GO
 CREATE TABLE tblCompany (
     CompanyId tinyint NOT NULL PRIMARY KEY,
-    CompanyName varchar(100) NULL, CompanyAddress varchar(255) NULL, CompanyCity varchar(50) NULL,
-    CompanyPhone varchar(30) NULL, CompanyFax varchar(30) NULL, CompanyEmail varchar(100) NULL
+    CompanyName varchar(100) NOT NULL DEFAULT '', CompanyAddress varchar(255) NOT NULL DEFAULT '', CompanyCity varchar(50) NOT NULL DEFAULT '',
+    CompanyPhone varchar(30) NOT NULL DEFAULT '', CompanyFax varchar(30) NOT NULL DEFAULT '', CompanyEmail varchar(100) NOT NULL DEFAULT ''
 )
 GO
 
 -- ============================================================ clinical
+-- A patient's diagnoses, prescriptions and procedures (activity types 1, 2, 3); frmMain deletes them by their keys.
+CREATE TABLE ZItemPtDiagnosis (
+    ZSystemID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PatientID int NULL, Diagnosis nvarchar(255) NULL, DiagnosisDate datetime NOT NULL DEFAULT (GETDATE())
+)
+GO
 CREATE TABLE Prescriptions (
     PrescriptionID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    PatientID int NULL, Prescription nvarchar(255) NULL, PrescriptionDate datetime NULL
+    PatientID int NULL, Prescription nvarchar(255) NULL, PrescriptionDate datetime NOT NULL DEFAULT (GETDATE())
 )
 GO
 CREATE TABLE Procedures (
     ProcedureID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    PatientID int NULL, ProcedureName nvarchar(255) NULL, ProcedureDate datetime NULL
+    PatientID int NULL, ProcedureName nvarchar(255) NULL, ProcedureDate datetime NOT NULL DEFAULT (GETDATE())
 )
 GO
-CREATE TABLE ZItemPtDiagnosis (
-    ZSystemID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    PatientID int NULL, Diagnosis nvarchar(255) NULL, DiagnosisDate datetime NULL
-)
-GO
--- Patient activity (typed datasets dsActivity / dsProcedures): TransId, Description, Date.
-CREATE TABLE PatientActivity (
-    TransId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    PatientId int NOT NULL, ActivityType int NULL, Description nvarchar(255) NULL, [Date] datetime NULL
-)
-GO
-CREATE PROCEDURE usp_GetPatientActivity @PatientId int, @ActivityType int = NULL AS
-SELECT TransId, Description, [Date] FROM PatientActivity
-WHERE PatientId = @PatientId AND (@ActivityType IS NULL OR ActivityType = @ActivityType) ORDER BY [Date] DESC;
+-- Typed datasets dsActivity / dsPrescriptions / dsProcedures: TransId (the key the delete uses), Description, Date.
+CREATE PROCEDURE usp_GetPatientActivity @PatientId int, @ActivityType int AS
+SELECT ZSystemID AS TransId, Diagnosis AS Description, DiagnosisDate AS [Date] FROM ZItemPtDiagnosis WHERE PatientID = @PatientId AND @ActivityType = 1
+UNION ALL SELECT PrescriptionID, Prescription, PrescriptionDate FROM Prescriptions WHERE PatientID = @PatientId AND @ActivityType = 2
+UNION ALL SELECT ProcedureID, ProcedureName, ProcedureDate FROM Procedures WHERE PatientID = @PatientId AND @ActivityType = 3
+ORDER BY [Date] DESC;
 GO
 CREATE TABLE Codes_Activity (
     CodeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -785,6 +799,15 @@ CREATE TABLE Codes_Activity (
 GO
 CREATE PROCEDURE spGetCodes_Activity_Version @x_id int AS
 SELECT CodeID, Code FROM Codes_Activity WHERE ActivityId = @x_id ORDER BY Code;
+GO
+-- frmDiagnosis: allocates code @alternative_id of activity type @track_activity_id to patient @inv_id.
+CREATE PROCEDURE spUpdateAllocatedActivities @inv_id int, @track_activity_id int, @alternative_id int, @date_exam datetime AS
+IF @track_activity_id = 1
+    INSERT INTO ZItemPtDiagnosis (PatientID, Diagnosis, DiagnosisDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
+IF @track_activity_id = 2
+    INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
+IF @track_activity_id = 3
+    INSERT INTO Procedures (PatientID, ProcedureName, ProcedureDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
 GO
 CREATE TABLE CodeValue_Screening (
     CodeValueId int IDENTITY(1,1) NOT NULL PRIMARY KEY,

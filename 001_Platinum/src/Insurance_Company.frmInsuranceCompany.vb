@@ -61,9 +61,9 @@ Partial Public Class frmInsuranceCompany
         company_notes = "" & Trim(txtNotes.Text)
         iccontactname = "" & Trim(txtcontact_cname.Text)
         Dim UpdateQuery As String = ""
-        ' This runs before the Try block, so an empty selection or an item that is not a ListValue
+        ' This runs before the Try block, so an empty selection or an item that is not a Combo_Item
         ' raises out of this method instead of being logged.
-        oldicID = CLng(CType(cboExistingICName.SelectedItem, ListValue).Value)
+        oldicID = CLng(CType(cboExistingICName.SelectedItem, Combo_Item).Item_Value)
         Const insert As Integer = 105108
         Dim l_str_Insert As String = DataAccess.FetchUserData(insert)
         Dim insertquery As String
@@ -84,31 +84,31 @@ Partial Public Class frmInsuranceCompany
         End If
 
         Try
-            ' The connection is shared through oDBC and is opened only when closed. Both the
+            ' The connection is shared (gConnection) and is opened only when closed. Both the
             ' success and the failure paths below close it again.
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
             Dim icincmd As SqlCommand
             icincmd = New SqlCommand(UpdateQuery, gConnection)
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106733), GeneralFunctions.GetConvertDBValue(icname))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106748), GeneralFunctions.GetConvertDBValue(stort_address))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106761), GeneralFunctions.GetConvertDBValue(suite_number))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(53011), GeneralFunctions.GetConvertDBValue(state))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(53022), GeneralFunctions.GetConvertDBValue(city))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(53035), GeneralFunctions.GetConvertDBValue(zipcode))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106733), NullIfEmpty(icname))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106748), NullIfEmpty(stort_address))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106761), NullIfEmpty(suite_number))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(53011), NullIfEmpty(state))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(53022), NullIfEmpty(city))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(53035), NullIfEmpty(zipcode))
             ' NewRecord is the only value passed as a raw Boolean rather than through
             ' GetConvertDBValue.
             icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(52903), NewRecord)
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106774), GeneralFunctions.GetConvertDBValue(icbustel))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106774), NullIfEmpty(icbustel))
 
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(99999), GeneralFunctions.GetConvertDBValue(ichometel))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(99999), NullIfEmpty(ichometel))
 
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106799), GeneralFunctions.GetConvertDBValue(ickattel))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106814), GeneralFunctions.GetConvertDBValue(icfaxtel))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106829), GeneralFunctions.GetConvertDBValue(icpagetel))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106844), GeneralFunctions.GetConvertDBValue(company_email))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(53157), GeneralFunctions.GetConvertDBValue(company_notes))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(57787), GeneralFunctions.GetConvertDBValue(iccontactname))
-            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106877), GeneralFunctions.GetConvertDBValue(userDefined1))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106799), NullIfEmpty(ickattel))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106814), NullIfEmpty(icfaxtel))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106829), NullIfEmpty(icpagetel))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106844), NullIfEmpty(company_email))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(53157), NullIfEmpty(company_notes))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(57787), NullIfEmpty(iccontactname))
+            icincmd.Parameters.AddWithValue(DataAccess.FetchUserData(106877), NullIfEmpty(userDefined1))
             ' CLng turns a Nothing result into 0, so a statement that returns no row leaves icID
             ' at 0. A DBNull result throws and goes to the Catch.
             icID = CLng(icincmd.ExecuteScalar)
@@ -119,9 +119,9 @@ Partial Public Class frmInsuranceCompany
             ' The log entry is keyed by the returned id for a new company and by the picker's id
             ' for an existing one.
             If bEmpSelect = True Then
-                oDBC.InsertLogs(l_str_Insert, insertquery, icID)
+                InsertAudit(l_str_Insert, insertquery, icID)
             Else
-                oDBC.InsertLogs(l_str_Insert, insertquery, oldicID)
+                InsertAudit(l_str_Insert, insertquery, oldicID)
             End If
             gConnection.Close()
         Catch ex As Exception
@@ -139,11 +139,11 @@ Partial Public Class frmInsuranceCompany
         qry_select = DataAccess.FetchUserData(60093)
         ' Entry 0 carries value 0 (nxt_cid is never changed above), and SelectedIndex = 0 below
         ' leaves the picker on that entry.
-        cboExistingICName.Items.Add(New ListValue(nxt_cid, qry_select))
-        oDBC.SetCombo(cboExistingICName, DataAccess.FetchUserData(104474), 0)
+        cboExistingICName.Items.Add(New Combo_Item(nxt_cid, qry_select))
+        FillComboBox(cboExistingICName, DataAccess.FetchUserData(104474), 0)
         cboExistingICName.SelectedIndex = 0
         Me.Refresh()
-        GeneralFunctions.UserOperation(DataAccess.FetchUserData(41343))
+        FadeMessageBox(DataAccess.FetchUserData(41343))
     End Sub
 
     ''' <summary>
@@ -291,4 +291,17 @@ Partial Public Class frmInsuranceCompany
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' Takes the next company number for the blank record.
+    ''' </summary>
+    Private Sub getNewICId()
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            icID = CLng(New SqlCommand("SELECT ISNULL(MAX(InsID), 0) + 1 FROM Insurance_Maintenance", gConnection).ExecuteScalar())
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
 End Class

@@ -19,3 +19,54 @@ Public NotInheritable Class ResourceSQL
         End Get
     End Property
 End Class
+
+''' <summary>
+''' The resource names frmReferringProvider reads its table names, procedure names and messages by.
+''' </summary>
+Public NotInheritable Class RESX
+    Public Shared ReadOnly Property ReferringProviders As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+    Public Shared ReadOnly Property DB_Update As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+    Public Shared ReadOnly Property WithAudit As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+    Public Shared ReadOnly Property NO As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+    Public Shared ReadOnly Property APPDATA_UPDATE_REJECTED As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+    Public Shared ReadOnly Property MODULE_MIX As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+    Public Shared ReadOnly Property ReferringProviderMix As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+    Public Shared ReadOnly Property HistoryReferringProviders As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+    Public Shared ReadOnly Property SP_getHistoryReferringProviders As String
+        Get
+            Return String.Empty
+        End Get
+    End Property
+End Class

@@ -1,6 +1,118 @@
 Partial Class frmFormLetters
     Inherits DevExpress.XtraEditors.XtraForm
 
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.designerCommandItem1 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem1", .Caption = "Command 1"}
+        Me.designerSubItem1 = New DevExpress.XtraBars.BarSubItem() With {.Name = "designerSubItem1", .Caption = "1"}
+        Me.designerCommandItem2 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem2", .Caption = "Command 2"}
+        Me.designerCommandItem3 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem3", .Caption = "Command 3"}
+        Me.designerSubItem2 = New DevExpress.XtraBars.BarSubItem() With {.Name = "designerSubItem2", .Caption = "2"}
+        Me.designerCommandItem4 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem4", .Caption = "Command 4"}
+        Me.designerCommandItem5 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem5", .Caption = "Command 5"}
+        Me.designerSubItem3 = New DevExpress.XtraBars.BarSubItem() With {.Name = "designerSubItem3", .Caption = "3"}
+        Me.designerCheckItem1 = New DevExpress.XtraReports.UserDesigner.CommandBarCheckItem() With {.Name = "designerCheckItem1", .Caption = "Check 1"}
+        Me.designerCommandItem6 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem6", .Caption = "Command 6"}
+        Me.designerCommandItem7 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem7", .Caption = "Command 7"}
+        Me.designerCommandItem8 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem8", .Caption = "Command 8"}
+        Me.designerMdiChildrenListItem = New DevExpress.XtraBars.BarMdiChildrenListItem() With {.Name = "designerMdiChildrenListItem", .Caption = "Mdi Children List"}
+        Me.designerEditItem1 = New DevExpress.XtraBars.BarEditItem() With {.Name = "designerEditItem1", .Caption = "Edit 1"}
+        Me.designerRecentlyUsedItemsComboBox = New DevExpress.XtraReports.UserDesigner.RecentlyUsedItemsComboBox()
+        Me.designerEditItem2 = New DevExpress.XtraBars.BarEditItem() With {.Name = "designerEditItem2", .Caption = "Edit 2"}
+        Me.designerRepositoryComboBox1 = New DevExpress.XtraReports.UserDesigner.DesignRepositoryItemComboBox()
+        Me.designerBar = New DevExpress.XtraReports.UserDesigner.DesignBar() With {.BarName = "designerBar", .Text = "Bar"}
+        Me.designerStaticItem = New DevExpress.XtraBars.BarStaticItem() With {.Name = "designerStaticItem", .Caption = "Static"}
+        Me.designerCommandItem9 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem9", .Caption = "Command 9"}
+        Me.designerZoomBarEditItem = New DevExpress.XtraReports.UserDesigner.XRZoomBarEditItem() With {.Name = "designerZoomBarEditItem", .Caption = "Zoom Bar Edit"}
+        Me.designerRepositoryComboBox2 = New DevExpress.XtraReports.UserDesigner.DesignRepositoryItemComboBox()
+        Me.designerCommandItem10 = New DevExpress.XtraReports.UserDesigner.CommandBarItem() With {.Name = "designerCommandItem10", .Caption = "Command 10"}
+        Me.designerDockControl1 = New DevExpress.XtraBars.BarDockControl() With {.Name = "designerDockControl1"}
+        Me.designerDockControl2 = New DevExpress.XtraBars.BarDockControl() With {.Name = "designerDockControl2"}
+        Me.designerDockControl3 = New DevExpress.XtraBars.BarDockControl() With {.Name = "designerDockControl3"}
+        Me.designerDockControl4 = New DevExpress.XtraBars.BarDockControl() With {.Name = "designerDockControl4"}
+        Me.xrDesignMdiController = New DevExpress.XtraReports.UserDesigner.XRDesignMdiController(Me.components)
+        Me.xtraTabbedMdiManager = New DevExpress.XtraTabbedMdi.XtraTabbedMdiManager()
+        Me.richEditCommonBar = New DevExpress.XtraRichEdit.UI.CommonBar() With {.BarName = "richEditCommonBar", .Text = "Common Bar"}
+        Me.richEditFileNewItem = New DevExpress.XtraRichEdit.UI.FileNewItem() With {.Name = "richEditFileNewItem", .Caption = "File New"}
+        Me.richEditFileOpenItem = New DevExpress.XtraRichEdit.UI.FileOpenItem() With {.Name = "richEditFileOpenItem", .Caption = "File Open"}
+        Me.richEditFileSaveItem = New DevExpress.XtraRichEdit.UI.FileSaveItem() With {.Name = "richEditFileSaveItem", .Caption = "File Save"}
+        Me.richEditFileSaveAsItem = New DevExpress.XtraRichEdit.UI.FileSaveAsItem() With {.Name = "richEditFileSaveAsItem", .Caption = "File Save As"}
+        Me.richEditQuickPrintItem = New DevExpress.XtraRichEdit.UI.QuickPrintItem() With {.Name = "richEditQuickPrintItem", .Caption = "Quick Print"}
+        Me.richEditPrintItem = New DevExpress.XtraRichEdit.UI.PrintItem() With {.Name = "richEditPrintItem", .Caption = "Print"}
+        Me.richEditPrintPreviewItem = New DevExpress.XtraRichEdit.UI.PrintPreviewItem() With {.Name = "richEditPrintPreviewItem", .Caption = "Print Preview"}
+        Me.richEditUndoItem = New DevExpress.XtraRichEdit.UI.UndoItem() With {.Name = "richEditUndoItem", .Caption = "Undo"}
+        Me.richEditRedoItem = New DevExpress.XtraRichEdit.UI.RedoItem() With {.Name = "richEditRedoItem", .Caption = "Redo"}
+        Me.richEditClipboardBar = New DevExpress.XtraRichEdit.UI.ClipboardBar() With {.BarName = "richEditClipboardBar", .Text = "Clipboard Bar"}
+        Me.richEditCutItem = New DevExpress.XtraRichEdit.UI.CutItem() With {.Name = "richEditCutItem", .Caption = "Cut"}
+        Me.richEditCopyItem = New DevExpress.XtraRichEdit.UI.CopyItem() With {.Name = "richEditCopyItem", .Caption = "Copy"}
+        Me.richEditPasteItem = New DevExpress.XtraRichEdit.UI.PasteItem() With {.Name = "richEditPasteItem", .Caption = "Paste"}
+        Me.richEditFontBar = New DevExpress.XtraRichEdit.UI.FontBar() With {.BarName = "richEditFontBar", .Text = "Font Bar"}
+        Me.richEditChangeFontNameItem = New DevExpress.XtraRichEdit.UI.ChangeFontNameItem() With {.Name = "richEditChangeFontNameItem", .Caption = "Change Font Name"}
+        Me.richEditRepositoryFontEdit = New DevExpress.XtraEditors.Repository.RepositoryItemFontEdit()
+        Me.richEditChangeFontSizeItem = New DevExpress.XtraRichEdit.UI.ChangeFontSizeItem() With {.Name = "richEditChangeFontSizeItem", .Caption = "Change Font Size"}
+        Me.richEditRepositoryFontSizeEdit = New DevExpress.XtraRichEdit.Design.RepositoryItemRichEditFontSizeEdit()
+        Me.richEditChangeFontColorItem = New DevExpress.XtraRichEdit.UI.ChangeFontColorItem() With {.Name = "richEditChangeFontColorItem", .Caption = "Change Font Color"}
+        Me.richEditChangeFontBackColorItem = New DevExpress.XtraRichEdit.UI.ChangeFontBackColorItem() With {.Name = "richEditChangeFontBackColorItem", .Caption = "Change Font Back Color"}
+        Me.richEditToggleFontBoldItem = New DevExpress.XtraRichEdit.UI.ToggleFontBoldItem() With {.Name = "richEditToggleFontBoldItem", .Caption = "Toggle Font Bold"}
+        Me.richEditToggleFontItalicItem = New DevExpress.XtraRichEdit.UI.ToggleFontItalicItem() With {.Name = "richEditToggleFontItalicItem", .Caption = "Toggle Font Italic"}
+        Me.richEditToggleFontUnderlineItem = New DevExpress.XtraRichEdit.UI.ToggleFontUnderlineItem() With {.Name = "richEditToggleFontUnderlineItem", .Caption = "Toggle Font Underline"}
+        Me.richEditToggleFontDoubleUnderlineItem = New DevExpress.XtraRichEdit.UI.ToggleFontDoubleUnderlineItem() With {.Name = "richEditToggleFontDoubleUnderlineItem", .Caption = "Toggle Font Double Underline"}
+        Me.richEditToggleFontStrikeoutItem = New DevExpress.XtraRichEdit.UI.ToggleFontStrikeoutItem() With {.Name = "richEditToggleFontStrikeoutItem", .Caption = "Toggle Font Strikeout"}
+        Me.richEditToggleFontDoubleStrikeoutItem = New DevExpress.XtraRichEdit.UI.ToggleFontDoubleStrikeoutItem() With {.Name = "richEditToggleFontDoubleStrikeoutItem", .Caption = "Toggle Font Double Strikeout"}
+        Me.richEditToggleFontSuperscriptItem = New DevExpress.XtraRichEdit.UI.ToggleFontSuperscriptItem() With {.Name = "richEditToggleFontSuperscriptItem", .Caption = "Toggle Font Superscript"}
+        Me.richEditToggleFontSubscriptItem = New DevExpress.XtraRichEdit.UI.ToggleFontSubscriptItem() With {.Name = "richEditToggleFontSubscriptItem", .Caption = "Toggle Font Subscript"}
+        Me.richEditChangeTextCaseItem = New DevExpress.XtraRichEdit.UI.ChangeTextCaseItem() With {.Name = "richEditChangeTextCaseItem", .Caption = "Change Text Case"}
+        Me.richEditMakeTextUpperCaseItem = New DevExpress.XtraRichEdit.UI.MakeTextUpperCaseItem() With {.Name = "richEditMakeTextUpperCaseItem", .Caption = "Make Text Upper Case"}
+        Me.designerBarManager = New DevExpress.XtraReports.UserDesigner.XRDesignBarManager(Me.components)
+        CType(Me.designerBarManager, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'designerBarManager
+        '
+        Me.designerBarManager.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.designerBar, Me.richEditCommonBar, Me.richEditClipboardBar, Me.richEditFontBar})
+        Me.designerBarManager.DockControls.AddRange(New DevExpress.XtraBars.BarDockControl() {Me.designerDockControl1, Me.designerDockControl2, Me.designerDockControl3, Me.designerDockControl4})
+        Me.designerBarManager.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.designerCommandItem1, Me.designerSubItem1, Me.designerCommandItem2, Me.designerCommandItem3, Me.designerSubItem2, Me.designerCommandItem4, Me.designerCommandItem5, Me.designerSubItem3, Me.designerCheckItem1, Me.designerCommandItem6, Me.designerCommandItem7, Me.designerCommandItem8, Me.designerMdiChildrenListItem, Me.designerEditItem1, Me.designerEditItem2, Me.designerStaticItem, Me.designerCommandItem9, Me.designerZoomBarEditItem, Me.designerCommandItem10, Me.richEditFileNewItem, Me.richEditFileOpenItem, Me.richEditFileSaveItem, Me.richEditFileSaveAsItem, Me.richEditQuickPrintItem, Me.richEditPrintItem, Me.richEditPrintPreviewItem, Me.richEditUndoItem, Me.richEditRedoItem, Me.richEditCutItem, Me.richEditCopyItem, Me.richEditPasteItem, Me.richEditChangeFontNameItem, Me.richEditChangeFontSizeItem, Me.richEditChangeFontColorItem, Me.richEditChangeFontBackColorItem, Me.richEditToggleFontBoldItem, Me.richEditToggleFontItalicItem, Me.richEditToggleFontUnderlineItem, Me.richEditToggleFontDoubleUnderlineItem, Me.richEditToggleFontStrikeoutItem, Me.richEditToggleFontDoubleStrikeoutItem, Me.richEditToggleFontSuperscriptItem, Me.richEditToggleFontSubscriptItem, Me.richEditChangeTextCaseItem, Me.richEditMakeTextUpperCaseItem})
+        Me.designerBarManager.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.designerRecentlyUsedItemsComboBox, Me.designerRepositoryComboBox1, Me.designerRepositoryComboBox2, Me.richEditRepositoryFontEdit, Me.richEditRepositoryFontSizeEdit})
+        Me.designerBarManager.MainMenu = Me.designerBar
+        Me.designerBarManager.XRDesignPanel = Me.xrDesignMdiController
+        Me.designerBarManager.Form = Me
+        Me.designerSubItem1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem3)})
+        Me.designerSubItem2.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem4), New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem5)})
+        Me.designerSubItem3.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.designerCheckItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem6), New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem7), New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem8), New DevExpress.XtraBars.LinkPersistInfo(Me.designerMdiChildrenListItem)})
+        Me.designerBar.DockRow = 0
+        Me.designerBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.designerSubItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.designerSubItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.designerSubItem3), New DevExpress.XtraBars.LinkPersistInfo(Me.designerEditItem1), New DevExpress.XtraBars.LinkPersistInfo(Me.designerEditItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.designerStaticItem), New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem9), New DevExpress.XtraBars.LinkPersistInfo(Me.designerZoomBarEditItem), New DevExpress.XtraBars.LinkPersistInfo(Me.designerCommandItem10)})
+        Me.richEditCommonBar.DockRow = 1
+        Me.richEditCommonBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.richEditFileNewItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditFileOpenItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditFileSaveItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditFileSaveAsItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditQuickPrintItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditPrintItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditPrintPreviewItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditUndoItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditRedoItem)})
+        Me.richEditClipboardBar.DockRow = 1
+        Me.richEditClipboardBar.DockCol = 1
+        Me.richEditClipboardBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.richEditCutItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditCopyItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditPasteItem)})
+        Me.richEditFontBar.DockRow = 1
+        Me.richEditFontBar.DockCol = 2
+        Me.richEditFontBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.richEditChangeFontNameItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditChangeFontSizeItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditChangeFontColorItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditChangeFontBackColorItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditToggleFontBoldItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditToggleFontItalicItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditToggleFontUnderlineItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditToggleFontDoubleUnderlineItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditToggleFontStrikeoutItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditToggleFontDoubleStrikeoutItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditToggleFontSuperscriptItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditToggleFontSubscriptItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditChangeTextCaseItem), New DevExpress.XtraBars.LinkPersistInfo(Me.richEditMakeTextUpperCaseItem)})
+        Me.designerEditItem1.Edit = Me.designerRecentlyUsedItemsComboBox
+        Me.designerEditItem2.Edit = Me.designerRepositoryComboBox1
+        Me.designerZoomBarEditItem.Edit = Me.designerRepositoryComboBox2
+        Me.richEditChangeFontNameItem.Edit = Me.richEditRepositoryFontEdit
+        Me.richEditChangeFontSizeItem.Edit = Me.richEditRepositoryFontSizeEdit
+        Me.designerDockControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.designerDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.designerDockControl3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.designerDockControl4.Dock = System.Windows.Forms.DockStyle.Right
+        '
+        'frmFormLetters
+        '
+        Me.ClientSize = New System.Drawing.Size(900, 620)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.designerDockControl4, Me.designerDockControl3, Me.designerDockControl2, Me.designerDockControl1})
+        Me.IsMdiContainer = True
+        Me.Name = "frmFormLetters"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Form Letters"
+        CType(Me.designerBarManager, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
     ''' <summary>
     ''' WithEvents lets Handles clauses bind to these fields, and assigning a new instance to one
     ''' moves its handlers to that instance. Renaming a field or changing it to a type without the
@@ -51,6 +163,7 @@ Partial Class frmFormLetters
     ''' </summary>
     Friend WithEvents xrDesignMdiController As DevExpress.XtraReports.UserDesigner.XRDesignMdiController
     Friend WithEvents xtraTabbedMdiManager As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager
+    Friend WithEvents designerBarManager As DevExpress.XtraReports.UserDesigner.XRDesignBarManager
     Friend WithEvents richEditCommonBar As DevExpress.XtraRichEdit.UI.CommonBar
     Friend WithEvents richEditFileNewItem As DevExpress.XtraRichEdit.UI.FileNewItem
     Friend WithEvents richEditFileOpenItem As DevExpress.XtraRichEdit.UI.FileOpenItem

@@ -9,7 +9,7 @@ Imports DevExpress.XtraScheduler.Native
 Partial Public Class frmAppointmentCustom
     Inherits Form
 
-    Private Sub barSave_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub barSave_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click, btnOK.Click
 
         'save action
 
@@ -25,7 +25,7 @@ Partial Public Class frmAppointmentCustom
         Dim dtGridEndTime As DateTime
 
         ' An empty patient field stops the save before anything is changed.
-        If cmbLocation.Text = "" Then
+        If txtPatient.Text = "" Then
             MsgBox("Appointment needs to be attach to a patient" & vbNewLine & "Please select a patient.", MsgBoxStyle.Information, "New Appointment")
             Exit Sub
         End If
@@ -46,7 +46,7 @@ Partial Public Class frmAppointmentCustom
             ' The Then branch is empty on purpose, so only the Else rejects. Both bounds are
             ' inclusive: a start equal to the opening time or an end equal to the closing time is
             ' accepted.
-            If Not teStart.Time < dtGridStartTime And Not teEnd.Time > dtGridEndTime Then
+            If Not cmbStartTime.Time < dtGridStartTime And Not cmbEndTime.Time > dtGridEndTime Then
 
             Else
                 MsgBox("Appointment time is outside the opening times" & vbCrLf & "Please select another time slot.", MsgBoxStyle.Exclamation, "Opening Times")
@@ -86,28 +86,28 @@ Partial Public Class frmAppointmentCustom
             'set subject as it does not link to a field
             controller.Subject = txtSubject.Text
 
-            controller.SetStatus(cbeStatus.Status)
+            controller.SetStatus(cmbStatus.Status)
 
-            controller.SetLabel(cbeLabel.Label)
+            controller.SetLabel(cmbLabel.Label)
 
-            controller.AllDay = cbeAllDay.Checked
+            controller.AllDay = chkAllDay.Checked
 
             'populate custom controller
 
-            controller.DisplayStart = deDateBox.DateTime.Date() + teStart.Time.TimeOfDay
-            controller.DisplayEnd = deDateBoxEnd.DateTime.Date() + teEnd.Time.TimeOfDay
+            controller.DisplayStart = dtDate.DateTime.Date() + cmbStartTime.Time.TimeOfDay
+            controller.DisplayEnd = dtDateEnd.DateTime.Date() + cmbEndTime.Time.TimeOfDay
             controller.Description = Trim(txtDescription.Text)
-            controller.CustomName = txtCustomName.Text
-            controller.CustomStatus = txtCustomStatus.Text
-            controller.PatientId = CType(cmbLocation.SelectedItem, Combo_Item).Item_Value
+            controller.CustomName = txtAppointmentFor.Text
+            controller.CustomStatus = cmbCustomStatus.Text
+            controller.PatientId = CType(txtPatient.SelectedItem, Combo_Item).Item_Value
             controller.DateEntered = Now()
             controller.UserId = gLoginID
             ' CInt of a Boolean gives -1 for True and 0 for False, and that is the value stored.
-            controller.Transportation = CInt(ceTransportation.Checked)
-            controller.TransportationAddress = txtTransportationAddress.Text
-            controller.TransportationRemarks = Trim(txtTransportationRemarks.Text)
-            controller.Alert = CInt(ceAlerts.Checked)
-            controller.AlertActive = CInt(ceAlertsActive.Checked)
+            controller.Transportation = CInt(cbTransportation.Checked)
+            controller.TransportationAddress = txtTranspoAdd.Text
+            controller.TransportationRemarks = Trim(txtTranspo.Text)
+            controller.Alert = CInt(cbAlertMessage.Checked)
+            controller.AlertActive = CInt(cbAlert.Checked)
             controller.AlertRemarks = Trim(txtAlertRemarks.Text)
 
             controller.LocationId = intLocationId
@@ -118,8 +118,8 @@ Partial Public Class frmAppointmentCustom
 
             'populate start date and end date
             If CDate(controller.OrigStartDate.ToString) = Date.MinValue Then
-                controller.OrigStartDate = deDateBox.DateTime.Date() + teStart.Time.TimeOfDay
-                controller.OrigEndDate = deDateBoxEnd.DateTime.Date() + teEnd.Time.TimeOfDay
+                controller.OrigStartDate = dtDate.DateTime.Date() + cmbStartTime.Time.TimeOfDay
+                controller.OrigEndDate = dtDateEnd.DateTime.Date() + cmbEndTime.Time.TimeOfDay
             End If
 
             controller.ApplyChanges()
@@ -135,13 +135,13 @@ Partial Public Class frmAppointmentCustom
 
                 If blnIsConnected Then
 
-                    intAppointmentCounter = GetAppointmentCounter(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
+                    intAppointmentCounter = GetAppointmentCounter(CType(txtPatient.SelectedItem, Combo_Item).Item_Value)
 
                 End If
 
                 If blnIsConnectedLocation Then
 
-                    intAppointmentLocationCounter = GetAppointmentLocationCounter(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
+                    intAppointmentLocationCounter = GetAppointmentLocationCounter(CType(txtPatient.SelectedItem, Combo_Item).Item_Value)
 
                 End If
 
@@ -172,7 +172,7 @@ Partial Public Class frmAppointmentCustom
 
                 End If
 
-                SendAppointmentNotifs(ckEmailReminder.Checked, intAppointmentId)
+                SendAppointmentNotifs(chkSendEmail.Checked, intAppointmentId)
                 SendSMS(chbSendSMS.Checked, intAppointmentId)
                 ' With a cellphone value, both the appointment SMS and the confirmation SMS are
                 ' sent. Otherwise only the appointment SMS is sent.
@@ -196,7 +196,7 @@ Partial Public Class frmAppointmentCustom
                 intLastAppointmentId = GetAppointment()
             End If
 
-            SendAppointmentNotifs(ckEmailReminder.Checked, intLastAppointmentId)
+            SendAppointmentNotifs(chkSendEmail.Checked, intLastAppointmentId)
             SendSMS(chbSendSMS.Checked, intLastAppointmentId)
 
             If strCellphone <> "" Then
@@ -226,10 +226,10 @@ Partial Public Class frmAppointmentCustom
             objApp.Description = controller.Description
             objApp.ResourceId = controller.ResourceId
 
-            objApp.Start = frmRecurrenceCustom.dteStartDate.Text & " " & teStart.Text
+            objApp.Start = frmRecurrenceCustom.dteStartDate.Text & " " & cmbStartTime.Text
             ' The length comes from the time editors, not from the dates. For example, 09:00 to
             ' 10:30 gives 90 minutes, so each occurrence keeps the same duration.
-            objApp.End = objApp.Start.AddMinutes(DateDiff(DateInterval.Minute, teStart.Time, teEnd.Time))
+            objApp.End = objApp.Start.AddMinutes(DateDiff(DateInterval.Minute, cmbStartTime.Time, cmbEndTime.Time))
 
             'check if a recurrence pattern is selected
             If frmRecurrenceCustom.optDaily.Checked Then
@@ -568,7 +568,7 @@ Partial Public Class frmAppointmentCustom
                 ' go out once per occurrence.
                 intNewAppointmentId = GetDisplayedAppointmentId()
                 intNewAppointmentId = GetAppointment()
-                SendAppointmentNotifs(ckEmailReminder.Checked, intNewAppointmentId)
+                SendAppointmentNotifs(chkSendEmail.Checked, intNewAppointmentId)
                 SendSMS(chbSendSMS.Checked, intNewAppointmentId)
 
                 If strCellphone <> "" Then
@@ -581,9 +581,9 @@ Partial Public Class frmAppointmentCustom
                     datStart = CDate(strCellphone)
                     datEnd = CDate(strEndTime)
 
-                    My.Forms.frmAppointmentCustom.teStart.Time = CDate(datStart.Hour.ToString & ":" & datStart.Minute.ToString)
+                    My.Forms.frmAppointmentCustom.cmbStartTime.Time = CDate(datStart.Hour.ToString & ":" & datStart.Minute.ToString)
 
-                    My.Forms.frmAppointmentCustom.teEnd.Time = CDate(datEnd.Hour.ToString & ":" & datEnd.Minute.ToString)
+                    My.Forms.frmAppointmentCustom.cmbEndTime.Time = CDate(datEnd.Hour.ToString & ":" & datEnd.Minute.ToString)
 
                     ' The confirmation times take the date of each occurrence and the hour and
                     ' minute of datStart and datEnd. For example, an occurrence on day D with
@@ -617,14 +617,14 @@ Partial Public Class frmAppointmentCustom
 
             If blnIsConnected Then
 
-                intAppointmentCounter = GetAppointmentCounter(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
+                intAppointmentCounter = GetAppointmentCounter(CType(txtPatient.SelectedItem, Combo_Item).Item_Value)
 
             End If
 
 
             If blnIsConnectedLocation Then
 
-                intAppointmentLocationCounter = GetAppointmentLocationCounter(CType(cmbLocation.SelectedItem, Combo_Item).Item_Value)
+                intAppointmentLocationCounter = GetAppointmentLocationCounter(CType(txtPatient.SelectedItem, Combo_Item).Item_Value)
 
             End If
 

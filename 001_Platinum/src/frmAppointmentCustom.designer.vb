@@ -8,16 +8,16 @@ Partial Class frmAppointmentCustom
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Me.lblCustName = New System.Windows.Forms.Label
-        Me.cmbLocation = New System.Windows.Forms.ComboBox
-        Me.deDateBox = New DevExpress.XtraEditors.DateEdit
-        Me.teStart = New DevExpress.XtraEditors.TimeEdit
+        Me.cboSearchType = New System.Windows.Forms.ComboBox
+        Me.dteStartDate = New DevExpress.XtraEditors.DateEdit
+        Me.teStartTime = New DevExpress.XtraEditors.TimeEdit
         Me.lblStartDate = New System.Windows.Forms.Label
         Me.lblEndDate = New System.Windows.Forms.Label
-        Me.teEnd = New DevExpress.XtraEditors.TimeEdit
-        Me.deDateBoxEnd = New DevExpress.XtraEditors.DateEdit
-        Me.cbeAllDay = New DevExpress.XtraEditors.CheckEdit
-        Me.cbeStatus = New DevExpress.XtraScheduler.UI.AppointmentStatusEdit
-        Me.cbeLabel = New DevExpress.XtraScheduler.UI.AppointmentLabelEdit
+        Me.teEndTime = New DevExpress.XtraEditors.TimeEdit
+        Me.dteEndDate = New DevExpress.XtraEditors.DateEdit
+        Me.UcLmcCheck = New DevExpress.XtraEditors.CheckEdit
+        Me.ucStatusEdit = New DevExpress.XtraScheduler.UI.AppointmentStatusEdit
+        Me.ucLabelEdit = New DevExpress.XtraScheduler.UI.AppointmentLabelEdit
         Me.txtSub1 = New System.Windows.Forms.TextBox
         Me.txtCustId = New System.Windows.Forms.TextBox
         Me.txtSub2 = New System.Windows.Forms.TextBox
@@ -126,15 +126,26 @@ Partial Class frmAppointmentCustom
         Me.txtAlertRemarks = New System.Windows.Forms.TextBox
         Me.ckEmailReminder = New DevExpress.XtraEditors.CheckEdit
         Me.Button6 = New System.Windows.Forms.Button
-        CType(Me.deDateBox.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.deDateBox.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teStart.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.teEnd.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.deDateBoxEnd.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.deDateBoxEnd.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cbeAllDay.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cbeStatus.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cbeLabel.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        ' The designer's controls under the names the code uses.
+        Me.cmbLocation = Me.cboSearchType : Me.cbeAllDay = Me.UcLmcCheck
+        Me.deDateBox = Me.dteStartDate : Me.teStart = Me.teStartTime
+        Me.deDateBoxEnd = Me.dteEndDate : Me.teEnd = Me.teEndTime
+        Me.cbeStatus = Me.ucStatusEdit : Me.cbeLabel = Me.ucLabelEdit
+        Me.txtPatient = Me.cboSearchType : Me.chkAllDay = Me.UcLmcCheck
+        Me.dtDate = Me.dteStartDate : Me.cmbStartTime = Me.teStartTime : Me.dtDateEnd = Me.dteEndDate : Me.cmbEndTime = Me.teEndTime
+        Me.cmbStatus = Me.ucStatusEdit : Me.cmbLabel = Me.ucLabelEdit
+        Me.txtAppointmentFor = Me.txtCustomName : Me.cmbCustomStatus = Me.txtCustomStatus : Me.chkSendEmail = Me.ckEmailReminder
+        Me.cbTransportation = Me.ceTransportation : Me.txtTranspoAdd = Me.txtTransportationAddress : Me.txtTranspo = Me.txtTransportationRemarks
+        Me.cbAlertMessage = Me.ceAlerts : Me.cbAlert = Me.ceAlertsActive
+        CType(Me.dteStartDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dteStartDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.teStartTime.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.teEndTime.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dteEndDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dteEndDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UcLmcCheck.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ucStatusEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ucLabelEdit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ucUcCheck.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkOtherDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkOtherTime.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -151,39 +162,39 @@ Partial Class frmAppointmentCustom
         Me.lblCustName.Text = "Search By:"
         Me.lblCustName.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
-        'cmbLocation
+        'cboSearchType
         '
-        Me.cmbLocation.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
-        Me.cmbLocation.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
-        Me.cmbLocation.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbLocation.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmbLocation.FormattingEnabled = True
-        Me.cmbLocation.Location = New System.Drawing.Point(92, 12)
-        Me.cmbLocation.MaxDropDownItems = 10
-        Me.cmbLocation.Name = "cmbLocation"
-        Me.cmbLocation.Size = New System.Drawing.Size(186, 22)
-        Me.cmbLocation.TabIndex = 100
-        Me.cmbLocation.Tag = "Skip"
+        Me.cboSearchType.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.cboSearchType.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.cboSearchType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboSearchType.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboSearchType.FormattingEnabled = True
+        Me.cboSearchType.Location = New System.Drawing.Point(92, 12)
+        Me.cboSearchType.MaxDropDownItems = 10
+        Me.cboSearchType.Name = "cboSearchType"
+        Me.cboSearchType.Size = New System.Drawing.Size(186, 22)
+        Me.cboSearchType.TabIndex = 100
+        Me.cboSearchType.Tag = "Skip"
         '
-        'deDateBox
+        'dteStartDate
         '
-        Me.deDateBox.EditValue = Nothing
-        Me.deDateBox.Location = New System.Drawing.Point(92, 68)
-        Me.deDateBox.Name = "deDateBox"
-        Me.deDateBox.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.deDateBox.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.deDateBox.Size = New System.Drawing.Size(107, 20)
-        Me.deDateBox.TabIndex = 103
+        Me.dteStartDate.EditValue = Nothing
+        Me.dteStartDate.Location = New System.Drawing.Point(92, 68)
+        Me.dteStartDate.Name = "dteStartDate"
+        Me.dteStartDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dteStartDate.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.dteStartDate.Size = New System.Drawing.Size(107, 20)
+        Me.dteStartDate.TabIndex = 103
         '
-        'teStart
+        'teStartTime
         '
-        Me.teStart.EditValue = New Date(2010, 12, 28, 0, 0, 0, 0)
-        Me.teStart.Location = New System.Drawing.Point(209, 68)
-        Me.teStart.Name = "teStart"
-        Me.teStart.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.teStart.Properties.Mask.EditMask = "t"
-        Me.teStart.Size = New System.Drawing.Size(92, 20)
-        Me.teStart.TabIndex = 104
+        Me.teStartTime.EditValue = New Date(2010, 12, 28, 0, 0, 0, 0)
+        Me.teStartTime.Location = New System.Drawing.Point(209, 68)
+        Me.teStartTime.Name = "teStartTime"
+        Me.teStartTime.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.teStartTime.Properties.Mask.EditMask = "t"
+        Me.teStartTime.Size = New System.Drawing.Size(92, 20)
+        Me.teStartTime.TabIndex = 104
         '
         'lblStartDate
         '
@@ -203,52 +214,52 @@ Partial Class frmAppointmentCustom
         Me.lblEndDate.TabIndex = 105
         Me.lblEndDate.Text = "End Date:"
         '
-        'teEnd
+        'teEndTime
         '
-        Me.teEnd.EditValue = New Date(2010, 12, 28, 0, 0, 0, 0)
-        Me.teEnd.Location = New System.Drawing.Point(209, 91)
-        Me.teEnd.Name = "teEnd"
-        Me.teEnd.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.teEnd.Properties.Mask.EditMask = "t"
-        Me.teEnd.Size = New System.Drawing.Size(92, 20)
-        Me.teEnd.TabIndex = 106
+        Me.teEndTime.EditValue = New Date(2010, 12, 28, 0, 0, 0, 0)
+        Me.teEndTime.Location = New System.Drawing.Point(209, 91)
+        Me.teEndTime.Name = "teEndTime"
+        Me.teEndTime.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.teEndTime.Properties.Mask.EditMask = "t"
+        Me.teEndTime.Size = New System.Drawing.Size(92, 20)
+        Me.teEndTime.TabIndex = 106
         '
-        'deDateBoxEnd
+        'dteEndDate
         '
-        Me.deDateBoxEnd.EditValue = Nothing
-        Me.deDateBoxEnd.Location = New System.Drawing.Point(92, 91)
-        Me.deDateBoxEnd.Name = "deDateBoxEnd"
-        Me.deDateBoxEnd.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.deDateBoxEnd.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.deDateBoxEnd.Size = New System.Drawing.Size(107, 20)
-        Me.deDateBoxEnd.TabIndex = 105
+        Me.dteEndDate.EditValue = Nothing
+        Me.dteEndDate.Location = New System.Drawing.Point(92, 91)
+        Me.dteEndDate.Name = "dteEndDate"
+        Me.dteEndDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dteEndDate.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.dteEndDate.Size = New System.Drawing.Size(107, 20)
+        Me.dteEndDate.TabIndex = 105
         '
-        'cbeAllDay
+        'UcLmcCheck
         '
-        Me.cbeAllDay.Location = New System.Drawing.Point(244, 117)
-        Me.cbeAllDay.Name = "cbeAllDay"
-        Me.cbeAllDay.Properties.Caption = "UC/LMC"
-        Me.cbeAllDay.Size = New System.Drawing.Size(57, 19)
-        Me.cbeAllDay.TabIndex = 109
-        Me.cbeAllDay.TabStop = False
+        Me.UcLmcCheck.Location = New System.Drawing.Point(244, 117)
+        Me.UcLmcCheck.Name = "UcLmcCheck"
+        Me.UcLmcCheck.Properties.Caption = "UC/LMC"
+        Me.UcLmcCheck.Size = New System.Drawing.Size(57, 19)
+        Me.UcLmcCheck.TabIndex = 109
+        Me.UcLmcCheck.TabStop = False
         '
-        'cbeStatus
+        'ucStatusEdit
         '
-        Me.cbeStatus.Location = New System.Drawing.Point(92, 202)
-        Me.cbeStatus.Name = "cbeStatus"
-        Me.cbeStatus.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.cbeStatus.Size = New System.Drawing.Size(209, 20)
-        Me.cbeStatus.TabIndex = 108
+        Me.ucStatusEdit.Location = New System.Drawing.Point(92, 202)
+        Me.ucStatusEdit.Name = "ucStatusEdit"
+        Me.ucStatusEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ucStatusEdit.Size = New System.Drawing.Size(209, 20)
+        Me.ucStatusEdit.TabIndex = 108
         '
-        'cbeLabel
+        'ucLabelEdit
         '
-        Me.cbeLabel.Location = New System.Drawing.Point(92, 40)
-        Me.cbeLabel.Name = "cbeLabel"
-        Me.cbeLabel.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cbeLabel.Properties.Appearance.Options.UseFont = True
-        Me.cbeLabel.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.cbeLabel.Size = New System.Drawing.Size(209, 20)
-        Me.cbeLabel.TabIndex = 102
+        Me.ucLabelEdit.Location = New System.Drawing.Point(92, 40)
+        Me.ucLabelEdit.Name = "ucLabelEdit"
+        Me.ucLabelEdit.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ucLabelEdit.Properties.Appearance.Options.UseFont = True
+        Me.ucLabelEdit.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ucLabelEdit.Size = New System.Drawing.Size(209, 20)
+        Me.ucLabelEdit.TabIndex = 102
         '
         'txtSub1
         '
@@ -523,17 +534,17 @@ Partial Class frmAppointmentCustom
         Me.Controls.Add(Me.txtSub2)
         Me.Controls.Add(Me.txtCustId)
         Me.Controls.Add(Me.txtSub1)
-        Me.Controls.Add(Me.cbeLabel)
-        Me.Controls.Add(Me.cbeStatus)
-        Me.Controls.Add(Me.cbeAllDay)
-        Me.Controls.Add(Me.teEnd)
-        Me.Controls.Add(Me.deDateBoxEnd)
+        Me.Controls.Add(Me.ucLabelEdit)
+        Me.Controls.Add(Me.ucStatusEdit)
+        Me.Controls.Add(Me.UcLmcCheck)
+        Me.Controls.Add(Me.teEndTime)
+        Me.Controls.Add(Me.dteEndDate)
         Me.Controls.Add(Me.lblEndDate)
         Me.Controls.Add(Me.lblStartDate)
-        Me.Controls.Add(Me.teStart)
-        Me.Controls.Add(Me.deDateBox)
+        Me.Controls.Add(Me.teStartTime)
+        Me.Controls.Add(Me.dteStartDate)
         Me.Controls.Add(Me.lblCustName)
-        Me.Controls.Add(Me.cmbLocation)
+        Me.Controls.Add(Me.cboSearchType)
         Me.Controls.Add(Me.txtSourceAddr)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
@@ -542,15 +553,15 @@ Partial Class frmAppointmentCustom
         Me.Name = "frmAppointmentCustom"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Appointment Form Customer Details Search"
-        CType(Me.deDateBox.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.deDateBox.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teStart.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.teEnd.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.deDateBoxEnd.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.deDateBoxEnd.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cbeAllDay.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cbeStatus.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cbeLabel.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dteStartDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dteStartDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.teStartTime.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.teEndTime.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dteEndDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dteEndDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UcLmcCheck.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ucStatusEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ucLabelEdit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ucUcCheck.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkOtherDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkOtherTime.Properties, System.ComponentModel.ISupportInitialize).EndInit()
@@ -622,4 +633,27 @@ Partial Class frmAppointmentCustom
     Friend WithEvents Button13 As System.Windows.Forms.Button
     Friend WithEvents Button14 As System.Windows.Forms.Button
     Friend WithEvents chbSendSMS As System.Windows.Forms.CheckBox
+    Friend WithEvents cboSearchType As System.Windows.Forms.ComboBox
+    Friend WithEvents dteStartDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents teStartTime As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents dteEndDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents teEndTime As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents UcLmcCheck As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ucStatusEdit As DevExpress.XtraScheduler.UI.AppointmentStatusEdit
+    Friend WithEvents ucLabelEdit As DevExpress.XtraScheduler.UI.AppointmentLabelEdit
+    Friend WithEvents txtPatient As System.Windows.Forms.ComboBox
+    Friend WithEvents dtDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtDateEnd As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cmbStartTime As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents cmbEndTime As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents cmbStatus As DevExpress.XtraScheduler.UI.AppointmentStatusEdit
+    Friend WithEvents cmbLabel As DevExpress.XtraScheduler.UI.AppointmentLabelEdit
+    Friend WithEvents txtAppointmentFor As System.Windows.Forms.TextBox
+    Friend WithEvents cmbCustomStatus As System.Windows.Forms.TextBox
+    Friend WithEvents chkSendEmail As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cbTransportation As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtTranspoAdd As System.Windows.Forms.TextBox
+    Friend WithEvents txtTranspo As System.Windows.Forms.TextBox
+    Friend WithEvents cbAlertMessage As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cbAlert As DevExpress.XtraEditors.CheckEdit
 End Class

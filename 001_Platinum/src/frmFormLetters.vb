@@ -16,4 +16,11 @@ Partial Public Class frmFormLetters
         MyBase.Dispose(disposing)
     End Sub
 
+    ''' <summary>
+    ''' The form is the container the letter designer opens its design windows in.
+    ''' </summary>
+    Private Sub frmFormLetters_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        xrDesignMdiController.ContainerControl = Me
+    End Sub
+
 End Class

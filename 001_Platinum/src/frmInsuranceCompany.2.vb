@@ -3,9 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class frmInsuranceCompany
     Inherits System.Windows.Forms.Form
 
-    Dim ds As DataSet
-    Dim da As SqlDataAdapter
-    Dim isNewRecord As Boolean
+    Dim ds As New DataSet
+    Dim da As New SqlDataAdapter
 
     Friend WithEvents txtInsComAdd4 As System.Windows.Forms.TextBox
     Friend WithEvents txtICID As System.Windows.Forms.TextBox
@@ -60,7 +59,7 @@ Partial Public Class frmInsuranceCompany
             txtInsComName.Focus()
 
         Catch ex As Exception
-            ErrorTrappingEx(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
     End Sub
@@ -108,7 +107,7 @@ Partial Public Class frmInsuranceCompany
 
     Private Sub DisplayRecord()
 
-        Dim tmpid As Long = CType(cboInsComInsType.SelectedItem, ValueDescriptionPair).ID
+        Dim tmpid As Long = CType(cboInsComInsType.SelectedItem, Combo_Item).Item_Value
 
         ds.Clear()
         ds.Dispose()
@@ -117,26 +116,26 @@ Partial Public Class frmInsuranceCompany
         da.MissingSchemaAction = MissingSchemaAction.AddWithKey
         ' A new command is built on every call, so parameters from an earlier selection do not
         ' pile up.
-        da.SelectCommand = New SqlClient.SqlCommand("jmICBR", Cn)
+        da.SelectCommand = New SqlClient.SqlCommand("jmICBR", gConnection)
 
         Try
-            If Cn.State <> ConnectionState.Open Then
-                Cn.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
 
             da.SelectCommand.CommandType = CommandType.StoredProcedure
             da.SelectCommand.Parameters.AddWithValue("@InsID", tmpid)
 
         Catch ex As Exception
-            Cn.Close()
-            ErrorTrappingEx(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
         da.Fill(ds, "IC")
 
         da.Dispose()
-        Cn.Close()
+        gConnection.Close()
 
         With ds.Tables("IC")
             ' With no row returned, the fields keep the empty values set by ClearFields.
@@ -177,14 +176,14 @@ Partial Public Class frmInsuranceCompany
 
     End Sub
 
-    Private Sub btnInsComClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsComClose.Click
+    Private Sub btnInsComClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbtnClose.Click
         Me.Close()
     End Sub
 
-    Private Sub btnInsComSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsComSave.Click
+    Private Sub btnInsComSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbtnAccept.Click
 
 
-        Dim tmpID As Long = CType(cboInsComInsType.SelectedItem, ValueDescriptionPair).ID
+        Dim tmpID As Long = CType(cboInsComInsType.SelectedItem, Combo_Item).Item_Value
         Dim tmpCount As Long
         Dim nID As Long = 0
         Dim tAllIns As String
@@ -203,7 +202,7 @@ Partial Public Class frmInsuranceCompany
         If cboInsComInsType.SelectedIndex = 0 Then ' insert
             If tmpCount > 0 Then
                 ShowErrorMessage("M00197", "Error")
-                Cn.Close()
+                gConnection.Close()
                 Exit Sub
             End If
         Else
@@ -213,24 +212,24 @@ Partial Public Class frmInsuranceCompany
             If Trim(txtInsComName.Text) = cboInsComInsType.Text Then  'update
                 If tmpCount > 1 Then
                     ShowErrorMessage("M00197", "Error")
-                    Cn.Close()
+                    gConnection.Close()
                     Exit Sub
                 End If
             Else
                 If tmpCount > 0 Then
                     ShowErrorMessage("M00197", "Error")
-                    Cn.Close()
+                    gConnection.Close()
                     Exit Sub
                 End If
             End If
         End If
 
         If cboInsComInsType.SelectedIndex = 0 Then
-            isNewRecord = True
-            UpdateInsComRecord()
+            bEmpSelect = True
+            SaveicData()
         Else
-            isNewRecord = False
-            UpdateInsComRecord()
+            bEmpSelect = False
+            SaveicData()
         End If
 
 
@@ -246,9 +245,9 @@ Partial Public Class frmInsuranceCompany
         strDesc = ""
         nID = 0
         ' A blank entry with ID 0 goes first so the main screen can show no insurer selected.
-        frmMain.cboAllInsurance.Items.Add(New ValueDescriptionPair(nID, strDesc))
+        frmMain.cboAllInsurance.Items.Add(New Combo_Item(nID, strDesc))
 
-        LoadTableToCombo(frmMain.cboAllInsurance, "tbl_insurance", 0)
+        FillComboBox(frmMain.cboAllInsurance, "tbl_insurance", 0)
 
         frmMain.cboAllInsurance.Text = tAllIns
 
@@ -256,12 +255,68 @@ Partial Public Class frmInsuranceCompany
         strDesc = ""
         nID = 0
 
-        frmMain.cboPreferInsurance.Items.Add(New ValueDescriptionPair(nID, strDesc))
-        LoadTableToCombo(frmMain.cboPreferInsurance, "tbl_insurance", 0)
+        frmMain.cboPreferInsurance.Items.Add(New Combo_Item(nID, strDesc))
+        FillComboBox(frmMain.cboPreferInsurance, "tbl_insurance", 0)
 
         frmMain.cboPreferInsurance.Text = tPrefIns
 
 
     End Sub
 
+
+    Private Sub ClearScreen(ByVal frm As Form, ByVal panelName As String)
+        For Each ctl As Control In frm.Controls
+            If TypeOf ctl Is TextBoxBase Then ctl.Text = ""
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Leaves edit mode: the record selector can be used again.
+    ''' </summary>
+    Private Sub EndTransactionMode(ByVal frm As Form)
+        cboInsComInsType.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Lists the company codes held under the account number and shows the company code.
+    ''' </summary>
+    Private Sub LoadOneInsuranceToCombo(ByVal cbo As ComboBox, ByVal txtCodeBox As TextBox, ByVal accountNo As String)
+        cbo.Items.Clear()
+        Dim cmd As New SqlCommand("SELECT ICIcCode, ICcode FROM Insurance_Maintenance WHERE ICaccountno = @ICaccountno", gConnection)
+        cmd.Parameters.AddWithValue("@ICaccountno", accountNo)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                cbo.Items.Add("" & reader.GetValue(0))
+                txtCodeBox.Text = "" & reader.GetValue(1)
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' False, after a warning, when another company already has the name.
+    ''' </summary>
+    Private Function chkDuplicate(ByVal txt As TextBox, ByVal kind As String) As Boolean
+        Dim cmd As New SqlCommand("SELECT COUNT(*) FROM Insurance_Maintenance WHERE IC = @IC AND InsID <> @InsID", gConnection)
+        cmd.Parameters.AddWithValue("@IC", Trim(txt.Text))
+        cmd.Parameters.AddWithValue("@InsID", CType(cboInsComInsType.SelectedItem, Combo_Item).Item_Value)
+        Dim count As Integer
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            count = CInt(cmd.ExecuteScalar())
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        If count > 0 Then
+            MsgBox("This " & kind & " already exists.", MsgBoxStyle.Exclamation, "Insurance Company")
+            Return False
+        End If
+        Return True
+    End Function
 End Class

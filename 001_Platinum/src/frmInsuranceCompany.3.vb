@@ -18,13 +18,13 @@ Partial Public Class frmInsuranceCompany
 
         ' A company must be selected; SelectedItem must be a cComboBoxItem whose key identifies
         ' the row being saved.
-        intDRKey = CType(cboList.SelectedItem, clsComboObjects.cComboBoxItem).key   'datarow key
+        intDRKey = CType(cboList.SelectedItem, Combo_Item).Item_Value   'datarow key
         drHeader = dspw.Tables("tblInsuranceCo").Rows(0)            'datarow
         ' The index is taken before the list is refilled. It restores the same company only if the
         ' refill keeps the same order.
         intRowIndex = cboList.SelectedIndex
 
-        If cnTemp.cnConnect.State <> ConnectionState.Open Then cnTemp.cnConnect.Open()
+        If gConnection.State <> ConnectionState.Open Then gConnection.Open()
         Me.Cursor = Cursors.WaitCursor
 
         'update the header record
@@ -53,12 +53,12 @@ Partial Public Class frmInsuranceCompany
         Try
             ' The audit number is kept for UpdateAuditDone, which only runs once the update
             ' succeeds.
-            strAuditNum = cnTemp.CreateUpdateAudit(dspw, "tblInsuranceCo", "")
+            strAuditNum = CreateUpdateAudit(dspw, "tblInsuranceCo", "")
             strReplicationCommand = ""
             ' Only the CreateUpdate path can report a lock; the temp-table path has no lock check
             ' here.
-            If cnTemp.bServer_Connect = False Then
-                strReplicationCommand = cnTemp.CreateUpdate(dspw, "tblInsuranceCo", "key", intDRKey)
+            If bServer_Connect = False Then
+                strReplicationCommand = BuildConcurrentUpdateSql(dspw, "tblInsuranceCo", "key", intDRKey)
                 'retrieve the last 4 characters
                 strPolicyID = Microsoft.VisualBasic.Right(strReplicationCommand, 4)
                 'if the row just truncated is a ">, the record is locked and cannot be updated. Check first.
@@ -70,11 +70,11 @@ Partial Public Class frmInsuranceCompany
                     Exit Sub
                 End If
             Else
-                strReplicationCommand = cnTemp.CreateUpdateWithTempTable(dspw, "tblInsuranceCo", "key", intDRKey)
+                strReplicationCommand = BuildUpdateSql(dspw, "tblInsuranceCo", "key", intDRKey)
             End If
 
             'Update the database from the dataset
-            taPWIC.UpdateCommand = cnTemp.cnConnect.CreateCommand
+            taPWIC.UpdateCommand = gConnection.CreateCommand
             taPWIC.UpdateCommand.CommandText = strReplicationCommand
             ' DataAdapter.Update raises DBConcurrencyException when the update affects no rows.
             ' The row then still holds both Original and Current versions for ConcurrencyHandling
@@ -88,23 +88,23 @@ Partial Public Class frmInsuranceCompany
             Exit Sub
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            cnTemp.WriteErrorToLog(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
         ' These disposals and the reload below are reached only when the update succeeded.
         taPWIC.Dispose()
         dspw.Dispose()
-        cnTemp.UpdateAuditDone(strTemptableID, strAuditNum, intDRKey)
+        InsertAudit(strTemptableID, strAuditNum, intDRKey)
 
         ReloadCurrent()
         LoadInsuranceToDropdown()
         cboList.SelectedIndex = intRowIndex
         Dim iResult As Boolean = txtname.Focus()
-        cnTemp.cnConnect.Close()
+        gConnection.Close()
         Me.Cursor = Cursors.Default
         Me.Refresh()
-        clsActivityLog.LogActivity(strInsuranceCo)
+        InsertAudit("Insurance Company", "Updated", intDRKey)
     End Sub
     Private Sub ConcurrencyHandling()
         'for concurrency violation
@@ -117,7 +117,7 @@ Partial Public Class frmInsuranceCompany
         Dim dtCustomer As DataTable
         Dim intDRKey As Int64
 
-        intDRKey = CType(cboList.SelectedItem, clsComboObjects.cComboBoxItem).key
+        intDRKey = CType(cboList.SelectedItem, Combo_Item).Item_Value
         'clear the datagrid in case of reuse
         frmConcurrency.dgvConcurrency.Rows.Clear()
         dtCustomer = dspw.Tables("tblInsuranceCo")
@@ -144,21 +144,21 @@ Partial Public Class frmInsuranceCompany
         Dim da As New SqlDataAdapter
         Dim ds As New DataSet
 
-        intDRKey = CType(cboList.SelectedItem, clsComboObjects.cComboBoxItem).key
+        intDRKey = CType(cboList.SelectedItem, Combo_Item).Item_Value
         ds.Dispose()
         da.MissingSchemaAction = MissingSchemaAction.AddWithKey
-        da.SelectCommand = New SqlCommand("usp_Select_Concurrent_Data", cnTemp.cnConnect)
+        da.SelectCommand = New SqlCommand("usp_Select_Concurrent_Data", gConnection)
         Try
-            If cnTemp.cnConnect.State <> ConnectionState.Open Then
-                cnTemp.cnConnect.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
             da.SelectCommand.CommandType = CommandType.StoredProcedure
             da.SelectCommand.Parameters.AddWithValue("ikey", intDRKey)
         Catch ex As Exception
             ' If this setup fails, the connection is closed and the grid is left without database
             ' values.
-            cnTemp.cnConnect.Close()
-            cnTemp.WriteErrorToLog(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
 
@@ -166,7 +166,7 @@ Partial Public Class frmInsuranceCompany
         Try
             Dim iReturn As Int32 = da.Fill(ds, "currentdata")
             da.Dispose()
-            cnTemp.cnConnect.Close()
+            gConnection.Close()
             Dim dt As DataTable
 
             dt = ds.Tables("currentdata")
@@ -186,7 +186,7 @@ Partial Public Class frmInsuranceCompany
             End If
             dt = Nothing
         Catch ex As Exception
-            cnTemp.WriteErrorToLog(Me, ex.StackTrace, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
         ds.Dispose()
@@ -270,9 +270,25 @@ Partial Public Class frmInsuranceCompany
         searchstring = My.Resources.strSelectCompany
         ' The placeholder with key 0 is added first, so it sits at index 0 ahead of the loaded
         ' companies.
-        cboList.Items.Add(New clsComboObjects.cComboBoxItem(searchvalue, searchstring))
-        cnTemp.LoadDropdown(Me.cboList, My.Resources.strInsuranceCoLoad, 0)
+        cboList.Items.Add(New Combo_Item(searchvalue, searchstring))
+        FillComboBox(Me.cboList, My.Resources.strInsuranceCoLoad, 0)
     End Sub
 #End Region
 
+
+    ''' <summary>
+    ''' Reads the selected company's row again, so its Original values are the stored ones.
+    ''' </summary>
+    Private Sub ReloadCurrent()
+        dspw = New DataSet
+        taPWIC = New SqlDataAdapter("SELECT * FROM tblInsuranceCo WHERE [key] = @key", gConnection)
+        taPWIC.SelectCommand.Parameters.AddWithValue("@key", CType(cboList.SelectedItem, Combo_Item).Item_Value)
+        taPWIC.MissingSchemaAction = MissingSchemaAction.AddWithKey
+        Try
+            taPWIC.Fill(dspw, "tblInsuranceCo")
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
 End Class

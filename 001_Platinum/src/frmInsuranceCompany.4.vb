@@ -15,15 +15,15 @@ Partial Public Class frmInsuranceCompany
     Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
     Friend WithEvents txtCode As System.Windows.Forms.TextBox
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbtnCancel.Click
         Dim cmd As SqlCommand
         Dim intResult As Integer
         Dim iCompany As Long
         Dim strMessage As String = "Are you sure you want to add the new Insurance Company " & txtZIPCode.Text & "?"
 
         ' A company must be selected before saving, because the selected item is cast to
-        ' ValueDescriptionPair and its Value is read.
-        iCompany = CLng(CType(txtCompany.SelectedItem, ValueDescriptionPair).Value)
+        ' Combo_Item and its Item_Value is read.
+        iCompany = CLng(CType(txtCompany.SelectedItem, Combo_Item).Item_Value)
 
         Dim strsql, strInsPlan1, strClass As String
         Dim strMessage1 As String = ""
@@ -45,29 +45,29 @@ Partial Public Class frmInsuranceCompany
             DeleteRecord("Insurance_Plan", CInt(iCompany))
             DeleteRecord("Insurance_Class", CInt(iCompany))
 
-            cmd = New SqlCommand("paramInsPlan", gconnection)
+            cmd = New SqlCommand("paramInsPlan", gConnection)
             Try
                 ' The connection is shared, so it is opened only when it is not already open.
-                If gconnection.State <> ConnectionState.Open Then gconnection.Open()
+                If gConnection.State <> ConnectionState.Open Then gConnection.Open()
                 Dim Param1 As SqlParameter = _
                      cmd.Parameters.AddWithValue("@iCompany", iCompany)
                 cmd.CommandType = CommandType.StoredProcedure
                 ' If the procedure returns no row, CInt(Nothing) gives 0, which counts as no
                 ' duplicate.
                 intResult = CInt(cmd.ExecuteScalar())
-                gconnection.Close()
+                gConnection.Close()
                 cmd.Dispose()
 
                 ' A result of 1 means the company already exists, so the save stops before
                 ' UpdateRecord runs.
                 If intResult = 1 Then
-                    DisplayMessage(Me, "Company already exists", "Company already exists", False, "Existing Record")
+                    CreateErrorEMailMessage(Me, "Company already exists", "Company already exists", False, "Existing Record")
                     Exit Sub
                 End If
             Catch ex As Exception
                 ' The shared connection is closed on failure so later commands can open it again.
-                gconnection.Close()
-                DisplayMessage(Me, ex.StackTrace, ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
                 Exit Sub
             End Try
 
@@ -85,15 +85,15 @@ Partial Public Class frmInsuranceCompany
 
             ' Each list is reduced to one blank entry with value 0, and the captured text is then
             ' restored.
-            frmMain.cboInsPlan1.Items.Add(New ValueDescriptionPair(0, strMessage1))
-            ChangeCBValue(frmMain.cboInsPlan1, "Value", 0)
+            frmMain.cboInsPlan1.Items.Add(New Combo_Item(0, strMessage1))
+            FillComboBox(frmMain.cboInsPlan1, "Value", 0)
             frmMain.cboInsPlan1.Text = strInsPlan1
 
             frmMain.cboClass.Items.Clear()
             strMessage1 = ""
 
-            frmMain.cboClass.Items.Add(New ValueDescriptionPair(0, strMessage1))
-            ChangeCBValue(frmMain.cboClass, "Value", 0)
+            frmMain.cboClass.Items.Add(New Combo_Item(0, strMessage1))
+            FillComboBox(frmMain.cboClass, "Value", 0)
             frmMain.cboClass.Text = strClass
 
             Me.Refresh()
@@ -153,11 +153,11 @@ Partial Public Class frmInsuranceCompany
             txtCity.Items.Clear()
             sSQL = "generic.Query_Insurance_Maintenance "
             Try
-                Dim cmd As SqlCommand = New SqlCommand(sSQL, gconnection)
+                Dim cmd As SqlCommand = New SqlCommand(sSQL, gConnection)
                 Dim Param1 As SqlParameter = _
                      cmd.Parameters.AddWithValue("@Param1", txtCode.Text)
                 cmd.CommandType = CommandType.StoredProcedure
-                If gconnection.State = ConnectionState.Closed Then
+                If gConnection.State = ConnectionState.Closed Then
                     cmd.Connection.Open()
 
                 End If
@@ -170,11 +170,11 @@ Partial Public Class frmInsuranceCompany
                 End While
                 myreader.Close()
             Catch ex As Exception
-                DisplayMessage(Me, ex.StackTrace, ex.Message, True, "")
+                CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             End Try
 
             ' The connection is closed whether or not the lookup failed.
-            gconnection.Close()
+            gConnection.Close()
         End If
     End Sub
 
@@ -195,8 +195,47 @@ Partial Public Class frmInsuranceCompany
     End Sub
 
 
-    Private Sub btnInsurance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsurance.Click
+    Private Sub btnInsurance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddOthers.Click
         Dim myresult As DialogResult
         myresult = frmMaintenanceInsurancePlan.ShowDialog()
     End Sub
+
+    Private Sub DeleteRecord(ByVal tableName As String, ByVal iCompany As Integer)
+        Dim cmd As New SqlCommand("DELETE FROM " & tableName & " WHERE iCompany = @iCompany", gConnection)
+        cmd.Parameters.AddWithValue("@iCompany", iCompany)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the update for the company's row; a warning under the heading given when no row matched.
+    ''' </summary>
+    Private Sub UpdateRecord(ByVal heading As String, ByVal sql As String, ByVal iCompany As Long)
+        Dim cmd As New SqlCommand(sql & " WHERE InsID = @InsID", gConnection)
+        cmd.Parameters.AddWithValue("@InsID", iCompany)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            If cmd.ExecuteNonQuery() = 0 Then MsgBox("The record was not found.", MsgBoxStyle.Exclamation, heading)
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Sub AuditTrail_Save(ByVal action As String)
+        InsertAudit(action, Trim(txtZIPCode.Text), 0)
+    End Sub
+
+    Private Function ToProperCase(ByVal value As String) As String
+        Return StrConv(Trim(value), VbStrConv.ProperCase)
+    End Function
+
+    Private Function chkZipCode(ByVal code As String) As Boolean
+        Return code.Trim.All(AddressOf Char.IsDigit)
+    End Function
 End Class

@@ -25,7 +25,7 @@ Partial Class frmInsuranceCompany
         Me.mkinFaxNo = New System.Windows.Forms.MaskedTextBox()
         Me.txtAddress = New System.Windows.Forms.TextBox()
         Me.LblAddress = New System.Windows.Forms.Label()
-        Me.txtCity = New System.Windows.Forms.TextBox()
+        Me.txtCity = New System.Windows.Forms.ComboBox()
         Me.lblCityTown = New System.Windows.Forms.Label()
         Me.chkDefault = New System.Windows.Forms.CheckBox()
         Me.cboArea = New System.Windows.Forms.ComboBox()
@@ -46,6 +46,63 @@ Partial Class frmInsuranceCompany
         Me.ErrorProvider = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.txtOthers = New System.Windows.Forms.TextBox()
         Me.btnAddOthers = New DevExpress.XtraEditors.SimpleButton()
+        Me.txtInsComAdd4 = New System.Windows.Forms.TextBox()
+        Me.txtICID = New System.Windows.Forms.TextBox()
+        Me.txtInsComPIC1 = New System.Windows.Forms.TextBox()
+        Me.mtxtInsComMtel = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtInsComFax = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtInsComStaffTel = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtInsComTel = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtInsComSalesTel = New System.Windows.Forms.MaskedTextBox()
+        Me.txtInsComAdd2 = New System.Windows.Forms.TextBox()
+        Me.txtInsComID = New System.Windows.Forms.TextBox()
+        Me.cbInsComPanel = New System.Windows.Forms.CheckBox()
+        Me.cboICList = New System.Windows.Forms.ComboBox()
+        Me.txtInsComName = New System.Windows.Forms.TextBox()
+        Me.txtInsComLicenseNo = New System.Windows.Forms.TextBox()
+        Me.txtInsComEmail = New System.Windows.Forms.TextBox()
+        Me.cboInsComInsType = New System.Windows.Forms.ComboBox()
+        Me.txtInsComAccNo = New System.Windows.Forms.TextBox()
+        Me.txtInsuranceID = New System.Windows.Forms.TextBox()
+        Me.txtCellphoneNo = New System.Windows.Forms.TextBox()
+        Me.txtFaxNo = New System.Windows.Forms.TextBox()
+        Me.txtTelephoneNo = New System.Windows.Forms.TextBox()
+        Me.txtPrimaryContact = New System.Windows.Forms.TextBox()
+        Me.txtSecondaryContact = New System.Windows.Forms.TextBox()
+        Me.txtCompany = New System.Windows.Forms.ComboBox()
+        Me.txtEmail = New System.Windows.Forms.TextBox()
+        Me.txtState = New System.Windows.Forms.TextBox()
+        Me.txtFax = New System.Windows.Forms.MaskedTextBox()
+        Me.txtZipCode = New System.Windows.Forms.TextBox()
+        Me.cboList = New System.Windows.Forms.ComboBox()
+        Me.txtname = New System.Windows.Forms.TextBox()
+        Me.txtaddress1 = New System.Windows.Forms.TextBox()
+        Me.txtaddress2 = New System.Windows.Forms.TextBox()
+        Me.txtattention = New System.Windows.Forms.TextBox()
+        Me.txtzip = New System.Windows.Forms.TextBox()
+        Me.txtPhone = New System.Windows.Forms.TextBox()
+        Me.txtWebsite = New System.Windows.Forms.TextBox()
+        Me.txtEDI = New System.Windows.Forms.TextBox()
+        Me.txtEligibility = New System.Windows.Forms.TextBox()
+        Me.txtComment = New System.Windows.Forms.TextBox()
+        Me.txtPayerID = New System.Windows.Forms.TextBox()
+        Me.chkActive = New System.Windows.Forms.CheckBox()
+        Me.txtInsName = New System.Windows.Forms.TextBox()
+        Me.txtstr_Address = New System.Windows.Forms.TextBox()
+        Me.txtsuite_number = New System.Windows.Forms.TextBox()
+        Me.cboState = New System.Windows.Forms.ComboBox()
+        Me.txtzip_code = New System.Windows.Forms.TextBox()
+        Me.txtCounty = New System.Windows.Forms.TextBox()
+        Me.mskBustel = New System.Windows.Forms.MaskedTextBox()
+        Me.mskHometel = New System.Windows.Forms.MaskedTextBox()
+        Me.mskCellTel = New System.Windows.Forms.MaskedTextBox()
+        Me.mskFaxtel = New System.Windows.Forms.MaskedTextBox()
+        Me.mskPageTel = New System.Windows.Forms.MaskedTextBox()
+        Me.txtcontact_cname = New System.Windows.Forms.TextBox()
+        Me.txtNotes = New System.Windows.Forms.TextBox()
+        Me.CheckBox2 = New System.Windows.Forms.CheckBox()
+        Me.cboExistingICName = New System.Windows.Forms.ComboBox()
+        Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         CType(Me.ErrorProvider, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -235,7 +292,7 @@ Partial Class frmInsuranceCompany
         'txtCity
         '
         Me.txtCity.Font = New System.Drawing.Font(CStr(gFontName), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtCity.Location = New System.Drawing.Point(74, 220)
+        Me.txtCity.Location = New System.Drawing.Point(8, 394)
         Me.txtCity.Margin = New System.Windows.Forms.Padding(1)
         Me.txtCity.MaxLength = 30
         Me.txtCity.Name = "txtCity"
@@ -491,6 +548,7 @@ Partial Class frmInsuranceCompany
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(512, 386)
+        Me.AutoScroll = True
         Me.Controls.Add(Me.btnAddOthers)
         Me.Controls.Add(Me.txtOthers)
         Me.Controls.Add(Me.Label8)
@@ -535,8 +593,392 @@ Partial Class frmInsuranceCompany
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Insurance Company Information"
         CType(Me.ErrorProvider, System.ComponentModel.ISupportInitialize).EndInit()
+        '
+        'txtInsComAdd4
+        '
+        Me.txtInsComAdd4.Location = New System.Drawing.Point(201, 394)
+        Me.txtInsComAdd4.Name = "txtInsComAdd4"
+        '
+        'txtICID
+        '
+        Me.txtICID.Location = New System.Drawing.Point(309, 394)
+        Me.txtICID.Name = "txtICID"
+        '
+        'txtInsComPIC1
+        '
+        Me.txtInsComPIC1.Location = New System.Drawing.Point(417, 394)
+        Me.txtInsComPIC1.Name = "txtInsComPIC1"
+        '
+        'mtxtInsComMtel
+        '
+        Me.mtxtInsComMtel.Location = New System.Drawing.Point(525, 394)
+        Me.mtxtInsComMtel.Name = "mtxtInsComMtel"
+        '
+        'mtxtInsComFax
+        '
+        Me.mtxtInsComFax.Location = New System.Drawing.Point(8, 420)
+        Me.mtxtInsComFax.Name = "mtxtInsComFax"
+        '
+        'mtxtInsComStaffTel
+        '
+        Me.mtxtInsComStaffTel.Location = New System.Drawing.Point(116, 420)
+        Me.mtxtInsComStaffTel.Name = "mtxtInsComStaffTel"
+        '
+        'mtxtInsComTel
+        '
+        Me.mtxtInsComTel.Location = New System.Drawing.Point(224, 420)
+        Me.mtxtInsComTel.Name = "mtxtInsComTel"
+        '
+        'mtxtInsComSalesTel
+        '
+        Me.mtxtInsComSalesTel.Location = New System.Drawing.Point(332, 420)
+        Me.mtxtInsComSalesTel.Name = "mtxtInsComSalesTel"
+        '
+        'txtInsComAdd2
+        '
+        Me.txtInsComAdd2.Location = New System.Drawing.Point(440, 420)
+        Me.txtInsComAdd2.Name = "txtInsComAdd2"
+        '
+        'txtInsComID
+        '
+        Me.txtInsComID.Location = New System.Drawing.Point(548, 420)
+        Me.txtInsComID.Name = "txtInsComID"
+        '
+        'cbInsComPanel
+        '
+        Me.cbInsComPanel.Location = New System.Drawing.Point(8, 446)
+        Me.cbInsComPanel.Name = "cbInsComPanel"
+        Me.cbInsComPanel.Text = "InsComPanel"
+        '
+        'cboICList
+        '
+        Me.cboICList.Location = New System.Drawing.Point(120, 446)
+        Me.cboICList.Name = "cboICList"
+        '
+        'txtInsComName
+        '
+        Me.txtInsComName.Location = New System.Drawing.Point(249, 446)
+        Me.txtInsComName.Name = "txtInsComName"
+        '
+        'txtInsComLicenseNo
+        '
+        Me.txtInsComLicenseNo.Location = New System.Drawing.Point(357, 446)
+        Me.txtInsComLicenseNo.Name = "txtInsComLicenseNo"
+        '
+        'txtInsComEmail
+        '
+        Me.txtInsComEmail.Location = New System.Drawing.Point(465, 446)
+        Me.txtInsComEmail.Name = "txtInsComEmail"
+        '
+        'cboInsComInsType
+        '
+        Me.cboInsComInsType.Location = New System.Drawing.Point(8, 476)
+        Me.cboInsComInsType.Name = "cboInsComInsType"
+        '
+        'txtInsComAccNo
+        '
+        Me.txtInsComAccNo.Location = New System.Drawing.Point(137, 476)
+        Me.txtInsComAccNo.Name = "txtInsComAccNo"
+        '
+        'txtInsuranceID
+        '
+        Me.txtInsuranceID.Location = New System.Drawing.Point(245, 476)
+        Me.txtInsuranceID.Name = "txtInsuranceID"
+        '
+        'txtCellphoneNo
+        '
+        Me.txtCellphoneNo.Location = New System.Drawing.Point(353, 476)
+        Me.txtCellphoneNo.Name = "txtCellphoneNo"
+        '
+        'txtFaxNo
+        '
+        Me.txtFaxNo.Location = New System.Drawing.Point(461, 476)
+        Me.txtFaxNo.Name = "txtFaxNo"
+        '
+        'txtTelephoneNo
+        '
+        Me.txtTelephoneNo.Location = New System.Drawing.Point(8, 503)
+        Me.txtTelephoneNo.Name = "txtTelephoneNo"
+        '
+        'txtPrimaryContact
+        '
+        Me.txtPrimaryContact.Location = New System.Drawing.Point(116, 503)
+        Me.txtPrimaryContact.Name = "txtPrimaryContact"
+        '
+        'txtSecondaryContact
+        '
+        Me.txtSecondaryContact.Location = New System.Drawing.Point(224, 503)
+        Me.txtSecondaryContact.Name = "txtSecondaryContact"
+        '
+        'txtCompany
+        '
+        Me.txtCompany.Location = New System.Drawing.Point(332, 503)
+        Me.txtCompany.Name = "txtCompany"
+        '
+        'txtEmail
+        '
+        Me.txtEmail.Location = New System.Drawing.Point(461, 503)
+        Me.txtEmail.Name = "txtEmail"
+        '
+        'txtState
+        '
+        Me.txtState.Location = New System.Drawing.Point(8, 530)
+        Me.txtState.Name = "txtState"
+        '
+        'txtFax
+        '
+        Me.txtFax.Location = New System.Drawing.Point(116, 530)
+        Me.txtFax.Name = "txtFax"
+        '
+        'txtZipCode
+        '
+        Me.txtZipCode.Location = New System.Drawing.Point(224, 530)
+        Me.txtZipCode.Name = "txtZipCode"
+        '
+        'cboList
+        '
+        Me.cboList.Location = New System.Drawing.Point(332, 530)
+        Me.cboList.Name = "cboList"
+        '
+        'txtname
+        '
+        Me.txtname.Location = New System.Drawing.Point(461, 530)
+        Me.txtname.Name = "txtname"
+        '
+        'txtaddress1
+        '
+        Me.txtaddress1.Location = New System.Drawing.Point(8, 557)
+        Me.txtaddress1.Name = "txtaddress1"
+        '
+        'txtaddress2
+        '
+        Me.txtaddress2.Location = New System.Drawing.Point(116, 557)
+        Me.txtaddress2.Name = "txtaddress2"
+        '
+        'txtattention
+        '
+        Me.txtattention.Location = New System.Drawing.Point(224, 557)
+        Me.txtattention.Name = "txtattention"
+        '
+        'txtzip
+        '
+        Me.txtzip.Location = New System.Drawing.Point(332, 557)
+        Me.txtzip.Name = "txtzip"
+        '
+        'txtPhone
+        '
+        Me.txtPhone.Location = New System.Drawing.Point(440, 557)
+        Me.txtPhone.Name = "txtPhone"
+        '
+        'txtWebsite
+        '
+        Me.txtWebsite.Location = New System.Drawing.Point(548, 557)
+        Me.txtWebsite.Name = "txtWebsite"
+        '
+        'txtEDI
+        '
+        Me.txtEDI.Location = New System.Drawing.Point(8, 583)
+        Me.txtEDI.Name = "txtEDI"
+        '
+        'txtEligibility
+        '
+        Me.txtEligibility.Location = New System.Drawing.Point(116, 583)
+        Me.txtEligibility.Name = "txtEligibility"
+        '
+        'txtComment
+        '
+        Me.txtComment.Location = New System.Drawing.Point(224, 583)
+        Me.txtComment.Name = "txtComment"
+        '
+        'txtPayerID
+        '
+        Me.txtPayerID.Location = New System.Drawing.Point(332, 583)
+        Me.txtPayerID.Name = "txtPayerID"
+        '
+        'chkActive
+        '
+        Me.chkActive.Location = New System.Drawing.Point(440, 583)
+        Me.chkActive.Name = "chkActive"
+        Me.chkActive.Text = "Active"
+        Me.Controls.Add(Me.txtInsComAdd4)
+        Me.Controls.Add(Me.txtICID)
+        Me.Controls.Add(Me.txtInsComPIC1)
+        Me.Controls.Add(Me.mtxtInsComMtel)
+        Me.Controls.Add(Me.mtxtInsComFax)
+        Me.Controls.Add(Me.mtxtInsComStaffTel)
+        Me.Controls.Add(Me.mtxtInsComTel)
+        Me.Controls.Add(Me.mtxtInsComSalesTel)
+        Me.Controls.Add(Me.txtInsComAdd2)
+        Me.Controls.Add(Me.txtInsComID)
+        Me.Controls.Add(Me.cbInsComPanel)
+        Me.Controls.Add(Me.cboICList)
+        Me.Controls.Add(Me.txtInsComName)
+        Me.Controls.Add(Me.txtInsComLicenseNo)
+        Me.Controls.Add(Me.txtInsComEmail)
+        Me.Controls.Add(Me.cboInsComInsType)
+        Me.Controls.Add(Me.txtInsComAccNo)
+        Me.Controls.Add(Me.txtInsuranceID)
+        Me.Controls.Add(Me.txtCellphoneNo)
+        Me.Controls.Add(Me.txtFaxNo)
+        Me.Controls.Add(Me.txtTelephoneNo)
+        Me.Controls.Add(Me.txtPrimaryContact)
+        Me.Controls.Add(Me.txtSecondaryContact)
+        Me.Controls.Add(Me.txtCompany)
+        Me.Controls.Add(Me.txtEmail)
+        Me.Controls.Add(Me.txtState)
+        Me.Controls.Add(Me.txtFax)
+        Me.Controls.Add(Me.txtZipCode)
+        Me.Controls.Add(Me.cboList)
+        Me.Controls.Add(Me.txtname)
+        Me.Controls.Add(Me.txtaddress1)
+        Me.Controls.Add(Me.txtaddress2)
+        Me.Controls.Add(Me.txtattention)
+        Me.Controls.Add(Me.txtzip)
+        Me.Controls.Add(Me.txtPhone)
+        Me.Controls.Add(Me.txtWebsite)
+        Me.Controls.Add(Me.txtEDI)
+        Me.Controls.Add(Me.txtEligibility)
+        Me.Controls.Add(Me.txtComment)
+        Me.Controls.Add(Me.txtPayerID)
+        Me.Controls.Add(Me.chkActive)
+        '
+        'txtInsName
+        '
+        Me.txtInsName.Location = New System.Drawing.Point(552, 583)
+        Me.txtInsName.Name = "txtInsName"
+        '
+        'txtstr_Address
+        '
+        Me.txtstr_Address.Location = New System.Drawing.Point(8, 613)
+        Me.txtstr_Address.Name = "txtstr_Address"
+        '
+        'txtsuite_number
+        '
+        Me.txtsuite_number.Location = New System.Drawing.Point(116, 613)
+        Me.txtsuite_number.Name = "txtsuite_number"
+        '
+        'cboState
+        '
+        Me.cboState.Location = New System.Drawing.Point(224, 613)
+        Me.cboState.Name = "cboState"
+        '
+        'txtzip_code
+        '
+        Me.txtzip_code.Location = New System.Drawing.Point(353, 613)
+        Me.txtzip_code.Name = "txtzip_code"
+        '
+        'txtCounty
+        '
+        Me.txtCounty.Location = New System.Drawing.Point(461, 613)
+        Me.txtCounty.Name = "txtCounty"
+        '
+        'mskBustel
+        '
+        Me.mskBustel.Location = New System.Drawing.Point(8, 640)
+        Me.mskBustel.Name = "mskBustel"
+        '
+        'mskHometel
+        '
+        Me.mskHometel.Location = New System.Drawing.Point(116, 640)
+        Me.mskHometel.Name = "mskHometel"
+        '
+        'mskCellTel
+        '
+        Me.mskCellTel.Location = New System.Drawing.Point(224, 640)
+        Me.mskCellTel.Name = "mskCellTel"
+        '
+        'mskFaxtel
+        '
+        Me.mskFaxtel.Location = New System.Drawing.Point(332, 640)
+        Me.mskFaxtel.Name = "mskFaxtel"
+        '
+        'mskPageTel
+        '
+        Me.mskPageTel.Location = New System.Drawing.Point(440, 640)
+        Me.mskPageTel.Name = "mskPageTel"
+        '
+        'txtcontact_cname
+        '
+        Me.txtcontact_cname.Location = New System.Drawing.Point(548, 640)
+        Me.txtcontact_cname.Name = "txtcontact_cname"
+        '
+        'txtNotes
+        '
+        Me.txtNotes.Location = New System.Drawing.Point(8, 666)
+        Me.txtNotes.Name = "txtNotes"
+        '
+        'CheckBox2
+        '
+        Me.CheckBox2.Location = New System.Drawing.Point(116, 666)
+        Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Text = "CheckBox2"
+        '
+        'cboExistingICName
+        '
+        Me.cboExistingICName.Location = New System.Drawing.Point(228, 666)
+        Me.cboExistingICName.Name = "cboExistingICName"
+        '
+        'ErrorProvider1
+        '
+        Me.ErrorProvider1.ContainerControl = Me
+        Me.Controls.Add(Me.txtInsName)
+        Me.Controls.Add(Me.txtstr_Address)
+        Me.Controls.Add(Me.txtsuite_number)
+        Me.Controls.Add(Me.cboState)
+        Me.Controls.Add(Me.txtzip_code)
+        Me.Controls.Add(Me.txtCounty)
+        Me.Controls.Add(Me.mskBustel)
+        Me.Controls.Add(Me.mskHometel)
+        Me.Controls.Add(Me.mskCellTel)
+        Me.Controls.Add(Me.mskFaxtel)
+        Me.Controls.Add(Me.mskPageTel)
+        Me.Controls.Add(Me.txtcontact_cname)
+        Me.Controls.Add(Me.txtNotes)
+        Me.Controls.Add(Me.CheckBox2)
+        Me.Controls.Add(Me.cboExistingICName)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents txtShortName As System.Windows.Forms.TextBox
+    Friend WithEvents LblAbbr As System.Windows.Forms.Label
+    Friend WithEvents LblCode As System.Windows.Forms.Label
+    Friend WithEvents txtTeleFax As System.Windows.Forms.TextBox
+    Friend WithEvents mkinPhoneExt As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mkinPhoneNo As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mkinTelephoneExt As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mkinTelephoneNo As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mkinFaxNo As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents LblAddress As System.Windows.Forms.Label
+    Friend WithEvents lblCityTown As System.Windows.Forms.Label
+    Friend WithEvents chkDefault As System.Windows.Forms.CheckBox
+    Friend WithEvents cboArea As System.Windows.Forms.ComboBox
+    Friend WithEvents lblArea As System.Windows.Forms.Label
+    Friend WithEvents lblCountry As System.Windows.Forms.Label
+    Friend WithEvents txtBuildingName As System.Windows.Forms.TextBox
+    Friend WithEvents lblBuilding As System.Windows.Forms.Label
+    Friend WithEvents txtStreet As System.Windows.Forms.TextBox
+    Friend WithEvents txtLotNo As System.Windows.Forms.TextBox
+    Friend WithEvents sbtnCancel As System.Windows.Forms.Button
+    Friend WithEvents sbtnClose As System.Windows.Forms.Button
+    Friend WithEvents sbtnAccept As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cboGroup As System.Windows.Forms.ComboBox
+    Friend WithEvents ErrorProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents txtOthers As System.Windows.Forms.TextBox
+    Friend WithEvents btnAddOthers As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboList As System.Windows.Forms.ComboBox
+    Friend WithEvents txtname As System.Windows.Forms.TextBox
+    Friend WithEvents txtaddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtaddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtattention As System.Windows.Forms.TextBox
+    Friend WithEvents txtzip As System.Windows.Forms.TextBox
+    Friend WithEvents txtPhone As System.Windows.Forms.TextBox
+    Friend WithEvents txtWebsite As System.Windows.Forms.TextBox
+    Friend WithEvents txtEDI As System.Windows.Forms.TextBox
+    Friend WithEvents txtEligibility As System.Windows.Forms.TextBox
+    Friend WithEvents txtComment As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayerID As System.Windows.Forms.TextBox
+    Friend WithEvents chkActive As System.Windows.Forms.CheckBox
 End Class

@@ -56,6 +56,14 @@ Partial Public Class frmInsuranceCompany
     ' Variables to control an data entry situation.
     Private NewRecord, EditRecord As Boolean
 
+    ' The font the designer gives the fields, and the connection and save settings of the form.
+    Private gFontName As String = "Tahoma"
+    Private gConnectionStringPG As Boolean
+    Private bServer_Connect As Boolean
+    Private g_chkFlag As Boolean
+    Private dspw As New DataSet
+    Private taPWIC As New SqlDataAdapter
+
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -3,9 +3,9 @@ Imports System.Data.SqlClient
 Partial Public Class frmLocations
     Inherits System.Windows.Forms.Form
 
-    Private dsLocations As DataSet
+    Private dsLocations As New DataSet
     Private isUK As Boolean
-    Private sdaLocations As SqlDataAdapter
+    Private sdaLocations As New SqlDataAdapter
     Private _dirty As Boolean
     Friend WithEvents txtAddressCountry As System.Windows.Forms.TextBox
     Friend WithEvents txtDefaultDuration As System.Windows.Forms.TextBox

@@ -1,7 +1,7 @@
 Partial Public Class frmLocations
     Inherits System.Windows.Forms.Form
 
-    Private adcLocal As SqlClient.SqlDataAdapter
+    Private adcLocal As New SqlClient.SqlDataAdapter
     Private AppUsesFacilityID As String = ""
     Friend WithEvents txtMailingZip As System.Windows.Forms.TextBox
     Friend WithEvents txtMailingState As System.Windows.Forms.TextBox

@@ -22,6 +22,10 @@ Imports DevExpress.Data.Filtering
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' Fields can be moved while EditingMode is on; StartMouseDownForDragging is set while one is.
+    Private EditingMode As Boolean
+    Private StartMouseDownForDragging As Boolean
+
     Friend WithEvents lblFirstName As System.Windows.Forms.Label
     Friend WithEvents txtMother As System.Windows.Forms.TextBox
     Friend WithEvents lblMother As System.Windows.Forms.Label

@@ -1,6 +1,11 @@
 Partial Public Class frmMain
     Inherits Form
 
+    Private blnIsExpandFP As Boolean
+    ' Folder of the program and code of the signed-in user, for the signature.
+    Private G_AppPath As String = Application.StartupPath
+    Private G_UserCode As String = ""
+
 #Region " Methods "
     ''' <summary>
     ''' Restyles the controls of one section chosen by sTabMain, then runs the same closing steps

@@ -16,9 +16,9 @@ Partial Public Class frmMain
 #Region " ผู้ใช้"
     Private Sub LoadUserInfo()
         Dim UserID As Long
-        ' A ComboItem must be selected. This runs before the Try, so a failure to read its Value
+        ' A Combo_Item must be selected. This runs before the Try, so a failure to read its Item_Value
         ' goes to the caller instead of the error message box.
-        UserID = CType(cboUsers.SelectedItem, ComboItem).Value
+        UserID = CType(cboUsers.SelectedItem, Combo_Item).Item_Value
 
         Dim oSecurity As New clsSecurity
 

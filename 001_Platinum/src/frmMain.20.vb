@@ -22,6 +22,12 @@ Imports DevExpress.XtraTab
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' Set while a patient is being loaded from the list, and the names as they stood after it.
+    Private lfw_tabPatients As Boolean
+    Private lfw_cbo_SelectedIndexChanged As Boolean
+    Private lfw_strOriginalLName As String
+    Private lfw_strOriginalFName As String
+
     Private Sub cboPatients_Enter(sender As System.Object, e As System.EventArgs) Handles cboPatients.Enter
         ' Only unsaved changes trigger the prompt. On No, nothing is saved and the edits stay in
         ' the fields until another patient is chosen and ClearPatientDetails wipes them.
@@ -29,7 +35,7 @@ Partial Public Class frmMain
             If MsgBox(modGlobal.strAppTitle & " has not been saved. Do you want to save the changes now?", vbYesNo, modGlobal.strAppTitle) = vbYes Then
                 ' The save handler is called directly with this form as sender, so it runs before
                 ' the list gets focus.
-                Call btnSavePatient_Click(Me, e)
+                Call btnSaveChk_Click(Me, e)
             End If
         End If
     End Sub
@@ -54,9 +60,9 @@ Partial Public Class frmMain
         GetPatientDiagnosis()
         GetPatientPrescriptions()
         GetPatientProcedures()
-        ' SelectedItem must be a PatientItem. Each loader above reads it again on its own rather
+        ' SelectedItem must be a Combo_Item. Each loader above reads it again on its own rather
         ' than taking this value.
-        lngPatID = CType(cboPatients.SelectedItem, ListItems.PatientItem).PatientID
+        lngPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
         ' CInt narrows the Long ID and throws an OverflowException if it falls outside the Integer
         ' range.
         Dim CurrRowAccount As Integer = modGlobal.GetPatientAccountCount(CInt(lngPatID))
@@ -100,7 +106,7 @@ Partial Public Class frmMain
 
     Public Sub GetLabs()
         Dim lngPatID As Long
-        lngPatID = CType(cboPatients.SelectedItem, ListItems.PatientItem).PatientID
+        lngPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
 
         Dim dtb As New DataTable()
         Dim dst As New DataSet()
@@ -149,7 +155,7 @@ Partial Public Class frmMain
                 gvLabs.Columns("Date_Results_Saved").Width = 130
                 gvLabs.Columns("Date_Results_Saved").AppearanceCell.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
                 gvLabs.Columns("Lab_Result").Width = 400
-                gvLabs.Columns("Lab_Result").ColumnEdit = riLabResult
+                gvLabs.Columns("Lab_Result").ColumnEdit = riMemoEditLabResults
                 gvLabs.Columns("Lab_Result").AppearanceCell.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
             Catch ex As Exception
 
@@ -213,24 +219,24 @@ Partial Public Class frmMain
     Public Sub GetPatientDiagnosis()
         ' PURPOSE   : GET PATIENT DIAGNOSIS CONDITIONS
         Dim lngPatID As Long
-        lngPatID = CType(cboPatients.SelectedItem, ListItems.PatientItem).PatientID
+        lngPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
         ' The last argument picks which activity set comes back: 1 here, 2 for prescriptions and 3
         ' for procedures, all from the same procedure.
-        Me.taPatientDiagnosis.Fill(Me.dsActivity1.usp_GetPatientActivity, CInt(lngPatID), 1)
+        Me.Usp_GetPatientActivityTableAdapter.Fill(Me.DsActivity.usp_GetPatientActivity, CInt(lngPatID), 1)
     End Sub
 
     Public Sub GetPatientPrescriptions()
         ' PURPOSE   : GET PATIENT PRESCRIPTIONS
         Dim lngPatID As Long
-        lngPatID = CType(cboPatients.SelectedItem, ListItems.PatientItem).PatientID
-        Me.taPatientPrescriptions.Fill(Me.dsPrescriptions1.usp_GetPatientActivity, CInt(lngPatID), 2)
+        lngPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
+        Me.Usp_PrescriptionTableAdapter.Fill(Me.DsPrescriptions.usp_GetPatientActivity, CInt(lngPatID), 2)
     End Sub
 
     Public Sub GetPatientProcedures()
         ' PURPOSE   : GET PATIENT PROCEDURES CONDITIONS 
         Dim lngPatID As Long
-        lngPatID = CType(cboPatients.SelectedItem, ListItems.PatientItem).PatientID
-        Me.taPatientProcedures.Fill(Me.dsProcedures1.usp_GetPatientActivity, CInt(lngPatID), 3)
+        lngPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
+        Me.Usp_ProceduresTableAdapter.Fill(Me.DsProcedures.usp_GetPatientActivity, CInt(lngPatID), 3)
     End Sub
 
 
@@ -356,6 +362,10 @@ Partial Public Class frmMain
         cboDetail2.Items.Clear()
         txtDetail91.Text = ""
 
+    End Sub
+
+    Private Sub ClearPatientComments()
+        txtComments.Text = ""
     End Sub
 
 End Class

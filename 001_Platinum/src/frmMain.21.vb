@@ -32,6 +32,8 @@ Imports DevExpress.XtraTabbedMdi
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private gs_AppName As String = "Platinum"
+
     Dim m_clearingFields As Boolean
     Dim m_preventChange As Boolean
 
@@ -75,7 +77,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub CheckQuickClickNames()
-        Dim itemId As Long = CLng(CType(cboSex.SelectedItem, ComboItem).Value)
+        Dim itemId As Long = CLng(CType(cboSex.SelectedItem, Combo_Item).Item_Value)
         Dim patientId As Long = 0
         Dim rowVersion As String = ""
 
@@ -117,7 +119,7 @@ Partial Public Class frmMain
             cmd.Parameters.AddWithValue("@LastName", lastName)
             ' @ItemID is sent only to the by-item procedure, matching the choice made above.
             If Not cboSex.SelectedIndex = 0 Then
-                Dim itemParam As SqlParameter = cmd.Parameters.AddWithValue("@ItemID", CType(cboSex.SelectedItem, ComboItem).Value)
+                Dim itemParam As SqlParameter = cmd.Parameters.AddWithValue("@ItemID", CType(cboSex.SelectedItem, Combo_Item).Item_Value)
             End If
             If gs_SQLConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             ' Any nonzero count counts as a duplicate.

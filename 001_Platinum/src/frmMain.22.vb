@@ -1,6 +1,9 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' Identity of the patient row SaveNewPatient has just inserted; 0 when none.
+    Private NewPatientID As Long
+
     Private Sub SaveNewPatient()
         Dim lngPatientID As Long
         Dim strStatus As String
@@ -125,13 +128,13 @@ Partial Public Class frmMain
             ' Index 0 is treated like no selection, and so is -1. Either one stores NULL instead
             ' of a list item's value.
             If cboReferringProvider.SelectedIndex > 0 Then
-                cmdInsert.Parameters.AddWithValue("@ReferrerID", CType(cboReferringProvider.SelectedItem, naGrd).ItemDataMember)
+                cmdInsert.Parameters.AddWithValue("@ReferrerID", CType(cboReferringProvider.SelectedItem, Combo_Item).Item_Value)
             Else
                 cmdInsert.Parameters.AddWithValue("@ReferrerID", DBNull.Value)
             End If
 
             If ddlAuthorisationStatus.SelectedIndex > 0 Then
-                cmdInsert.Parameters.AddWithValue("@AuthorisationStatus", CType(ddlAuthorisationStatus.SelectedItem, naGrd).ItemDataMember)
+                cmdInsert.Parameters.AddWithValue("@AuthorisationStatus", CType(ddlAuthorisationStatus.SelectedItem, Combo_Item).Item_Value)
             Else
                 cmdInsert.Parameters.AddWithValue("@AuthorisationStatus", DBNull.Value)
             End If
@@ -160,7 +163,7 @@ Partial Public Class frmMain
             cmdInsert.Parameters.AddWithValue("@WCRefDate", DBString(tbxWCRefDate.Text))            'WCRefDate, 
 
             If ddlConsultingStatus.SelectedIndex > 0 Then
-                cmdInsert.Parameters.AddWithValue("@ConsultingStatus", CType(ddlConsultingStatus.SelectedItem, naGrd).ItemDataMember)        'client status"
+                cmdInsert.Parameters.AddWithValue("@ConsultingStatus", CType(ddlConsultingStatus.SelectedItem, Combo_Item).Item_Value)        'client status"
             Else
                 cmdInsert.Parameters.AddWithValue("@ConsultingStatus", DBNull.Value)        'client status"
             End If
@@ -168,7 +171,7 @@ Partial Public Class frmMain
 
             'Default payment type
             If ddlPaymentProfile.SelectedIndex > 0 Then
-                cmdInsert.Parameters.AddWithValue("@PaymentProfileID", CType(ddlPaymentProfile.SelectedItem, naGrd).ItemDataMember)
+                cmdInsert.Parameters.AddWithValue("@PaymentProfileID", CType(ddlPaymentProfile.SelectedItem, Combo_Item).Item_Value)
             Else
                 cmdInsert.Parameters.AddWithValue("@PaymentProfileID", DBNull.Value)
             End If
@@ -191,13 +194,13 @@ Partial Public Class frmMain
             cmdInsert.Parameters.AddWithValue("@IsHitAndRun", chkIsHitAndRun.Checked)
             cmdInsert.Parameters.AddWithValue("@HealthInsuranceExpiry", DBString(tbxPrivateHealthFundExpiry.Text))               '@HealthInsuranceExpiry
             If ddlAccidentCompany.SelectedIndex > 0 Then
-                cmdInsert.Parameters.AddWithValue("@AccidentCompanyID", CType(ddlAccidentCompany.SelectedItem, naGrd).ItemDataMember)        'AccidentCompanyID
+                cmdInsert.Parameters.AddWithValue("@AccidentCompanyID", CType(ddlAccidentCompany.SelectedItem, Combo_Item).Item_Value)        'AccidentCompanyID
             Else
                 cmdInsert.Parameters.AddWithValue("@AccidentCompanyID", DBNull.Value)        'AccidentCompanyID
             End If
 
             If ddlReferralType.SelectedIndex > 0 Then
-                cmdInsert.Parameters.AddWithValue("@ReferralTypeID", CType(ddlReferralType.SelectedItem, naGrd).ItemDataMember)
+                cmdInsert.Parameters.AddWithValue("@ReferralTypeID", CType(ddlReferralType.SelectedItem, Combo_Item).Item_Value)
             Else
                 cmdInsert.Parameters.AddWithValue("@ReferralTypeID", DBNull.Value)
             End If
@@ -339,7 +342,7 @@ Partial Public Class frmMain
             ' This selects the entry whose value is the new patient's ID. If none matches, the
             ' selection is left as FillPatientComboBox set it.
             For intCounter = 0 To cboPatients.Items.Count - 1
-                If CType(cboPatients.Items(intCounter), naGrd).ItemDataMember = NewPatientID Then
+                If CType(cboPatients.Items(intCounter), Combo_Item).Item_Value = NewPatientID Then
                     cboPatients.SelectedIndex = intCounter
                     Exit For
                 End If
@@ -357,6 +360,20 @@ Partial Public Class frmMain
 
         ShowInfoMessageBox("Patient saved")
 
+    End Sub
+
+    ' Value of the RedMedIssuedByGP column of a new patient.
+    Private Function GetRedMedIssuedByGP() As Boolean
+        Return chkRedMedIssuedByGP.Checked
+    End Function
+
+    ' Shows the details of the patient picked in the list again, as picking it does.
+    Private Sub LoadPatientDetails()
+        If cboPatients.SelectedIndex > 0 Then cboPatients_SelectedIndexChanged(cboPatients, EventArgs.Empty)
+    End Sub
+
+    Private Sub ShowInfoMessageBox(ByVal message As String)
+        MessageBox.Show(message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
 

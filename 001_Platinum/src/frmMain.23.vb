@@ -20,6 +20,9 @@ Imports DevExpress.Office
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private LedgerSearchText As String = ""
+    Private Const PatientLabel As String = "patient"
+
     Friend WithEvents rbTemporary As System.Windows.Forms.RadioButton
     Friend WithEvents rbPop3User As System.Windows.Forms.RadioButton
     Friend WithEvents rbCustomer As System.Windows.Forms.RadioButton

@@ -10,6 +10,10 @@ Imports DevExpress.XtraScheduler
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' Format of the dates the concurrency list shows, and the name of the row version column type.
+    Private Const DATA_VIEW_DATE_FORMAT As String = "{0:d}"
+    Private Const DB_TIME_STAMP_DATA_TYPE As String = "Byte[]"
+
     ''' <summary>
     ''' After a save clashes with another change, shows how the entered values differ from the
     ''' values last loaded. Works on a copy of dstData so the bound data stays as it was. Fills
@@ -17,7 +21,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub ConcurrencyError()
 
-        Dim iTemp As Long = CType(cboPL.SelectedItem, ComboItem).Data
+        Dim iTemp As Long = CType(cboPL.SelectedItem, Combo_Item).Item_Value
 
         ' Client values
         Dim drVA_DOCTORSCurrent As DataRow = dstData.Tables(TBL.VA_DOCTORS).Rows(0)
@@ -68,12 +72,12 @@ Partial Public Class frmMain
                 ' Index 0 and no selection (-1) both count as nothing chosen and store DBNull. The
                 ' other lookup lists below follow the same rule.
                 If cboVA_DOCTORS_DEF_PAY_TO.SelectedIndex > 0 Then
-                    .Item("VA_DOCTORS_DEF_PAY_TO") = CType(cboVA_DOCTORS_DEF_PAY_TO.SelectedItem, ComboItem).Data
+                    .Item("VA_DOCTORS_DEF_PAY_TO") = CType(cboVA_DOCTORS_DEF_PAY_TO.SelectedItem, Combo_Item).Item_Value
                 Else
                     .Item("VA_DOCTORS_DEF_PAY_TO") = DBNull.Value
                 End If
                 If cboVA_REF_DOC_TYPE.SelectedIndex > 0 Then
-                    .Item("VA_DOCTORS_PID_TYPE") = CType(cboVA_REF_DOC_TYPE.SelectedItem, ComboItem).Data
+                    .Item("VA_DOCTORS_PID_TYPE") = CType(cboVA_REF_DOC_TYPE.SelectedItem, Combo_Item).Item_Value
                 Else
                     .Item("VA_DOCTORS_PID_TYPE") = DBNull.Value
                 End If
@@ -93,12 +97,12 @@ Partial Public Class frmMain
                 .Item("VA_DOCTORS_CONTACT_ALT_2") = Trim(cboVA_DOCTORS_CONTACT_ALT_2.Text)
                 .Item("VA_DOCTORS_CONTACT_ALT_3") = Trim(cboVA_DOCTORS_CONTACT_ALT_3.Text)
                 If cboVA_REF_PID_STATE.SelectedIndex > 0 Then
-                    .Item("VA_DOCTORS_PID_STATE") = CType(cboVA_REF_PID_STATE.SelectedItem, ComboItem).Data
+                    .Item("VA_DOCTORS_PID_STATE") = CType(cboVA_REF_PID_STATE.SelectedItem, Combo_Item).Item_Value
                 Else
                     .Item("VA_DOCTORS_PID_STATE") = DBNull.Value
                 End If
                 If cboVA_REF_SPECIALTY.SelectedIndex > 0 Then
-                    .Item("VA_DOCTORS_SPECIALTY") = CType(cboVA_REF_SPECIALTY.SelectedItem, ComboItem).Data
+                    .Item("VA_DOCTORS_SPECIALTY") = CType(cboVA_REF_SPECIALTY.SelectedItem, Combo_Item).Item_Value
                 Else
                     .Item("VA_DOCTORS_SPECIALTY") = DBNull.Value
                 End If

@@ -21,7 +21,7 @@ Partial Public Class frmMain
 
 
         ' This runs outside any Try, so an empty selection throws here.
-        Dim ID As Long = CType(cboDBList.SelectedItem, clsComboValue).Value
+        Dim ID As Long = CType(cboDBList.SelectedItem, Combo_Item).Item_Value
 
         Dim ds As New DataSet
         Dim da As New SqlDataAdapter

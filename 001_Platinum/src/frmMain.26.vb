@@ -3,6 +3,133 @@ Imports System.Data.SqlClient
 Partial Public Class frmMain
 	Inherits Form
 
+	' The patient row and its deletion record, as UpdatePatient saves them, and their columns.
+	Private DataSet_Patient As System.Data.DataSet
+	Private DataSet_PatientDeletion As System.Data.DataSet
+	Private WithEvents DataAdaptor_Patient As System.Data.SqlClient.SqlDataAdapter
+	Private Const TableName_Patient As String = "Patient"
+	Private Const TableName_PatientDeletion As String = "PatientDeletion"
+	Private Const Field_ID As String = "PatientID"
+	Private Const Field_Patient_IsStaff As String = "IsStaff"
+	Private Const Field_Patient_Salutation As String = "Salutation"
+	Private Const Field_Patient_Title As String = "Title"
+	Private Const Field_Patient_FirstName As String = "FirstName"
+	Private Const Field_Patient_Surname As String = "Surname"
+	Private Const Field_Patient_MiddleName As String = "MiddleName"
+	Private Const Field_Patient_NickName As String = "NickName"
+	Private Const Field_Patient_PreferredName As String = "PreferredName"
+	Private Const Field_Patient_KnownAs As String = "KnownAs"
+	Private Const Field_Patient_Next_of_Kin As String = "Next_of_Kin"
+	Private Const Field_Patient_Emergency_Contact As String = "Emergency_Contact"
+	Private Const Field_Patient_Carer As String = "Carer"
+	Private Const Field_Patient_ResponsiblePersonSalutation As String = "ResponsiblePersonSalutation"
+	Private Const Field_Patient_ResponsiblePersonFirstName As String = "ResponsiblePersonFirstName"
+	Private Const Field_Patient_ResponsiblePersonSurname As String = "ResponsiblePersonSurname"
+	Private Const Field_Patient_ResponsiblePersonPhone As String = "ResponsiblePersonPhone"
+	Private Const Field_Patient_ResponsiblePersonMobile As String = "ResponsiblePersonMobile"
+	Private Const Field_Patient_DateOfBirth As String = "DateOfBirth"
+	Private Const Field_Patient_ResponsiblePersonEmail As String = "ResponsiblePersonEmail"
+	Private Const Field_Patient_Children As String = "Children"
+	Private Const Field_Patient_Street As String = "Street"
+	Private Const Field_Patient_Town As String = "Town"
+	Private Const Field_Patient_County As String = "County"
+	Private Const Field_Patient_Postcode As String = "Postcode"
+	Private Const Field_Patient_Telephone As String = "Telephone"
+	Private Const Field_Patient_F10 As String = "F10"
+	Private Const Field_Patient_Clinic As String = "Clinic"
+	Private Const Field_Patient_GP As String = "GP"
+	Private Const Field_Patient_Mobile As String = "Mobile"
+	Private Const Field_Patient_Pager As String = "Pager"
+	Private Const Field_Patient_Email As String = "Email"
+	Private Const Field_Patient_EmailDoctor As String = "EmailDoctor"
+	Private Const Field_Patient_AllergySummary As String = "AllergySummary"
+	Private Const Field_Patient_OthersummaryofRisk As String = "OthersummaryofRisk"
+	Private Const Field_Patient_PatientNotes1 As String = "PatientNotes1"
+	Private Const Field_Patient_PatientNotes2 As String = "PatientNotes2"
+	Private Const Field_Patient_PatientNotes3 As String = "PatientNotes3"
+	Private Const Field_Patient_Nexttaskitems As String = "Nexttaskitems"
+	Private Const Field_Patient_Initialauditnotes As String = "Initialauditnotes"
+	Private Const Field_Patient_Celebrateddate As String = "Celebrateddate"
+	Private Const Field_Patient_YoungerchildrenAt As String = "YoungerchildrenAt"
+	Private Const Field_Patient_Copyservice As String = "Copyservice"
+	Private Const Field_Patient_Copybattery As String = "Copybattery"
+	Private Const Field_Patient_Skypeprefeence1 As String = "Skypeprefeence1"
+	Private Const Field_Patient_Skypeprefeence2 As String = "Skypeprefeence2"
+	Private Const Field_Patient_Title2 As String = "Title2"
+	Private Const Field_Patient_Firstname2 As String = "Firstname2"
+	Private Const Field_Patient_Lastname2 As String = "Lastname2"
+	Private Const Field_Patient_Medication As String = "Medication"
+	Private Const Field_Patient_AHSHubCode As String = "AHSHubCode"
+	Private Const Field_Patient_PersonNumber As String = "PersonNumber"
+	Private Const Field_Patient_Reference As String = "Reference"
+	Private Const Field_Patient_Dateofdeath As String = "Dateofdeath"
+	Private Const Field_Patient_Notes As String = "Notes"
+	Private Const Field_Patient_MightRequireDuty As String = "MightRequireDuty"
+	Private Const Field_Patient_MightRequireCBT As String = "MightRequireCBT"
+	Private Const Field_Patient_MightRequireRehab As String = "MightRequireRehab"
+	Private Const Field_PatientDeletion_FirstName As String = "FirstName"
+	Private Const Field_PatientDeletion_Surname As String = "Surname"
+	Private Const Field_PatientDeletion_MiddleName As String = "MiddleName"
+	Private Const Field_PatientDeletion_NickName As String = "NickName"
+	Private Const Field_PatientDeletion_PreferredName As String = "PreferredName"
+	Private Const Field_PatientDeletion_KnownAs As String = "KnownAs"
+	Private Const Field_PatientDeletion_Next_of_Kin As String = "Next_of_Kin"
+	Private Const Field_PatientDeletion_Emergency_Contact As String = "Emergency_Contact"
+	Private Const Field_PatientDeletion_Carer As String = "Carer"
+	Private Const Field_PatientDeletion_ResponsiblePersonFirstName As String = "ResponsiblePersonFirstName"
+	Private Const Field_PatientDeletion_ResponsiblePersonSurname As String = "ResponsiblePersonSurname"
+	Private Const Field_PatientDeletion_ResponsiblePersonPhone As String = "ResponsiblePersonPhone"
+	Private Const Field_PatientDeletion_ResponsiblePersonMobile As String = "ResponsiblePersonMobile"
+	Private Const Field_PatientDeletion_ResponsiblePersonEmail As String = "ResponsiblePersonEmail"
+	Private Const Field_PatientDeletion_Street As String = "Street"
+	Private Const Field_PatientDeletion_Town As String = "Town"
+	Private Const Field_PatientDeletion_County As String = "County"
+	Private Const Field_PatientDeletion_Postcode As String = "Postcode"
+	Private Const Field_PatientDeletion_Telephone As String = "Telephone"
+	Private Const Field_PatientDeletion_Mobile As String = "Mobile"
+	Private Const Field_PatientDeletion_Pager As String = "Pager"
+	Private Const Field_PatientDeletion_Email As String = "Email"
+	Private Const Field_PatientDeletion_Item1 As String = "Item1"
+	Private Const Field_PatientDeletion_Item2 As String = "Item2"
+	Private Const Field_PatientDeletion_Item3 As String = "Item3"
+	Private Const Field_PatientDeletion_Item4 As String = "Item4"
+	Private Const Field_PatientDeletion_Item5 As String = "Item5"
+	Private Const Field_PatientDeletion_Item6 As String = "Item6"
+	Private Const Field_PatientDeletion_Item7 As String = "Item7"
+	Private Const Field_PatientDeletion_Item8 As String = "Item8"
+	Private Const Field_PatientDeletion_Item9 As String = "Item9"
+	Private Const Field_PatientDeletion_Item10 As String = "Item10"
+	Private Const Field_PatientDeletion_Item11 As String = "Item11"
+	Private Const Field_PatientDeletion_Item12 As String = "Item12"
+	Private Const Field_PatientDeletion_Reason As String = "Reason"
+	Private Const Field_PatientDeletion_Status As String = "Status"
+	Private Const Field_PatientDeletion_NINO As String = "NINO"
+	Private Const Field_PatientDeletion_RehabDetails As String = "RehabDetails"
+	Private Const Field_PatientDeletion_NHSNo As String = "NHSNo"
+	Private Const Field_PatientDeletion_Gender As String = "Gender"
+	Private Const Field_PatientDeletion_Age As String = "Age"
+	Private Const Field_PatientDeletion_ItemDate1 As String = "ItemDate1"
+	Private Const Field_PatientDeletion_ItemDate2 As String = "ItemDate2"
+	Private Const Field_PatientDeletion_ItemDate3 As String = "ItemDate3"
+	Private Const Field_PatientDeletion_ItemDate4 As String = "ItemDate4"
+	Private Const Field_PatientDeletion_ItemDate5 As String = "ItemDate5"
+	Private Const Field_PatientDeletion_ItemDate6 As String = "ItemDate6"
+	Private Const Field_PatientDeletion_ItemDate7 As String = "ItemDate7"
+	Private Const Field_PatientDeletion_ItemDate8 As String = "ItemDate8"
+	Private Const Field_PatientDeletion_ItemDate9 As String = "ItemDate9"
+	Private Const Field_PatientDeletion_ItemDate10 As String = "ItemDate10"
+	Private Const Field_PatientDeletion_ItemDate11 As String = "ItemDate11"
+	Private Const Field_PatientDeletion_ItemDate12 As String = "ItemDate12"
+	' Separates the two records' audit text.
+	Private Const AUDIT_SubTitle As String = vbLf
+	' UpdateString ends the statement of an unchanged row with this.
+	Private Const NoChangesString As String = "DEAD"
+	Private Const NoChangesMadeMsg As String = "No changes have been made to this patient."
+	Private Const NoChangesMadeTitle As String = "No Changes"
+	Private Const LabTitle_Patients As String = "(Patients)"
+	Private Const LabTitle_Update_Failed As String = "Update failed"
+	Private Const StatusMsg_PatientSaved As String = "Patient saved."
+
 	Public Sub UpdatePatient()
 
 		Dim PatientRow As DataRow
@@ -27,7 +154,7 @@ Partial Public Class frmMain
 		Msg = ""
 
 		SelectedTable = TableName_Patient
-		PatientID = CType(cboPatient.SelectedItem, ComboBoxItem).ID
+		PatientID = CType(cboPatient.SelectedItem, Combo_Item).Item_Value
 		' Both datasets must already hold the loaded record at row 0. An empty table throws here,
 		' before the connection or transaction is touched.
 		PatientRow = DataSet_Patient.Tables(TableName_Patient).Rows(0)
@@ -81,13 +208,13 @@ Partial Public Class frmMain
 
 		' Index 0 counts as "no selection" and is stored as NULL rather than as an ID.
 		If cboPatientClinic.SelectedIndex > 0 Then
-			PatientRow(Field_Patient_Clinic) = CType(cboPatientClinic.SelectedItem, ComboBoxItem).ID
+			PatientRow(Field_Patient_Clinic) = CType(cboPatientClinic.SelectedItem, Combo_Item).Item_Value
 		Else
 			PatientRow(Field_Patient_Clinic) = DBNull.Value
 		End If
 
 		If cboPatientGP.SelectedIndex > 0 Then
-			PatientRow(Field_Patient_GP) = CType(cboPatientGP.SelectedItem, ComboBoxItem).ID
+			PatientRow(Field_Patient_GP) = CType(cboPatientGP.SelectedItem, Combo_Item).Item_Value
 		Else
 			PatientRow(Field_Patient_GP) = DBNull.Value
 		End If
@@ -109,13 +236,13 @@ Partial Public Class frmMain
 		PatientRow(Field_Patient_Copybattery) = Trim(txtPatientCopybattery.Text)
 
 		If cboPatientSkype1.SelectedIndex > 0 Then
-			PatientRow(Field_Patient_Skypeprefeence1) = CType(cboPatientSkype1.SelectedItem, ComboBoxItem).ID
+			PatientRow(Field_Patient_Skypeprefeence1) = CType(cboPatientSkype1.SelectedItem, Combo_Item).Item_Value
 		Else
 			PatientRow(Field_Patient_Skypeprefeence1) = DBNull.Value
 		End If
 
 		If cboPatientSkype2.SelectedIndex > 0 Then
-			PatientRow(Field_Patient_Skypeprefeence2) = CType(cboPatientSkype2.SelectedItem, ComboBoxItem).ID
+			PatientRow(Field_Patient_Skypeprefeence2) = CType(cboPatientSkype2.SelectedItem, Combo_Item).Item_Value
 		Else
 			PatientRow(Field_Patient_Skypeprefeence2) = DBNull.Value
 		End If
@@ -312,7 +439,7 @@ Partial Public Class frmMain
 		' end of journal
 
 		' Now reset the lookups 
-		FillComboBoxPatient()
+		FillPatientComboBox()
 
 		' The patient list is rebuilt with a placeholder entry with ID 0 at index 0, the same
 		' layout the restored SelectedIndex assumes.
@@ -321,7 +448,7 @@ Partial Public Class frmMain
 		SavePatientID = 0
 		Msg = LabTitle_Patients
 
-		cboPatient.Items.Add(New ComboBoxItem(SavePatientID, Msg))
+		cboPatient.Items.Add(New Combo_Item(SavePatientID, Msg))
 
 		FillPatientComboBox()
 		FillComboBoxQuickClick()
@@ -333,6 +460,37 @@ Partial Public Class frmMain
 
 		ShowStatus(StatusMsg_PatientSaved)
 
+	End Sub
+
+	' The UPDATE of the changed columns of a table's first row, keyed on keyField; for a row without
+	' changes, a statement ending in NoChangesString. The adaptor gives it the row's values as its
+	' parameters when it runs it (AddRowParameters).
+	Private Function UpdateString(ByVal ds As DataSet, ByVal tableName As String, ByVal keyField As String, ByVal keyValue As Long) As String
+		Dim row As DataRow = ds.Tables(tableName).Rows(0)
+		Dim columns As New List(Of String)
+		If row.RowState = DataRowState.Modified Then
+			For Each col As DataColumn In row.Table.Columns
+				If col.ColumnName <> keyField AndAlso Not row(col, DataRowVersion.Original).Equals(row(col)) Then columns.Add("[" & col.ColumnName & "] = @" & col.ColumnName)
+			Next
+		End If
+		If columns.Count = 0 Then Return "-- " & NoChangesString
+		Return "UPDATE [" & tableName & "] SET " & String.Join(", ", columns) & " WHERE [" & keyField & "] = @" & keyField
+	End Function
+
+	Private Sub AddRowParameters(ByVal sender As Object, ByVal e As SqlRowUpdatingEventArgs) Handles DataAdaptor_Patient.RowUpdating, daPatient.RowUpdating
+		For Each col As DataColumn In e.Row.Table.Columns
+			If e.Command.CommandText.Contains("@" & col.ColumnName) AndAlso Not e.Command.Parameters.Contains("@" & col.ColumnName) Then e.Command.Parameters.AddWithValue("@" & col.ColumnName, e.Row(col))
+		Next
+	End Sub
+
+	' Date of death of the patient, NULL while none is entered.
+	Private Function PatientDateDeath() As Object
+		If IsDate(txtDOD.Text) Then Return CDate(txtDOD.Text)
+		Return DBNull.Value
+	End Function
+
+	Private Sub ShowStatus(ByVal message As String)
+		BarStaticItem1.Caption = message
 	End Sub
 
 

@@ -2,6 +2,12 @@ Imports System.Data.SqlClient
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' The patient's address record beside dsPatient, and the form that opened the record.
+    Private dsPatientAddress As System.Data.DataSet
+    Private CurrentFormRef As String = ""
+    Private Const PatientTable As String = "Patient"
+    Private Const PatientAddressTable As String = "PatientAddress"
+
 #Region " Maintenance Other "
 
     ''' <summary>
@@ -24,7 +30,7 @@ Partial Public Class frmMain
         Dim FormTableName As String
         Dim UpdateSQLString As String = ""
 
-        PatientID = CType(cmbPatient.SelectedItem, clsComboItem).ItemID
+        PatientID = CType(cmbPatient.SelectedItem, Combo_Item).Item_Value
         ' Both datasets must already hold the loaded patient's row at index 0; an empty table
         ' throws here, before any transaction starts.
         FormDataRow = dsPatient.Tables(PatientTable).Rows(0)
@@ -72,8 +78,8 @@ Partial Public Class frmMain
             .Item("Bed") = Trim(txtBed.Text)
             ' Index 0 is the blank entry, so only a real selection stores an ID; otherwise the
             ' column becomes DBNull.
-            If cmbAddress1Format.SelectedIndex > 0 Then .Item("Address1FormatID") = CType(cmbAddress1Format.SelectedItem, clsComboItem).ItemID Else .Item("Address1FormatID") = DBNull.Value
-            If cmbAddress2FPCGroupID.SelectedIndex > 0 Then .Item("Address2FPCGroupID") = CType(cmbAddress2FPCGroupID.SelectedItem, clsComboItem).ItemID Else .Item("Address2FPCGroupID") = DBNull.Value
+            If cmbAddress1Format.SelectedIndex > 0 Then .Item("Address1FormatID") = CType(cmbAddress1Format.SelectedItem, Combo_Item).Item_Value Else .Item("Address1FormatID") = DBNull.Value
+            If cmbAddress2FPCGroupID.SelectedIndex > 0 Then .Item("Address2FPCGroupID") = CType(cmbAddress2FPCGroupID.SelectedItem, Combo_Item).Item_Value Else .Item("Address2FPCGroupID") = DBNull.Value
             .Item("Address1Name") = Trim(txtAddress1Name.Text)
             .Item("Address1Street1") = Trim(txtAddress1.Text)
             .Item("Address1Street2") = Trim(txtAddress2.Text)
@@ -89,8 +95,8 @@ Partial Public Class frmMain
             .Item("Address1Rate") = DecimalOrNull(txtAddress1Rate.Text)
             .Item("Address1Fax") = Trim(txtFax.Text)
             .Item("Address1Mobile") = Trim(txtMobilePhone.Text)
-            If cmbAddress1Type.SelectedIndex > 0 Then .Item("Address1TypeID") = CType(cmbAddress1Type.SelectedItem, clsComboItem).ItemID Else .Item("Address1TypeID") = DBNull.Value
-            If cmbAddress1Region.SelectedIndex > 0 Then .Item("Address1RegionID") = CType(cmbAddress1Region.SelectedItem, clsComboItem).ItemID Else .Item("Address1RegionID") = DBNull.Value
+            If cmbAddress1Type.SelectedIndex > 0 Then .Item("Address1TypeID") = CType(cmbAddress1Type.SelectedItem, Combo_Item).Item_Value Else .Item("Address1TypeID") = DBNull.Value
+            If cmbAddress1Region.SelectedIndex > 0 Then .Item("Address1RegionID") = CType(cmbAddress1Region.SelectedItem, Combo_Item).Item_Value Else .Item("Address1RegionID") = DBNull.Value
             .Item("Address1IsInPhoneBook") = Trim(txtAddress1IsInPhoneBook.Text)
             .Item("Address1Email") = Trim(txtEmail.Text)
             .Item("Address1Contact") = Trim(txtAddress1Contact.Text)
@@ -109,7 +115,7 @@ Partial Public Class frmMain
 
             'Create a database update audit records.
             ErrMsg = CreateUpdateAudit(dsPatient, PatientTable, "")
-            UpdateSQLString = cmn.GetRowString(dsPatient, PatientTable, "PatientID", PatientID)
+            UpdateSQLString = UpdateString(dsPatient, PatientTable, "PatientID", PatientID)
             ' Only the last four characters are checked. For example, a string ending "XDEAD"
             ' gives "DEAD", which skips this table's update and marks SavedOK False.
             RowString = Microsoft.VisualBasic.Right(UpdateSQLString, 4)
@@ -195,7 +201,7 @@ Partial Public Class frmMain
                 ErrMsg = CreateUpdateAudit(dsPatientAddress, PatientAddressTable, "")
             End If
 
-            UpdateSQLString = cmn.GetRowString(dsPatientAddress, PatientAddressTable, "PatientID", PatientID)
+            UpdateSQLString = UpdateString(dsPatientAddress, PatientAddressTable, "PatientID", PatientID)
             RowString = Microsoft.VisualBasic.Right(UpdateSQLString, 4)
             ' Rollback happens only when both rows report DEAD. If just one does, the other row's
             ' update still goes ahead and is committed.
@@ -251,7 +257,7 @@ Partial Public Class frmMain
         '++ 19/04/2010 - Adding Blank Item to the combobox PR00071733.
         Dim PatientItemID As Long = 0
         Dim PatientItemText As String = "(Blank Row)"
-        cmbPatient.Items.Add(New clsComboItem(PatientItemID, PatientItemText))
+        cmbPatient.Items.Add(New Combo_Item(PatientItemID, PatientItemText))
 
         FillInIDCombo(cmbPatient, PATIENT_TABLE, 0)
 
@@ -266,4 +272,13 @@ Partial Public Class frmMain
     End Sub
 
 #End Region
+
+    ' The first address in one line: name, streets, city, state and postcode, blanks left out.
+    Private Function GetFormattedAddress() As String
+        Dim parts As New List(Of String)
+        For Each part As String In New String() {txtAddress1Name.Text, txtAddress1.Text, txtAddress2.Text, txtAddress1Street3.Text, txtAddress1Street4.Text, txtCity.Text, txtState.Text, txtZipCode.Text}
+            If Trim(part) <> "" Then parts.Add(Trim(part))
+        Next
+        Return String.Join(", ", parts)
+    End Function
 End Class

@@ -1,6 +1,116 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' The patient table PatientDirty compares the fields with, its columns, and the text of an empty
+    ' date box.
+    Private Const PATIENT_TABLE As String = "Patient"
+    Private Const EMPTY_DATE_MASK As String = "  /  /"
+    Private Const GENDER_FIELD As String = "Gender"
+    Private Const PAT_SUFFIX As String = "Suffix"
+    Private Const PAT_LAST_NAME As String = "LastName"
+    Private Const PAT_FIRST_NAME As String = "FirstName"
+    Private Const PAT_MIDDLE_NAME As String = "MiddleName"
+    Private Const PAT_ADDRESS1 As String = "Address1"
+    Private Const PAT_STATUS As String = "Status"
+    Private Const PAT_TYPE As String = "Type"
+    Private Const PAT_ADDRESS2 As String = "Address2"
+    Private Const PAT_CITY As String = "City"
+    Private Const PAT_STATE As String = "State"
+    Private Const PAT_ZIP_CODE As String = "ZipCode"
+    Private Const PAT_HOME_PHONE As String = "HomePhone"
+    Private Const PAT_WORK_PHONE As String = "WorkPhone"
+    Private Const PAT_CELL_PHONE As String = "CellPhone"
+    Private Const PAT_EMAIL_ADDRESS As String = "Email"
+    Private Const PAT_PREFIX As String = "Prefix"
+    Private Const PAT_BIRTH_DATE As String = "DateOfBirth"
+    Private Const PAT_NICKNAME As String = "Nickname"
+    Private Const SS_NUMBER As String = "SSN"
+    Private Const EMPLOYER_NAME As String = "EmployerName"
+    Private Const PAT_OCCUPATION As String = "Occupation"
+    Private Const EMPLOYER_ADDRESS1 As String = "EmployerAddress1"
+    Private Const EMPLOYER_ADDRESS2 As String = "EmployerAddress2"
+    Private Const EMPLOYER_PHONE As String = "EmployerPhone"
+    Private Const EMPLOYER_FAX As String = "EmployerFax"
+    Private Const RACE As String = "Race"
+    Private Const MARITAL_STATUS As String = "MaritalStatus"
+    Private Const GUAR_LAST_NAME As String = "GuarantorLastName"
+    Private Const GUAR_FIRST_NAME As String = "GuarantorFirstName"
+    Private Const GUAR_MIDDLE_NAME As String = "GuarantorMiddleName"
+    Private Const GUAR_ADDRESS1 As String = "GuarantorAddress1"
+    Private Const GUAR_ADDRESS2 As String = "GuarantorAddress2"
+    Private Const GUAR_CITY As String = "GuarantorCity"
+    Private Const GUAR_ZIP_CODE As String = "GuarantorZipCode"
+    Private Const GUAR_PHONE As String = "GuarantorPhone"
+    Private Const GUAR_STATE As String = "GuarantorState"
+    Private Const GUAR_CELL_PHONE As String = "GuarantorCellPhone"
+    Private Const GUAR_EMAIL_ADDRESS As String = "GuarantorEmail"
+    Private Const GUAR_BIRTH_DATE As String = "GuarantorBirthDate"
+    Private Const GUAR_SS_NUMBER As String = "GuarantorSSN"
+    Private Const GUAR_EMPLOYER As String = "GuarantorEmployer"
+    Private Const GUAR_OCCUPATION As String = "GuarantorOccupation"
+    Private Const GUAR_RELATIONSHIP As String = "GuarantorRelationship"
+    Private Const GUAR_GENDER As String = "GuarantorGender"
+    Private Const EMERGENCY_LAST As String = "EmergencyLastName"
+    Private Const EMERGENCY_FIRST As String = "EmergencyFirstName"
+    Private Const EMERGENCY_PHONE As String = "EmergencyPhone"
+    Private Const EMERGENCY_CELL_PHONE As String = "EmergencyCellPhone"
+    Private Const REFERRED_BY As String = "ReferredBy"
+    Private Const PRIMARY_PHYSICIAN As String = "PrimaryPhysician"
+    Private Const COMMENTS As String = "Comments"
+    Private Const MEDICATION_1 As String = "Medication1"
+    Private Const MEDICATION_2 As String = "Medication2"
+    Private Const MEDICATION_3 As String = "Medication3"
+    Private Const MEDICATION_4 As String = "Medication4"
+    Private Const MEDICATION_5 As String = "Medication5"
+    Private Const MEDICATION_6 As String = "Medication6"
+    Private Const MEDICATION_7 As String = "Medication7"
+    Private Const MEDICATION_8 As String = "Medication8"
+    Private Const MEDICATION_9 As String = "Medication9"
+    Private Const MEDICATION_10 As String = "Medication10"
+    Private Const MEDICATION_11 As String = "Medication11"
+    Private Const MEDICATION_12 As String = "Medication12"
+    Private Const MEDICATION_13 As String = "Medication13"
+    Private Const MEDICATION_14 As String = "Medication14"
+    Private Const MEDICATION_15 As String = "Medication15"
+    Private Const MEDICATION_16 As String = "Medication16"
+    Private Const MEDICATION_17 As String = "Medication17"
+    Private Const MEDICATION_18 As String = "Medication18"
+    Private Const MEDICATION_19 As String = "Medication19"
+    Private Const MEDICATION_20 As String = "Medication20"
+    Private Const PHARMACY_NAME As String = "PharmacyName"
+    Private Const PHARMACY_PHONE As String = "PharmacyPhone"
+    Private Const CONSENT_1 As String = "Consent1"
+    Private Const CONSENT_2 As String = "Consent2"
+    Private Const CONSENT_3 As String = "Consent3"
+    Private Const CONSENT_4 As String = "Consent4"
+    Private Const CONSENT_5 As String = "Consent5"
+    Private Const CONSENT_6 As String = "Consent6"
+    Private Const CONSENT_7 As String = "Consent7"
+    Private Const CONSENT_8 As String = "Consent8"
+    Private Const CONSENT_9 As String = "Consent9"
+    Private Const CONSENT_10 As String = "Consent10"
+    Private Const CONSENT_11 As String = "Consent11"
+    Private Const CONSENT_12 As String = "Consent12"
+    Private Const ALLERGY_1 As String = "Allergy1"
+    Private Const ALLERGY_2 As String = "Allergy2"
+    Private Const ALLERGY_3 As String = "Allergy3"
+    Private Const ALLERGY_4 As String = "Allergy4"
+    Private Const ALLERGY_5 As String = "Allergy5"
+    Private Const ALLERGY_6 As String = "Allergy6"
+    Private Const ALLERGY_7 As String = "Allergy7"
+    Private Const CONSENT_DATE_1 As String = "ConsentDate1"
+    Private Const CONSENT_DATE_2 As String = "ConsentDate2"
+    Private Const CONSENT_DATE_3 As String = "ConsentDate3"
+    Private Const CONSENT_DATE_4 As String = "ConsentDate4"
+    Private Const CONSENT_DATE_5 As String = "ConsentDate5"
+    Private Const CONSENT_DATE_6 As String = "ConsentDate6"
+    Private Const CONSENT_DATE_7 As String = "ConsentDate7"
+    Private Const CONSENT_DATE_8 As String = "ConsentDate8"
+    Private Const CONSENT_DATE_9 As String = "ConsentDate9"
+    Private Const CONSENT_DATE_10 As String = "ConsentDate10"
+    Private Const CONSENT_DATE_11 As String = "ConsentDate11"
+    Private Const CONSENT_DATE_12 As String = "ConsentDate12"
+
     ''' <summary>
     ''' Returns True when any field on screen differs from the first row of dsPatient's
     ''' PATIENT_TABLE. With no such row, it returns True when anything has been entered. Only row 0
@@ -210,7 +320,7 @@ Partial Public Class frmMain
                 PatientDirty = True
             End If
             ' Without a stored record, the combo's visible Text is tested. With one, the selected
-            ' item's ColumnThreeData is compared instead. A combo showing text with no matching
+            ' item's Item_Value is compared instead. A combo showing text with no matching
             ' item behaves differently on the two paths.
             If Trim(cboRace.Text) <> "" Then
                 PatientDirty = True
@@ -457,7 +567,7 @@ Partial Public Class frmMain
             ' would always look changed. An empty column is left as "" and is not passed to
             ' DecryptString, so it matches an empty box.
             If strSSN <> "" Then
-                strSSN = clsSecurity.DecryptString(strSSN, ENCRYPTION_KEY)
+                strSSN = clsSecurity.DecryptString(strSSN, gEncryptionKey)
             End If
             strEmployer = "" & dRow(EMPLOYER_NAME)
             strOccupation = "" & dRow(PAT_OCCUPATION)
@@ -483,7 +593,7 @@ Partial Public Class frmMain
             ' Same as the patient's number: decrypt only a non-empty value, so that the later
             ' comparison is plain text against plain text.
             If strGuarSSN <> "" Then
-                strGuarSSN = clsSecurity.DecryptString(strGuarSSN, ENCRYPTION_KEY)
+                strGuarSSN = clsSecurity.DecryptString(strGuarSSN, gEncryptionKey)
             End If
             strGuarEmployer = "" & dRow(GUAR_EMPLOYER)
             strGuarOccupation = "" & dRow(GUAR_OCCUPATION)
@@ -651,27 +761,27 @@ Partial Public Class frmMain
             If strEmployerFAX <> "" & txtEmployerFAXPhone.Text Then
                 PatientDirty = True
             End If
-            ' An empty stored value is a change only when the selected item's ColumnThreeData is
+            ' An empty stored value is a change only when the selected item's Item_Value is
             ' greater than 0, so items with 0 or less stand for no choice. A filled stored value
-            ' is compared as text with CStr of ColumnThreeData. For example, a stored "3" against
+            ' is compared as text with CStr of Item_Value. For example, a stored "3" against
             ' item data 3 gives "3" = "3" and no change, while a stored "03" would count as a
-            ' change. SelectedItem must be a dynComboItem; with nothing selected the cast yields
-            ' Nothing and reading ColumnThreeData throws.
+            ' change. SelectedItem must be a Combo_Item; with nothing selected the cast yields
+            ' Nothing and reading Item_Value throws.
             If strRace <> "" Then
-                If strRace <> CStr(CType(cboRace.SelectedItem, dynComboItem).ColumnThreeData) Then
+                If strRace <> CStr(CType(cboRace.SelectedItem, Combo_Item).Item_Value) Then
                     PatientDirty = True
                 End If
-            ElseIf CType(cboRace.SelectedItem, dynComboItem).ColumnThreeData > 0 Then
+            ElseIf CType(cboRace.SelectedItem, Combo_Item).Item_Value > 0 Then
                 PatientDirty = True
             End If
             If strMaritalStatus <> "" Then
                 ' Same rule as race: an empty stored status is a change only when the selected
-                ' item's ColumnThreeData is above 0. Otherwise the stored text must equal CStr of
+                ' item's Item_Value is above 0. Otherwise the stored text must equal CStr of
                 ' that data.
-                If strMaritalStatus <> CStr(CType(cboMaritalStatus.SelectedItem, dynComboItem).ColumnThreeData) Then
+                If strMaritalStatus <> CStr(CType(cboMaritalStatus.SelectedItem, Combo_Item).Item_Value) Then
                     PatientDirty = True
                 End If
-            ElseIf CType(cboMaritalStatus.SelectedItem, dynComboItem).ColumnThreeData > 0 Then
+            ElseIf CType(cboMaritalStatus.SelectedItem, Combo_Item).Item_Value > 0 Then
                 PatientDirty = True
             End If
 
@@ -735,22 +845,22 @@ Partial Public Class frmMain
             If strGuarOccupation <> "" & txtGuarantorOccupation.Text Then
                 PatientDirty = True
             End If
-            ' Same rule as race: compare against CStr of the selected item's ColumnThreeData. With
+            ' Same rule as race: compare against CStr of the selected item's Item_Value. With
             ' nothing stored, only data above 0 counts as a change.
             If strGuarRelationship <> "" Then
-                If strGuarRelationship <> CStr(CType(cboGuarantorRelationship.SelectedItem, dynComboItem).ColumnThreeData) Then
+                If strGuarRelationship <> CStr(CType(cboGuarantorRelationship.SelectedItem, Combo_Item).Item_Value) Then
                     PatientDirty = True
                 End If
-            ElseIf CType(cboGuarantorRelationship.SelectedItem, dynComboItem).ColumnThreeData > 0 Then
+            ElseIf CType(cboGuarantorRelationship.SelectedItem, Combo_Item).Item_Value > 0 Then
                 PatientDirty = True
             End If
             ' Same rule as race. The guarantor gender is stored as text and matched against CStr
-            ' of ColumnThreeData, not against the combo's visible text.
+            ' of Item_Value, not against the combo's visible text.
             If strGuarGender <> "" Then
-                If strGuarGender <> CStr(CType(cboGuarantorGender.SelectedItem, dynComboItem).ColumnThreeData) Then
+                If strGuarGender <> CStr(CType(cboGuarantorGender.SelectedItem, Combo_Item).Item_Value) Then
                     PatientDirty = True
                 End If
-            ElseIf CType(cboGuarantorGender.SelectedItem, dynComboItem).ColumnThreeData > 0 Then
+            ElseIf CType(cboGuarantorGender.SelectedItem, Combo_Item).Item_Value > 0 Then
                 PatientDirty = True
             End If
 

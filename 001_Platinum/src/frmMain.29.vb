@@ -12,6 +12,10 @@ Imports DevExpress.XtraGrid
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private gsSystemName As String = "Platinum"
+    ' A field's text when it got the focus.
+    Private sMyOldText As String = ""
+
     Friend WithEvents cmdSave As System.Windows.Forms.Button
     Friend WithEvents mnuSave As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents dgList As System.Windows.Forms.DataGridView
@@ -74,7 +78,7 @@ Partial Public Class frmMain
 
         ' If the clicked row's clinician is already selected, this returns before the
         ' unsaved-changes prompt and before any reload.
-        If CType(cmbList.SelectedItem, ListItems.ClinicianItem).ClinicianID = dgList.Item(0, rowIndex).Value Then
+        If CType(cmbList.SelectedItem, Combo_Item).Item_Value = dgList.Item(0, rowIndex).Value Then
             Exit Sub
         End If
 
@@ -100,7 +104,7 @@ Partial Public Class frmMain
                 ' A linear scan where the first matching ClinicianID wins. If no item matches,
                 ' SelectedIndex is left as it was.
                 For i As Integer = 0 To cmbList.Items.Count - 1
-                    If CType(cmbList.Items(i), ListItems.ClinicianItem).ClinicianID = dgList.Item(0, rowIndex).Value Then
+                    If CType(cmbList.Items(i), Combo_Item).Item_Value = dgList.Item(0, rowIndex).Value Then
 
                         cmbList.SelectedIndex = i
                         Exit For

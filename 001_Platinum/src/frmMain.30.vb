@@ -15,6 +15,8 @@ Imports DevExpress.XtraRichEdit
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private strFocus As String = ""
+
     Friend WithEvents txtJobTitle_1 As System.Windows.Forms.TextBox
     Friend WithEvents txtOccupation_1 As System.Windows.Forms.TextBox
     Friend WithEvents txtEmployerName_1 As System.Windows.Forms.TextBox

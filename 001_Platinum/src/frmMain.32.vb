@@ -1,6 +1,10 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' 0: a field selects its whole text when entered. presentstr: the text it had then.
+    Private ClickasSelectAll As Integer
+    Private presentstr As String = ""
+
     Friend WithEvents ClientName As System.Windows.Forms.TextBox
     Friend WithEvents AttorneyName As System.Windows.Forms.TextBox
     Friend WithEvents CaseName As System.Windows.Forms.TextBox

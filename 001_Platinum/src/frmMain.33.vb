@@ -57,11 +57,11 @@ Partial Class frmMain
         ' control whatever raised the event. The KeyEventArgs is the same object the form will act
         ' on, so anything the helper sets on it, such as Handled or SuppressKeyPress, applies to
         ' this key press.
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c21fb7c9f955f30497a96e825f49c8d08(cc0c478f3b075f9330156646f5c097397, e)
+        RestoreIndexOnEscape(cc0c478f3b075f9330156646f5c097397, e)
 
     End Sub
     Private Sub c7e34ca60f86d82d04e9a685406ea2eeb(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c95b73cff5888961ecc695a902bd3dd66.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c95b73cff5888961ecc695a902bd3dd66, e)
+        RestoreTextOnEscape(c95b73cff5888961ecc695a902bd3dd66, e)
 
     End Sub
     ''' <summary>
@@ -74,10 +74,10 @@ Partial Class frmMain
         ' The slot is a single shared member, so each GotFocus on this form overwrites it. It only
         ' ever holds the value of the field focused most recently, and anything that needs an
         ' earlier field's value has to copy it before focus moves on.
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = CStr(c14d82730fb4541b5c438b288770168eb.SelectedIndex)
+        OldValue = CStr(c14d82730fb4541b5c438b288770168eb.SelectedIndex)
     End Sub
     Private Sub cc17ff240729edcb0edf776a7bb0acddf(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c14d82730fb4541b5c438b288770168eb.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c21fb7c9f955f30497a96e825f49c8d08(c14d82730fb4541b5c438b288770168eb, e)
+        RestoreIndexOnEscape(c14d82730fb4541b5c438b288770168eb, e)
 
     End Sub
     ''' <summary>
@@ -85,18 +85,18 @@ Partial Class frmMain
     ''' selection.
     ''' </summary>
     Private Sub ce990807a0c81f1b33fa01188e7ab9268(ByVal sender As Object, ByVal e As System.EventArgs) Handles cf086c666c01f645bfd3cc3ca71ff2f78.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = CStr(cf086c666c01f645bfd3cc3ca71ff2f78.SelectedIndex)
+        OldValue = CStr(cf086c666c01f645bfd3cc3ca71ff2f78.SelectedIndex)
     End Sub
     Private Sub ce59d0c5fa0a01b1efff4fba968978e17(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cf086c666c01f645bfd3cc3ca71ff2f78.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c21fb7c9f955f30497a96e825f49c8d08(cf086c666c01f645bfd3cc3ca71ff2f78, e)
+        RestoreIndexOnEscape(cf086c666c01f645bfd3cc3ca71ff2f78, e)
 
     End Sub
     Private Sub c06dab56aa7218a48fbbded2b75d8653c(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c1ed27dad5e89ba1fc31131f818d7a3a2.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c1ed27dad5e89ba1fc31131f818d7a3a2, e)
+        RestoreTextOnEscape(c1ed27dad5e89ba1fc31131f818d7a3a2, e)
 
     End Sub
     Private Sub c458ceb17fc2ecb3a7baa7767c1afd37a(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c1501672a0633d25d88e15df984cd0263.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c1501672a0633d25d88e15df984cd0263, e)
+        RestoreTextOnEscape(c1501672a0633d25d88e15df984cd0263, e)
 
     End Sub
     Private Sub cdff6258fcc587f43ab5a4f601e3f1c54(ByVal sender As Object, ByVal e As System.EventArgs) Handles c925734ea5c216ecf18a4aaa696831eaf.GotFocus
@@ -104,83 +104,83 @@ Partial Class frmMain
         ' gains focus the shared slot holds a String and never Nothing. GotFocus also fires when
         ' focus returns to this field from another window, so the remembered value is then
         ' refreshed to whatever the field holds at that moment, including unsaved edits.
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c925734ea5c216ecf18a4aaa696831eaf.Text
+        OldValue = "" & c925734ea5c216ecf18a4aaa696831eaf.Text
     End Sub
 
     Private Sub c954bba50527508a68017309b4c187042(ByVal sender As Object, ByVal e As System.EventArgs) Handles cc73ece06d27336210f4b08e2b383f175.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & cc73ece06d27336210f4b08e2b383f175.Text
+        OldValue = "" & cc73ece06d27336210f4b08e2b383f175.Text
     End Sub
 
     Private Sub ca802919edf97533b29228824b78b1833(ByVal sender As Object, ByVal e As System.EventArgs) Handles ca92b9d4fbb20a637b0bfc2f27456887e.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & ca92b9d4fbb20a637b0bfc2f27456887e.Text
+        OldValue = "" & ca92b9d4fbb20a637b0bfc2f27456887e.Text
     End Sub
 
     Private Sub c653d4c4689e302e07bdb6cfb4a2f8df3(ByVal sender As Object, ByVal e As System.EventArgs) Handles c03b846222cbdbca86fd312e3388ebbd8.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c03b846222cbdbca86fd312e3388ebbd8.Text
+        OldValue = "" & c03b846222cbdbca86fd312e3388ebbd8.Text
     End Sub
 
     Private Sub c91c8f86859b6544e28eb2eb0db42b9b5(ByVal sender As Object, ByVal e As System.EventArgs) Handles c75be9af9ee554bcc864a2e9c21e5b4ff.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c75be9af9ee554bcc864a2e9c21e5b4ff.Text
+        OldValue = "" & c75be9af9ee554bcc864a2e9c21e5b4ff.Text
     End Sub
 
     Private Sub c2d67ef1c5236d4b34415c293acab11b1(ByVal sender As Object, ByVal e As System.EventArgs) Handles c7068be09512fd9f7311de38aa97d8629.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c7068be09512fd9f7311de38aa97d8629.Text
+        OldValue = "" & c7068be09512fd9f7311de38aa97d8629.Text
     End Sub
 
     Private Sub cd01910dcc92df3f60ca94a6facf21094(ByVal sender As Object, ByVal e As System.EventArgs) Handles c13a48c7b21bdfd7ce11b6fc6084c11a9.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c13a48c7b21bdfd7ce11b6fc6084c11a9.Text
+        OldValue = "" & c13a48c7b21bdfd7ce11b6fc6084c11a9.Text
     End Sub
 
     Private Sub c759a2bd3f73ea57da9c272bbdc8091f1(ByVal sender As Object, ByVal e As System.EventArgs) Handles c335da8495c49607729042ec91876cfdb.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c335da8495c49607729042ec91876cfdb.Text
+        OldValue = "" & c335da8495c49607729042ec91876cfdb.Text
     End Sub
 
     Private Sub c203d6eeaf5aa7ea1c5d70505f75f90a6(ByVal sender As Object, ByVal e As System.EventArgs) Handles c44d28c87455182df39f59268a51cc9ee.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c44d28c87455182df39f59268a51cc9ee.Text
+        OldValue = "" & c44d28c87455182df39f59268a51cc9ee.Text
     End Sub
 
     Private Sub c246b265424d8e9a137921c762bd495c3(ByVal sender As Object, ByVal e As System.EventArgs) Handles c98b92358f86e8433f8696f9a955275f5.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c98b92358f86e8433f8696f9a955275f5.Text
+        OldValue = "" & c98b92358f86e8433f8696f9a955275f5.Text
     End Sub
 
     Private Sub cde3a795c49d827e51ba5baba08e4eda7(ByVal sender As Object, ByVal e As System.EventArgs) Handles cfbebf8bb60146707f92897c0d423d6d5.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & cfbebf8bb60146707f92897c0d423d6d5.Text
+        OldValue = "" & cfbebf8bb60146707f92897c0d423d6d5.Text
     End Sub
 
     Private Sub cac774b16cbe6e13a7cf845ae97fe20e1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cce1aac2c3a375f29ac22e094f8b9bd32.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & cce1aac2c3a375f29ac22e094f8b9bd32.Text
+        OldValue = "" & cce1aac2c3a375f29ac22e094f8b9bd32.Text
     End Sub
 
     Private Sub cbab356d267b99842b5e0e1e9f986baf8(ByVal sender As Object, ByVal e As System.EventArgs) Handles cd32be723c5249226ee469d353248108c.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & cd32be723c5249226ee469d353248108c.Text
+        OldValue = "" & cd32be723c5249226ee469d353248108c.Text
     End Sub
 
     Private Sub cf0a1afc879e609d31311d9d029f06ef9(ByVal sender As Object, ByVal e As System.EventArgs) Handles c2e3941a440fff32e35900bdb818ad8b4.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c2e3941a440fff32e35900bdb818ad8b4.Text
+        OldValue = "" & c2e3941a440fff32e35900bdb818ad8b4.Text
     End Sub
 
     Private Sub c09cdd6564d8a6401142267d5ad54c238(ByVal sender As Object, ByVal e As System.EventArgs) Handles ccd84e71ca9549ec5d34c3475424df077.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & ccd84e71ca9549ec5d34c3475424df077.Text
+        OldValue = "" & ccd84e71ca9549ec5d34c3475424df077.Text
     End Sub
 
     Private Sub cd8c30f11a6c63af3d4048268bdceffa7(ByVal sender As Object, ByVal e As System.EventArgs) Handles cc15da071fd2c599b2a559cce58abc80c.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & cc15da071fd2c599b2a559cce58abc80c.Text
+        OldValue = "" & cc15da071fd2c599b2a559cce58abc80c.Text
     End Sub
 
     Private Sub c48387260b71a942d708340eacfa2b681(ByVal sender As Object, ByVal e As System.EventArgs) Handles cb621ed541e95775a37b63b5b80f9b354.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & cb621ed541e95775a37b63b5b80f9b354.Text
+        OldValue = "" & cb621ed541e95775a37b63b5b80f9b354.Text
     End Sub
 
     Private Sub cdceef5395c4a71f1028377d190782ce8(ByVal sender As Object, ByVal e As System.EventArgs) Handles c3cb2f6303b70cb2611ca26bb8c10c77b.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c3cb2f6303b70cb2611ca26bb8c10c77b.Text
+        OldValue = "" & c3cb2f6303b70cb2611ca26bb8c10c77b.Text
     End Sub
 
     Private Sub c49a8faf48d844c28e1b21f61e7b05391(ByVal sender As Object, ByVal e As System.EventArgs) Handles c992ed520f7345f8894c539387eb18b2f.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & c992ed520f7345f8894c539387eb18b2f.Text
+        OldValue = "" & c992ed520f7345f8894c539387eb18b2f.Text
     End Sub
 
     Private Sub cff71c3cd65ea5d4cc9f457f14752904e(ByVal sender As Object, ByVal e As System.EventArgs) Handles ce0093949bae27159b4396824aac4d889.GotFocus
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c2a5f2b96ee391645e584ad7bd8120025 = "" & ce0093949bae27159b4396824aac4d889.Text
+        OldValue = "" & ce0093949bae27159b4396824aac4d889.Text
     End Sub
 
     ''' <summary>
@@ -189,102 +189,102 @@ Partial Class frmMain
     ''' work against the value of whichever field was focused before it.
     ''' </summary>
     Private Sub cfb4c7c3a3eb9939f72dfe7ad81017004(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c925734ea5c216ecf18a4aaa696831eaf.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c925734ea5c216ecf18a4aaa696831eaf, e)
+        RestoreTextOnEscape(c925734ea5c216ecf18a4aaa696831eaf, e)
 
     End Sub
 
     Private Sub caa68300b12fafa8ca8204f466a9d49c4(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cc73ece06d27336210f4b08e2b383f175.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cc73ece06d27336210f4b08e2b383f175, e)
+        RestoreTextOnEscape(cc73ece06d27336210f4b08e2b383f175, e)
 
     End Sub
 
     Private Sub cd29aaf97d02eb2ffc5f852b2a343eab5(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ca92b9d4fbb20a637b0bfc2f27456887e.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(ca92b9d4fbb20a637b0bfc2f27456887e, e)
+        RestoreTextOnEscape(ca92b9d4fbb20a637b0bfc2f27456887e, e)
 
     End Sub
 
     Private Sub ce479c13767a1dbea3e9f095826bf4938(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c03b846222cbdbca86fd312e3388ebbd8.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c03b846222cbdbca86fd312e3388ebbd8, e)
+        RestoreTextOnEscape(c03b846222cbdbca86fd312e3388ebbd8, e)
 
     End Sub
 
     Private Sub cac4c9d91d88fc9202c3da049c833e61d(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c75be9af9ee554bcc864a2e9c21e5b4ff.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c75be9af9ee554bcc864a2e9c21e5b4ff, e)
+        RestoreTextOnEscape(c75be9af9ee554bcc864a2e9c21e5b4ff, e)
 
     End Sub
 
     Private Sub ccf96165eb46c893b10903fc84b6806a8(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c7068be09512fd9f7311de38aa97d8629.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c7068be09512fd9f7311de38aa97d8629, e)
+        RestoreTextOnEscape(c7068be09512fd9f7311de38aa97d8629, e)
 
     End Sub
 
     Private Sub c7cd17461314e41fb5b21684fb31d3899(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c13a48c7b21bdfd7ce11b6fc6084c11a9.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c13a48c7b21bdfd7ce11b6fc6084c11a9, e)
+        RestoreTextOnEscape(c13a48c7b21bdfd7ce11b6fc6084c11a9, e)
 
     End Sub
 
     Private Sub ca46910bad2c976bc09f55e36bcb32513(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c335da8495c49607729042ec91876cfdb.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c335da8495c49607729042ec91876cfdb, e)
+        RestoreTextOnEscape(c335da8495c49607729042ec91876cfdb, e)
 
     End Sub
 
     Private Sub c93d7ec38e3d9725b5930bc978798bbc6(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c44d28c87455182df39f59268a51cc9ee.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c44d28c87455182df39f59268a51cc9ee, e)
+        RestoreTextOnEscape(c44d28c87455182df39f59268a51cc9ee, e)
 
     End Sub
 
     Private Sub c4385d0b029de74f8cd753e1f3cae5bf9(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c98b92358f86e8433f8696f9a955275f5.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c98b92358f86e8433f8696f9a955275f5, e)
+        RestoreTextOnEscape(c98b92358f86e8433f8696f9a955275f5, e)
 
     End Sub
 
     Private Sub c1fe5e4cca32fab9843d648644683a9b0(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cfbebf8bb60146707f92897c0d423d6d5.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cfbebf8bb60146707f92897c0d423d6d5, e)
+        RestoreTextOnEscape(cfbebf8bb60146707f92897c0d423d6d5, e)
 
     End Sub
 
     Private Sub c6a421a7c66e92c40a0945b94c0fbbb0b(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cce1aac2c3a375f29ac22e094f8b9bd32.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cce1aac2c3a375f29ac22e094f8b9bd32, e)
+        RestoreTextOnEscape(cce1aac2c3a375f29ac22e094f8b9bd32, e)
 
     End Sub
 
     Private Sub c26512b14675e5033f589bd3ee3f899b1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cd32be723c5249226ee469d353248108c.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cd32be723c5249226ee469d353248108c, e)
+        RestoreTextOnEscape(cd32be723c5249226ee469d353248108c, e)
 
     End Sub
 
     Private Sub c3bdc9d53ca5368698833c5a6f47fc177(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c2e3941a440fff32e35900bdb818ad8b4.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c2e3941a440fff32e35900bdb818ad8b4, e)
+        RestoreTextOnEscape(c2e3941a440fff32e35900bdb818ad8b4, e)
 
     End Sub
 
     Private Sub c68da424d32b5ceb9467b6c725c8b4892(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ccd84e71ca9549ec5d34c3475424df077.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(ccd84e71ca9549ec5d34c3475424df077, e)
+        RestoreTextOnEscape(ccd84e71ca9549ec5d34c3475424df077, e)
 
     End Sub
 
     Private Sub cbf946d021669cba2a098927b367934f3(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cc15da071fd2c599b2a559cce58abc80c.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cc15da071fd2c599b2a559cce58abc80c, e)
+        RestoreTextOnEscape(cc15da071fd2c599b2a559cce58abc80c, e)
 
     End Sub
 
     Private Sub cb0cfc3f4dd0e283a2e000ca8f0be13d2(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cb621ed541e95775a37b63b5b80f9b354.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cb621ed541e95775a37b63b5b80f9b354, e)
+        RestoreTextOnEscape(cb621ed541e95775a37b63b5b80f9b354, e)
 
     End Sub
 
     Private Sub c4ae90a2a15da1ea5ac2d4c420333e96c(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c3cb2f6303b70cb2611ca26bb8c10c77b.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c3cb2f6303b70cb2611ca26bb8c10c77b, e)
+        RestoreTextOnEscape(c3cb2f6303b70cb2611ca26bb8c10c77b, e)
 
     End Sub
 
     Private Sub ca2dd655f02e538d91a5327bccc73b87c(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c992ed520f7345f8894c539387eb18b2f.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c992ed520f7345f8894c539387eb18b2f, e)
+        RestoreTextOnEscape(c992ed520f7345f8894c539387eb18b2f, e)
 
     End Sub
 
     Private Sub c7bd046884a3607e340afd5fd92b11c88(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ce0093949bae27159b4396824aac4d889.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(ce0093949bae27159b4396824aac4d889, e)
+        RestoreTextOnEscape(ce0093949bae27159b4396824aac4d889, e)
 
     End Sub
 
@@ -293,12 +293,12 @@ Partial Class frmMain
     ''' slot holding the previous field's value.
     ''' </summary>
     Private Sub c91c0a2232a3427ee9283ac4a5265075f(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c8c29fc356218ad9ed9472ca5ddb21abf.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c8c29fc356218ad9ed9472ca5ddb21abf, e)
+        RestoreTextOnEscape(c8c29fc356218ad9ed9472ca5ddb21abf, e)
 
     End Sub
 
     Private Sub cf629a631a11650a033f5d3c788ee3858(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c912a976fa2afc1917379e0569f08acb2.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c912a976fa2afc1917379e0569f08acb2, e)
+        RestoreTextOnEscape(c912a976fa2afc1917379e0569f08acb2, e)
 
     End Sub
 
@@ -315,26 +315,26 @@ Partial Class frmMain
     ''' field's content.
     ''' </summary>
     Private Sub ccde966a8d56f110483fa3694d267010f(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c172885795715f1c8bc2c0065a10f27cb.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c172885795715f1c8bc2c0065a10f27cb, e)
+        RestoreTextOnEscape(c172885795715f1c8bc2c0065a10f27cb, e)
     End Sub
 
     Private Sub ce11f767a22d2403dc5d96cb62edf57fb(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c9d3c9fcbb17f25776cb81b2d2c428334.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c9d3c9fcbb17f25776cb81b2d2c428334, e)
+        RestoreTextOnEscape(c9d3c9fcbb17f25776cb81b2d2c428334, e)
 
     End Sub
 
     Private Sub c043c6a1da043f4d1a3338de466b5f2cf(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c347c1635ee859e3d71d3db48b444621f.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c347c1635ee859e3d71d3db48b444621f, e)
+        RestoreTextOnEscape(c347c1635ee859e3d71d3db48b444621f, e)
 
     End Sub
 
     Private Sub c73837c95b6e6300d3969f1cccd60d66a(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cad5224780b928b52ae1c1057f748d946.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cad5224780b928b52ae1c1057f748d946, e)
+        RestoreTextOnEscape(cad5224780b928b52ae1c1057f748d946, e)
 
     End Sub
 
     Private Sub c97c329c7f430315c24591411e219e3cf(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cdb46d695c82ee271f68f3b4ab0d9d132.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cdb46d695c82ee271f68f3b4ab0d9d132, e)
+        RestoreTextOnEscape(cdb46d695c82ee271f68f3b4ab0d9d132, e)
 
     End Sub
 
@@ -343,7 +343,7 @@ Partial Class frmMain
     ''' any other control would still make the helper act on c509bc69ffe4396359569030421dccd61.
     ''' </summary>
     Private Sub cdacf320702df066c6a181b544370b9c9(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c509bc69ffe4396359569030421dccd61.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c509bc69ffe4396359569030421dccd61, e)
+        RestoreTextOnEscape(c509bc69ffe4396359569030421dccd61, e)
 
     End Sub
 
@@ -352,7 +352,7 @@ Partial Class frmMain
     ''' than on sender.
     ''' </summary>
     Private Sub cdd5ef45c2d0bdc52e79100490bc05912(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c3a0574cba669a998a856c7b3fe76f833.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c3a0574cba669a998a856c7b3fe76f833, e)
+        RestoreTextOnEscape(c3a0574cba669a998a856c7b3fe76f833, e)
 
     End Sub
 
@@ -363,51 +363,51 @@ Partial Class frmMain
     Private Sub c09a577ee7cc2e93d390fb5b6755731f6(ByVal sender As Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles cb12134e4680eb3b0d5160aa7d8f176bd.MaskInputRejected
     End Sub
     Private Sub cc911294503d8699b6cc9041e93b8609c(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cb12134e4680eb3b0d5160aa7d8f176bd.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cb12134e4680eb3b0d5160aa7d8f176bd, e)
+        RestoreTextOnEscape(cb12134e4680eb3b0d5160aa7d8f176bd, e)
     End Sub
 
     Private Sub c1b0fb9b0d84519f985a38b9135505568(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c2bd1e7507c91a682f3e096de664765fb.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c2bd1e7507c91a682f3e096de664765fb, e)
+        RestoreTextOnEscape(c2bd1e7507c91a682f3e096de664765fb, e)
 
     End Sub
 
     Private Sub c94c5b2fcf02ddd40e6cd950a889d1480(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c8dee520d7bd7300d8ef2135d83876b3f.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c8dee520d7bd7300d8ef2135d83876b3f, e)
+        RestoreTextOnEscape(c8dee520d7bd7300d8ef2135d83876b3f, e)
 
     End Sub
 
     Private Sub cf32210ffa9ac8c02dc38d1834aac1dbf(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cdbf4841d2428706e39d1870c9b6fb83a.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cdbf4841d2428706e39d1870c9b6fb83a, e)
+        RestoreTextOnEscape(cdbf4841d2428706e39d1870c9b6fb83a, e)
 
     End Sub
 
     Private Sub c63f4e40837f3dfddda256537debcb1d3(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cfd49960ab9c4ee650f3ddeff9fe6e84d.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cfd49960ab9c4ee650f3ddeff9fe6e84d, e)
+        RestoreTextOnEscape(cfd49960ab9c4ee650f3ddeff9fe6e84d, e)
 
     End Sub
 
     Private Sub ca8b50b68d3b02b9853ada42ea2b484a5(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c69bd428ff565aa862030af8a4acbd4e1.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c69bd428ff565aa862030af8a4acbd4e1, e)
+        RestoreTextOnEscape(c69bd428ff565aa862030af8a4acbd4e1, e)
 
     End Sub
 
     Private Sub c4160885c73f04cdaef1cd904e9e968b1(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cf99956ac4c6a7f094aad9e69d65c35eb.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cf99956ac4c6a7f094aad9e69d65c35eb, e)
+        RestoreTextOnEscape(cf99956ac4c6a7f094aad9e69d65c35eb, e)
 
     End Sub
 
     Private Sub c220fac0cd99d7b6a384a3bc2fda2d955(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c189e8237191bb090a0c82259566664d6.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c189e8237191bb090a0c82259566664d6, e)
+        RestoreTextOnEscape(c189e8237191bb090a0c82259566664d6, e)
 
     End Sub
 
     Private Sub cdbd4c34ae4da24a041af96eff2ef8cb9(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbfe3539faca313942413b911e37d5251.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(cbfe3539faca313942413b911e37d5251, e)
+        RestoreTextOnEscape(cbfe3539faca313942413b911e37d5251, e)
 
     End Sub
 
     Private Sub c5ee13ceb87825c84705c2a128e62b06e(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c7b144a161865b76c649456b302c26810.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c7b144a161865b76c649456b302c26810, e)
+        RestoreTextOnEscape(c7b144a161865b76c649456b302c26810, e)
 
     End Sub
 
@@ -415,7 +415,7 @@ Partial Class frmMain
     ''' It always passes c33348d5776c694000eaf1027e7bdf961, whichever control raised the event.
     ''' </summary>
     Private Sub c7e013062364ab4a8f2e53f98a24862d9(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c33348d5776c694000eaf1027e7bdf961.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c33348d5776c694000eaf1027e7bdf961, e)
+        RestoreTextOnEscape(c33348d5776c694000eaf1027e7bdf961, e)
 
     End Sub
 
@@ -423,7 +423,7 @@ Partial Class frmMain
     ''' It always passes c29aea637187cf9c7ada714f97cb395d8 rather than sender.
     ''' </summary>
     Private Sub c139bd49a36550a1d1c8689e5a553db9b(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles c29aea637187cf9c7ada714f97cb395d8.KeyDown
-        A.c1a5f6184e573d28d1024ab8c9e47e98c.c001caae6b087955ca646896e585c4149(c29aea637187cf9c7ada714f97cb395d8, e)
+        RestoreTextOnEscape(c29aea637187cf9c7ada714f97cb395d8, e)
 
     End Sub
 

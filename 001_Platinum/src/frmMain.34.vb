@@ -3,6 +3,33 @@ Imports System.Data.SqlClient
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private blnChangingAnAppointment As Boolean
+    Private blnDossier As Boolean
+    Private pIsAvailabilityDisplayed As Boolean
+    Private g_strInsurerContact As String = ""
+    Private g_strWordClinic As String = ""
+    ' Custom fields holding an appointment's times as last saved.
+    Private Const FLD_APPOINTMENT_STARTDATE As String = "StartDate"
+    Private Const FLD_APPOINTMENT_ENDDATE As String = "EndDate"
+    ' The lists LoadItemSearch loads.
+    Private Const LS_PATIENTS As String = "Patients"
+    Private Const LS_PATIENT_NAME As String = "PatientName"
+    Private Const LS_REFERRING_PROVIDER As String = "ReferringProvider"
+    Private Const LS_INSURANCE_COMPANY As String = "InsuranceCompany"
+    Private Const LS_INSURANCE_COMPANY_CLINIC As String = "InsuranceCompanyClinic"
+    ' Numbers of the texts LoadResString looks up.
+    Private Const LANG_APPLICATION_TITLE As Integer = 1
+    Private Const LANG_BOOKED_APPOINTMENT_MOVED As Integer = 2
+    Private Const LANG_BOOKED_APPOINTMENT_MOVED_CAPTION As Integer = 3
+    Private Const LANG_HELP_SYSTEM_DETECTED_CHANGES As Integer = 4
+    Private Const LANG_INSURER_NOTIFIED As Integer = 5
+    Private Const LANG_INVALID_PHONE_NUMBER As Integer = 6
+    Private Const LANG_MSG_ERROR_LOADING_LIST As Integer = 7
+    Private Const LANG_NEW_DATETIME As Integer = 8
+    Private Const LANG_ORIGINAL_DATETIME As Integer = 9
+    Private Const LANG_UNABLE_TO_CREATE_EVENT As Integer = 10
+    Private Const LANG_WORD_CLINIC As Integer = 11
+
 #Region "Local Variables"
 
 #End Region
@@ -45,7 +72,7 @@ Partial Public Class frmMain
         Dim strParam1 As String = ""
         Dim strParam2 As String = ""
 
-        lngDisplay = CLng(CType(cboSearchItem.SelectedItem, ItemStructure).ItemCode)
+        lngDisplay = CLng(CType(cboSearchItem.SelectedItem, Combo_Item).Item_Value)
         strItemCode = ""
         strItemDescription = ""
         strItemProvince = ""

@@ -45,7 +45,7 @@ Partial Public Class frmMain
         Dim i As Integer
 
         'get value of select user
-        lngUserSelected = DirectCast(ComboUser.SelectedItem, VbComboDataProvider).GetDataValue
+        lngUserSelected = DirectCast(ComboUser.SelectedItem, Combo_Item).Item_Value
         strProviderSelected = ComboUser.Text
         strResourcesSelected = ""
         startPos = 0
@@ -127,7 +127,7 @@ Partial Public Class frmMain
             With ComboUser
 
                 'get value of select user
-                lngUserSelected = CType(.SelectedItem, VbComboDataProvider).GetDataValue
+                lngUserSelected = CType(.SelectedItem, Combo_Item).Item_Value
 
             End With
 
@@ -261,7 +261,7 @@ Partial Public Class frmMain
             ' startPos carries the user id and endPos the selected schedule id into the parameters
             ' below.
             startPos = CInt(vlngUserUniqueID)
-            endPos = CType(ComboUser.SelectedItem, VbComboDataProvider).GetDataValue
+            endPos = CType(ComboUser.SelectedItem, Combo_Item).Item_Value
             ' The view type is stored as the enum's integer value, so reading it back needs a cast
             ' to the same enum.
             intViewType = CInt(schedDoctor.ActiveViewType)

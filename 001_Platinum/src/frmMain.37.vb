@@ -141,7 +141,7 @@ Partial Public Class frmMain
     Private Sub GetResources()
         ' SelectedItem must be a Doctor. The cast happens outside the Try, so a failure here is
         ' not caught by it.
-        Dim userId As Integer = CType(cmbResources.SelectedItem, Doctor).Id
+        Dim userId As Integer = CType(cmbResources.SelectedItem, Combo_Item).Item_Value
         Dim resultList As DataSet = New DataSet
         Dim adp As SqlDataAdapter = New SqlDataAdapter
         adp.SelectCommand = _

@@ -129,7 +129,7 @@ Partial Public Class frmMain
                 Else
                     ' The type's value is read before CreateApptFromContextMenu runs, because that
                     ' method resets the combo to its first item when it finishes.
-                    Dim _Hour As Integer = CInt(CType(cboApptType.SelectedItem, ItemForLookupEdit).Value)
+                    Dim _Hour As Integer = CInt(CType(cboApptType.SelectedItem, Combo_Item).Item_Value)
                     CreateApptFromContextMenu()
                     ContextMenuStrip1.Close()
                     ' Clearing the start time means the next pop-up offers no booking menu until
@@ -192,10 +192,10 @@ Partial Public Class frmMain
         Dim _Resource As Integer = CInt(SchedulerControl1.SelectedResource.Id)
         Dim _Attendees As String = ""
         Dim _SynchID As String = ""
-        Dim _ApptType As Integer = CInt(CType(cboApptType.SelectedItem, ItemForLookupEdit).Value)
+        Dim _ApptType As Integer = CInt(CType(cboApptType.SelectedItem, Combo_Item).Item_Value)
         Dim _Recurring As Boolean = False
         Dim _Duration As Integer = 0
-        Dim _Location As Integer = CInt(CType(txtLocation.SelectedItem, ItemForLookupEdit).Value)
+        Dim _Location As Integer = CInt(CType(txtLocation.SelectedItem, Combo_Item).Item_Value)
         Dim _RecurrenceInfo As String = ""
         Dim _ReminderInfo As String = ""
         Dim _ResourceID As Integer = CInt(SchedulerControl1.SelectedResource.Id)

@@ -171,7 +171,7 @@ Partial Public Class frmMain
                     nColorIndex = CType(readerdata.GetValue(2), Integer)
                     ' IDs are consecutive list positions from 0 in reader order, not database
                     ' keys. Rows with a null first column are skipped and take no number.
-                    Me.cmbContextMenuCategory.Items.Add(New cCategoryItem(nCategoryCount, valuedata))
+                    Me.cmbContextMenuCategory.Items.Add(New Combo_Item(nCategoryCount, valuedata))
                     nCategoryCount = nCategoryCount + 1
                 End If
             Loop
@@ -197,7 +197,7 @@ Partial Public Class frmMain
             ChangeColorIdColumn()
             ' ChangeColorIdColumn runs first and reads the same SelectedItem, so the description
             ' tag and the stored category always come from one selection.
-            ChangeColorIdColumn2(aptID, CInt(CType(Me.cmbContextMenuCategory.SelectedItem, cCategoryItem).ID))
+            ChangeColorIdColumn2(aptID, CInt(CType(Me.cmbContextMenuCategory.SelectedItem, Combo_Item).Item_Value))
             blnCategoryChanged = True
             RefreshSchedulerData()
         Catch ex As Exception
@@ -226,7 +226,7 @@ Partial Public Class frmMain
         strBody = strBody.Replace(strOldCategory, "")
         'The category description is put in front of the appointment body.
         If blnAppendCategoryToDescription Then
-            strBody = rs.GetString("strCategoryStartTag") & CType(Me.cmbContextMenuCategory.SelectedItem, cCategoryItem).Description & rs.GetString("strCategoryEndTag") & strBody
+            strBody = rs.GetString("strCategoryStartTag") & CType(Me.cmbContextMenuCategory.SelectedItem, Combo_Item).Item_Text & rs.GetString("strCategoryEndTag") & strBody
         End If
         UpdateAppointmentDescription(strBody)
     End Sub

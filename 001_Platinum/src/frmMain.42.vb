@@ -192,9 +192,9 @@ Partial Public Class frmMain
 
     Private Sub barbtnPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbAddDiagnosis.ItemClick
         Dim Id As Long
-        ' Reads the group ID from the selected cboDoctors item, which must be a GroupInfo. Any
+        ' Reads the group ID from the selected cboDoctors item, which must be a Combo_Item. Any
         ' other item type makes the cast throw before the form is opened.
-        Id = CType(cboDoctors.SelectedItem, GroupInfo).ID
+        Id = CType(cboDoctors.SelectedItem, Combo_Item).Item_Value
 
 
         Me.Cursor = Cursors.WaitCursor

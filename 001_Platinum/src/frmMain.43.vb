@@ -210,7 +210,7 @@ Partial Public Class frmMain
         ' Either case shows the message below.
         Dim PrescriptionID As Long = 0
         If ComboBoxPatientPrescriptions.SelectedItem IsNot Nothing Then
-            PrescriptionID = CType(ComboBoxPatientPrescriptions.SelectedItem, clsComboBox.ComboBoxItem).Value
+            PrescriptionID = CType(ComboBoxPatientPrescriptions.SelectedItem, Combo_Item).Item_Value
         End If
         If PrescriptionID = 0 Then
             Dim r As MsgBoxResult = MsgBox("you must first select a prescription to edit!", MsgBoxStyle.Exclamation, "prescriptions")

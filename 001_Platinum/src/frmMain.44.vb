@@ -18,7 +18,7 @@ Partial Public Class frmMain
     Private Sub cmdPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDiagnosis.Click
         ' A list item whose Item is 0 stands for "no patient", so the diagnosis form is never
         ' opened without a patient.
-        Dim PatientID As Long = CLng(CType(cboSelectPatients.SelectedItem, modListItems.ListItem).Item)
+        Dim PatientID As Long = CLng(CType(cboSelectPatients.SelectedItem, Combo_Item).Item_Value)
         If (PatientID = 0) Then MsgBox(strNoPatientSelected, MsgBoxStyle.Exclamation, strInformation) : Exit Sub
         Me.Cursor = Cursors.WaitCursor
         LoadForm(FormInstances.objfrmAddDiagnosis, True)

@@ -257,7 +257,7 @@ Partial Public Class frmMain
 
     Private Sub cmdMailingAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMailingAddr.Click
 
-        Dim UniqueID As Long = CLng(CType(cboPatient.SelectedItem, ListItem).Value)
+        Dim UniqueID As Long = CLng(CType(cboPatient.SelectedItem, Combo_Item).Item_Value)
         frmMailingAddress.Show()
         frmMailingAddress.txtUniqueID.Text = CStr(UniqueID)
 

@@ -122,7 +122,7 @@ Partial Public Class frmMain
 
 
         'get patient
-        intPatient = CInt(CType(cmbPatient.SelectedItem, clsGeneral.clsComboPatient).intComboPatientID)
+        intPatient = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmAppointmentHistory
         modUtilities.ShowHideForm(frmAppointmentHistory, True)
@@ -160,7 +160,7 @@ Partial Public Class frmMain
         End If
 
         'get patient
-        intPatient = CInt(CType(cmbPatient.SelectedItem, clsGeneral.clsComboPatient).intComboPatientID)
+        intPatient = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
 
         'patient header text
         strPatient = "" & Me.txtFirstName.Text & " " & Me.txtLastName.Text & " - " & Me.txtDOB.Text
@@ -279,7 +279,7 @@ Partial Public Class frmMain
         End If
 
         'get patient
-        intPatient = CInt(CType(cmbPatient.SelectedItem, clsGeneral.clsComboPatient).intComboPatientID)
+        intPatient = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmNotesLegacy1
         modUtilities.ShowHideForm(frmNotesLegacy1, False)
@@ -319,7 +319,7 @@ Partial Public Class frmMain
         End If
 
         'get patient
-        intPos = CInt(CType(cmbPatient.SelectedItem, clsGeneral.clsComboPatient).intComboPatientID)
+        intPos = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmPatientAlerts form
         modUtilities.ShowHideForm(frmPatientAlerts, True)

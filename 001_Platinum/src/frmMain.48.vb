@@ -90,7 +90,7 @@ Partial Public Class frmMain
 
             ' DirectCast throws unless the selected item is a ComboValue, for example when the
             ' text was typed in. That error is reported by the handler below.
-            Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, ComboValue).Value)
+            Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
             Dim assid As Integer = id
 
             OpenForm(frmAddWaitingList, True)
@@ -127,7 +127,7 @@ Partial Public Class frmMain
         ' The scan screen opens only after ScanValid passes.
         If Not ScanValid() Then Exit Sub
 
-        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, ComboValue).Value)
+        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
         Dim i As Integer
 
         Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
@@ -158,7 +158,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, ComboValue).Value)
+        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
         Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
 
         OpenForm(frmViewer, True)
@@ -185,7 +185,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, ComboValue).Value)
+        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
         Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
 
         OpenForm(frmReportSelector, True)

@@ -99,7 +99,7 @@ Partial Public Class frmMain
     Private Sub mnuList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddLab.Click
         Dim F = My.Forms
         ' A ValueMember of 0 means no real lab is selected, so the form is not opened.
-        Dim test As Long = CType(cbLabNames.SelectedItem, ComboBoxHelper.ComboItem).ValueMember
+        Dim test As Long = CType(cbLabNames.SelectedItem, Combo_Item).Item_Value
         If test = 0 Then
             Dim prompt = MsgBox(Literal.p253, MsgBoxStyle.Exclamation, Literal.p272)
             Exit Sub
@@ -137,7 +137,7 @@ Partial Public Class frmMain
 
 
         myIndex = DR(0)
-        LabName = CType(cbLabNames.SelectedItem, ComboBoxHelper.ComboItem).ValueMember
+        LabName = CType(cbLabNames.SelectedItem, Combo_Item).Item_Value
 
         Me.Cursor = Cursors.WaitCursor
         ' The form is shown before tbIdx and tbMicID are set and before EditThisLab loads its

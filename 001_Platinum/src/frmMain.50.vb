@@ -12,7 +12,7 @@ Partial Public Class frmMain
         End If
 
         ' The patient ID comes from the selected item's data, not from the displayed text.
-        Dim MyID As Integer = CType(cmbEstimateQuickClick.SelectedItem, MyListItem).MyItemData
+        Dim MyID As Integer = CType(cmbEstimateQuickClick.SelectedItem, Combo_Item).Item_Value
 
         Dim TempString As String
         TempString = "" & txtName.Text & " - " & txtDoctor.Text & " - " & txtPhone.Text
@@ -24,7 +24,7 @@ Partial Public Class frmMain
         frmTreatmentPlan.barLastVisit.Caption = MyID
 
         ' This entry is added before GetPatientTreatmentPlans loads the patient's own plans.
-        frmTreatmentPlan.cmbTreatmentPlans.Items.Add(New MyListItem(-1, strNewTreatmentPlanString))
+        frmTreatmentPlan.cmbTreatmentPlans.Items.Add(New Combo_Item(-1, strNewTreatmentPlanString))
         frmTreatmentPlan.GetPatientTreatmentPlans()
 
         frmTreatmentPlan.Refresh()
@@ -41,7 +41,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        Dim MyID As Integer = CType(cmbEstimateQuickClick.SelectedItem, MyListItem).MyItemData
+        Dim MyID As Integer = CType(cmbEstimateQuickClick.SelectedItem, Combo_Item).Item_Value
 
         Dim strCmd As String
 

@@ -5,6 +5,8 @@ Imports System.Data.SqlClient
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private Const PROC_NAME As String = "SaveNewPatientHistory"
+
     ''' <summary>
     ''' Saves a new history entry and its details for the selected patient in one transaction.
     ''' Audits, resets the popup, reloads the lists and logs user activity only when the save
@@ -24,7 +26,7 @@ Partial Public Class frmMain
 
         ' A patient must be selected. With no selection, SelectedItem is Nothing and reading
         ' ItemData throws before the Try, so no connection or transaction is touched.
-        iProspectiveId = CLng(CType(cboNewPatientList.SelectedItem, clsComboHelper.ComboItem).ItemData)
+        iProspectiveId = CLng(CType(cboNewPatientList.SelectedItem, Combo_Item).Item_Value)
         ' The position is kept so the selection can be restored after the combo list is cleared
         ' and refilled below.
         iIndexSaved = cboNewPatientList.SelectedIndex
@@ -89,13 +91,13 @@ Partial Public Class frmMain
             ' Index 0 and -1 (no selection) both send DBNull, so the first entry of each combo
             ' always means no value is stored.
             If cboHistory01.SelectedIndex > 0 Then
-                command.Parameters.AddWithValue(GetMessageString(102950), CType(cboHistory01.SelectedItem, clsComboHelper.ComboItem).ItemData)
+                command.Parameters.AddWithValue(GetMessageString(102950), CType(cboHistory01.SelectedItem, Combo_Item).Item_Value)
             Else
                 command.Parameters.AddWithValue(GetMessageString(102950), DBNull.Value)
             End If
 
             If cboHistory02.SelectedIndex > 0 Then
-                command.Parameters.AddWithValue(GetMessageString(148664), CType(cboHistory02.SelectedItem, clsComboHelper.ComboItem).ItemData)
+                command.Parameters.AddWithValue(GetMessageString(148664), CType(cboHistory02.SelectedItem, Combo_Item).Item_Value)
             Else
                 command.Parameters.AddWithValue(GetMessageString(148664), DBNull.Value)
             End If
@@ -117,13 +119,13 @@ Partial Public Class frmMain
             command.Parameters.AddWithValue(GetMessageString(149127), NullIfEmpty(txtHistory32.Text))
 
             If cboHistory03.SelectedIndex > 0 Then
-                command.Parameters.AddWithValue(GetMessageString(149148), CType(cboHistory03.SelectedItem, clsComboHelper.ComboItem).ItemData)
+                command.Parameters.AddWithValue(GetMessageString(149148), CType(cboHistory03.SelectedItem, Combo_Item).Item_Value)
             Else
                 command.Parameters.AddWithValue(GetMessageString(149148), DBNull.Value)
             End If
 
             If cboHistory04.SelectedIndex > 0 Then
-                command.Parameters.AddWithValue(GetMessageString(149187), CType(cboHistory04.SelectedItem, clsComboHelper.ComboItem).ItemData)
+                command.Parameters.AddWithValue(GetMessageString(149187), CType(cboHistory04.SelectedItem, Combo_Item).Item_Value)
             Else
                 command.Parameters.AddWithValue(GetMessageString(149187), DBNull.Value)
             End If
@@ -143,13 +145,13 @@ Partial Public Class frmMain
             command.Parameters.AddWithValue(GetMessageString(149576), NullIfEmpty(txtHistory39.Text))
 
             If cboHistory05.SelectedIndex > 0 Then
-                command.Parameters.AddWithValue(GetMessageString(149597), CType(cboHistory05.SelectedItem, clsComboHelper.ComboItem).ItemData)
+                command.Parameters.AddWithValue(GetMessageString(149597), CType(cboHistory05.SelectedItem, Combo_Item).Item_Value)
             Else
                 command.Parameters.AddWithValue(GetMessageString(149597), DBNull.Value)
             End If
 
             If cboHistory06.SelectedIndex > 0 Then
-                command.Parameters.AddWithValue(GetMessageString(149622), CType(cboHistory06.SelectedItem, clsComboHelper.ComboItem).ItemData)
+                command.Parameters.AddWithValue(GetMessageString(149622), CType(cboHistory06.SelectedItem, Combo_Item).Item_Value)
             Else
                 command.Parameters.AddWithValue(GetMessageString(149622), DBNull.Value)
             End If
@@ -285,5 +287,40 @@ Partial Public Class frmMain
         ' reloading.
         LogUserActivity(GetMessageString(41343))
     End Sub
+
+    ' Empties the new-patient history fields after a save.
+    Private Sub ResetNewPatientHistoryPopup()
+        For Each box As TextBox In New TextBox() {txtNewPatListYear, txtNewPatListName, txtNewPatListNote, txtHistory01, txtHistory02, _
+            txtHistory03, txtHistory04, txtHistory05, txtHistory06, txtHistory07, txtHistory08, _
+            txtHistory09, txtHistory10, txtHistory11, txtHistory12, txtHistoryAmount01, txtHistory13, _
+            txtHistoryDate01, txtHistory14, txtHistory15, txtHistory16, txtHistory17, txtHistory18, _
+            txtHistory19, txtHistory20, txtHistory21, txtHistory22, txtHistory23, txtHistory24, _
+            txtHistory25, txtHistory26, txtHistory27, txtHistory28, txtHistory29, txtHistory30, _
+            txtHistoryAmount02, txtHistoryDate02, txtHistory31, txtHistory32, txtHistory33, txtHistory34, _
+            txtHistory35, txtHistory36, txtHistoryNumber01, txtHistoryNumber02, txtHistory37, txtHistory38, _
+            txtHistory39, txtDetail01, txtDetail02, txtDetail03, txtDetail04, txtDetail05, txtDetail06, _
+            txtDetail07, txtDetail08, txtDetail09, txtDetail10, txtDetail11, txtDetail12, txtDetail13, _
+            txtDetail14, txtDetail15, txtDetail16, txtDetail17, txtDetail18, txtDetail19, txtDetail20, _
+            txtDetail21, txtDetail22, txtDetail23, txtDetail24, txtDetail25, txtDetail26, txtDetail27, _
+            txtDetail28, txtDetail29, txtDetailAmount01, txtDetailAmount02, txtDetailAmount03, _
+            txtDetailAmount04, txtDetailAmount05, txtDetailAmount06, txtDetailAmount07, txtDetailAmount08, _
+            txtDetailAmount09, txtDetailAmount10, txtDetailAmount11, txtDetailAmount12}
+            box.Text = ""
+        Next
+        For Each box As ComboBox In New ComboBox() {cboHistory01, cboHistory02, cboHistory03, cboHistory04, cboHistory05, cboHistory06}
+            box.SelectedIndex = -1
+        Next
+        For Each box As CheckBox In New CheckBox() {chkCompleted, chkHistory01, chkHistory02, chkHistory03, chkDetail01, chkDetail02, chkDetail03, _
+            chkDetail04, chkDetail05, chkDetail06, chkDetail07, chkDetail08, chkDetail09, chkDetail10, _
+            chkDetail11, chkDetail12}
+            box.Checked = False
+        Next
+    End Sub
+
+    ' The business entity names entered for the patient, NULL when none.
+    Private Function GetBusinessEntityNameList() As Object
+        If Trim(txtBusinessEntity.Text) = "" Then Return DBNull.Value
+        Return Trim(txtBusinessEntity.Text)
+    End Function
 
 End Class

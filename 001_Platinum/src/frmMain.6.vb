@@ -20,6 +20,10 @@ Imports DevExpress.XtraBars.Controls
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' Name the exit prompt gives the program, and the clinic whose locations LoadLocations lists.
+    Private gCOMPANYMANE As String = "Platinum"
+    Private gCurClinicID As Integer
+
     Friend WithEvents ccLocation As DevExpress.XtraEditors.ComboBoxEdit
     Private WithEvents oSMTP As OSSMTP_Plus.SMTPSession
 
@@ -47,7 +51,7 @@ Partial Public Class frmMain
             If MsgBox("The current patient has unsaved edits which will be lost if you exit now. " & gCOMPANYMANE & " recommends you cancel the exit" _
                      & " and save the current patient's edits before exiting the application. Do you really want to exit?", MsgBoxStyle.YesNo, gCOMPANYMANE) = MsgBoxResult.Yes Then
                 e.Cancel = True
-                frmMain_Closing(Me, e) ' fake it but fool close anyway
+                frmMain_Closed(Me, e) ' fake it but fool close anyway
             End If
         Else
             ' Stale locks are purged and this session's patient locks are released while the
@@ -89,7 +93,7 @@ Partial Public Class frmMain
                     If Not dr.IsDBNull(0) Then
                         sKey = "" & dr.GetString(1)
                         lKey = CLng(dr.GetValue(0))
-                        .Properties.Items.Add(New clsComboItem(lKey, sKey))
+                        .Properties.Items.Add(New Combo_Item(lKey, sKey))
                     End If
                 End While
             End With

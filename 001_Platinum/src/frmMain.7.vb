@@ -13,6 +13,16 @@ Imports DevExpress.XtraRichEdit.API.Native
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' The service-delivery setting value, the settings key of the skin, and the form heading.
+    Private Const cLocationParamSP As String = "SP"
+    Private Const constDXSkinManagerSkinsCode As String = "DXSkinManagerSkinsCode"
+    Private Const cUserBookingForm As String = "User Booking Form"
+    Private g_HICAPS_On As Boolean
+    Private g_PlatinumPLUS_Scheduler_Only As Boolean
+    Private g_Reset As Boolean
+    Private strPrevPartitionEndDate As String
+    Private strPartitionPartition3_EndDate As String
+
     ''' <summary>
     ''' Runs once when the form loads. The connection-check timer is off for the whole of startup
     ''' and is turned back on at the end, even if the main block fails.
@@ -173,22 +183,22 @@ Partial Public Class frmMain
             cboPatient.SelectedIndex = 0
             strLocation = "" : lngLocationID = 0
             ' Each selection list gets a blank entry with ID 0 before combo_selectitem is called.
-            cboSelection1.Items.Add(New clsForm.clsItem(lngLocationID, strLocation))
+            cboSelection1.Items.Add(New Combo_Item(lngLocationID, strLocation))
             combo_selectitem(cboSelection1, "-1", 0)
             strLocation = "" : lngLocationID = 0
-            cboSelection2.Items.Add(New clsForm.clsItem(lngLocationID, strLocation))
+            cboSelection2.Items.Add(New Combo_Item(lngLocationID, strLocation))
             combo_selectitem(cboSelection2, "-1", 0)
             strLocation = "" : lngLocationID = 0
-            cboSelection3.Items.Add(New clsForm.clsItem(lngLocationID, strLocation))
+            cboSelection3.Items.Add(New Combo_Item(lngLocationID, strLocation))
             combo_selectitem(cboSelection3, "-1", 0)
             strLocation = "" : lngLocationID = 0
-            cboSelection4.Items.Add(New clsForm.clsItem(lngLocationID, strLocation))
+            cboSelection4.Items.Add(New Combo_Item(lngLocationID, strLocation))
             combo_selectitem(cboSelection4, "-1", 0)
             strLocation = "" : lngLocationID = 0
-            cboSelection5.Items.Add(New clsForm.clsItem(lngLocationID, strLocation))
+            cboSelection5.Items.Add(New Combo_Item(lngLocationID, strLocation))
             combo_selectitem(cboSelection5, "-1", 0)
             strLocation = "" : lngLocationID = 0
-            cboSelection6.Items.Add(New clsForm.clsItem(lngLocationID, strLocation))
+            cboSelection6.Items.Add(New Combo_Item(lngLocationID, strLocation))
             combo_selectitem(cboSelection6, "-1", 0)
 
             FillComboBoxQuickClick()
@@ -292,9 +302,9 @@ Partial Public Class frmMain
         Try
             cboQuickClick.Items.Clear()
             CategId = 0
-            cboQuickClick.Items.Add(New clsForm.clsItem(CategId, ""))
+            cboQuickClick.Items.Add(New Combo_Item(CategId, ""))
             CategId = 1
-            cboQuickClick.Items.Add(New clsForm.clsItem(CategId, "AMERICAN EXPRESS"))
+            cboQuickClick.Items.Add(New Combo_Item(CategId, "AMERICAN EXPRESS"))
             cmdSQL.CommandType = System.Data.CommandType.StoredProcedure
             ' The connection is opened only if it is closed, but it is always closed after
             ' loading, including on error.
@@ -321,7 +331,7 @@ Partial Public Class frmMain
                 End If
                 ' The ID always comes from column 0, even when the name was left empty.
                 CategId = dr.GetValue(0)
-                cboQuickClick.Items.Add(New clsForm.clsItem(CategId, strProvName))
+                cboQuickClick.Items.Add(New Combo_Item(CategId, strProvName))
             Loop
             dr.Close()
             cmdSQL = Nothing

@@ -44,7 +44,7 @@ Partial Class frmMain
             lngPatientID = 0
             ' Placeholder entry with ID 0 and blank text. It is not added to cboPatientIDs, so
             ' item n of cboPatients matches item n-1 of cboPatientIDs.
-            cboPatients.Items.Add(New modListItems.ListItem(lngPatientID, ""))
+            cboPatients.Items.Add(New Combo_Item(lngPatientID, ""))
             cmd.CommandType = CommandType.Text
             ' The shared connection is opened only if it is closed, and both the success and error
             ' paths close it again.
@@ -68,7 +68,7 @@ Partial Class frmMain
                     End If
                 End If
                 lngPatientID = CLng(dr.GetValue(0))
-                cboPatients.Items.Add(New modListItems.ListItem(lngPatientID, strText))
+                cboPatients.Items.Add(New Combo_Item(lngPatientID, strText))
                 cboPatientIDs.Items.Add(lngPatientID)
             Loop
             dr.Close()

@@ -20,6 +20,8 @@ Imports DevExpress.XtraPrinting
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 
+    Private g_DefaultCategory As Integer
+
 #Region " Class Scoped Declarations "
 
 	'flag set while values are assigned in code

@@ -218,7 +218,8 @@ Partial Class frmMain
     Friend WithEvents tabPageScheduler As System.Windows.Forms.TabPage
     Friend WithEvents tabPagePatientDetails As System.Windows.Forms.TabPage
     Friend WithEvents barStaticServiceDelivery As DevExpress.XtraBars.BarStaticItem
-    ' Fields the save, update and history code of the patient (frmMain.22, .26-.28, .51) and the other parts' screens use and no part declares.
+    ' Fields that the patient's save, update and history code (frmMain.22, .26-.28, .51) and the
+    ' other parts' screens use and no part declares.
     Friend WithEvents lblAge As System.Windows.Forms.Label
     Friend WithEvents lblTemp As System.Windows.Forms.Label
     Friend WithEvents txtCCN1 As System.Windows.Forms.TextBox
@@ -849,7 +850,7 @@ Partial Class frmMain
     Friend WithEvents txtGuarantorPhone As System.Windows.Forms.TextBox
     Friend WithEvents txtGuarantorCellPhone As System.Windows.Forms.TextBox
     Friend WithEvents txtGuarantorEmail As System.Windows.Forms.TextBox
-    Friend WithEvents txtGuarantorBirthDate As System.Windows.Forms.TextBox
+    Friend WithEvents txtGuarantorBirthDate As System.Windows.Forms.MaskedTextBox
     Friend WithEvents txtGuarantorSSN As System.Windows.Forms.TextBox
     Friend WithEvents txtGuarantorEmployer As System.Windows.Forms.TextBox
     Friend WithEvents txtGuarantorOccupation As System.Windows.Forms.TextBox
@@ -889,18 +890,18 @@ Partial Class frmMain
     Friend WithEvents txtAllergy5 As System.Windows.Forms.TextBox
     Friend WithEvents txtAllergy6 As System.Windows.Forms.TextBox
     Friend WithEvents txtAllergy7 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate1 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate2 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate3 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate4 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate5 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate6 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate7 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate8 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate9 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate10 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate11 As System.Windows.Forms.TextBox
-    Friend WithEvents txtConsentDate12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtConsentDate1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate3 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate4 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate5 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate6 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate7 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate8 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate9 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate10 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate11 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtConsentDate12 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents cboMale As System.Windows.Forms.CheckBox
     Friend WithEvents chkConsent1 As System.Windows.Forms.CheckBox
     Friend WithEvents chkConsent2 As System.Windows.Forms.CheckBox
@@ -1023,6 +1024,145 @@ Partial Class frmMain
     Friend WithEvents txtDetailAmount10 As System.Windows.Forms.TextBox
     Friend WithEvents txtDetailAmount11 As System.Windows.Forms.TextBox
     Friend WithEvents txtDetailAmount12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrestazioniFisse As System.Windows.Forms.TextBox
+    Friend WithEvents lblPrestazioniFisse As System.Windows.Forms.Label
+    Friend WithEvents txtSaluteNoRegCA As System.Windows.Forms.TextBox
+    Friend WithEvents lblSaluteNoRegCA As System.Windows.Forms.Label
+    Friend WithEvents txtSaluteNoRegQR As System.Windows.Forms.TextBox
+    Friend WithEvents lblSaluteNoRegQR As System.Windows.Forms.Label
+    Friend WithEvents txtOnorario As System.Windows.Forms.TextBox
+    Friend WithEvents lblOnorario As System.Windows.Forms.Label
+    Friend WithEvents txtCentroRiferimento As System.Windows.Forms.TextBox
+    Friend WithEvents lblCentroRiferimento As System.Windows.Forms.Label
+    Friend WithEvents txtCausaleInvio As System.Windows.Forms.TextBox
+    Friend WithEvents lblCausaleInvio As System.Windows.Forms.Label
+    Friend WithEvents txtIndirizzoRifPsicClin As System.Windows.Forms.TextBox
+    Friend WithEvents lblIndirizzoRifPsicClin As System.Windows.Forms.Label
+    Friend WithEvents txtIndirizzoSalNoReg As System.Windows.Forms.TextBox
+    Friend WithEvents lblIndirizzoSalNoReg As System.Windows.Forms.Label
+    Friend WithEvents txtIndirizzoCentroRif As System.Windows.Forms.TextBox
+    Friend WithEvents lblIndirizzoCentroRif As System.Windows.Forms.Label
+    Friend WithEvents txtIndirizzoPatOrg As System.Windows.Forms.TextBox
+    Friend WithEvents lblIndirizzoPatOrg As System.Windows.Forms.Label
+    Friend WithEvents txtCampo11 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo11 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo12 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo12 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo13 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo13 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo14 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo14 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo15 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo15 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo16 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo16 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo17 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo17 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo18 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo18 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo19 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo19 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo20 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo20 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo21 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo21 As System.Windows.Forms.Label
+    Friend WithEvents txtCampo22 As System.Windows.Forms.TextBox
+    Friend WithEvents lblCampo22 As System.Windows.Forms.Label
+    Friend WithEvents chkOpzione1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione10 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione11 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOpzione12 As System.Windows.Forms.CheckBox
+    Friend WithEvents mskCampo1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo1 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo2 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo3 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo3 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo4 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo4 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo5 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo5 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo6 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo6 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo7 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo7 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo8 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo8 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo9 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo9 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo10 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo10 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo11 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo11 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo12 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo12 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo13 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo13 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo14 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo14 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo15 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo15 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo16 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo16 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo17 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo17 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo18 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo18 As System.Windows.Forms.Label
+    Friend WithEvents mskCampo19 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblMskCampo19 As System.Windows.Forms.Label
+    Friend WithEvents ckbEnableAddPob As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbEnableEditPob As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbEnable_DelPob As System.Windows.Forms.CheckBox
+    Friend WithEvents riTestLink As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents chkRedMedIssuedByGP As System.Windows.Forms.CheckBox
+    Friend WithEvents gridViewAppointments As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lblfoWD As System.Windows.Forms.Label
+    Friend WithEvents lblpCardNo As System.Windows.Forms.Label
+    Friend WithEvents lblpDay As System.Windows.Forms.Label
+    Friend WithEvents lblpDischargeDiag As System.Windows.Forms.Label
+    Friend WithEvents lblpDWW As System.Windows.Forms.Label
+    Friend WithEvents lblpMonth As System.Windows.Forms.Label
+    Friend WithEvents lblpRMNo As System.Windows.Forms.Label
+    Friend WithEvents lblpYear As System.Windows.Forms.Label
+    Friend WithEvents adpUserInfo As System.Data.SqlClient.SqlDataAdapter
+    Friend WithEvents dtsUserInfo As System.Data.DataSet
+    Friend WithEvents dtsTempalateUsers As System.Data.DataSet
+    Friend WithEvents ckbEnableAddPob As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbEnableEditPob As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbEnable_DelPob As System.Windows.Forms.CheckBox
+    Friend WithEvents c312_Create_Date As System.Windows.Forms.TextBox
+    Friend WithEvents c312_Release As System.Windows.Forms.TextBox
+    Friend WithEvents c312_Resp_Code As System.Windows.Forms.TextBox
+    Friend WithEvents CBO_VA_DOCTORS_AMA_STATUS_FROM As System.Windows.Forms.ComboBox
+    Friend WithEvents CBO_VA_DOCTORS_AMA_STATUS_TO As System.Windows.Forms.ComboBox
+    Friend WithEvents CBO_VA_DOCTORS_CERT_USA_PASS_EXAM_DATE As System.Windows.Forms.ComboBox
+    Friend WithEvents CBO_VA_DOCTORS_CLASS1 As System.Windows.Forms.ComboBox
+    Friend WithEvents CBO_VA_DOCTORS_IMLC As System.Windows.Forms.ComboBox
+    Friend WithEvents CBO_VA_DOCTORS_LEAD As System.Windows.Forms.ComboBox
+    Friend WithEvents CBO_VA_DOCTORS_MANUAL_RATE As System.Windows.Forms.ComboBox
+    Friend WithEvents CBO_VA_DOCTORS_PERD_DIEM_RATE As System.Windows.Forms.ComboBox
+    Friend WithEvents CBO_VA_DOCTORS_VA_MSA_CODE As System.Windows.Forms.ComboBox
+    Friend WithEvents UCStateAccreditedBy As System.Windows.Forms.TextBox
+    Friend WithEvents dstData As System.Data.DataSet
+    Friend WithEvents ep As System.Windows.Forms.ErrorProvider
+    Friend WithEvents ProjectInfoErrProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents CDS_ACCT_TXT As System.Windows.Forms.TextBox
+    Friend WithEvents SCACZP As System.Windows.Forms.TextBox
+    Friend WithEvents SCANAME As System.Windows.Forms.TextBox
+    Friend WithEvents SCARECEIVEDATE As System.Windows.Forms.TextBox
+    Friend WithEvents SCAREQUESTDATE As System.Windows.Forms.TextBox
+    Friend WithEvents AutoComplete1 As System.Windows.Forms.TextBox
+    Friend WithEvents adaAvailability As System.Data.SqlClient.SqlDataAdapter
+    Friend WithEvents dtsAvailability As System.Data.DataSet
+    Friend WithEvents scMainSplit As System.Windows.Forms.SplitContainer
 
     'Creates the main window: its bars and menus, the calendar, the patient panel and the fields of
     'the other parts. Layout is plain: docked panels, and rows of fields on each tab page.
@@ -2732,6 +2872,12 @@ Partial Class frmMain
         Me.CBNewAdd6 = New ComboBox With {.Name = "CBNewAdd6"}
         Me.NewAdd4_TXT = New TextBox With {.Name = "NewAdd4_TXT"}
         Me.CBNewAdd7 = New ComboBox With {.Name = "CBNewAdd7"}
+        Me.ProjectInfoErrProvider = New ErrorProvider(Me.components)
+        Me.CDS_ACCT_TXT = New TextBox With {.Name = "CDS_ACCT_TXT"}
+        Me.SCACZP = New TextBox With {.Name = "SCACZP"}
+        Me.SCANAME = New TextBox With {.Name = "SCANAME"}
+        Me.SCARECEIVEDATE = New TextBox With {.Name = "SCARECEIVEDATE"}
+        Me.SCAREQUESTDATE = New TextBox With {.Name = "SCAREQUESTDATE"}
         ' frmMain.33.vb
         Me.cc0c478f3b075f9330156646f5c097397 = New TextBox With {.Name = "cc0c478f3b075f9330156646f5c097397"}
         Me.c95b73cff5888961ecc695a902bd3dd66 = New TextBox With {.Name = "c95b73cff5888961ecc695a902bd3dd66"}
@@ -2869,10 +3015,112 @@ Partial Class frmMain
         Me.pnlOB = New Panel With {.Name = "pnlOB"}
         Me.pnlFPCXP = New Panel With {.Name = "pnlFPCXP"}
         Me.pnlFPCounseling = New Panel With {.Name = "pnlFPCounseling"}
+        Me.lblfoWD = New Label With {.Name = "lblfoWD"}
+        Me.lblpCardNo = New Label With {.Name = "lblpCardNo"}
+        Me.lblpDay = New Label With {.Name = "lblpDay"}
+        Me.lblpDischargeDiag = New Label With {.Name = "lblpDischargeDiag"}
+        Me.lblpDWW = New Label With {.Name = "lblpDWW"}
+        Me.lblpMonth = New Label With {.Name = "lblpMonth"}
+        Me.lblpRMNo = New Label With {.Name = "lblpRMNo"}
+        Me.lblpYear = New Label With {.Name = "lblpYear"}
         ' frmMain.16.vb
         Me.cmsCampi = New ContextMenuStrip(Me.components) With {.Name = "cmsCampi"}
         Me.tabPageCampi = New TabPage With {.Name = "tabPageCampi"}
         Me.cboCampiVisibili = New ComboBox With {.Name = "cboCampiVisibili"}
+        Me.txtPrestazioniFisse = New TextBox With {.Name = "txtPrestazioniFisse"}
+        Me.lblPrestazioniFisse = New Label With {.Name = "lblPrestazioniFisse"}
+        Me.txtSaluteNoRegCA = New TextBox With {.Name = "txtSaluteNoRegCA"}
+        Me.lblSaluteNoRegCA = New Label With {.Name = "lblSaluteNoRegCA"}
+        Me.txtSaluteNoRegQR = New TextBox With {.Name = "txtSaluteNoRegQR"}
+        Me.lblSaluteNoRegQR = New Label With {.Name = "lblSaluteNoRegQR"}
+        Me.txtOnorario = New TextBox With {.Name = "txtOnorario"}
+        Me.lblOnorario = New Label With {.Name = "lblOnorario"}
+        Me.txtCentroRiferimento = New TextBox With {.Name = "txtCentroRiferimento"}
+        Me.lblCentroRiferimento = New Label With {.Name = "lblCentroRiferimento"}
+        Me.txtCausaleInvio = New TextBox With {.Name = "txtCausaleInvio"}
+        Me.lblCausaleInvio = New Label With {.Name = "lblCausaleInvio"}
+        Me.txtIndirizzoRifPsicClin = New TextBox With {.Name = "txtIndirizzoRifPsicClin"}
+        Me.lblIndirizzoRifPsicClin = New Label With {.Name = "lblIndirizzoRifPsicClin"}
+        Me.txtIndirizzoSalNoReg = New TextBox With {.Name = "txtIndirizzoSalNoReg"}
+        Me.lblIndirizzoSalNoReg = New Label With {.Name = "lblIndirizzoSalNoReg"}
+        Me.txtIndirizzoCentroRif = New TextBox With {.Name = "txtIndirizzoCentroRif"}
+        Me.lblIndirizzoCentroRif = New Label With {.Name = "lblIndirizzoCentroRif"}
+        Me.txtIndirizzoPatOrg = New TextBox With {.Name = "txtIndirizzoPatOrg"}
+        Me.lblIndirizzoPatOrg = New Label With {.Name = "lblIndirizzoPatOrg"}
+        Me.txtCampo11 = New TextBox With {.Name = "txtCampo11"}
+        Me.lblCampo11 = New Label With {.Name = "lblCampo11"}
+        Me.txtCampo12 = New TextBox With {.Name = "txtCampo12"}
+        Me.lblCampo12 = New Label With {.Name = "lblCampo12"}
+        Me.txtCampo13 = New TextBox With {.Name = "txtCampo13"}
+        Me.lblCampo13 = New Label With {.Name = "lblCampo13"}
+        Me.txtCampo14 = New TextBox With {.Name = "txtCampo14"}
+        Me.lblCampo14 = New Label With {.Name = "lblCampo14"}
+        Me.txtCampo15 = New TextBox With {.Name = "txtCampo15"}
+        Me.lblCampo15 = New Label With {.Name = "lblCampo15"}
+        Me.txtCampo16 = New TextBox With {.Name = "txtCampo16"}
+        Me.lblCampo16 = New Label With {.Name = "lblCampo16"}
+        Me.txtCampo17 = New TextBox With {.Name = "txtCampo17"}
+        Me.lblCampo17 = New Label With {.Name = "lblCampo17"}
+        Me.txtCampo18 = New TextBox With {.Name = "txtCampo18"}
+        Me.lblCampo18 = New Label With {.Name = "lblCampo18"}
+        Me.txtCampo19 = New TextBox With {.Name = "txtCampo19"}
+        Me.lblCampo19 = New Label With {.Name = "lblCampo19"}
+        Me.txtCampo20 = New TextBox With {.Name = "txtCampo20"}
+        Me.lblCampo20 = New Label With {.Name = "lblCampo20"}
+        Me.txtCampo21 = New TextBox With {.Name = "txtCampo21"}
+        Me.lblCampo21 = New Label With {.Name = "lblCampo21"}
+        Me.txtCampo22 = New TextBox With {.Name = "txtCampo22"}
+        Me.lblCampo22 = New Label With {.Name = "lblCampo22"}
+        Me.chkOpzione1 = New CheckBox With {.Name = "chkOpzione1"}
+        Me.chkOpzione2 = New CheckBox With {.Name = "chkOpzione2"}
+        Me.chkOpzione3 = New CheckBox With {.Name = "chkOpzione3"}
+        Me.chkOpzione4 = New CheckBox With {.Name = "chkOpzione4"}
+        Me.chkOpzione5 = New CheckBox With {.Name = "chkOpzione5"}
+        Me.chkOpzione6 = New CheckBox With {.Name = "chkOpzione6"}
+        Me.chkOpzione7 = New CheckBox With {.Name = "chkOpzione7"}
+        Me.chkOpzione8 = New CheckBox With {.Name = "chkOpzione8"}
+        Me.chkOpzione9 = New CheckBox With {.Name = "chkOpzione9"}
+        Me.chkOpzione10 = New CheckBox With {.Name = "chkOpzione10"}
+        Me.chkOpzione11 = New CheckBox With {.Name = "chkOpzione11"}
+        Me.chkOpzione12 = New CheckBox With {.Name = "chkOpzione12"}
+        Me.mskCampo1 = New MaskedTextBox With {.Name = "mskCampo1"}
+        Me.lblMskCampo1 = New Label With {.Name = "lblMskCampo1"}
+        Me.mskCampo2 = New MaskedTextBox With {.Name = "mskCampo2"}
+        Me.lblMskCampo2 = New Label With {.Name = "lblMskCampo2"}
+        Me.mskCampo3 = New MaskedTextBox With {.Name = "mskCampo3"}
+        Me.lblMskCampo3 = New Label With {.Name = "lblMskCampo3"}
+        Me.mskCampo4 = New MaskedTextBox With {.Name = "mskCampo4"}
+        Me.lblMskCampo4 = New Label With {.Name = "lblMskCampo4"}
+        Me.mskCampo5 = New MaskedTextBox With {.Name = "mskCampo5"}
+        Me.lblMskCampo5 = New Label With {.Name = "lblMskCampo5"}
+        Me.mskCampo6 = New MaskedTextBox With {.Name = "mskCampo6"}
+        Me.lblMskCampo6 = New Label With {.Name = "lblMskCampo6"}
+        Me.mskCampo7 = New MaskedTextBox With {.Name = "mskCampo7"}
+        Me.lblMskCampo7 = New Label With {.Name = "lblMskCampo7"}
+        Me.mskCampo8 = New MaskedTextBox With {.Name = "mskCampo8"}
+        Me.lblMskCampo8 = New Label With {.Name = "lblMskCampo8"}
+        Me.mskCampo9 = New MaskedTextBox With {.Name = "mskCampo9"}
+        Me.lblMskCampo9 = New Label With {.Name = "lblMskCampo9"}
+        Me.mskCampo10 = New MaskedTextBox With {.Name = "mskCampo10"}
+        Me.lblMskCampo10 = New Label With {.Name = "lblMskCampo10"}
+        Me.mskCampo11 = New MaskedTextBox With {.Name = "mskCampo11"}
+        Me.lblMskCampo11 = New Label With {.Name = "lblMskCampo11"}
+        Me.mskCampo12 = New MaskedTextBox With {.Name = "mskCampo12"}
+        Me.lblMskCampo12 = New Label With {.Name = "lblMskCampo12"}
+        Me.mskCampo13 = New MaskedTextBox With {.Name = "mskCampo13"}
+        Me.lblMskCampo13 = New Label With {.Name = "lblMskCampo13"}
+        Me.mskCampo14 = New MaskedTextBox With {.Name = "mskCampo14"}
+        Me.lblMskCampo14 = New Label With {.Name = "lblMskCampo14"}
+        Me.mskCampo15 = New MaskedTextBox With {.Name = "mskCampo15"}
+        Me.lblMskCampo15 = New Label With {.Name = "lblMskCampo15"}
+        Me.mskCampo16 = New MaskedTextBox With {.Name = "mskCampo16"}
+        Me.lblMskCampo16 = New Label With {.Name = "lblMskCampo16"}
+        Me.mskCampo17 = New MaskedTextBox With {.Name = "mskCampo17"}
+        Me.lblMskCampo17 = New Label With {.Name = "lblMskCampo17"}
+        Me.mskCampo18 = New MaskedTextBox With {.Name = "mskCampo18"}
+        Me.lblMskCampo18 = New Label With {.Name = "lblMskCampo18"}
+        Me.mskCampo19 = New MaskedTextBox With {.Name = "mskCampo19"}
+        Me.lblMskCampo19 = New Label With {.Name = "lblMskCampo19"}
         ' frmMain.18.vb
         Me.txtEntry1 = New TextBox With {.Name = "txtEntry1"}
         Me.txtEntry2 = New TextBox With {.Name = "txtEntry2"}
@@ -3024,6 +3272,15 @@ Partial Class frmMain
         Me.txtPostDu = New TextBox With {.Name = "txtPostDu"}
         Me.txtEnDuty = New TextBox With {.Name = "txtEnDuty"}
         Me.txtExDuty = New TextBox With {.Name = "txtExDuty"}
+        Me.ckbEnableAddPob = New CheckBox With {.Name = "ckbEnableAddPob"}
+        Me.ckbEnableEditPob = New CheckBox With {.Name = "ckbEnableEditPob"}
+        Me.ckbEnable_DelPob = New CheckBox With {.Name = "ckbEnable_DelPob"}
+        Me.adpUserInfo = New System.Data.SqlClient.SqlDataAdapter()
+        Me.dtsUserInfo = New System.Data.DataSet()
+        Me.dtsTempalateUsers = New System.Data.DataSet()
+        Me.ckbEnableAddPob = New CheckBox With {.Name = "ckbEnableAddPob"}
+        Me.ckbEnableEditPob = New CheckBox With {.Name = "ckbEnableEditPob"}
+        Me.ckbEnable_DelPob = New CheckBox With {.Name = "ckbEnable_DelPob"}
         ' frmMain.22.vb
         Me.chxBatchFlag = New CheckBox With {.Name = "chxBatchFlag"}
         Me.tbxProfession = New TextBox With {.Name = "tbxProfession"}
@@ -3121,6 +3378,7 @@ Partial Class frmMain
         Me.tbxRemovedNotes = New TextBox With {.Name = "tbxRemovedNotes"}
         Me.tbxBrokenAppointment = New TextBox With {.Name = "tbxBrokenAppointment"}
         Me.tbxRescheduledAppointment = New TextBox With {.Name = "tbxRescheduledAppointment"}
+        Me.chkRedMedIssuedByGP = New CheckBox With {.Name = "chkRedMedIssuedByGP"}
         ' frmMain.24.vb
         Me.cboPL = New ComboBox With {.Name = "cboPL"}
         Me.chkVA_DOCTORS_EXPIRE = New CheckBox With {.Name = "chkVA_DOCTORS_EXPIRE"}
@@ -3214,6 +3472,20 @@ Partial Class frmMain
         Me.cboVA_DOCTORS_HIRE_DATE = New ComboBox With {.Name = "cboVA_DOCTORS_HIRE_DATE"}
         Me.cboVA_DOCTORS_TERM_DATE = New ComboBox With {.Name = "cboVA_DOCTORS_TERM_DATE"}
         Me.cboVA_DOCTORS_CREDENTIAL_DATE = New ComboBox With {.Name = "cboVA_DOCTORS_CREDENTIAL_DATE"}
+        Me.c312_Create_Date = New TextBox With {.Name = "c312_Create_Date"}
+        Me.c312_Release = New TextBox With {.Name = "c312_Release"}
+        Me.c312_Resp_Code = New TextBox With {.Name = "c312_Resp_Code"}
+        Me.CBO_VA_DOCTORS_AMA_STATUS_FROM = New ComboBox With {.Name = "CBO_VA_DOCTORS_AMA_STATUS_FROM"}
+        Me.CBO_VA_DOCTORS_AMA_STATUS_TO = New ComboBox With {.Name = "CBO_VA_DOCTORS_AMA_STATUS_TO"}
+        Me.CBO_VA_DOCTORS_CERT_USA_PASS_EXAM_DATE = New ComboBox With {.Name = "CBO_VA_DOCTORS_CERT_USA_PASS_EXAM_DATE"}
+        Me.CBO_VA_DOCTORS_CLASS1 = New ComboBox With {.Name = "CBO_VA_DOCTORS_CLASS1"}
+        Me.CBO_VA_DOCTORS_IMLC = New ComboBox With {.Name = "CBO_VA_DOCTORS_IMLC"}
+        Me.CBO_VA_DOCTORS_LEAD = New ComboBox With {.Name = "CBO_VA_DOCTORS_LEAD"}
+        Me.CBO_VA_DOCTORS_MANUAL_RATE = New ComboBox With {.Name = "CBO_VA_DOCTORS_MANUAL_RATE"}
+        Me.CBO_VA_DOCTORS_PERD_DIEM_RATE = New ComboBox With {.Name = "CBO_VA_DOCTORS_PERD_DIEM_RATE"}
+        Me.CBO_VA_DOCTORS_VA_MSA_CODE = New ComboBox With {.Name = "CBO_VA_DOCTORS_VA_MSA_CODE"}
+        Me.UCStateAccreditedBy = New TextBox With {.Name = "UCStateAccreditedBy"}
+        Me.dstData = New System.Data.DataSet()
         ' frmMain.26.vb
         Me.chkPatientIsStaff = New CheckBox With {.Name = "chkPatientIsStaff"}
         Me.txtPatientSalutation = New TextBox With {.Name = "txtPatientSalutation"}
@@ -3416,7 +3688,7 @@ Partial Class frmMain
         Me.txtGuarantorPhone = New TextBox With {.Name = "txtGuarantorPhone"}
         Me.txtGuarantorCellPhone = New TextBox With {.Name = "txtGuarantorCellPhone"}
         Me.txtGuarantorEmail = New TextBox With {.Name = "txtGuarantorEmail"}
-        Me.txtGuarantorBirthDate = New TextBox With {.Name = "txtGuarantorBirthDate"}
+        Me.txtGuarantorBirthDate = New MaskedTextBox With {.Name = "txtGuarantorBirthDate", .Mask = "00/00/0000"}
         Me.txtGuarantorSSN = New TextBox With {.Name = "txtGuarantorSSN"}
         Me.txtGuarantorEmployer = New TextBox With {.Name = "txtGuarantorEmployer"}
         Me.txtGuarantorOccupation = New TextBox With {.Name = "txtGuarantorOccupation"}
@@ -3456,18 +3728,18 @@ Partial Class frmMain
         Me.txtAllergy5 = New TextBox With {.Name = "txtAllergy5"}
         Me.txtAllergy6 = New TextBox With {.Name = "txtAllergy6"}
         Me.txtAllergy7 = New TextBox With {.Name = "txtAllergy7"}
-        Me.txtConsentDate1 = New TextBox With {.Name = "txtConsentDate1"}
-        Me.txtConsentDate2 = New TextBox With {.Name = "txtConsentDate2"}
-        Me.txtConsentDate3 = New TextBox With {.Name = "txtConsentDate3"}
-        Me.txtConsentDate4 = New TextBox With {.Name = "txtConsentDate4"}
-        Me.txtConsentDate5 = New TextBox With {.Name = "txtConsentDate5"}
-        Me.txtConsentDate6 = New TextBox With {.Name = "txtConsentDate6"}
-        Me.txtConsentDate7 = New TextBox With {.Name = "txtConsentDate7"}
-        Me.txtConsentDate8 = New TextBox With {.Name = "txtConsentDate8"}
-        Me.txtConsentDate9 = New TextBox With {.Name = "txtConsentDate9"}
-        Me.txtConsentDate10 = New TextBox With {.Name = "txtConsentDate10"}
-        Me.txtConsentDate11 = New TextBox With {.Name = "txtConsentDate11"}
-        Me.txtConsentDate12 = New TextBox With {.Name = "txtConsentDate12"}
+        Me.txtConsentDate1 = New MaskedTextBox With {.Name = "txtConsentDate1", .Mask = "00/00/0000"}
+        Me.txtConsentDate2 = New MaskedTextBox With {.Name = "txtConsentDate2", .Mask = "00/00/0000"}
+        Me.txtConsentDate3 = New MaskedTextBox With {.Name = "txtConsentDate3", .Mask = "00/00/0000"}
+        Me.txtConsentDate4 = New MaskedTextBox With {.Name = "txtConsentDate4", .Mask = "00/00/0000"}
+        Me.txtConsentDate5 = New MaskedTextBox With {.Name = "txtConsentDate5", .Mask = "00/00/0000"}
+        Me.txtConsentDate6 = New MaskedTextBox With {.Name = "txtConsentDate6", .Mask = "00/00/0000"}
+        Me.txtConsentDate7 = New MaskedTextBox With {.Name = "txtConsentDate7", .Mask = "00/00/0000"}
+        Me.txtConsentDate8 = New MaskedTextBox With {.Name = "txtConsentDate8", .Mask = "00/00/0000"}
+        Me.txtConsentDate9 = New MaskedTextBox With {.Name = "txtConsentDate9", .Mask = "00/00/0000"}
+        Me.txtConsentDate10 = New MaskedTextBox With {.Name = "txtConsentDate10", .Mask = "00/00/0000"}
+        Me.txtConsentDate11 = New MaskedTextBox With {.Name = "txtConsentDate11", .Mask = "00/00/0000"}
+        Me.txtConsentDate12 = New MaskedTextBox With {.Name = "txtConsentDate12", .Mask = "00/00/0000"}
         Me.cboMale = New CheckBox With {.Name = "cboMale"}
         Me.chkConsent1 = New CheckBox With {.Name = "chkConsent1"}
         Me.chkConsent2 = New CheckBox With {.Name = "chkConsent2"}
@@ -3485,6 +3757,7 @@ Partial Class frmMain
         Me.cmbList = New ComboBox With {.Name = "cmbList"}
         ' frmMain.30.vb
         Me.txtPost2 = New TextBox With {.Name = "txtPost2"}
+        Me.ep = New ErrorProvider(Me.components)
         ' frmMain.31.vb
         Me.txtREGAM_NUM = New TextBox With {.Name = "txtREGAM_NUM"}
         Me.txtSEC_PERM_DATE = New TextBox With {.Name = "txtSEC_PERM_DATE"}
@@ -3523,6 +3796,7 @@ Partial Class frmMain
         Me.btnOphthalmic = New Button With {.Name = "btnOphthalmic"}
         Me.btnEmergency = New Button With {.Name = "btnEmergency"}
         Me.btnStartMedPrep2 = New Button With {.Name = "btnStartMedPrep2"}
+        Me.scMainSplit = New SplitContainer With {.Name = "scMainSplit"}
         ' frmMain.51.vb
         Me.cboNewPatientList = New ComboBox With {.Name = "cboNewPatientList"}
         Me.txtLoginName = New TextBox With {.Name = "txtLoginName"}
@@ -3596,6 +3870,14 @@ Partial Class frmMain
         Me.txtDetailAmount10 = New TextBox With {.Name = "txtDetailAmount10"}
         Me.txtDetailAmount11 = New TextBox With {.Name = "txtDetailAmount11"}
         Me.txtDetailAmount12 = New TextBox With {.Name = "txtDetailAmount12"}
+        ' frmMain.20.vb
+        Me.riTestLink = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        ' frmMain.7.vb
+        Me.gridViewAppointments = New DevExpress.XtraGrid.Views.Grid.GridView()
+        ' frmMain.34.vb
+        Me.AutoComplete1 = New TextBox With {.Name = "AutoComplete1"}
+        Me.adaAvailability = New System.Data.SqlClient.SqlDataAdapter()
+        Me.dtsAvailability = New System.Data.DataSet()
         ' One calendar, one storage, one patient tab control, one location and one resource list,
         ' one grid view per grid, under the other names the code parts use for them.
         Me.dayAppointmentView = Me.SchedulerControl1
@@ -3739,6 +4021,7 @@ Partial Class frmMain
         '
         'patient panel: search and quick view, appointment, insurance, and the patient tabs
         '
+        Me.txtDOB.Mask = "00/00/0000"
         Arrange(Me.grpPatient, Me.lblPatientSearch, Me.txtNameSearch, Me.txtPhoneSearch, Me.btnSearch, Me.optLastName, Me.optFirstName, Me.optPhone, Me.optPatientNumber, Me.lblSelectPatient, Me.cboPatient, Me.cboPatients, Me.btnAddPatient, Me.btnPin, Me.dgvSearch, _
             Me.lblQVPatient, Me.lblQVAddress, Me.lblQVCity, Me.lblQVHomePhone, Me.lblQVWorkPhone, Me.lblQVCellPhone, Me.lblQVOtherPhone, Me.lblQVEmail, Me.txtQVPatientRemarks)
         Arrange(Me.GroupControl2, Me.Label2, Me.lblApptStartDate, Me.txtApptStartDate, Me.lblApptDescription, Me.txtApptDescription, Me.lblApptProvider, Me.cboApptProvider, Me.btnGoToDay, Me.btnDeleteAppt, Me.dgvApptList)

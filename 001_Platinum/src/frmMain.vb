@@ -786,7 +786,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private dsPatient As System.Data.DataSet
     Private dsSearch As System.Data.DataSet
-    Private daPatient As System.Data.SqlClient.SqlDataAdapter
+    Private WithEvents daPatient As System.Data.SqlClient.SqlDataAdapter
     Private lngResourceId As Long
     Private blnNewPatient As Boolean
     Private blnEditMode As Boolean

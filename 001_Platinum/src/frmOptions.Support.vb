@@ -152,6 +152,12 @@ Partial Public Class frmOptions
         dtpWorkStart.Value = Options.WorkStartTime
         dtpWorkEnd.Value = Options.WorkEndTime
         cboInterval.Text = CStr(Options.AppointmentGridInterval)
+        ' Weekdays holds "T" for each work day, Sunday first.
+        Dim days() As CheckBox = {ckSun, ckMon, ckTue, ckWed, ckThur, ckFri, ckSat}
+        Dim strDays As String = "" & Options.Weekdays
+        For i As Integer = 0 To Math.Min(days.Length, strDays.Length) - 1
+            days(i).Checked = strDays.Substring(i, 1) = "T"
+        Next
         ckEnforceAppointmentTypeDurations.Checked = Options.EnforcePatientTypeDurations
         ckDragAppointments.Checked = Options.AllowDragging
         ckDragAppointmentsResources.Checked = Options.AllowDraggingResources
@@ -243,10 +249,4 @@ Partial Public Class frmOptions
         Return "Server: " & gConnection.DataSource & vbCrLf & "Database: " & gConnection.Database
     End Function
 
-End Class
-
-''' <summary>Flags of the reminder schedule.</summary>
-Public NotInheritable Class clsMarkertList
-    ''' <summary>Set while the reminder schedule is being changed from the options.</summary>
-    Public Shared ReminderSchedChange As Boolean
 End Class

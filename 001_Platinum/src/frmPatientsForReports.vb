@@ -10,6 +10,23 @@ Public Class frmPatientsForReports
         LoadComboBox(cboPatient)
     End Sub
 
+    ' Fills the chooser with every active patient, last name first.
+    Private Sub LoadComboBox(ByVal cbo As ComboBox)
+        Dim cmd As New SqlClient.SqlCommand("GetPatientIndexesWithDescription", gConnection)
+        cmd.CommandType = CommandType.StoredProcedure
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Using rdr As SqlClient.SqlDataReader = cmd.ExecuteReader()
+                While rdr.Read()
+                    cbo.Items.Add(New Combo_Item(rdr.GetValue(0), "" & rdr.GetValue(1).ToString()))
+                End While
+            End Using
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
@@ -28,7 +45,7 @@ Public Class frmPatientsForReports
         Try
             ' With no item selected, SelectedItem is Nothing, so reading ID throws and the catch
             ' shows the message and stops before any report opens.
-            intPatientID = CInt(CType(cboPatient.SelectedItem, IDAndStringPair).ID)
+            intPatientID = CInt(CType(cboPatient.SelectedItem, Combo_Item).Item_Value)
         Catch
             MsgBox("Please choose a patient!", MsgBoxStyle.Exclamation, "Error!")
             Exit Sub
@@ -64,12 +81,12 @@ Public Class frmPatientsForReports
         adoDataSet.Dispose()
 
         adoDataAdapter.MissingSchemaAction = MissingSchemaAction.AddWithKey
-        adoDataAdapter.SelectCommand = New SqlClient.SqlCommand(strSQL, gcnSQL)
+        adoDataAdapter.SelectCommand = New SqlClient.SqlCommand(strSQL, gConnection)
 
         Try
 
-            If gcnSQL.State <> ConnectionState.Open Then
-                gcnSQL.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
             adoDataAdapter.SelectCommand.CommandType = CommandType.StoredProcedure
             adoDataAdapter.SelectCommand.Parameters.AddWithValue("@PatientId", int)
@@ -86,7 +103,7 @@ Public Class frmPatientsForReports
         adoDataAdapter.Dispose()
 
         ' This closes the shared connection even if it was already open before this method ran.
-        gcnSQL.Close()
+        gConnection.Close()
 
 
         Try

@@ -12,8 +12,8 @@ Partial Public Class frmProviders
     Friend WithEvents rdoActive As System.Windows.Forms.RadioButton
     Friend WithEvents grpActive As System.Windows.Forms.GroupBox
 
-    Dim dsProviderLocation As DataSet
-    Dim adoProviderLocation As SqlDataAdapter
+    Dim dsProviderLocation As New DataSet
+    Dim adoProviderLocation As New SqlDataAdapter
     Dim sOrgListLocation() As String
     Dim IsSaved As Boolean
     Dim bAddNewProvider As Boolean

@@ -3,8 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class frmProviders
     Inherits System.Windows.Forms.Form
 
-    Dim cd5119414a60d6634004f27ce3beeb832 As DataSet
-    Dim c743ff0417df490432a866f248778c7c6 As SqlDataAdapter
+    Dim cd5119414a60d6634004f27ce3beeb832 As New DataSet
+    Dim c743ff0417df490432a866f248778c7c6 As New SqlDataAdapter
     Private Const gsNAMEPROVLOCCHILDTABLE As String = "DALVIRENSysProviderLocations"
 
     Friend WithEvents c7b5a92e30f930a2e26e60d9f052ff771 As System.Windows.Forms.TabControl

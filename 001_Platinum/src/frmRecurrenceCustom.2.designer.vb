@@ -13,71 +13,71 @@ Partial Class frmRecurrenceCustom
         Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl
         Me.pnlWeeklyOptions = New DevExpress.XtraEditors.GroupControl
-        Me.gcMonthly = New DevExpress.XtraEditors.GroupControl
+        Me.grpMonthlyOptions = New DevExpress.XtraEditors.GroupControl
         Me.cboSecondMonthWeek = New DevExpress.XtraEditors.ComboBoxEdit
         Me.cboFirstMonthWeek = New DevExpress.XtraEditors.ComboBoxEdit
         Me.cboDaysOfWeek = New DevExpress.XtraEditors.ComboBoxEdit
         Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl
         Me.cboMonth = New DevExpress.XtraEditors.ComboBoxEdit
         Me.spnDay = New DevExpress.XtraEditors.SpinEdit
-        Me.optMonthlyEvery = New System.Windows.Forms.RadioButton
-        Me.optMonthly0 = New System.Windows.Forms.RadioButton
-        Me.gcWeekly = New DevExpress.XtraEditors.GroupControl
-        Me.ckFriday = New System.Windows.Forms.CheckBox
-        Me.ckSaturday = New System.Windows.Forms.CheckBox
-        Me.ckThursday = New System.Windows.Forms.CheckBox
-        Me.ckWednesday = New System.Windows.Forms.CheckBox
-        Me.ckSunday = New System.Windows.Forms.CheckBox
-        Me.ckTuesday = New System.Windows.Forms.CheckBox
-        Me.ckMonday = New System.Windows.Forms.CheckBox
+        Me.rbSpecificDay = New System.Windows.Forms.RadioButton
+        Me.rbSpecificWeekDay = New System.Windows.Forms.RadioButton
+        Me.grpWeeklyOptions = New DevExpress.XtraEditors.GroupControl
+        Me.ckbFriday = New System.Windows.Forms.CheckBox
+        Me.ckbSaturday = New System.Windows.Forms.CheckBox
+        Me.ckbThursday = New System.Windows.Forms.CheckBox
+        Me.ckbWednesday = New System.Windows.Forms.CheckBox
+        Me.ckbSunday = New System.Windows.Forms.CheckBox
+        Me.ckbTuesday = New System.Windows.Forms.CheckBox
+        Me.ckbMonday = New System.Windows.Forms.CheckBox
         Me.LabelControl4 = New DevExpress.XtraEditors.LabelControl
         Me.LabelControl5 = New DevExpress.XtraEditors.LabelControl
         Me.spnTimeWeek = New DevExpress.XtraEditors.SpinEdit
-        Me.gcDaily = New DevExpress.XtraEditors.GroupControl
+        Me.grpDailyOptions = New DevExpress.XtraEditors.GroupControl
         Me.spnTimeDaily = New DevExpress.XtraEditors.SpinEdit
         Me.LabelControl6 = New DevExpress.XtraEditors.LabelControl
         Me.LabelControl7 = New DevExpress.XtraEditors.LabelControl
         Me.cboDailyPeriod = New DevExpress.XtraEditors.ComboBoxEdit
         Me.cboRecurEveryDaily = New DevExpress.XtraEditors.ComboBoxEdit
         Me.spnDaily = New DevExpress.XtraEditors.SpinEdit
-        Me.optDaily0 = New System.Windows.Forms.RadioButton
-        Me.optDailyEvery = New System.Windows.Forms.RadioButton
+        Me.rdbEveryWorkDay = New System.Windows.Forms.RadioButton
+        Me.rdbEveryDay = New System.Windows.Forms.RadioButton
         Me.LabelControl8 = New DevExpress.XtraEditors.LabelControl
         Me.LabelControl9 = New DevExpress.XtraEditors.LabelControl
         Me.spnYear = New DevExpress.XtraEditors.SpinEdit
-        Me.optYearly = New System.Windows.Forms.RadioButton
-        Me.optDaily = New System.Windows.Forms.RadioButton
-        Me.optWeekly = New System.Windows.Forms.RadioButton
-        Me.optMonthly = New System.Windows.Forms.RadioButton
-        Me.gcYearly = New DevExpress.XtraEditors.GroupControl
+        Me.rbYear = New System.Windows.Forms.RadioButton
+        Me.rbDaily = New System.Windows.Forms.RadioButton
+        Me.rbWeekly = New System.Windows.Forms.RadioButton
+        Me.rbMonthly = New System.Windows.Forms.RadioButton
+        Me.pnlPattern = New DevExpress.XtraEditors.GroupControl
         Me.pnlYearly = New DevExpress.XtraEditors.LabelControl
         Me.spnEveryYear = New DevExpress.XtraEditors.SpinEdit
         Me.rbSpecificDateYear = New System.Windows.Forms.RadioButton
         Me.rbYearEvery = New System.Windows.Forms.RadioButton
         Me.grpRange = New DevExpress.XtraEditors.GroupControl
         Me.lblOccurrences = New DevExpress.XtraEditors.LabelControl
-        Me.optEndBy = New System.Windows.Forms.RadioButton
-        Me.optEndAfter = New System.Windows.Forms.RadioButton
-        Me.optNoEndDate = New System.Windows.Forms.RadioButton
-        Me.seOccurrences = New DevExpress.XtraEditors.SpinEdit
+        Me.rbEndBy = New System.Windows.Forms.RadioButton
+        Me.rbEndAfter = New System.Windows.Forms.RadioButton
+        Me.rbNoEndDate = New System.Windows.Forms.RadioButton
+        Me.spnOccurrences = New DevExpress.XtraEditors.SpinEdit
         Me.dteEndDate = New DevExpress.XtraEditors.DateEdit
         Me.dteStartDate = New DevExpress.XtraEditors.DateEdit
         Me.lblStart = New DevExpress.XtraEditors.LabelControl
-        Me.btnRemove = New System.Windows.Forms.Button
-        Me.gcDelete = New DevExpress.XtraEditors.GroupControl
+        Me.btnRemoveDays = New System.Windows.Forms.Button
+        Me.pnlRemoveDays = New DevExpress.XtraEditors.GroupControl
         Me.Label2 = New System.Windows.Forms.Label
         Me.cboDaysOfWeekFlow = New System.Windows.Forms.TextBox
         Me.tbWidth = New System.Windows.Forms.TextBox
-        Me.btnCancelRec = New System.Windows.Forms.Button
-        Me.btnUpdateCancelRec = New System.Windows.Forms.Button
-        Me.ckEndofSeries = New System.Windows.Forms.CheckBox
-        Me.dtpFrom = New System.Windows.Forms.DateTimePicker
-        Me.dtpTo = New System.Windows.Forms.DateTimePicker
-        Me.optDeleteAll = New System.Windows.Forms.RadioButton
-        Me.optDeleteAllFuture = New System.Windows.Forms.RadioButton
-        Me.optDeleteFromTo = New System.Windows.Forms.RadioButton
+        Me.tbHeight = New System.Windows.Forms.Button
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.CheckBox
+        Me.ckbDayFlow = New System.Windows.Forms.DateTimePicker
+        Me.createDate = New System.Windows.Forms.DateTimePicker
+        Me.DeleteDate = New System.Windows.Forms.RadioButton
+        Me.rbPermanentTextFlow = New System.Windows.Forms.RadioButton
+        Me.rbUntil = New System.Windows.Forms.RadioButton
         Me.lblActivateTo = New DevExpress.XtraEditors.LabelControl
-        Me.optDeleteOne = New System.Windows.Forms.RadioButton
+        Me.rbAfter = New System.Windows.Forms.RadioButton
         Me.btnCancel = New System.Windows.Forms.Button
         Me.btnOK = New System.Windows.Forms.Button
         Me.btnOK1 = New System.Windows.Forms.Button
@@ -92,41 +92,51 @@ Partial Class frmRecurrenceCustom
         Me.txtBillingType = New System.Windows.Forms.TextBox
         Me.seMonthInterval = New DevExpress.XtraEditors.SpinEdit
         Me.seMonthIntervalThe = New DevExpress.XtraEditors.SpinEdit
+        ' The designer's controls under the names the code uses.
+        Me.optDaily = Me.rbDaily : Me.optWeekly = Me.rbWeekly : Me.optMonthly = Me.rbMonthly : Me.optYearly = Me.rbYear
+        Me.optEndBy = Me.rbEndBy : Me.optEndAfter = Me.rbEndAfter : Me.optNoEndDate = Me.rbNoEndDate : Me.seOccurrences = Me.spnOccurrences
+        Me.gcDaily = Me.grpDailyOptions : Me.gcWeekly = Me.grpWeeklyOptions : Me.gcMonthly = Me.grpMonthlyOptions : Me.gcYearly = Me.pnlPattern
+        Me.ckSunday = Me.ckbSunday : Me.ckMonday = Me.ckbMonday : Me.ckTuesday = Me.ckbTuesday : Me.ckWednesday = Me.ckbWednesday
+        Me.ckThursday = Me.ckbThursday : Me.ckFriday = Me.ckbFriday : Me.ckSaturday = Me.ckbSaturday
+        Me.optDailyEvery = Me.rdbEveryDay : Me.optDaily0 = Me.rdbEveryWorkDay : Me.optMonthlyEvery = Me.rbSpecificDay : Me.optMonthly0 = Me.rbSpecificWeekDay
+        Me.btnRemove = Me.btnRemoveDays : Me.gcDelete = Me.pnlRemoveDays : Me.btnCancelRec = Me.tbHeight : Me.btnUpdateCancelRec = Me.Button1
+        Me.optDeleteAll = Me.DeleteDate : Me.optDeleteAllFuture = Me.rbPermanentTextFlow : Me.optDeleteFromTo = Me.rbUntil : Me.optDeleteOne = Me.rbAfter
+        Me.dtpFrom = Me.ckbDayFlow : Me.dtpTo = Me.createDate : Me.ckEndofSeries = Me.Button2
         CType(Me.pnlHeader, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlHeader.SuspendLayout()
         CType(Me.xtpEndTime.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.xtpStartTime.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pnlWeeklyOptions, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlWeeklyOptions.SuspendLayout()
-        CType(Me.gcMonthly, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.gcMonthly.SuspendLayout()
+        CType(Me.grpMonthlyOptions, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpMonthlyOptions.SuspendLayout()
         CType(Me.cboSecondMonthWeek.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.cboFirstMonthWeek.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.cboDaysOfWeek.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.cboMonth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.spnDay.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.gcWeekly, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.gcWeekly.SuspendLayout()
+        CType(Me.grpWeeklyOptions, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpWeeklyOptions.SuspendLayout()
         CType(Me.spnTimeWeek.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.gcDaily, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.gcDaily.SuspendLayout()
+        CType(Me.grpDailyOptions, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpDailyOptions.SuspendLayout()
         CType(Me.spnTimeDaily.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.cboDailyPeriod.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.cboRecurEveryDaily.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.spnDaily.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.spnYear.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.gcYearly, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.gcYearly.SuspendLayout()
+        CType(Me.pnlPattern, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlPattern.SuspendLayout()
         CType(Me.spnEveryYear.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.grpRange, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.grpRange.SuspendLayout()
-        CType(Me.seOccurrences.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.spnOccurrences.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dteEndDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dteEndDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dteStartDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dteStartDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.gcDelete, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.gcDelete.SuspendLayout()
+        CType(Me.pnlRemoveDays, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlRemoveDays.SuspendLayout()
         Me.SuspendLayout()
         '
         'pnlHeader
@@ -185,37 +195,37 @@ Partial Class frmRecurrenceCustom
         '
         Me.pnlWeeklyOptions.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.pnlWeeklyOptions.Appearance.Options.UseBackColor = True
-        Me.pnlWeeklyOptions.Controls.Add(Me.gcMonthly)
-        Me.pnlWeeklyOptions.Controls.Add(Me.gcWeekly)
-        Me.pnlWeeklyOptions.Controls.Add(Me.gcDaily)
-        Me.pnlWeeklyOptions.Controls.Add(Me.optYearly)
-        Me.pnlWeeklyOptions.Controls.Add(Me.optDaily)
-        Me.pnlWeeklyOptions.Controls.Add(Me.optWeekly)
-        Me.pnlWeeklyOptions.Controls.Add(Me.optMonthly)
-        Me.pnlWeeklyOptions.Controls.Add(Me.gcYearly)
+        Me.pnlWeeklyOptions.Controls.Add(Me.grpMonthlyOptions)
+        Me.pnlWeeklyOptions.Controls.Add(Me.grpWeeklyOptions)
+        Me.pnlWeeklyOptions.Controls.Add(Me.grpDailyOptions)
+        Me.pnlWeeklyOptions.Controls.Add(Me.rbYear)
+        Me.pnlWeeklyOptions.Controls.Add(Me.rbDaily)
+        Me.pnlWeeklyOptions.Controls.Add(Me.rbWeekly)
+        Me.pnlWeeklyOptions.Controls.Add(Me.rbMonthly)
+        Me.pnlWeeklyOptions.Controls.Add(Me.pnlPattern)
         Me.pnlWeeklyOptions.Location = New System.Drawing.Point(12, 90)
         Me.pnlWeeklyOptions.Name = "pnlWeeklyOptions"
         Me.pnlWeeklyOptions.Size = New System.Drawing.Size(467, 125)
         Me.pnlWeeklyOptions.TabIndex = 1
         Me.pnlWeeklyOptions.Text = "Pattroon"
         '
-        'gcMonthly
+        'grpMonthlyOptions
         '
-        Me.gcMonthly.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.gcMonthly.Controls.Add(Me.cboSecondMonthWeek)
-        Me.gcMonthly.Controls.Add(Me.cboFirstMonthWeek)
-        Me.gcMonthly.Controls.Add(Me.cboDaysOfWeek)
-        Me.gcMonthly.Controls.Add(Me.LabelControl3)
-        Me.gcMonthly.Controls.Add(Me.cboMonth)
-        Me.gcMonthly.Controls.Add(Me.spnDay)
-        Me.gcMonthly.Controls.Add(Me.optMonthlyEvery)
-        Me.gcMonthly.Controls.Add(Me.optMonthly0)
-        Me.gcMonthly.Location = New System.Drawing.Point(92, 37)
-        Me.gcMonthly.Name = "gcMonthly"
-        Me.gcMonthly.ShowCaption = False
-        Me.gcMonthly.Size = New System.Drawing.Size(341, 62)
-        Me.gcMonthly.TabIndex = 135
-        Me.gcMonthly.Visible = False
+        Me.grpMonthlyOptions.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.grpMonthlyOptions.Controls.Add(Me.cboSecondMonthWeek)
+        Me.grpMonthlyOptions.Controls.Add(Me.cboFirstMonthWeek)
+        Me.grpMonthlyOptions.Controls.Add(Me.cboDaysOfWeek)
+        Me.grpMonthlyOptions.Controls.Add(Me.LabelControl3)
+        Me.grpMonthlyOptions.Controls.Add(Me.cboMonth)
+        Me.grpMonthlyOptions.Controls.Add(Me.spnDay)
+        Me.grpMonthlyOptions.Controls.Add(Me.rbSpecificDay)
+        Me.grpMonthlyOptions.Controls.Add(Me.rbSpecificWeekDay)
+        Me.grpMonthlyOptions.Location = New System.Drawing.Point(92, 37)
+        Me.grpMonthlyOptions.Name = "grpMonthlyOptions"
+        Me.grpMonthlyOptions.ShowCaption = False
+        Me.grpMonthlyOptions.Size = New System.Drawing.Size(341, 62)
+        Me.grpMonthlyOptions.TabIndex = 135
+        Me.grpMonthlyOptions.Visible = False
         '
         'cboSecondMonthWeek
         '
@@ -281,117 +291,117 @@ Partial Class frmRecurrenceCustom
         Me.spnDay.Size = New System.Drawing.Size(48, 20)
         Me.spnDay.TabIndex = 15
         '
-        'optMonthlyEvery
+        'rbSpecificDay
         '
-        Me.optMonthlyEvery.AutoSize = True
-        Me.optMonthlyEvery.Checked = True
-        Me.optMonthlyEvery.Location = New System.Drawing.Point(3, 37)
-        Me.optMonthlyEvery.Name = "optMonthlyEvery"
-        Me.optMonthlyEvery.Size = New System.Drawing.Size(44, 17)
-        Me.optMonthlyEvery.TabIndex = 14
-        Me.optMonthlyEvery.TabStop = True
-        Me.optMonthlyEvery.Text = "Dag"
-        Me.optMonthlyEvery.UseVisualStyleBackColor = True
+        Me.rbSpecificDay.AutoSize = True
+        Me.rbSpecificDay.Checked = True
+        Me.rbSpecificDay.Location = New System.Drawing.Point(3, 37)
+        Me.rbSpecificDay.Name = "rbSpecificDay"
+        Me.rbSpecificDay.Size = New System.Drawing.Size(44, 17)
+        Me.rbSpecificDay.TabIndex = 14
+        Me.rbSpecificDay.TabStop = True
+        Me.rbSpecificDay.Text = "Dag"
+        Me.rbSpecificDay.UseVisualStyleBackColor = True
         '
-        'optMonthly0
+        'rbSpecificWeekDay
         '
-        Me.optMonthly0.AutoSize = True
-        Me.optMonthly0.Location = New System.Drawing.Point(3, 6)
-        Me.optMonthly0.Name = "optMonthly0"
-        Me.optMonthly0.Size = New System.Drawing.Size(52, 17)
-        Me.optMonthly0.TabIndex = 13
-        Me.optMonthly0.Text = "De de"
-        Me.optMonthly0.UseVisualStyleBackColor = True
+        Me.rbSpecificWeekDay.AutoSize = True
+        Me.rbSpecificWeekDay.Location = New System.Drawing.Point(3, 6)
+        Me.rbSpecificWeekDay.Name = "rbSpecificWeekDay"
+        Me.rbSpecificWeekDay.Size = New System.Drawing.Size(52, 17)
+        Me.rbSpecificWeekDay.TabIndex = 13
+        Me.rbSpecificWeekDay.Text = "De de"
+        Me.rbSpecificWeekDay.UseVisualStyleBackColor = True
         '
-        'gcWeekly
+        'grpWeeklyOptions
         '
-        Me.gcWeekly.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.gcWeekly.Controls.Add(Me.ckFriday)
-        Me.gcWeekly.Controls.Add(Me.ckSaturday)
-        Me.gcWeekly.Controls.Add(Me.ckThursday)
-        Me.gcWeekly.Controls.Add(Me.ckWednesday)
-        Me.gcWeekly.Controls.Add(Me.ckSunday)
-        Me.gcWeekly.Controls.Add(Me.ckTuesday)
-        Me.gcWeekly.Controls.Add(Me.ckMonday)
-        Me.gcWeekly.Controls.Add(Me.LabelControl4)
-        Me.gcWeekly.Controls.Add(Me.LabelControl5)
-        Me.gcWeekly.Controls.Add(Me.spnTimeWeek)
-        Me.gcWeekly.Location = New System.Drawing.Point(97, 27)
-        Me.gcWeekly.Name = "gcWeekly"
-        Me.gcWeekly.ShowCaption = False
-        Me.gcWeekly.Size = New System.Drawing.Size(281, 94)
-        Me.gcWeekly.TabIndex = 132
-        Me.gcWeekly.Visible = False
+        Me.grpWeeklyOptions.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.grpWeeklyOptions.Controls.Add(Me.ckbFriday)
+        Me.grpWeeklyOptions.Controls.Add(Me.ckbSaturday)
+        Me.grpWeeklyOptions.Controls.Add(Me.ckbThursday)
+        Me.grpWeeklyOptions.Controls.Add(Me.ckbWednesday)
+        Me.grpWeeklyOptions.Controls.Add(Me.ckbSunday)
+        Me.grpWeeklyOptions.Controls.Add(Me.ckbTuesday)
+        Me.grpWeeklyOptions.Controls.Add(Me.ckbMonday)
+        Me.grpWeeklyOptions.Controls.Add(Me.LabelControl4)
+        Me.grpWeeklyOptions.Controls.Add(Me.LabelControl5)
+        Me.grpWeeklyOptions.Controls.Add(Me.spnTimeWeek)
+        Me.grpWeeklyOptions.Location = New System.Drawing.Point(97, 27)
+        Me.grpWeeklyOptions.Name = "grpWeeklyOptions"
+        Me.grpWeeklyOptions.ShowCaption = False
+        Me.grpWeeklyOptions.Size = New System.Drawing.Size(281, 94)
+        Me.grpWeeklyOptions.TabIndex = 132
+        Me.grpWeeklyOptions.Visible = False
         '
-        'ckFriday
+        'ckbFriday
         '
-        Me.ckFriday.AutoSize = True
-        Me.ckFriday.Location = New System.Drawing.Point(197, 53)
-        Me.ckFriday.Name = "ckFriday"
-        Me.ckFriday.Size = New System.Drawing.Size(68, 17)
-        Me.ckFriday.TabIndex = 19
-        Me.ckFriday.Text = "Vrijdag"
-        Me.ckFriday.UseVisualStyleBackColor = True
+        Me.ckbFriday.AutoSize = True
+        Me.ckbFriday.Location = New System.Drawing.Point(197, 53)
+        Me.ckbFriday.Name = "ckbFriday"
+        Me.ckbFriday.Size = New System.Drawing.Size(68, 17)
+        Me.ckbFriday.TabIndex = 19
+        Me.ckbFriday.Text = "Vrijdag"
+        Me.ckbFriday.UseVisualStyleBackColor = True
         '
-        'ckSaturday
+        'ckbSaturday
         '
-        Me.ckSaturday.AutoSize = True
-        Me.ckSaturday.Location = New System.Drawing.Point(197, 35)
-        Me.ckSaturday.Name = "ckSaturday"
-        Me.ckSaturday.Size = New System.Drawing.Size(54, 17)
-        Me.ckSaturday.TabIndex = 18
-        Me.ckSaturday.Text = "Zaterdag"
-        Me.ckSaturday.UseVisualStyleBackColor = True
+        Me.ckbSaturday.AutoSize = True
+        Me.ckbSaturday.Location = New System.Drawing.Point(197, 35)
+        Me.ckbSaturday.Name = "ckbSaturday"
+        Me.ckbSaturday.Size = New System.Drawing.Size(54, 17)
+        Me.ckbSaturday.TabIndex = 18
+        Me.ckbSaturday.Text = "Zaterdag"
+        Me.ckbSaturday.UseVisualStyleBackColor = True
         '
-        'ckThursday
+        'ckbThursday
         '
-        Me.ckThursday.AutoSize = True
-        Me.ckThursday.Location = New System.Drawing.Point(96, 53)
-        Me.ckThursday.Name = "ckThursday"
-        Me.ckThursday.Size = New System.Drawing.Size(70, 17)
-        Me.ckThursday.TabIndex = 17
-        Me.ckThursday.Text = "Donderdag"
-        Me.ckThursday.UseVisualStyleBackColor = True
+        Me.ckbThursday.AutoSize = True
+        Me.ckbThursday.Location = New System.Drawing.Point(96, 53)
+        Me.ckbThursday.Name = "ckbThursday"
+        Me.ckbThursday.Size = New System.Drawing.Size(70, 17)
+        Me.ckbThursday.TabIndex = 17
+        Me.ckbThursday.Text = "Donderdag"
+        Me.ckbThursday.UseVisualStyleBackColor = True
         '
-        'ckWednesday
+        'ckbWednesday
         '
-        Me.ckWednesday.AutoSize = True
-        Me.ckWednesday.Location = New System.Drawing.Point(96, 35)
-        Me.ckWednesday.Name = "ckWednesday"
-        Me.ckWednesday.Size = New System.Drawing.Size(83, 17)
-        Me.ckWednesday.TabIndex = 16
-        Me.ckWednesday.Text = "Woensdag"
-        Me.ckWednesday.UseVisualStyleBackColor = True
+        Me.ckbWednesday.AutoSize = True
+        Me.ckbWednesday.Location = New System.Drawing.Point(96, 35)
+        Me.ckbWednesday.Name = "ckbWednesday"
+        Me.ckbWednesday.Size = New System.Drawing.Size(83, 17)
+        Me.ckbWednesday.TabIndex = 16
+        Me.ckbWednesday.Text = "Woensdag"
+        Me.ckbWednesday.UseVisualStyleBackColor = True
         '
-        'ckSunday
+        'ckbSunday
         '
-        Me.ckSunday.AutoSize = True
-        Me.ckSunday.Location = New System.Drawing.Point(9, 71)
-        Me.ckSunday.Name = "ckSunday"
-        Me.ckSunday.Size = New System.Drawing.Size(67, 17)
-        Me.ckSunday.TabIndex = 15
-        Me.ckSunday.Text = "Zondag"
-        Me.ckSunday.UseVisualStyleBackColor = True
+        Me.ckbSunday.AutoSize = True
+        Me.ckbSunday.Location = New System.Drawing.Point(9, 71)
+        Me.ckbSunday.Name = "ckbSunday"
+        Me.ckbSunday.Size = New System.Drawing.Size(67, 17)
+        Me.ckbSunday.TabIndex = 15
+        Me.ckbSunday.Text = "Zondag"
+        Me.ckbSunday.UseVisualStyleBackColor = True
         '
-        'ckTuesday
+        'ckbTuesday
         '
-        Me.ckTuesday.AutoSize = True
-        Me.ckTuesday.Location = New System.Drawing.Point(9, 53)
-        Me.ckTuesday.Name = "ckTuesday"
-        Me.ckTuesday.Size = New System.Drawing.Size(64, 17)
-        Me.ckTuesday.TabIndex = 14
-        Me.ckTuesday.Text = "Dinsdag"
-        Me.ckTuesday.UseVisualStyleBackColor = True
+        Me.ckbTuesday.AutoSize = True
+        Me.ckbTuesday.Location = New System.Drawing.Point(9, 53)
+        Me.ckbTuesday.Name = "ckbTuesday"
+        Me.ckbTuesday.Size = New System.Drawing.Size(64, 17)
+        Me.ckbTuesday.TabIndex = 14
+        Me.ckbTuesday.Text = "Dinsdag"
+        Me.ckbTuesday.UseVisualStyleBackColor = True
         '
-        'ckMonday
+        'ckbMonday
         '
-        Me.ckMonday.AutoSize = True
-        Me.ckMonday.Location = New System.Drawing.Point(9, 35)
-        Me.ckMonday.Name = "ckMonday"
-        Me.ckMonday.Size = New System.Drawing.Size(62, 17)
-        Me.ckMonday.TabIndex = 13
-        Me.ckMonday.Text = "Maandag"
-        Me.ckMonday.UseVisualStyleBackColor = True
+        Me.ckbMonday.AutoSize = True
+        Me.ckbMonday.Location = New System.Drawing.Point(9, 35)
+        Me.ckbMonday.Name = "ckbMonday"
+        Me.ckbMonday.Size = New System.Drawing.Size(62, 17)
+        Me.ckbMonday.TabIndex = 13
+        Me.ckbMonday.Text = "Maandag"
+        Me.ckbMonday.UseVisualStyleBackColor = True
         '
         'LabelControl4
         '
@@ -421,26 +431,26 @@ Partial Class frmRecurrenceCustom
         Me.spnTimeWeek.Size = New System.Drawing.Size(52, 20)
         Me.spnTimeWeek.TabIndex = 10
         '
-        'gcDaily
+        'grpDailyOptions
         '
-        Me.gcDaily.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.gcDaily.Controls.Add(Me.spnTimeDaily)
-        Me.gcDaily.Controls.Add(Me.LabelControl6)
-        Me.gcDaily.Controls.Add(Me.LabelControl7)
-        Me.gcDaily.Controls.Add(Me.cboDailyPeriod)
-        Me.gcDaily.Controls.Add(Me.cboRecurEveryDaily)
-        Me.gcDaily.Controls.Add(Me.spnDaily)
-        Me.gcDaily.Controls.Add(Me.optDaily0)
-        Me.gcDaily.Controls.Add(Me.optDailyEvery)
-        Me.gcDaily.Controls.Add(Me.LabelControl8)
-        Me.gcDaily.Controls.Add(Me.LabelControl9)
-        Me.gcDaily.Controls.Add(Me.spnYear)
-        Me.gcDaily.Location = New System.Drawing.Point(92, 38)
-        Me.gcDaily.Name = "gcDaily"
-        Me.gcDaily.ShowCaption = False
-        Me.gcDaily.Size = New System.Drawing.Size(370, 62)
-        Me.gcDaily.TabIndex = 133
-        Me.gcDaily.Visible = False
+        Me.grpDailyOptions.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.grpDailyOptions.Controls.Add(Me.spnTimeDaily)
+        Me.grpDailyOptions.Controls.Add(Me.LabelControl6)
+        Me.grpDailyOptions.Controls.Add(Me.LabelControl7)
+        Me.grpDailyOptions.Controls.Add(Me.cboDailyPeriod)
+        Me.grpDailyOptions.Controls.Add(Me.cboRecurEveryDaily)
+        Me.grpDailyOptions.Controls.Add(Me.spnDaily)
+        Me.grpDailyOptions.Controls.Add(Me.rdbEveryWorkDay)
+        Me.grpDailyOptions.Controls.Add(Me.rdbEveryDay)
+        Me.grpDailyOptions.Controls.Add(Me.LabelControl8)
+        Me.grpDailyOptions.Controls.Add(Me.LabelControl9)
+        Me.grpDailyOptions.Controls.Add(Me.spnYear)
+        Me.grpDailyOptions.Location = New System.Drawing.Point(92, 38)
+        Me.grpDailyOptions.Name = "grpDailyOptions"
+        Me.grpDailyOptions.ShowCaption = False
+        Me.grpDailyOptions.Size = New System.Drawing.Size(370, 62)
+        Me.grpDailyOptions.TabIndex = 133
+        Me.grpDailyOptions.Visible = False
         '
         'spnTimeDaily
         '
@@ -504,27 +514,27 @@ Partial Class frmRecurrenceCustom
         Me.spnDaily.Size = New System.Drawing.Size(48, 20)
         Me.spnDaily.TabIndex = 15
         '
-        'optDaily0
+        'rdbEveryWorkDay
         '
-        Me.optDaily0.AutoSize = True
-        Me.optDaily0.Location = New System.Drawing.Point(3, 37)
-        Me.optDaily0.Name = "optDaily0"
-        Me.optDaily0.Size = New System.Drawing.Size(44, 17)
-        Me.optDaily0.TabIndex = 14
-        Me.optDaily0.Text = "Dag"
-        Me.optDaily0.UseVisualStyleBackColor = True
+        Me.rdbEveryWorkDay.AutoSize = True
+        Me.rdbEveryWorkDay.Location = New System.Drawing.Point(3, 37)
+        Me.rdbEveryWorkDay.Name = "rdbEveryWorkDay"
+        Me.rdbEveryWorkDay.Size = New System.Drawing.Size(44, 17)
+        Me.rdbEveryWorkDay.TabIndex = 14
+        Me.rdbEveryWorkDay.Text = "Dag"
+        Me.rdbEveryWorkDay.UseVisualStyleBackColor = True
         '
-        'optDailyEvery
+        'rdbEveryDay
         '
-        Me.optDailyEvery.AutoSize = True
-        Me.optDailyEvery.Checked = True
-        Me.optDailyEvery.Location = New System.Drawing.Point(3, 6)
-        Me.optDailyEvery.Name = "optDailyEvery"
-        Me.optDailyEvery.Size = New System.Drawing.Size(44, 17)
-        Me.optDailyEvery.TabIndex = 13
-        Me.optDailyEvery.TabStop = True
-        Me.optDailyEvery.Text = "День"
-        Me.optDailyEvery.UseVisualStyleBackColor = True
+        Me.rdbEveryDay.AutoSize = True
+        Me.rdbEveryDay.Checked = True
+        Me.rdbEveryDay.Location = New System.Drawing.Point(3, 6)
+        Me.rdbEveryDay.Name = "rdbEveryDay"
+        Me.rdbEveryDay.Size = New System.Drawing.Size(44, 17)
+        Me.rdbEveryDay.TabIndex = 13
+        Me.rdbEveryDay.TabStop = True
+        Me.rdbEveryDay.Text = "День"
+        Me.rdbEveryDay.UseVisualStyleBackColor = True
         '
         'LabelControl8
         '
@@ -554,62 +564,62 @@ Partial Class frmRecurrenceCustom
         Me.spnYear.Size = New System.Drawing.Size(48, 20)
         Me.spnYear.TabIndex = 10
         '
-        'optYearly
+        'rbYear
         '
-        Me.optYearly.AutoSize = True
-        Me.optYearly.Location = New System.Drawing.Point(10, 94)
-        Me.optYearly.Name = "optYearly"
-        Me.optYearly.Size = New System.Drawing.Size(54, 17)
-        Me.optYearly.TabIndex = 3
-        Me.optYearly.TabStop = True
-        Me.optYearly.Text = "Jaar(n)"
-        Me.optYearly.UseVisualStyleBackColor = True
+        Me.rbYear.AutoSize = True
+        Me.rbYear.Location = New System.Drawing.Point(10, 94)
+        Me.rbYear.Name = "rbYear"
+        Me.rbYear.Size = New System.Drawing.Size(54, 17)
+        Me.rbYear.TabIndex = 3
+        Me.rbYear.TabStop = True
+        Me.rbYear.Text = "Jaar(n)"
+        Me.rbYear.UseVisualStyleBackColor = True
         '
-        'optDaily
+        'rbDaily
         '
-        Me.optDaily.AutoSize = True
-        Me.optDaily.Location = New System.Drawing.Point(10, 71)
-        Me.optDaily.Name = "optDaily"
-        Me.optDaily.Size = New System.Drawing.Size(62, 17)
-        Me.optDaily.TabIndex = 2
-        Me.optDaily.TabStop = True
-        Me.optDaily.Text = "Daily(s)"
-        Me.optDaily.UseVisualStyleBackColor = True
+        Me.rbDaily.AutoSize = True
+        Me.rbDaily.Location = New System.Drawing.Point(10, 71)
+        Me.rbDaily.Name = "rbDaily"
+        Me.rbDaily.Size = New System.Drawing.Size(62, 17)
+        Me.rbDaily.TabIndex = 2
+        Me.rbDaily.TabStop = True
+        Me.rbDaily.Text = "Daily(s)"
+        Me.rbDaily.UseVisualStyleBackColor = True
         '
-        'optWeekly
+        'rbWeekly
         '
-        Me.optWeekly.AutoSize = True
-        Me.optWeekly.Location = New System.Drawing.Point(10, 48)
-        Me.optWeekly.Name = "optWeekly"
-        Me.optWeekly.Size = New System.Drawing.Size(61, 17)
-        Me.optWeekly.TabIndex = 1
-        Me.optWeekly.TabStop = True
-        Me.optWeekly.Text = "Week(s)"
-        Me.optWeekly.UseVisualStyleBackColor = True
+        Me.rbWeekly.AutoSize = True
+        Me.rbWeekly.Location = New System.Drawing.Point(10, 48)
+        Me.rbWeekly.Name = "rbWeekly"
+        Me.rbWeekly.Size = New System.Drawing.Size(61, 17)
+        Me.rbWeekly.TabIndex = 1
+        Me.rbWeekly.TabStop = True
+        Me.rbWeekly.Text = "Week(s)"
+        Me.rbWeekly.UseVisualStyleBackColor = True
         '
-        'optMonthly
+        'rbMonthly
         '
-        Me.optMonthly.AutoSize = True
-        Me.optMonthly.Location = New System.Drawing.Point(10, 25)
-        Me.optMonthly.Name = "optMonthly"
-        Me.optMonthly.Size = New System.Drawing.Size(48, 17)
-        Me.optMonthly.TabIndex = 0
-        Me.optMonthly.TabStop = True
-        Me.optMonthly.Text = "maand"
-        Me.optMonthly.UseVisualStyleBackColor = True
+        Me.rbMonthly.AutoSize = True
+        Me.rbMonthly.Location = New System.Drawing.Point(10, 25)
+        Me.rbMonthly.Name = "rbMonthly"
+        Me.rbMonthly.Size = New System.Drawing.Size(48, 17)
+        Me.rbMonthly.TabIndex = 0
+        Me.rbMonthly.TabStop = True
+        Me.rbMonthly.Text = "maand"
+        Me.rbMonthly.UseVisualStyleBackColor = True
         '
-        'gcYearly
+        'pnlPattern
         '
-        Me.gcYearly.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.gcYearly.Controls.Add(Me.pnlYearly)
-        Me.gcYearly.Controls.Add(Me.spnEveryYear)
-        Me.gcYearly.Controls.Add(Me.rbSpecificDateYear)
-        Me.gcYearly.Controls.Add(Me.rbYearEvery)
-        Me.gcYearly.Location = New System.Drawing.Point(118, 25)
-        Me.gcYearly.Name = "gcYearly"
-        Me.gcYearly.ShowCaption = False
-        Me.gcYearly.Size = New System.Drawing.Size(191, 55)
-        Me.gcYearly.TabIndex = 8
+        Me.pnlPattern.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.pnlPattern.Controls.Add(Me.pnlYearly)
+        Me.pnlPattern.Controls.Add(Me.spnEveryYear)
+        Me.pnlPattern.Controls.Add(Me.rbSpecificDateYear)
+        Me.pnlPattern.Controls.Add(Me.rbYearEvery)
+        Me.pnlPattern.Location = New System.Drawing.Point(118, 25)
+        Me.pnlPattern.Name = "pnlPattern"
+        Me.pnlPattern.ShowCaption = False
+        Me.pnlPattern.Size = New System.Drawing.Size(191, 55)
+        Me.pnlPattern.TabIndex = 8
         '
         'pnlYearly
         '
@@ -658,10 +668,10 @@ Partial Class frmRecurrenceCustom
         Me.grpRange.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.grpRange.Appearance.Options.UseBackColor = True
         Me.grpRange.Controls.Add(Me.lblOccurrences)
-        Me.grpRange.Controls.Add(Me.optEndBy)
-        Me.grpRange.Controls.Add(Me.optEndAfter)
-        Me.grpRange.Controls.Add(Me.optNoEndDate)
-        Me.grpRange.Controls.Add(Me.seOccurrences)
+        Me.grpRange.Controls.Add(Me.rbEndBy)
+        Me.grpRange.Controls.Add(Me.rbEndAfter)
+        Me.grpRange.Controls.Add(Me.rbNoEndDate)
+        Me.grpRange.Controls.Add(Me.spnOccurrences)
         Me.grpRange.Controls.Add(Me.dteEndDate)
         Me.grpRange.Controls.Add(Me.dteStartDate)
         Me.grpRange.Controls.Add(Me.lblStart)
@@ -679,50 +689,50 @@ Partial Class frmRecurrenceCustom
         Me.lblOccurrences.TabIndex = 110
         Me.lblOccurrences.Text = "herhalingen"
         '
-        'optEndBy
+        'rbEndBy
         '
-        Me.optEndBy.AutoSize = True
-        Me.optEndBy.Location = New System.Drawing.Point(43, 78)
-        Me.optEndBy.Name = "optEndBy"
-        Me.optEndBy.Size = New System.Drawing.Size(59, 17)
-        Me.optEndBy.TabIndex = 109
-        Me.optEndBy.Text = "Eindigt op"
-        Me.optEndBy.UseVisualStyleBackColor = True
+        Me.rbEndBy.AutoSize = True
+        Me.rbEndBy.Location = New System.Drawing.Point(43, 78)
+        Me.rbEndBy.Name = "rbEndBy"
+        Me.rbEndBy.Size = New System.Drawing.Size(59, 17)
+        Me.rbEndBy.TabIndex = 109
+        Me.rbEndBy.Text = "Eindigt op"
+        Me.rbEndBy.UseVisualStyleBackColor = True
         '
-        'optEndAfter
+        'rbEndAfter
         '
-        Me.optEndAfter.AutoSize = True
-        Me.optEndAfter.Checked = True
-        Me.optEndAfter.Location = New System.Drawing.Point(43, 55)
-        Me.optEndAfter.Name = "optEndAfter"
-        Me.optEndAfter.Size = New System.Drawing.Size(69, 17)
-        Me.optEndAfter.TabIndex = 108
-        Me.optEndAfter.TabStop = True
-        Me.optEndAfter.Text = "Eindigt na"
-        Me.optEndAfter.UseVisualStyleBackColor = True
+        Me.rbEndAfter.AutoSize = True
+        Me.rbEndAfter.Checked = True
+        Me.rbEndAfter.Location = New System.Drawing.Point(43, 55)
+        Me.rbEndAfter.Name = "rbEndAfter"
+        Me.rbEndAfter.Size = New System.Drawing.Size(69, 17)
+        Me.rbEndAfter.TabIndex = 108
+        Me.rbEndAfter.TabStop = True
+        Me.rbEndAfter.Text = "Eindigt na"
+        Me.rbEndAfter.UseVisualStyleBackColor = True
         '
-        'optNoEndDate
+        'rbNoEndDate
         '
-        Me.optNoEndDate.AutoSize = True
-        Me.optNoEndDate.Location = New System.Drawing.Point(159, 32)
-        Me.optNoEndDate.Name = "optNoEndDate"
-        Me.optNoEndDate.Size = New System.Drawing.Size(87, 17)
-        Me.optNoEndDate.TabIndex = 107
-        Me.optNoEndDate.Text = "Geen einddatum"
-        Me.optNoEndDate.UseVisualStyleBackColor = True
-        Me.optNoEndDate.Visible = False
+        Me.rbNoEndDate.AutoSize = True
+        Me.rbNoEndDate.Location = New System.Drawing.Point(159, 32)
+        Me.rbNoEndDate.Name = "rbNoEndDate"
+        Me.rbNoEndDate.Size = New System.Drawing.Size(87, 17)
+        Me.rbNoEndDate.TabIndex = 107
+        Me.rbNoEndDate.Text = "Geen einddatum"
+        Me.rbNoEndDate.UseVisualStyleBackColor = True
+        Me.rbNoEndDate.Visible = False
         '
-        'seOccurrences
+        'spnOccurrences
         '
-        Me.seOccurrences.EditValue = New Decimal(New Integer() {2, 0, 0, 0})
-        Me.seOccurrences.Location = New System.Drawing.Point(118, 54)
-        Me.seOccurrences.Name = "seOccurrences"
-        Me.seOccurrences.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
-        Me.seOccurrences.Properties.Mask.EditMask = "D"
-        Me.seOccurrences.Properties.MaxValue = New Decimal(New Integer() {1000, 0, 0, 0})
-        Me.seOccurrences.Properties.MinValue = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.seOccurrences.Size = New System.Drawing.Size(52, 20)
-        Me.seOccurrences.TabIndex = 106
+        Me.spnOccurrences.EditValue = New Decimal(New Integer() {2, 0, 0, 0})
+        Me.spnOccurrences.Location = New System.Drawing.Point(118, 54)
+        Me.spnOccurrences.Name = "spnOccurrences"
+        Me.spnOccurrences.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.spnOccurrences.Properties.Mask.EditMask = "D"
+        Me.spnOccurrences.Properties.MaxValue = New Decimal(New Integer() {1000, 0, 0, 0})
+        Me.spnOccurrences.Properties.MinValue = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.spnOccurrences.Size = New System.Drawing.Size(52, 20)
+        Me.spnOccurrences.TabIndex = 106
         '
         'dteEndDate
         '
@@ -752,39 +762,39 @@ Partial Class frmRecurrenceCustom
         Me.lblStart.TabIndex = 1
         Me.lblStart.Text = "Van/Van"
         '
-        'btnRemove
+        'btnRemoveDays
         '
-        Me.btnRemove.Location = New System.Drawing.Point(12, 346)
-        Me.btnRemove.Name = "btnRemove"
-        Me.btnRemove.Size = New System.Drawing.Size(128, 30)
-        Me.btnRemove.TabIndex = 127
-        Me.btnRemove.Text = "iedereen"
-        Me.btnRemove.UseVisualStyleBackColor = True
-        Me.btnRemove.Visible = False
+        Me.btnRemoveDays.Location = New System.Drawing.Point(12, 346)
+        Me.btnRemoveDays.Name = "btnRemoveDays"
+        Me.btnRemoveDays.Size = New System.Drawing.Size(128, 30)
+        Me.btnRemoveDays.TabIndex = 127
+        Me.btnRemoveDays.Text = "iedereen"
+        Me.btnRemoveDays.UseVisualStyleBackColor = True
+        Me.btnRemoveDays.Visible = False
         '
-        'gcDelete
+        'pnlRemoveDays
         '
-        Me.gcDelete.Appearance.BackColor = System.Drawing.Color.Transparent
-        Me.gcDelete.Appearance.Options.UseBackColor = True
-        Me.gcDelete.Controls.Add(Me.Label2)
-        Me.gcDelete.Controls.Add(Me.cboDaysOfWeekFlow)
-        Me.gcDelete.Controls.Add(Me.tbWidth)
-        Me.gcDelete.Controls.Add(Me.btnCancelRec)
-        Me.gcDelete.Controls.Add(Me.btnUpdateCancelRec)
-        Me.gcDelete.Controls.Add(Me.ckEndofSeries)
-        Me.gcDelete.Controls.Add(Me.dtpFrom)
-        Me.gcDelete.Controls.Add(Me.dtpTo)
-        Me.gcDelete.Controls.Add(Me.optDeleteAll)
-        Me.gcDelete.Controls.Add(Me.optDeleteAllFuture)
-        Me.gcDelete.Controls.Add(Me.optDeleteFromTo)
-        Me.gcDelete.Controls.Add(Me.lblActivateTo)
-        Me.gcDelete.Controls.Add(Me.optDeleteOne)
-        Me.gcDelete.Location = New System.Drawing.Point(10, 12)
-        Me.gcDelete.Name = "gcDelete"
-        Me.gcDelete.Size = New System.Drawing.Size(471, 319)
-        Me.gcDelete.TabIndex = 137
-        Me.gcDelete.Text = "iedereen"
-        Me.gcDelete.Visible = False
+        Me.pnlRemoveDays.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.pnlRemoveDays.Appearance.Options.UseBackColor = True
+        Me.pnlRemoveDays.Controls.Add(Me.Label2)
+        Me.pnlRemoveDays.Controls.Add(Me.cboDaysOfWeekFlow)
+        Me.pnlRemoveDays.Controls.Add(Me.tbWidth)
+        Me.pnlRemoveDays.Controls.Add(Me.tbHeight)
+        Me.pnlRemoveDays.Controls.Add(Me.Button1)
+        Me.pnlRemoveDays.Controls.Add(Me.Button2)
+        Me.pnlRemoveDays.Controls.Add(Me.ckbDayFlow)
+        Me.pnlRemoveDays.Controls.Add(Me.createDate)
+        Me.pnlRemoveDays.Controls.Add(Me.DeleteDate)
+        Me.pnlRemoveDays.Controls.Add(Me.rbPermanentTextFlow)
+        Me.pnlRemoveDays.Controls.Add(Me.rbUntil)
+        Me.pnlRemoveDays.Controls.Add(Me.lblActivateTo)
+        Me.pnlRemoveDays.Controls.Add(Me.rbAfter)
+        Me.pnlRemoveDays.Location = New System.Drawing.Point(10, 12)
+        Me.pnlRemoveDays.Name = "pnlRemoveDays"
+        Me.pnlRemoveDays.Size = New System.Drawing.Size(471, 319)
+        Me.pnlRemoveDays.TabIndex = 137
+        Me.pnlRemoveDays.Text = "iedereen"
+        Me.pnlRemoveDays.Visible = False
         '
         'Label2
         '
@@ -812,98 +822,98 @@ Partial Class frmRecurrenceCustom
         Me.tbWidth.TabIndex = 132
         Me.tbWidth.Visible = False
         '
-        'btnCancelRec
+        'tbHeight
         '
-        Me.btnCancelRec.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnCancelRec.Image = Global.Platinum.My.Resources.Resources.Button_Cancel
-        Me.btnCancelRec.Location = New System.Drawing.Point(293, 258)
-        Me.btnCancelRec.Name = "btnCancelRec"
-        Me.btnCancelRec.Size = New System.Drawing.Size(80, 30)
-        Me.btnCancelRec.TabIndex = 131
-        Me.btnCancelRec.Tag = "SMALL"
-        Me.btnCancelRec.Text = "Annnuleren"
-        Me.btnCancelRec.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btnCancelRec.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.btnCancelRec.UseVisualStyleBackColor = True
+        Me.tbHeight.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tbHeight.Image = Global.Platinum.My.Resources.Resources.Button_Cancel
+        Me.tbHeight.Location = New System.Drawing.Point(293, 258)
+        Me.tbHeight.Name = "tbHeight"
+        Me.tbHeight.Size = New System.Drawing.Size(80, 30)
+        Me.tbHeight.TabIndex = 131
+        Me.tbHeight.Tag = "SMALL"
+        Me.tbHeight.Text = "Annnuleren"
+        Me.tbHeight.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.tbHeight.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.tbHeight.UseVisualStyleBackColor = True
         '
-        'btnUpdateCancelRec
+        'Button1
         '
-        Me.btnUpdateCancelRec.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.btnUpdateCancelRec.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnUpdateCancelRec.Image = Global.Platinum.My.Resources.Resources.Button_Accept
-        Me.btnUpdateCancelRec.Location = New System.Drawing.Point(207, 258)
-        Me.btnUpdateCancelRec.Name = "btnUpdateCancelRec"
-        Me.btnUpdateCancelRec.Size = New System.Drawing.Size(80, 30)
-        Me.btnUpdateCancelRec.TabIndex = 130
-        Me.btnUpdateCancelRec.Tag = "SMALL"
-        Me.btnUpdateCancelRec.Text = "OK"
-        Me.btnUpdateCancelRec.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btnUpdateCancelRec.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.btnUpdateCancelRec.UseVisualStyleBackColor = True
+        Me.Button1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.Button1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button1.Image = Global.Platinum.My.Resources.Resources.Button_Accept
+        Me.Button1.Location = New System.Drawing.Point(207, 258)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(80, 30)
+        Me.Button1.TabIndex = 130
+        Me.Button1.Tag = "SMALL"
+        Me.Button1.Text = "OK"
+        Me.Button1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Button1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.Button1.UseVisualStyleBackColor = True
         '
-        'ckEndofSeries
+        'Button2
         '
-        Me.ckEndofSeries.AutoSize = True
-        Me.ckEndofSeries.BackColor = System.Drawing.Color.Transparent
-        Me.ckEndofSeries.Location = New System.Drawing.Point(268, 198)
-        Me.ckEndofSeries.Name = "ckEndofSeries"
-        Me.ckEndofSeries.Size = New System.Drawing.Size(89, 17)
-        Me.ckEndofSeries.TabIndex = 24
-        Me.ckEndofSeries.Text = "Dagen afnemen"
-        Me.ckEndofSeries.UseVisualStyleBackColor = False
+        Me.Button2.AutoSize = True
+        Me.Button2.BackColor = System.Drawing.Color.Transparent
+        Me.Button2.Location = New System.Drawing.Point(268, 198)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(89, 17)
+        Me.Button2.TabIndex = 24
+        Me.Button2.Text = "Dagen afnemen"
+        Me.Button2.UseVisualStyleBackColor = False
         '
-        'dtpFrom
+        'ckbDayFlow
         '
-        Me.dtpFrom.Enabled = False
-        Me.dtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpFrom.Location = New System.Drawing.Point(266, 175)
-        Me.dtpFrom.Name = "dtpFrom"
-        Me.dtpFrom.Size = New System.Drawing.Size(107, 20)
-        Me.dtpFrom.TabIndex = 23
+        Me.ckbDayFlow.Enabled = False
+        Me.ckbDayFlow.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.ckbDayFlow.Location = New System.Drawing.Point(266, 175)
+        Me.ckbDayFlow.Name = "ckbDayFlow"
+        Me.ckbDayFlow.Size = New System.Drawing.Size(107, 20)
+        Me.ckbDayFlow.TabIndex = 23
         '
-        'dtpTo
+        'createDate
         '
-        Me.dtpTo.Enabled = False
-        Me.dtpTo.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpTo.Location = New System.Drawing.Point(266, 151)
-        Me.dtpTo.Name = "dtpTo"
-        Me.dtpTo.Size = New System.Drawing.Size(107, 20)
-        Me.dtpTo.TabIndex = 22
+        Me.createDate.Enabled = False
+        Me.createDate.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.createDate.Location = New System.Drawing.Point(266, 151)
+        Me.createDate.Name = "createDate"
+        Me.createDate.Size = New System.Drawing.Size(107, 20)
+        Me.createDate.TabIndex = 22
         '
-        'optDeleteAll
+        'DeleteDate
         '
-        Me.optDeleteAll.AutoSize = True
-        Me.optDeleteAll.BackColor = System.Drawing.Color.Transparent
-        Me.optDeleteAll.Checked = True
-        Me.optDeleteAll.Location = New System.Drawing.Point(97, 78)
-        Me.optDeleteAll.Name = "optDeleteAll"
-        Me.optDeleteAll.Size = New System.Drawing.Size(159, 17)
-        Me.optDeleteAll.TabIndex = 21
-        Me.optDeleteAll.TabStop = True
-        Me.optDeleteAll.Text = "automatisch verwijderen op"
-        Me.optDeleteAll.UseVisualStyleBackColor = False
+        Me.DeleteDate.AutoSize = True
+        Me.DeleteDate.BackColor = System.Drawing.Color.Transparent
+        Me.DeleteDate.Checked = True
+        Me.DeleteDate.Location = New System.Drawing.Point(97, 78)
+        Me.DeleteDate.Name = "DeleteDate"
+        Me.DeleteDate.Size = New System.Drawing.Size(159, 17)
+        Me.DeleteDate.TabIndex = 21
+        Me.DeleteDate.TabStop = True
+        Me.DeleteDate.Text = "automatisch verwijderen op"
+        Me.DeleteDate.UseVisualStyleBackColor = False
         '
-        'optDeleteAllFuture
+        'rbPermanentTextFlow
         '
-        Me.optDeleteAllFuture.AutoSize = True
-        Me.optDeleteAllFuture.BackColor = System.Drawing.Color.Transparent
-        Me.optDeleteAllFuture.Location = New System.Drawing.Point(97, 150)
-        Me.optDeleteAllFuture.Name = "optDeleteAllFuture"
-        Me.optDeleteAllFuture.Size = New System.Drawing.Size(166, 17)
-        Me.optDeleteAllFuture.TabIndex = 20
-        Me.optDeleteAllFuture.Text = "Niet te automatisch uitschakelen"
-        Me.optDeleteAllFuture.UseVisualStyleBackColor = False
+        Me.rbPermanentTextFlow.AutoSize = True
+        Me.rbPermanentTextFlow.BackColor = System.Drawing.Color.Transparent
+        Me.rbPermanentTextFlow.Location = New System.Drawing.Point(97, 150)
+        Me.rbPermanentTextFlow.Name = "rbPermanentTextFlow"
+        Me.rbPermanentTextFlow.Size = New System.Drawing.Size(166, 17)
+        Me.rbPermanentTextFlow.TabIndex = 20
+        Me.rbPermanentTextFlow.Text = "Niet te automatisch uitschakelen"
+        Me.rbPermanentTextFlow.UseVisualStyleBackColor = False
         '
-        'optDeleteFromTo
+        'rbUntil
         '
-        Me.optDeleteFromTo.AutoSize = True
-        Me.optDeleteFromTo.BackColor = System.Drawing.Color.Transparent
-        Me.optDeleteFromTo.Location = New System.Drawing.Point(97, 127)
-        Me.optDeleteFromTo.Name = "optDeleteFromTo"
-        Me.optDeleteFromTo.Size = New System.Drawing.Size(229, 17)
-        Me.optDeleteFromTo.TabIndex = 19
-        Me.optDeleteFromTo.Text = "Geen datum geschikt voor ontvangen stroom"
-        Me.optDeleteFromTo.UseVisualStyleBackColor = False
+        Me.rbUntil.AutoSize = True
+        Me.rbUntil.BackColor = System.Drawing.Color.Transparent
+        Me.rbUntil.Location = New System.Drawing.Point(97, 127)
+        Me.rbUntil.Name = "rbUntil"
+        Me.rbUntil.Size = New System.Drawing.Size(229, 17)
+        Me.rbUntil.TabIndex = 19
+        Me.rbUntil.Text = "Geen datum geschikt voor ontvangen stroom"
+        Me.rbUntil.UseVisualStyleBackColor = False
         '
         'lblActivateTo
         '
@@ -913,16 +923,16 @@ Partial Class frmRecurrenceCustom
         Me.lblActivateTo.TabIndex = 18
         Me.lblActivateTo.Text = "naar"
         '
-        'optDeleteOne
+        'rbAfter
         '
-        Me.optDeleteOne.AutoSize = True
-        Me.optDeleteOne.BackColor = System.Drawing.Color.Transparent
-        Me.optDeleteOne.Location = New System.Drawing.Point(97, 102)
-        Me.optDeleteOne.Name = "optDeleteOne"
-        Me.optDeleteOne.Size = New System.Drawing.Size(196, 17)
-        Me.optDeleteOne.TabIndex = 13
-        Me.optDeleteOne.Text = "Slechts ontvangen tijdens deze flow"
-        Me.optDeleteOne.UseVisualStyleBackColor = False
+        Me.rbAfter.AutoSize = True
+        Me.rbAfter.BackColor = System.Drawing.Color.Transparent
+        Me.rbAfter.Location = New System.Drawing.Point(97, 102)
+        Me.rbAfter.Name = "rbAfter"
+        Me.rbAfter.Size = New System.Drawing.Size(196, 17)
+        Me.rbAfter.TabIndex = 13
+        Me.rbAfter.Text = "Slechts ontvangen tijdens deze flow"
+        Me.rbAfter.UseVisualStyleBackColor = False
         '
         'btnCancel
         '
@@ -959,10 +969,10 @@ Partial Class frmRecurrenceCustom
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(496, 389)
         Me.ControlBox = False
-        Me.Controls.Add(Me.gcDelete)
+        Me.Controls.Add(Me.pnlRemoveDays)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnOK)
-        Me.Controls.Add(Me.btnRemove)
+        Me.Controls.Add(Me.btnRemoveDays)
         Me.Controls.Add(Me.pnlHeader)
         Me.Controls.Add(Me.grpRange)
         Me.Controls.Add(Me.pnlWeeklyOptions)
@@ -981,41 +991,41 @@ Partial Class frmRecurrenceCustom
         CType(Me.pnlWeeklyOptions, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlWeeklyOptions.ResumeLayout(False)
         Me.pnlWeeklyOptions.PerformLayout()
-        CType(Me.gcMonthly, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.gcMonthly.ResumeLayout(False)
-        Me.gcMonthly.PerformLayout()
+        CType(Me.grpMonthlyOptions, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grpMonthlyOptions.ResumeLayout(False)
+        Me.grpMonthlyOptions.PerformLayout()
         CType(Me.cboSecondMonthWeek.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cboFirstMonthWeek.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cboDaysOfWeek.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cboMonth.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.spnDay.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.gcWeekly, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.gcWeekly.ResumeLayout(False)
-        Me.gcWeekly.PerformLayout()
+        CType(Me.grpWeeklyOptions, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grpWeeklyOptions.ResumeLayout(False)
+        Me.grpWeeklyOptions.PerformLayout()
         CType(Me.spnTimeWeek.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.gcDaily, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.gcDaily.ResumeLayout(False)
-        Me.gcDaily.PerformLayout()
+        CType(Me.grpDailyOptions, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grpDailyOptions.ResumeLayout(False)
+        Me.grpDailyOptions.PerformLayout()
         CType(Me.spnTimeDaily.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cboDailyPeriod.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cboRecurEveryDaily.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.spnDaily.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.spnYear.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.gcYearly, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.gcYearly.ResumeLayout(False)
-        Me.gcYearly.PerformLayout()
+        CType(Me.pnlPattern, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlPattern.ResumeLayout(False)
+        Me.pnlPattern.PerformLayout()
         CType(Me.spnEveryYear.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.grpRange, System.ComponentModel.ISupportInitialize).EndInit()
         Me.grpRange.ResumeLayout(False)
         Me.grpRange.PerformLayout()
-        CType(Me.seOccurrences.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.spnOccurrences.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dteEndDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dteEndDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dteStartDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dteStartDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.gcDelete, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.gcDelete.ResumeLayout(False)
-        Me.gcDelete.PerformLayout()
+        CType(Me.pnlRemoveDays, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlRemoveDays.ResumeLayout(False)
+        Me.pnlRemoveDays.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
@@ -1024,28 +1034,62 @@ Partial Class frmRecurrenceCustom
     Friend WithEvents xtpEndTime As DevExpress.XtraEditors.TimeEdit
     Friend WithEvents xtpStartTime As DevExpress.XtraEditors.TimeEdit
     Friend WithEvents pnlWeeklyOptions As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpMonthlyOptions As DevExpress.XtraEditors.GroupControl
     Friend WithEvents cboSecondMonthWeek As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents cboFirstMonthWeek As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents cboDaysOfWeek As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents cboMonth As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents spnDay As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents rbSpecificDay As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSpecificWeekDay As System.Windows.Forms.RadioButton
+    Friend WithEvents grpWeeklyOptions As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents ckbFriday As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbSaturday As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbThursday As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbWednesday As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbSunday As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbTuesday As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbMonday As System.Windows.Forms.CheckBox
     Friend WithEvents spnTimeWeek As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents grpDailyOptions As DevExpress.XtraEditors.GroupControl
     Friend WithEvents spnTimeDaily As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents cboDailyPeriod As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents cboRecurEveryDaily As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents spnDaily As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents rdbEveryWorkDay As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbEveryDay As System.Windows.Forms.RadioButton
     Friend WithEvents spnYear As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents rbYear As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDaily As System.Windows.Forms.RadioButton
+    Friend WithEvents rbWeekly As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMonthly As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlPattern As DevExpress.XtraEditors.GroupControl
     Friend WithEvents pnlYearly As DevExpress.XtraEditors.LabelControl
     Friend WithEvents spnEveryYear As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents rbSpecificDateYear As System.Windows.Forms.RadioButton
     Friend WithEvents rbYearEvery As System.Windows.Forms.RadioButton
     Friend WithEvents grpRange As DevExpress.XtraEditors.GroupControl
     Friend WithEvents lblOccurrences As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents rbEndBy As System.Windows.Forms.RadioButton
+    Friend WithEvents rbEndAfter As System.Windows.Forms.RadioButton
+    Friend WithEvents rbNoEndDate As System.Windows.Forms.RadioButton
+    Friend WithEvents spnOccurrences As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents lblStart As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnRemoveDays As System.Windows.Forms.Button
+    Friend WithEvents pnlRemoveDays As DevExpress.XtraEditors.GroupControl
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents cboDaysOfWeekFlow As System.Windows.Forms.TextBox
     Friend WithEvents tbWidth As System.Windows.Forms.TextBox
+    Friend WithEvents tbHeight As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbDayFlow As System.Windows.Forms.DateTimePicker
+    Friend WithEvents createDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DeleteDate As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPermanentTextFlow As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUntil As System.Windows.Forms.RadioButton
     Friend WithEvents lblActivateTo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents rbAfter As System.Windows.Forms.RadioButton
     Friend WithEvents seMonthInterval As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents seMonthIntervalThe As DevExpress.XtraEditors.SpinEdit
 End Class

@@ -1,9 +1,8 @@
 Partial Public Class frmReferringProvider
     Inherits System.Windows.Forms.Form
 
-    Dim refProvDataSet As DataSet
-    Dim refProvdataAdapter As SqlClient.SqlDataAdapter
-    Private isNewReferrer As Boolean
+    Dim refProvDataSet As New DataSet
+    Dim refProvdataAdapter As New SqlClient.SqlDataAdapter
     Friend WithEvents txtProviderAddress1 As System.Windows.Forms.TextBox
     Friend WithEvents txtEmailAddress As System.Windows.Forms.TextBox
     Friend WithEvents chkIsActive As System.Windows.Forms.CheckBox
@@ -18,6 +17,43 @@ Partial Public Class frmReferringProvider
     Friend WithEvents mtxtProviderPager As System.Windows.Forms.MaskedTextBox
     Friend WithEvents mtxtProviderOther As System.Windows.Forms.MaskedTextBox
     Friend WithEvents txtDEA As System.Windows.Forms.TextBox
+
+    ' The signed-in user's group, and whether the program runs as a demonstration (7-character zip).
+    Private g_CurrentUserGroup As String = ""
+    Private IsDemoMode As Boolean
+    Private g_IsRefProviderDirty As Boolean
+
+    ''' <summary>
+    ''' Captions the form for the screen named.
+    ''' </summary>
+    Private Sub FormSetup(ByVal frm As Form, ByVal screenName As String)
+        frm.Text = screenName
+    End Sub
+
+    Private Sub PositionForm(ByVal frm As Form)
+        frm.StartPosition = FormStartPosition.CenterScreen
+    End Sub
+
+    ''' <summary>
+    ''' Fills the city list with the cities of the zip code and shows its state.
+    ''' </summary>
+    Private Sub SelectZipForCity(ByVal cboCityList As ComboBox, ByVal txtStateBox As TextBox, ByVal zipCode As String)
+        cboCityList.Items.Clear()
+        Dim cmd As New SqlClient.SqlCommand("SELECT City, State FROM CityStateZip WHERE ZipCode = @ZipCode", gConnection)
+        cmd.Parameters.AddWithValue("@ZipCode", zipCode)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                cboCityList.Items.Add("" & reader.GetValue(0))
+                txtStateBox.Text = "" & reader.GetValue(1)
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
 
     Private Sub frmReferringProvider_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
@@ -112,7 +148,7 @@ Partial Public Class frmReferringProvider
 
     'load current referring provider data to form
     Private Sub LoadReferringProvider()
-        Dim iEnteredID As Long = CLng(CType(cboProviders.SelectedItem, SelectReferringProviderBLL).ProviderID)
+        Dim iEnteredID As Long = CLng(CType(cboProviders.SelectedItem, Combo_Item).Item_Value)
 
         'get the data for the selected provider
         refProvDataSet.Clear()
@@ -182,18 +218,18 @@ Partial Public Class frmReferringProvider
         End With
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click, Button2.Click, btnGoToMailAddress.Click
         Me.Close()
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim enteredID As Long = CLng(CType(cboProviders.SelectedItem, SelectReferringProviderBLL).ProviderID)
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim enteredID As Long = CLng(CType(cboProviders.SelectedItem, Combo_Item).Item_Value)
         Dim referringProviderID As Long = 0
         Dim iExistingResources As Long
         Dim myStr As String = ""
         g_IsRefProviderDirty = False
 
-        If Not FormValidation.CheckTextBoxIsBlank(txtProviderName, "Provider Name") Then
+        If Not Basic_Validation_Module.basic_Validate.sub_Text_Box(txtProviderName, "Provider Name") Then
             Exit Sub
         End If
 
@@ -228,13 +264,13 @@ Partial Public Class frmReferringProvider
             End If
         End If
 
-        ' Index 0 marks a new entry, and isNewReferrer records this for the save.
+        ' Index 0 marks a new entry, and blnNewReferringProv records this for the save.
         If cboProviders.SelectedIndex = 0 Then
-            isNewReferrer = True
-            Call SaveReferringProvider()
+            blnNewReferringProv = True
+            Call ReturnNextProvCode()
         Else
-            isNewReferrer = False
-            Call SaveReferringProvider()
+            blnNewReferringProv = False
+            Call ReturnNextProvCode()
         End If
 
         Dim x As String
@@ -250,12 +286,12 @@ Partial Public Class frmReferringProvider
         myStr = ""
         referringProviderID = 0
         ' Each list is rebuilt with a blank first entry of ID 0 ahead of the loaded providers.
-        frmMain.cboReferringProvider1.Items.Add(New SelectReferringProviderBLL(referringProviderID, myStr))
-        LoadComboBox(frmMain.cboReferringProvider1, "", 0)
+        frmMain.cboReferringProvider1.Items.Add(New Combo_Item(referringProviderID, myStr))
+        FillComboBox(frmMain.cboReferringProvider1, "", 0)
         myStr = ""
         referringProviderID = 0
-        frmMain.cboReferringProvider2.Items.Add(New SelectReferringProviderBLL(referringProviderID, myStr))
-        LoadComboBox(frmMain.cboReferringProvider2, "", 0)
+        frmMain.cboReferringProvider2.Items.Add(New Combo_Item(referringProviderID, myStr))
+        FillComboBox(frmMain.cboReferringProvider2, "", 0)
 
         frmMain.cboReferringProvider1.Text = x
         frmMain.cboReferringProvider2.Text = y

@@ -34,6 +34,10 @@ Partial Public Class frmReferringProvider
     Friend WithEvents txtAddress As System.Windows.Forms.TextBox
     Friend WithEvents er As System.Windows.Forms.ErrorProvider
 
+    ' The program's message texts are not in the source.
+    Private Const MSG10156 As String = ""
+    Private Const MSG10060 As String = ""
+
 #End Region
 
     ''' <summary>
@@ -74,7 +78,7 @@ Partial Public Class frmReferringProvider
 
         ' The selected item's value is the ReferringProviderID that the update targets. An item
         ' must be selected before this runs, because this line is outside the Try.
-        intTitleCode = CLng(DirectCast(cmbReferringSignature.SelectedItem, VB.Nova.Data.ComboItem).value)
+        intTitleCode = CLng(DirectCast(cmbReferringSignature.SelectedItem, Combo_Item).Item_Value)
 
         strScreenName = "Referring Provider"
         intBlankRefProvId = 0
@@ -113,32 +117,32 @@ Partial Public Class frmReferringProvider
             ' SqlClient matches parameters by name, so their order here does not matter. Each name
             ' must still appear in both statements. Every field except the active flag is passed
             ' through gblnDbNull.
-            Dim pmrt As SqlParameter = cmdDb.Parameters.AddWithValue("@ReferringProvFName", (gblnDbNull(strRefProvFName)))
-            cmdDb.Parameters.AddWithValue("@ReferringProvLName", (gblnDbNull(strRefProvLName)))
-            Dim pmrt2 As SqlParameter = cmdDb.Parameters.AddWithValue("@ReferringProvMName", (gblnDbNull(strRefProvMName)))
-            Dim pmrt3 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefSignature", (gblnDbNull(strSignature)))
-            Dim pmrt4 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefAddress2", (gblnDbNull(strAddress2)))
-            cmdDb.Parameters.AddWithValue("@RefEmail", (gblnDbNull(strEmailAddress)))
+            Dim pmrt As SqlParameter = cmdDb.Parameters.AddWithValue("@ReferringProvFName", (NullIfEmpty(strRefProvFName)))
+            cmdDb.Parameters.AddWithValue("@ReferringProvLName", (NullIfEmpty(strRefProvLName)))
+            Dim pmrt2 As SqlParameter = cmdDb.Parameters.AddWithValue("@ReferringProvMName", (NullIfEmpty(strRefProvMName)))
+            Dim pmrt3 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefSignature", (NullIfEmpty(strSignature)))
+            Dim pmrt4 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefAddress2", (NullIfEmpty(strAddress2)))
+            cmdDb.Parameters.AddWithValue("@RefEmail", (NullIfEmpty(strEmailAddress)))
             Dim pmrt5 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefProvActive", blnActive)
-            Dim pmrt6 As SqlParameter = cmdDb.Parameters.AddWithValue("@OfficePhoneNo", (gblnDbNull(strOfficeNo)))
-            cmdDb.Parameters.AddWithValue("@MobilePhoneNo", (gblnDbNull(strMobileNo)))
-            cmdDb.Parameters.AddWithValue("@RefNPI", (gblnDbNull(strNPI)))
-            cmdDb.Parameters.AddWithValue("@FaxNo", (gblnDbNull(strFaxNo)))
-            cmdDb.Parameters.AddWithValue("@HomePhoneNo", (gblnDbNull(strHomePhoneNo)))
-            cmdDb.Parameters.AddWithValue("@RefTitle", (gblnDbNull(strReferringTitle)))
-            Dim pmrt7 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefState", (gblnDbNull(strState)))
-            cmdDb.Parameters.AddWithValue("@UniqueRefProvID", (gblnDbNull(strUniqueRefProv)))
-            Dim pmrt8 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefAddress", (gblnDbNull(strAddress)))
-            cmdDb.Parameters.AddWithValue("@RefOtherAddress", (gblnDbNull(strOtherAddress)))
+            Dim pmrt6 As SqlParameter = cmdDb.Parameters.AddWithValue("@OfficePhoneNo", (NullIfEmpty(strOfficeNo)))
+            cmdDb.Parameters.AddWithValue("@MobilePhoneNo", (NullIfEmpty(strMobileNo)))
+            cmdDb.Parameters.AddWithValue("@RefNPI", (NullIfEmpty(strNPI)))
+            cmdDb.Parameters.AddWithValue("@FaxNo", (NullIfEmpty(strFaxNo)))
+            cmdDb.Parameters.AddWithValue("@HomePhoneNo", (NullIfEmpty(strHomePhoneNo)))
+            cmdDb.Parameters.AddWithValue("@RefTitle", (NullIfEmpty(strReferringTitle)))
+            Dim pmrt7 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefState", (NullIfEmpty(strState)))
+            cmdDb.Parameters.AddWithValue("@UniqueRefProvID", (NullIfEmpty(strUniqueRefProv)))
+            Dim pmrt8 As SqlParameter = cmdDb.Parameters.AddWithValue("@RefAddress", (NullIfEmpty(strAddress)))
+            cmdDb.Parameters.AddWithValue("@RefOtherAddress", (NullIfEmpty(strOtherAddress)))
 
             ' An update returns no result set. That is why the update branch logs intTitleCode
             ' instead of this value.
             IntCurrentReferringProvId = cmdDb.ExecuteScalar()
             cmdDb.Dispose()
             If blnNewReferringProv = True Then
-                Call gSUDoRegistryInsUpd(strScreenName, strRegistryDesc, IntCurrentReferringProvId)
+                Call InsertAudit(strScreenName, strRegistryDesc, IntCurrentReferringProvId)
             Else
-                Call gSUDoRegistryInsUpd(strScreenName, strRegistryDesc, intTitleCode)
+                Call InsertAudit(strScreenName, strRegistryDesc, intTitleCode)
             End If
 
         Catch ex As Exception
@@ -161,9 +165,9 @@ Partial Public Class frmReferringProvider
         cmbReferringSignature.Items.Clear()
         strRefProv = "[Select a Referring Provider]"
         Dim u As Integer
-        u = cmbReferringSignature.Items.Add(New VB.Nova.Data.ComboItem(intBlankRefProvId, strRefProv))
+        u = cmbReferringSignature.Items.Add(New Combo_Item(intBlankRefProvId, strRefProv))
 
-        gComboSetText(cmbReferringSignature, "Referring Provider", 0)
+        FillComboBox(cmbReferringSignature, "Referring Provider", 0)
         cmbReferringSignature.SelectedIndex = 0
 
         Refresh()
@@ -360,4 +364,27 @@ Partial Public Class frmReferringProvider
 
     End Sub
 
+
+    ''' <summary>
+    ''' Reloads the referring provider list of cmbReferringSignature from tblReferringProvider.
+    ''' </summary>
+    Private Sub FillReferringProvider()
+        cmbReferringSignature.Items.Clear()
+        Dim cmd As New SqlCommand("SELECT ReferringProviderID, ReferringProvFName, ReferringProvLName FROM tblReferringProvider ORDER BY ReferringProvLName", gConnection)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                cmbReferringSignature.Items.Add(New Combo_Item(reader.GetValue(0), Trim("" & reader.GetValue(1) & " " & reader.GetValue(2))))
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Sub gSetSytemSetting(ByVal message As String)
+        FadeMessageBox(message)
+    End Sub
 End Class

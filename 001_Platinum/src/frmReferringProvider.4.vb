@@ -5,8 +5,34 @@ Partial Public Class frmReferringProvider
     Inherits Form
 
 #Region "Variables"
-    Dim _dstReferringProvider As DataSet
-    Dim _adpReferringProvider As SqlDataAdapter
+    Dim _dstReferringProvider As New DataSet
+    Dim _adpReferringProvider As New SqlDataAdapter
+    ' Set when the history table audits the update itself.
+    Dim _blnUseAudit As Boolean
+
+    ''' <summary>
+    ''' Columns of the ReferringProviders row edited here.
+    ''' </summary>
+    Private Class FN
+        Public Shared ReadOnly IsDME As New DataColumn("IsDME")
+        Public Shared ReadOnly AcctNum As New DataColumn("AcctNum")
+        Public Shared ReadOnly BAcctNum As New DataColumn("BAcctNum")
+        Public Shared ReadOnly CurAcctNum As New DataColumn("CurAcctNum")
+        Public Shared ReadOnly Description As New DataColumn("Description")
+        Public Shared ReadOnly EmailAddress1 As New DataColumn("EmailAddress1")
+        Public Shared ReadOnly EmailAddress2 As New DataColumn("EmailAddress2")
+        Public Shared ReadOnly LicenseNumber As New DataColumn("LicenseNumber")
+        Public Shared ReadOnly Fax As New DataColumn("Fax")
+        Public Shared ReadOnly FirstName As New DataColumn("FirstName")
+        Public Shared ReadOnly LastName As New DataColumn("LastName")
+        Public Shared ReadOnly MiddleInitial As New DataColumn("MiddleInitial")
+        Public Shared ReadOnly Notes As New DataColumn("Notes")
+        Public Shared ReadOnly SpecialtyCode As New DataColumn("SpecialtyCode")
+        Public Shared ReadOnly PhoneNum As New DataColumn("PhoneNum")
+        Public Shared ReadOnly DSPhoneNum As New DataColumn("DSPhoneNum")
+        Public Shared ReadOnly ProviderNum As New DataColumn("ProviderNum")
+        Public Shared ReadOnly RefPrvID As New DataColumn("RefPrvID")
+    End Class
 #End Region
 
     Friend WithEvents Phone_Number As TextBox
@@ -33,7 +59,7 @@ Partial Public Class frmReferringProvider
         Dim lngIndex As Integer
         ' A provider must be selected in Cbo_Provider. With no selection, reading PrvID throws
         ' before any edit is made.
-        Dim lngRefPrvID As Long = DirectCast(Cbo_Provider.SelectedItem, ComboProvider).PrvID
+        Dim lngRefPrvID As Long = DirectCast(Cbo_Provider.SelectedItem, Combo_Item).Item_Value
 
         ' Assumes the dataset holds the selected provider's record as its first row. An empty
         ' table throws here, before the Try block, so nothing is saved.
@@ -95,7 +121,7 @@ Partial Public Class frmReferringProvider
 
             strMessage = ""
             If Not _blnUseAudit Then
-                strMessage = CreateCheckedUpdateSPROC(_dstReferringProvider, RESX.ReferringProviders, RESX.WithAudit, lngRefPrvID)
+                strMessage = BuildConcurrentUpdateSql(_dstReferringProvider, RESX.ReferringProviders, RESX.WithAudit, lngRefPrvID)
 
                 ' The generated command text ends with a verdict. If its last four characters
                 ' equal RESX.NO, the change is refused and the row is not sent. Text shorter than
@@ -107,7 +133,7 @@ Partial Public Class frmReferringProvider
                     Return
                 End If
             Else
-                strMessage = CreateUpdateSPROC(_dstReferringProvider, RESX.ReferringProviders, RESX.WithAudit, lngRefPrvID)
+                strMessage = BuildUpdateSql(_dstReferringProvider, RESX.ReferringProviders, RESX.WithAudit, lngRefPrvID)
 
             End If
             ' The generated text becomes the update command for every modified row in the table.
@@ -143,7 +169,7 @@ Partial Public Class frmReferringProvider
 
         ' Reached only after a successful update, so the audit records only changes that were
         ' stored.
-        CreateNewDataAudit(strAction, strAuditMessage, lngRefPrvID)
+        InsertAudit(strAction, strAuditMessage, lngRefPrvID)
 
 
 #End Region
@@ -187,10 +213,10 @@ Partial Public Class frmReferringProvider
         Dim dtbReferringProviderData As DataTable
         Dim strCurrentValue As String
         Dim strOriginalValue As String
-        Dim lngRefPrvID As Long = DirectCast(Cbo_Provider.SelectedItem, ComboProvider).PrvID
+        Dim lngRefPrvID As Long = DirectCast(Cbo_Provider.SelectedItem, Combo_Item).Item_Value
 
         ' Clear out our Data Grid since we will be re-loading it
-        MixDataGrid1.ColumnNames.Rows.Clear()
+        frmConcurrency.dgvConcurrency.Rows.Clear()
 
         ' Create our DataTable object
         dtbReferringProviderData = _dstReferringProvider.Tables(RESX.ReferringProviders)
@@ -204,7 +230,7 @@ Partial Public Class frmReferringProvider
             strOriginalValue = "" & drRowData(dtbReferringProviderData.Columns(intIndex), DataRowVersion.Original).ToString
 
             ' Load our data grid
-            With MixDataGrid1.ColumnNames
+            With frmConcurrency.dgvConcurrency
                 .Rows.Add(New Object() {dtbReferringProviderData.Columns(intIndex).ToString, strOriginalValue, strCurrentValue})
             End With
         Next
@@ -214,15 +240,15 @@ Partial Public Class frmReferringProvider
         FillMixDataGrid1()
 
         ' Show the Mix
-        MixDataGrid1.lblTitle.Text = RESX.ReferringProviderMix
-        Dim mixResult As DialogResult = MixDataGrid1.ShowDialog()
+        frmConcurrency.Text = RESX.ReferringProviderMix
+        Dim mixResult As DialogResult = frmConcurrency.ShowDialog()
 
         dtbReferringProviderData.Dispose()
 
     End Sub
 
     Private Sub FillMixDataGrid1()
-        Dim lngRefPrvID As Long = DirectCast(Cbo_Provider.SelectedItem, ComboProvider).PrvID
+        Dim lngRefPrvID As Long = DirectCast(Cbo_Provider.SelectedItem, Combo_Item).Item_Value
 
         Dim intIndex As Integer
         Dim dtbHistoryReferringProviders As DataTable
@@ -282,7 +308,7 @@ Partial Public Class frmReferringProvider
                         ' Pairs history columns with grid rows by position, so the history result
                         ' must list its columns in the same order. Extra history columns throw and
                         ' are handled below.
-                        MixDataGrid1.ColumnNames.Rows(intIndex).Cells(3).Value = "" & dstHistoryReferringProviders.Tables(RESX.HistoryReferringProviders).Rows(0)(dstHistoryReferringProviders.Tables(RESX.HistoryReferringProviders).Columns(intIndex).ToString)
+                        frmConcurrency.dgvConcurrency.Rows(intIndex).Cells(3).Value = "" & dstHistoryReferringProviders.Tables(RESX.HistoryReferringProviders).Rows(0)(dstHistoryReferringProviders.Tables(RESX.HistoryReferringProviders).Columns(intIndex).ToString)
                     Next
                 End If
 
@@ -298,5 +324,26 @@ Partial Public Class frmReferringProvider
             dstHistoryReferringProviders.Dispose()
 
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Reads the selected provider's ReferringProviders row for editing.
+    ''' </summary>
+    Private Sub FillDataSet()
+        _dstReferringProvider = New DataSet
+        _adpReferringProvider = New SqlDataAdapter("GetReferringProviders", gConnection)
+        _adpReferringProvider.SelectCommand.CommandType = CommandType.StoredProcedure
+        _adpReferringProvider.SelectCommand.Parameters.AddWithValue("@pResourceNumber", CType(Cbo_Provider.SelectedItem, Combo_Item).Item_Value)
+        _adpReferringProvider.MissingSchemaAction = MissingSchemaAction.AddWithKey
+        Try
+            _adpReferringProvider.Fill(_dstReferringProvider, RESX.ReferringProviders)
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    Private Sub WriteTraceMessage(ByVal message As String)
+        Trace.WriteLine(message)
     End Sub
 End Class

@@ -2,6 +2,8 @@ Imports System.Data.SqlClient
 Partial Public Class frmReferringProvider
     Inherits System.Windows.Forms.Form
 
+    Private PracticeRepositoryDataSet As New DataSet
+
     ''' <summary>
     ''' Returns True when the form differs from the first loaded ReferringProviders row, or, with no
     ''' row loaded, when any field holds text. Comparisons are exact, so case or spacing differences
@@ -164,16 +166,16 @@ Partial Public Class frmReferringProvider
 
         refname = "Tab Here to add new referring provider."
 
-        Me.ReferringProviderNameComboBox.Items.Add(New ComboBoxItem(refid, refname))
-        SetComboBoxItem(Me.ReferringProviderNameComboBox, "", 0)
+        Me.ReferringProviderNameComboBox.Items.Add(New Combo_Item(refid, refname))
+        FillComboBox(Me.ReferringProviderNameComboBox, "", 0)
     End Sub
 
-    Private Sub addReferringProv_Click(sender As System.Object, e As System.EventArgs) Handles addReferringProv.Click
+    Private Sub addReferringProv_Click(sender As System.Object, e As System.EventArgs) Handles btnOpenAddForm.Click
         Dim wizStr As String = "You are requesting a New Referring Provider record be created for " & RefProvNameTextBox.Text & ". You will be prompted for information about this referring provider. " & vbCrLf & vbCrLf & "Hit OK to continue."
         Dim sqlCmd As System.Data.SqlClient.SqlCommand
         Dim cRow As Integer
         ' Value of the selected entry. 0 means the placeholder, and the click then does nothing.
-        Dim adrnewrefProv As Long = CLng(CType(ReferringProviderNameComboBox.SelectedItem, ComboBoxItem).Value)
+        Dim adrnewrefProv As Long = CLng(CType(ReferringProviderNameComboBox.SelectedItem, Combo_Item).Item_Value)
         Dim adrPrompt, tmprefprovloc As String
         Dim newRefProvLoc As String = ""
         Dim adrTitle As String = "New Referring Provider: Address"
@@ -233,34 +235,34 @@ Partial Public Class frmReferringProvider
             newRefProvLoc = ""
 
             ' Add initial item
-            My.Forms.frmMain.ipReferringProviderDoctorComboBox.Items.Add(New ComboBoxItem(0, newRefProvLoc))
+            My.Forms.frmMain.ipReferringProviderDoctorComboBox.Items.Add(New Combo_Item(0, newRefProvLoc))
 
-            SetComboBoxItem(My.Forms.frmMain.ipReferringProviderDoctorComboBox, "", 0)
+            FillComboBox(My.Forms.frmMain.ipReferringProviderDoctorComboBox, "", 0)
 
             'Set the combobox back to the intial provider before adding a new provider until you update again.
             My.Forms.frmMain.ipReferringProviderDoctorComboBox.Text = tmprefprovloc
             Me.Refresh()
 
-            ShowUserNotice("The New Referring Provider Record is now loaded on the referring provider tab.")
+            FadeMessageBox("The New Referring Provider Record is now loaded on the referring provider tab.")
         End If
 
     End Sub
 
     Private Sub RefProvNameTextBox_Leave(sender As Object, e As EventArgs) Handles RefProvNameTextBox.Leave
         ' Prefixing "" gives the box an empty string if Field.Parse returns Nothing.
-        RefProvNameTextBox.Text = "" & Field.Parse(RefProvNameTextBox.Text)
+        RefProvNameTextBox.Text = "" & NullIfEmpty(RefProvNameTextBox.Text)
     End Sub
 
     Private Sub RefProvCityTextBox_Leave(sender As Object, e As EventArgs) Handles RefProvCityTextBox.Leave
-        RefProvCityTextBox.Text = "" & Field.Parse(RefProvCityTextBox.Text)
+        RefProvCityTextBox.Text = "" & NullIfEmpty(RefProvCityTextBox.Text)
     End Sub
 
     Private Sub RefProvStateTextBox_Leave(sender As Object, e As EventArgs) Handles RefProvStateTextBox.Leave
-        RefProvStateTextBox.Text = "" & Field.Parse(RefProvStateTextBox.Text)
+        RefProvStateTextBox.Text = "" & NullIfEmpty(RefProvStateTextBox.Text)
     End Sub
 
     Private Sub TextBoxExt5_Leave(sender As Object, e As EventArgs) Handles TextBoxExt5.Leave
-        TextBoxExt5.Text = "" & Field.Parse(TextBoxExt5.Text)
+        TextBoxExt5.Text = "" & NullIfEmpty(TextBoxExt5.Text)
         If TextBoxExt5.Text <> "" Then
             ' This is only a warning; the value is kept and leaving the field is not blocked.
             If Not OkWithAddress(TextBoxExt5.Text) Then
@@ -270,19 +272,19 @@ Partial Public Class frmReferringProvider
     End Sub
 
     Private Sub TextBoxExt6_Leave(sender As Object, e As EventArgs) Handles TextBoxExt6.Leave
-        TextBoxExt6.Text = "" & Field.Parse(TextBoxExt6.Text)
+        TextBoxExt6.Text = "" & NullIfEmpty(TextBoxExt6.Text)
     End Sub
 
     Private Sub TextBoxExt11_Leave(sender As Object, e As EventArgs) Handles TextBoxExt11.Leave
-        TextBoxExt11.Text = "" & Field.Parse(TextBoxExt11.Text)
+        TextBoxExt11.Text = "" & NullIfEmpty(TextBoxExt11.Text)
     End Sub
 
     Private Sub TextBoxExt14_Leave(sender As Object, e As EventArgs) Handles TextBoxExt14.Leave
-        TextBoxExt14.Text = "" & Field.Parse(TextBoxExt14.Text)
+        TextBoxExt14.Text = "" & NullIfEmpty(TextBoxExt14.Text)
     End Sub
 
     Private Sub TextBoxExt7_Leave(sender As Object, e As EventArgs) Handles TextBoxExt7.Leave
-        TextBoxExt7.Text = "" & Field.Parse(TextBoxExt7.Text)
+        TextBoxExt7.Text = "" & NullIfEmpty(TextBoxExt7.Text)
     End Sub
 
     Private Sub ProviderSearchTextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles ReferringProviderSearchTextBox.KeyDown
@@ -340,4 +342,51 @@ Partial Public Class frmReferringProvider
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' Ticks the active box while an additional provider is being added.
+    ''' </summary>
+    Private Sub CheckBoxSet(ByVal checkName As String, ByVal itemID As Integer)
+        ReferringProviderActiveCheckbox.Checked = (itemID <> 0)
+    End Sub
+
+    ''' <summary>
+    ''' Asks for the new provider's address and stores it on the row.
+    ''' </summary>
+    Private Sub LoadAdrForProvider(ByVal title As String, ByVal prompt As String, ByVal providerID As Long)
+        Dim address As String = Trim(InputBox(prompt, title))
+        If address = "" Then Exit Sub
+        Dim cmd As New SqlCommand("UPDATE ReferringProviders SET Address1 = @Address1 WHERE ResourceNumber = @ResourceNumber", gConnection)
+        cmd.Parameters.AddWithValue("@Address1", address)
+        cmd.Parameters.AddWithValue("@ResourceNumber", providerID)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' False when the text looks like an address: a number followed by more words.
+    ''' </summary>
+    Private Function OkWithAddress(ByVal value As String) As Boolean
+        Return Not System.Text.RegularExpressions.Regex.IsMatch(value, "^\s*\d+\s+\w+")
+    End Function
+
+    ''' <summary>
+    ''' A National Provider Identifier: ten digits, the last a Luhn check digit over "80840" and the first nine.
+    ''' </summary>
+    Private Function ValidateNPI(ByVal npi As String) As Boolean
+        If npi.Length <> 10 OrElse Not npi.All(AddressOf Char.IsDigit) Then Return False
+        Dim digits As String = "80840" & npi
+        Dim sum As Integer = 0
+        For i As Integer = 0 To digits.Length - 1
+            Dim d As Integer = AscW(digits(digits.Length - 1 - i)) - 48
+            If i Mod 2 = 1 Then d *= 2 : If d > 9 Then d -= 9
+            sum += d
+        Next
+        Return sum Mod 10 = 0
+    End Function
 End Class

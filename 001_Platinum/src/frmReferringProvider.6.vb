@@ -14,7 +14,7 @@ Partial Public Class frmReferringProvider
 	Private Sub cmdImportReferee_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdImportReferee.Click
 		' Modal: this form waits until the import dialog closes. The dialog is the shared
 		' My.Forms instance, reused on every click.
-		Dim result As DialogResult = My.Forms.frmImportReferee.ShowDialog()
+		Dim result As DialogResult = My.Forms.frmImport.ShowDialog()
 	End Sub
 
 	''' <summary>

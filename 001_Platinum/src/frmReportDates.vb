@@ -77,6 +77,44 @@ Public Class frmReportDates
         End Try
     End Sub
 
+    ' The billing, community and gene runs print the same labels as PrintCharity, from the stored
+    ' procedure of their name.
+    Private Sub PrintBilling(ByVal dFromDate As Date, ByVal dToDate As Date, ByVal sType As String)
+        PrintLabels("rs_Billing", "@FromDate", dFromDate, "@ToDate", dToDate, "@Type", sType)
+    End Sub
+
+    Private Sub PrintCommunity(ByVal dFromDate As Date, ByVal dToDate As Date, ByVal sType As String)
+        PrintLabels("rs_Community", "@FromDate", dFromDate, "@ToDate", dToDate, "@Type", sType)
+    End Sub
+
+    Private Sub PrintGene(ByVal intMonth As Integer)
+        PrintLabels("rs_Gene", "@Month", intMonth)
+    End Sub
+
+    Private Sub PrintLabels(ByVal sProc As String, ByVal ParamArray nameValues() As Object)
+        Dim dtData As New DataTable
+        Dim da As New SqlClient.SqlDataAdapter(sProc, gConnection)
+        da.SelectCommand.CommandType = CommandType.StoredProcedure
+        For i As Integer = 0 To nameValues.Length - 2 Step 2
+            da.SelectCommand.Parameters.AddWithValue(nameValues(i), nameValues(i + 1))
+        Next
+        Try
+            da.Fill(dtData)
+            gConnection.Close()
+            Dim xrReport As New Labels
+            xrReport.DataSource = dtData
+            xrReport.XrLabel34.DataBindings.Add("Text", dtData, "Name")
+            xrReport.XrLabel50.DataBindings.Add("Text", dtData, "FullAddress")
+            xrReport.XrLabel19.DataBindings.Add("Text", dtData, "CityStateZip")
+            xrReport.XrLabel18.DataBindings.Add("Text", dtData, "AccountNo")
+            xrReport.XrLabel30.DataBindings.Add("Text", dtData, "AdmitDate")
+            xrReport.ShowPreview()
+        Catch ex As Exception
+            gConnection.Close()
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Any text other than the twelve month names, including an empty selection, returns 0.
     ''' </summary>

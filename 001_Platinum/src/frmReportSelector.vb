@@ -25,18 +25,18 @@ Public Class frmReportSelector
     End Sub
 
     Private Sub dgvReports_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvReports.CellDoubleClick
-        If frmPatientSelectorPrimary.cboReportType.Text = "" Or _
-            frmPatientSelectorPrimary.cboReportType.Text = "Select a Report" Then
+        If frmMain.cAssessor.Text = "" Or _
+            frmMain.cAssessor.Text = "Select a Report" Then
 
         Else
-            ' The report id comes from the primary selector's report-type list, not from this
-            ' grid's hidden column; with no report type chosen, a double-click does nothing.
-            Dim iReportId As Integer = CType(frmPatientSelectorPrimary.cboReportType.SelectedItem, ListItem).Value
+            ' The report id comes from the main form's patient selector, not from this grid's
+            ' hidden column; with no patient chosen there, a double-click does nothing.
+            Dim iReportId As Integer = CType(frmMain.cAssessor.SelectedItem, Combo_Item).Item_Value
 
             ' Rows are dispatched by their exact display text in the first column, so renaming a
             ' row's text stops it opening anything.
             If Me.dgvReports.Item(0, Me.dgvReports.CurrentCellAddress.Y).Value = "Patient Header Report" Then
-                frmPatientSelector.PatientHeaderReport(iReportId)
+                frmPatientsForReports.PatientHeaderReport(iReportId)
             ElseIf Me.dgvReports.Item(0, Me.dgvReports.CurrentCellAddress.Y).Value = "Email Reminders" Then
                 LoadPatientEmailReminders(iReportId)
             End If
@@ -46,15 +46,15 @@ Public Class frmReportSelector
 
     Private Sub LoadPatientEmailReminders(ByVal iReportId As Integer)
 
-        WindowsUtilities.FormCreate(frmPatientEmailReminders, True)
+        FormAlreadyOpen(frmPatientEmailReminders, True)
 
         frmPatientEmailReminders.Show()
         frmPatientEmailReminders.txtPatientId.Text = Now.Ticks.ToString()
 
         'Mantis 4216 Load the patient specific reminders
-        Dim strReminder As String = "" & frmPatientSelectorPrimary.txtLastName.Text & ", " & _
-            frmPatientSelectorPrimary.txtFirstName.Text & " " & _
-            frmPatientSelectorPrimary.txtBirthDate.Text
+        Dim strReminder As String = "" & frmMain.ejAd.Text & ", " & _
+            frmMain.ejAdd.Text & " " & _
+            frmMain.ejTitle.Text
         'Mantis 4216 Load the patient specific reminders
 
         Try
@@ -65,7 +65,7 @@ Public Class frmReportSelector
 
             If iIndex <> -1 Then
                 For i As Integer = iIndex To frmPatientEmailReminders.cboPatientMerge.Items.Count - 1
-                    If CType(frmPatientEmailReminders.cboPatientMerge.Items(i), ListItem).Value = iReportId Then
+                    If CType(frmPatientEmailReminders.cboPatientMerge.Items(i), Combo_Item).Item_Value = iReportId Then
                         frmPatientEmailReminders.cboPatientMerge.SelectedIndex = i
                         bSelectedAddiFlag = True
                         Exit For

@@ -13,3 +13,9 @@ Public Class frmSchedule
     End Sub
 
 End Class
+
+''' <summary>Flags of the reminder schedule.</summary>
+Public NotInheritable Class clsMarkertList
+    ''' <summary>Set while the reminder schedule is being changed from the options.</summary>
+    Public Shared ReminderSchedChange As Boolean
+End Class

@@ -35,8 +35,8 @@ Partial Public Class frmUsers
     Private Const PERCENT_DATE_FORMAT As String = "{0:HH:mm}"
     Private Const REFRESHED_RECORD As String = "The record was changed by another user. The current values are shown in the last column."
 
-    Dim c46f72d788ec94c3ae7cc08388905eb49 As DataSet
-    Dim c22425b9f70383822c8e34d4ba4ae0a8f As SqlDataAdapter
+    Dim c46f72d788ec94c3ae7cc08388905eb49 As New DataSet
+    Dim c22425b9f70383822c8e34d4ba4ae0a8f As New SqlDataAdapter
 
     Friend WithEvents cbb22de21c94682e460a5bedda4313962 As System.Windows.Forms.TabControl
     Friend WithEvents ca8b89685c1ebb435e30cd94a66a1afd0 As System.Windows.Forms.TabPage

@@ -3,8 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class frmUsers
     Inherits System.Windows.Forms.Form
 
-    Private myDS_UControl As DataSet
-    Private myDA_UControl As SqlDataAdapter
+    Private myDS_UControl As New DataSet
+    Private myDA_UControl As New SqlDataAdapter
     Private gstrNetworkID As String = Environment.UserName
 
     Friend WithEvents TabControl3 As System.Windows.Forms.TabControl

@@ -40,7 +40,8 @@ public sealed class Engine
         using var tx = _cn.BeginTransaction();
         _tx = tx;
         Run("CREATE TABLE __procs (name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT)");
-        foreach (var f in Directory.GetFiles(SchemaDir, "*.sql").OrderBy(x => x, StringComparer.Ordinal))
+        // schema.sql (the tables) first, then the other files (report views over them) by name
+        foreach (var f in Directory.GetFiles(SchemaDir, "*.sql").OrderBy(x => Path.GetFileName(x) != "schema.sql").ThenBy(x => x, StringComparer.Ordinal))
             foreach (var chunk in Regex.Split(File.ReadAllText(f), @"^\s*GO\s*$", RegexOptions.Multiline | RegexOptions.IgnoreCase))
             {
                 var text = Regex.Replace(chunk, @"^\s*--.*$", "", RegexOptions.Multiline);

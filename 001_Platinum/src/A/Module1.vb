@@ -46,23 +46,23 @@ Partial Module Module1
             ' unchanged.
             If Name = "Treatment, Diagnosis, and Refferrals" Then
                 Dim Hdset As DevExpress.XtraRichEdit.API.Native.CharacterProperties
-                With frmNotesBasic.rtbi.Document
+                With frmNotesBasic.RichEditControl1.Document
 
                     .BeginUpdate()
 
                     ' Check if first page header exists
-                    Dim thisDocument As DevExpress.XtraRichEdit.API.Native.Section = frmNotesBasic.rtbi.Document.Sections(0)
+                    Dim thisDocument As DevExpress.XtraRichEdit.API.Native.Section = frmNotesBasic.RichEditControl1.Document.Sections(0)
                     ' The first-page header is turned on and marked different from the other
                     ' pages. BeginUpdateHeader(First) then edits a header that only the first page
                     ' shows.
                     If thisDocument.HasHeader(DevExpress.XtraRichEdit.API.Native.HeaderFooterType.First) = False Then
                         ' header does not exists. Enable first page header,
                         ' and make it different from others header 
-                        Dim cmdAPageHeader = New DevExpress.XtraRichEdit.Commands.EditPageHeaderCommand(frmNotesBasic.rtbi)
+                        Dim cmdAPageHeader = New DevExpress.XtraRichEdit.Commands.EditPageHeaderCommand(frmNotesBasic.RichEditControl1)
                         cmdAPageHeader.Execute()
-                        Dim cmdDfp = New DevExpress.XtraRichEdit.Commands.ToggleDifferentFirstPageCommand(frmNotesBasic.rtbi)
+                        Dim cmdDfp = New DevExpress.XtraRichEdit.Commands.ToggleDifferentFirstPageCommand(frmNotesBasic.RichEditControl1)
                         cmdDfp.Execute()
-                        Dim cmdCloseAHeader = New DevExpress.XtraRichEdit.Commands.ClosePageHeaderFooterCommand(frmNotesBasic.rtbi)
+                        Dim cmdCloseAHeader = New DevExpress.XtraRichEdit.Commands.ClosePageHeaderFooterCommand(frmNotesBasic.RichEditControl1)
                         cmdCloseAHeader.Execute()
                     End If
 

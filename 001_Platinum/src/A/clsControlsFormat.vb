@@ -77,12 +77,12 @@ Module clsControlsFormat
         My.Forms.frmMBox.Close()
     End Sub
     Sub ShowAlert(ByVal message As String, ByVal caption As String)
-        My.Forms.frmAlert.lblMessage.Text = message
-        My.Forms.frmAlert.Text = caption
+        My.Forms.frmMBox.Label1.Text = message
+        My.Forms.frmMBox.Text = caption
         ' ShowDialog blocks until the alert closes, which is why the text and caption are set
         ' first.
-        Dim result As DialogResult = My.Forms.frmAlert.ShowDialog()
-        My.Forms.frmAlert.BringToFront()
+        Dim result As DialogResult = My.Forms.frmMBox.ShowDialog()
+        My.Forms.frmMBox.BringToFront()
     End Sub
 
     Sub LoadColors()
@@ -304,14 +304,14 @@ Module clsControlsFormat
         Select Case frm.Name
             Case StringTable.GetString(140493)
                 Dim panelCtl
-                For Each panelCtl In My.Forms.frmMain.SplitContainerMain.Panel2.Controls
+                For Each panelCtl In My.Forms.frmMain.scMain.Panel2.Controls
                     If TypeOf (panelCtl) Is Label Then
                         panelCtl.ForeColor = clrAlertText
                     ElseIf TypeOf (panelCtl) Is TextBox Then
                         panelCtl.BackColor = clrBackground
                     End If
                 Next
-                My.Forms.frmMain.SplitContainerMain.Panel2.BackColor = clrBackground
+                My.Forms.frmMain.scMain.Panel2.BackColor = clrBackground
                 My.Forms.frmMain.tlMain.BackColor = clrGridFore
                 ' The buttons are disabled only when the status caption equals the table entry.
                 If My.Forms.frmMain.barStatusItem.Caption = StringTable.GetString(155534) Then

@@ -16,7 +16,7 @@ Module modEmployeePatientReports
             ' Each Name must equal a dataset name declared in the embedded report definition, or
             ' the report cannot find its data.
             rdsMain.Name = StringResources.GetString(303620)
-            rdsMain.Value = frmReports.DsTodaysAppts.vTodaysApptsAllResourcesReport
+            rdsMain.Value = frmReports.dsTodaysApptAllResources.vTodaysApptsAllResourcesReport
             ' The company source has the same name in every report here, so each report definition
             ' has to declare its header dataset under that one name.
             rdsCompany.Name = StringResources.GetString(64049)
@@ -25,7 +25,7 @@ Module modEmployeePatientReports
             ' The header table is refilled on every call rather than kept from an earlier report.
             frmReports.TblCompanyTableAdapter.Fill(frmReports.DsCompanyInformation.tblCompany)
 
-            frmReports.VTodaysApptsAllResourcesReportTableAdapter.Fill(frmReports.DsTodaysAppts.vTodaysApptsAllResourcesReport)
+            frmReports.VTodaysApptsAllResourcesReportTableAdapter.Fill(frmReports.dsTodaysApptAllResources.vTodaysApptsAllResourcesReport)
 
             ' frmReports is one shared instance, so the sources left by the last report are
             ' cleared before this report's two are added.
@@ -52,13 +52,13 @@ Module modEmployeePatientReports
             Dim rdsCompany As New Microsoft.Reporting.WinForms.ReportDataSource
 
             rdsMain.Name = StringResources.GetString(303620)
-            rdsMain.Value = frmReports.DsTodaysAppts.vTodaysApptsAllResourcesReport
+            rdsMain.Value = frmReports.dsTodaysApptAllResources.vTodaysApptsAllResourcesReport
             rdsCompany.Name = StringResources.GetString(64049)
             rdsCompany.Value = frmReports.DsCompanyInformation.tblCompany
 
             frmReports.TblCompanyTableAdapter.Fill(frmReports.DsCompanyInformation.tblCompany)
 
-            frmReports.VTodaysApptsAllResourcesReportTableAdapter.Fill(frmReports.DsTodaysAppts.vTodaysApptsAllResourcesReport)
+            frmReports.VTodaysApptsAllResourcesReportTableAdapter.Fill(frmReports.dsTodaysApptAllResources.vTodaysApptsAllResourcesReport)
 
             frmReports.ReportViewer1.LocalReport.DataSources.Clear()
             frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsMain)
@@ -82,13 +82,13 @@ Module modEmployeePatientReports
             Dim rdsCompany As New Microsoft.Reporting.WinForms.ReportDataSource
 
             rdsMain.Name = StringResources.GetString(303620)
-            rdsMain.Value = frmReports.DsTodaysAppts.vTodaysApptsAllResourcesReport
+            rdsMain.Value = frmReports.dsTodaysApptAllResources.vTodaysApptsAllResourcesReport
             rdsCompany.Name = StringResources.GetString(64049)
             rdsCompany.Value = frmReports.DsCompanyInformation.tblCompany
 
             frmReports.TblCompanyTableAdapter.Fill(frmReports.DsCompanyInformation.tblCompany)
 
-            frmReports.VTodaysApptsAllResourcesReportTableAdapter.Fill(frmReports.DsTodaysAppts.vTodaysApptsAllResourcesReport)
+            frmReports.VTodaysApptsAllResourcesReportTableAdapter.Fill(frmReports.dsTodaysApptAllResources.vTodaysApptsAllResourcesReport)
 
             frmReports.ReportViewer1.LocalReport.DataSources.Clear()
             frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsMain)
@@ -152,7 +152,7 @@ Module modEmployeePatientReports
             Dim rdsCompany As New Microsoft.Reporting.WinForms.ReportDataSource
 
             rdsMain.Name = StringResources.GetString(304245)
-            rdsMain.Value = frmReports.DsPatientAlerts.vPatientAlerts
+            rdsMain.Value = frmReports.dsPatientAlertsActive.vPatientAlerts
             rdsCompany.Name = StringResources.GetString(64049)
             rdsCompany.Value = frmReports.DsCompanyInformation.tblCompany
 
@@ -162,7 +162,7 @@ Module modEmployeePatientReports
             ' whatever rows vPatientAlerts already holds.
             Select Case reportType
                 Case StringResources.GetString(52141)
-                    frmReports.VPatientAlertsTableAdapter.Fill(frmReports.DsPatientAlerts.vPatientAlerts)
+                    frmReports.VPatientAlertsTableAdapter.Fill(frmReports.dsPatientAlertsActive.vPatientAlerts)
             End Select
 
             frmReports.ReportViewer1.LocalReport.DataSources.Clear()
@@ -237,13 +237,13 @@ Module modEmployeePatientReports
             Dim rdsCompany As New Microsoft.Reporting.WinForms.ReportDataSource
 
             rdsMain.Name = StringResources.GetString(304495)
-            rdsMain.Value = frmReports.DsPatientBirthday.vPatientBirthdayReport
+            rdsMain.Value = frmReports.dsAppointmentHistory.vPatientBirthdayReport
             rdsCompany.Name = StringResources.GetString(64049)
             rdsCompany.Value = frmReports.DsCompanyInformation.tblCompany
 
             frmReports.TblCompanyTableAdapter.Fill(frmReports.DsCompanyInformation.tblCompany)
 
-            frmReports.VPatientBirthdayReportTableAdapter.Fill(frmReports.DsPatientBirthday.vPatientBirthdayReport, birthdayFilter)
+            frmReports.VPatientBirthdayReportTableAdapter.Fill(frmReports.dsAppointmentHistory.vPatientBirthdayReport, birthdayFilter)
 
             frmReports.ReportViewer1.LocalReport.DataSources.Clear()
             frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsMain)

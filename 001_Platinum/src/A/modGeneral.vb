@@ -410,5 +410,17 @@ ErrorHandler:
         Return "Unable to read the form's field values"
     End Function
 
+    ''' <summary>
+    ''' Text typed by the user for a caption: control characters and single quotes are dropped and
+    ''' the rest is trimmed, so "  Next 'Visit'" + vbTab becomes "Next Visit".
+    ''' </summary>
+    Public Function CleanInput(ByVal value As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In "" & value
+            If Not Char.IsControl(c) AndAlso c <> "'"c Then sb.Append(c)
+        Next
+        Return Trim(sb.ToString())
+    End Function
+
 End Module
 End Namespace
