@@ -242,6 +242,7 @@ Partial Class frmAddWaitingList
         Me.Controls.Add(Me.lblPatient)
         Me.Controls.Add(Me.cboPatient)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.Name = "frmAddWaitingList"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

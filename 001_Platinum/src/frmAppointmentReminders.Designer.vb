@@ -231,6 +231,7 @@ Partial Class frmAppointmentReminders
         Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.gridReminders)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmAppointmentReminders"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Appointment Reminders"

@@ -412,9 +412,12 @@ Partial Public Class frmLocations
         gConnection.Close()
     End Function
 
+    ''' <summary>
+    ''' Adds the location with the fields mpsFetchLocation reads back.
+    ''' </summary>
     Private Sub InsertLocationInfo()
-        Dim sql As String = "INSERT INTO Locations (Name, Line1, Line2, City, County, PostalCode, Telephone, Fax, DefaultDuration, SurchargePercent, TaxCode, Country, IsDefault) " & _
-            "VALUES (@Name, @Line1, @Line2, @City, @County, @PostalCode, @Telephone, @Fax, @DefaultDuration, @SurchargePercent, @TaxCode, @Country, @IsDefault)"
+        Dim sql As String = "INSERT INTO Locations (Name, Line1, Line2, City, County, PostalCode, Telephone, Fax) " & _
+            "VALUES (@Name, @Line1, @Line2, @City, @County, @PostalCode, @Telephone, @Fax)"
         Dim cmd As New SqlCommand(sql, gConnection)
         With cmd.Parameters
             .AddWithValue("@Name", Trim(txtLocationName.Text))
@@ -425,11 +428,6 @@ Partial Public Class frmLocations
             .AddWithValue("@PostalCode", Trim(txtAddressPostalCode.Text))
             .AddWithValue("@Telephone", Trim(mtbTelephoneNumber.Text))
             .AddWithValue("@Fax", Trim(mtbFaxNumber.Text))
-            .AddWithValue("@DefaultDuration", NullIfEmpty(txtDefaultDuration.Text))
-            .AddWithValue("@SurchargePercent", NullIfEmpty(txtSurchargePercent.Text))
-            .AddWithValue("@TaxCode", Trim(txtTaxCode.Text))
-            .AddWithValue("@Country", Trim(txtAddressCountry.Text))
-            .AddWithValue("@IsDefault", chkIsDefaultLocation.Checked)
         End With
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
@@ -457,5 +455,26 @@ Partial Public Class frmLocations
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         gConnection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The number of locations is licensed (gintLocations). With every licensed location in use,
+    ''' the form warns and its Update button is switched off.
+    ''' </summary>
+    Private Sub CheckActivation(ByVal frm As Form)
+        Dim licence As New clsProgLic
+        licence.GetLicenseInformation()
+        Dim count As Integer
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            count = CInt(New SqlCommand("SELECT COUNT(*) FROM Locations", gConnection).ExecuteScalar())
+        Catch ex As Exception
+            CreateErrorEMailMessage(frm, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        If count >= gintLocations Then
+            MsgBox("All " & gintLocations & " licensed locations are in use.", MsgBoxStyle.Exclamation, frm.Text)
+            btnUpdate.Enabled = False
+        End If
     End Sub
 End Class

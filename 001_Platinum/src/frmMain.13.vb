@@ -16,12 +16,12 @@ Partial Public Class frmMain
     ''' </summary>
     Private c804f025ad64506d9bc4a1d77449ccfc5 As Boolean
     ''' <summary>
-    ''' Horizontal offset added to the pointer's form-client X in RepositionForDrag to get the
+    ''' Horizontal offset added to the pointer's form-client X in MouseMoveForDrag to get the
     ''' dragged control's new Left.
     ''' </summary>
     Private c115912fc9ee1d3feac8156606fcacbbb As Long
     ''' <summary>
-    ''' Vertical offset added to the pointer's form-client Y in RepositionForDrag to get the dragged
+    ''' Vertical offset added to the pointer's form-client Y in MouseMoveForDrag to get the dragged
     ''' control's new Top.
     ''' </summary>
     Private ca87ea23d5d3ac40ef63bd3920860d9dd As Long
@@ -68,7 +68,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", cfc8660f5671f501100be43f0531aa584.Text)
         End While
-        strInput = CStr(CheckMe(strInput))
+        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
 
         ' Captions of 15 characters or fewer are kept whole. A 20-character caption becomes its
         ' first 14 characters.
@@ -95,7 +95,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub c8ee7ae18bd1f26972cacf1055c28ec79_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c8ee7ae18bd1f26972cacf1055c28ec79.MouseMove
         If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            RepositionForDragCheckbox(Me.c8ee7ae18bd1f26972cacf1055c28ec79, e)
+            MouseMoveForDragCheckbox(Me.c8ee7ae18bd1f26972cacf1055c28ec79, e)
         End If
     End Sub
 
@@ -119,7 +119,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c8ee7ae18bd1f26972cacf1055c28ec79.Text)
         End While
-        strInput = CStr(CheckMe(strInput))
+        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
 
         If Len(strInput) > 15 Then
             c8ee7ae18bd1f26972cacf1055c28ec79.Text = strInput.Substring(0, 14)
@@ -136,7 +136,7 @@ Partial Public Class frmMain
 
     Private Sub c400287fc0ea8e16e5cd6f70def2bc013_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c400287fc0ea8e16e5cd6f70def2bc013.MouseMove
         If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            RepositionForDragCheckbox(Me.c400287fc0ea8e16e5cd6f70def2bc013, e)
+            MouseMoveForDragCheckbox(Me.c400287fc0ea8e16e5cd6f70def2bc013, e)
         End If
     End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c400287fc0ea8e16e5cd6f70def2bc013.Text)
         End While
-        strInput = CStr(CheckMe(strInput))
+        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
 
         If Len(strInput) > 15 Then
             c400287fc0ea8e16e5cd6f70def2bc013.Text = strInput.Substring(0, 14)
@@ -173,7 +173,7 @@ Partial Public Class frmMain
 
     Private Sub c7c1a98329c09b1f9797bc46c0e715763_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c7c1a98329c09b1f9797bc46c0e715763.MouseMove
         If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            RepositionForDragCheckbox(Me.c7c1a98329c09b1f9797bc46c0e715763, e)
+            MouseMoveForDragCheckbox(Me.c7c1a98329c09b1f9797bc46c0e715763, e)
         End If
     End Sub
 
@@ -193,7 +193,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c7c1a98329c09b1f9797bc46c0e715763.Text)
         End While
-        strInput = CStr(CheckMe(strInput))
+        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
 
         If Len(strInput) > 15 Then
             c7c1a98329c09b1f9797bc46c0e715763.Text = strInput.Substring(0, 14)
@@ -210,7 +210,7 @@ Partial Public Class frmMain
 
     Private Sub c9dcd765ab37821cd09b39681fb1e4ac7_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c9dcd765ab37821cd09b39681fb1e4ac7.MouseMove
         If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            RepositionForDragCheckbox(Me.c9dcd765ab37821cd09b39681fb1e4ac7, e)
+            MouseMoveForDragCheckbox(Me.c9dcd765ab37821cd09b39681fb1e4ac7, e)
         End If
     End Sub
 
@@ -230,7 +230,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c9dcd765ab37821cd09b39681fb1e4ac7.Text)
         End While
-        strInput = CStr(CheckMe(strInput))
+        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
 
         If Len(strInput) > 15 Then
             c9dcd765ab37821cd09b39681fb1e4ac7.Text = strInput.Substring(0, 14)
@@ -247,7 +247,7 @@ Partial Public Class frmMain
 
     Private Sub c20914606527e5a49614f0ec7a18fe134_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c20914606527e5a49614f0ec7a18fe134.MouseMove
         If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            RepositionForDragCheckbox(Me.c20914606527e5a49614f0ec7a18fe134, e)
+            MouseMoveForDragCheckbox(Me.c20914606527e5a49614f0ec7a18fe134, e)
         End If
     End Sub
 
@@ -267,7 +267,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c20914606527e5a49614f0ec7a18fe134.Text)
         End While
-        strInput = CStr(CheckMe(strInput))
+        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
 
         If Len(strInput) > 15 Then
             c20914606527e5a49614f0ec7a18fe134.Text = strInput.Substring(0, 14)
@@ -284,7 +284,7 @@ Partial Public Class frmMain
 
     Private Sub c4147861afd466e1faf471cfa51f41ff1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c4147861afd466e1faf471cfa51f41ff1.MouseMove
         If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            RepositionForDragCheckbox(Me.c4147861afd466e1faf471cfa51f41ff1, e)
+            MouseMoveForDragCheckbox(Me.c4147861afd466e1faf471cfa51f41ff1, e)
         End If
     End Sub
 
@@ -304,7 +304,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c4147861afd466e1faf471cfa51f41ff1.Text)
         End While
-        strInput = CStr(CheckMe(strInput))
+        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
 
         If Len(strInput) > 15 Then
             c4147861afd466e1faf471cfa51f41ff1.Text = strInput.Substring(0, 14)
@@ -372,7 +372,7 @@ Partial Public Class frmMain
             'Too far down, so move it back up
             PassedControl.Top = cff7f562f64cd3aca7cf0081747e92bfd.Top + cff7f562f64cd3aca7cf0081747e92bfd.Height - 50
             PassedControl2.Left = PassedControl.Left - (PassedControl2.Width + 5)
-            ' Keeps the companion 3 px lower than the control, matching RepositionForDrag.
+            ' Keeps the companion 3 px lower than the control, matching MouseMoveForDrag.
             PassedControl2.Top = PassedControl.Top + 3
         End If
         ' The flag and the clip are cleared only after clamping. Once the flag is False, the
@@ -386,7 +386,7 @@ Partial Public Class frmMain
     ''' Moves the control to the pointer plus the offsets stored at mouse down, and carries the
     ''' companion along.
     ''' </summary>
-    Private Sub RepositionForDrag(ByRef PassedControl As Control, ByRef PassedControl2 As Control, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub MouseMoveForDrag(ByRef PassedControl As Control, ByRef PassedControl2 As Control, ByVal e As System.Windows.Forms.MouseEventArgs)
         If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
         Dim mousePoint As Point
         mousePoint = New Point

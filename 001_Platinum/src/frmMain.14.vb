@@ -52,7 +52,7 @@ Partial Public Class frmMain
         If PassedControl.Left > tbpgxStrips.Width - PassedControl.Width Then PassedControl.Left = tbpgxStrips.Left + tbpgxStrips.Width - PassedControl.Width - 20
         If PassedControl.Top > tbpgxStrips.Top + tbpgxStrips.Height - 50 Then PassedControl.Top = tbpgxStrips.Top + tbpgxStrips.Height - 50
         isMouseDown = False
-        Dim x As New Drawing.Rectangle
+        Dim x As New System.Drawing.Rectangle
         ' An empty rectangle removes the clip set on mouse down.
         Cursor.Clip = x
         PassedControl.Invalidate()

@@ -366,4 +366,11 @@ Partial Public Class frmMain
     End Sub
 
 #End Region
+
+    ' Restyles a field of the expanded section in the form's font, bold; a caption passed in is
+    ' set again so that the field sizes to it.
+    Private Sub setFont(ByVal frm As Form, ByVal ctl As Control, ByVal caption As String)
+        ctl.Font = New Font(frm.Font, FontStyle.Bold)
+        If caption <> "" Then ctl.Text = caption
+    End Sub
 End Class

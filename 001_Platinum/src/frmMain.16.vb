@@ -199,4 +199,22 @@ Partial Public Class frmMain
 
     End Sub
 
+    ' Puts a field back to its default value: empty, with its label's caption.
+    Private Sub TxtClear(ByVal group As String, ByVal frm As Form, ByVal field As Control, ByVal caption As String, ByVal label As Control)
+        field.Text = ""
+        label.Text = caption
+    End Sub
+
+    Private Sub RefreshTabPage(ByVal frm As Form, ByVal page As Control)
+        page.Refresh()
+    End Sub
+
+    ' Lists the fields of the page that are not hidden.
+    Private Sub RefreshFieldsCombo(ByVal page As Control, ByVal combo As ComboBox)
+        combo.Items.Clear()
+        For Each field As Control In page.Controls
+            If Not TypeOf field Is Label AndAlso field.Visible Then combo.Items.Add(field.Name)
+        Next
+    End Sub
+
 End Class

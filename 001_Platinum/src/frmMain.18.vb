@@ -70,4 +70,12 @@ Partial Public Class frmMain
         End Select
     End Sub
 
+    ' Makes room at tab position newIndex: the other controls of the field's container from that
+    ' position on move one place on.
+    Private Sub ReorderTabIndex(ByVal newIndex As Integer, ByVal frm As Form, ByVal field As Control)
+        For Each other As Control In If(field.Parent, frm).Controls
+            If other IsNot field AndAlso other.TabIndex >= newIndex Then other.TabIndex += 1
+        Next
+    End Sub
+
 End Class

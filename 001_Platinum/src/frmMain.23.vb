@@ -55,7 +55,7 @@ Partial Public Class frmMain
                 btnSaveChk_Click(Me, e)
             End If
         End If
-        ClearChk()
+        ClearPatientDetails()
         ' This needs at least one item in the list, or setting index 0 throws.
         cbCustLedger.SelectedIndex = 0
         txtLastName.Focus()
@@ -90,4 +90,12 @@ Partial Public Class frmMain
 
     End Sub
 #End Region
+
+    ' Enter in a field moves on to the next one.
+    Private Sub handlekeys(ByVal field As Control, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            Me.SelectNextControl(field, True, True, True, True)
+            e.SuppressKeyPress = True
+        End If
+    End Sub
 End Class

@@ -281,4 +281,9 @@ Partial Public Class frmMain
         Next
         Return String.Join(", ", parts)
     End Function
+
+    ' Enables the menu of the record just saved ("Patient": the patient menu).
+    Private Sub SetMenu(ByVal area As String)
+        If area = "Patient" Then bbPatientStuff.Enabled = True
+    End Sub
 End Class

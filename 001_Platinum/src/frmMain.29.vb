@@ -58,11 +58,11 @@ Partial Public Class frmMain
     ''' all saving runs through that one handler.
     ''' </summary>
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
-        cmdSaveNotes_Click(Me, e)
+        btnSaveChk_Click(Me, e)
     End Sub
 
     Private Sub mnuSave_Click(sender As Object, e As EventArgs) Handles mnuSave.Click
-        cmdSaveNotes_Click(Me, e)
+        btnSaveChk_Click(Me, e)
     End Sub
 
     ''' <summary>
@@ -87,7 +87,7 @@ Partial Public Class frmMain
         ' changes are not saved.
         If PatientDirty() = True Then
             If MsgBox("There are unsaved changes in " & gsSystemName & ", save them now?", MsgBoxStyle.YesNo, gsSystemName & " - Unsaved Changes") = MsgBoxResult.Yes Then
-                cmdSaveNotes_Click(Me, e)
+                btnSaveChk_Click(Me, e)
             End If
         End If
 
@@ -333,5 +333,18 @@ Partial Public Class frmMain
     Private Sub cmbReferralSource_GotFocus(sender As Object, e As EventArgs) Handles cmbReferralSource.GotFocus
         sMyOldText = "" & cmbReferralSource.Text
     End Sub
+
+    ' Typing in a list field opens its list, so that the entry typed can be found in it.
+    Private Sub DoListSearch(ByVal field As Control, ByVal e As KeyEventArgs)
+        If TypeOf field Is ComboBox AndAlso Not (e.Alt OrElse e.Control) Then CType(field, ComboBox).DroppedDown = True
+    End Sub
+
+    Private Function IsValidSex(ByVal sex As String) As Boolean
+        Select Case UCase(Trim(sex))
+            Case "M", "F", "MALE", "FEMALE"
+                Return True
+        End Select
+        Return False
+    End Function
 
 End Class

@@ -15,7 +15,15 @@ Imports DevExpress.XtraRichEdit
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private strFocus As String = ""
+    ' The text a field had when it got the focus, which Escape puts back (RestoreTextOnEscape).
+    Private Property strFocus() As String
+        Get
+            Return OldValue
+        End Get
+        Set(ByVal value As String)
+            OldValue = value
+        End Set
+    End Property
 
     Friend WithEvents txtJobTitle_1 As System.Windows.Forms.TextBox
     Friend WithEvents txtOccupation_1 As System.Windows.Forms.TextBox
@@ -41,7 +49,7 @@ Partial Public Class frmMain
 
 #Region " Handles"
     Private Sub txtJobTitle_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtJobTitle_1.KeyDown
-        keydown(txtJobTitle_1, e)
+        RestoreTextOnEscape(txtJobTitle_1, e)
     End Sub
 
     Private Sub txtJobTitle_1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtJobTitle_1.Leave
@@ -59,7 +67,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtOccupation_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOccupation_1.KeyDown
-        keydown(txtOccupation_1, e)
+        RestoreTextOnEscape(txtOccupation_1, e)
     End Sub
 
     Private Sub txtOccupation_1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOccupation_1.Leave
@@ -71,7 +79,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtEmployerName_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtEmployerName_1.KeyDown
-        keydown(txtEmployerName_1, e)
+        RestoreTextOnEscape(txtEmployerName_1, e)
     End Sub
 
     Private Sub txtEmployerName_1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmployerName_1.Leave
@@ -83,7 +91,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAddressLine1_3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAddressLine1_3.KeyDown
-        keydown(txtAddressLine1_3, e)
+        RestoreTextOnEscape(txtAddressLine1_3, e)
     End Sub
 
     Private Sub txtAddressLine1_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine1_3.Leave
@@ -95,7 +103,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAddressLine2_3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAddressLine2_3.KeyDown
-        keydown(txtAddressLine2_3, e)
+        RestoreTextOnEscape(txtAddressLine2_3, e)
     End Sub
 
     Private Sub txtAddressLine2_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine2_3.Leave
@@ -107,7 +115,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAddressLine3_3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAddressLine3_3.KeyDown
-        keydown(txtAddressLine3_3, e)
+        RestoreTextOnEscape(txtAddressLine3_3, e)
     End Sub
 
     Private Sub txtAddressLine3_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine3_3.Leave
@@ -119,7 +127,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAddressLine4_3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAddressLine4_3.KeyDown
-        keydown(txtAddressLine4_3, e)
+        RestoreTextOnEscape(txtAddressLine4_3, e)
     End Sub
 
     Private Sub txtAddressLine4_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine4_3.Leave
@@ -131,7 +139,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtRemarks1_3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRemarks1_3.KeyDown
-        keydown(txtRemarks1_3, e)
+        RestoreTextOnEscape(txtRemarks1_3, e)
     End Sub
 
     Private Sub txtRemarks1_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRemarks1_3.Leave
@@ -143,7 +151,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtPost3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPost3.KeyDown
-        keydown(txtPost2, e)
+        RestoreTextOnEscape(txtPost2, e)
     End Sub
 
     Private Sub txtPost3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPost3.Leave

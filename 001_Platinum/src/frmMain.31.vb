@@ -12,6 +12,8 @@ Imports Microsoft.Office.Interop.Excel
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private Const gcINVALID_DATE_FORMAT As String = "Please enter a valid date."
+
     Friend WithEvents txtREGPM_NUM As System.Windows.Forms.TextBox
     Friend WithEvents txtPRI_PERM_ISSUED_DATE As System.Windows.Forms.TextBox
     Friend WithEvents txtPRI_PERM_PRINTED_DATE As System.Windows.Forms.TextBox

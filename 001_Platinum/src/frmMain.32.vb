@@ -426,4 +426,14 @@ Partial Public Class frmMain
         presentstr = CBNewAdd7.SelectedIndex
     End Sub
 
+    ' Enter in a text field moves on to the next field.
+    Private Sub ListfromdateTextBox(ByVal field As Control, ByVal e As KeyEventArgs)
+        handlekeys(field, e)
+    End Sub
+
+    ' Backspace in a list field opens its list.
+    Private Sub ExpandRiboxwhenBackspace(ByVal field As ComboBox, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Back Then field.DroppedDown = True
+    End Sub
+
 End Class

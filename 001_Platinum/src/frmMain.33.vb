@@ -1,7 +1,7 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents cc0c478f3b075f9330156646f5c097397 As System.Windows.Forms.TextBox
+    Friend WithEvents cc0c478f3b075f9330156646f5c097397 As System.Windows.Forms.ComboBox
     Friend WithEvents c95b73cff5888961ecc695a902bd3dd66 As System.Windows.Forms.TextBox
     Friend WithEvents c14d82730fb4541b5c438b288770168eb As System.Windows.Forms.ComboBox
     Friend WithEvents cf086c666c01f645bfd3cc3ca71ff2f78 As System.Windows.Forms.ComboBox

@@ -4,6 +4,18 @@ Imports DevExpress.XtraEditors
 Partial Public Class frmMain
     Inherits Form
 
+    Private blnFreezePatientInformation As Boolean
+    Private blnInvalidSubject As Boolean
+    Private blnPinClicked As Boolean
+    Private gShowPatientInformation As Boolean = True
+    ' Tag of the pin while the patient panel is pinned open, and the captions of the side bar button.
+    Private Const cAutoHide0815 As String = "btnPinned"
+    Private Const gRestoreAppointmentViewText As String = "Restore Appt View"
+    Private Const gMaximizeAppointmentViewText As String = "Maximize Appointment View"
+    Private Const gViewPatientInformationText As String = "Patient Information"
+    ' Text a phone box shows while its number is not valid.
+    Private Const gPhoneInvalidText As String = "Invalid phone number"
+
     ''' <summary>
     ''' Runs before the scheduler's built-in editor opens. Every exit path sets e.Handled, so only
     ''' frmAppointmentCustom is ever shown.
@@ -163,16 +175,16 @@ Partial Public Class frmMain
             ElseIf e.KeyCode = System.Windows.Forms.Keys.F4 Then '>>Enable Drag Resize For Appointments
 
                 ' Drag and resize work only while F4 is held. KeyUp sets all three back to None.
-                If blnOptionChangeLocation Then
-                    If blnOptionsEnableDrag Then
+                If modGlobal.blnCustomRestriction Then
+                    If modGlobal.blnAllowDragging Then
                         ' Custom rather than All, so each move is still decided per appointment by
                         ' the scheduler's custom checks.
                         SchedulerControl1.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.Custom
                     End If
-                    If blnOptionsEnableDragAcrossLocations Then
+                    If modGlobal.blnAllowDraggingResources Then
                         SchedulerControl1.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.Custom
                     End If
-                    If blnOptionsEnableResize Then
+                    If modGlobal.blnAllowResizing Then
                         SchedulerControl1.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.Custom
                     End If
                     SchedulerControl1.Refresh()
@@ -192,7 +204,7 @@ Partial Public Class frmMain
             ' Any released key ends the F2 freeze, not only F2.
             blnFreezePatientInformation = False
             If e.KeyCode = System.Windows.Forms.Keys.F4 Then '>>Disable Drag Resize For Appointments
-                If blnOptionChangeLocation Then
+                If modGlobal.blnCustomRestriction Then
                     SchedulerControl1.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.None
                     SchedulerControl1.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.None
                     SchedulerControl1.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.None
@@ -345,4 +357,14 @@ Partial Public Class frmMain
 
         Me.Cursor = Cursors.Default
     End Sub
+
+    ' The calendar takes no new or changed appointments: editing them is switched off.
+    Private Function IsReadOnly() As Boolean
+        Return SchedulerControl1.OptionsCustomization.AllowAppointmentEdit = UsedAppointmentType.None
+    End Function
+
+    ' The calendar is locked while it is switched off, as in scheduler-only mode.
+    Private Function IsCalendarLocked() As Boolean
+        Return Not SchedulerControl1.Enabled
+    End Function
 End Class

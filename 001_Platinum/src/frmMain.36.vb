@@ -5,6 +5,10 @@ Imports DevExpress.XtraScheduler
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private gstrSkinName As String
+    ' Set to stop RefreshSchedulerData from loading the calendar again.
+    Private mblnCancelFetch As Boolean
+
     Dim mstrDayNames() As String
     ''' <summary>
     ''' True while code, not the user, is changing the community check states.
@@ -436,5 +440,51 @@ Partial Public Class frmMain
         objcommand.Dispose()
         Me.Cursor = Cursors.Default
     End Sub
+
+    ' The unique ID of the appointment selected in the calendar, 0 when none is.
+    Private Function GetAppointmentId() As Integer
+        If SchedulerControl1.SelectedAppointments.Count = 0 Then Return 0
+        Return CInt(SchedulerControl1.SelectedAppointments(0).Id)
+    End Function
+
+    Private ReadOnly Property pCurAppUniqueID() As Integer
+        Get
+            Return GetAppointmentId()
+        End Get
+    End Property
+
+    Private Sub UpdateStatusBarInfo()
+        statusUserName.Caption = gUserName
+        statusVersion.Caption = My.Application.Info.Version.ToString()
+    End Sub
+
+    ' True when the signed-in user's calendar view is already stored in tblProvidersTemp (the row
+    ' without a provider); the rows with one are the communities the user shows.
+    Private Function CheckTableViewTypePreferenceRecord() As Boolean
+        Return CInt(RunUserProvidersCommand("SELECT COUNT(*) FROM tblProvidersTemp WHERE UserID = @UserID AND Provider = ''", "")) > 0
+    End Function
+
+    Private Sub PurgeScheduleEvents()
+        RunUserProvidersCommand("DELETE FROM tblProvidersTemp WHERE UserID = @UserID AND Provider <> ''", "")
+    End Sub
+
+    Private Sub AddScheduleEvent(ByVal community As String)
+        RunUserProvidersCommand("INSERT INTO tblProvidersTemp (UserID, Provider) VALUES (@UserID, @Provider)", community)
+    End Sub
+
+    Private Function RunUserProvidersCommand(ByVal sql As String, ByVal provider As String) As Object
+        Dim command As New SqlClient.SqlCommand(sql, gConnection)
+        command.Parameters.AddWithValue("@UserID", gLoginID)
+        command.Parameters.AddWithValue("@Provider", provider)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Return command.ExecuteScalar()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            Return 0
+        Finally
+            gConnection.Close()
+        End Try
+    End Function
 
 End Class

@@ -4,6 +4,9 @@ Imports DevExpress.XtraScheduler
 Partial Public Class frmMain
     Inherits Form
 
+    ' The skin last chosen.
+    Private gSkinStyle As String
+
     Dim firstchk As Boolean
     Dim strArray As String()
     Dim loadingResources As Boolean
@@ -291,6 +294,16 @@ Partial Public Class frmMain
                                         ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
         Handles bbShowDateNav.ItemClick, bbDateNav.ItemClick
         DateNavigator1.Visible = Not DateNavigator1.Visible
+    End Sub
+
+    ' Makes the skin chosen the program's default skin.
+    Private Sub gsetStyle()
+        DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName = gSkinStyle
+    End Sub
+
+    ' Redraws the form in the skin chosen.
+    Private Sub setSkinStyle(ByVal frm As Form)
+        frm.Refresh()
     End Sub
 
 End Class

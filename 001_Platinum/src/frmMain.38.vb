@@ -14,6 +14,21 @@ Imports DevExpress.XtraEditors
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' Settings of the quick booking: the checks made, the text the new appointment gets, the
+    ' limits and the titles of the messages.
+    Private CheckDuration As Boolean
+    Private CheckWeek As Boolean
+    Private ShowInstructorName As Boolean
+    Private ShowAddress As Boolean = True
+    Private ShowPhone As Boolean = True
+    Private GettingApts As Boolean
+    Private RestartRequired As Boolean
+    Private InstructorID As Integer
+    Private MaxDuration As Integer
+    Private MaxWeek As Integer
+    Private Const MsgBoxTitle As String = "Platinum Scheduler"
+    Private Const WeekTitle As String = "Duration"
+
     Private IntervalMinutes As Integer
     Private ApptDuration As Integer
 
@@ -242,7 +257,7 @@ Partial Public Class frmMain
             cmd.Parameters.AddWithValue("@apptInstructorResourceID", _Resource)
             cmd.Parameters.AddWithValue("@apptResource", _Attendees)
             cmd.Parameters.AddWithValue("@apptSynchID", _SynchID)
-            cmd.Parameters.AddWithValue("@CreatedBy", MyMasterUserID)
+            cmd.Parameters.AddWithValue("@CreatedBy", gLoginID)
             cmd.Parameters.AddWithValue("@apptAppointmentTypeID", _ApptType)
             cmd.Parameters.AddWithValue("@apptRecurring", _Recurring)
             cmd.Parameters.AddWithValue("@Duration", _Duration) 'Week Duration

@@ -7,12 +7,22 @@ Imports DevExpress.Utils
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' Set when an appointment's category or status has changed, and while the category menu opens.
+    Private blnCategoryChanged As Boolean
+    Private blnCategoryMenuOpening As Boolean
+    Private blnAppendCategoryToDescription As Boolean
+    Private CurrentglngAccountID As Long
+
 #Region "Declarations"
 
     ''' <summary>
     ''' Every context-menu command reads and acts on this appointment id.
     ''' </summary>
-    Private aptID As Integer
+    Private ReadOnly Property aptID() As Integer
+        Get
+            Return GetAppointmentId()
+        End Get
+    End Property
     Friend WithEvents cmbCategory As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents cmsAppointmentStatus As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents tsmiScheduled As System.Windows.Forms.ToolStripMenuItem
@@ -376,5 +386,32 @@ Partial Public Class frmMain
 
 
 #End Region
+
+    ' Stores an appointment's status, its category (colour label), or deletes it.
+    Private Sub ChangeAppointmentStatus(ByVal uniqueId As Integer, ByVal status As Integer)
+        RunAppointmentCommand("UPDATE Appointments SET Status = @Value WHERE UniqueID = @UniqueID", uniqueId, status)
+    End Sub
+
+    Private Sub ChangeColorIdColumn2(ByVal uniqueId As Integer, ByVal label As Integer)
+        RunAppointmentCommand("UPDATE Appointments SET Label = @Value WHERE UniqueID = @UniqueID", uniqueId, label)
+    End Sub
+
+    Private Sub DeleteAppointmentByUniqueID(ByVal uniqueId As Integer)
+        RunAppointmentCommand("DELETE FROM Appointments WHERE UniqueID = @UniqueID", uniqueId, 0)
+    End Sub
+
+    Private Sub RunAppointmentCommand(ByVal sql As String, ByVal uniqueId As Integer, ByVal value As Integer)
+        Dim command As New SqlCommand(sql, gConnection)
+        command.Parameters.AddWithValue("@UniqueID", uniqueId)
+        command.Parameters.AddWithValue("@Value", value)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            command.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        Finally
+            gConnection.Close()
+        End Try
+    End Sub
 
 End Class

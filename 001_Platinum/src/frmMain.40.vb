@@ -8,6 +8,10 @@ Imports DevExpress.XtraReports
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private bChecked As Boolean
+    Private bIsClickEvent As Boolean
+    Private bIsNewClick As Boolean
+
 #Region " Events "
 
     ''' <summary>
@@ -359,6 +363,15 @@ Partial Public Class frmMain
     End Sub
 
 #End Region
+
+    ' The folder of a patient's notes below the notes path.
+    Private Function GetFileName(ByVal patientId As Integer) As String
+        Return patientId & "\"
+    End Function
+
+    Private Function R_FileExists(ByVal path As String) As Boolean
+        Return IO.File.Exists(path) OrElse IO.Directory.Exists(path)
+    End Function
 
 End Class
 

@@ -25,6 +25,10 @@ Imports DevExpress.XtraPrinting
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' The skin chosen as the program's default, and the caption the clinical alerts start with.
+    Private gstrDefaultSkin As String
+    Private pblnAge65NotifyCaseMgmt As String = ""
+
     Friend WithEvents ErrorProvider1 As System.Windows.Forms.ErrorProvider
     Friend WithEvents cboCityZip As System.Windows.Forms.ComboBox
     Friend WithEvents txtZip As System.Windows.Forms.TextBox
@@ -328,6 +332,15 @@ Partial Public Class frmMain
         gstrDefaultSkin = e.Item.Caption 'set default skin
         SaveDefaultSkin() 'default skin
         OptimizeDevXColors(Me)
+    End Sub
+
+    Private Function Validate_Date(ByVal text As String) As Boolean
+        Return IsDate(text)
+    End Function
+
+    ' Keeps the default skin for the next start, under the key frmMain_Load sets the skin with.
+    Private Sub SaveDefaultSkin()
+        My.Settings.SetUserOverride(constDXSkinManagerSkinsCode, gstrDefaultSkin)
     End Sub
 
 End Class

@@ -5,6 +5,10 @@ Imports DevExpress.XtraGrid.Columns
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' The code page and the context the diagnosis form is opened for.
+    Private CurrentPage As String = ""
+    Private _CurrentCtx As String = ""
+
     ''' <summary>
     ''' Unique ID of the appointment that the history, patient alerts and header report handlers use
     ''' to find the patient. Each handler reads it as it stands at the moment of the click.

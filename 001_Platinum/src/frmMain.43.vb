@@ -229,5 +229,15 @@ Partial Public Class frmMain
         frmPrescription.ShowDialog()
     End Sub
 
+    Private ReadOnly Property CurrentPatient() As String
+        Get
+            Return Trim(cboPatients.Text)
+        End Get
+    End Property
+
+    Private Function IsPatientSelected() As Boolean
+        Return cboPatients.SelectedIndex > 0
+    End Function
+
 
 End Class

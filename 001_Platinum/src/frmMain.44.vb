@@ -4,6 +4,12 @@ Imports Platinum.modGeneric
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private Const strApplication As String = "Platinum"
+    Private Const strInformation As String = "Information"
+    Private Const strNoPatientSelected As String = "No patient is selected."
+    Private Const strInputBoxPleaseEnterNew As String = "Please enter the new "
+    Private Const strCategoriesChangedTeethImages As String = "The image categories have been changed."
+
     Private blnPatientProcedures As Boolean
     Private AppointmentID As Integer
     Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
@@ -280,6 +286,41 @@ Partial Public Class frmMain
                 Call LogException(Me, "mnuToothCategories_ItemClick", ex.Message, True, "")
             End Try
         End If
+    End Sub
+
+    Private ReadOnly Property strSelectedPatientName() As String
+        Get
+            Return Trim(cboSelectPatients.Text)
+        End Get
+    End Property
+
+    ' A patient must be picked for the job; if none is, the user is told so.
+    Private Function ValidatePatient() As Boolean
+        If IsPatientSelected() Then Return True
+        MsgBox(strNoPatientSelected, MsgBoxStyle.Exclamation, strInformation)
+        Return False
+    End Function
+
+    ' An appointment must be selected in the calendar for the job; if none is, the user is told so.
+    Private Function ValidateAppointment() As Boolean
+        If GetAppointmentId() <> 0 Then Return True
+        MsgBox("No appointment is selected.", MsgBoxStyle.Exclamation, strInformation)
+        Return False
+    End Function
+
+    ' Shows the diagnoses of the patient on the patient tabs.
+    Private Sub ShowPatientDiagnosis(ByVal sender As Object, ByVal e As EventArgs)
+        tabPatientInformation.SelectedTab = tabPrescriptions
+        If cboPatients.SelectedIndex > 0 Then GetPatientDiagnosis()
+    End Sub
+
+    ' The standard letters of the patient are the form letters.
+    Private Sub cmdStandardLetters_Click(ByVal sender As Object, ByVal e As EventArgs)
+        frmFormLetters.Show()
+    End Sub
+
+    Private Sub ShowProgramOptions()
+        frmOptions.ShowDialog(Me)
     End Sub
 
 End Class

@@ -4,6 +4,15 @@ Imports DevExpress.XtraScheduler
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    ' The computer that backs the database up, the times the roster and zoom were last brought up
+    ' to date, and the state of the form and its print colour.
+    Private BackupComputerName As String = ""
+    Private fzoomrostertime As DateTime
+    Private ZoomTime As DateTime
+    Private fprintColor As String = ""
+    Private fReloadAppointments As Boolean
+    Private frmMainFormIsActive As Boolean
+
     Dim fImportantCall As Boolean
 
     Dim ReminderCounter As DateTime
@@ -336,7 +345,7 @@ Partial Public Class frmMain
     Private Sub mnuScheduler_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles menustripAppts.Opening
         frmMainFormIsActive = True
         ' The appointment is captured when the menu opens, and mnuOpen uses this ID.
-        AppointmentID = GetSelectedAppointmentID()
+        AppointmentID = GetAppointmentId()
     End Sub
 
     Private Sub SchedulerControl1_AppointmentDrop(ByVal sender As System.Object, ByVal e As DevExpress.XtraScheduler.AppointmentDragEventArgs) Handles SchedulerControl1.AppointmentDrop

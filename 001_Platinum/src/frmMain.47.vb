@@ -16,6 +16,11 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private bolLoadingAllNotes As Boolean
+    Private bolLoadingRecord As Boolean
+    Private Const ERROR_CREATING_NOTES As String = "The notes could not be created."
+    Private Const NOTES_PATH As String = "Please set the notes path in the program options."
+
     Friend WithEvents lblName2 As System.Windows.Forms.Label
     Friend WithEvents cmbPatient As System.Windows.Forms.ComboBox
     Friend WithEvents lblName1 As System.Windows.Forms.Label
@@ -338,6 +343,27 @@ Partial Public Class frmMain
 
     End Sub
 #End Region
+
+    Private Function Internet() As Boolean
+        Return My.Computer.Network.IsAvailable
+    End Function
+
+    ' The error log waits to be sent.
+    Private Function FilesExist() As Boolean
+        Return IO.File.Exists("PlatinumErrorLog.txt")
+    End Function
+
+    ' Empties the folder of the program's temporary files.
+    Private Sub DeleteFiles()
+        If Not IO.Directory.Exists(Temporary_Files) Then Exit Sub
+        For Each file As String In IO.Directory.GetFiles(Temporary_Files)
+            IO.File.Delete(file)
+        Next
+    End Sub
+
+    Private Function DirectoryExists(ByVal path As String) As Boolean
+        Return IO.Directory.Exists(path)
+    End Function
 
 
 End Class

@@ -4,6 +4,9 @@ Imports DevExpress.XtraScheduler
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private AddLabs As Boolean
+    Private AddPending As Boolean
+
     Friend WithEvents TextBox1 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents TextBox5 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents TextBox4 As System.Windows.Forms.MaskedTextBox

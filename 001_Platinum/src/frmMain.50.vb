@@ -1,6 +1,9 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
+    Private Const cERR_MODIFY_PATIENT As String = "The patient could not be modified."
+    Private Const strNewTreatmentPlanString As String = "<New Treatment Plan>"
+
     Friend WithEvents txtName As System.Windows.Forms.TextBox
     Friend WithEvents txtDoctor As System.Windows.Forms.TextBox
     Friend WithEvents txtPhone As System.Windows.Forms.TextBox

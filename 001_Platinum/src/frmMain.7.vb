@@ -343,4 +343,15 @@ Partial Public Class frmMain
         End Try
 
     End Sub
+
+    ' Selects the entry shown as value, or else the entry at defaultIndex.
+    Private Sub combo_selectitem(ByVal combo As ComboBox, ByVal value As String, ByVal defaultIndex As Integer)
+        For i As Integer = 0 To combo.Items.Count - 1
+            If combo.Items(i).ToString() = value Then
+                combo.SelectedIndex = i
+                Exit Sub
+            End If
+        Next
+        If defaultIndex < combo.Items.Count Then combo.SelectedIndex = defaultIndex
+    End Sub
 End Class

@@ -1135,9 +1135,6 @@ Partial Class frmMain
     Friend WithEvents adpUserInfo As System.Data.SqlClient.SqlDataAdapter
     Friend WithEvents dtsUserInfo As System.Data.DataSet
     Friend WithEvents dtsTempalateUsers As System.Data.DataSet
-    Friend WithEvents ckbEnableAddPob As System.Windows.Forms.CheckBox
-    Friend WithEvents ckbEnableEditPob As System.Windows.Forms.CheckBox
-    Friend WithEvents ckbEnable_DelPob As System.Windows.Forms.CheckBox
     Friend WithEvents c312_Create_Date As System.Windows.Forms.TextBox
     Friend WithEvents c312_Release As System.Windows.Forms.TextBox
     Friend WithEvents c312_Resp_Code As System.Windows.Forms.TextBox
@@ -1163,6 +1160,11 @@ Partial Class frmMain
     Friend WithEvents adaAvailability As System.Data.SqlClient.SqlDataAdapter
     Friend WithEvents dtsAvailability As System.Data.DataSet
     Friend WithEvents scMainSplit As System.Windows.Forms.SplitContainer
+    Friend WithEvents radEng_NV As System.Windows.Forms.RadioButton
+    Friend WithEvents radEng_U As System.Windows.Forms.RadioButton
+    Friend WithEvents radEng_MU As System.Windows.Forms.RadioButton
+    Friend WithEvents radEng_GY As System.Windows.Forms.RadioButton
+    Friend WithEvents Example As System.Windows.Forms.Label
 
     'Creates the main window: its bars and menus, the calendar, the patient panel and the fields of
     'the other parts. Layout is plain: docked panels, and rows of fields on each tab page.
@@ -2123,6 +2125,7 @@ Partial Class frmMain
         Me.ContextMenuStrip1 = New ContextMenuStrip(Me.components) With {.Name = "ContextMenuStrip1"}
         Me.cboApptType = New ToolStripComboBox With {.Name = "cboApptType"}
         Me.ContextMenuStrip2 = New ContextMenuStrip(Me.components) With {.Name = "ContextMenuStrip2"}
+        Me.Example = New Label With {.Name = "Example"}
         ' frmMain.39.vb
         Me.cmbCategory = New ToolStripComboBox With {.Name = "cmbCategory"}
         Me.cmsAppointmentStatus = New ContextMenuStrip(Me.components) With {.Name = "cmsAppointmentStatus"}
@@ -2879,7 +2882,7 @@ Partial Class frmMain
         Me.SCARECEIVEDATE = New TextBox With {.Name = "SCARECEIVEDATE"}
         Me.SCAREQUESTDATE = New TextBox With {.Name = "SCAREQUESTDATE"}
         ' frmMain.33.vb
-        Me.cc0c478f3b075f9330156646f5c097397 = New TextBox With {.Name = "cc0c478f3b075f9330156646f5c097397"}
+        Me.cc0c478f3b075f9330156646f5c097397 = New ComboBox With {.Name = "cc0c478f3b075f9330156646f5c097397"}
         Me.c95b73cff5888961ecc695a902bd3dd66 = New TextBox With {.Name = "c95b73cff5888961ecc695a902bd3dd66"}
         Me.c14d82730fb4541b5c438b288770168eb = New ComboBox With {.Name = "c14d82730fb4541b5c438b288770168eb"}
         Me.cf086c666c01f645bfd3cc3ca71ff2f78 = New ComboBox With {.Name = "cf086c666c01f645bfd3cc3ca71ff2f78"}
@@ -2922,6 +2925,7 @@ Partial Class frmMain
         Me.c189e8237191bb090a0c82259566664d6 = New TextBox With {.Name = "c189e8237191bb090a0c82259566664d6"}
         Me.cbfe3539faca313942413b911e37d5251 = New ComboBox With {.Name = "cbfe3539faca313942413b911e37d5251"}
         Me.c7b144a161865b76c649456b302c26810 = New TextBox With {.Name = "c7b144a161865b76c649456b302c26810"}
+        ' The fields of the patient's save, update and history code and of the other parts' screens.
         ' frmMain.11.vb
         Me.lblAge = New Label With {.Name = "lblAge"}
         Me.lblTemp = New Label With {.Name = "lblTemp"}
@@ -3278,9 +3282,10 @@ Partial Class frmMain
         Me.adpUserInfo = New System.Data.SqlClient.SqlDataAdapter()
         Me.dtsUserInfo = New System.Data.DataSet()
         Me.dtsTempalateUsers = New System.Data.DataSet()
-        Me.ckbEnableAddPob = New CheckBox With {.Name = "ckbEnableAddPob"}
-        Me.ckbEnableEditPob = New CheckBox With {.Name = "ckbEnableEditPob"}
-        Me.ckbEnable_DelPob = New CheckBox With {.Name = "ckbEnable_DelPob"}
+        Me.radEng_NV = New RadioButton With {.Name = "radEng_NV"}
+        Me.radEng_U = New RadioButton With {.Name = "radEng_U"}
+        Me.radEng_MU = New RadioButton With {.Name = "radEng_MU"}
+        Me.radEng_GY = New RadioButton With {.Name = "radEng_GY"}
         ' frmMain.22.vb
         Me.chxBatchFlag = New CheckBox With {.Name = "chxBatchFlag"}
         Me.tbxProfession = New TextBox With {.Name = "tbxProfession"}

@@ -13,7 +13,7 @@ Partial Public Class frmOptions
     End Sub
     ''' <summary>
     ''' Writes the three connection fields to the XML file, replacing any existing file. Each value
-    ''' is trimmed and passed through c24f92d434a030ee6643b6804a2edf946 before writing. The order
+    ''' is trimmed and encrypted with gEncryptionKey, as GetConnectionString reads it, before writing. The order
     ''' matches the connection test: the server box first, then the two other fields.
     ''' </summary>
     Private Sub c3eb8aa5e2b6502ef5d6ab50ddf79048c()
@@ -23,9 +23,9 @@ Partial Public Class frmOptions
         Dim ce0737cec9b5e7198a41b159655b94433 As XmlWriter = XmlWriter.Create(c3a487311cd059f5b11a0bb9dd2631bc2, c46e27548bf0417541bdb46829303b1e3)
         ce0737cec9b5e7198a41b159655b94433.WriteStartDocument()
         ce0737cec9b5e7198a41b159655b94433.WriteStartElement(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(70646))
-        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(70691), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.txtAssignedServer.Text)))
-        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(57309), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.txtLoginUser.Text)))
-        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(67523), A.cec63ae265886c4000f4a1e8b997257c5.c24f92d434a030ee6643b6804a2edf946(Trim(Me.txtLoginPassword.Text)))
+        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(70691), clsSecurity.EncryptString(Trim(Me.txtAssignedServer.Text), gEncryptionKey))
+        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(57309), clsSecurity.EncryptString(Trim(Me.txtLoginUser.Text), gEncryptionKey))
+        ce0737cec9b5e7198a41b159655b94433.WriteElementString(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(67523), clsSecurity.EncryptString(Trim(Me.txtLoginPassword.Text), gEncryptionKey))
         ce0737cec9b5e7198a41b159655b94433.WriteEndElement()
         ' Close flushes the writer and releases the file; without it the file can be left empty or
         ' partly written.
@@ -125,8 +125,8 @@ Partial Public Class frmOptions
 
     ''' <summary>
     ''' Rewrites every stored value returned by the chosen query. The flag picks the query. Each
-    ''' value is passed through c9330ab85d80606ce8e305b8394575212 and then
-    ''' c170ee769afd16c3331849ef3c36b6a84, and written back one row at a time.
+    ''' value is decrypted with gEncryptionKey, passed through c170ee769afd16c3331849ef3c36b6a84,
+    ''' and written back one row at a time.
     ''' </summary>
     Private Sub cad937bc2ecc191ca1945d400c378938b(ByVal c53747ba651cd1b512ba10b6ebe033c97 As Boolean)
         Dim ce71ad9daf17a9d7dce5c3770574be0cd As New DataSet()
@@ -162,7 +162,7 @@ Partial Public Class frmOptions
                     ' Catch, and rows already rewritten stay rewritten.
                     c161afd6348e9eac8834c80c5d05d2e97 = .Rows(c0c4d4cdffb80bb6e81aed53bf34fde70)(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(199))
                     c3f0cbd8d016a2afd6501305206357c2f = .Rows(c0c4d4cdffb80bb6e81aed53bf34fde70)(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(136650))
-                    c2399ee04e18d8c5c6ff08f89932356c1 = A.c1a5f6184e573d28d1024ab8c9e47e98c.c170ee769afd16c3331849ef3c36b6a84(A.cec63ae265886c4000f4a1e8b997257c5.c9330ab85d80606ce8e305b8394575212(c3f0cbd8d016a2afd6501305206357c2f))
+                    c2399ee04e18d8c5c6ff08f89932356c1 = A.c1a5f6184e573d28d1024ab8c9e47e98c.c170ee769afd16c3331849ef3c36b6a84(clsSecurity.DecryptString(c3f0cbd8d016a2afd6501305206357c2f, gEncryptionKey))
                     ' A failed update is reported inside this call and the loop continues with the
                     ' next row.
                     cb50fa67872733ecebb27c17289626e05(c161afd6348e9eac8834c80c5d05d2e97, c2399ee04e18d8c5c6ff08f89932356c1)

@@ -74,7 +74,7 @@ Public Class frmPatientsForReports
         adoDataAdapter = New SqlClient.SqlDataAdapter
         ado_table = New DataTable
 
-        strSQL = "exec ReptPatientList "
+        strSQL = "ReptPatientList"
 
         ado_table.Dispose()
         adoDataSet.Clear()

@@ -14,7 +14,7 @@ Partial Public Class frmProviders
 
     Dim dsProviderLocation As New DataSet
     Dim adoProviderLocation As New SqlDataAdapter
-    Dim sOrgListLocation() As String
+    Dim sOrgListLocation(1000) As String
     Dim IsSaved As Boolean
     Dim bAddNewProvider As Boolean
     ' Zip codes take 7 characters when set.
@@ -93,20 +93,22 @@ Partial Public Class frmProviders
     End Sub
 
     ''' <summary>
-    ''' Adds the provider (scope entry 0) or renames the one chosen, then snapshots the locations.
+    ''' Saves the provider under the scope chosen: its row is updated when the name already has one
+    ''' there, and added otherwise. The locations are then snapshot for the dirty check.
     ''' </summary>
     Private Sub SaveProviderProfile()
-        Dim cmd As SqlCommand
-        If bAddNewProvider Then
-            cmd = New SqlCommand("INSERT INTO Providers (ProviderName) VALUES (@ProviderName)", gConnection)
-        Else
-            cmd = New SqlCommand("UPDATE Providers SET ProviderName = @ProviderName WHERE ProviderID = @ProviderID", gConnection)
-            cmd.Parameters.AddWithValue("@ProviderID", CType(cboScope.SelectedItem, Combo_Item).Item_Value)
-        End If
-        cmd.Parameters.AddWithValue("@ProviderName", Trim(txtProviderName.Text))
+        Dim iScope As Long = CType(cboScope.SelectedItem, Combo_Item).Item_Value
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
-            cmd.ExecuteNonQuery()
+            Dim cmd As New SqlCommand("UPDATE providers SET NPI = @NPI, Disabled = @Disabled WHERE Provider = @Provider AND ProviderScopeListID = @ProviderScopeListID", gConnection)
+            cmd.Parameters.AddWithValue("@Provider", Trim(txtProviderName.Text))
+            cmd.Parameters.AddWithValue("@NPI", Trim(txtNPINumber.Text))
+            cmd.Parameters.AddWithValue("@Disabled", Not rdoActive.Checked)
+            cmd.Parameters.AddWithValue("@ProviderScopeListID", iScope)
+            If cmd.ExecuteNonQuery() = 0 Then
+                cmd.CommandText = "INSERT INTO providers (Provider, NPI, Disabled, ProviderScopeListID) VALUES (@Provider, @NPI, @Disabled, @ProviderScopeListID)"
+                cmd.ExecuteNonQuery()
+            End If
             IsSaved = True
             CollectProviderLocations()
         Catch ex As Exception

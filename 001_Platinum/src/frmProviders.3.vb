@@ -282,8 +282,8 @@ Partial Public Class frmProviders
     Private Sub udt_CreateNewEmptyProviderRecord(ByVal affiliationID As Long)
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
-            Dim cmd As New SqlCommand("INSERT INTO Providers (ProviderName) VALUES (@ProviderName)", gConnection)
-            cmd.Parameters.AddWithValue("@ProviderName", Trim(txtAffiliationName.Text))
+            Dim cmd As New SqlCommand("INSERT INTO providers (Provider) VALUES (@Provider)", gConnection)
+            cmd.Parameters.AddWithValue("@Provider", Trim(txtAffiliationName.Text))
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")

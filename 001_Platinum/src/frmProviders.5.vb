@@ -280,7 +280,7 @@ Partial Public Class frmProviders
     ''' </summary>
     Private Sub Load_Provider_Doctors(ByVal providerID As Long)
         ds = New DataSet
-        sqlProviders = New SqlDataAdapter("SELECT * FROM Providers WHERE ProviderID = @ProviderID", gConnection)
+        sqlProviders = New SqlDataAdapter("SELECT * FROM providers WHERE ProviderID = @ProviderID", gConnection)
         sqlProviders.SelectCommand.Parameters.AddWithValue("@ProviderID", providerID)
         sqlProviders.MissingSchemaAction = MissingSchemaAction.AddWithKey
         Try

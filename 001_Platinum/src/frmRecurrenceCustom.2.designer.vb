@@ -977,6 +977,7 @@ Partial Class frmRecurrenceCustom
         Me.Controls.Add(Me.grpRange)
         Me.Controls.Add(Me.pnlWeeklyOptions)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.MaximumSize = New System.Drawing.Size(1000, 417)
         Me.MinimizeBox = False

@@ -86,6 +86,7 @@ Partial Class frmReportMonth
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnGo)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmReportMonth"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Month Report"

@@ -170,6 +170,7 @@ Partial Class frmTravelAppointment
         Me.Controls.Add(Me.timeStart)
         Me.Controls.Add(Me.dtStart)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmTravelAppointment"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Select Dates to Delete Travel"

@@ -162,4 +162,18 @@ Partial Public Class frmUsers
         gConnection.Close()
     End Sub
 
+
+    ''' <summary>
+    ''' A signed-in user whose password has expired must change it before maintaining users: the
+    ''' form closes after the warning.
+    ''' </summary>
+    Private Sub ClerksPasswordExpire(ByVal frm As Form, ByVal settingName As String)
+        If gLoginID = 0 Then Exit Sub
+        Dim user As New clsUser
+        user.GetUserInfoByUserId(gLoginID)
+        If user.PasswordExpirationDate < Now Then
+            MsgBox("Your password has expired. Change it before maintaining users.", MsgBoxStyle.Exclamation, settingName)
+            frm.BeginInvoke(New MethodInvoker(AddressOf frm.Close))
+        End If
+    End Sub
 End Class

@@ -93,7 +93,7 @@ Partial Public Class frmUsers
         Dim zip As String = "" & Trim(txtZip.Text)
         Dim branch As String = "" & Trim(txtBranch.Text)
         Dim provinceState As String = "" & Trim(txtProvince.Text)
-        Dim loginPassword As String = clsSecurity.EncryptString("DEFAULT_PASSWORD", gstrEncryptionKey)
+        Dim loginPassword As String = clsSecurity.EncryptString("DEFAULT_PASSWORD", gEncryptionKey)
         Dim dateregistered As Date = Today()
         Dim mobile As String = "" & Trim(txtMobile.Text)
         Dim groupID As Long = CLng(CType(cboGroup.SelectedItem, Combo_Item).Item_Value)

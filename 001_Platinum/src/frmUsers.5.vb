@@ -3,8 +3,8 @@ Imports System.Data.SqlClient
 Partial Public Class frmUsers
   Inherits System.Windows.Forms.Form
 
-  Dim mstrucUTLA() As String
-  Dim mstrucUPRIV() As String
+  Dim mstrucUTLA(1000) As String
+  Dim mstrucUPRIV(1000) As String
   Dim mblnratetxt As Boolean
 
   Friend WithEvents lbxLocs As System.Windows.Forms.CheckedListBox

@@ -343,8 +343,8 @@ Partial Public Class frmUsers
         Dim userid As Long = CType(cboProviders.SelectedItem, Combo_Item).Item_Value
         Dim action As String = ACTIONS.UPDATE
         Dim msg2 As String = "This user is no longer a Provider"
-        ' The status is sent to the procedure encrypted with gstrEncryptionKey, not as plain text.
-        Dim provStatus As String = clsSecurity.EncryptString("Un-Selected", gstrEncryptionKey)
+        ' The status is sent to the procedure encrypted with gEncryptionKey, not as plain text.
+        Dim provStatus As String = clsSecurity.EncryptString("Un-Selected", gEncryptionKey)
 
         If userid <> 0 Then
 

@@ -548,6 +548,7 @@ Partial Class frmWaitingList
         Me.Controls.Add(Me.btnAdd)
         Me.Controls.Add(Me.gcWaitingList)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.Name = "frmWaitingList"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
