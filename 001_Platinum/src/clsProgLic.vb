@@ -31,6 +31,7 @@ Public Class clsProgLic
             gConnection.Close()
             decrytKey = clsSecurity.DecryptString(decrytKey, gEncryptionKey)
         Catch ex As Exception
+            decrytKey = ""
             gConnection.Close()
             CreateErrorEMailMessage("Class clsProgLic method DecryptCode ", ex.StackTrace, ex.Message, True, "")
         End Try

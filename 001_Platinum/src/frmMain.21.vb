@@ -135,4 +135,11 @@ Partial Public Class frmMain
         Return isDuplicate
     End Function
 
+    ' Empties the quick-click name fields for a new entry.
+    Private Sub ClearState()
+        m_clearingFields = True
+        txtOTFirstName.Text = ""
+        txtOTLastName.Text = ""
+    End Sub
+
 End Class
