@@ -28,6 +28,10 @@ Partial Class frmAddDiagnosis
         Me.cboCode = New System.Windows.Forms.ComboBox
         Me.txtSource = New System.Windows.Forms.TextBox
         Me.txtActivityTypeId = New System.Windows.Forms.TextBox
+        Me.ConditionTextBox = New System.Windows.Forms.TextBox
+        Me.lookUpEditFilter = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.bbiHide = New DevExpress.XtraEditors.SimpleButton
+        Me.PanelAdditionalInfo = New System.Windows.Forms.Panel
         Me.SuspendLayout()
         '
         'btnCancel
@@ -120,8 +124,23 @@ Partial Class frmAddDiagnosis
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(479, 139)
+        '
+        'ConditionTextBox, lookUpEditFilter, bbiHide, PanelAdditionalInfo: set by frmMain for the list it opens
+        '
+        Me.ConditionTextBox.Name = "ConditionTextBox"
+        Me.ConditionTextBox.Visible = False
+        Me.lookUpEditFilter.Name = "lookUpEditFilter"
+        Me.lookUpEditFilter.Visible = False
+        Me.bbiHide.Name = "bbiHide"
+        Me.bbiHide.Visible = False
+        Me.PanelAdditionalInfo.Name = "PanelAdditionalInfo"
+        Me.PanelAdditionalInfo.Visible = False
         Me.ControlBox = False
         Me.Controls.Add(Me.txtActivityTypeId)
+        Me.Controls.Add(Me.ConditionTextBox)
+        Me.Controls.Add(Me.lookUpEditFilter)
+        Me.Controls.Add(Me.bbiHide)
+        Me.Controls.Add(Me.PanelAdditionalInfo)
         Me.Controls.Add(Me.txtSource)
         Me.Controls.Add(Me.cboCode)
         Me.Controls.Add(Me.txtDescription)
@@ -149,4 +168,8 @@ Partial Class frmAddDiagnosis
     Friend WithEvents cboCode As System.Windows.Forms.ComboBox
     Friend WithEvents txtSource As System.Windows.Forms.TextBox
     Friend WithEvents txtActivityTypeId As System.Windows.Forms.TextBox
+    Friend WithEvents ConditionTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents lookUpEditFilter As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents bbiHide As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelAdditionalInfo As System.Windows.Forms.Panel
 End Class

@@ -39,6 +39,9 @@ Partial Class frmAddLab
         Me.btnCancel = New System.Windows.Forms.Button
         Me.btnUpdate = New System.Windows.Forms.Button
         Me.txtLabId = New System.Windows.Forms.TextBox
+        Me.tbIdx = New System.Windows.Forms.TextBox
+        Me.tbIdentifier = New System.Windows.Forms.TextBox
+        Me.tbSaver = New System.Windows.Forms.TextBox
         Me.btnAddDiagnosis = New System.Windows.Forms.Button
         Me.Button1 = New System.Windows.Forms.Button
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -288,9 +291,21 @@ Partial Class frmAddLab
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(550, 395)
+        '
+        'tbIdx, tbIdentifier, tbSaver: the lab, its identifier and who saved it, set by frmMain
+        '
+        Me.tbIdx.Name = "tbIdx"
+        Me.tbIdx.Visible = False
+        Me.tbIdentifier.Name = "tbIdentifier"
+        Me.tbIdentifier.Visible = False
+        Me.tbSaver.Name = "tbSaver"
+        Me.tbSaver.Visible = False
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.btnAddDiagnosis)
         Me.Controls.Add(Me.txtLabId)
+        Me.Controls.Add(Me.tbIdx)
+        Me.Controls.Add(Me.tbIdentifier)
+        Me.Controls.Add(Me.tbSaver)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnUpdate)
         Me.Controls.Add(Me.txtLabResults)
@@ -341,6 +356,9 @@ Partial Class frmAddLab
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents btnUpdate As System.Windows.Forms.Button
     Friend WithEvents txtLabId As System.Windows.Forms.TextBox
+    Friend WithEvents tbIdx As System.Windows.Forms.TextBox
+    Friend WithEvents tbIdentifier As System.Windows.Forms.TextBox
+    Friend WithEvents tbSaver As System.Windows.Forms.TextBox
     Friend WithEvents btnAddDiagnosis As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip

@@ -58,6 +58,9 @@ Partial Class frmAlerts
         Me.optInactive = New System.Windows.Forms.RadioButton
         Me.optActive = New System.Windows.Forms.RadioButton
         Me.lblAlertDescription = New DevExpress.XtraEditors.LabelControl
+        Me.lblRecCount = New DevExpress.XtraEditors.LabelControl
+        Me.ConditionTextBox = New System.Windows.Forms.TextBox
+        Me.BenchmarkTextBox = New System.Windows.Forms.TextBox
         Me.btnCancelGrid = New DevExpress.XtraEditors.SimpleButton
         Me.btnUpdateGrid = New DevExpress.XtraEditors.SimpleButton
         Me.txtSource = New System.Windows.Forms.TextBox
@@ -440,11 +443,23 @@ Partial Class frmAlerts
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(894, 645)
+        '
+        'lblRecCount, ConditionTextBox, BenchmarkTextBox: set by frmMain for the list it opens
+        '
+        Me.lblRecCount.Location = New System.Drawing.Point(300, 307)
+        Me.lblRecCount.Name = "lblRecCount"
+        Me.ConditionTextBox.Name = "ConditionTextBox"
+        Me.ConditionTextBox.Visible = False
+        Me.BenchmarkTextBox.Name = "BenchmarkTextBox"
+        Me.BenchmarkTextBox.Visible = False
         Me.Controls.Add(Me.txtPatientID)
         Me.Controls.Add(Me.txtSource)
         Me.Controls.Add(Me.btnCancelGrid)
         Me.Controls.Add(Me.btnUpdateGrid)
         Me.Controls.Add(Me.lblAlertDescription)
+        Me.Controls.Add(Me.lblRecCount)
+        Me.Controls.Add(Me.ConditionTextBox)
+        Me.Controls.Add(Me.BenchmarkTextBox)
         Me.Controls.Add(Me.cgAlertSearch)
         Me.Controls.Add(Me.dgvAlerts)
         Me.Controls.Add(Me.gcAddAlert)
@@ -507,4 +522,7 @@ Partial Class frmAlerts
     Friend WithEvents colEnteredBy As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colRemarks As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents txtPatientID As System.Windows.Forms.TextBox
+    Friend WithEvents lblRecCount As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ConditionTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BenchmarkTextBox As System.Windows.Forms.TextBox
 End Class

@@ -47,7 +47,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnExamCardCal_Click(sender As System.Object, e As System.EventArgs)
-        LoadForm(frmCalendar, False)
+        FormAlreadyOpen(frmCalendar, False)
         frmCalendar.Show()
     End Sub
     Private Sub SampleDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tabPgForms.DragEnter
@@ -260,7 +260,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' Any error while revealing boxes is reported with this handler's name instead of
             ' being raised.
-            ShowErrorMessage(Me, "frmExamCard.cboExFSCopy.SelectedIndexChanged", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "frmExamCard.cboExFSCopy.SelectedIndexChanged", ex.Message, True, "")
         End Try
     End Sub
 

@@ -353,14 +353,14 @@ Partial Public Class frmMain
             LoadSignature(sSignCode, sSignPath, lSignNo)
             ' The audit entry is written only when every step above succeeded. Any exception, even
             ' from a single cast, skips it.
-            Audit.Log(" has expand the page.")
+            InsertAudit(Me.Name, " has expand the page.", 0)
         Catch ex As Exception
             ' Closing the preview here as well keeps it from staying open when the restyle or the
             ' signature load fails part way.
             frmOmniscanDocExcerpt.Close()
             ' Only the message text is logged and the exception goes no further, so the caller
             ' cannot tell that the expand failed.
-            LogError(Me, "", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "", ex.Message, True, "")
         End Try
 
     End Sub

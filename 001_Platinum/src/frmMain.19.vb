@@ -102,10 +102,10 @@ Partial Public Class frmMain
                     txtNationality.Text = "" & .Rows(0)(GetResourceString(143983))
                     txtMartial.Text = "" & .Rows(0)(GetResourceString(8893))
 
-                    ' Only non-null values are decrypted, with Defaults.Salt. A null column gives
+                    ' Only non-null values are decrypted, with gEncryptionKey. A null column gives
                     ' an empty box, and an empty string is still passed to DecryptString.
                     If Not IsDBNull(.Rows(0)(GetResourceString(128571))) Then
-                        txtPassportNo.Text = clsSecurity.DecryptString(.Rows(0)(GetResourceString(128571)), Defaults.Salt)
+                        txtPassportNo.Text = clsSecurity.DecryptString(.Rows(0)(GetResourceString(128571)), gEncryptionKey)
                     Else
                         txtPassportNo.Text = ""
                     End If
@@ -153,7 +153,7 @@ Partial Public Class frmMain
                     ' Decrypted with the same salt as the passport number. A null column gives an
                     ' empty box.
                     If Not IsDBNull(.Rows(0)(GetResourceString(144429))) Then
-                        txtEng_MainKey.Text = clsSecurity.DecryptString(.Rows(0)(GetResourceString(144429)), Defaults.Salt)
+                        txtEng_MainKey.Text = clsSecurity.DecryptString(.Rows(0)(GetResourceString(144429)), gEncryptionKey)
                     Else
                         txtEng_MainKey.Text = ""
                     End If
@@ -336,7 +336,7 @@ Partial Public Class frmMain
         Catch oEx As Exception
             ' Fields filled before the error keep their new values, and the rest keep the previous
             ' user's values.
-            ShowExceptionMessage(Me, GetResourceString(144863), oEx.Message, True, "")
+            CreateErrorEMailMessage(Me, GetResourceString(144863), oEx.Message, True, "")
         End Try
     End Sub
 #End Region

@@ -32,7 +32,7 @@ Partial Public Class frmMain
         ' Only unsaved changes trigger the prompt. On No, nothing is saved and the edits stay in
         ' the fields until another patient is chosen and ClearPatientDetails wipes them.
         If PatientDirty() Then
-            If MsgBox(modGlobal.strAppTitle & " has not been saved. Do you want to save the changes now?", vbYesNo, modGlobal.strAppTitle) = vbYes Then
+            If MsgBox(modGlobal.applicationName & " has not been saved. Do you want to save the changes now?", vbYesNo, modGlobal.applicationName) = vbYes Then
                 ' The save handler is called directly with this form as sender, so it runs before
                 ' the list gets focus.
                 Call btnSaveChk_Click(Me, e)
@@ -122,10 +122,10 @@ Partial Public Class frmMain
         Try
             ' The shared connection is opened only when it is not already open, but it is always
             ' closed after the fill.
-            If modGlobal.cnnDatabase.State <> ConnectionState.Open Then
-                modGlobal.cnnDatabase.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
-            sdtb.SelectCommand = New SqlCommand(strSQL, modGlobal.cnnDatabase)
+            sdtb.SelectCommand = New SqlCommand(strSQL, gConnection)
             sdtb.SelectCommand.CommandType = CommandType.StoredProcedure
             ' The name must match the stored procedure's parameter exactly, including its
             ' spelling.
@@ -133,7 +133,7 @@ Partial Public Class frmMain
             Dim intX As Integer
             intX = sdtb.Fill(dst, "ReturnLabs")
             sdtb.Dispose()
-            modGlobal.cnnDatabase.Close()
+            gConnection.Close()
             dtb = dst.Tables("ReturnLabs")
             gcLabs.DataSource = dtb
 
@@ -164,8 +164,8 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' On failure the grid keeps no columns, and the error is logged instead of being
             ' raised.
-            modGlobal.cnnDatabase.Close()
-            modGlobal.LogError(Me, "GetLabs", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "GetLabs", ex.Message, True, "")
         End Try
 
     End Sub
@@ -182,12 +182,12 @@ Partial Public Class frmMain
             Dim cmd As SqlCommand
             Dim reader As SqlDataReader
             Dim strSQL As String = "usp_GetLatestHeightWeight"
-            cmd = New SqlCommand(strSQL, modGlobal.cnnDatabase)
+            cmd = New SqlCommand(strSQL, gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             cmd.Parameters.AddWithValue("@par_intPatietntID", intPatID)
             ' The connection is opened only when it is Closed; any other state goes straight to
             ' ExecuteReader.
-            If modGlobal.cnnDatabase.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             reader = cmd.ExecuteReader()
@@ -207,10 +207,10 @@ Partial Public Class frmMain
             ' closed.
             reader.Close()
             cmd = Nothing
-            modGlobal.cnnDatabase.Close()
+            gConnection.Close()
         Catch ex As Exception
-            modGlobal.cnnDatabase.Close()
-            modGlobal.LogError(Me, "GetHeightWeight", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "GetHeightWeight", ex.Message, True, "")
         End Try
 
 

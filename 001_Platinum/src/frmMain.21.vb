@@ -83,9 +83,9 @@ Partial Public Class frmMain
 
         ' Only the first missing name is reported; m_preventChange stays True until both names are
         ' filled.
-        If Not Validation.CheckRequired(txtOTFirstName, "First Name") Then
+        If Not basic_Validate.sub_Text_Box(txtOTFirstName, "First Name") Then
             m_preventChange = True
-        ElseIf Not Validation.CheckRequired(txtOTLastName, "Last Name") Then
+        ElseIf Not basic_Validate.sub_Text_Box(txtOTLastName, "Last Name") Then
             m_preventChange = True
         Else
             m_preventChange = False
@@ -113,7 +113,7 @@ Partial Public Class frmMain
             Else
                 procName = "sp_CheckDuplicatePatientNameByItem"
             End If
-            cmd = New SqlCommand(procName, gs_SQLConnection)
+            cmd = New SqlCommand(procName, gConnection)
             cmd.CommandType = CommandType.StoredProcedure
             cmd.Parameters.AddWithValue("@FirstName", firstName)
             cmd.Parameters.AddWithValue("@LastName", lastName)
@@ -121,17 +121,17 @@ Partial Public Class frmMain
             If Not cboSex.SelectedIndex = 0 Then
                 Dim itemParam As SqlParameter = cmd.Parameters.AddWithValue("@ItemID", CType(cboSex.SelectedItem, Combo_Item).Item_Value)
             End If
-            If gs_SQLConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             ' Any nonzero count counts as a duplicate.
             count = CInt(cmd.ExecuteScalar())
             isDuplicate = CBool(IIf(count = 0, False, True))
             cmd = Nothing
         Catch ex As Exception
             ' After an error the result stays False.
-            gs_ErrorHandler(Me, "DuplicatePatientName", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "DuplicatePatientName", ex.Message, True, "")
         End Try
         ' The shared connection is closed after every call, including failures.
-        gs_SQLConnection.Close()
+        gConnection.Close()
         Return isDuplicate
     End Function
 

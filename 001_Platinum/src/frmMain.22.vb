@@ -9,10 +9,10 @@ Partial Public Class frmMain
         Dim strStatus As String
         Dim programoptions As clsProgramOptions
 
-        Dim SaveString As String = ClsLibrary.UserName
+        Dim SaveString As String = gUserName
         ' The user name is joined straight onto the first name with no separator. For example,
         ' user "admin", first "Jane", last "Doe" gives "adminJane Doe".
-        Dim CaseLogString As String = "" & ClsLibrary.UserName & "" & txtFirstName.Text & Chr(32) & txtLastName.Text
+        Dim CaseLogString As String = "" & gUserName & "" & txtFirstName.Text & Chr(32) & txtLastName.Text
         Dim transaction As SqlClient.SqlTransaction = Nothing
         ' Names are trimmed, and the title is appended only when it is non-blank after trimming.
         ' The appended title itself is not trimmed. For example, " Jane ", "Doe", "Dr" gives "Jane
@@ -40,9 +40,9 @@ Partial Public Class frmMain
         If programoptions.AutoGeneratePatientNumbers = True Then
             ' Concatenating with "" turns a Nothing result into an empty string, so PatientNumber
             ' is never Nothing.
-            PatientNumber = "" & ClsLibrary.GeneratePatientNumber(LegacyDBString(txtFirstName.Text))
+            PatientNumber = "" & GetNewPatientNumber(Trim(txtFirstName.Text))
         Else
-            PatientNumber = "" & LegacyDBString(txtPatientNumber.Text)
+            PatientNumber = "" & Trim(txtPatientNumber.Text)
         End If
 
         'Insert new patient
@@ -82,13 +82,13 @@ Partial Public Class frmMain
         Try
             ' Only a Closed connection is opened; a connection that is already open is used as it
             ' is.
-            If cnnPlatinumDB.State = ConnectionState.Closed Then
-                cnnPlatinumDB.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
 
-            transaction = cnnPlatinumDB.BeginTransaction
+            transaction = gConnection.BeginTransaction
 
-            Dim cmdInsert As SqlClient.SqlCommand = New SqlClient.SqlCommand(strSQL, cnnPlatinumDB)
+            Dim cmdInsert As SqlClient.SqlCommand = New SqlClient.SqlCommand(strSQL, gConnection)
 
 
             ' Parameters are bound by name, so the order of these calls is free; @Lastname is
@@ -99,31 +99,31 @@ Partial Public Class frmMain
             cmdInsert.Parameters.AddWithValue("@BatchFlag", chxBatchFlag.Checked)
             ' The patient number from the option check above goes into the Password column.
             cmdInsert.Parameters.AddWithValue("@Password", PatientNumber)
-            cmdInsert.Parameters.AddWithValue("@Lastname", DBString(txtLastName.Text))
-            cmdInsert.Parameters.AddWithValue("@Firstname", DBString(txtFirstName.Text))
-            cmdInsert.Parameters.AddWithValue("@Title", DBString(txtTitle.Text))
-            cmdInsert.Parameters.AddWithValue("@ProfessionID", DBString(tbxProfession.Text))
-            cmdInsert.Parameters.AddWithValue("@Work", DBString(txtWorkPhone.Text))
-            cmdInsert.Parameters.AddWithValue("@Home", DBString(txtHomePhone.Text))
-            cmdInsert.Parameters.AddWithValue("@Mobile", DBString(txtMobilePhone.Text))
-            cmdInsert.Parameters.AddWithValue("@Email", DBString(txtEmail.Text))
-            cmdInsert.Parameters.AddWithValue("@Counselling", DBString(tbxCounselling.Text))
-            cmdInsert.Parameters.AddWithValue("@Couns", DBString(tbxCouns.Text))
-            cmdInsert.Parameters.AddWithValue("@Rebate", DBString(tbxRebate.Text))
-            cmdInsert.Parameters.AddWithValue("@Rebate2", DBString(tbxRebate2.Text))
-            cmdInsert.Parameters.AddWithValue("@CostContainmentDB", DBString(tbxCostContainmentDB.Text))
-            cmdInsert.Parameters.AddWithValue("@CostContainmentMOB", DBString(tbxCostContainmentMOB.Text))
-            cmdInsert.Parameters.AddWithValue("@Referrer", DBString(tbxReferrer.Text))
-            cmdInsert.Parameters.AddWithValue("@ReferralDate", DBDate(tbxRefDate.Text))
-            cmdInsert.Parameters.AddWithValue("@PaymentTypeID", DBString(tbxPayment.Text))
-            cmdInsert.Parameters.AddWithValue("@FundingIPIPIndicator", DBNumber(tbxFundingIPIPIndicator.Text))
-            cmdInsert.Parameters.AddWithValue("@RedMedNo", DBString(tbxRedMedNoMedicare.Text))      'RedMedNo,
+            cmdInsert.Parameters.AddWithValue("@Lastname", NullIfEmpty(txtLastName.Text))
+            cmdInsert.Parameters.AddWithValue("@Firstname", NullIfEmpty(txtFirstName.Text))
+            cmdInsert.Parameters.AddWithValue("@Title", NullIfEmpty(txtTitle.Text))
+            cmdInsert.Parameters.AddWithValue("@ProfessionID", NullIfEmpty(tbxProfession.Text))
+            cmdInsert.Parameters.AddWithValue("@Work", NullIfEmpty(txtWorkPhone.Text))
+            cmdInsert.Parameters.AddWithValue("@Home", NullIfEmpty(txtHomePhone.Text))
+            cmdInsert.Parameters.AddWithValue("@Mobile", NullIfEmpty(txtMobilePhone.Text))
+            cmdInsert.Parameters.AddWithValue("@Email", NullIfEmpty(txtEmail.Text))
+            cmdInsert.Parameters.AddWithValue("@Counselling", NullIfEmpty(tbxCounselling.Text))
+            cmdInsert.Parameters.AddWithValue("@Couns", NullIfEmpty(tbxCouns.Text))
+            cmdInsert.Parameters.AddWithValue("@Rebate", NullIfEmpty(tbxRebate.Text))
+            cmdInsert.Parameters.AddWithValue("@Rebate2", NullIfEmpty(tbxRebate2.Text))
+            cmdInsert.Parameters.AddWithValue("@CostContainmentDB", NullIfEmpty(tbxCostContainmentDB.Text))
+            cmdInsert.Parameters.AddWithValue("@CostContainmentMOB", NullIfEmpty(tbxCostContainmentMOB.Text))
+            cmdInsert.Parameters.AddWithValue("@Referrer", NullIfEmpty(tbxReferrer.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferralDate", DateOrNull(tbxRefDate.Text))
+            cmdInsert.Parameters.AddWithValue("@PaymentTypeID", NullIfEmpty(tbxPayment.Text))
+            cmdInsert.Parameters.AddWithValue("@FundingIPIPIndicator", DecimalOrNull(tbxFundingIPIPIndicator.Text))
+            cmdInsert.Parameters.AddWithValue("@RedMedNo", NullIfEmpty(tbxRedMedNoMedicare.Text))      'RedMedNo,
 
-            cmdInsert.Parameters.AddWithValue("@AuthNo", DBString(tbxAuthNo.Text))                  'AuthNo, 
-            cmdInsert.Parameters.AddWithValue("@ReviewDate", DBString(tbxReviewDate.Text))          'ReviewDate,
-            cmdInsert.Parameters.AddWithValue("@MedicareNo", DBString(tbxAuthMedicareNo.Text))      'MedicareNo,
-            cmdInsert.Parameters.AddWithValue("@MedicareExpiryDate", DBString(tbxAuthMedicareExpiry.Text))
-            cmdInsert.Parameters.AddWithValue("@MedicareIndex", DBString(tbxAuthMedicareIndex.Text))
+            cmdInsert.Parameters.AddWithValue("@AuthNo", NullIfEmpty(tbxAuthNo.Text))                  'AuthNo, 
+            cmdInsert.Parameters.AddWithValue("@ReviewDate", NullIfEmpty(tbxReviewDate.Text))          'ReviewDate,
+            cmdInsert.Parameters.AddWithValue("@MedicareNo", NullIfEmpty(tbxAuthMedicareNo.Text))      'MedicareNo,
+            cmdInsert.Parameters.AddWithValue("@MedicareExpiryDate", NullIfEmpty(tbxAuthMedicareExpiry.Text))
+            cmdInsert.Parameters.AddWithValue("@MedicareIndex", NullIfEmpty(tbxAuthMedicareIndex.Text))
 
             ' Index 0 is treated like no selection, and so is -1. Either one stores NULL instead
             ' of a list item's value.
@@ -139,28 +139,28 @@ Partial Public Class frmMain
                 cmdInsert.Parameters.AddWithValue("@AuthorisationStatus", DBNull.Value)
             End If
 
-            cmdInsert.Parameters.AddWithValue("@DVA", DBString(tbxDVA.Text))            'DVA,
-            cmdInsert.Parameters.AddWithValue("@DVANo", DBString(tbxDVANo.Text))          'DVANo, 
-            cmdInsert.Parameters.AddWithValue("@DVAIndex", DBString(tbxDVAIndex.Text))         'DVAIndex, 
-            cmdInsert.Parameters.AddWithValue("@DVAExpiryDate", DBString(tbxDVAExpiryDate.Text))     'DVAExpiry, 
+            cmdInsert.Parameters.AddWithValue("@DVA", NullIfEmpty(tbxDVA.Text))            'DVA,
+            cmdInsert.Parameters.AddWithValue("@DVANo", NullIfEmpty(tbxDVANo.Text))          'DVANo, 
+            cmdInsert.Parameters.AddWithValue("@DVAIndex", NullIfEmpty(tbxDVAIndex.Text))         'DVAIndex, 
+            cmdInsert.Parameters.AddWithValue("@DVAExpiryDate", NullIfEmpty(tbxDVAExpiryDate.Text))     'DVAExpiry, 
 
-            cmdInsert.Parameters.AddWithValue("@DVAContactNumber", DBString(tbxDVAContact.Text))     'DVAContactNumber, 
-            cmdInsert.Parameters.AddWithValue("@DVAFirstname", DBString(tbxDVAFirstname.Text))      'DVAFirstname, 
-            cmdInsert.Parameters.AddWithValue("@DVALastname", DBString(tbxDVALastname.Text))        'DVALastname, 
+            cmdInsert.Parameters.AddWithValue("@DVAContactNumber", NullIfEmpty(tbxDVAContact.Text))     'DVAContactNumber, 
+            cmdInsert.Parameters.AddWithValue("@DVAFirstname", NullIfEmpty(tbxDVAFirstname.Text))      'DVAFirstname, 
+            cmdInsert.Parameters.AddWithValue("@DVALastname", NullIfEmpty(tbxDVALastname.Text))        'DVALastname, 
 
-            cmdInsert.Parameters.AddWithValue("@ProviderLocationID", DBString(tbxEnteredInLocation.Text))         'ProviderLocationID, 
+            cmdInsert.Parameters.AddWithValue("@ProviderLocationID", NullIfEmpty(tbxEnteredInLocation.Text))         'ProviderLocationID, 
 
-            cmdInsert.Parameters.AddWithValue("@FolderNo", DBString(tbxFolderNo.Text))          'FolderNo, 
+            cmdInsert.Parameters.AddWithValue("@FolderNo", NullIfEmpty(tbxFolderNo.Text))          'FolderNo, 
 
-            cmdInsert.Parameters.AddWithValue("@InsCorpClassName", DBString(tbxInsCorpClassName.Text))      'InsCorpClassName, 
-            cmdInsert.Parameters.AddWithValue("@AuthNumber", DBString(tbxAuthNumber.Text))          'AuthNumber, 
-            cmdInsert.Parameters.AddWithValue("@AuthRefDate", DBDate(tbxAuthRefDate.Text))        'AuthRefDate, 
-            cmdInsert.Parameters.AddWithValue("@AltRefNumber", DBNumber(tbxAltRef.Text))            'AltRefNumber, 
+            cmdInsert.Parameters.AddWithValue("@InsCorpClassName", NullIfEmpty(tbxInsCorpClassName.Text))      'InsCorpClassName, 
+            cmdInsert.Parameters.AddWithValue("@AuthNumber", NullIfEmpty(tbxAuthNumber.Text))          'AuthNumber, 
+            cmdInsert.Parameters.AddWithValue("@AuthRefDate", DateOrNull(tbxAuthRefDate.Text))        'AuthRefDate, 
+            cmdInsert.Parameters.AddWithValue("@AltRefNumber", DecimalOrNull(tbxAltRef.Text))            'AltRefNumber, 
 
             'WorkCover#, WCRefDate
 
-            cmdInsert.Parameters.AddWithValue("@WCNumber", DBString(tbxWorkCoverNo.Text))           'WCNumber, 
-            cmdInsert.Parameters.AddWithValue("@WCRefDate", DBString(tbxWCRefDate.Text))            'WCRefDate, 
+            cmdInsert.Parameters.AddWithValue("@WCNumber", NullIfEmpty(tbxWorkCoverNo.Text))           'WCNumber, 
+            cmdInsert.Parameters.AddWithValue("@WCRefDate", NullIfEmpty(tbxWCRefDate.Text))            'WCRefDate, 
 
             If ddlConsultingStatus.SelectedIndex > 0 Then
                 cmdInsert.Parameters.AddWithValue("@ConsultingStatus", CType(ddlConsultingStatus.SelectedItem, Combo_Item).Item_Value)        'client status"
@@ -176,23 +176,23 @@ Partial Public Class frmMain
                 cmdInsert.Parameters.AddWithValue("@PaymentProfileID", DBNull.Value)
             End If
 
-            cmdInsert.Parameters.AddWithValue("@MVANo", DBString(tbxMVANo.Text))        'MVANo
-            cmdInsert.Parameters.AddWithValue("@MVAExpiryDate", DBString(tbxMVAExpiryDate.Text))        'MVAExpiryDate
-            cmdInsert.Parameters.AddWithValue("@MVAIndex", DBString(tbxMVAIndex.Text))      'MVAIndex
+            cmdInsert.Parameters.AddWithValue("@MVANo", NullIfEmpty(tbxMVANo.Text))        'MVANo
+            cmdInsert.Parameters.AddWithValue("@MVAExpiryDate", NullIfEmpty(tbxMVAExpiryDate.Text))        'MVAExpiryDate
+            cmdInsert.Parameters.AddWithValue("@MVAIndex", NullIfEmpty(tbxMVAIndex.Text))      'MVAIndex
 
-            cmdInsert.Parameters.AddWithValue("@ScriptGPLocationID", DBString(tbxScriptGPLocationID.Text))          'ScriptGPLocationID, 
+            cmdInsert.Parameters.AddWithValue("@ScriptGPLocationID", NullIfEmpty(tbxScriptGPLocationID.Text))          'ScriptGPLocationID, 
 
-            cmdInsert.Parameters.AddWithValue("@AccidentDate", DBDateTime(tbxDOA.Text))                   'AccidentDate
-            cmdInsert.Parameters.AddWithValue("@AccidentTime", DBDateTime(tbxAccTime.Text))               'AccidentTime
+            cmdInsert.Parameters.AddWithValue("@AccidentDate", DateOrNull(tbxDOA.Text))                   'AccidentDate
+            cmdInsert.Parameters.AddWithValue("@AccidentTime", DateOrNull(tbxAccTime.Text))               'AccidentTime
 
-            cmdInsert.Parameters.AddWithValue("@ScriptSpecialistLocationID", DBString(tbxScriptSpecialist.Text))    'ScriptSpecialistLocationID
+            cmdInsert.Parameters.AddWithValue("@ScriptSpecialistLocationID", NullIfEmpty(tbxScriptSpecialist.Text))    'ScriptSpecialistLocationID
             cmdInsert.Parameters.AddWithValue("@RedMedIssuedByGP", GetRedMedIssuedByGP())      'RedMedIssuedByGP
 
-            cmdInsert.Parameters.AddWithValue("@HealthInsuranceNumber", DBString(tbxPrivateHealthFundNumber.Text))               'HealthInsuranceNumber
+            cmdInsert.Parameters.AddWithValue("@HealthInsuranceNumber", NullIfEmpty(tbxPrivateHealthFundNumber.Text))               'HealthInsuranceNumber
             cmdInsert.Parameters.AddWithValue("@AtWork", chkAtWork.Checked)                   'AtWork
             cmdInsert.Parameters.AddWithValue("@WithoutFault", chkWithoutFault.Checked)       'WithoutFault
             cmdInsert.Parameters.AddWithValue("@IsHitAndRun", chkIsHitAndRun.Checked)
-            cmdInsert.Parameters.AddWithValue("@HealthInsuranceExpiry", DBString(tbxPrivateHealthFundExpiry.Text))               '@HealthInsuranceExpiry
+            cmdInsert.Parameters.AddWithValue("@HealthInsuranceExpiry", NullIfEmpty(tbxPrivateHealthFundExpiry.Text))               '@HealthInsuranceExpiry
             If ddlAccidentCompany.SelectedIndex > 0 Then
                 cmdInsert.Parameters.AddWithValue("@AccidentCompanyID", CType(ddlAccidentCompany.SelectedItem, Combo_Item).Item_Value)        'AccidentCompanyID
             Else
@@ -239,33 +239,33 @@ Partial Public Class frmMain
             ' collection. The UPDATE ignores the ones it does not name, but each parameter added
             ' below must use a name not already added above.
             cmdInsert.CommandText = strSQL
-            If cnnPlatinumDB.State = ConnectionState.Closed Then
-                cnnPlatinumDB.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
             ' The new identity ties the UPDATE to the row the INSERT just created.
             cmdInsert.Parameters.AddWithValue("@PatientID", NewPatientID)
-            cmdInsert.Parameters.AddWithValue("@AddressLine1", DBString(txtAddress1.Text))
-            cmdInsert.Parameters.AddWithValue("@AddressLine2", DBString(txtAddress2.Text))
-            cmdInsert.Parameters.AddWithValue("@Suburb", DBString(txtCity.Text))
-            cmdInsert.Parameters.AddWithValue("@Postcode", DBString(txtZipCode.Text))
-            cmdInsert.Parameters.AddWithValue("@State", DBString(txtState.Text))
-            cmdInsert.Parameters.AddWithValue("@CorrespondenceAddressLine1", DBString(tbxCorrespondenceAddressLine1.Text))
-            cmdInsert.Parameters.AddWithValue("@CorrespondenceAddressLine2", DBString(tbxCorrespondenceAddressLine2.Text))
-            cmdInsert.Parameters.AddWithValue("@CorrespondenceSuburb", DBString(tbxCorrespondenceSuburb.Text))
-            cmdInsert.Parameters.AddWithValue("@CorrespondencePostcode", DBString(tbxCorrespondencePostcode.Text))
-            cmdInsert.Parameters.AddWithValue("@CorrespondenceState", DBString(tbxCorrespondenceState.Text))
-            cmdInsert.Parameters.AddWithValue("@Gender", DBString(cboGender.Text))
-            cmdInsert.Parameters.AddWithValue("@LocationID", DBString(tbxLocationDesc.Text))
-            cmdInsert.Parameters.AddWithValue("@ClientTypeID", DBString(tbxClientTypeDesc.Text))
-            cmdInsert.Parameters.AddWithValue("@TypeOfClient", DBString(tbxTypeOfClient.Text))
-            cmdInsert.Parameters.AddWithValue("@ClientType", DBString(tbxClientType.Text))
-            cmdInsert.Parameters.AddWithValue("@NumberhistoryScheduled", DBString(tbxHistoryScheduled.Text))
-            cmdInsert.Parameters.AddWithValue("@ScheduledLocation", DBString(tbxScheduledLocation.Text))
-            cmdInsert.Parameters.AddWithValue("@AcceptingCharges", DBString(tbxAcceptingCharges.Text))
-            cmdInsert.Parameters.AddWithValue("@ReferrerFirstname", DBString(tbxRefFirstname.Text))
-            cmdInsert.Parameters.AddWithValue("@ReferrerLastname", DBString(tbxRefLastname.Text))
-            cmdInsert.Parameters.AddWithValue("@ReferrerTitle", DBString(tbxRefTitle.Text))
-            cmdInsert.Parameters.AddWithValue("@ReferrerPhone", DBString(tbxRefPhone.Text))
+            cmdInsert.Parameters.AddWithValue("@AddressLine1", NullIfEmpty(txtAddress1.Text))
+            cmdInsert.Parameters.AddWithValue("@AddressLine2", NullIfEmpty(txtAddress2.Text))
+            cmdInsert.Parameters.AddWithValue("@Suburb", NullIfEmpty(txtCity.Text))
+            cmdInsert.Parameters.AddWithValue("@Postcode", NullIfEmpty(txtZipCode.Text))
+            cmdInsert.Parameters.AddWithValue("@State", NullIfEmpty(txtState.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondenceAddressLine1", NullIfEmpty(tbxCorrespondenceAddressLine1.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondenceAddressLine2", NullIfEmpty(tbxCorrespondenceAddressLine2.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondenceSuburb", NullIfEmpty(tbxCorrespondenceSuburb.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondencePostcode", NullIfEmpty(tbxCorrespondencePostcode.Text))
+            cmdInsert.Parameters.AddWithValue("@CorrespondenceState", NullIfEmpty(tbxCorrespondenceState.Text))
+            cmdInsert.Parameters.AddWithValue("@Gender", NullIfEmpty(cboGender.Text))
+            cmdInsert.Parameters.AddWithValue("@LocationID", NullIfEmpty(tbxLocationDesc.Text))
+            cmdInsert.Parameters.AddWithValue("@ClientTypeID", NullIfEmpty(tbxClientTypeDesc.Text))
+            cmdInsert.Parameters.AddWithValue("@TypeOfClient", NullIfEmpty(tbxTypeOfClient.Text))
+            cmdInsert.Parameters.AddWithValue("@ClientType", NullIfEmpty(tbxClientType.Text))
+            cmdInsert.Parameters.AddWithValue("@NumberhistoryScheduled", NullIfEmpty(tbxHistoryScheduled.Text))
+            cmdInsert.Parameters.AddWithValue("@ScheduledLocation", NullIfEmpty(tbxScheduledLocation.Text))
+            cmdInsert.Parameters.AddWithValue("@AcceptingCharges", NullIfEmpty(tbxAcceptingCharges.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferrerFirstname", NullIfEmpty(tbxRefFirstname.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferrerLastname", NullIfEmpty(tbxRefLastname.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferrerTitle", NullIfEmpty(tbxRefTitle.Text))
+            cmdInsert.Parameters.AddWithValue("@ReferrerPhone", NullIfEmpty(tbxRefPhone.Text))
             cmdInsert.Parameters.AddWithValue("@DoNotPhone", chkDoNotPhone.Checked)
             cmdInsert.Parameters.AddWithValue("@DoNotSendAccountings", chkDoNotSendAccounts.Checked)
             cmdInsert.Parameters.AddWithValue("@DoNotSendMarketingInfo", chkDoNotSendMarketing.Checked)
@@ -279,26 +279,26 @@ Partial Public Class frmMain
             cmdInsert.Parameters.AddWithValue("@FromQBE", chkFromQBE.Checked)
             cmdInsert.Parameters.AddWithValue("@Reversal", chkReversal.Checked)
 
-            cmdInsert.Parameters.AddWithValue("@Diagnosis", DBString(tbxDiagnosis.Text))
-            cmdInsert.Parameters.AddWithValue("@Prognosis", DBString(tbxPrognosis.Text))
-            cmdInsert.Parameters.AddWithValue("@MedicareCardName", DBString(tbxMedicareCardName.Text))
-            cmdInsert.Parameters.AddWithValue("@DVACardName", DBString(tbxDVACardName.Text))
-            cmdInsert.Parameters.AddWithValue("@ACDNo", DBString(tbxACD.Text))
-            cmdInsert.Parameters.AddWithValue("@ACDPaymentProfileID", DBString(tbxACDType.Text))
-            cmdInsert.Parameters.AddWithValue("@DNRComment", DBString(tbxDNRComments.Text))
+            cmdInsert.Parameters.AddWithValue("@Diagnosis", NullIfEmpty(tbxDiagnosis.Text))
+            cmdInsert.Parameters.AddWithValue("@Prognosis", NullIfEmpty(tbxPrognosis.Text))
+            cmdInsert.Parameters.AddWithValue("@MedicareCardName", NullIfEmpty(tbxMedicareCardName.Text))
+            cmdInsert.Parameters.AddWithValue("@DVACardName", NullIfEmpty(tbxDVACardName.Text))
+            cmdInsert.Parameters.AddWithValue("@ACDNo", NullIfEmpty(tbxACD.Text))
+            cmdInsert.Parameters.AddWithValue("@ACDPaymentProfileID", NullIfEmpty(tbxACDType.Text))
+            cmdInsert.Parameters.AddWithValue("@DNRComment", NullIfEmpty(tbxDNRComments.Text))
 
-            cmdInsert.Parameters.AddWithValue("@DateOfBirth", DBDate(txtDOB.Text))
-            cmdInsert.Parameters.AddWithValue("@InitialContactDate", DBDate(tbxInitialContactDate.Text))
-            cmdInsert.Parameters.AddWithValue("@AppointmentDate", DBDate(tbxApptDate.Text))
-            cmdInsert.Parameters.AddWithValue("@LastWorkoverCostContainmentDate", DBDate(tbxLastWorkoverCostContainmentDate.Text))
-            cmdInsert.Parameters.AddWithValue("@DNRDate", DBDate(tbxDNRDate.Text))
-            cmdInsert.Parameters.AddWithValue("@ACDExpiryDate", DBDate(tbxACDExpiry.Text))
-            cmdInsert.Parameters.AddWithValue("@ReceivedCompleteFiles", DBDate(tbxReceivedCompleteFiles.Text))
-            cmdInsert.Parameters.AddWithValue("@ReceivedIncompleteFiles", DBDate(tbxReceivedIncompleteFiles.Text))
-            cmdInsert.Parameters.AddWithValue("@ReceivedMedNotes", DBDate(tbxReceivedMedNotes.Text))
-            cmdInsert.Parameters.AddWithValue("@RemovedNotes", DBDate(tbxRemovedNotes.Text))
-            cmdInsert.Parameters.AddWithValue("@BrokenAppointment", DBDate(tbxBrokenAppointment.Text))
-            cmdInsert.Parameters.AddWithValue("@RescheduledAppointment", DBDate(tbxRescheduledAppointment.Text))
+            cmdInsert.Parameters.AddWithValue("@DateOfBirth", DateOrNull(txtDOB.Text))
+            cmdInsert.Parameters.AddWithValue("@InitialContactDate", DateOrNull(tbxInitialContactDate.Text))
+            cmdInsert.Parameters.AddWithValue("@AppointmentDate", DateOrNull(tbxApptDate.Text))
+            cmdInsert.Parameters.AddWithValue("@LastWorkoverCostContainmentDate", DateOrNull(tbxLastWorkoverCostContainmentDate.Text))
+            cmdInsert.Parameters.AddWithValue("@DNRDate", DateOrNull(tbxDNRDate.Text))
+            cmdInsert.Parameters.AddWithValue("@ACDExpiryDate", DateOrNull(tbxACDExpiry.Text))
+            cmdInsert.Parameters.AddWithValue("@ReceivedCompleteFiles", DateOrNull(tbxReceivedCompleteFiles.Text))
+            cmdInsert.Parameters.AddWithValue("@ReceivedIncompleteFiles", DateOrNull(tbxReceivedIncompleteFiles.Text))
+            cmdInsert.Parameters.AddWithValue("@ReceivedMedNotes", DateOrNull(tbxReceivedMedNotes.Text))
+            cmdInsert.Parameters.AddWithValue("@RemovedNotes", DateOrNull(tbxRemovedNotes.Text))
+            cmdInsert.Parameters.AddWithValue("@BrokenAppointment", DateOrNull(tbxBrokenAppointment.Text))
+            cmdInsert.Parameters.AddWithValue("@RescheduledAppointment", DateOrNull(tbxRescheduledAppointment.Text))
 
             cmdInsert.Transaction = transaction
 
@@ -315,20 +315,20 @@ Partial Public Class frmMain
                 transaction.Rollback()
             End If
             Me.Cursor = Cursors.Default
-            cnnPlatinumDB.Close()
+            gConnection.Close()
             ' Exit Sub skips the case log, the list refresh and the ID reset, so a failed save
             ' leaves the screen as it was.
-            ClsLibrary.DisplayError(Me, "An error has occured while attempting to add new patient.", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "An error has occured while attempting to add new patient.", ex.Message, True, "")
             Exit Sub
         End Try
 
         'Update case log
         '----------------------------------------------------------------------------------------------------------------------------
-        ClsLibrary.AddPatientCaseLog(SaveString, CaseLogString, NewPatientID)
+        InsertAudit(SaveString, CaseLogString, NewPatientID)
 
         ' This point is reached only after the commit. The case log above is written outside the
         ' transaction.
-        cnnPlatinumDB.Close()
+        gConnection.Close()
 
         LoadPatientDetails()
 

@@ -60,7 +60,7 @@ Partial Public Class frmMain
                 .Item("VA_DOCTORS_ADDRESS_ZIP_CODE_4") = Trim(cboVA_DOCTORS_ADDRESS_ZIP_CODE_4.Text)
                 .Item("VA_DOCTORS_ADDRESS_PHONE") = Trim(cboVA_DOCTORS_ADDRESS_PHONE.Text)
                 .Item("VA_DOCTORS_NOTES") = Trim(cboVA_DOCTORS_NOTES.Text)
-                .Item("VA_DOCTORS_IMAGE") = GetDBValue(cboVA_DOCTORS_IMAGE.Text)
+                .Item("VA_DOCTORS_IMAGE") = NullIfEmpty(cboVA_DOCTORS_IMAGE.Text)
                 .Item("VA_DOCTORS_BUSINESS_CARD") = Trim(cboVA_DOCTORS_BUSINESS_CARD.Text)
                 .Item("VA_DOCTORS_ADDRESS_STATE") = Trim(cboVA_DOCTORS_ADDRESS_STATE.Text)
                 .Item("VA_DOCTORS_ADDRESS_FAX") = Trim(cboVA_DOCTORS_ADDRESS_FAX.Text)
@@ -92,7 +92,7 @@ Partial Public Class frmMain
                 .Item("VA_DOCTORS_CONTACT_PHONE_3") = Trim(cboVA_DOCTORS_CONTACT_PHONE_3.Text)
                 .Item("VA_DOCTORS_CONTACT_FAX_1") = Trim(cboVA_DOCTORS_CONTACT_FAX_1.Text)
                 .Item("VA_DOCTORS_CONTACT_FAX_2") = Trim(cboVA_DOCTORS_CONTACT_FAX_2.Text)
-                .Item("VA_DOCTORS_CONTACT_PAGER") = GetDBValue(cboVA_DOCTORS_CONTACT_PAGER.Text)
+                .Item("VA_DOCTORS_CONTACT_PAGER") = NullIfEmpty(cboVA_DOCTORS_CONTACT_PAGER.Text)
                 .Item("VA_DOCTORS_CONTACT_ALT_1") = Trim(cboVA_DOCTORS_CONTACT_ALT_1.Text)
                 .Item("VA_DOCTORS_CONTACT_ALT_2") = Trim(cboVA_DOCTORS_CONTACT_ALT_2.Text)
                 .Item("VA_DOCTORS_CONTACT_ALT_3") = Trim(cboVA_DOCTORS_CONTACT_ALT_3.Text)
@@ -169,24 +169,24 @@ Partial Public Class frmMain
                 .Item("VA_DOCTORS_CONTACT_PAGER_TYPE") = Trim(cboVA_DOCTORS_CONTACT_PAGER_TYPE.Text)
                 .Item("VA_DOCTORS_HOSPITAL_AFFILIATION") = Trim(cboVA_DOCTORS_HOSPITAL_AFFILIATION.Text)
                 .Item("VA_DOCTORS_LIABILITY_POLICY_NUMBER") = Trim(cboVA_DOCTORS_LIABILITY_POLICY_NUMBER.Text)
-                .Item("VA_DOCTORS_EMERG_CONTACT_PHONESEC") = GetDBValue(cboVA_DOCTORS_EMERG_CONTACT_PHONESEC.Text)
+                .Item("VA_DOCTORS_EMERG_CONTACT_PHONESEC") = NullIfEmpty(cboVA_DOCTORS_EMERG_CONTACT_PHONESEC.Text)
 
-                .Item("VA_DOCTORS_CORP_PROV_STATUS") = GetDBValue(cboVA_DOCTORS_CORP_PROV_STATUS.Text)
-                .Item("VA_DOCTORS_MD_CERT_OTHER_STATE_ANSWER") = GetDBValue(cboVA_DOCTORS_MD_CERT_OTHER_STATE_ANSWER.Text)
-                .Item("VA_DOCTORS_CERT_USA_PASS_EXAM_DATE") = GetDBValue(CBO_VA_DOCTORS_CERT_USA_PASS_EXAM_DATE.Text)
-                .Item("VA_DOCTORS_Action_ID") = GetDBValue(dtpVA_DOCTORS_Action_ID.Text)
-                .Item("VA_DOCTORS_LICENSE_EXP_DATE") = GetDBValue(cboVA_DOCTORS_LICENSE_EXP_DATE.Text)
-                .Item("VA_DOCTORS_DEA_EXP_DATE") = GetDBValue(cboVA_DOCTORS_DEA_EXP_DATE.Text)
-                .Item("VA_DOCTORS_BOARD_CERT_DATE") = GetDBValue(cboVA_DOCTORS_BOARD_CERT_DATE.Text)
-                .Item("VA_DOCTORS_INSUR_EXP_DATE") = GetDBValue(cboVA_DOCTORS_INSUR_EXP_DATE.Text)
-                .Item("VA_DOCTORS_HIRE_DATE") = GetDBValue(cboVA_DOCTORS_HIRE_DATE.Text)
-                .Item("VA_DOCTORS_TERM_DATE") = GetDBValue(cboVA_DOCTORS_TERM_DATE.Text)
-                .Item("VA_DOCTORS_CREDENTIAL_DATE") = GetDBValue(cboVA_DOCTORS_CREDENTIAL_DATE.Text)
+                .Item("VA_DOCTORS_CORP_PROV_STATUS") = NullIfEmpty(cboVA_DOCTORS_CORP_PROV_STATUS.Text)
+                .Item("VA_DOCTORS_MD_CERT_OTHER_STATE_ANSWER") = NullIfEmpty(cboVA_DOCTORS_MD_CERT_OTHER_STATE_ANSWER.Text)
+                .Item("VA_DOCTORS_CERT_USA_PASS_EXAM_DATE") = NullIfEmpty(CBO_VA_DOCTORS_CERT_USA_PASS_EXAM_DATE.Text)
+                .Item("VA_DOCTORS_Action_ID") = NullIfEmpty(dtpVA_DOCTORS_Action_ID.Text)
+                .Item("VA_DOCTORS_LICENSE_EXP_DATE") = NullIfEmpty(cboVA_DOCTORS_LICENSE_EXP_DATE.Text)
+                .Item("VA_DOCTORS_DEA_EXP_DATE") = NullIfEmpty(cboVA_DOCTORS_DEA_EXP_DATE.Text)
+                .Item("VA_DOCTORS_BOARD_CERT_DATE") = NullIfEmpty(cboVA_DOCTORS_BOARD_CERT_DATE.Text)
+                .Item("VA_DOCTORS_INSUR_EXP_DATE") = NullIfEmpty(cboVA_DOCTORS_INSUR_EXP_DATE.Text)
+                .Item("VA_DOCTORS_HIRE_DATE") = NullIfEmpty(cboVA_DOCTORS_HIRE_DATE.Text)
+                .Item("VA_DOCTORS_TERM_DATE") = NullIfEmpty(cboVA_DOCTORS_TERM_DATE.Text)
+                .Item("VA_DOCTORS_CREDENTIAL_DATE") = NullIfEmpty(cboVA_DOCTORS_CREDENTIAL_DATE.Text)
                 .EndEdit()
             End With
 
             'Delete all previous rows then populate with the new rows
-            frmConcurrency.dgvList.Rows.Clear()
+            frmConcurrency.dgvConcurrency.Rows.Clear()
 
 
             ' Every column is listed, including the ones not set above. Those show the loaded
@@ -207,14 +207,14 @@ Partial Public Class frmMain
                 ' DATA_VIEW_DATE_FORMAT. All other columns show their raw text.
                 If dataType.Name <> DB_TIME_STAMP_DATA_TYPE Then
                     ' Cells fill in grid column order: column name, original value, entered value.
-                    frmConcurrency.dgvList.Rows.Add(dtbVA_DOCTORSServerVersion.Columns(iVA_DOCTORSColumn).ToString, iOriginal, iCurrent)
+                    frmConcurrency.dgvConcurrency.Rows.Add(dtbVA_DOCTORSServerVersion.Columns(iVA_DOCTORSColumn).ToString, iOriginal, iCurrent)
                 Else
                     ' DateValue keeps only the date part, so two values that differ only in time
                     ' of day look the same. A blank value stays blank because DateValue would
                     ' throw on it.
                     If iCurrent <> "" Then iCurrent = String.Format(DATA_VIEW_DATE_FORMAT, DateValue(iCurrent)) Else iCurrent = ""
                     If iOriginal <> "" Then iOriginal = String.Format(DATA_VIEW_DATE_FORMAT, DateValue(iOriginal)) Else iOriginal = ""
-                    frmConcurrency.dgvList.Rows.Add(dtbVA_DOCTORSServerVersion.Columns(iVA_DOCTORSColumn).ToString, iOriginal, iCurrent)
+                    frmConcurrency.dgvConcurrency.Rows.Add(dtbVA_DOCTORSServerVersion.Columns(iVA_DOCTORSColumn).ToString, iOriginal, iCurrent)
                 End If
 
             Next
@@ -235,7 +235,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             ' Any failure after the copy was made ends here, possibly before the dialog was shown.
-            ShowErrors(Me, "ConcurrencyError", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "ConcurrencyError", ex.Message, True, "")
         End Try
     End Sub
 

@@ -29,19 +29,19 @@ Partial Public Class frmMain
 
         '' GET CURRENT DB VALUES ''
         da.MissingSchemaAction = MissingSchemaAction.AddWithKey
-        da.SelectCommand = New SqlCommand("spGetCurrentDBValues", cConnection)
+        da.SelectCommand = New SqlCommand("spGetCurrentDBValues", gConnection)
 
         Try
 
-            If Not cConnection.State = ConnectionState.Open Then cConnection.Open()
+            If Not gConnection.State = ConnectionState.Open Then gConnection.Open()
 
             da.SelectCommand.CommandType = CommandType.StoredProcedure
             da.SelectCommand.Parameters.AddWithValue("@DBID", ID)
 
         Catch ex As Exception
 
-            cConnection.Close()
-            ErrorReport(Me, ex.StackTrace, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
 
             Exit Sub
 
@@ -52,7 +52,7 @@ Partial Public Class frmMain
             ' Fill returns the row count, and i is then reused as the column index.
             Dim i As Integer = da.Fill(ds, "ComboData")
             da.Dispose()
-            cConnection.Close()
+            gConnection.Close()
 
             Dim lDataTable As DataTable
             lDataTable = ds.Tables("ComboData")
@@ -113,9 +113,9 @@ Partial Public Class frmMain
 
         Catch ex As Exception
 
-            cConnection.Close()
+            gConnection.Close()
 
-            ErrorReport(Me, "An error has occurred accessing the dataset.", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "An error has occurred accessing the dataset.", ex.Message, True, "")
 
             Exit Sub
 

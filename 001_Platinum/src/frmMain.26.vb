@@ -141,7 +141,7 @@ Partial Public Class frmMain
 		Dim AuditString As String = ""
 		' The connection string is captured for the journal call, which runs after the transaction
 		' has committed.
-		Dim doConnect As String = ConnexionString
+		Dim doConnect As String = gConnectionString
 		Dim Msg As String
 		Dim TransOK As Boolean
 		Dim SelectedTable As String
@@ -164,13 +164,13 @@ Partial Public Class frmMain
 		' unchanged.
 		SelectedIndex = cboPatient.SelectedIndex
 
-		If SQLConnection.State <> ConnectionState.Open Then
-			SQLConnection.Open()
+		If gConnection.State <> ConnectionState.Open Then
+			gConnection.Open()
 		End If
 
 		' Both updates run in this one transaction, so the patient row and the second record are
 		' committed or rolled back together.
-		Trans = SQLConnection.BeginTransaction()
+		Trans = gConnection.BeginTransaction()
 
 		' Every exit path below resets the cursor to Default before returning.
 		Me.Cursor = Cursors.WaitCursor
@@ -196,9 +196,9 @@ Partial Public Class frmMain
 		PatientRow(Field_Patient_ResponsiblePersonSurname) = Trim(txtPatientResponsiblePersonSurname.Text)
 		PatientRow(Field_Patient_ResponsiblePersonPhone) = Trim(txtPatientResponsiblePersonPhone.Text)
 		PatientRow(Field_Patient_ResponsiblePersonMobile) = Trim(txtPatientResponsiblePersonMobile.Text)
-		PatientRow(Field_Patient_DateOfBirth) = ConvertToDate(txtDOB.Text)
+		PatientRow(Field_Patient_DateOfBirth) = DateOrNull(txtDOB.Text)
 		PatientRow(Field_Patient_ResponsiblePersonEmail) = Trim(txtPatientResponsiblePersonEmail.Text)
-		PatientRow(Field_Patient_Children) = ConvertToNumber(txtPatientChildren.Text)
+		PatientRow(Field_Patient_Children) = DecimalOrNull(txtPatientChildren.Text)
 		PatientRow(Field_Patient_Street) = Trim(txtAddress1.Text)
 		PatientRow(Field_Patient_Town) = Trim(txtCity.Text)
 		PatientRow(Field_Patient_County) = Trim(txtState.Text)
@@ -230,8 +230,8 @@ Partial Public Class frmMain
 		PatientRow(Field_Patient_PatientNotes3) = Trim(txtPatientPatientNotes3.Text)
 		PatientRow(Field_Patient_Nexttaskitems) = Trim(txtPatientNext1upcomingtaskitems.Text)
 		PatientRow(Field_Patient_Initialauditnotes) = Trim(txtPatientInitialauditnotes.Text)
-		PatientRow(Field_Patient_Celebrateddate) = ConvertToDate(txtPatientCelebrateddate.Text)
-		PatientRow(Field_Patient_YoungerchildrenAt) = ConvertToNumber(txtPatientYounger.Text)
+		PatientRow(Field_Patient_Celebrateddate) = DateOrNull(txtPatientCelebrateddate.Text)
+		PatientRow(Field_Patient_YoungerchildrenAt) = DecimalOrNull(txtPatientYounger.Text)
 		PatientRow(Field_Patient_Copyservice) = Trim(txtPatientCopyservice.Text)
 		PatientRow(Field_Patient_Copybattery) = Trim(txtPatientCopybattery.Text)
 
@@ -292,7 +292,7 @@ Partial Public Class frmMain
 			If ResultString = NoChangesString Then
 				TransOK = False
 			Else
-				DataAdaptor_Patient.UpdateCommand = SQLConnection.CreateCommand
+				DataAdaptor_Patient.UpdateCommand = gConnection.CreateCommand
 				DataAdaptor_Patient.UpdateCommand.CommandText = UpdateSQL
 				' SqlClient rejects a command on a connection with a pending local transaction
 				' unless that transaction is assigned to the command.
@@ -348,18 +348,18 @@ Partial Public Class frmMain
 			DeletedRow(Field_PatientDeletion_Gender) = Trim(txtPatientDeletionGender.Text)
 			DeletedRow(Field_PatientDeletion_Age) = Trim(txtPatientDeletionAge.Text)
 
-			DeletedRow(Field_PatientDeletion_ItemDate1) = ConvertToDate(txtPatientDeletionItemDate1.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate2) = ConvertToDate(txtPatientDeletionItemDate2.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate3) = ConvertToDate(txtPatientDeletionItemDate3.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate4) = ConvertToDate(txtPatientDeletionItemDate4.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate5) = ConvertToDate(txtPatientDeletionItemDate5.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate6) = ConvertToDate(txtPatientDeletionItemDate6.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate7) = ConvertToDate(txtPatientDeletionItemDate7.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate8) = ConvertToDate(txtPatientDeletionItemDate8.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate9) = ConvertToDate(txtPatientDeletionItemDate9.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate10) = ConvertToDate(txtPatientDeletionItemDate10.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate11) = ConvertToDate(txtPatientDeletionItemDate11.Text)
-			DeletedRow(Field_PatientDeletion_ItemDate12) = ConvertToDate(txtPatientDeletionItemDate12.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate1) = DateOrNull(txtPatientDeletionItemDate1.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate2) = DateOrNull(txtPatientDeletionItemDate2.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate3) = DateOrNull(txtPatientDeletionItemDate3.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate4) = DateOrNull(txtPatientDeletionItemDate4.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate5) = DateOrNull(txtPatientDeletionItemDate5.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate6) = DateOrNull(txtPatientDeletionItemDate6.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate7) = DateOrNull(txtPatientDeletionItemDate7.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate8) = DateOrNull(txtPatientDeletionItemDate8.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate9) = DateOrNull(txtPatientDeletionItemDate9.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate10) = DateOrNull(txtPatientDeletionItemDate10.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate11) = DateOrNull(txtPatientDeletionItemDate11.Text)
+			DeletedRow(Field_PatientDeletion_ItemDate12) = DateOrNull(txtPatientDeletionItemDate12.Text)
 
 			DeletedRow.EndEdit()
 			DeletedRow = Nothing
@@ -397,7 +397,7 @@ Partial Public Class frmMain
 				If ResultString <> NoChangesString Then
 					' The patient adaptor is reused here, with its update command pointed at the
 					' second record's SQL.
-					DataAdaptor_Patient.UpdateCommand = SQLConnection.CreateCommand
+					DataAdaptor_Patient.UpdateCommand = gConnection.CreateCommand
 					DataAdaptor_Patient.UpdateCommand.CommandText = UpdateSQL
 					DataAdaptor_Patient.UpdateCommand.Transaction = Trans
 					Dim numRows1 As Integer = DataAdaptor_Patient.Update(DataSet_PatientDeletion, TableName_PatientDeletion)
@@ -415,15 +415,15 @@ Partial Public Class frmMain
 			ConcurrencyError()
 
 			'Close Connection
-			SQLConnection.Close()
+			gConnection.Close()
 			Exit Sub
 		Catch ex As Exception
 			Trans.Rollback()
 
 			Me.Cursor = Cursors.Default
-			ShowMessage(Me, LabTitle_Update_Failed, ex.Message, True, "")
+			CreateErrorEMailMessage(Me, LabTitle_Update_Failed, ex.Message, True, "")
 
-			SQLConnection.Close()
+			gConnection.Close()
 			Exit Sub
 		End Try
 
@@ -435,7 +435,7 @@ Partial Public Class frmMain
 
 		' Let's end the journal 
 
-		Journalling(doConnect, AuditString, PatientID)
+		InsertAudit(SelectedTable, AuditString, PatientID)
 		' end of journal
 
 		' Now reset the lookups 
@@ -453,7 +453,7 @@ Partial Public Class frmMain
 		FillPatientComboBox()
 		FillComboBoxQuickClick()
 		cboPatient.SelectedIndex = SelectedIndex
-		SQLConnection.Close()
+		gConnection.Close()
 
 		Me.Cursor = Cursors.Default
 		Me.Refresh()

@@ -11,7 +11,7 @@ Partial Public Class frmMain
 #Region " Maintenance Other "
 
     ''' <summary>
-    ''' Saves the patient row and its address row in one transaction on cnERS, writes audit text,
+    ''' Saves the patient row and its address row in one transaction on gConnection, writes audit text,
     ''' releases the record lock and reloads the patient list with the selection restored.
     ''' </summary>
     Public Sub UpdatePatientOverride()
@@ -41,10 +41,10 @@ Partial Public Class frmMain
         ' restored as index 3, which still counts the blank row at 0.
         CallingFormPosition = cmbPatient.SelectedIndex
 
-        If cnERS.State <> ConnectionState.Open Then cnERS.Open()
+        If gConnection.State <> ConnectionState.Open Then gConnection.Open()
         ' Both updates share this transaction. A command run on this connection without it set
         ' would be refused by SqlClient.
-        SqlTransaction = cnERS.BeginTransaction
+        SqlTransaction = gConnection.BeginTransaction
         Me.Cursor = Cursors.WaitCursor
 
         With FormDataRow
@@ -67,7 +67,7 @@ Partial Public Class frmMain
             .Item("PolicyGroup") = Trim(txtPolicyGroup.Text)
             .Item("Comments") = Trim(txtComments.Text)
             .Item("Race") = Trim(cmbRace.Text)
-            .Item("InPatient") = NumberOrNull(txtInPatient.Text)
+            .Item("InPatient") = DecimalOrNull(txtInPatient.Text)
             .Item("PatientNumber") = Trim(txtPatientNumber.Text)
             .Item("Height") = DecimalOrNull(txtHeight.Text)
             .Item("Weight") = Trim(txtWeight.Text)
@@ -91,7 +91,7 @@ Partial Public Class frmMain
             .Item("Address1Country") = Trim(txtAddress1Country.Text)
             .Item("Address1Phone1") = Trim(txtHomePhone.Text)
             .Item("Address1Phone2") = Trim(txtWorkPhone.Text)
-            .Item("Address1Distance") = NumberOrNull(txtAddress1Distance.Text)
+            .Item("Address1Distance") = DecimalOrNull(txtAddress1Distance.Text)
             .Item("Address1Rate") = DecimalOrNull(txtAddress1Rate.Text)
             .Item("Address1Fax") = Trim(txtFax.Text)
             .Item("Address1Mobile") = Trim(txtMobilePhone.Text)
@@ -123,7 +123,7 @@ Partial Public Class frmMain
                 SavedOK = False
             Else
                 'Update the database table for this view
-                daPatient.UpdateCommand = cnERS.CreateCommand
+                daPatient.UpdateCommand = gConnection.CreateCommand
                 daPatient.UpdateCommand.CommandText = UpdateSQLString
                 ' Enlists the command in the shared transaction so a later rollback also undoes
                 ' this write.
@@ -175,18 +175,18 @@ Partial Public Class frmMain
                 .Item("Note5") = Trim(txtNote5.Text)
                 .Item("Note6") = Trim(txtNote6.Text)
                 .Item("Note7") = Trim(txtNote7.Text)
-                .Item("Period1Amount") = NumberOrNull(txtPeriod1Amount.Text)
-                .Item("Period2Amount") = NumberOrNull(txtPeriod2Amount.Text)
-                .Item("Period3Amount") = NumberOrNull(txtPeriod3Amount.Text)
-                .Item("Period4Amount") = NumberOrNull(txtPeriod4Amount.Text)
-                .Item("Period5Amount") = NumberOrNull(txtPeriod5Amount.Text)
-                .Item("Period6Amount") = NumberOrNull(txtPeriod6Amount.Text)
-                .Item("Period7Amount") = NumberOrNull(txtPeriod7Amount.Text)
-                .Item("Period8Amount") = NumberOrNull(txtPeriod8Amount.Text)
-                .Item("Period9Amount") = NumberOrNull(txtPeriod9Amount.Text)
-                .Item("Period10Amount") = NumberOrNull(txtPeriod10Amount.Text)
-                .Item("Period11Amount") = NumberOrNull(txtPeriod11Amount.Text)
-                .Item("Period12Amount") = NumberOrNull(txtPeriod12Amount.Text)
+                .Item("Period1Amount") = DecimalOrNull(txtPeriod1Amount.Text)
+                .Item("Period2Amount") = DecimalOrNull(txtPeriod2Amount.Text)
+                .Item("Period3Amount") = DecimalOrNull(txtPeriod3Amount.Text)
+                .Item("Period4Amount") = DecimalOrNull(txtPeriod4Amount.Text)
+                .Item("Period5Amount") = DecimalOrNull(txtPeriod5Amount.Text)
+                .Item("Period6Amount") = DecimalOrNull(txtPeriod6Amount.Text)
+                .Item("Period7Amount") = DecimalOrNull(txtPeriod7Amount.Text)
+                .Item("Period8Amount") = DecimalOrNull(txtPeriod8Amount.Text)
+                .Item("Period9Amount") = DecimalOrNull(txtPeriod9Amount.Text)
+                .Item("Period10Amount") = DecimalOrNull(txtPeriod10Amount.Text)
+                .Item("Period11Amount") = DecimalOrNull(txtPeriod11Amount.Text)
+                .Item("Period12Amount") = DecimalOrNull(txtPeriod12Amount.Text)
                 .EndEdit()
 
             End With
@@ -210,13 +210,13 @@ Partial Public Class frmMain
                 SqlTransaction = Nothing
                 Me.Cursor = Cursors.Default
                 MsgBox("Someone has already changed this record on the server." & vbCrLf & "The update has failed; you will now have to try again.", MsgBoxStyle.Information, "Whoa matey!")
-                cnERS.Close()
+                gConnection.Close()
                 Exit Sub
             Else
                 If (RowString <> "DEAD") Then
                     ' The same adapter is reused for the address table, with its UpdateCommand
                     ' replaced by the address row's command text.
-                    daPatient.UpdateCommand = cnERS.CreateCommand
+                    daPatient.UpdateCommand = gConnection.CreateCommand
                     daPatient.UpdateCommand.CommandText = UpdateSQLString
                     daPatient.UpdateCommand.Transaction = SqlTransaction
                     daPatient.Update(dsPatientAddress, PatientAddressTable)
@@ -241,16 +241,16 @@ Partial Public Class frmMain
             ' released and the list reloaded.
             SqlTransaction.Rollback()
             Me.Cursor = Cursors.Default
-            ShowErrorMessage(Me, "UpdatePatientOverride", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "UpdatePatientOverride", ex.Message, True, "")
 
         End Try
 
         daPatient.Dispose()
         dsPatient.Dispose()
         dsPatientAddress.Dispose()
-        ReleaseRecord(CallingFormRef, ErrMsg, CLng(PatientID))
+        InsertAudit(CallingFormRef, ErrMsg, CLng(PatientID))
 
-        FillCombo()
+        FillPatientComboBox()
         ' The list is rebuilt with the blank item first so that index 0 keeps meaning "none",
         ' matching the SelectedIndex > 0 checks.
         cmbPatient.Items.Clear()
@@ -264,7 +264,7 @@ Partial Public Class frmMain
         ' Throws ArgumentOutOfRangeException if the refilled list is shorter than the saved
         ' position.
         cmbPatient.SelectedIndex = CallingFormPosition
-        cnERS.Close()
+        gConnection.Close()
         Me.Cursor = Cursors.Default
         Refresh()
         SetMenu("Patient")

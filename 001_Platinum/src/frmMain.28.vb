@@ -558,7 +558,7 @@ Partial Public Class frmMain
             strEmail = "" & dRow(PAT_EMAIL_ADDRESS)
             strPrefix = "" & dRow(PAT_PREFIX)
             ' The stored birth date is kept as text here. The date comparison below passes it
-            ' through DateOrDBNull rather than comparing it to the box text directly.
+            ' through DateOrNull rather than comparing it to the box text directly.
             strBirthDate = "" & dRow(PAT_BIRTH_DATE)
             strNickname = "" & dRow(PAT_NICKNAME)
             strSSN = "" & dRow(SS_NUMBER)
@@ -653,7 +653,7 @@ Partial Public Class frmMain
             strAllergy6 = "" & dRow(ALLERGY_6)
             strAllergy7 = "" & dRow(ALLERGY_7)
             ' The consent dates are loaded as text through "" & so that a null column becomes "".
-            ' DateOrDBNull then decides whether that text counts as a stored date.
+            ' DateOrNull then decides whether that text counts as a stored date.
             strConsentDate1 = "" & dRow(CONSENT_DATE_1)
             strConsentDate2 = "" & dRow(CONSENT_DATE_2)
             strConsentDate3 = "" & dRow(CONSENT_DATE_3)
@@ -716,21 +716,21 @@ Partial Public Class frmMain
                 PatientDirty = True
             End If
             ' There are four cases for a date. If the screen is filled and the stored date is
-            ' usable, the two are compared after DateOrDBNull rather than as raw text. If the
+            ' usable, the two are compared after DateOrNull rather than as raw text. If the
             ' screen is filled and the stored value gives DBNull, that counts as a change. If the
             ' screen is empty and a stored date is present, that is a change. If both are empty,
-            ' there is no change. A stored value counts as absent whenever DateOrDBNull returns
+            ' there is no change. A stored value counts as absent whenever DateOrNull returns
             ' DBNull for it, not only when the column is null.
             If txtDOB.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strBirthDate)) Then
-                    If DateOrDBNull(strBirthDate) <> DateOrDBNull(txtDOB.Text) Then
+                If Not IsDBNull(DateOrNull(strBirthDate)) Then
+                    If DateOrNull(strBirthDate) <> DateOrNull(txtDOB.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strBirthDate)) Then
+                If Not IsDBNull(DateOrNull(strBirthDate)) Then
                     PatientDirty = True
                 End If
             End If
@@ -822,15 +822,15 @@ Partial Public Class frmMain
             ' Same four cases as the patient's birth date, applied to the guarantor's stored and
             ' entered dates.
             If txtGuarantorBirthDate.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strGuarBirthDate)) Then
-                    If DateOrDBNull(strGuarBirthDate) <> DateOrDBNull(txtGuarantorBirthDate.Text) Then
+                If Not IsDBNull(DateOrNull(strGuarBirthDate)) Then
+                    If DateOrNull(strGuarBirthDate) <> DateOrNull(txtGuarantorBirthDate.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strGuarBirthDate)) Then
+                If Not IsDBNull(DateOrNull(strGuarBirthDate)) Then
                     PatientDirty = True
                 End If
             End If
@@ -1019,160 +1019,160 @@ Partial Public Class frmMain
             'Dates
             If txtConsentDate1.Text <> EMPTY_DATE_MASK Then
                 ' Each of the twelve consent dates follows the birth-date rule. An empty box is
-                ' detected by EMPTY_DATE_MASK, a stored value counts as absent when DateOrDBNull
-                ' returns DBNull, and filled values are compared after DateOrDBNull.
-                If Not IsDBNull(DateOrDBNull(strConsentDate1)) Then
-                    If DateOrDBNull(strConsentDate1) <> DateOrDBNull(txtConsentDate1.Text) Then
+                ' detected by EMPTY_DATE_MASK, a stored value counts as absent when DateOrNull
+                ' returns DBNull, and filled values are compared after DateOrNull.
+                If Not IsDBNull(DateOrNull(strConsentDate1)) Then
+                    If DateOrNull(strConsentDate1) <> DateOrNull(txtConsentDate1.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate1)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate1)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate2.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate2)) Then
-                    If DateOrDBNull(strConsentDate2) <> DateOrDBNull(txtConsentDate2.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate2)) Then
+                    If DateOrNull(strConsentDate2) <> DateOrNull(txtConsentDate2.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate2)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate2)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate3.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate3)) Then
-                    If DateOrDBNull(strConsentDate3) <> DateOrDBNull(txtConsentDate3.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate3)) Then
+                    If DateOrNull(strConsentDate3) <> DateOrNull(txtConsentDate3.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate3)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate3)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate4.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate4)) Then
-                    If DateOrDBNull(strConsentDate4) <> DateOrDBNull(txtConsentDate4.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate4)) Then
+                    If DateOrNull(strConsentDate4) <> DateOrNull(txtConsentDate4.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate4)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate4)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate5.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate5)) Then
-                    If DateOrDBNull(strConsentDate5) <> DateOrDBNull(txtConsentDate5.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate5)) Then
+                    If DateOrNull(strConsentDate5) <> DateOrNull(txtConsentDate5.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate5)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate5)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate6.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate6)) Then
-                    If DateOrDBNull(strConsentDate6) <> DateOrDBNull(txtConsentDate6.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate6)) Then
+                    If DateOrNull(strConsentDate6) <> DateOrNull(txtConsentDate6.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate6)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate6)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate7.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate7)) Then
-                    If DateOrDBNull(strConsentDate7) <> DateOrDBNull(txtConsentDate7.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate7)) Then
+                    If DateOrNull(strConsentDate7) <> DateOrNull(txtConsentDate7.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate7)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate7)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate8.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate8)) Then
-                    If DateOrDBNull(strConsentDate8) <> DateOrDBNull(txtConsentDate8.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate8)) Then
+                    If DateOrNull(strConsentDate8) <> DateOrNull(txtConsentDate8.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate8)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate8)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate9.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate9)) Then
-                    If DateOrDBNull(strConsentDate9) <> DateOrDBNull(txtConsentDate9.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate9)) Then
+                    If DateOrNull(strConsentDate9) <> DateOrNull(txtConsentDate9.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate9)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate9)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate10.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate10)) Then
-                    If DateOrDBNull(strConsentDate10) <> DateOrDBNull(txtConsentDate10.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate10)) Then
+                    If DateOrNull(strConsentDate10) <> DateOrNull(txtConsentDate10.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate10)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate10)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate11.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate11)) Then
-                    If DateOrDBNull(strConsentDate11) <> DateOrDBNull(txtConsentDate11.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate11)) Then
+                    If DateOrNull(strConsentDate11) <> DateOrNull(txtConsentDate11.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate11)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate11)) Then
                     PatientDirty = True
                 End If
             End If
             If txtConsentDate12.Text <> EMPTY_DATE_MASK Then
-                If Not IsDBNull(DateOrDBNull(strConsentDate12)) Then
-                    If DateOrDBNull(strConsentDate12) <> DateOrDBNull(txtConsentDate12.Text) Then
+                If Not IsDBNull(DateOrNull(strConsentDate12)) Then
+                    If DateOrNull(strConsentDate12) <> DateOrNull(txtConsentDate12.Text) Then
                         PatientDirty = True
                     End If
                 Else
                     PatientDirty = True
                 End If
             Else
-                If Not IsDBNull(DateOrDBNull(strConsentDate12)) Then
+                If Not IsDBNull(DateOrNull(strConsentDate12)) Then
                     PatientDirty = True
                 End If
             End If

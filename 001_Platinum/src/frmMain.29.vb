@@ -117,7 +117,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' Any exception from the reload or the search ends up here, and the user sees
             ' ex.Message.
-            ShowErrorMessage(Me, "Error whilst retrieving Clinician list.", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "Error whilst retrieving Clinician list.", ex.Message, True, "")
             Me.Cursor = Cursors.Default
         End Try
     End Sub
@@ -140,21 +140,21 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmbLastName_Leave(sender As Object, e As EventArgs) Handles cmbLastName.Leave
-        ' Every Leave handler follows this pattern. Prefixing "" to the result of SafeTrim means
+        ' Every Leave handler follows this pattern. Prefixing "" to the result of Trim means
         ' the Text property is never set to Nothing.
-        cmbLastName.Text = "" & SafeTrim(cmbLastName.Text)
+        cmbLastName.Text = "" & Trim(cmbLastName.Text)
     End Sub
 
     Private Sub cmbFirstName_Leave(sender As Object, e As EventArgs) Handles cmbFirstName.Leave
-        cmbFirstName.Text = "" & SafeTrim(cmbFirstName.Text)
+        cmbFirstName.Text = "" & Trim(cmbFirstName.Text)
     End Sub
 
     Private Sub cmbClinician_Leave(sender As Object, e As EventArgs) Handles cmbClinician.Leave
-        cmbClinician.Text = "" & SafeTrim(cmbClinician.Text)
+        cmbClinician.Text = "" & Trim(cmbClinician.Text)
     End Sub
 
     Private Sub cmbMiddleName_Leave(sender As Object, e As EventArgs) Handles cmbMiddleName.Leave
-        cmbMiddleName.Text = "" & SafeTrim(cmbMiddleName.Text)
+        cmbMiddleName.Text = "" & Trim(cmbMiddleName.Text)
     End Sub
 
     Private Sub cmbEthnicity_GotFocus(sender As Object, e As EventArgs) Handles cmbEthnicity.GotFocus
@@ -165,13 +165,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmbEthnicity_Leave(sender As Object, e As EventArgs) Handles cmbEthnicity.Leave
-        cmbEthnicity.Text = "" & SafeTrim(cmbEthnicity.Text)
+        cmbEthnicity.Text = "" & Trim(cmbEthnicity.Text)
     End Sub
 
     Private Sub cmbSex_Leave(sender As Object, e As EventArgs) Handles cmbSex.Leave
         ' Trimming happens before the check, so a value that is only spaces becomes empty and
         ' skips validation.
-        cmbSex.Text = "" & SafeTrim(cmbSex.Text)
+        cmbSex.Text = "" & Trim(cmbSex.Text)
         ' An empty sex field is allowed and is never checked.
         If cmbSex.Text <> "" Then
             If IsValidSex(cmbSex.Text) = False Then
@@ -191,15 +191,15 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtTitle_Leave(sender As Object, e As EventArgs) Handles txtTitle.Leave
-        txtTitle.Text = "" & SafeTrim(txtTitle.Text)
+        txtTitle.Text = "" & Trim(txtTitle.Text)
     End Sub
 
     Private Sub txtPreviousName_Leave(sender As Object, e As EventArgs) Handles txtPreviousName.Leave
-        txtPreviousName.Text = "" & SafeTrim(txtPreviousName.Text)
+        txtPreviousName.Text = "" & Trim(txtPreviousName.Text)
     End Sub
 
     Private Sub txtKnownAs_Leave(sender As Object, e As EventArgs) Handles txtKnownAs.Leave
-        txtKnownAs.Text = "" & SafeTrim(txtKnownAs.Text)
+        txtKnownAs.Text = "" & Trim(txtKnownAs.Text)
     End Sub
 
     Private Sub cmbRefClinician_GotFocus(sender As Object, e As EventArgs) Handles cmbRefClinician.GotFocus
@@ -211,95 +211,95 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmbRefClinician_Leave(sender As Object, e As EventArgs) Handles cmbRefClinician.Leave
-        cmbRefClinician.Text = "" & SafeTrim(cmbRefClinician.Text)
+        cmbRefClinician.Text = "" & Trim(cmbRefClinician.Text)
     End Sub
 
     Private Sub txtNationality_Leave(sender As Object, e As EventArgs) Handles txtNationality.Leave
-        txtNationality.Text = "" & SafeTrim(txtNationality.Text)
+        txtNationality.Text = "" & Trim(txtNationality.Text)
     End Sub
 
     Private Sub txtAddress1_Leave(sender As Object, e As EventArgs) Handles txtAddress1.Leave
-        txtAddress1.Text = "" & SafeTrim(txtAddress1.Text)
+        txtAddress1.Text = "" & Trim(txtAddress1.Text)
     End Sub
 
     Private Sub txtAddress2_Leave(sender As Object, e As EventArgs) Handles txtAddress2.Leave
-        txtAddress2.Text = "" & SafeTrim(txtAddress2.Text)
+        txtAddress2.Text = "" & Trim(txtAddress2.Text)
     End Sub
 
     Private Sub txtAddress3_Leave(sender As Object, e As EventArgs) Handles txtAddress3.Leave
-        txtAddress3.Text = "" & SafeTrim(txtAddress3.Text)
+        txtAddress3.Text = "" & Trim(txtAddress3.Text)
     End Sub
 
     Private Sub txtTown_Leave(sender As Object, e As EventArgs) Handles txtTown.Leave
-        txtTown.Text = "" & SafeTrim(txtTown.Text)
+        txtTown.Text = "" & Trim(txtTown.Text)
     End Sub
 
     Private Sub txtCounty_Leave(sender As Object, e As EventArgs) Handles txtCounty.Leave
-        txtCounty.Text = "" & SafeTrim(txtCounty.Text)
+        txtCounty.Text = "" & Trim(txtCounty.Text)
     End Sub
 
     Private Sub txtPostcode_Leave(sender As Object, e As EventArgs) Handles txtPostcode.Leave
-        txtPostcode.Text = "" & SafeTrim(txtPostcode.Text)
+        txtPostcode.Text = "" & Trim(txtPostcode.Text)
     End Sub
 
     Private Sub txtHomePhone_Leave(sender As Object, e As EventArgs) Handles txtHomePhone.Leave
-        txtHomePhone.Text = "" & SafeTrim(txtHomePhone.Text)
+        txtHomePhone.Text = "" & Trim(txtHomePhone.Text)
     End Sub
 
     Private Sub txtWorkPhone_Leave(sender As Object, e As EventArgs) Handles txtWorkPhone.Leave
-        txtWorkPhone.Text = "" & SafeTrim(txtWorkPhone.Text)
+        txtWorkPhone.Text = "" & Trim(txtWorkPhone.Text)
     End Sub
 
     Private Sub txtMobilePhone_Leave(sender As Object, e As EventArgs) Handles txtMobilePhone.Leave
-        txtMobilePhone.Text = "" & SafeTrim(txtMobilePhone.Text)
+        txtMobilePhone.Text = "" & Trim(txtMobilePhone.Text)
     End Sub
 
     Private Sub txtEmail_Leave(sender As Object, e As EventArgs) Handles txtEmail.Leave
-        txtEmail.Text = "" & SafeTrim(txtEmail.Text)
+        txtEmail.Text = "" & Trim(txtEmail.Text)
     End Sub
 
     Private Sub txtOccupation_Leave(sender As Object, e As EventArgs) Handles txtOccupation.Leave
-        txtOccupation.Text = "" & SafeTrim(txtOccupation.Text)
+        txtOccupation.Text = "" & Trim(txtOccupation.Text)
     End Sub
 
     Private Sub txtEmployer_Leave(sender As Object, e As EventArgs) Handles txtEmployer.Leave
-        txtEmployer.Text = "" & SafeTrim(txtEmployer.Text)
+        txtEmployer.Text = "" & Trim(txtEmployer.Text)
     End Sub
 
     Private Sub txtNextOfKin_Leave(sender As Object, e As EventArgs) Handles txtNextOfKin.Leave
-        txtNextOfKin.Text = "" & SafeTrim(txtNextOfKin.Text)
+        txtNextOfKin.Text = "" & Trim(txtNextOfKin.Text)
     End Sub
 
     Private Sub txtNOKRelationship_Leave(sender As Object, e As EventArgs) Handles txtNOKRelationship.Leave
-        txtNOKRelationship.Text = "" & SafeTrim(txtNOKRelationship.Text)
+        txtNOKRelationship.Text = "" & Trim(txtNOKRelationship.Text)
     End Sub
 
     Private Sub txtNOKPhone_Leave(sender As Object, e As EventArgs) Handles txtNOKPhone.Leave
-        txtNOKPhone.Text = "" & SafeTrim(txtNOKPhone.Text)
+        txtNOKPhone.Text = "" & Trim(txtNOKPhone.Text)
     End Sub
 
     Private Sub txtNOKAddress_Leave(sender As Object, e As EventArgs) Handles txtNOKAddress.Leave
-        txtNOKAddress.Text = "" & SafeTrim(txtNOKAddress.Text)
+        txtNOKAddress.Text = "" & Trim(txtNOKAddress.Text)
     End Sub
 
     Private Sub txtInsurer_Leave(sender As Object, e As EventArgs) Handles txtInsurer.Leave
-        txtInsurer.Text = "" & SafeTrim(txtInsurer.Text)
+        txtInsurer.Text = "" & Trim(txtInsurer.Text)
     End Sub
 
     Private Sub txtPolicyNumber_Leave(sender As Object, e As EventArgs) Handles txtPolicyNumber.Leave
-        txtPolicyNumber.Text = "" & SafeTrim(txtPolicyNumber.Text)
+        txtPolicyNumber.Text = "" & Trim(txtPolicyNumber.Text)
     End Sub
 
     Private Sub txtAuthorisationCode_Leave(sender As Object, e As EventArgs) Handles txtAuthorisationCode.Leave
-        txtAuthorisationCode.Text = "" & SafeTrim(txtAuthorisationCode.Text)
+        txtAuthorisationCode.Text = "" & Trim(txtAuthorisationCode.Text)
     End Sub
 
     Private Sub txtSchemeName_Leave(sender As Object, e As EventArgs) Handles txtSchemeName.Leave
-        txtSchemeName.Text = "" & SafeTrim(txtSchemeName.Text)
+        txtSchemeName.Text = "" & Trim(txtSchemeName.Text)
     End Sub
 
     Private Sub txtComments_Leave(sender As Object, e As EventArgs) Handles txtComments.Leave
-        txtComments.Text = "" & SafeTrim(txtComments.Text)
+        txtComments.Text = "" & Trim(txtComments.Text)
     End Sub
 
     Private Sub cmbRefGP_GotFocus(sender As Object, e As EventArgs) Handles cmbRefGP.GotFocus
@@ -311,7 +311,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmbRefGP_Leave(sender As Object, e As EventArgs) Handles cmbRefGP.Leave
-        cmbRefGP.Text = "" & SafeTrim(cmbRefGP.Text)
+        cmbRefGP.Text = "" & Trim(cmbRefGP.Text)
     End Sub
 
     Private Sub cmbGPPractice_GotFocus(sender As Object, e As EventArgs) Handles cmbGPPractice.GotFocus
@@ -323,7 +323,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmbGPPractice_Leave(sender As Object, e As EventArgs) Handles cmbGPPractice.Leave
-        cmbGPPractice.Text = "" & SafeTrim(cmbGPPractice.Text)
+        cmbGPPractice.Text = "" & Trim(cmbGPPractice.Text)
     End Sub
 
     ''' <summary>

@@ -53,10 +53,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtJobTitle_1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtJobTitle_1.Leave
-        ' The text is passed through checkquote every time focus leaves, so the box keeps that
+        ' The text is passed through CleanInput every time focus leaves, so the box keeps that
         ' result rather than what was typed. Prefixing "" turns a Nothing result into an empty
         ' string.
-        txtJobTitle_1.Text = "" & checkquote(txtJobTitle_1.Text)
+        txtJobTitle_1.Text = "" & CleanInput(txtJobTitle_1.Text)
     End Sub
 
     Private Sub txtOccupation_1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOccupation_1.GotFocus
@@ -71,7 +71,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtOccupation_1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOccupation_1.Leave
-        txtOccupation_1.Text = "" & checkquote(txtOccupation_1.Text)
+        txtOccupation_1.Text = "" & CleanInput(txtOccupation_1.Text)
     End Sub
 
     Private Sub txtEmployerName_1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmployerName_1.GotFocus
@@ -83,7 +83,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtEmployerName_1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmployerName_1.Leave
-        txtEmployerName_1.Text = "" & checkquote(txtEmployerName_1.Text)
+        txtEmployerName_1.Text = "" & CleanInput(txtEmployerName_1.Text)
     End Sub
 
     Private Sub txtAddressLine1_3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine1_3.GotFocus
@@ -95,7 +95,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAddressLine1_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine1_3.Leave
-        txtAddressLine1_3.Text = "" & checkquote(txtAddressLine1_3.Text)
+        txtAddressLine1_3.Text = "" & CleanInput(txtAddressLine1_3.Text)
     End Sub
 
     Private Sub txtAddressLine2_3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine2_3.GotFocus
@@ -107,7 +107,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAddressLine2_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine2_3.Leave
-        txtAddressLine2_3.Text = "" & checkquote(txtAddressLine2_3.Text)
+        txtAddressLine2_3.Text = "" & CleanInput(txtAddressLine2_3.Text)
     End Sub
 
     Private Sub txtAddressLine3_3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine3_3.GotFocus
@@ -119,7 +119,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAddressLine3_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine3_3.Leave
-        txtAddressLine3_3.Text = "" & checkquote(txtAddressLine3_3.Text)
+        txtAddressLine3_3.Text = "" & CleanInput(txtAddressLine3_3.Text)
     End Sub
 
     Private Sub txtAddressLine4_3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine4_3.GotFocus
@@ -131,7 +131,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAddressLine4_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAddressLine4_3.Leave
-        txtAddressLine4_3.Text = "" & checkquote(txtAddressLine4_3.Text)
+        txtAddressLine4_3.Text = "" & CleanInput(txtAddressLine4_3.Text)
     End Sub
 
     Private Sub txtRemarks1_3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRemarks1_3.GotFocus
@@ -143,7 +143,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtRemarks1_3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRemarks1_3.Leave
-        txtRemarks1_3.Text = "" & checkquote(txtRemarks1_3.Text)
+        txtRemarks1_3.Text = "" & CleanInput(txtRemarks1_3.Text)
     End Sub
 
     Private Sub txtPost3_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPost3.GotFocus
@@ -155,7 +155,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtPost3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPost3.Leave
-        txtPost3.Text = "" & checkquote(txtPost3.Text)
+        txtPost3.Text = "" & CleanInput(txtPost3.Text)
     End Sub
 
     Private Sub txtYearsOfService_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtYearsOfService.GotFocus

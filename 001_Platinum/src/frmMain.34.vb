@@ -192,15 +192,15 @@ Partial Public Class frmMain
         ' Now execute the statement.
         Try
             ' Set up new command to execute select 
-            Dim cmd As New SqlCommand(strSQL, g_dbConnection)
+            Dim cmd As New SqlCommand(strSQL, gConnection)
             ' Both parameters are added for every mode so one command serves all queries. Only the
             ' patients query references @Param2.
             cmd.Parameters.AddWithValue("@Param1", strParam1)
             cmd.Parameters.AddWithValue("@Param2", strParam2)
 
             ' Open the connection
-            If g_dbConnection.State <> ConnectionState.Open Then
-                g_dbConnection.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
 
             ' Execute the command 
@@ -292,18 +292,18 @@ Partial Public Class frmMain
             reader.Close()
 
         Catch ex As Exception
-            ShowErrorMessage(Me, LANG_MSG_ERROR_LOADING_LIST, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, LANG_MSG_ERROR_LOADING_LIST, ex.Message, True, "")
         End Try
         ' The connection is closed whether the load succeeded or failed, and is reopened by the
         ' next search.
-        g_dbConnection.Close()
+        gConnection.Close()
     End Sub
 #End Region
 
 #Region "Click Events"
     Private Sub ModifyReferringContactInfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Modify Referring contact information.
-        gInitializeForm(frmReferringProvider, False)
+        FormAlreadyOpen(frmReferringProvider, False)
         frmReferringProvider.Show()
 
     End Sub
@@ -314,7 +314,7 @@ Partial Public Class frmMain
 
     Private Sub ModifyInsuranceContactInfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Modify Insurance company contact information.
-        gInitializeForm(frmInsuranceCompany, False)
+        FormAlreadyOpen(frmInsuranceCompany, False)
         frmInsuranceCompany.Show()
     End Sub
 
@@ -378,7 +378,7 @@ Partial Public Class frmMain
             gSchedulingRefreshAvailabilityGrid()
 
         Catch ex As Exception
-            ShowErrorMessage(Me, LANG_UNABLE_TO_CREATE_EVENT, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, LANG_UNABLE_TO_CREATE_EVENT, ex.Message, True, "")
         End Try
     End Sub
 

@@ -57,7 +57,7 @@ Partial Public Class frmMain
         End If
         Dim DetailsMode As Boolean
         ' DetailsMode is True only for a recurring appointment that is not yet in storage.
-        If apt.IsRecurring = True AndAlso schedulerStorage.Appointments.IsNewAppointment(apt) = True Then
+        If apt.IsRecurring = True AndAlso SchedulerStorage1.Appointments.IsNewAppointment(apt) = True Then
             DetailsMode = True
         Else
             DetailsMode = False
@@ -132,19 +132,19 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdReferringProviders_Click(sender As System.Object, e As System.EventArgs) Handles btnReferredBy.Click
-        LoadForm(frmReferringProvider, False)
+        FormAlreadyOpen(frmReferringProvider, False)
         frmReferringProvider.Show()
-        If cboReferringProvider.Text <> "" Then frmReferringProvider.cboLookup.Text = cboReferringProvider.Text
+        If cboReferringProvider.Text <> "" Then frmReferringProvider.cboProviders.Text = cboReferringProvider.Text
     End Sub
 
     Private Sub cmdInsuranceCompanies2_Click(sender As System.Object, e As System.EventArgs) Handles btnSecondaryInsuranceCompany.Click
-        LoadForm(frmInsuranceCompany, False)
+        FormAlreadyOpen(frmInsuranceCompany, False)
         frmInsuranceCompany.Show()
         If cboSecondaryInsuranceCompany.Text <> "" Then frmInsuranceCompany.txtInsuranceCompany.Text = cboSecondaryInsuranceCompany.Text
     End Sub
 
     Private Sub cmdInsuranceCompanies_Click(sender As System.Object, e As System.EventArgs) Handles btnInsuranceCompany.Click
-        LoadForm(frmInsuranceCompany, False)
+        FormAlreadyOpen(frmInsuranceCompany, False)
         frmInsuranceCompany.Show()
         If cboPrimaryInsuranceCompany.Text <> "" Then frmInsuranceCompany.txtInsuranceCompany.Text = cboPrimaryInsuranceCompany.Text
     End Sub
@@ -229,7 +229,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub barDisplayPatientInfo_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbOptions.ItemClick, bbOutOfOffice.ItemClick
-        LoadForm(frmOptions, False)
+        FormAlreadyOpen(frmOptions, False)
         frmOptions.Show()
     End Sub
 
@@ -304,7 +304,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub barLocations_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbLocations.ItemClick
-        LoadForm(frmLocations, False)
+        FormAlreadyOpen(frmLocations, False)
         Me.Cursor = Cursors.WaitCursor
         frmLocations.Show()
         Me.Cursor = Cursors.Default
@@ -327,16 +327,16 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub barProviders_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbResources.ItemClick
-        LoadForm(frmProviders, False)
+        FormAlreadyOpen(frmProviders, False)
         Me.Cursor = Cursors.WaitCursor
         frmProviders.Show()
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub barUsers_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbUsers.ItemClick
-        ' Here the wait cursor covers both LoadForm and Show.
+        ' Here the wait cursor covers both FormAlreadyOpen and Show.
         Me.Cursor = Cursors.WaitCursor
-        LoadForm(frmUsers, False)
+        FormAlreadyOpen(frmUsers, False)
         frmUsers.Show()
 
         Me.Cursor = Cursors.Default
@@ -344,7 +344,7 @@ Partial Public Class frmMain
 
     Private Sub barReferringProvider_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbReferringResources.ItemClick
         Me.Cursor = Cursors.WaitCursor
-        LoadForm(frmReferringProvider, False)
+        FormAlreadyOpen(frmReferringProvider, False)
         frmReferringProvider.Show()
 
         Me.Cursor = Cursors.Default
@@ -352,7 +352,7 @@ Partial Public Class frmMain
 
     Private Sub barInsuranceCompany_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbInsuranceCompanies.ItemClick
         Me.Cursor = Cursors.WaitCursor
-        LoadForm(frmInsuranceCompany, False)
+        FormAlreadyOpen(frmInsuranceCompany, False)
         frmInsuranceCompany.Show()
 
         Me.Cursor = Cursors.Default

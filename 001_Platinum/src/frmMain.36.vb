@@ -27,7 +27,7 @@ Partial Public Class frmMain
 
     Private Sub ToolBarButton1_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
         Me.Cursor = Cursors.WaitCursor
-        SetFormDisplay(frmDataCenter, False)
+        FormAlreadyOpen(frmDataCenter, False)
         frmDataCenter.Show()
         Me.Cursor = Cursors.Default
     End Sub
@@ -113,8 +113,8 @@ Partial Public Class frmMain
                 End If
             Next
         Catch ex As Exception
-            cnMain.Close()
-            HandleError(Me, "", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "", ex.Message, True, "")
 
         End Try
 
@@ -156,8 +156,8 @@ Partial Public Class frmMain
 
 
         Catch ex As System.Exception
-            cnMain.Close()
-            HandleError(Me, "", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "", ex.Message, True, "")
 
         End Try
 
@@ -302,11 +302,11 @@ Partial Public Class frmMain
 
             'execute the sql statement
             objcommand = New SqlClient.SqlCommand
-            If cnMain.State = ConnectionState.Closed Then
-                cnMain.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
 
-            objcommand.Connection = cnMain
+            objcommand.Connection = gConnection
             objcommand.CommandText = SQL
             objcommand.Parameters.AddWithValue("@UserID", startPos)
             objcommand.Parameters.AddWithValue("@ScheduleID", endPos)
@@ -325,10 +325,10 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            HandleError(Me, "", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "", ex.Message, True, "")
 
         End Try
-        cnMain.Close()
+        gConnection.Close()
 
         ' This runs even when saving failed, because the Catch does not leave the method.
         ApplyResourcesToScheduleEvents()
@@ -357,7 +357,7 @@ Partial Public Class frmMain
         strCommunityName = ""
         'create a new command object since refreshing text
         'message member status records on any update action
-        objcommand = New SqlClient.SqlCommand(strSQL, cnMain)
+        objcommand = New SqlClient.SqlCommand(strSQL, gConnection)
         objcommand.Parameters.AddWithValue("@UserId", vlngUserUniqueID)
         Try
             'setup the command object to execute the stored procedure 
@@ -365,7 +365,7 @@ Partial Public Class frmMain
             objcommand.CommandType = CommandType.StoredProcedure
             ' The connection is opened only when closed and is always closed at the end of this
             ' method, so callers cannot rely on it staying open.
-            If cnMain.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 objcommand.Connection.Open()
             End If
 
@@ -402,12 +402,12 @@ Partial Public Class frmMain
                 Next
             Next
         Catch ex As Exception
-            HandleError(Me, "", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "", ex.Message, True, "")
 
         End Try
         'close objects and local connection
         objcommand = Nothing
-        cnMain.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub ApplyResourcesToScheduleEvents()
@@ -436,7 +436,7 @@ Partial Public Class frmMain
         Next
 
         'close objects and local connection
-        cnMain.Close()
+        gConnection.Close()
         objcommand.Dispose()
         Me.Cursor = Cursors.Default
     End Sub

@@ -20,12 +20,12 @@ Partial Public Class frmMain
     Private Sub updateRespo(ByVal respo As String)
         Dim checking As String = ""
         Dim cmd As New SqlCommand
-        If conn.cn.State = ConnectionState.Closed Then conn.cn.Open()
-        cmd.Connection = conn.cn
+        If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+        cmd.Connection = gConnection
         checking = EncodedStrings.GetString(156346)
         Try
             cmd.CommandText = checking
-            cmd.Parameters.AddWithValue(EncodedStrings.GetString(4050), conn.LogId)
+            cmd.Parameters.AddWithValue(EncodedStrings.GetString(4050), gLoginID)
             cmd.Parameters.AddWithValue(EncodedStrings.GetString(104049), respo)
             Dim rdr As Object
             ' The scalar result is discarded, so the command is run only for its effect.
@@ -33,30 +33,30 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' The cursor is reset so it is not left busy while the error message is shown.
             Cursor = Cursors.Default
-            conn.ShowMessage(Me, EncodedStrings.GetString(156500), ex.Message, True, "")
+            CreateErrorEMailMessage(Me, EncodedStrings.GetString(156500), ex.Message, True, "")
         End Try
     End Sub
 
 
     Private Sub updatePatientClinic()
         Dim cmd As New SqlCommand(EncodedStrings.GetString(156523), _
-                                  conn.cn)
+                                  gConnection)
         Dim result As Integer = 0
         Try
-            If conn.cn.State <> ConnectionState.Open Then
-                conn.cn.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
-            cmd.Parameters.AddWithValue(EncodedStrings.GetString(156586), conn.LogId)
+            cmd.Parameters.AddWithValue(EncodedStrings.GetString(156586), gLoginID)
             cmd.CommandType = CommandType.StoredProcedure
             ' A Nothing result converts to 0, so only an explicit 1 shows the message.
             result = cmd.ExecuteScalar()
-            conn.cn.Close()
+            gConnection.Close()
             cmd.Dispose()
             If result = 1 Then
-                conn.ShowMessage(Me, EncodedStrings.GetString(107314), EncodedStrings.GetString(107314), False, EncodedStrings.GetString(107387))
+                CreateErrorEMailMessage(Me, EncodedStrings.GetString(107314), EncodedStrings.GetString(107314), False, EncodedStrings.GetString(107387))
             End If
         Catch ex As Exception
-            conn.ShowMessage(Me, EncodedStrings.GetString(156595), ex.Message, True, "")
+            CreateErrorEMailMessage(Me, EncodedStrings.GetString(156595), ex.Message, True, "")
         End Try
     End Sub
 
@@ -69,11 +69,11 @@ Partial Public Class frmMain
         Dim sqlRdr As SqlDataReader
         Dim command As String
         command = EncodedStrings.GetString(156648)
-        Dim cmd As New SqlCommand(command, conn.cn)
-        cmd.Parameters.AddWithValue(EncodedStrings.GetString(4050), conn.LogId)
+        Dim cmd As New SqlCommand(command, gConnection)
+        cmd.Parameters.AddWithValue(EncodedStrings.GetString(4050), gLoginID)
         Try
             cmd.CommandType = CommandType.StoredProcedure
-            If conn.cn.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             sqlRdr = cmd.ExecuteReader
             If sqlRdr.Read Then
                 retVal = True
@@ -82,10 +82,10 @@ Partial Public Class frmMain
             End If
             sqlRdr.Close()
         Catch ex As Exception
-            conn.ShowMessage(Me, EncodedStrings.GetString(156689), ex.Message, True, "")
+            CreateErrorEMailMessage(Me, EncodedStrings.GetString(156689), ex.Message, True, "")
         End Try
         cmd = Nothing
-        conn.cn.Close()
+        gConnection.Close()
         Return retVal
     End Function
 
@@ -149,16 +149,16 @@ Partial Public Class frmMain
         Dim adp As SqlDataAdapter = New SqlDataAdapter
         adp.SelectCommand = _
             New SqlCommand(EncodedStrings.GetString(156730), _
-                           conn.cn)
+                           gConnection)
         Try
-            If conn.cn.State <> ConnectionState.Open Then
-                conn.cn.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
             adp.SelectCommand.CommandType = CommandType.StoredProcedure
             adp.SelectCommand.Parameters.AddWithValue(EncodedStrings.GetString(46849), userId)
             Dim count As Integer = adp.Fill(resultList, EncodedStrings.GetString(156767))
             adp.Dispose()
-            conn.cn.Close()
+            gConnection.Close()
             Dim dt As DataTable = resultList.Tables(EncodedStrings.GetString(156767))
             If dt.Rows.Count > 0 Then
                 Dim retrievedResourceIds As Integer
@@ -184,8 +184,8 @@ Partial Public Class frmMain
             dt = Nothing
             resultList.Dispose()
         Catch ex As Exception
-            conn.ShowMessage(Me, EncodedStrings.GetString(156843), ex.Message, True, "")
-            conn.cn.Close()
+            CreateErrorEMailMessage(Me, EncodedStrings.GetString(156843), ex.Message, True, "")
+            gConnection.Close()
         End Try
     End Sub
 
@@ -285,7 +285,7 @@ Partial Public Class frmMain
     Private Sub bbiTimeLine_ItemClick(ByVal sender As System.Object, _
                                       ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
         Handles bbiTimeLine.ItemClick
-        conn.PrepareForm(frmCalendar, False)
+        FormAlreadyOpen(frmCalendar, False)
         frmCalendar.Show()
     End Sub
 

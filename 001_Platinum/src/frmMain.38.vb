@@ -274,7 +274,7 @@ Partial Public Class frmMain
         Catch ex As System.Exception
             ' A failed insert is logged and the method carries on, so the combo is still reset and
             ' the calendar is still reloaded.
-            General.WriteException(Me, "Error accessing Database.", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "Error accessing Database.", ex.Message, True, "")
         End Try
         ' The type goes back to the first item so the next booking starts with no choice carried
         ' over.

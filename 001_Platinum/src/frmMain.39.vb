@@ -163,7 +163,7 @@ Partial Public Class frmMain
     Public Sub LoadCategoryColorsToContextMenu()
         Dim SQLLoadCategoryItems As String
         SQLLoadCategoryItems = rs.GetString("strLoadCategoryItems")
-        Dim cmdLoadCategoryItems As New SqlCommand(SQLLoadCategoryItems, cnnPlatinum)
+        Dim cmdLoadCategoryItems As New SqlCommand(SQLLoadCategoryItems, gConnection)
         Dim nColorIndex As Integer = 0
         Dim readerdata As SqlDataReader
         Dim valuedata As String = ""
@@ -173,7 +173,7 @@ Partial Public Class frmMain
         End With
         cmdLoadCategoryItems.CommandType = CommandType.StoredProcedure
         Try
-            If cnnPlatinum.State = ConnectionState.Closed Then cmdLoadCategoryItems.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmdLoadCategoryItems.Connection.Open()
             readerdata = cmdLoadCategoryItems.ExecuteReader
             Do While readerdata.Read
                 If Not readerdata.IsDBNull(0) Then
@@ -189,12 +189,12 @@ Partial Public Class frmMain
             ' The shared connection is closed on every path, even when it was already open before
             ' this method ran.
             cmdLoadCategoryItems = Nothing
-            cnnPlatinum.Close()
+            gConnection.Close()
         Catch ex As Exception
-            famMessagebox(Me, rs.GetString("strAppointmentCategory"), ex.Message, True)
+            CreateErrorEMailMessage(Me, rs.GetString("strAppointmentCategory"), ex.Message, True, "")
         End Try
         cmdLoadCategoryItems = Nothing
-        cnnPlatinum.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub cmbContextMenuCategory_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbContextMenuCategory.DropDownClosed
@@ -246,19 +246,19 @@ Partial Public Class frmMain
         ' must end where the id belongs.
         Dim SQL As String = rs.GetString("strUpdateAppointmentDescription") & CStr(aptID)
         Try
-            If cnnPlatinum.State = ConnectionState.Closed Then
-                cnnPlatinum.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim cmdUpdateDescription As New SqlCommand(SQL, cnnPlatinum)
+            Dim cmdUpdateDescription As New SqlCommand(SQL, gConnection)
             cmdUpdateDescription.CommandType = CommandType.Text
             ' The description goes in as a parameter, not as part of the statement text.
             cmdUpdateDescription.Parameters.AddWithValue(rs.GetString("strDescriptionParameter"), strDescription)
             cmdUpdateDescription.ExecuteScalar()
             cmdUpdateDescription = Nothing
-            cnnPlatinum.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnnPlatinum.Close()
-            famMessagebox(Me, rs.GetString("strUpdateDescriptionFailed"), ex.Message, True)
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, rs.GetString("strUpdateDescriptionFailed"), ex.Message, True, "")
         End Try
     End Sub
 
@@ -267,19 +267,19 @@ Partial Public Class frmMain
         Dim SQL As String = rs.GetString("strGetAppointmentDescription") & CStr(aptID)
         strDescription = ""
         Try
-            If cnnPlatinum.State = ConnectionState.Closed Then
-                cnnPlatinum.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
-            Dim cmdGetDescription As New SqlCommand(SQL, cnnPlatinum)
+            Dim cmdGetDescription As New SqlCommand(SQL, gConnection)
             cmdGetDescription.CommandType = CommandType.Text
             ' Concatenating with "" turns a Nothing or DBNull result into an empty string. The
             ' same empty string is returned when the read fails.
             strDescription = CStr("" & cmdGetDescription.ExecuteScalar())
             cmdGetDescription = Nothing
-            cnnPlatinum.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnnPlatinum.Close()
-            famMessagebox(Me, rs.GetString("strGetDescriptionFailed"), ex.Message, True)
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, rs.GetString("strGetDescriptionFailed"), ex.Message, True, "")
         End Try
         Return strDescription
     End Function
@@ -349,7 +349,7 @@ Partial Public Class frmMain
             CurrentAppointment.GetAppointmentByUniqueID(aptID)
 
             Dim SQL As String = rs.GetString("strStoredDeletedAppointment")
-            Dim cmdStoreDeletedAppointment As New SqlCommand(SQL, cnnPlatinum)
+            Dim cmdStoreDeletedAppointment As New SqlCommand(SQL, gConnection)
             cmdStoreDeletedAppointment.Parameters.AddWithValue(rs.GetString("strUniqueID"), aptID)
             ' CDate throws on a value it cannot convert, which sends control to the Catch.
             cmdStoreDeletedAppointment.Parameters.AddWithValue(rs.GetString("strAppointmentStartDate"), CDate(CurrentAppointment.AppointmentStartDate))
@@ -371,13 +371,13 @@ Partial Public Class frmMain
             cmdStoreDeletedAppointment.Parameters.AddWithValue(rs.GetString("strAccountID"), CurrentglngAccountID)
             ' Opens the connection only when it is closed, since it is shared with the other
             ' database methods.
-            If cnnPlatinum.State = ConnectionState.Closed Then cmdStoreDeletedAppointment.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmdStoreDeletedAppointment.Connection.Open()
             Dim exec1 As Integer = cmdStoreDeletedAppointment.ExecuteNonQuery
-            cnnPlatinum.Close()
+            gConnection.Close()
             Return True
         Catch ex As Exception
-            cnnPlatinum.Close()
-            famErrorMessagebox(Me, rs.GetString("strErrorInDeletion"), ex.Message, True)
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, rs.GetString("strErrorInDeletion"), ex.Message, True, "")
             ' An archive failure is reported but still returns True, so DeleteAppointment goes on
             ' to delete the appointment.
             Return True

@@ -100,9 +100,9 @@ Partial Public Class frmMain
 
     Private Sub btnLegacy_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbPatientNotesFreeform.ItemClick
         ' The form is loaded first, so its controls exist before they are used below.
-        frm_Loader.LoadForm(frmNotesBasic, False)
+        FormAlreadyOpen(frmNotesBasic, False)
         Me.Cursor = Cursors.WaitCursor
-        frmNotesBasic.cmrDocument.Enabled = False
+        frmNotesBasic.RichEditControl1.Enabled = False
         frmNotesBasic.Show()
         frmNotesBasic.FillPatientComboBoxNotes(True, 0)
         Me.Cursor = Cursors.Default
@@ -143,7 +143,7 @@ Partial Public Class frmMain
                 Try
                     ' If FindString returns -1 for no match, adding 1 gives index 0, the first
                     ' entry.
-                    iAssignedComboIndex = frmNotesBasic.ddlPatientsNotes.FindString(i) + 1
+                    iAssignedComboIndex = frmNotesBasic.cboOrders.FindString(i) + 1
                     frmNotesBasic.cboPatients.SelectedIndex = iAssignedComboIndex
                 Catch ex As Exception
                     frmNotesBasic.cboPatients.SelectedIndex = 0
@@ -167,7 +167,7 @@ Partial Public Class frmMain
                         Dim oProperty As CharacterProperties
                         Dim oSecond As Section
 
-                        oSecond = .cmrDocument.Document.Sections.Item(0)
+                        oSecond = .RichEditControl1.Document.Sections.Item(0)
                         ' Odd is the header used on every page unless different odd and even
                         ' headers are turned on.
                         oSubDoc = oSecond.BeginUpdateHeader(HeaderFooterType.Odd)
@@ -190,19 +190,19 @@ Partial Public Class frmMain
                         oSecond.EndUpdateHeader(oSubDoc)
 
                         Dim doc As Document
-                        doc = frmNotesBasic.cmrDocument.Document
+                        doc = frmNotesBasic.RichEditControl1.Document
                         oSecond = doc.Sections(0)
 
                         oSecond.EndUpdateHeader(oSubDoc)
                     End With
                 Else
                     With frmNotesBasic
-                        .cmrDocument.LoadDocument(fileName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
+                        .RichEditControl1.LoadDocument(fileName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                     End With
                 End If
             End If
         Catch ex As Exception
-            ShowMessageBox(Me, "An error has occured while loading the file.", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "An error has occured while loading the file.", ex.Message, True, "")
         End Try
         ' This comes after the Try/Catch, so a caught load error still clears both flags and
         ' restores the cursor.
@@ -212,7 +212,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnLegacy1_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbPatientNotesLegacy.ItemClick
-        frm_Loader.LoadForm(frmNotesLegacy1, False)
+        FormAlreadyOpen(frmNotesLegacy1, False)
         Me.Cursor = Cursors.WaitCursor
         frmNotesLegacy1.Show()
         Me.Cursor = Cursors.Default
@@ -222,7 +222,7 @@ Partial Public Class frmMain
         Dim oAppointment As clsAppointment
         Dim found As Boolean
 
-        frm_Loader.LoadForm(frmNotesLegacy1, False)
+        FormAlreadyOpen(frmNotesLegacy1, False)
         Dim i As Integer
         Dim iAssignedComboIndex As Integer
 
@@ -240,13 +240,13 @@ Partial Public Class frmMain
 
         iPatientId = oAppointment.PatientId
         Try
-            iAssignedComboIndex = frmNotesLegacy1.ddlPatientsNotes.FindString(i)
-            frmNotesLegacy1.ddlPatients.SelectedIndex = iAssignedComboIndex
+            iAssignedComboIndex = frmNotesLegacy1.cboPatientIndex.FindString(i)
+            frmNotesLegacy1.cboPatient.SelectedIndex = iAssignedComboIndex
         Catch ex As Exception
-            frmNotesLegacy1.ddlPatients.SelectedIndex = 0
+            frmNotesLegacy1.cboPatient.SelectedIndex = 0
         End Try
         ' Locking the combo keeps the saved notes tied to this appointment's patient.
-        frmNotesLegacy1.ddlPatients.Enabled = False
+        frmNotesLegacy1.cboPatient.Enabled = False
         Me.Cursor = Cursors.Default
     End Sub
 

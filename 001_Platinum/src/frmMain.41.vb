@@ -104,43 +104,43 @@ Partial Public Class frmMain
     Private Sub btnZipCodes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbZipCodes.ItemClick
         ' frmZipCodes is shown modeless here. The ShowDialog calls below throw
         ' InvalidOperationException if it is still open from this item.
-        SetupChildForm(frmZipCodes, False)
+        FormAlreadyOpen(frmZipCodes, False)
         Me.Cursor = Cursors.WaitCursor
         frmZipCodes.Show()
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnPatientTrackingAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsAppointments.ItemClick
-        ' All four alert items reuse frmAlerts. Each rewrites lblTitle and LabelControl1 and loads
+        ' All four alert items reuse frmAlerts. Each rewrites lblAlertDescription and LabelControl1 and loads
         ' its own list, so the last item clicked decides what the form shows.
-        SetupChildForm(frmAlerts, True)
+        FormAlreadyOpen(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
-        frmAlerts.lblTitle.Text = "Today's "
+        frmAlerts.lblAlertDescription.Text = "Today's "
         frmAlerts.GetAppointmentAlerts()
         frmAlerts.LabelControl1.Text = "Appointment Alerts"
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnPatientClinicalAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsPatient.ItemClick
-        SetupChildForm(frmAlerts, True)
+        FormAlreadyOpen(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
-        frmAlerts.lblTitle.Text = "Today's Patients' "
+        frmAlerts.lblAlertDescription.Text = "Today's Patients' "
         frmAlerts.GetPatientAlerts()
-        ' The Category column is made read-only only here. The other alert items do not reset it,
+        ' The alert type column is made read-only only here. The other alert items do not reset it,
         ' so it stays read-only after switching lists.
-        frmAlerts.dgvAlert.Columns("Category").ReadOnly = True
+        frmAlerts.dgvAlerts.Columns("colAlertType").ReadOnly = True
         frmAlerts.LabelControl1.Text = (pblnAge65NotifyCaseMgmt & "Patient Clinical Alerts")
         Me.Cursor = Cursors.Default
 
     End Sub
 
     Private Sub btnGeneralAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsGeneral.ItemClick
-        SetupChildForm(frmAlerts, True)
+        FormAlreadyOpen(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
-        frmAlerts.lblTitle.Text = "All General "
+        frmAlerts.lblAlertDescription.Text = "All General "
         frmAlerts.GetGeneralAlerts()
         frmAlerts.LabelControl1.Text = "General Alerts"
         Me.Cursor = Cursors.Default
@@ -148,10 +148,10 @@ Partial Public Class frmMain
 
     Private Sub btnUserAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsUser.ItemClick
 
-        SetupChildForm(frmAlerts, True)
+        FormAlreadyOpen(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
-        frmAlerts.lblTitle.Text = "My "
+        frmAlerts.lblAlertDescription.Text = "My "
         frmAlerts.GetUserAlerts()
         frmAlerts.LabelControl1.Text = "My Alerts"
         Me.Cursor = Cursors.Default
@@ -192,10 +192,10 @@ Partial Public Class frmMain
         cboCityZip.Items.Clear()
         scmd = "SELECT Alphabetical FROM sSchools WHERE School Like "
         Try
-            osqlcmd = New SqlCommand(scmd, mDataCenter.Connection3)
+            osqlcmd = New SqlCommand(scmd, gConnection)
             Dim oParam As SqlParameter = osqlcmd.Parameters.AddWithValue("@School", Trim(txtCity.Text))
             osqlcmd.CommandType = CommandType.StoredProcedure
-            If mDataCenter.Connection3.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 osqlcmd.Connection.Open()
             End If
 
@@ -211,13 +211,13 @@ Partial Public Class frmMain
             End While
             oAdapter.Close()
         Catch ex As Exception
-            mDataCenter.LoadExceptionError(Me, "btnSchoolSearch_Leave--Error loading record. ", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "btnSchoolSearch_Leave--Error loading record. ", ex.Message, True, "")
 
         End Try
 
         ' This runs after the Try whether the query worked or failed, and it closes Connection3
         ' even if the connection was already open before this handler.
-        mDataCenter.Connection3.Close()
+        gConnection.Close()
 
         ' A blank city always clears txtZip, whatever the lookup returned.
         If Trim(txtCity.Text) = "" Then
@@ -272,10 +272,10 @@ Partial Public Class frmMain
         cboCountyZip.Items.Clear()
         scmd = "SELECT Alphabetical FROM sSchools WHERE School Like "
         Try
-            osqlcmd = New SqlCommand(scmd, mDataCenter.Connection3)
+            osqlcmd = New SqlCommand(scmd, gConnection)
             osqlcmd.Parameters.AddWithValue("@School", Trim(txtState.Text))
             osqlcmd.CommandType = CommandType.StoredProcedure
-            If mDataCenter.Connection3.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 osqlcmd.Connection.Open()
             End If
 
@@ -292,11 +292,11 @@ Partial Public Class frmMain
             oAdapter.Close()
         Catch ex As Exception
 
-            mDataCenter.LoadExceptionError(Me, "btnCitySearch_Leave--Error loading record. ", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "btnCitySearch_Leave--Error loading record. ", ex.Message, True, "")
 
         End Try
 
-        mDataCenter.Connection3.Close()
+        gConnection.Close()
     End Sub
 
     Private Sub txtState_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtState.Validated

@@ -23,10 +23,10 @@ Partial Public Class frmMain
     ''' they load.
     ''' </summary>
     Private Sub AlertsToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles statusAlertsExpired.ItemClick
-        Helper.OpenForm(frmAlerts, True)
+        FormAlreadyOpen(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
-        frmAlerts.lblCaption.Text = "Alerts"
+        frmAlerts.Text = "Alerts"
 
         frmAlerts.GetExpiredAlerts()
 
@@ -40,7 +40,7 @@ Partial Public Class frmMain
 
 #Region "Appointment History"
     Private Sub btnAppointmentHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AppointmentHistoryToolStripMenuItem.Click
-        Helper.OpenForm(frmAppointmentHistory, True)
+        FormAlreadyOpen(frmAppointmentHistory, True)
         Me.Cursor = Cursors.WaitCursor
         Dim oAppointment As New clsAppointment
         ' The patient comes from the appointment in _HotID, not from a patient picker, so these
@@ -48,9 +48,9 @@ Partial Public Class frmMain
         oAppointment.GetAppointmentByUniqueID(_HotID)
         Dim _PatientId As Integer = oAppointment.PatientId
         frmAppointmentHistory.GetAllAppointmentHistoryAll(_PatientId)
-        frmAppointmentHistory.txtCheckId.Text = _PatientId
+        frmAppointmentHistory.txtPId.Text = _PatientId
         frmAppointmentHistory.Show()
-        frmAppointmentHistory.Label3.Text = oAppointment.PatientName
+        frmAppointmentHistory.lblPatient.Text = oAppointment.PatientName
         Me.Cursor = Cursors.Default
 
     End Sub
@@ -58,7 +58,7 @@ Partial Public Class frmMain
 
 #Region "Appointment History(Doctor)"
     Private Sub btnAppointmentHistoryDr_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbAppointmentHistory.ItemClick
-        Helper.OpenForm(frmAppointmentHistory, True)
+        FormAlreadyOpen(frmAppointmentHistory, True)
         Me.Cursor = Cursors.WaitCursor
         frmAppointmentHistory.Show()
         ' This is the same form as the patient history, but it shows the doctor picker and loads
@@ -72,21 +72,21 @@ Partial Public Class frmMain
 #Region "New Patient"
 
     Private Sub NewPatientToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles NewPatientToolStripMenuItem.ItemClick
-        frmPatient.Show()
-        frmPatient.lblCaption.Text = "New Patient"
+        btnNewPatient_Click(Me, e)
+        lblPatient.Text = "New Patient"
     End Sub
 #End Region
 
 #Region "Patient Alerts"
 
     Private Sub barbtnPatientAlerts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PatientAlertsToolStripMenuItem.Click, bbPatientAlerts.ItemClick
-        Helper.OpenForm(frmPatientAlerts, True)
+        FormAlreadyOpen(frmPatientAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         Dim oAppointment As New clsAppointment
         oAppointment.GetAppointmentByUniqueID(_HotID)
         frmPatientAlerts.Show()
         GetAllPatientAlerts(oAppointment.PatientId)
-        frmPatientAlerts.Label2.Text = oAppointment.PatientName
+        frmPatientAlerts.lblPatient.Text = oAppointment.PatientName
         Me.Cursor = Cursors.Default
     End Sub
 #End Region
@@ -97,7 +97,7 @@ Partial Public Class frmMain
         Dim objAppointment As New clsAppointment
         objAppointment.GetAppointmentByUniqueID(_HotID)
         Dim _PatientId As Integer = objAppointment.PatientId
-        frmPatient.PatientHeaderReport(_PatientId)
+        frmPatientsForReports.PatientHeaderReport(_PatientId)
 
     End Sub
 #End Region
@@ -106,7 +106,7 @@ Partial Public Class frmMain
 
     Private Sub DailyAttendance_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnDailyAttendance.ItemClick
         Me.Cursor = Cursors.WaitCursor
-        Helper.OpenForm(frmReports, True)
+        FormAlreadyOpen(frmReports, True)
         DailyPatientAttendance()
         Me.Cursor = Cursors.Default
     End Sub
@@ -116,7 +116,7 @@ Partial Public Class frmMain
 #Region "Grab Lost"
     Private Sub barbtnGrabLost_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnGrabLost.ItemClick
         Me.Cursor = Cursors.WaitCursor
-        Helper.OpenForm(frmReports, True)
+        FormAlreadyOpen(frmReports, True)
         GrabLostReport()
 
 
@@ -127,7 +127,7 @@ Partial Public Class frmMain
 #Region "Excess Payment"
     Private Sub barbtnExcessPayment_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnExcessPayment.ItemClick
         Me.Cursor = Cursors.WaitCursor
-        Helper.OpenForm(frmReports, True)
+        FormAlreadyOpen(frmReports, True)
         ExcessPaymentReport()
 
 
@@ -140,11 +140,11 @@ Partial Public Class frmMain
     Private Sub barbtnClaims_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnClaims.ItemClick
         ' Each claims report handler opens frmReportDates with a one-day range of today. Only the
         ' caption, set last, differs between them.
-        Helper.OpenForm(frmReportDates, True)
+        FormAlreadyOpen(frmReportDates, True)
         frmReportDates.Show()
-        frmReportDates.dtpStartDate.DateTime = Today
-        frmReportDates.dtpEndDate.DateTime = Today
-        frmReportDates.lblCaption.Text = "Claim Details"
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
+        frmReportDates.Text = "Claim Details"
 
     End Sub
 #End Region
@@ -152,42 +152,42 @@ Partial Public Class frmMain
 #Region "New Claimed Submitted"
 
     Private Sub barbtnClaimDetails_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnClaimDetails.ItemClick
-        Helper.OpenForm(frmReportDates, True)
+        FormAlreadyOpen(frmReportDates, True)
         frmReportDates.Show()
-        frmReportDates.dtpStartDate.DateTime = Today
-        frmReportDates.dtpEndDate.DateTime = Today
-        frmReportDates.lblCaption.Text = "Claim Details"
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
+        frmReportDates.Text = "Claim Details"
     End Sub
 
     Private Sub barbtnReport_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnReport.ItemClick
         Me.Cursor = Cursors.WaitCursor
-        Helper.OpenForm(frmReports, True)
+        FormAlreadyOpen(frmReports, True)
         LoadReport("")
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnClaimsSubmitted_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnClaimSubmitted.ItemClick
-        Helper.OpenForm(frmReportDates, True)
+        FormAlreadyOpen(frmReportDates, True)
         frmReportDates.Show()
-        frmReportDates.dtpStartDate.DateTime = Today
-        frmReportDates.dtpEndDate.DateTime = Today
-        frmReportDates.lblCaption.Text = "Daily Summary by Payer"
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
+        frmReportDates.Text = "Daily Summary by Payer"
     End Sub
 
     Private Sub btnClaimsPendingDue2_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnClaimsPendingDue2.ItemClick
-        Helper.OpenForm(frmReportDates, True)
+        FormAlreadyOpen(frmReportDates, True)
         frmReportDates.Show()
-        frmReportDates.dtpStartDate.DateTime = Today
-        frmReportDates.dtpEndDate.DateTime = Today
-        frmReportDates.lblCaption.Text = "Claims Pending as at Date"
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
+        frmReportDates.Text = "Claims Pending as at Date"
     End Sub
 
     Private Sub btnClaimsPaid_Click(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnClaimsPaid.ItemClick
-        Helper.OpenForm(frmReportDates, True)
+        FormAlreadyOpen(frmReportDates, True)
         frmReportDates.Show()
-        frmReportDates.dtpStartDate.DateTime = Today
-        frmReportDates.dtpEndDate.DateTime = Today
-        frmReportDates.lblCaption.Text = "Claims Paid"
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
+        frmReportDates.Text = "Claims Paid"
     End Sub
 
 #End Region
@@ -202,14 +202,14 @@ Partial Public Class frmMain
 
 
         Me.Cursor = Cursors.WaitCursor
-        Helper.OpenForm(frmDiagnosis, True)
+        FormAlreadyOpen(frmDiagnosis, True)
         If CurrentPage = "ICD9" Then
             frmDiagnosis.Text = "Add ICD9 Diagnosis"
         End If
 
-        frmDiagnosis.txtGroupId.Text = Id
+        frmDiagnosis.txtPatientId.Text = Id
         frmDiagnosis.Text = "Diagnosis for" + _CurrentCtx + "."
-        frmDiagnosis.txtLoadType.Text = 1
+        frmDiagnosis.txtActivityTypeId.Text = 1
         frmDiagnosis.LoadDiagnosis(1)
         ' The cursor is reset before ShowDialog, because ShowDialog blocks until the diagnosis
         ' form is closed.
@@ -241,19 +241,19 @@ Partial Public Class frmMain
         Else
             Try
                 Dim sql2 As String = "DELETE FROM ZItemPtDiagnosis Where ZSystemID = @ZSystemID"
-                Dim cmd2 As New SqlClient.SqlCommand(sql2, MySQLcon)
+                Dim cmd2 As New SqlClient.SqlCommand(sql2, gConnection)
                 cmd2.Parameters.AddWithValue("@ZSystemID", _PatientDiagnosisCode)
                 ' The shared connection is opened only if it is closed. It is closed again on both
                 ' the success and the error path.
-                If MySQLcon.State = ConnectionState.Closed Then
+                If gConnection.State = ConnectionState.Closed Then
                     cmd2.Connection.Open()
                 End If
                 Dim rowsAffected As Integer = cmd2.ExecuteNonQuery
-                MySQLcon.Close()
+                gConnection.Close()
 
             Catch ex As Exception
-                MySQLcon.Close()
-                DisplayMessage(Me, "Error deleting at selected template", ex.Message, True, "")
+                gConnection.Close()
+                CreateErrorEMailMessage(Me, "Error deleting at selected template", ex.Message, True, "")
 
             End Try
             ' The diagnosis list is reloaded even when the delete failed, so the grid shows what
@@ -267,7 +267,7 @@ Partial Public Class frmMain
 #Region "Data Center"
     Private Sub barbtnDataCenter_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbDataCentr.ItemClick
         Me.Cursor = Cursors.WaitCursor
-        Helper.OpenForm(frmDataCenter, True)
+        FormAlreadyOpen(frmDataCenter, True)
         frmDataCenter.Show()
         Me.Cursor = Cursors.Default
     End Sub

@@ -85,7 +85,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub bbiListDiagnoses_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiListDiagnoses.ItemClick
-        PrepareForm(frmAlerts, True)
+        FormAlreadyOpen(frmAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         ' Show runs before the texts are set, so the form's Load handler runs without them.
         frmAlerts.Show()
@@ -95,30 +95,30 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub bbiAddNewAllergyCurrentDiagnosis_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAddNewAllergyCurrentDiagnosis.ItemClick
-        PrepareForm(frmAddDiagnosis, True)
+        FormAlreadyOpen(frmAddDiagnosis, True)
         Me.Cursor = Cursors.WaitCursor
         frmAddDiagnosis.Show()
         frmAddDiagnosis.ConditionTextBox.Text = "current diagnosis list"
-        ' icdClass follows the code list in use: "1" with LoadDiagnosisCodes, "2" with
+        ' txtActivityTypeId follows the code list in use: "1" with LoadDiagnosisCodes, "2" with
         ' LoadPrescriptionCodes, "3" with LoadProcedureCodes.
-        frmAddDiagnosis.icdClass.Text = "1"
+        frmAddDiagnosis.txtActivityTypeId.Text = "1"
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub bbiAddNewAllergyPastDiagnosis_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAddNewAllergyPastDiagnosis.ItemClick
-        PrepareForm(frmAddDiagnosis, True)
+        FormAlreadyOpen(frmAddDiagnosis, True)
         Me.Cursor = Cursors.WaitCursor
         frmAddDiagnosis.Show()
         frmAddDiagnosis.LoadDiagnosisCodes()
         ' The code-list variant of the form hides the filter, the hide button and the
-        ' additional-info panel, and shows the find box instead.
+        ' additional-info panel, and shows the code list instead.
         frmAddDiagnosis.lookUpEditFilter.Visible = False
         frmAddDiagnosis.bbiHide.Visible = False
-        frmAddDiagnosis.txtFind.Visible = True
+        frmAddDiagnosis.cboCode.Visible = True
         frmAddDiagnosis.ConditionTextBox.Text = "current diagnosis list"
         frmAddDiagnosis.Text = "past diagnosis list"
         frmAddDiagnosis.PanelAdditionalInfo.Visible = False
-        frmAddDiagnosis.icdClass.Text = "1"
+        frmAddDiagnosis.txtActivityTypeId.Text = "1"
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -132,9 +132,9 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        ' Text scanning needs no selected patient and passes False to PrepareForm, while image
+        ' Text scanning needs no selected patient and passes False to FormAlreadyOpen, while image
         ' scanning passes True.
-        PrepareForm(frmScanDocs, False)
+        FormAlreadyOpen(frmScanDocs, False)
         Me.Cursor = Cursors.WaitCursor
         frmScanDocs.Show()
         Me.Cursor = Cursors.Default
@@ -149,59 +149,59 @@ Partial Public Class frmMain
             MsgBox("please contact the system administrator to should be specified path of the folder that will contain the scanned images.", MsgBoxStyle.Exclamation, "no path specified")
             Exit Sub
         End If
-        PrepareForm(frmScanDocs, True)
+        FormAlreadyOpen(frmScanDocs, True)
         Me.Cursor = Cursors.WaitCursor
         frmScanDocs.Show()
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub bbiAddNewDiagnosisCurrentDiagnosis_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAddNewDiagnosisCurrentDiagnosis.ItemClick
-        PrepareForm(frmAddDiagnosis, True)
+        FormAlreadyOpen(frmAddDiagnosis, True)
         Me.Cursor = Cursors.WaitCursor
         frmAddDiagnosis.Show()
         frmAddDiagnosis.ConditionTextBox.Text = "add new prescription"
-        frmAddDiagnosis.icdClass.Text = "2"
+        frmAddDiagnosis.txtActivityTypeId.Text = "2"
         frmAddDiagnosis.Text = "current diagnosis list"
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub bbiAddNewDiagnosisPastDiagnosis_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAddNewDiagnosisPastDiagnosis.ItemClick
-        PrepareForm(frmAddDiagnosis, True)
+        FormAlreadyOpen(frmAddDiagnosis, True)
         Me.Cursor = Cursors.WaitCursor
         frmAddDiagnosis.Show()
         frmAddDiagnosis.ConditionTextBox.Text = "add new procedure"
-        frmAddDiagnosis.icdClass.Text = "3"
+        frmAddDiagnosis.txtActivityTypeId.Text = "3"
         frmAddDiagnosis.Text = "past diagnosis list"
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub bbiAddNewPrescriptionICD9_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAddNewPrescriptionICD9.ItemClick
-        PrepareForm(frmAddDiagnosis, True)
+        FormAlreadyOpen(frmAddDiagnosis, True)
         Me.Cursor = Cursors.WaitCursor
         frmAddDiagnosis.Show()
         frmAddDiagnosis.LoadPrescriptionCodes()
         frmAddDiagnosis.lookUpEditFilter.Visible = False
         frmAddDiagnosis.bbiHide.Visible = False
-        frmAddDiagnosis.txtFind.Visible = True
+        frmAddDiagnosis.cboCode.Visible = True
         frmAddDiagnosis.ConditionTextBox.Text = "add new prescription"
         frmAddDiagnosis.Text = "add prescription"
         frmAddDiagnosis.PanelAdditionalInfo.Visible = False
-        frmAddDiagnosis.icdClass.Text = "2"
+        frmAddDiagnosis.txtActivityTypeId.Text = "2"
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub bbiAddNewProcedureICD9_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAddNewProcedureICD9.ItemClick
-        PrepareForm(frmAddDiagnosis, True)
+        FormAlreadyOpen(frmAddDiagnosis, True)
         Me.Cursor = Cursors.WaitCursor
         frmAddDiagnosis.Show()
         frmAddDiagnosis.LoadProcedureCodes()
         frmAddDiagnosis.lookUpEditFilter.Visible = False
         frmAddDiagnosis.bbiHide.Visible = False
-        frmAddDiagnosis.txtFind.Visible = True
+        frmAddDiagnosis.cboCode.Visible = True
         frmAddDiagnosis.ConditionTextBox.Text = "add new procedure"
         frmAddDiagnosis.Text = "add procedure"
         frmAddDiagnosis.PanelAdditionalInfo.Visible = False
-        frmAddDiagnosis.icdClass.Text = "3"
+        frmAddDiagnosis.txtActivityTypeId.Text = "3"
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -217,7 +217,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        PrepareForm(frmAddDiagnosis, True)
+        FormAlreadyOpen(frmAddDiagnosis, True)
         ' The prescription ID and class "2" are set before LoadPrescriptions is called.
         frmPrescription.txtPrescriptionID.Text = CStr(PrescriptionID)
         frmPrescription.icdClass.Text = "2"

@@ -27,17 +27,17 @@ Partial Public Class frmMain
         Dim PatientID As Long = CLng(CType(cboSelectPatients.SelectedItem, Combo_Item).Item_Value)
         If (PatientID = 0) Then MsgBox(strNoPatientSelected, MsgBoxStyle.Exclamation, strInformation) : Exit Sub
         Me.Cursor = Cursors.WaitCursor
-        LoadForm(FormInstances.objfrmAddDiagnosis, True)
+        FormAlreadyOpen(frmAddDiagnosis, True)
         ' The patient ID and type are set before LoadProcedures is called, so they are already in
         ' place when it runs.
-        FormInstances.objfrmAddProcedure.lblPatientID.Text = PatientID
-        FormInstances.objfrmAddProcedure.cbotype.Text = 3
-        FormInstances.objfrmAddProcedure.LoadProcedures()
-        FormInstances.objfrmAddProcedure.Text = "Add Diagnosis - " + strSelectedPatientName + " - Platinum"
+        frmDiagnosis.txtPatientId.Text = PatientID
+        frmDiagnosis.txtActivityTypeId.Text = 3
+        frmDiagnosis.LoadProcedures()
+        frmDiagnosis.Text = "Add Diagnosis - " + strSelectedPatientName + " - Platinum"
         ' The wait cursor is reset before ShowDialog, because ShowDialog blocks until the dialog
         ' is closed.
         Me.Cursor = Cursors.Default
-        FormInstances.objfrmAddProcedure.ShowDialog()
+        frmDiagnosis.ShowDialog()
     End Sub
 
     Private Sub cmdDeletePrescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePrescription.Click, mnuDeletePrescription.ItemClick
@@ -53,16 +53,16 @@ Partial Public Class frmMain
         Dim cmdWrite As SqlCommand
         Try
             strSQL = "DELETE From Prescriptions WHERE PrescriptionID = " & intPrescriptionID
-            cmdWrite = New SqlCommand(strSQL, dbConnection)
+            cmdWrite = New SqlCommand(strSQL, gConnection)
             ' An already open shared connection is reused, but it is closed after the delete in
             ' every case, even if it was open beforehand.
-            If dbConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
             Dim intRowsChanged As Integer = cmdWrite.ExecuteNonQuery
-            dbConnection.Close()
+            gConnection.Close()
         Catch ex As Exception
-            dbConnection.Close()
-            Call LogException(Me, "cmdDeletePrescription_Click", ex.Message, True, "")
-            Call dbConnection.Close()
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, "cmdDeletePrescription_Click", ex.Message, True, "")
+            Call gConnection.Close()
         End Try
         ' The grid is reloaded whether or not the delete succeeded, so it shows what is actually
         ' in the database.
@@ -82,14 +82,14 @@ Partial Public Class frmMain
         Dim cmdWrite As SqlCommand
         Try
             strSQL = "DELETE From Procedures WHERE ProcedureID = " & intProcedureID
-            cmdWrite = New SqlCommand(strSQL, dbConnection)
-            If dbConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+            cmdWrite = New SqlCommand(strSQL, gConnection)
+            If gConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
             Dim intRowsChanged As Integer = cmdWrite.ExecuteNonQuery
-            dbConnection.Close()
+            gConnection.Close()
         Catch ex As Exception
-            dbConnection.Close()
-            Call LogException(Me, "cmdDeleteProcedure_Click", ex.Message, True, "")
-            Call dbConnection.Close()
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, "cmdDeleteProcedure_Click", ex.Message, True, "")
+            Call gConnection.Close()
         End Try
         ' The grid is reloaded whether or not the delete succeeded, so it shows what is actually
         ' in the database.
@@ -106,12 +106,12 @@ Partial Public Class frmMain
 
     Private Sub mnuPatientOpportunity_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPatientOpportunity.ItemClick
        If ValidatePatient() = False Then Exit Sub
-       FormInstances.objfrmPatientOpportunity.Show()
+       frmPatientOpportunity.Show()
     End Sub
 
     Private Sub mnuAddNewPatient_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbWaitingList.ItemClick
-        LoadForm(FormInstances.objfrmWaitingList, True)
-        FormInstances.objfrmWaitingList.Show()
+        FormAlreadyOpen(frmWaitingList, True)
+        frmWaitingList.Show()
     End Sub
 
     Private Sub cmdPatientWaitingList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAddToWaitingList.Click
@@ -122,21 +122,21 @@ Partial Public Class frmMain
         Dim intPatientID As Integer = objAppointment.PatientId
 
         Dim intLoc As Integer
-        LoadForm(FormInstances.objfrmAddWaitingList, True)
-        FormInstances.objfrmAddWaitingList.Show()
+        FormAlreadyOpen(frmAddWaitingList, True)
+        frmAddWaitingList.Show()
         Try
             ' FindString returns the first item that starts with the ID text, or -1 when none
             ' does. An index of -1 clears the selection.
-            intLoc = FormInstances.objfrmAddWaitingList.cboPatientIDs.FindString(intPatientID)
-            ' The index found in cboPatientIDs is applied to cboSelectPatients, so both lists must
+            intLoc = frmAddWaitingList.cbopatientIndex.FindString(intPatientID)
+            ' The index found in cbopatientIndex is applied to cboPatient, so both lists must
             ' be in the same order.
-            FormInstances.objfrmAddWaitingList.cboSelectPatients.SelectedIndex = intLoc
+            frmAddWaitingList.cboPatient.SelectedIndex = intLoc
         Catch
-            FormInstances.objfrmEditWaitingList.cboSelectPatients.SelectedIndex = 0
+            frmAddWaitingList.cboPatient.SelectedIndex = 0
         End Try
-        FormInstances.objfrmAddWaitingList.dtDate.DateTime = objAppointment.AppointmentStartDate
+        frmAddWaitingList.deExpires.DateTime = objAppointment.AppointmentStartDate
         ' The patient is locked so the waiting list entry stays with the appointment's patient.
-        FormInstances.objfrmAddWaitingList.cboSelectPatients.Enabled = False
+        frmAddWaitingList.cboPatient.Enabled = False
 
     End Sub
 
@@ -168,7 +168,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuPatientPrescriptions_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddPrescription.ItemClick
-        FormInstances.objfrmPrescriptions.Show()
+        frmPrescription.Show()
     End Sub
 
     Private Sub cmdScanDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuScanDocs.Click, bbScanDocs.ItemClick
@@ -179,22 +179,22 @@ Partial Public Class frmMain
         Dim intLoc As Integer
         Dim strPatientName As String = ""
 
-        LoadForm(FormInstances.objfrmScanDocs, True)
+        FormAlreadyOpen(frmScanDocs, True)
 
         objAppointment = New clsAppointment
         objAppointment.GetAppointmentByUniqueID(AppointmentID)
         intPatientID = objAppointment.PatientId
         strPatientName = objAppointment.PatientName
-        FormInstances.objfrmScanDocs.Show()
+        frmScanDocs.Show()
 
         Try
-            intLoc = FormInstances.objfrmScanDocs.cboDoctors.FindString(intPatientID)
-            FormInstances.objfrmScanDocs.cboSelectPatients.SelectedIndex = intLoc
+            intLoc = frmScanDocs.cmbsearchName.FindString(intPatientID)
+            frmScanDocs.cmb_Physicians.SelectedIndex = intLoc
         Catch
-            FormInstances.objfrmScanDocs.cboSelectPatients.SelectedIndex = 0
+            frmScanDocs.cmb_Physicians.SelectedIndex = 0
         End Try
 
-        FormInstances.objfrmScanDocs.cboSelectPatients.Enabled = False
+        frmScanDocs.cmb_Physicians.Enabled = False
     End Sub
 
     Private Sub mnuCategoriesImages_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddDocCategory.ItemClick
@@ -215,15 +215,15 @@ Partial Public Class frmMain
                 ' There is no WHERE clause, so every ProgramOptions row is updated, and the
                 ' entered text replaces the stored value rather than being added to it.
                 strSQL = "UPDATE ProgramOptions SET ImageCategories = @ImageCategories"
-                Dim cmdWrite As New SqlCommand(strSQL, dbConnection)
+                Dim cmdWrite As New SqlCommand(strSQL, gConnection)
                 cmdWrite.Parameters.AddWithValue("@ImageCategories", strImageCategories)
-                If dbConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+                If gConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
                 cmdWrite.ExecuteNonQuery()
-                dbConnection.Close()
+                gConnection.Close()
                 LogMessage(strCategoriesChangedTeethImages)
             Catch ex As Exception
-                dbConnection.Close()
-                Call LogException(Me, "mnuCategoriesImages_ItemClick", ex.Message, True, "")
+                gConnection.Close()
+                Call CreateErrorEMailMessage(Me, "mnuCategoriesImages_ItemClick", ex.Message, True, "")
             End Try
         End If
     End Sub
@@ -239,18 +239,18 @@ Partial Public Class frmMain
             MsgBox("Please set the images path in the program options first.", MsgBoxStyle.Exclamation, "Images Path")
             ShowProgramOptions()
         Else
-            LoadForm(FormInstances.objfrmScanDocs, True)
+            FormAlreadyOpen(frmScanDocs, True)
             ' Show is not modal, so the wait cursor only covers loading the form.
             Me.Cursor = Cursors.WaitCursor
-            FormInstances.objfrmScanDocs.Show()
+            frmScanDocs.Show()
             Me.Cursor = Cursors.Default
         End If
     End Sub
 
     Private Sub mnuUserDeleteImageCategory_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuDeleteCategory.ItemClick
-        LoadForm(FormInstances.objfrmDeleteImageCategory, True)
+        FormAlreadyOpen(frmDeleteImageCategory, True)
         Me.Cursor = Cursors.WaitCursor
-        FormInstances.objfrmDeleteImageCategory.Show()
+        frmDeleteImageCategory.Show()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -275,15 +275,15 @@ Partial Public Class frmMain
                 Dim strSQL As String
                 ' Every ProgramOptions row gets the edited text, because there is no WHERE clause.
                 strSQL = "UPDATE ProgramOptions SET ScannerAnnotation = @ScannerAnnotation"
-                Dim cmdWrite As New SqlCommand(strSQL, dbConnection)
+                Dim cmdWrite As New SqlCommand(strSQL, gConnection)
                 cmdWrite.Parameters.AddWithValue("@ScannerAnnotation", strToothCategories)
-                If dbConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+                If gConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
                 Dim intRowsChanged As Integer = cmdWrite.ExecuteNonQuery
-                dbConnection.Close()
+                gConnection.Close()
                 LogMessage(strCategoriesChangedTeethImages)
             Catch ex As Exception
-                dbConnection.Close()
-                Call LogException(Me, "mnuToothCategories_ItemClick", ex.Message, True, "")
+                gConnection.Close()
+                Call CreateErrorEMailMessage(Me, "mnuToothCategories_ItemClick", ex.Message, True, "")
             End Try
         End If
     End Sub

@@ -29,7 +29,7 @@ Partial Public Class frmMain
     Friend WithEvents cboPatientID As System.Windows.Forms.ComboBox
 
     Private Sub PDFEditProperties_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPDFProperties.ItemClick
-        CheckFormOpen(frmPDFProperties, True)
+        FormAlreadyOpen(frmPDFProperties, True)
         Me.Cursor = Cursors.WaitCursor
         frmPDFProperties.Show()
         Me.Cursor = Cursors.Default
@@ -53,21 +53,21 @@ Partial Public Class frmMain
         l = appZoom.PatientId
         PatientName = appZoom.PatientName
 
-        CheckFormOpen(frmViewer, True)
+        FormAlreadyOpen(frmViewer, True)
         frmViewer.Show()
 
         'Now let's find that patient in the Combo Box
 
         Try
-            ii = frmViewer.cboPatientID.FindString(l)
-            frmViewer.cboEyeTest.SelectedIndex = ii
+            ii = frmViewer.ImagePatientLabel.FindString(l)
+            frmViewer.cboPatient.SelectedIndex = ii
         Catch
 
             frmViewer.cboPatient.SelectedIndex = 0
         End Try
 
         ' Both boxes are locked so the viewer stays on this appointment's patient.
-        frmViewer.cboEyeTest.Enabled = False
+        frmViewer.ImagePatientLabel.Enabled = False
         frmViewer.cboPatient.Enabled = False
 
     End Sub
@@ -268,30 +268,30 @@ Partial Public Class frmMain
 
         Dim UniqueID As Long = CLng(CType(cboPatient.SelectedItem, Combo_Item).Item_Value)
         frmMailingAddress.Show()
-        frmMailingAddress.txtUniqueID.Text = CStr(UniqueID)
+        frmMailingAddress.txtPatientId.Text = CStr(UniqueID)
 
-        ' An ID below 1 means no patient record exists, so the patient files button is disabled
+        ' An ID below 1 means no patient record exists, so the update button is disabled
         ' and no fields are loaded.
         If (UniqueID < 1) Then
-            frmMailingAddress.cmdPatientFiles.Enabled = False
+            frmMailingAddress.btnUpdate.Enabled = False
         Else
-            frmMailingAddress.cmdPatientFiles.Enabled = True
+            frmMailingAddress.btnUpdate.Enabled = True
 
             Dim clsPat As New clsPatient
             clsPat.GetPatientInformation(UniqueID)
-            frmMailingAddress.txtStreet1.Text = clsPat.MailingAddress1
-            frmMailingAddress.txtStreet2.Text = clsPat.MailingAddress2
-            frmMailingAddress.txtState.Text = clsPat.MailingState
-            frmMailingAddress.txtZip.Text = clsPat.MailingZip
+            frmMailingAddress.txtAddress1.Text = clsPat.MailingAddress1
+            frmMailingAddress.txtAddress2.Text = clsPat.MailingAddress2
+            frmMailingAddress.txtPatientState.Text = clsPat.MailingState
+            frmMailingAddress.txtZipCode.Text = clsPat.MailingZip
             If Trim(clsPat.MailingZip) <> "" Then
                 ' The city list is filled from the zip before the stored city is set.
-                FillCityState(frmMailingAddress.cboCity, frmMailingAddress.txtState, frmMailingAddress.txtZip.Text)
+                FillCityState(frmMailingAddress.cboPatientCity, frmMailingAddress.txtPatientState, frmMailingAddress.txtZipCode.Text)
             Else
-                cboCity.Items.Clear()
-                txtState.Text = ""
+                frmMailingAddress.cboPatientCity.Items.Clear()
+                frmMailingAddress.txtPatientState.Text = ""
             End If
-            frmMailingAddress.cboCity.Text = clsPat.MailingCity
-            frmMailingAddress.txtEmailAddress.Text = clsPat.Email2
+            frmMailingAddress.cboPatientCity.Text = clsPat.MailingCity
+            frmMailingAddress.txtEmail.Text = clsPat.Email2
         End If
     End Sub
 
@@ -326,14 +326,14 @@ Partial Public Class frmMain
             ' On failure, the connection is closed and the method exits before the dialog or the
             ' log entry.
             SQLConn.Close()
-            ShowErrorMessage(Me, "", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "", ex.Message, True, "")
             Exit Sub
         End Try
 
         Dim result As DialogResult
         result = frmPrintGroup.ShowDialog()
 
-        LogActivity(sActivity, sMessage, 0)
+        InsertAudit(sActivity, sMessage, 0)
         SQLConn.Close()
 
     End Sub
@@ -354,18 +354,18 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuReportDays_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuReportDays.ItemClick
-        CheckFormOpen(frmReportDates, True)
+        FormAlreadyOpen(frmReportDates, True)
         frmReportDates.Show()
-        frmReportDates.dteStart.DateTime = Today
-        frmReportDates.dteEnd.DateTime = Today
-        frmReportDates.dteStart.Visible = False
-        frmReportDates.dteEnd.Visible = False
-        frmReportDates.lblFrom.Visible = False
-        frmReportDates.lblTo.Visible = False
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
+        frmReportDates.deFrom.Visible = False
+        frmReportDates.deTo.Visible = False
+        frmReportDates.LabelControl1.Visible = False
+        frmReportDates.LabelControl2.Visible = False
         frmReportDates.lblDays.Visible = True
         frmReportDates.txtDays.Visible = True
         frmReportDates.txtDays.Text = ""
-        frmReportDates.lblReportTitle.Text = ""
+        frmReportDates.Text = ""
     End Sub
 
 End Class

@@ -26,23 +26,23 @@ Partial Public Class frmMain
     Friend WithEvents cmbPatientIDs As System.Windows.Forms.ComboBox
 
     Private Sub SendPatientReminderEmailToolStripMenuItem_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuReSendReminderEmails.ItemClick
-        PrepareForm(frmReportDates, True)
+        FormAlreadyOpen(frmReportDates, True)
         frmReportDates.Show()
         frmReportDates.ceTo.Visible = True
         frmReportDates.ceFrom.Visible = False
-        frmReportDates.lblFrom.Visible = False
-        frmReportDates.lblTo.Visible = True
+        frmReportDates.LabelControl1.Visible = False
+        frmReportDates.LabelControl2.Visible = True
         ' Both date pickers are hidden and set to Today, so the reminder range covers today only.
-        frmReportDates.dteFrom.Visible = False
-        frmReportDates.dteTo.Visible = False
-        frmReportDates.dteFrom.DateTime = Today
-        frmReportDates.dteTo.DateTime = Today
+        frmReportDates.deFrom.Visible = False
+        frmReportDates.deTo.Visible = False
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
         frmReportDates.ceTo.Text = GetLocalResourceObject("str_SendPatientRemindersforToday")
-        frmReportDates.lblTitle.Text = GetLocalResourceObject("str_Todaysreminders")
+        frmReportDates.Text = GetLocalResourceObject("str_Todaysreminders")
     End Sub
 
     Private Sub sendEmailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailRemindersToolStripMenuItem.Click, mnuEmailRemindersReport.ItemClick
-        PrepareForm(frmPatientEmailReminders, True)
+        FormAlreadyOpen(frmPatientEmailReminders, True)
         frmPatientEmailReminders.Show()
         frmPatientEmailReminders.lblTitle.Text = GetLocalResourceObject("str_SendPatientEmail")
         Try
@@ -52,27 +52,27 @@ Partial Public Class frmMain
             intRecipientID = objAppointment.PatientId
             Try
                 ' FindString returns -1 when no entry matches, so the +1 turns a miss into index
-                ' 0. A hit at index 4 in cmbPatientIDs selects index 5 in cmbPatients, so
-                ' cmbPatients holds one more leading entry than the ID list.
-                intMatchIndex = frmPatientEmailReminders.cmbPatientIDs.FindString(intRecipientID) + 1
-                frmPatientEmailReminders.cmbPatients.SelectedIndex = intMatchIndex
+                ' 0. A hit at index 4 in cboPatientIndex selects index 5 in cboPatient, so
+                ' cboPatient holds one more leading entry than the ID list.
+                intMatchIndex = frmPatientEmailReminders.cboPatientIndex.FindString(intRecipientID) + 1
+                frmPatientEmailReminders.cboPatient.SelectedIndex = intMatchIndex
             Catch
-                frmPatientEmailReminders.cmbPatients.SelectedIndex = 0
+                frmPatientEmailReminders.cboPatient.SelectedIndex = 0
             End Try
 
             'disable the combo box
-            frmPatientEmailReminders.cmbPatients.Enabled = False
+            frmPatientEmailReminders.cboPatient.Enabled = False
             ' The recipient is fixed to the appointment's patient, so the date range, group picker
             ' and send button are hidden.
-            frmPatientEmailReminders.dteFrom.Visible = False
-            frmPatientEmailReminders.dteTo.Visible = False
+            frmPatientEmailReminders.deFrom.Visible = False
+            frmPatientEmailReminders.deTo.Visible = False
             frmPatientEmailReminders.cmbGroups.Visible = False
             frmPatientEmailReminders.lblGroup.Visible = False
             frmPatientEmailReminders.SendEmailButton.Visible = False
         Catch ex As Exception
             ' Any failure in this block, including loading the appointment, is reported as "select
             ' the appointment first".
-            ShowErrorMessage(Me, GetLocalResourceObject("str_Pleaseselecttheappointmentfirstbyclickingonitinthecalendar"), ex.Message, True, "")
+            CreateErrorEMailMessage(Me, GetLocalResourceObject("str_Pleaseselecttheappointmentfirstbyclickingonitinthecalendar"), ex.Message, True, "")
         End Try
 
     End Sub
@@ -102,7 +102,7 @@ Partial Public Class frmMain
         If intPatientID = 0 Then
             MsgBox(GetLocalResourceObject("str_selectPatient"), MsgBoxStyle.Exclamation, GetLocalResourceObject("str_invalidSelection"))
         Else
-            PrepareForm(frmAddHeightWeight, True)
+            FormAlreadyOpen(frmAddHeightWeight, True)
             Dim dlResult = frmAddHeightWeight.ShowDialog
         End If
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class frmMain
         If intPatientID = 0 Then
             MsgBox(GetLocalResourceObject("str_selectPatient"), MsgBoxStyle.Exclamation, GetLocalResourceObject("str_invalidSelection"))
         Else
-            PrepareForm(frmVitals, True)
+            FormAlreadyOpen(frmVitals, True)
             Dim dlResult = frmVitals.ShowDialog
         End If
     End Sub
@@ -125,7 +125,7 @@ Partial Public Class frmMain
         dgvVitals.Rows.Clear()
         Try
             Dim strQueryString As String = "prgetVitals "
-            Dim SqlComm As New SqlClient.SqlCommand(strQueryString, cnnOffice)
+            Dim SqlComm As New SqlClient.SqlCommand(strQueryString, gConnection)
             SqlComm.CommandType = CommandType.StoredProcedure
             SqlComm.Parameters.AddWithValue("patid", intPatID)
             Dim note As DateTime
@@ -133,9 +133,9 @@ Partial Public Class frmMain
             Dim Date1 As String
             Dim Time As String
             Dim Value As String
-            ' The shared cnnOffice is opened only when closed, and both the success and the error
+            ' The shared gConnection is opened only when closed, and both the success and the error
             ' path close it again.
-            If cnnOffice.State = ConnectionState.Closed Then SqlComm.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then SqlComm.Connection.Open()
             Dim reader As SqlClient.SqlDataReader = SqlComm.ExecuteReader()
             While reader.Read()
                 ' Rows whose first column is null are skipped, so the IIf fallback for column 0 is
@@ -154,10 +154,10 @@ Partial Public Class frmMain
             End While
             reader.Close()
             SqlComm = Nothing
-            cnnOffice.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnnOffice.Close()
-            ShowErrorMessage(Me, GetLocalResourceObject("str_anerroroccurredwhileattemptingtogetvitals"), ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, GetLocalResourceObject("str_anerroroccurredwhileattemptingtogetvitals"), ex.Message, True, "")
         End Try
     End Sub
 
@@ -180,14 +180,14 @@ Partial Public Class frmMain
             ' The ID is appended to the end of the resource text, so that text must end where an
             ' entry ID can follow.
             Dim strQueryString As String = GetLocalResourceObject("str_deleteheightweightstring") & intScanID
-            Dim SQLComm As New SqlClient.SqlCommand(strQueryString, cnnOffice)
-            If cnnOffice.State = ConnectionState.Closed Then SQLComm.Connection.Open()
+            Dim SQLComm As New SqlClient.SqlCommand(strQueryString, gConnection)
+            If gConnection.State = ConnectionState.Closed Then SQLComm.Connection.Open()
             SQLComm.ExecuteScalar()
 
-            cnnOffice.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnnOffice.Close()
-            ShowErrorMessage(Me, GetLocalResourceObject("str_anerroroccurredwhileattemptingtodeleteheightweight"), ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, GetLocalResourceObject("str_anerroroccurredwhileattemptingtodeleteheightweight"), ex.Message, True, "")
             ' Leaving here skips the refresh, so the grid still shows the entry that failed to
             ' delete.
             Exit Sub
@@ -220,14 +220,14 @@ Partial Public Class frmMain
         'OK we want to delete this Vital from the db
         Try
             Dim strQueryString As String = GetLocalResourceObject("str_deletevitalsstring") & intScanID
-            Dim SQLComm As New SqlClient.SqlCommand(strQueryString, cnnOffice)
-            If cnnOffice.State = ConnectionState.Closed Then SQLComm.Connection.Open()
+            Dim SQLComm As New SqlClient.SqlCommand(strQueryString, gConnection)
+            If gConnection.State = ConnectionState.Closed Then SQLComm.Connection.Open()
             SQLComm.ExecuteScalar()
 
-            cnnOffice.Close()
+            gConnection.Close()
         Catch ex As Exception
-            cnnOffice.Close()
-            ShowErrorMessage(Me, GetLocalResourceObject("str_anerroroccurredwhileattemptingtodeletevitals"), ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, GetLocalResourceObject("str_anerroroccurredwhileattemptingtodeletevitals"), ex.Message, True, "")
             Exit Sub
         End Try
         ' The grid is reloaded for the patient read before the prompt, and the popup text is

@@ -130,16 +130,16 @@ Partial Public Class frmMain
         intPatient = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmAppointmentHistory
-        modUtilities.ShowHideForm(frmAppointmentHistory, True)
+        FormAlreadyOpen(frmAppointmentHistory, True)
 
         Me.Cursor = Cursors.WaitCursor
 
         frmAppointmentHistory.GetAllAppointmentHistoryAll(intPatient)
-        frmAppointmentHistory.txtPatient1.Text = CStr(intPatient)
+        frmAppointmentHistory.txtPId.Text = CStr(intPatient)
 
         frmAppointmentHistory.Show()
         ' The label is filled after Show so the history form displays the patient's name and DOB.
-        frmAppointmentHistory.lblName1.Text = "" & Me.txtFirstName.Text & " " & Me.txtLastName.Text & " - " & Me.txtDOB.Text
+        frmAppointmentHistory.lblPatient.Text = "" & Me.txtFirstName.Text & " " & Me.txtLastName.Text & " - " & Me.txtDOB.Text
 
         Me.Cursor = Cursors.Default
 
@@ -204,14 +204,14 @@ Partial Public Class frmMain
                 ' FindString returns -1 when the ID is absent, so the +1 turns a miss into index
                 ' 0. A hit is shifted by one because the name combo's index is one ahead of the ID
                 ' combo's, e.g. an ID found at 3 selects name 4.
-                intNoteDetail = frmNotesBasic.cmbPatientID.FindString(CStr(intPatient)) + 1
-                frmNotesBasic.cmbPatientName.SelectedIndex = intNoteDetail
+                intNoteDetail = frmNotesBasic.cboOrders.FindString(CStr(intPatient)) + 1
+                frmNotesBasic.cboPatients.SelectedIndex = intNoteDetail
             Catch
-                frmNotesBasic.cmbPatientName.SelectedIndex = 0
+                frmNotesBasic.cboPatients.SelectedIndex = 0
             End Try
 
             'disable dropdowns
-            frmNotesBasic.cmbPatientName.Enabled = False
+            frmNotesBasic.cboPatients.Enabled = False
 
             bolLoadingAllNotes = False
 
@@ -260,7 +260,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' Load errors are reported here; the flags and cursor below are still reset
             ' afterwards.
-            modUtilities.ShowErrorMessageBox(Me, ERROR_CREATING_NOTES, ex.Message, True, "")
+            CreateErrorEMailMessage(Me, ERROR_CREATING_NOTES, ex.Message, True, "")
         End Try
 
         'set flags
@@ -287,7 +287,7 @@ Partial Public Class frmMain
         intPatient = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmNotesLegacy1
-        modUtilities.ShowHideForm(frmNotesLegacy1, False)
+        FormAlreadyOpen(frmNotesLegacy1, False)
         Me.Cursor = Cursors.WaitCursor
 
         frmNotesLegacy1.Show()
@@ -302,13 +302,13 @@ Partial Public Class frmMain
 
             ' Unlike the basic notes form, no offset is added here, so a miss (-1) clears the
             ' selection. An out-of-range index throws and falls back to item 0.
-            intPos = frmNotesLegacy1.cmbPatientID.FindString(CStr(intPatient))
-            frmNotesLegacy1.cmbPatient.SelectedIndex = intPos
+            intPos = frmNotesLegacy1.cboPatientIndex.FindString(CStr(intPatient))
+            frmNotesLegacy1.cboPatient.SelectedIndex = intPos
         Catch
-            frmNotesLegacy1.cmbPatient.SelectedIndex = 0
+            frmNotesLegacy1.cboPatient.SelectedIndex = 0
         End Try
 
-        frmNotesLegacy1.cmbPatient.Enabled = False
+        frmNotesLegacy1.cboPatient.Enabled = False
 
         Me.Cursor = Cursors.Default
 
@@ -327,7 +327,7 @@ Partial Public Class frmMain
         intPos = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmPatientAlerts form
-        modUtilities.ShowHideForm(frmPatientAlerts, True)
+        FormAlreadyOpen(frmPatientAlerts, True)
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -335,8 +335,8 @@ Partial Public Class frmMain
 
         frmPatientAlerts.Show()
         ' This receives the patient ID from the selected item.
-        FillAppointmentHistory(intPos)
-        frmPatientAlerts.lblName2.Text = strPatient
+        GetAllPatientAlerts(intPos)
+        frmPatientAlerts.lblPatient.Text = strPatient
 
         Me.Cursor = Cursors.Default
 

@@ -35,13 +35,13 @@ Partial Public Class frmMain
 
         ' AddWithKey brings primary-key information into the filled table along with the rows.
         ad.MissingSchemaAction = MissingSchemaAction.AddWithKey
-        ad.SelectCommand = New SqlCommand(sql, GetConnection)
+        ad.SelectCommand = New SqlCommand(sql, gConnection)
 
         Try
             ' The connection is shared, so it is opened only when not already open. It is closed
             ' again once the fill is done.
-            If GetConnection.State <> ConnectionState.Open Then
-                GetConnection.Open()
+            If gConnection.State <> ConnectionState.Open Then
+                gConnection.Open()
             End If
 
             ad.SelectCommand.CommandType = CommandType.StoredProcedure
@@ -59,7 +59,7 @@ Partial Public Class frmMain
 
         ad.Dispose()
 
-        GetConnection.Close()
+        gConnection.Close()
 
         Try
             frmContactList.gcData.DataSource = dt
@@ -69,7 +69,7 @@ Partial Public Class frmMain
             Call frmContactList.dgData.BestFitColumns()
             frmContactList.dgData.Columns(3).Width = 500
         Catch ex As Exception
-            HandleException(Me, GetSQL(162076), ex.Message, True, "")
+            CreateErrorEMailMessage(Me, GetSQL(162076), ex.Message, True, "")
         End Try
 
         ds.Dispose()
@@ -93,27 +93,27 @@ Partial Public Class frmMain
             Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
             Dim assid As Integer = id
 
-            OpenForm(frmAddWaitingList, True)
+            FormAlreadyOpen(frmAddWaitingList, True)
 
             Call frmAddWaitingList.Show()
 
             Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
             ' FindString matches a prefix and ignores case, and it returns -1 when nothing
             ' matches. In that case the current selection is left as it is.
-            Dim ST As Integer = frmAddWaitingList.cAssessor.FindString(q)
+            Dim ST As Integer = frmAddWaitingList.cboPatient.FindString(q)
 
             If ST <> -1 Then
-                frmAddWaitingList.cAssessor.SelectedIndex = ST
+                frmAddWaitingList.cboPatient.SelectedIndex = ST
             End If
 
-            frmAddWaitingList.mqt.DateTime = Today
+            frmAddWaitingList.deExpires.DateTime = Today
 
             ' The assessor is locked so the new entry stays tied to the one chosen here.
-            frmAddWaitingList.cAssessor.Enabled = False
+            frmAddWaitingList.cboPatient.Enabled = False
 
 
         Catch ex As Exception
-            HandleException(Me, GetSQL(162117), ex.Message, True, "")
+            CreateErrorEMailMessage(Me, GetSQL(162117), ex.Message, True, "")
         End Try
 
     End Sub
@@ -132,19 +132,19 @@ Partial Public Class frmMain
 
         Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
 
-        OpenForm(frmScanDocs, True)
+        FormAlreadyOpen(frmScanDocs, True)
         Call frmScanDocs.Show()
 
         Try
             ' The id is matched as text by prefix, so id 1 also matches an item starting with
             ' "12". If setting the index throws, the first item is chosen instead.
-            i = frmScanDocs.cContacts.FindString(CStr(id))
-            frmScanDocs.cAssessor.SelectedIndex = i
+            i = frmScanDocs.cmbsearchName.FindString(CStr(id))
+            frmScanDocs.cmb_Physicians.SelectedIndex = i
         Catch
-            frmScanDocs.cAssessor.SelectedIndex = 0
+            frmScanDocs.cmb_Physicians.SelectedIndex = 0
         End Try
 
-        frmScanDocs.cAssessor.Enabled = False
+        frmScanDocs.cmb_Physicians.Enabled = False
 
     End Sub
 
@@ -161,21 +161,21 @@ Partial Public Class frmMain
         Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
         Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
 
-        OpenForm(frmViewer, True)
+        FormAlreadyOpen(frmViewer, True)
         Call frmViewer.Show()
 
         Dim i As Integer
 
         Try
-            i = frmViewer.cContacts.FindString(CStr(id))
-            frmViewer.cmbSrchPurpose.SelectedIndex = i
+            i = frmViewer.ImagePatientLabel.FindString(CStr(id))
+            frmViewer.cboPatient.SelectedIndex = i
         Catch
-            frmViewer.cmbSrchPurpose.SelectedIndex = 0
+            frmViewer.cboPatient.SelectedIndex = 0
         End Try
 
         ' Both boxes are locked so the viewer stays on the preselected values.
-        frmViewer.cmbSrchPurpose.Enabled = False
-        frmViewer.cAssessor.Enabled = False
+        frmViewer.cboPatient.Enabled = False
+        frmViewer.ImagePatientLabel.Enabled = False
 
     End Sub
 
@@ -188,9 +188,9 @@ Partial Public Class frmMain
         Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
         Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
 
-        OpenForm(frmReportSelector, True)
+        FormAlreadyOpen(frmReportSelector, True)
 
-        With frmReportSelector.ContactsView
+        With frmReportSelector.dgvReports
             ' The rows are cleared first, so the selector shows only these two rows for the
             ' current id and none from an earlier use.
             .Rows.Clear()

@@ -71,7 +71,7 @@ Partial Public Class frmMain
 
         With My.Forms
 
-            CloseAForm(.frmViewer, True)
+            FormAlreadyOpen(.frmViewer, True)
 
             Me.Cursor = Cursors.WaitCursor
             .frmViewer.Show()
@@ -81,7 +81,7 @@ Partial Public Class frmMain
 
     Private Sub ViewReports(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles mnuLabLocation.ItemClick
         Dim F = My.Forms
-        CloseAForm(F.frmLabLocation, False)
+        FormAlreadyOpen(F.frmLabLocation, False)
 
         Me.Cursor = Cursors.WaitCursor
         F.frmLabLocation.Show()
@@ -91,7 +91,7 @@ Partial Public Class frmMain
 
     Private Sub LabTemplates_Click(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles mnuLabTypes.ItemClick
         Dim F = My.Forms
-        CloseAForm(F.frmLabTypes, False)
+        FormAlreadyOpen(F.frmLabTypes, False)
 
         Me.Cursor = Cursors.WaitCursor
         F.frmLabTypes.Show()
@@ -110,7 +110,7 @@ Partial Public Class frmMain
 
         Me.Cursor = Cursors.WaitCursor
 
-        CloseAForm(F.frmAddLab, True)
+        FormAlreadyOpen(F.frmAddLab, True)
 
         ' The selected lab's value is passed to the add form through tbIdx before the form is
         ' shown modally.
@@ -143,12 +143,12 @@ Partial Public Class frmMain
         LabName = CType(cbLabNames.SelectedItem, Combo_Item).Item_Value
 
         Me.Cursor = Cursors.WaitCursor
-        ' The form is shown before tbIdx and tbMicID are set and before EditThisLab loads its
+        ' The form is shown before tbIdx and txtLabId are set and before EditThisLab loads its
         ' fields.
-        CloseAForm(My.Forms.frmAddLab, True)
+        FormAlreadyOpen(My.Forms.frmAddLab, True)
         My.Forms.frmAddLab.Show()
         My.Forms.frmAddLab.tbIdx.Text = LabName
-        My.Forms.frmAddLab.tbMicID.Text = myIndex
+        My.Forms.frmAddLab.txtLabId.Text = myIndex
         Me.Text = Literal.p902
 
         EditThisLab(myIndex)
@@ -168,16 +168,16 @@ Partial Public Class frmMain
             Dim rs As SqlClient.SqlDataReader
 
             SQL = Literal.p277
-            cmd = New SqlClient.SqlCommand(SQL, Cn)
+            cmd = New SqlClient.SqlCommand(SQL, gConnection)
 
             cmd.CommandType = CommandType.StoredProcedure
 
             Dim param As SqlClient.SqlParameter
             param = cmd.Parameters.AddWithValue(Literal.p278, idx)
 
-            ' Cn is opened here only if it is closed, and is closed again on both the success and
+            ' gConnection is opened here only if it is closed, and is closed again on both the success and
             ' error paths.
-            If Cn.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             rs = cmd.ExecuteReader
 
             ' A null first column counts as no record, and the form's fields are left as they
@@ -185,25 +185,25 @@ Partial Public Class frmMain
             If rs.Read Then
                 If Not rs.IsDBNull(0) Then
                     ' assign the values
-                    frmAddLab.tbLabName.Text = IIf(rs.IsDBNull(1), "", rs.GetValue(1))
+                    frmAddLab.txtLabDescription.Text = IIf(rs.IsDBNull(1), "", rs.GetValue(1))
                     frmAddLab.tbIdentifier.Text = IIf(rs.IsDBNull(2), "", rs.GetValue(2))
                     If Not rs.IsDBNull(3) Then
-                        frmAddLab.tbLabAcquireDate.DateTime = rs.GetValue(3)
+                        frmAddLab.deDateOrdered.DateTime = rs.GetValue(3)
                     Else
                         ' A null date clears the editor so that a date from a previously shown lab
                         ' does not remain.
-                        frmAddLab.tbLabAcquireDate.EditValue = Nothing
+                        frmAddLab.deDateOrdered.EditValue = Nothing
                     End If
-                    frmAddLab.tbLatestReport.Text = IIf(rs.IsDBNull(4), "", rs.GetValue(4))
+                    frmAddLab.txtLabResults.Text = IIf(rs.IsDBNull(4), "", rs.GetValue(4))
                     If Not rs.IsDBNull(5) Then
-                        frmAddLab.tbLatestSavedSSV.DateTime = rs.GetValue(5)
+                        frmAddLab.deDatePerformed.DateTime = rs.GetValue(5)
                     Else
-                        frmAddLab.tbLatestSavedSSV.EditValue = Nothing
+                        frmAddLab.deDatePerformed.EditValue = Nothing
                     End If
                     If Not rs.IsDBNull(6) Then
-                        frmAddLab.tbLabLastReported.DateTime = rs.GetValue(6)
+                        frmAddLab.deDateResultsRecieved.DateTime = rs.GetValue(6)
                     Else
-                        frmAddLab.tbLabLastReported.EditValue = Nothing
+                        frmAddLab.deDateResultsRecieved.EditValue = Nothing
                     End If
                     frmAddLab.tbSaver.Text = IIf(rs.IsDBNull(7), "", rs.GetValue(7))
                 End If
@@ -213,11 +213,11 @@ Partial Public Class frmMain
             cmd = Nothing
 
             'and don't forget to close the connection
-            Cn.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            Cn.Close()
-            ErrorMsg(Me, Literal.p291, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, Literal.p291, ex.Message, True, "")
         End Try
 
     End Sub
@@ -248,15 +248,15 @@ Partial Public Class frmMain
 
             ' This is a soft delete: the row stays in Rels and only its deleted flag is set to 1.
             Dim SQL2 As String = "Update Rels set deleted = 1 where idx = @idx"
-            Dim cmd2 As New SqlClient.SqlCommand(SQL2, Cn)
+            Dim cmd2 As New SqlClient.SqlCommand(SQL2, gConnection)
             cmd2.Parameters.AddWithValue("@idx", labIdx)
-            If Cn.State = ConnectionState.Closed Then cmd2.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd2.Connection.Open()
             Dim i As Integer = cmd2.ExecuteNonQuery()
 
-            Cn.Close()
+            gConnection.Close()
         Catch msg As Exception
-            Cn.Close()
-            ErrorMsg(Me, Literal.p293, msg.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, Literal.p293, msg.Message, True, "")
         End Try
 
         ' The list is reloaded whether or not the update succeeded.

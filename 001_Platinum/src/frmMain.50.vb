@@ -19,15 +19,15 @@ Partial Public Class frmMain
 
         Dim TempString As String
         TempString = "" & txtName.Text & " - " & txtDoctor.Text & " - " & txtPhone.Text
-        ShowHideMDIForm(frmTreatmentPlan, True)
+        FormAlreadyOpen(frmTreatmentPlan, True)
         frmTreatmentPlan.Show()
 
-        frmTreatmentPlan.mnuTreatmentPlan.Caption = TempString
+        frmTreatmentPlan.lblPatient.Caption = TempString
         ' This caption carries the patient ID to the treatment-plan window.
-        frmTreatmentPlan.barLastVisit.Caption = MyID
+        frmTreatmentPlan.cd043e0c2c88c3a13f40a8d97783121e2.Caption = MyID
 
         ' This entry is added before GetPatientTreatmentPlans loads the patient's own plans.
-        frmTreatmentPlan.cmbTreatmentPlans.Items.Add(New Combo_Item(-1, strNewTreatmentPlanString))
+        frmTreatmentPlan.c6a41ecf0708939d96952b7642915bb67.Items.Add(New Combo_Item(-1, strNewTreatmentPlanString))
         frmTreatmentPlan.GetPatientTreatmentPlans()
 
         frmTreatmentPlan.Refresh()
@@ -51,17 +51,17 @@ Partial Public Class frmMain
         Dim myCommand As SqlClient.SqlCommand
         Try
             strCmd = "Delete from tbl_estimate where patient_id = " & MyID
-            myCommand = New SqlClient.SqlCommand(strCmd, MyConnection)
+            myCommand = New SqlClient.SqlCommand(strCmd, gConnection)
             ' The connection is shared, so it is opened only when closed and is closed again on
             ' both success and failure.
-            If MyConnection.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 myCommand.Connection.Open()
             End If
             Dim num1 As Integer = myCommand.ExecuteNonQuery
-            MyConnection.Close()
+            gConnection.Close()
         Catch ex As Exception
-            MyConnection.Close()
-            LogError(Me, cERR_MODIFY_PATIENT, ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, cERR_MODIFY_PATIENT, ex.Message, True, "")
         End Try
 
         ' These refreshes run whether or not the delete succeeded; a failure is only logged.

@@ -49,14 +49,14 @@ Partial Public Class frmMain
         Try
             ' The connection is a shared form field and may already be open, so it is only opened
             ' when closed.
-            If cnPlatinumZalnolio.State = ConnectionState.Closed Then
-                cnPlatinumZalnolio.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
             ' Both the history insert and the details insert run inside this one transaction.
-            trans = cnPlatinumZalnolio.BeginTransaction
+            trans = gConnection.BeginTransaction
 
             ' Save patient history
-            Dim command As New SqlCommand(sSql, cnPlatinumZalnolio)
+            Dim command As New SqlCommand(sSql, gConnection)
 
             ' Each name here must match a placeholder in the statement text. AddWithValue infers
             ' the SQL type from the .NET value, so checkbox states go as bit values.
@@ -78,9 +78,9 @@ Partial Public Class frmMain
             command.Parameters.AddWithValue(GetMessageString(99999), NullIfEmpty(txtHistory10.Text))
             command.Parameters.AddWithValue(GetMessageString(99976), NullIfEmpty(txtHistory11.Text))
             command.Parameters.AddWithValue(GetMessageString(53157), NullIfEmpty(txtHistory12.Text))
-            command.Parameters.AddWithValue(GetMessageString(148578), NullIfEmptyAmount(txtHistoryAmount01.Text))
+            command.Parameters.AddWithValue(GetMessageString(148578), DecimalOrNull(txtHistoryAmount01.Text))
             command.Parameters.AddWithValue(GetMessageString(100033), NullIfEmpty(txtHistory13.Text))
-            command.Parameters.AddWithValue(GetMessageString(148603), NullIfEmptyDate(txtHistoryDate01.Text))
+            command.Parameters.AddWithValue(GetMessageString(148603), DateOrNull(txtHistoryDate01.Text))
             command.Parameters.AddWithValue(GetMessageString(100048), NullIfEmpty(txtHistory14.Text))
             command.Parameters.AddWithValue(GetMessageString(100063), NullIfEmpty(txtHistory15.Text))
             command.Parameters.AddWithValue(GetMessageString(100088), NullIfEmpty(txtHistory16.Text))
@@ -113,8 +113,8 @@ Partial Public Class frmMain
             command.Parameters.AddWithValue(GetMessageString(148931), NullIfEmpty(txtHistory28.Text))
             command.Parameters.AddWithValue(GetMessageString(148966), NullIfEmpty(txtHistory29.Text))
             command.Parameters.AddWithValue(GetMessageString(149001), NullIfEmpty(txtHistory30.Text))
-            command.Parameters.AddWithValue(GetMessageString(149036), NullIfEmptyAmount(txtHistoryAmount02.Text))
-            command.Parameters.AddWithValue(GetMessageString(149075), NullIfEmptyDate(txtHistoryDate02.Text))
+            command.Parameters.AddWithValue(GetMessageString(149036), DecimalOrNull(txtHistoryAmount02.Text))
+            command.Parameters.AddWithValue(GetMessageString(149075), DateOrNull(txtHistoryDate02.Text))
             command.Parameters.AddWithValue(GetMessageString(149098), NullIfEmpty(txtHistory31.Text))
             command.Parameters.AddWithValue(GetMessageString(149127), NullIfEmpty(txtHistory32.Text))
 
@@ -134,8 +134,8 @@ Partial Public Class frmMain
             command.Parameters.AddWithValue(GetMessageString(149257), NullIfEmpty(txtHistory34.Text))
             command.Parameters.AddWithValue(GetMessageString(149288), NullIfEmpty(txtHistory35.Text))
             command.Parameters.AddWithValue(GetMessageString(149317), NullIfEmpty(txtHistory36.Text))
-            command.Parameters.AddWithValue(GetMessageString(149350), NullIfEmptyNumber(txtHistoryNumber01.Text))
-            command.Parameters.AddWithValue(GetMessageString(149363), NullIfEmptyNumber(txtHistoryNumber02.Text))
+            command.Parameters.AddWithValue(GetMessageString(149350), DecimalOrNull(txtHistoryNumber01.Text))
+            command.Parameters.AddWithValue(GetMessageString(149363), DecimalOrNull(txtHistoryNumber02.Text))
             command.Parameters.AddWithValue(GetMessageString(149386), NullIfEmpty(txtHistory37.Text))
             command.Parameters.AddWithValue(GetMessageString(149421), GetBusinessEntityNameList())
             command.Parameters.AddWithValue(GetMessageString(149462), NullIfEmpty(txtHistory38.Text))
@@ -169,8 +169,8 @@ Partial Public Class frmMain
             ' statement stays in the collection and is sent again with the details statement. Both
             ' statements commit or roll back together.
             command.CommandText = sSql
-            If cnPlatinumZalnolio.State = ConnectionState.Closed Then
-                cnPlatinumZalnolio.Open()
+            If gConnection.State = ConnectionState.Closed Then
+                gConnection.Open()
             End If
 
             command.Parameters.AddWithValue(GetMessageString(151337), NullIfEmpty(txtDetail01.Text))
@@ -217,18 +217,18 @@ Partial Public Class frmMain
             command.Parameters.AddWithValue(GetMessageString(151796), NullIfEmpty(txtDetail28.Text))
             command.Parameters.AddWithValue(GetMessageString(151809), NullIfEmpty(txtDetail29.Text))
 
-            command.Parameters.AddWithValue(GetMessageString(151822), NullIfEmptyAmount(txtDetailAmount01.Text))
-            command.Parameters.AddWithValue(GetMessageString(151837), NullIfEmptyAmount(txtDetailAmount02.Text))
-            command.Parameters.AddWithValue(GetMessageString(151852), NullIfEmptyAmount(txtDetailAmount03.Text))
-            command.Parameters.AddWithValue(GetMessageString(151867), NullIfEmptyAmount(txtDetailAmount04.Text))
-            command.Parameters.AddWithValue(GetMessageString(151882), NullIfEmptyAmount(txtDetailAmount05.Text))
-            command.Parameters.AddWithValue(GetMessageString(151897), NullIfEmptyAmount(txtDetailAmount06.Text))
-            command.Parameters.AddWithValue(GetMessageString(151912), NullIfEmptyAmount(txtDetailAmount07.Text))
-            command.Parameters.AddWithValue(GetMessageString(151927), NullIfEmptyAmount(txtDetailAmount08.Text))
-            command.Parameters.AddWithValue(GetMessageString(151942), NullIfEmptyAmount(txtDetailAmount09.Text))
-            command.Parameters.AddWithValue(GetMessageString(151957), NullIfEmptyAmount(txtDetailAmount10.Text))
-            command.Parameters.AddWithValue(GetMessageString(151974), NullIfEmptyAmount(txtDetailAmount11.Text))
-            command.Parameters.AddWithValue(GetMessageString(151991), NullIfEmptyAmount(txtDetailAmount12.Text))
+            command.Parameters.AddWithValue(GetMessageString(151822), DecimalOrNull(txtDetailAmount01.Text))
+            command.Parameters.AddWithValue(GetMessageString(151837), DecimalOrNull(txtDetailAmount02.Text))
+            command.Parameters.AddWithValue(GetMessageString(151852), DecimalOrNull(txtDetailAmount03.Text))
+            command.Parameters.AddWithValue(GetMessageString(151867), DecimalOrNull(txtDetailAmount04.Text))
+            command.Parameters.AddWithValue(GetMessageString(151882), DecimalOrNull(txtDetailAmount05.Text))
+            command.Parameters.AddWithValue(GetMessageString(151897), DecimalOrNull(txtDetailAmount06.Text))
+            command.Parameters.AddWithValue(GetMessageString(151912), DecimalOrNull(txtDetailAmount07.Text))
+            command.Parameters.AddWithValue(GetMessageString(151927), DecimalOrNull(txtDetailAmount08.Text))
+            command.Parameters.AddWithValue(GetMessageString(151942), DecimalOrNull(txtDetailAmount09.Text))
+            command.Parameters.AddWithValue(GetMessageString(151957), DecimalOrNull(txtDetailAmount10.Text))
+            command.Parameters.AddWithValue(GetMessageString(151974), DecimalOrNull(txtDetailAmount11.Text))
+            command.Parameters.AddWithValue(GetMessageString(151991), DecimalOrNull(txtDetailAmount12.Text))
 
             command.Transaction = trans
             command.ExecuteScalar()
@@ -248,18 +248,18 @@ Partial Public Class frmMain
             ' Cursor reset and connection close are repeated here because Exit Sub skips the
             ' cleanup at the end of the method.
             Cursor = Cursors.Default
-            cnPlatinumZalnolio.Close()
+            gConnection.Close()
 
             ' The exception message is shown to the user and the method stops, so no audit, reset
             ' or activity log happens on failure.
-            WorkstationFormHasErrors(Me, GetMessageString(168711), ex.Message, True, "")
+            CreateErrorEMailMessage(Me, GetMessageString(168711), ex.Message, True, "")
 
             Exit Sub
         End Try
 
         ' The audit entry is written only after the commit succeeds and runs outside the
         ' transaction. A failure from here on cannot undo the saved history.
-        AudittrailSaveNewPH(sCaller, sCaption, iProspectiveId)
+        InsertAudit(sCaller, sCaption, iProspectiveId)
 
         ' The popup fields are cleared only after a successful save, so a failed save leaves the
         ' user's input in place for another attempt.
@@ -278,14 +278,14 @@ Partial Public Class frmMain
 
         ' The connection opened for the save stays open through the list reloads and is closed
         ' only afterwards.
-        cnPlatinumZalnolio.Close()
+        gConnection.Close()
 
         Me.Cursor = Cursors.Default
         Me.Refresh()
 
         ' The activity is logged last, so it records only saves that committed and finished
         ' reloading.
-        LogUserActivity(GetMessageString(41343))
+        InsertAudit(Me.Name, GetMessageString(41343), 0)
     End Sub
 
     ' Empties the new-patient history fields after a save.

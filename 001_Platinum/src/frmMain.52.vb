@@ -96,7 +96,7 @@ Partial Public Class frmMain
 
     Private Sub barTreatmentManagement_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateTreatmentPlanToolStripMenuItem.Click
 
-        PrepareForm(Patients.frmTreatmentPlan, True)
+        FormAlreadyOpen(Patients.frmTreatmentPlan, True)
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -109,7 +109,7 @@ Partial Public Class frmMain
         ' Concatenating with "" turns a Nothing name into an empty caption.
         strPatientName = "" & objAppointment.PatientName
 
-        PrepareForm(Patients.frmTreatmentPlan, True)
+        FormAlreadyOpen(Patients.frmTreatmentPlan, True)
 
         Patients.frmTreatmentPlan.Show()
         Patients.frmTreatmentPlan.barPatientName.Caption = strPatientName
@@ -122,7 +122,7 @@ Partial Public Class frmMain
 
     Private Sub brEmailMember_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuCreateEmailCampaign.ItemClick
 
-        PrepareForm(frmEmailCampaign, True)
+        FormAlreadyOpen(frmEmailCampaign, True)
 
         frmEmailCampaign.Show()
         ' Member and prospect campaigns share one form, and only the tab toggled here is shown.
@@ -133,7 +133,7 @@ Partial Public Class frmMain
 
     Private Sub btnProspectEmail_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuEditEmailCampaign.ItemClick
 
-        PrepareForm(frmEmailCampaign, True)
+        FormAlreadyOpen(frmEmailCampaign, True)
 
         frmEmailCampaign.Show()
 

@@ -58,8 +58,8 @@ Partial Public Class frmMain
             ' shared connection is still open, before it is closed and disposed.
             PurgeStaleLocks()
             ReleaseAllPatientLocks()
-            gSQLconnection.Close()
-            gSQLconnection.Dispose()
+            gConnection.Close()
+            gConnection.Dispose()
         End If
     End Sub
 
@@ -69,7 +69,7 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub LoadLocations(ByVal All As Boolean)
         Dim strSQL As String = "sp_GetCCLocations"
-        Dim cmd As New System.Data.SqlClient.SqlCommand(strSQL, gSQLconnection)
+        Dim cmd As New System.Data.SqlClient.SqlCommand(strSQL, gConnection)
         If Not All Then
             cmd.Parameters.AddWithValue("pClinicID", gCurClinicID)
         End If
@@ -79,8 +79,8 @@ Partial Public Class frmMain
             Dim sKey As String
             Dim lKey As Long
             cmd.CommandType = CommandType.StoredProcedure
-            ' The connection is opened only if it is closed, because gSQLconnection is shared.
-            If gSQLconnection.State = ConnectionState.Closed Then
+            ' The connection is opened only if it is closed, because gConnection is shared.
+            If gConnection.State = ConnectionState.Closed Then
                 cmd.Connection.Open()
             End If
             dr = cmd.ExecuteReader
@@ -99,12 +99,12 @@ Partial Public Class frmMain
             End With
             dr.Close()
         Catch exc As Exception
-            ShowErrorMessage(Me, "DB Access Error", exc.Message, True, "")
+            CreateErrorEMailMessage(Me, "DB Access Error", exc.Message, True, "")
         End Try
 
         cmd = Nothing
         ' Closes the shared connection every time, even if it was already open before this call.
-        gSQLconnection.Close()
+        gConnection.Close()
     End Sub
 
 End Class

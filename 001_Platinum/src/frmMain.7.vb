@@ -65,12 +65,12 @@ Partial Public Class frmMain
         Dim i As Integer, intRowCount As Integer
         Settings = New clsUserProfile
 
-        My.Settings.SetUserOverride(constDXSkinManagerSkinsCode, Initialisation.SkinName)
+        My.Settings.SetUserOverride(constDXSkinManagerSkinsCode, ColorScheme)
         ' The scheduler opens on the first day of the current month, not today.
         SchedulerControl1.Start = New DateTime(DateTime.Now.Year, DateTime.Now.Month, 1)
 
-        Initialisation.FormatControlsForColorTheming(Me, tabPageScheduler)
-        Initialisation.FormatControlsForColorTheming(Me, tabPagePatientDetails)
+        FormatForm(Me, tabPageScheduler)
+        FormatForm(Me, tabPagePatientDetails)
 
         g_HICAPS_On = Initialisation.IsHICAPSOn()
 
@@ -85,7 +85,7 @@ Partial Public Class frmMain
 
             '======================================================================================
             '--- load user profile 
-            Settings.GetUserProfile(Initialisation.UserID)
+            Settings.GetUserProfile(gLoginID)
 
             ccLocation.SelectedText = Settings.Location
             ' With no saved location, the first list entry is used. Otherwise the loop below
@@ -115,21 +115,21 @@ Partial Public Class frmMain
             '======================================================================================
             'DX 10.2 Scheduler Color Theming 
             DxSkinManager1.LookAndFeel.SkinName = Settings.Theme
-            clsGeneral.SkinName = Settings.Theme
+            ColorScheme = Settings.Theme
             ' An empty or missing saved theme falls back to "Codger Monochrome" before the
             ' controls are themed.
-            If clsGeneral.SkinName = Nothing Or clsGeneral.SkinName = "" Then
-                clsGeneral.SkinName = "Codger Monochrome"
+            If ColorScheme = Nothing Or ColorScheme = "" Then
+                ColorScheme = "Codger Monochrome"
             End If
-            DxSkinManager1.LookAndFeel.SkinName = clsGeneral.SkinName
+            DxSkinManager1.LookAndFeel.SkinName = ColorScheme
             g_Reset = True
-            clsGeneral.FormatControlsForColorThemingController()
-            clsGeneral.FormatControlsForColorTheming(Me)
-            If clsGeneral.SkinName = Nothing Or clsGeneral.SkinName = "" Then
+            LoadColors()
+            FormatForm(Me)
+            If ColorScheme = Nothing Or ColorScheme = "" Then
                 DxSkinManager1.LookAndFeel.SkinName = "Codger Monochrome"
-                clsGeneral.SkinName = "Office 2010 Black"
-                clsGeneral.FormatControlsForColorThemingController()
-                clsGeneral.FormatControlsForColorTheming(Me)
+                ColorScheme = "Office 2010 Black"
+                LoadColors()
+                FormatForm(Me)
                 SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.WorkWeek
             End If
 
@@ -207,7 +207,7 @@ Partial Public Class frmMain
             LoadCategoryColorsToContextMenu()
 
             RefreshSchedulerData()
-            ApplyScheduler()
+            RefreshOptions()
 
             ChangeSchedulerToTimeline()
             ChangeSchedulerRowHeigh()
@@ -221,13 +221,13 @@ Partial Public Class frmMain
             barStaticMissingInvoices.Caption = "Missing Invoices : " & intRowCount
 
             If (intRowCount > 0) Then
-                If clsGeneral.SkinName = "McSkin" Then
+                If ColorScheme = "McSkin" Then
                     barStaticMissingInvoices.Appearance.ForeColor = Color.Yellow
                 Else
                     barStaticMissingInvoices.Appearance.ForeColor = Color.DarkBlue
                 End If
             Else
-                If clsGeneral.SkinName = "McSkin" Then
+                If ColorScheme = "McSkin" Then
                     barStaticMissingInvoices.Appearance.ForeColor = Color.White
                 Else
                     barStaticMissingInvoices.Appearance.ForeColor = Color.Black
@@ -259,7 +259,7 @@ Partial Public Class frmMain
 
             My.Forms.frmSplash.Close()
         Catch ex As Exception
-            ProcessMessageAndCheckForNRE(Me, "frmMain_Load", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "frmMain_Load", ex.Message, True, "")
         End Try
 
         ' In scheduler-only mode the booking panels are hidden and the application is terminated.
@@ -298,7 +298,7 @@ Partial Public Class frmMain
         SQL = "SELEct CategoryID,CategoryName, CategoryPrice from _tblCategory Where CategoryName <>'ACCOUNTS' ORDER BY CategoryName ASC"
 
         CategName = ""
-        cmdSQL = New SqlClient.SqlCommand(SQL, gSQLConnectionPatient)
+        cmdSQL = New SqlClient.SqlCommand(SQL, gConnection)
         Try
             cboQuickClick.Items.Clear()
             CategId = 0
@@ -308,7 +308,7 @@ Partial Public Class frmMain
             cmdSQL.CommandType = System.Data.CommandType.StoredProcedure
             ' The connection is opened only if it is closed, but it is always closed after
             ' loading, including on error.
-            If gSQLConnectionPatient.State = ConnectionState.Closed Then
+            If gConnection.State = ConnectionState.Closed Then
                 cmdSQL.Connection.Open()
             End If
             dr = cmdSQL.ExecuteReader()
@@ -335,11 +335,11 @@ Partial Public Class frmMain
             Loop
             dr.Close()
             cmdSQL = Nothing
-            gSQLConnectionPatient.Close()
+            gConnection.Close()
 
         Catch ex As Exception
-            gSQLConnectionPatient.Close()
-            ProcessMessageAndCheckForNRE(Me, "FillComboBoxQuickClick", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "FillComboBoxQuickClick", ex.Message, True, "")
         End Try
 
     End Sub

@@ -37,7 +37,7 @@ Partial Class frmMain
         Dim strText As String
         Dim strSQL As String = ""
         strTemp = ""
-        cmd = New SqlCommand(strSQL, modGlobal.cn)
+        cmd = New SqlCommand(strSQL, gConnection)
         cboPatients.Items.Clear()
         cboPatientIDs.Items.Clear()
         Try
@@ -48,7 +48,7 @@ Partial Class frmMain
             cmd.CommandType = CommandType.Text
             ' The shared connection is opened only if it is closed, and both the success and error
             ' paths close it again.
-            If modGlobal.cn.State = ConnectionState.Closed Then cmd.Connection.Open()
+            If gConnection.State = ConnectionState.Closed Then cmd.Connection.Open()
             dr = cmd.ExecuteReader()
             Do While dr.Read()
                 strText = ""
@@ -73,10 +73,10 @@ Partial Class frmMain
             Loop
             dr.Close()
             cmd = Nothing
-            modGlobal.cn.Close()
+            gConnection.Close()
         Catch ex As Exception
-            modGlobal.cn.Close()
-            modGlobal.ErrorHandler(Me, "", ex.Message, True, "")
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "", ex.Message, True, "")
         End Try
     End Sub
 
@@ -235,7 +235,7 @@ Partial Class frmMain
                 GotoAppointmentDateToolStripMenuItem.Enabled = False
             End If
         Catch ex As Exception
-            modGlobal.ErrorHandler(Me, "", ex.Message, True, "")
+            CreateErrorEMailMessage(Me, "", ex.Message, True, "")
         End Try
     End Sub
 

@@ -109,28 +109,28 @@ Partial Public Class frmMain
 				Me.cbScheduler.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.Custom
 				Me.cbScheduler.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.Custom
 				Me.cbScheduler.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.Custom
-				cPublicMain.g_IsThisUserAdminOrLocation = False
+				modGlobal.blnCustomRestriction = False
 			Else
 				If clsProgramOpt.AppointmentRestriction = 2 Then
 					Me.cbScheduler.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.None
 					Me.cbScheduler.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.None
 					Me.cbScheduler.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.None
-					cPublicMain.g_IsThisUserAdminOrLocation = False
+					modGlobal.blnCustomRestriction = False
 				Else
 					' In mode 3 the control itself allows nothing, and per-user rights live in the
-					' cPublicMain flags. These flags are only set to True here, never cleared, so
+					' modGlobal flags. These flags are only set to True here, never cleared, so
 					' a right granted by an earlier refresh stays on.
 					If clsProgramOpt.AppointmentRestriction = 3 Then
 						If clsProgramOpt.AllowDragging = True Then
-							cPublicMain.g_UserCanDragAppts = True
+							modGlobal.blnAllowDragging = True
 						End If
 						If clsProgramOpt.AllowDraggingResources = True Then
-							cPublicMain.g_UserCanDragApptsBetweenResources = True
+							modGlobal.blnAllowDraggingResources = True
 						End If
 						If clsProgramOpt.AllowResizing = True Then
-							cPublicMain.g_UserCanResizeAppts = True
+							modGlobal.blnAllowResizing = True
 						End If
-						cPublicMain.g_IsThisUserAdminOrLocation = True
+						modGlobal.blnCustomRestriction = True
 
 						Me.cbScheduler.OptionsCustomization.AllowAppointmentDrag = UsedAppointmentType.None
 						Me.cbScheduler.OptionsCustomization.AllowAppointmentDragBetweenResources = UsedAppointmentType.None
@@ -139,22 +139,22 @@ Partial Public Class frmMain
 				End If
 			End If
 
-			' LoadCategoryColors closes g_SQLConnection on both success and failure.
+			' LoadCategoryColors closes gConnection on both success and failure.
 			LoadCategoryColors()
 
 			'Set whether user can change Business Type declaration
-			cPublicMain.g_intBusinessType = clsProgramOpt.BusinessType
+			modGlobal.intBusinessType = clsProgramOpt.BusinessType
 
 			'Set whether allowed to resize appointments
-			cPublicMain.g_blnAllowTypedAppointments = clsProgramOpt.EnforcePatientTypeDurations
+			modGlobal.blnEnforcePatientTypeDurations = clsProgramOpt.EnforcePatientTypeDurations
 			' This runs after the AppointmentRestriction block and overrides its resize setting in
 			' every mode. Enforced type durations always turn resizing off, and otherwise resizing
 			' is always Custom, even under restriction 2.
-			If cPublicMain.g_blnAllowTypedAppointments = True Then
-				cPublicMain.g_UserCanResizeAppts = False
+			If modGlobal.blnEnforcePatientTypeDurations = True Then
+				modGlobal.blnAllowResizing = False
 				Me.cbScheduler.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.None
 			Else
-				cPublicMain.g_UserCanResizeAppts = True
+				modGlobal.blnAllowResizing = True
 				Me.cbScheduler.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.Custom
 			End If
 
@@ -184,19 +184,19 @@ Partial Public Class frmMain
 
 			' Set Appointment Settings
 			If clsProgramOpt.DisplayAddrOnAppt = True Then
-				cPublicMain.g_DisplayAddrOnAppt = True
+				modGlobal.blnDisplayAddrOnAppt = True
 			End If
-			cPublicMain.g_DisplayAddrOnAppt = clsProgramOpt.DisplayAddrOnAppt
-			cPublicMain.g_DisplayPhOnAppt = clsProgramOpt.DisplayPhOnAppt
-			cPublicMain.g_DisplayApptTypeOnAppt = clsProgramOpt.DisplayApptTypeOnAppt
+			modGlobal.blnDisplayAddrOnAppt = clsProgramOpt.DisplayAddrOnAppt
+			modGlobal.blnDisplayPhOnAppt = clsProgramOpt.DisplayPhOnAppt
+			modGlobal.blnDisplayApptTypeOnAppt = clsProgramOpt.DisplayApptTypeOnAppt
 			' The default appointment interval is the grid interval.
 			m_ApptIntervalDefault = clsProgramOpt.AppointmentGridInterval
 
 			'Set Alerts Cancelled/No Show Options
-			cPublicMain.g_blnAlertsCancelled = clsProgramOpt.AlertsCancelled
-			cPublicMain.g_blnAlertsNoShow = clsProgramOpt.AlertsNoShow
-			cPublicMain.g_intAlertCancelledNum = clsProgramOpt.AlertCancelledNum
-			cPublicMain.g_intAlertsNoShowNum = clsProgramOpt.AlertsNoShowNum
+			modGlobal.blnAlertsCancelled = clsProgramOpt.AlertsCancelled
+			modGlobal.blnAlertsNoShow = clsProgramOpt.AlertsNoShow
+			modGlobal.intAlertCancelledNum = clsProgramOpt.AlertCancelledNum
+			modGlobal.intAlertsNoShowNum = clsProgramOpt.AlertsNoShowNum
 
 			Dim clsEmail As New clsEmailOptions
 			clsEmail.GetEmailOptions()
@@ -224,14 +224,14 @@ Partial Public Class frmMain
 			End If
 
 			'Disable/Enable Create Notes Button
-			If cPublicMain.g_intUseClinicalNotes = 0 Then
+			If modGlobal.intUseClinicalNotes = 0 Then
 				' The notes buttons are only disabled here, never re-enabled.
 				Me.BarButtonItem40.Enabled = False
 				Me.BarButtonItem41.Enabled = False
 			End If
 
 			'Set maxlength of "From Race" & "To Race" text boxes based on international option, since race is state based.
-			If cPublicMain.g_blnIsFormatInternational = True Then	'set maxlengths to 7
+			If modGlobal.blnIsFormatInternational = True Then	'set maxlengths to 7
 				' Changing MaxLength does not shorten text already in the boxes.
 				Me.txtFromRace.MaxLength = 7
 				Me.txtToRace.MaxLength = 7
@@ -241,7 +241,7 @@ Partial Public Class frmMain
 			End If
 
 		Catch ex As Exception
-			cPublicMain.ShowMessages(Me, My.Resources.StrRefreshOptErr, ex.Message, True, "")
+			CreateErrorEMailMessage(Me, My.Resources.StrRefreshOptErr, ex.Message, True, "")
 		End Try
 
 	End Sub
@@ -251,7 +251,7 @@ Partial Public Class frmMain
 		Dim sqlCmd As System.Data.SqlClient.SqlCommand
 
 		Dim strSQL As String = My.Resources.SQLSelectAppointmentLabels
-		sqlCmd = New SqlClient.SqlCommand(strSQL, g_SQLConnection)
+		sqlCmd = New SqlClient.SqlCommand(strSQL, gConnection)
 		Dim intColor As Integer = 0
 		Dim strCategory As String = ""
 		Dim iCount As Integer = 1
@@ -269,7 +269,7 @@ Partial Public Class frmMain
 		Try
 
 			'Open connection.
-			If g_SQLConnection.State = ConnectionState.Closed Then sqlCmd.Connection.Open()
+			If gConnection.State = ConnectionState.Closed Then sqlCmd.Connection.Open()
 
 			'Execute query.
 			Dim sqlReader As SqlDataReader = sqlCmd.ExecuteReader()
@@ -295,10 +295,10 @@ Partial Public Class frmMain
 			sqlReader.Close()
 			sqlCmd = Nothing
 			' The connection is closed even if it was already open before this method ran.
-			g_SQLConnection.Close()
+			gConnection.Close()
 		Catch ex As Exception
-			g_SQLConnection.Close()
-			cPublicMain.ShowMessages(Me, My.Resources.StrLoadCatColorsErr, ex.Message, True, "")
+			gConnection.Close()
+			CreateErrorEMailMessage(Me, My.Resources.StrLoadCatColorsErr, ex.Message, True, "")
 		End Try
 
 		sqlCmd = Nothing
@@ -331,7 +331,7 @@ Partial Public Class frmMain
 	Private Sub mnuLocations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		' Each screen is reset before it is shown again, with the wait cursor shown while it
 		' opens.
-		cPublicMain.ResetForm(My.Forms.frmLocations, False)
+		FormAlreadyOpen(My.Forms.frmLocations, False)
 		Me.Cursor = Cursors.WaitCursor
 		My.Forms.frmLocations.Show()
 		Me.Cursor = Cursors.Default
@@ -342,7 +342,7 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub mnuProviders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-		cPublicMain.ResetForm(My.Forms.frmProviders, False)
+		FormAlreadyOpen(My.Forms.frmProviders, False)
 		Me.Cursor = Cursors.WaitCursor
 		My.Forms.frmProviders.Show()
 		Me.Cursor = Cursors.Default
@@ -350,7 +350,7 @@ Partial Public Class frmMain
 
 	Private Sub mnuUsers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 		Me.Cursor = Cursors.WaitCursor
-		cPublicMain.ResetForm(My.Forms.frmUsers, False)
+		FormAlreadyOpen(My.Forms.frmUsers, False)
 		My.Forms.frmUsers.Show()
 		Me.Cursor = Cursors.Default
 	End Sub

@@ -3,6 +3,7 @@ Partial Class frmMain
 
     ' Controls the code parts handle or use under these names and that no other part declares.
     Friend WithEvents mnuQuickClick As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tlMain As DevExpress.XtraTreeList.TreeList
     Friend WithEvents btnQuickClick As System.Windows.Forms.Button
     Friend WithEvents btnNeedNames As System.Windows.Forms.Button
     Friend WithEvents mnuRefreshQuickClick As System.Windows.Forms.ToolStripMenuItem
@@ -1165,6 +1166,24 @@ Partial Class frmMain
     Friend WithEvents radEng_MU As System.Windows.Forms.RadioButton
     Friend WithEvents radEng_GY As System.Windows.Forms.RadioButton
     Friend WithEvents Example As System.Windows.Forms.Label
+    ' Used by other forms (Module1, frmScanDocs, frmMailingAddress, frmInsuranceCompany,
+    ' frmReferringProvider, frmProviders); the combo boxes after txtSilentMedCallSQL are other
+    ' names of the patient panel's combo boxes.
+    Friend WithEvents mmt As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents ckd As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents mac As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents ocd As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents oct As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barheaderAssign As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents cboInsPlan1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass As System.Windows.Forms.ComboBox
+    Friend WithEvents txtSilentMedCallSQL As System.Windows.Forms.TextBox
+    Friend WithEvents cboClinic As System.Windows.Forms.ComboBox
+    Friend WithEvents cboAllInsurance As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPreferInsurance As System.Windows.Forms.ComboBox
+    Friend WithEvents cboReferringProvider1 As System.Windows.Forms.ComboBox
+    Friend WithEvents ipReferringProviderDoctorComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbResourceLocations As DevExpress.XtraEditors.ComboBoxEdit
 
     'Creates the main window: its bars and menus, the calendar, the patient panel and the fields of
     'the other parts. Layout is plain: docked panels, and rows of fields on each tab page.
@@ -1212,6 +1231,7 @@ Partial Class frmMain
         Me.ErrorProviderMain = New ErrorProvider(Me.components)
         Me.scSchedule = New SplitContainer With {.Name = "scSchedule"}
         Me.scInfo = New SplitContainer With {.Name = "scInfo"}
+        Me.tlMain = New DevExpress.XtraTreeList.TreeList With {.Name = "tlMain", .Size = New System.Drawing.Size(560, 150)}
         Me.tabPatientInformation = New TabControl With {.Name = "tabPatientInformation"}
         Me.tabPatientGeneral = New TabPage With {.Name = "tabPatientGeneral", .Text = "Patient General", .AutoScroll = True}
         Me.txtRemarks = New TextBox With {.Name = "txtRemarks"}
@@ -1285,6 +1305,9 @@ Partial Class frmMain
         Me.txtPrimaryInsuranceGroup = New TextBox With {.Name = "txtPrimaryInsuranceGroup"}
         Me.Label64 = New Label With {.Name = "Label64"}
         Me.cboPrimaryInsuranceCompany = New ComboBox With {.Name = "cboPrimaryInsuranceCompany"}
+        Me.cboInsPlan1 = New ComboBox With {.Name = "cboInsPlan1"}
+        Me.cboClass = New ComboBox With {.Name = "cboClass"}
+        Me.txtSilentMedCallSQL = New TextBox With {.Name = "txtSilentMedCallSQL", .ReadOnly = True}
         Me.Label63 = New Label With {.Name = "Label63"}
         Me.GroupBox2 = New GroupBox With {.Name = "GroupBox2", .Text = "GroupBox2"}
         Me.optOther = New RadioButton With {.Name = "optOther", .Text = "Other"}
@@ -2037,6 +2060,12 @@ Partial Class frmMain
         Me.cboSelection5 = New ComboBox With {.Name = "cboSelection5"}
         Me.cboSelection6 = New ComboBox With {.Name = "cboSelection6"}
         Me.barStaticMissingInvoices = New DevExpress.XtraBars.BarStaticItem With {.Name = "barStaticMissingInvoices", .Caption = "Static Missing Invoices"}
+        Me.mmt = New DevExpress.XtraBars.BarStaticItem With {.Name = "mmt", .Caption = "Mouse Movement"}
+        Me.ckd = New DevExpress.XtraBars.BarStaticItem With {.Name = "ckd", .Caption = "Clicks and Keystrokes"}
+        Me.mac = New DevExpress.XtraBars.BarStaticItem With {.Name = "mac", .Caption = "MAC Address Count"}
+        Me.ocd = New DevExpress.XtraBars.BarStaticItem With {.Name = "ocd", .Caption = "Outpatient Crd Count"}
+        Me.oct = New DevExpress.XtraBars.BarStaticItem With {.Name = "oct", .Caption = "Outpatient Count"}
+        Me.barheaderAssign = New DevExpress.XtraBars.BarStaticItem With {.Name = "barheaderAssign", .Caption = ""}
         Me.tmrCheckSQLConnection = New Timer(Me.components)
         Me.txtNo1 = New TextBox With {.Name = "txtNo1"}
         Me.txtNo2 = New TextBox With {.Name = "txtNo2"}
@@ -3899,6 +3928,12 @@ Partial Class frmMain
         Me.grdPatientProcedures = Me.GridView5
         Me.grdPatientPrescriptions = Me.GridView3
         Me.OlapGridView1 = Me.gvLabs
+        Me.cboClinic = Me.cboPatientClinic
+        Me.cboAllInsurance = Me.cboPrimaryInsuranceCompany
+        Me.cboPreferInsurance = Me.cboSecondaryInsuranceCompany
+        Me.cboReferringProvider1 = Me.cboReferringProvider
+        Me.ipReferringProviderDoctorComboBox = Me.cboReferringProvider
+        Me.cmbResourceLocations = Me.ccLocation
         '
         'calendar: storage, view bar and date navigator
         '
@@ -3970,7 +4005,7 @@ Partial Class frmMain
         Me.barDockControlRight.Width = 0
         Links(Me.Bar4.LinksPersistInfo, Me.mnuFile, Me.bbView, Me.bbPatientStuff, Me.mnuImaging, Me.mnuReminders, Me.BarSubItem5, Me.bbReports, Me.bbTools, Me.bbHelp)
         Links(Me.Bar1.LinksPersistInfo, Me.ViewNavigatorBackwardItem1, Me.ViewNavigatorTodayItem1, Me.ViewNavigatorForwardItem1, Me.ViewNavigatorZoomInItem1, Me.ViewNavigatorZoomOutItem1, Me.viewSelectorItem1, Me.ViewSelectorItem2, Me.ViewSelectorItem3, Me.ViewSelectorItem4, Me.ViewSelectorItem5)
-        Links(Me.Bar2.LinksPersistInfo, Me.statusUserName, Me.statusProgramName, Me.statusVersion, Me.barStaticUserEntered, Me.BarStaticUser, Me.BarStaticItem1, Me.BarStaticItem2, Me.statusAlertCaption, Me.statusAlertsAppointments, Me.statusAlertsPatient, Me.statusAlertsGeneral, Me.statusAlertsUser, Me.statusAlertsExpired, Me.barStaticMissingInvoices, Me.barStaticServiceDelivery)
+        Links(Me.Bar2.LinksPersistInfo, Me.statusUserName, Me.statusProgramName, Me.statusVersion, Me.barStaticUserEntered, Me.BarStaticUser, Me.BarStaticItem1, Me.BarStaticItem2, Me.statusAlertCaption, Me.statusAlertsAppointments, Me.statusAlertsPatient, Me.statusAlertsGeneral, Me.statusAlertsUser, Me.statusAlertsExpired, Me.barStaticMissingInvoices, Me.barStaticServiceDelivery, Me.mmt, Me.ckd, Me.mac, Me.ocd, Me.oct, Me.barheaderAssign)
         Links(Me.mnuFile.LinksPersistInfo, Me.bbExit)
         Links(Me.bbView.LinksPersistInfo, Me.bbCalendar, Me.bbShowDateNav, Me.bbDateNav, Me.bbPatientSideBar, Me.bbPatientInformation, Me.bbViewPatients, Me.bbViewAlerts, Me.bbiTimeLine, Me.barManageSchedule)
         Links(Me.bbPatientStuff.LinksPersistInfo, Me.NewPatientToolStripMenuItem, Me.barButtonEditPatient, Me.BtnPatientDelete, Me.bbPatientAlerts, Me.bbAppointmentHistory, Me.bbPatientNotes, Me.bbDiagnosis1, Me.nuPrescriptions, Me.mnuProcedures, Me.BarSubItem4, Me.AddHeightWeightAppointmentMenuItem, Me.bbWaitingList, Me.bbFormLetters, Me.mnuUserDefined, Me.mnuPatientOpportunity, Me.barFiles, Me.btnAssessment)
@@ -4033,14 +4068,14 @@ Partial Class frmMain
         Arrange(Me.gcAppointment, Me.Label77, Me.lblQVApptType, Me.Label80, Me.lblQVApptStatus, Me.Label87, Me.lblQVApptCreatedBy, Me.Label88, Me.lblQVApptCreatedDate, Me.lblQVApptTransportation, Me.lblQVApptTransportationAddr, Me.txtQVApptRemark)
         Arrange(Me.grpInsurance, Me.Label79, Me.lblQVInsuranceName, Me.Label84, Me.lblQVInsuranceGroup, Me.Label85, Me.lblQVInsurancePolicy, Me.lblQVInsuranceDeduct, Me.lblQVInsuranceCoPay)
         Arrange(Me.tabPatientGeneral, Me.lblPatient, Me.txtPatientNumber, Me.cboPatientIndex, Me.ckActive, Me.Label39, Me.txtFirstName, Me.txtMI, Me.txtLastName, Me.cboGender, Me.txtDOB, Me.txtSSN, Me.Label82, Me.txtBirthCity, _
-            Me.Label40, Me.txtAddress, Me.txtApt, Me.cboPatientCity, Me.txtPatientState, Me.txtZipCode, Me.btnAddZipCode, Me.btnMailingAddr, Me.Label20, Me.txtHPhone, Me.txtCPhone, Me.Label21, Me.txtWPhone, Me.Label23, Me.txtWorkExtension, Me.Label22, Me.txtOPhone, Me.txtFax, _
+            Me.Label40, Me.txtAddress, Me.txtApt, Me.cboPatientCity, Me.txtPatientState, Me.txtZipCode, Me.btnAddZipCode, Me.btnMailingAddr, Me.txtSilentMedCallSQL, Me.Label20, Me.txtHPhone, Me.txtCPhone, Me.Label21, Me.txtWPhone, Me.Label23, Me.txtWorkExtension, Me.Label22, Me.txtOPhone, Me.txtFax, _
             Me.Label42, Me.txtEmail, Me.ckEmailReminders, Me.ckSMSReminders, Me.ckTeleReminders, Me.Label41, Me.txtSpouse, Me.txtSpousePhone, Me.Label43, Me.txtParent, Me.txtParentPhone, Me.Label44, Me.Label46, Me.txtEmergencyContact, Me.txtEmergencyPhone, _
             Me.Label47, Me.Label50, Me.cboPatientProvider, Me.cboReferringProvider, Me.btnReferredBy, Me.lblPatientAlert, Me.txtPatientAlert, Me.Label75, Me.txtRemarks, _
             Me.cboControlTypeGeneral, Me.btnAddControlGeneral, Me.btnSaveLayoutGeneral, Me.btnTreatmentPlan, Me.btnDeletePatient, Me.btnUpdate, Me.btnCancel, _
             Me.btnPatientNotesBasic, Me.btnApptHistory, Me.btnPatientNotesLegacy, Me.btnPatientAlerts, Me.btnAddWaitingList, Me.btnViewDocs, Me.btnScan, Me.btnPatientReports)
         Arrange(Me.GroupBox3, Me.Label63, Me.cboPrimaryInsuranceCompany, Me.btnInsuranceCompany, Me.Label64, Me.txtPrimaryInsuranceGroup, Me.Label65, Me.txtPrimaryInsurancePolicy, _
             Me.Label70, Me.cboSecondaryInsuranceCompany, Me.btnSecondaryInsuranceCompany, Me.Label69, Me.txtSecondaryInsuranceGroup, Me.Label68, Me.txtSecondaryInsurancePolicy, _
-            Me.Label71, Me.Label72, Me.Label73, Me.txtCoPay, Me.Label74, Me.txtDeductable, Me.Label76, Me.txtInsuranceRemarks)
+            Me.Label71, Me.Label72, Me.Label73, Me.txtCoPay, Me.Label74, Me.txtDeductable, Me.Label76, Me.txtInsuranceRemarks, Me.cboInsPlan1, Me.cboClass)
         Arrange(Me.GroupBox2, Me.optSelf, Me.optSpouse, Me.optChild, Me.optOther, Me.Label58, Me.txtInsuredFirstName, Me.txtInsuredMI, Me.txtInsuredLastName, Me.Label57, Me.Label56, Me.cboInsuredGender, Me.Label67, Me.txtInsuredDOB, Me.Label66, Me.txtInsuredID, _
             Me.Label62, Me.txtInsuredSSN, Me.Label61, Me.Label55, Me.txtInsuredAddress, Me.Label54, Me.txtInsuredApt, Me.Label53, Me.cboInsuredCity, Me.Label52, Me.txtInsuredState, Me.txtZipCodeI, Me.SimpleButton1, _
             Me.Label59, Me.txtInsuredHPhone, Me.Label60, Me.txtInsuredCPhone)
@@ -4068,7 +4103,7 @@ Partial Class frmMain
         Me.scSchedule.Panel2.Controls.Add(Me.SchedulerControl1)
         Me.scInfo.Dock = System.Windows.Forms.DockStyle.Fill
         Me.scInfo.Orientation = System.Windows.Forms.Orientation.Horizontal
-        Arrange(Me.scInfo.Panel1, Me.grpPatient, Me.GroupControl2, Me.gcAppointment, Me.grpInsurance)
+        Arrange(Me.scInfo.Panel1, Me.grpPatient, Me.GroupControl2, Me.gcAppointment, Me.grpInsurance, Me.tlMain)
         Me.scInfo.Panel1.AutoScroll = True
         Me.scInfo.Panel2.Controls.Add(Me.tabPatientInformation)
         Me.scMain.Dock = System.Windows.Forms.DockStyle.Fill

@@ -134,10 +134,7 @@ Public Class frmPatientsForReports
 
         Try
 
-            ' frmReports is reused across calls and only created when it is Nothing.
-            If frmReports Is Nothing Then
-                frmReports = New frmReports
-            End If
+            ' frmReports is the default instance: reused across calls and created on first use.
 
             frmReports.Show()
 

@@ -21,8 +21,8 @@ Partial Class frmPrescription
         Me.grdPrescriptions = New DevExpress.XtraGrid.GridControl
         Me.grdvPrescriptions = New DevExpress.XtraGrid.Views.Grid.GridView
         Me.btnClose = New DevExpress.XtraEditors.SimpleButton
-        Me.dsPrescriptions = New Platinum.dsPrescriptions
-        Me.taPrescriptions = New Platinum.dsPrescriptionsTableAdapters.usp_GetPatientActivityTableAdapter
+        Me.dsActivity = New Platinum.dsActivity
+        Me.taPrescriptions = New Platinum.dsActivityTableAdapters.usp_GetPatientActivityTableAdapter
         CType(Me.grdPrescriptions, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.grdvPrescriptions, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -43,7 +43,7 @@ Partial Class frmPrescription
         '
         'grdPrescriptions
         '
-        Me.grdPrescriptions.DataSource = Me.dsPrescriptions.usp_GetPatientActivity
+        Me.grdPrescriptions.DataSource = Me.dsActivity.usp_GetPatientActivity
         Me.grdPrescriptions.Location = New System.Drawing.Point(12, 12)
         Me.grdPrescriptions.MainView = Me.grdvPrescriptions
         Me.grdPrescriptions.Name = "grdPrescriptions"
@@ -90,6 +90,6 @@ Partial Class frmPrescription
     Friend WithEvents grdPrescriptions As DevExpress.XtraGrid.GridControl
     Friend WithEvents grdvPrescriptions As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents btnClose As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents dsPrescriptions As Platinum.dsPrescriptions
-    Friend WithEvents taPrescriptions As Platinum.dsPrescriptionsTableAdapters.usp_GetPatientActivityTableAdapter
+    Friend WithEvents dsActivity As Platinum.dsActivity
+    Friend WithEvents taPrescriptions As Platinum.dsActivityTableAdapters.usp_GetPatientActivityTableAdapter
 End Class

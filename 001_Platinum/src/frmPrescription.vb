@@ -12,7 +12,7 @@ Public Class frmPrescription
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
             Dim intPatientId As Integer = CInt(cmd.ExecuteScalar())
             gConnection.Close()
-            taPrescriptions.Fill(dsPrescriptions.usp_GetPatientActivity, intPatientId, CInt(icdClass.Text))
+            taPrescriptions.Fill(dsActivity.usp_GetPatientActivity, intPatientId, CInt(icdClass.Text))
         Catch ex As Exception
             gConnection.Close()
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")

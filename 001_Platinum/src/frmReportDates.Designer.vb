@@ -29,6 +29,10 @@ Partial Class frmReportDates
         Me.cboMonth = New DevExpress.XtraEditors.ComboBoxEdit
         Me.btnCancel = New DevExpress.XtraEditors.SimpleButton
         Me.btnUpdate = New DevExpress.XtraEditors.SimpleButton
+        Me.lblDays = New DevExpress.XtraEditors.LabelControl
+        Me.txtDays = New System.Windows.Forms.TextBox
+        Me.ceFrom = New DevExpress.XtraEditors.CheckEdit
+        Me.ceTo = New DevExpress.XtraEditors.CheckEdit
         CType(Me.deFrom.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.deFrom.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.deTo.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -121,6 +125,25 @@ Partial Class frmReportDates
         Me.btnUpdate.TabIndex = 116
         Me.btnUpdate.Text = "OK"
         '
+        'lblDays, txtDays, ceFrom, ceTo: shown by frmMain for its days and reminder runs
+        '
+        Me.lblDays.Location = New System.Drawing.Point(19, 14)
+        Me.lblDays.Name = "lblDays"
+        Me.lblDays.Text = "Days:"
+        Me.lblDays.Visible = False
+        Me.txtDays.Location = New System.Drawing.Point(69, 12)
+        Me.txtDays.Name = "txtDays"
+        Me.txtDays.Size = New System.Drawing.Size(146, 21)
+        Me.txtDays.Visible = False
+        Me.ceFrom.Location = New System.Drawing.Point(9, 62)
+        Me.ceFrom.Name = "ceFrom"
+        Me.ceFrom.Size = New System.Drawing.Size(56, 19)
+        Me.ceFrom.Visible = False
+        Me.ceTo.Location = New System.Drawing.Point(69, 62)
+        Me.ceTo.Name = "ceTo"
+        Me.ceTo.Size = New System.Drawing.Size(146, 19)
+        Me.ceTo.Visible = False
+        '
         'frmReportDates
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -128,6 +151,10 @@ Partial Class frmReportDates
         Me.ClientSize = New System.Drawing.Size(235, 126)
         Me.ControlBox = False
         Me.Controls.Add(Me.cboMonth)
+        Me.Controls.Add(Me.lblDays)
+        Me.Controls.Add(Me.txtDays)
+        Me.Controls.Add(Me.ceFrom)
+        Me.Controls.Add(Me.ceTo)
         Me.Controls.Add(Me.LabelControl3)
         Me.Controls.Add(Me.LabelControl2)
         Me.Controls.Add(Me.LabelControl1)
@@ -158,4 +185,8 @@ Partial Class frmReportDates
     Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents cboMonth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lblDays As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDays As System.Windows.Forms.TextBox
+    Friend WithEvents ceFrom As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceTo As DevExpress.XtraEditors.CheckEdit
 End Class

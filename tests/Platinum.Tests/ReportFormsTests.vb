@@ -1,28 +1,39 @@
 Imports System.Data.SqlClient
 
-' Report jobs run through the program's own report forms against the SQL Server stand-in.
+' Patient report jobs run through the program's own report forms against the SQL Server stand-in.
 Public Class ReportFormsTests
     Implements IClassFixture(Of SqlServerFixture)
 
+    Private ReadOnly mPatientId As Integer
+
     Public Sub New(fixture As SqlServerFixture)
         A.modGeneral.gConnection = New SqlConnection(fixture.ConnectionString)
-        Using cmd As New SqlCommand("INSERT INTO Patient (FirstName, LastName, Active) VALUES ('Ivy', 'Lane', 1)", A.modGeneral.gConnection)
-            A.modGeneral.gConnection.Open()
-            cmd.ExecuteNonQuery()
-            A.modGeneral.gConnection.Close()
+        Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
+        Using cn As New SqlConnection(fixture.ConnectionString)
+            cn.Open()
+            mPatientId = CInt(New SqlCommand("INSERT INTO Patient (FirstName, LastName, Active) VALUES ('Ivy', 'Lane', 1); SELECT SCOPE_IDENTITY()", cn).ExecuteScalar())
         End Using
     End Sub
 
     <Fact>
     Public Sub MasterPatientListShowsTheChosenPatient()
-        Dim f As Platinum.frmPatientsForReports = Platinum.My.MyProject.Forms.frmPatientsForReports
+        Dim f = Platinum.My.MyProject.Forms.frmPatientsForReports
         f.Show()
         f.cboPatient.SelectedIndex = f.cboPatient.FindString("Lane, Ivy")
         f.txtSource.Text = "MasterPatientList"
         f.btnUpdate.PerformClick()
-        Dim grid As Platinum.frmMasterPatientList = Platinum.My.MyProject.Forms.frmMasterPatientList
-        Assert.Equal("Lane, Ivy", grid.lblPatient.Text)
-        Assert.Equal("Lane", grid.grdvPatientList.GetRowCellValue(0, "LastName"))
-        grid.Close()
+        Dim list = Platinum.My.MyProject.Forms.frmMasterPatientList
+        Assert.Equal("Lane, Ivy", list.lblPatient.Text)
+        Assert.Equal("Lane", list.grdvPatientList.GetRowCellValue(0, "LastName"))
+        list.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PatientHeaderReportOpensForThePatient()
+        Platinum.My.MyProject.Forms.frmPatientsForReports.PatientHeaderReport(mPatientId)
+        Dim report = Platinum.My.MyProject.Forms.frmReports
+        Assert.Equal("Ivy Lane", Assert.Single(report.dsEncounterHeader.vPatientEncounterHeaderReport).FullName)
+        Assert.Equal(4, report.ReportViewer1.LocalReport.DataSources.Count)
+        report.Close()
     End Sub
 End Class

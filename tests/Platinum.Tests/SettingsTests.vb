@@ -1,3 +1,6 @@
+' The program keeps its connection and signed-in user in shared globals, so test classes run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class SettingsTests
     ' The connection the table adapters use is pointed at a server through the user override.
     <Fact>

@@ -7,10 +7,31 @@ Namespace Global.A
 ''' callers. Everything else that had several names points at modGeneral (gConnection, gLoginID,
 ''' gUserName, CreateErrorEMailMessage).
 ''' </summary>
-Module modGlobals
+Module modGlobal
 
     ' Title of the licence messages of Gen.
     Public applicationName As String = "Platinum"
+
+    ' The program options as frmMain last loaded them (clsProgramOptions): how appointments may be
+    ' dragged and resized, what they show and when alerts are raised.
+    Public blnCustomRestriction As Boolean
+    Public blnAllowDragging As Boolean
+    Public blnAllowDraggingResources As Boolean
+    Public blnAllowResizing As Boolean
+    Public blnEnforcePatientTypeDurations As Boolean
+    Public blnDisplayAddrOnAppt As Boolean
+    Public blnDisplayPhOnAppt As Boolean
+    Public blnDisplayApptTypeOnAppt As Boolean
+    Public blnAlertsCancelled As Boolean
+    Public blnAlertsNoShow As Boolean
+    Public intAlertCancelledNum As Short
+    Public intAlertsNoShowNum As Short
+    Public intBusinessType As String = ""
+    Public blnIsFormatInternational As Boolean
+    ' No user record or option holds these rights, so every user has them.
+    Public intPatientAccess As Integer = 1
+    Public intScheduleAccess As Integer = 1
+    Public intUseClinicalNotes As Integer = 1
     ' Folder Delete_Temp_Files makes sure exists.
     Public Temporary_Files As String = IO.Path.Combine(IO.Path.GetTempPath(), "Platinum")
     ' Group name of the signed-in user; "Diagnostics" changes Module1's outpatient colour.
@@ -117,5 +138,76 @@ Public NotInheritable Class clsGeneral
     Public Shared Function DisplayFieldNameOfMaster(ByVal n As Integer) As String
         Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
     End Function
+
+    ' The text of the blank first item of frmMain's patient list, which stands for no patient.
+    Public Const NO_PATIENT_SELECTED As String = "(Blank Row)"
+
+    ''' <summary>
+    ''' The heading a form shows (its title); a form clears the last one before setting its own.
+    ''' </summary>
+    Public Shared Heading As String = ""
+    Public Shared Sub ResetColorThemingLabel()
+        Heading = ""
+    End Sub
+    Public Shared Sub FormatControlsForColorThemingLabel(ByVal frm As Form, ByVal text As String)
+        Heading = text
+        frm.Text = text
+    End Sub
+End Class
+
+''' <summary>
+''' The start-up settings frmMain reads when it loads. No file or table of the program holds
+''' them, so they keep these values: no enterprise mail or HICAPS, the plain (not service
+''' delivery) wording, the least task-pane size, and no forced password prompt.
+''' </summary>
+Public NotInheritable Class Initialisation
+    ' The task pane rows set for start-up; GetMaxRowsIntoTaskPaneOnStartup gives the least allowed.
+    Public Shared MaxRowsIntoTaskPaneOnStartup As Integer = 50
+    Public Shared AssignLetterToEditBookMarkels As Boolean
+    Public Shared ServiceDelivery As String = ""
+    Public Shared LocationParameter As String = ""
+    Public Shared DateColumnName As String = ""
+    Public Shared Function GetMaxRowsIntoTaskPaneOnStartup() As Integer
+        Return 50
+    End Function
+    Public Shared Function IsEnterpriseSendMail() As Boolean
+        Return False
+    End Function
+    Public Shared Function IsHICAPSOn() As Boolean
+        Return False
+    End Function
+    Public Shared Function DoWeHaveToShowPassword() As Boolean
+        Return False
+    End Function
+    Public Shared Function CheckIfUserTriesToAccessScreenWithoutAuthorisation() As Boolean
+        Return False
+    End Function
+    ' Users are logged out after inactivity when the program options say so.
+    Public Shared Function EnableAutoLogoutAfterAMinuteOfInactivity() As Boolean
+        Dim options As New clsProgramOptions
+        options.GetProgramOptions()
+        Return options.AutoLogOutUsers
+    End Function
+    Public Shared Sub TerminateApplication()
+        Application.Exit()
+    End Sub
+End Class
+
+' Table names of frmMain's data sets.
+Public NotInheritable Class TBL
+    Public Const VA_DOCTORS As String = "VA_DOCTORS"
+End Class
+
+''' <summary>
+''' The scheduler's appointment loading: bClosed stops further loads, bFullFetch forces the next
+''' one to reload the visible range.
+''' </summary>
+Public NotInheritable Class conn
+    Public Shared bClosed As Boolean
+    Public Shared bFullFetch As Boolean
+    Public Shared Sub ShowThatCalendar()
+        FormAlreadyOpen(My.Forms.frmCalendar, False)
+        My.Forms.frmCalendar.Show()
+    End Sub
 End Class
 End Namespace

@@ -124,7 +124,43 @@ Module StringLookups
     Public Function CustomText(ByVal n As Integer) As String
         Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
     End Function
+    ' The keyed look-ups (rs.GetString("..."), GetLocalResourceObject("...")).
+    Public Function Rs() As KeyedStrings
+        Return New KeyedStrings
+    End Function
+    Public Function GetLocalResourceObject(ByVal key As String) As String
+        Return New KeyedStrings().GetString(key)
+    End Function
 End Module
+
+''' <summary>
+''' The strings the code reads by key: their resource file is not in the source either, so every
+''' key gives an empty string.
+''' </summary>
+Public NotInheritable Class KeyedStrings
+    Public Function GetString(ByVal key As String) As String
+        Return String.Empty
+    End Function
+End Class
+
+' The numbered strings frmMain reads as Literal.pN.
+Public NotInheritable Class Literal
+    Public Shared ReadOnly p112 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(112)
+    Public Shared ReadOnly p193 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(193)
+    Public Shared ReadOnly p206 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(206)
+    Public Shared ReadOnly p207 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(207)
+    Public Shared ReadOnly p253 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(253)
+    Public Shared ReadOnly p270 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(270)
+    Public Shared ReadOnly p271 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(271)
+    Public Shared ReadOnly p272 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(272)
+    Public Shared ReadOnly p273 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(273)
+    Public Shared ReadOnly p277 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(277)
+    Public Shared ReadOnly p278 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(278)
+    Public Shared ReadOnly p291 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(291)
+    Public Shared ReadOnly p293 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(293)
+    Public Shared ReadOnly p901 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(901)
+    Public Shared ReadOnly p902 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(902)
+End Class
 End Namespace
 
 Namespace Global.GlobalValueResources

@@ -279,14 +279,14 @@ Module clsControlsFormat
 
     End Sub
     'global setting for any type of forms: backcolor
-    Sub FormatForm(ByRef frm As Form)
+    Sub FormatForm(ByRef frm As Form, Optional ByVal container As Control = Nothing)
         ' Any failing assignment is skipped silently and the loop goes on. A control type without
         ' the property set here is passed over without error.
         On Error Resume Next
         Dim ctl
-        ' Only controls placed directly on the form are restyled. Controls inside panels or group
+        ' Only controls placed directly on the form (or on the container given) are restyled. Controls inside panels or group
         ' boxes keep their colours.
-        For Each ctl In frm.Controls
+        For Each ctl In If(container, frm).Controls
             If TypeOf (ctl) Is TextBox Or TypeOf (ctl) Is ComboBox Then
                 ctl.BackColor = clrTextBack
             ElseIf TypeOf (ctl) Is TreeView Or TypeOf (ctl) Is GroupBox Then
@@ -314,7 +314,7 @@ Module clsControlsFormat
                 My.Forms.frmMain.scMain.Panel2.BackColor = clrBackground
                 My.Forms.frmMain.tlMain.BackColor = clrGridFore
                 ' The buttons are disabled only when the status caption equals the table entry.
-                If My.Forms.frmMain.barStatusItem.Caption = StringTable.GetString(155534) Then
+                If My.Forms.frmMain.bbViewPatients.Caption = StringTable.GetString(155534) Then
                     My.Forms.frmMain.DisableButtons()
                 End If
             Case StringTable.GetString(66768)
