@@ -16,27 +16,14 @@ Partial Class frmAppointReport
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.btnClose = New System.Windows.Forms.Button
         Me.SuspendLayout()
-        '
-        'btnClose
-        '
-        Me.btnClose.Location = New System.Drawing.Point(228, 20)
-        Me.btnClose.Name = "btnClose"
-        Me.btnClose.Size = New System.Drawing.Size(80, 25)
-        Me.btnClose.Text = "Close"
-        Me.btnClose.DialogResult = System.Windows.Forms.DialogResult.Cancel
         '
         'frmAppointReport
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(320, 60)
-        Me.Controls.Add(Me.btnClose)
-        Me.CancelButton = Me.btnClose
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
+        Me.ClientSize = New System.Drawing.Size(640, 420)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
         Me.Name = "frmAppointReport"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Appointment Report"
@@ -44,5 +31,4 @@ Partial Class frmAppointReport
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents btnClose As System.Windows.Forms.Button
 End Class

@@ -142,8 +142,8 @@ Partial Public Class frmMain
             'this versions does not user doctors but goes
             'right to communities
 
-            If vlngUserUniqueID > 2 Then
-                Me.tblProvidersTempTableAdapter.FillByUserId(Me.PlatinumDataSet.tblProvidersTemp, vlngUserUniqueID, lngUserSelected)
+            If gLoginID > 2 Then
+                Me.tblProvidersTempTableAdapter.FillByUserId(Me.PlatinumDataSet.tblProvidersTemp, gLoginID, lngUserSelected)
             Else
                 Me.tblProvidersTempTableAdapter.FillByCommunity(Me.PlatinumDataSet.tblProvidersTemp, lngUserSelected)
             End If
@@ -264,7 +264,7 @@ Partial Public Class frmMain
             SQL = ""
             ' startPos carries the user id and endPos the selected schedule id into the parameters
             ' below.
-            startPos = CInt(vlngUserUniqueID)
+            startPos = CInt(gLoginID)
             endPos = CType(ComboUser.SelectedItem, Combo_Item).Item_Value
             ' The view type is stored as the enum's integer value, so reading it back needs a cast
             ' to the same enum.
@@ -358,7 +358,7 @@ Partial Public Class frmMain
         'create a new command object since refreshing text
         'message member status records on any update action
         objcommand = New SqlClient.SqlCommand(strSQL, gConnection)
-        objcommand.Parameters.AddWithValue("@UserId", vlngUserUniqueID)
+        objcommand.Parameters.AddWithValue("@UserId", gLoginID)
         Try
             'setup the command object to execute the stored procedure 
             'pass the uniqueID parameter to the procedure
@@ -419,7 +419,7 @@ Partial Public Class frmMain
         Dim SQL As String = ""
         Dim objcommand As New SqlClient.SqlCommand
         strSelectedValue = ""
-        intUser = CInt(vlngUserUniqueID)
+        intUser = CInt(gLoginID)
 
         Me.Cursor = Cursors.WaitCursor
 

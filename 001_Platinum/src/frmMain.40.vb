@@ -328,8 +328,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnScannerScanner_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnScannerScanner.ItemClick
-        frmNotesScribb.Show()
-        frmNotesScribb.rtbScanDescription.Text = "Scanned document"
+        frmScanDocs.Show()
+        frmScanDocs.txtSDesc.Text = "Scanned document"
     End Sub
 
 

@@ -81,7 +81,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub bbiAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbViewAlerts.ItemClick
-        frmAlertsList.Show()
+        frmAlerts.Show()
     End Sub
 
     Private Sub bbiListDiagnoses_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiListDiagnoses.ItemClick

@@ -62,12 +62,12 @@ Partial Public Class frmMain
         gConnection.Close()
 
         Try
-            frmContactList.gcData.DataSource = dt
-            frmContactList.Refresh()
+            frmMasterPatientList.grdPatientList.DataSource = dt
+            frmMasterPatientList.Refresh()
             ' Best fit runs first so that column 3's fixed width of 500 is not resized again. The
             ' grid needs at least four columns, or the error is reported through HandleException.
-            Call frmContactList.dgData.BestFitColumns()
-            frmContactList.dgData.Columns(3).Width = 500
+            Call frmMasterPatientList.grdvPatientList.BestFitColumns()
+            frmMasterPatientList.grdvPatientList.Columns(3).Width = 500
         Catch ex As Exception
             CreateErrorEMailMessage(Me, GetSQL(162076), ex.Message, True, "")
         End Try

@@ -96,7 +96,7 @@ Partial Public Class frmMain
 
     Private Sub barTreatmentManagement_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateTreatmentPlanToolStripMenuItem.Click
 
-        FormAlreadyOpen(Patients.frmTreatmentPlan, True)
+        FormAlreadyOpen(frmTreatmentPlan, True)
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -109,12 +109,12 @@ Partial Public Class frmMain
         ' Concatenating with "" turns a Nothing name into an empty caption.
         strPatientName = "" & objAppointment.PatientName
 
-        FormAlreadyOpen(Patients.frmTreatmentPlan, True)
+        FormAlreadyOpen(frmTreatmentPlan, True)
 
-        Patients.frmTreatmentPlan.Show()
-        Patients.frmTreatmentPlan.barPatientName.Caption = strPatientName
-        Patients.frmTreatmentPlan.barPatientID.Caption = intPatientID
-        Patients.frmTreatmentPlan.Refresh()
+        frmTreatmentPlan.Show()
+        frmTreatmentPlan.lblPatient.Caption = strPatientName
+        frmTreatmentPlan.cd043e0c2c88c3a13f40a8d97783121e2.Caption = intPatientID
+        frmTreatmentPlan.Refresh()
 
         Me.Cursor = Cursors.Default
 

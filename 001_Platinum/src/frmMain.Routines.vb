@@ -575,6 +575,102 @@ Partial Public Class frmMain
 
 #End Region
 
+#Region "Helpers the parts name"
+
+    ' A name with each word capitalised.
+    Private NotInheritable Class Patient
+        Public Shared Function CapitalizeName(ByVal name As String) As String
+            Return StrConv(Trim(name), VbStrConv.ProperCase)
+        End Function
+    End Class
+
+    ' A form is filed only under a name; without one the user is told and sent to the field.
+    Private NotInheritable Class clsDL
+        Public Shared Function VerifyOfficeLink(ByVal txt As TextBox, ByVal message As String) As Boolean
+            If Trim(txt.Text) <> "" Then Return True
+            MsgBox(message, MsgBoxStyle.Exclamation)
+            txt.Focus()
+            Return False
+        End Function
+    End Class
+
+    ' The marker text the error provider shows beside a field.
+    Private NotInheritable Class clsAlert
+        Public Enum AlertEnum
+            InvalidInput
+        End Enum
+    End Class
+
+    Private NotInheritable Class strAlert
+        Public Shared Function AlertBox(ByVal alert As clsAlert.AlertEnum) As String
+            Return "Invalid input."
+        End Function
+    End Class
+
+    ' An account number keeps only its letters and digits.
+    Private NotInheritable Class InputValidator
+        Public Shared Function ValidAccountvb(ByVal text As String) As String
+            Return New String(("" & text).Where(Function(c) Char.IsLetterOrDigit(c)).ToArray())
+        End Function
+    End Class
+
+    ' The name of a province code (the code itself when it is none of them).
+    Private NotInheritable Class Front_End_Utilities
+        Public Shared Function GetProvinceName(ByVal code As String) As String
+            For Each pair As String In ("AB=Alberta|BC=British Columbia|MB=Manitoba|NB=New Brunswick|NL=Newfoundland and Labrador|NS=Nova Scotia|" &
+                                        "NT=Northwest Territories|NU=Nunavut|ON=Ontario|PE=Prince Edward Island|QC=Quebec|SK=Saskatchewan|YT=Yukon").Split("|"c)
+                If String.Equals(pair.Substring(0, 2), Trim(code), StringComparison.OrdinalIgnoreCase) Then Return pair.Substring(3)
+            Next
+            Return code
+        End Function
+    End Class
+
+    ' The text of the city or state field when it got the focus, which Escape puts back.
+    Private NotInheritable Class mDataCenter
+        Public Shared p_TextCityCounty As String = ""
+    End Class
+
+    ' The appearance settings: the theme colour chosen and the theme editor.
+    Private NotInheritable Class clsOSSMUtils
+        Public Shared CurrentThemeColor As String = ""
+        ' Purpose not recoverable from the callers (no one reads a screenshot); left without effect.
+        Public Shared Sub TakeApplicationScreenShot()
+        End Sub
+        Public Shared Sub ShowAppearanceSettings(ByVal owner As Form)
+            frmStyleEditor.ShowDialog(owner)
+        End Sub
+    End Class
+
+    ' The practice's name without spaces, and a patient's folder under the notes folder.
+    Private NotInheritable Class modUtilities
+        Public Shared Function RetrieveShortPracticeName() As String
+            Dim company As New clsCompany
+            company.GetCompanyInfo()
+            Return Replace("" & company.CompanyName, " ", "")
+        End Function
+        Public Shared Function FormatPatientID(ByVal patientId As Integer) As String
+            Return patientId & "\"
+        End Function
+    End Class
+
+    ' Recolours the form from the colour scheme of the skin just chosen.
+    Private Sub OptimizeDevXColors(ByVal frm As Form)
+        ColorScheme = DefaultLookAndFeel1.LookAndFeel.SkinName
+        LoadColors()
+        FormatForm(frm)
+    End Sub
+
+    ' Tells the user what was changed.
+    Private Sub LogMessage(ByVal message As String)
+        MsgBox(message, MsgBoxStyle.Information, gs_AppName)
+    End Sub
+
+    ' Purpose not recoverable from the callers; left without effect.
+    Private Sub gs_GetResult()
+    End Sub
+
+#End Region
+
 #Region "Other"
 
     ' Purpose not recoverable from the callers (no files, office filing or signature control are
@@ -591,3 +687,18 @@ Partial Public Class frmMain
 #End Region
 
 End Class
+
+Namespace My
+    Partial Friend NotInheritable Class MySettings
+        ' The skin frmMain keeps for the user (SetUserOverride).
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public Property DXSkinManagerSkinsCode() As String
+            Get
+                Return CType(Me("DXSkinManagerSkinsCode"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("DXSkinManagerSkinsCode") = value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -250,3 +250,18 @@ Partial Public Class frmOptions
     End Function
 
 End Class
+
+Namespace Global.A
+Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
+    ''' <summary>The name the stored-value conversion of frmOptions gives in its messages and audit: the program's.</summary>
+    Public ReadOnly Property c2d7462517119a19ab366d48dac5a15d0 As String
+        Get
+            Return applicationName
+        End Get
+    End Property
+    ''' <summary>A value decrypted with the program's key, encrypted again with the licence module's own key.</summary>
+    Public Function c170ee769afd16c3331849ef3c36b6a84(ByVal value As String) As String
+        Return Platinum.clsSecurity.EncryptString(value, gstrEncryptionKey)
+    End Function
+End Module
+End Namespace

@@ -75,6 +75,24 @@ Module modGlobal
         InsertFileRow("AddMonth")
     End Sub
 
+    ''' <summary>
+    ''' The billing (account) rows of the patient's appointments.
+    ''' </summary>
+    Public Function GetPatientAccountCount(ByVal patientId As Integer) As Integer
+        Dim intCount As Integer
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim sqlCmd As New SqlCommand("SELECT COUNT(*) FROM billingDate b JOIN Appointments a ON b.fldScheduleId = a.UniqueID WHERE a.PatientId = @PatientId", gConnection)
+            sqlCmd.Parameters.AddWithValue("@PatientId", patientId)
+            intCount = sqlCmd.ExecuteScalar()
+            gConnection.Close()
+        Catch ex As Exception
+            gConnection.Close()
+            CreateErrorEMailMessage("GetPatientAccountCount", ex.StackTrace, ex.Message, True, "")
+        End Try
+        Return intCount
+    End Function
+
     Private Sub InsertFileRow(ByVal fileName As String)
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
