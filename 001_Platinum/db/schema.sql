@@ -150,14 +150,16 @@ CREATE TABLE Locations (
     Name nvarchar(100) NOT NULL,
     Line1 nvarchar(100) NULL, Line2 nvarchar(100) NULL, City nvarchar(50) NULL, County nvarchar(50) NULL,
     PostalCode nvarchar(20) NULL, Telephone nvarchar(30) NULL, Fax nvarchar(30) NULL,
-    ClinicID int NULL
+    ClinicID int NULL, DefaultDuration int NULL, SurchargePercent decimal(9,2) NULL, TaxCode nvarchar(20) NULL,
+    Country nvarchar(50) NULL, IsDefault bit NOT NULL DEFAULT 0
 )
 GO
 CREATE PROCEDURE sp_GetCCLocations @pClinicID int = NULL AS
 SELECT LocationID, Name FROM Locations WHERE @pClinicID IS NULL OR ClinicID = @pClinicID ORDER BY Name;
 GO
 CREATE PROCEDURE mpsFetchLocation @LocationID int AS
-SELECT LocationID, Name, Line1, Line2, City, County, PostalCode, Telephone, Fax FROM Locations WHERE LocationID = @LocationID;
+SELECT LocationID, Name, Line1, Line2, City, County, PostalCode, Telephone, Fax, DefaultDuration, SurchargePercent, TaxCode, Country, IsDefault
+FROM Locations WHERE LocationID = @LocationID;
 GO
 CREATE PROCEDURE mpsCheckIfLocationIsExisting @LocationName nvarchar(100), @LocationID int AS
 SELECT COUNT(*) FROM Locations WHERE Name = @LocationName AND LocationID <> @LocationID;
@@ -214,6 +216,24 @@ CREATE TABLE user_Locations (
     Location nvarchar(100) NULL
 )
 GO
+-- frmUsers: the user's groups, branches and providers.
+CREATE TABLE usergroupaccess (userIdx int NOT NULL, groupName nvarchar(100) NOT NULL)
+GO
+CREATE TABLE userbranchaccess (userIdx int NOT NULL, branchName nvarchar(100) NOT NULL)
+GO
+CREATE TABLE User_Providers (User_ID int NOT NULL, Provider_ID int NOT NULL)
+GO
+-- The user row frmUsers' edit tab loads (SELECT * FROM Users WHERE User_ID = @User_ID) and saves.
+CREATE TABLE Users (
+    User_ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    User_First_Name nvarchar(50) NULL, User_Last_Name nvarchar(50) NULL, User_Middle_Initial nvarchar(5) NULL,
+    User_Login_Name nvarchar(50) NULL, User_Profile_Name nvarchar(50) NULL, User_Password nvarchar(255) NULL,
+    User_Title nvarchar(50) NULL, User_Notes nvarchar(max) NULL, User_Email_Address nvarchar(100) NULL,
+    User_Certification nvarchar(50) NULL, User_Specialty nvarchar(50) NULL, User_Last_NPI nvarchar(20) NULL,
+    User_First_NPI nvarchar(20) NULL, User_Currently_Active bit NOT NULL DEFAULT 1, User_Group_NPI nvarchar(20) NULL,
+    User_Role nvarchar(50) NULL, User_Text nvarchar(max) NULL
+)
+GO
 CREATE TABLE usr (
     id int NOT NULL,
     usrnam nvarchar(50) NULL,
@@ -225,6 +245,20 @@ CREATE TABLE lUsers (
     UserNum nvarchar(20) NULL,
     UserFullName nvarchar(100) NULL
 )
+GO
+-- Initial signature profiles saved at login (frmSignatureCapture): the user's, and the user's as a provider.
+CREATE TABLE UserSignatureProfiles (
+    UserNum int NOT NULL, UserId int NULL, UserFullName nvarchar(100) NULL, IsProvider bit NOT NULL DEFAULT 0,
+    DateCreated datetime NULL DEFAULT (GETDATE())
+)
+GO
+CREATE PROCEDURE SaveUserProfileInitial @UserId int, @UserFullName nvarchar(100), @UserNum int AS
+IF NOT EXISTS (SELECT 1 FROM UserSignatureProfiles WHERE UserNum = @UserNum AND IsProvider = 0)
+    INSERT INTO UserSignatureProfiles (UserNum, UserId, UserFullName, IsProvider) VALUES (@UserNum, @UserId, @UserFullName, 0);
+GO
+CREATE PROCEDURE SaveUserProfileProvidersInitial @UserFullName nvarchar(100), @UserNum int AS
+IF NOT EXISTS (SELECT 1 FROM UserSignatureProfiles WHERE UserNum = @UserNum AND IsProvider = 1)
+    INSERT INTO UserSignatureProfiles (UserNum, UserFullName, IsProvider) VALUES (@UserNum, @UserFullName, 1);
 GO
 
 -- ============================================================ appointments
@@ -238,7 +272,8 @@ CREATE TABLE Appointments (
     RecurrenceId int NULL, LocationId int NULL, TransportationRemarks nvarchar(255) NULL, TransportationAddress nvarchar(255) NULL,
     OrigStartDate datetime NULL, OrigEndDate datetime NULL, Alert bit NULL, AlertRemarks nvarchar(255) NULL, AlertActive bit NULL,
     Appt_id int NULL, Patient_id int NULL, PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL,
-    PatientSurname nvarchar(50) NULL, Start datetime NULL, Published int NULL, ApptEntryTime datetime NULL, DoctorId int NULL
+    PatientSurname nvarchar(50) NULL, Start datetime NULL, Published int NULL, ApptEntryTime datetime NULL, DoctorId int NULL,
+    Doctors_Dorder int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0
 )
 GO
 -- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...).
@@ -250,7 +285,8 @@ GO
 CREATE TABLE DOCTORS (
     DoctorId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     DoctorsShortName nvarchar(50) NULL,
-    TITLE nvarchar(20) NULL
+    TITLE nvarchar(20) NULL,
+    Dorder int NULL
 )
 GO
 CREATE TABLE AppointmentCategories (
@@ -267,8 +303,10 @@ SELECT a.UniqueID, a.Type, a.StartDate, a.EndDate, a.AllDay, a.Subject, a.Locati
     a.ResourceID, a.ReminderInfo, a.RecurrenceInfo, a.PatientId, a.UserId, a.DateEntered, a.Transportation, a.RecurrenceId, a.LocationId
 FROM Appointments a WHERE a.UniqueID = @UniqueId;
 GO
+-- Columns 0-17 as clsAppointment.GetAppointmentByID reads them; the patient has no other phone or insurance here.
 CREATE PROCEDURE qsp_s_GetAppointmentByRecurrencePatternId @id1 int AS
-SELECT p.FirstName + ' ' + p.LastName, p.Address1, p.City, p.State, p.ZipCode, p.HomePhone, p.CellPhone, p.WorkPhone
+SELECT p.FirstName + ' ' + p.LastName, p.Address1, p.City, p.State, p.ZipCode, p.HomePhone, p.CellPhone, p.WorkPhone,
+    p.WorkPhoneExt, p.Email, ISNULL(p.LastName, '') + ', ' + ISNULL(p.FirstName, ''), NULL, NULL, NULL, NULL, NULL, NULL, NULL
 FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId WHERE a.UniqueID = @id1;
 GO
 CREATE TABLE AppointmentHistory (
@@ -348,8 +386,21 @@ CREATE TABLE tblAppointments (
 GO
 CREATE TABLE billingDate (
     fldmonth datetime NULL, fldquarterEnd datetime NULL, fldUserName nvarchar(50) NULL,
-    fldBillType nvarchar(50) NULL, fldScheduleId int NULL, fldUserID int NULL
+    fldBillType nvarchar(50) NULL, fldScheduleId int NULL, fldUserID int NULL, fldCustomerId int NULL
 )
+GO
+-- frmRecurrenceCustom: one billing schedule row per recurrence chosen.
+CREATE PROCEDURE spinsertBillingDateDaily @fldCustomerId int, @fldBillType nvarchar(50), @fldUserID int AS
+INSERT INTO billingDate (fldCustomerId, fldBillType, fldUserID) VALUES (@fldCustomerId, @fldBillType, @fldUserID);
+GO
+CREATE PROCEDURE spinsertBillingDateWeekly @fldScheduleId int, @fldBillType nvarchar(50), @fldUserID int AS
+INSERT INTO billingDate (fldScheduleId, fldBillType, fldUserID) VALUES (@fldScheduleId, @fldBillType, @fldUserID);
+GO
+CREATE PROCEDURE spinsertBillingDateMonthly @fldScheduleId int, @fldmonth datetime, @fldBillType nvarchar(50), @fldUserID int AS
+INSERT INTO billingDate (fldScheduleId, fldmonth, fldBillType, fldUserID) VALUES (@fldScheduleId, @fldmonth, @fldBillType, @fldUserID);
+GO
+CREATE PROCEDURE spinsertBillingQuarterly @fldScheduleId int, @fldmonth datetime, @fldquarterEnd datetime, @fldBillType nvarchar(50), @fldUserID int AS
+INSERT INTO billingDate (fldScheduleId, fldmonth, fldquarterEnd, fldBillType, fldUserID) VALUES (@fldScheduleId, @fldmonth, @fldquarterEnd, @fldBillType, @fldUserID);
 GO
 CREATE PROCEDURE spinsertBillingDaily @fldmonth datetime, @fldquarterEnd datetime, @fldBillType nvarchar(50), @fldScheduleId int = NULL, @fldUserID int = NULL AS
 INSERT INTO billingDate (fldmonth, fldquarterEnd, fldBillType, fldScheduleId, fldUserID) VALUES (@fldmonth, @fldquarterEnd, @fldBillType, @fldScheduleId, @fldUserID);
@@ -609,8 +660,52 @@ CREATE TABLE providers (
     City nvarchar(50) NULL, State nvarchar(20) NULL, Payer nvarchar(100) NULL, Payor nvarchar(100) NULL,
     PayerName nvarchar(100) NULL, Casenum1 nvarchar(50) NULL, Casenum2 nvarchar(50) NULL, Casenum3 nvarchar(50) NULL,
     Casenum4 nvarchar(50) NULL, NPI nvarchar(20) NULL, ProviderScopeListID int NULL, UserID int NULL,
-    Color int NULL, Disabled bit NOT NULL DEFAULT 0
+    Color int NULL, Disabled bit NOT NULL DEFAULT 0,
+    LocationNA bit NOT NULL DEFAULT 0, AcceptsAssignment nvarchar(20) NOT NULL DEFAULT '', License nvarchar(50) NOT NULL DEFAULT '',
+    ProviderType nvarchar(20) NOT NULL DEFAULT '', FLBC bit NOT NULL DEFAULT 0, Termed bit NOT NULL DEFAULT 0, [Group] bit NOT NULL DEFAULT 0,
+    Direct bit NOT NULL DEFAULT 0, POS bit NOT NULL DEFAULT 0, Other bit NOT NULL DEFAULT 0, SNF bit NOT NULL DEFAULT 0,
+    MediCal bit NOT NULL DEFAULT 0, Tricare bit NOT NULL DEFAULT 0, HMO bit NOT NULL DEFAULT 0, Medicare bit NOT NULL DEFAULT 0,
+    CarvedOut bit NOT NULL DEFAULT 0, PPO bit NOT NULL DEFAULT 0, Misc bit NOT NULL DEFAULT 0,
+    TaxonomyCode nvarchar(20) NOT NULL DEFAULT '', [Level] nvarchar(20) NOT NULL DEFAULT '', ModifierNum nvarchar(20) NOT NULL DEFAULT '',
+    Phone nvarchar(30) NOT NULL DEFAULT '', Fax nvarchar(30) NOT NULL DEFAULT '', Mobile nvarchar(30) NOT NULL DEFAULT '',
+    LastID nvarchar(50) NOT NULL DEFAULT '', LastName nvarchar(100) NOT NULL DEFAULT '', LastFirm nvarchar(100) NOT NULL DEFAULT '',
+    LastPhone nvarchar(30) NOT NULL DEFAULT '', LastAddress1 nvarchar(100) NOT NULL DEFAULT '', LastAddress2 nvarchar(100) NOT NULL DEFAULT '',
+    Contact nvarchar(100) NOT NULL DEFAULT '', ContactNo nvarchar(30) NOT NULL DEFAULT '', Email nvarchar(100) NOT NULL DEFAULT '',
+    Website nvarchar(100) NOT NULL DEFAULT '', TaxID nvarchar(20) NOT NULL DEFAULT '', MedicareID nvarchar(20) NOT NULL DEFAULT '',
+    MediCalID nvarchar(20) NOT NULL DEFAULT '', UPIN nvarchar(20) NOT NULL DEFAULT '', BillName nvarchar(100) NOT NULL DEFAULT '',
+    BillAddress nvarchar(100) NOT NULL DEFAULT '', BillCityStZip nvarchar(100) NOT NULL DEFAULT '', BillPhone nvarchar(30) NOT NULL DEFAULT '',
+    BillFax nvarchar(30) NOT NULL DEFAULT '', OfficeHours nvarchar(100) NOT NULL DEFAULT '', ContactPhone nvarchar(30) NOT NULL DEFAULT '',
+    ContactEmail nvarchar(100) NOT NULL DEFAULT '', Comments nvarchar(max) NOT NULL DEFAULT '', Specialty nvarchar(100) NOT NULL DEFAULT '',
+    ProviderName nvarchar(100) NULL, ProviderSurname nvarchar(100) NULL, ProviderInitials nvarchar(10) NULL, ProviderTitle nvarchar(20) NULL,
+    idnumber nvarchar(20) NULL, SANumber nvarchar(20) NULL, BadDebt nvarchar(50) NULL, physicaladdress nvarchar(100) NULL,
+    physicaladdress2 nvarchar(100) NULL, AllowWebDisplay bit NOT NULL DEFAULT 0, BCentity nvarchar(20) NULL,
+    NoAuth bit NOT NULL DEFAULT 0, Sim bit NOT NULL DEFAULT 0, internal bit NOT NULL DEFAULT 0, WCA bit NOT NULL DEFAULT 0,
+    assisted bit NOT NULL DEFAULT 0, assmain bit NOT NULL DEFAULT 0, facisunknown bit NOT NULL DEFAULT 0, Headoffice bit NOT NULL DEFAULT 0,
+    OpcAdmin bit NOT NULL DEFAULT 0, GPNotContract bit NOT NULL DEFAULT 0, Emergency bit NOT NULL DEFAULT 0, Resus bit NOT NULL DEFAULT 0,
+    Walk bit NOT NULL DEFAULT 0, Sterile bit NOT NULL DEFAULT 0, Description nvarchar(max) NULL, Important nvarchar(max) NULL,
+    ActiveComments nvarchar(max) NULL, Transactional nvarchar(max) NULL, Contacts nvarchar(max) NULL, OpcComments nvarchar(max) NULL,
+    NursingComments nvarchar(max) NULL, AccountsComments nvarchar(max) NULL, ConsComments nvarchar(max) NULL,
+    Value10 decimal(18,2) NULL, Value11 decimal(18,2) NULL, Value12 decimal(18,2) NULL, Value13 decimal(18,2) NULL,
+    Value14 decimal(18,2) NULL, Value15 decimal(18,2) NULL, Value16 decimal(18,2) NULL, Value17 decimal(18,2) NULL,
+    Value18 decimal(18,2) NULL, Value19 decimal(18,2) NULL, Value20 decimal(18,2) NULL, Value21 decimal(18,2) NULL,
+    Value22 decimal(18,2) NULL, Value23 decimal(18,2) NULL, Value24 decimal(18,2) NULL, Value25 decimal(18,2) NULL,
+    Value26 decimal(18,2) NULL, Value27 decimal(18,2) NULL, Value28 decimal(18,2) NULL
 )
+GO
+-- Combo lists of providers and their scopes: key, text.
+CREATE PROCEDURE spDALVIRENGetProviderList AS
+SELECT ProviderID, Provider FROM providers ORDER BY Provider;
+GO
+CREATE PROCEDURE procGetProviders @user_id int = NULL AS
+SELECT ProviderID, Provider FROM providers WHERE @user_id IS NULL OR UserID = @user_id ORDER BY Provider;
+GO
+CREATE TABLE ProviderScopeList (
+    ProviderScopeListID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ScopeName nvarchar(100) NOT NULL
+)
+GO
+CREATE PROCEDURE ProviderScopeList_sp @user_id int = NULL AS
+SELECT ProviderScopeListID, ScopeName FROM ProviderScopeList ORDER BY ScopeName;
 GO
 CREATE PROCEDURE _WEB_SEL_Provider_Check @Provider nvarchar(100) AS
 SELECT COUNT(*) FROM providers WHERE Provider = @Provider;
@@ -638,6 +733,8 @@ SELECT LocationID, Name FROM Locations ORDER BY Name;
 GO
 CREATE PROCEDURE cp_provider_create @userid int AS
 INSERT INTO providers (UserID, Provider) SELECT UserId, FirstName + ' ' + LastName FROM tblUser WHERE UserId = @userid;
+INSERT INTO ClinicInfo (ProviderID) SELECT ProviderID FROM providers WHERE UserID = @userid
+    AND ProviderID NOT IN (SELECT ProviderID FROM ClinicInfo);
 GO
 CREATE PROCEDURE cp_provider_delete @userid int, @prov nvarchar(255) = NULL AS
 DELETE FROM providers WHERE UserID = @userid;
@@ -671,16 +768,32 @@ CREATE TABLE VGroup (
     VGroupName nvarchar(100) NULL
 )
 GO
-CREATE TABLE Clinics (
-    ClinicID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    NPI nvarchar(20) NULL, CAQHLoginID nvarchar(50) NULL, MedLicenseExp nvarchar(20) NULL, CAQHExp nvarchar(20) NULL,
-    MedLicense nvarchar(50) NULL, Taxonomy nvarchar(50) NULL, State nvarchar(20) NULL, LocName nvarchar(100) NULL,
-    CAZUtilization nvarchar(50) NULL, ClinicPhone nvarchar(30) NULL, LocPhone nvarchar(30) NULL, ClinicFax nvarchar(30) NULL,
-    ClinicAreaCode nvarchar(10) NULL, ClinicZip nvarchar(20) NULL, ClinicCity nvarchar(50) NULL, UseLocGrp bit NOT NULL DEFAULT 0
+CREATE PROCEDURE sprocLicenseGetLocationDescriptions AS
+SELECT VGroupId, VGroupName FROM VGroup ORDER BY VGroupName;
+GO
+CREATE PROCEDURE sprocLicenseGetResourceNames AS
+SELECT ResourceId, ResourceName FROM tblResource ORDER BY ResourceName;
+GO
+-- The activation code last entered (frmActivateSoftware sends the name alone, so @CodeData has a default).
+CREATE TABLE tblGroup (CodeData nvarchar(max) NULL, UpdatedDate datetime NULL)
+GO
+CREATE PROCEDURE sprocTblGroupUpdate @CodeData nvarchar(max) = NULL AS
+DELETE FROM tblGroup;
+INSERT INTO tblGroup (CodeData, UpdatedDate) VALUES (@CodeData, GETDATE());
+GO
+-- A provider's clinic information (frmUsers: read by procGetClinicInfo, saved as UPDATE ClinicInfo ... WHERE ProviderID = id).
+CREATE TABLE ClinicInfo (
+    ProviderID int NOT NULL PRIMARY KEY,
+    NPI nvarchar(20) NOT NULL DEFAULT '', CAQHLoginID nvarchar(50) NOT NULL DEFAULT '', MedLicenseExp nvarchar(20) NOT NULL DEFAULT '',
+    CAQHExp nvarchar(20) NOT NULL DEFAULT '', MedLicense nvarchar(50) NOT NULL DEFAULT '', Taxonomy nvarchar(50) NOT NULL DEFAULT '',
+    State nvarchar(20) NOT NULL DEFAULT '', LocName nvarchar(100) NOT NULL DEFAULT '', CAZUtilization nvarchar(50) NOT NULL DEFAULT '',
+    ClinicPhone nvarchar(30) NOT NULL DEFAULT '', LocPhone nvarchar(30) NOT NULL DEFAULT '', ClinicFax nvarchar(30) NOT NULL DEFAULT '',
+    ClinicAreaCode nvarchar(10) NOT NULL DEFAULT '', ClinicZip nvarchar(20) NOT NULL DEFAULT '', ClinicCity nvarchar(50) NOT NULL DEFAULT '',
+    UseLocGrp bit NOT NULL DEFAULT 0, ClinicName nvarchar(100) NOT NULL DEFAULT '', ClinicAddress1 nvarchar(100) NOT NULL DEFAULT ''
 )
 GO
 CREATE PROCEDURE procGetClinicInfo @ClinicID int AS
-SELECT * FROM Clinics WHERE ClinicID = @ClinicID;
+SELECT * FROM ClinicInfo WHERE ProviderID = @ClinicID;
 GO
 
 -- ============================================================ referring providers and insurance
@@ -702,7 +815,7 @@ CREATE TABLE ReferringProviders (
     ReferringProviderName nvarchar(100) NULL, Credentials nvarchar(50) NULL, Title nvarchar(20) NULL, Active bit NOT NULL DEFAULT 1,
     ZipCode nvarchar(20) NULL, City nvarchar(50) NULL, State nvarchar(20) NULL, EmailAddress nvarchar(100) NULL,
     OtherPhone nvarchar(30) NULL, Pager nvarchar(30) NULL, CellPhone nvarchar(30) NULL, Address1 nvarchar(100) NULL,
-    Address2 nvarchar(100) NULL, Fax nvarchar(30) NULL, WorkPhone nvarchar(30) NULL
+    Address2 nvarchar(100) NULL, Fax nvarchar(30) NULL, WorkPhone nvarchar(30) NULL, NPI nvarchar(20) NULL, DEA nvarchar(20) NULL
 )
 GO
 CREATE PROCEDURE GetReferringProviders @pResourceNumber int AS
@@ -738,14 +851,24 @@ CREATE TABLE Insurance_Maintenance (
     IC nvarchar(100) NULL, ICemail nvarchar(100) NULL, ICpanel_ID nvarchar(50) NULL, ICpanel bit NOT NULL DEFAULT 0,
     ICaccountno nvarchar(50) NULL, ICIcCode nvarchar(20) NULL, ICcode nvarchar(20) NULL, ICacode nvarchar(20) NULL,
     ICsalestel1 nvarchar(30) NULL, ICtel1 nvarchar(30) NULL, ICstafftel1 nvarchar(30) NULL, ICpic1 nvarchar(100) NULL,
-    ICfax1 nvarchar(30) NULL, ICmtel1 nvarchar(30) NULL
+    ICfax1 nvarchar(30) NULL, ICmtel1 nvarchar(30) NULL, ICadd1 nvarchar(100) NULL, ICadd4 nvarchar(100) NULL
 )
 GO
 CREATE PROCEDURE jmICBR @InsID int AS
 SELECT * FROM Insurance_Maintenance WHERE InsID = @InsID;
 GO
+-- frmInsuranceCompany's saved insurance company row (the name is in column tblInsuranceCo); its columns in table order.
+CREATE TABLE tblInsuranceCo (
+    [key] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    active bit NOT NULL DEFAULT 1, tblInsuranceCo nvarchar(100) NULL, insco_address1 nvarchar(100) NULL,
+    insco_address2 nvarchar(100) NULL, insco_attention nvarchar(100) NULL, insco_city nvarchar(50) NULL,
+    insco_state nvarchar(20) NULL, insco_zip nvarchar(20) NULL, insco_phone nvarchar(30) NULL, insco_fax nvarchar(30) NULL,
+    insco_website nvarchar(100) NULL, insco_email nvarchar(100) NULL, edi_indicator nvarchar(20) NULL,
+    eligibility_number nvarchar(50) NULL, insco_comment nvarchar(max) NULL, insco_payer_id nvarchar(50) NULL
+)
+GO
 CREATE PROCEDURE usp_Select_Concurrent_Data @ikey int AS
-SELECT * FROM Insurance_Maintenance WHERE InsID = @ikey;
+SELECT * FROM tblInsuranceCo WHERE [key] = @ikey;
 GO
 CREATE TABLE Insurance_Plan (
     PlanID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -862,8 +985,19 @@ CREATE TABLE LabLocations (
     LabLocationID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     LabLocation nvarchar(100) NULL, LabLocationAddress1 nvarchar(100) NULL, LabLocationAddress2 nvarchar(100) NULL,
     LabLocationState nvarchar(20) NULL, LabLocationCity nvarchar(50) NULL, ZipCode nvarchar(20) NULL,
-    LabLocationPhone nvarchar(30) NULL, LabLocationPhone2 nvarchar(30) NULL, LabLocationContact nvarchar(100) NULL
+    LabLocationPhone nvarchar(30) NULL, LabLocationPhone2 nvarchar(30) NULL, LabLocationContact nvarchar(100) NULL,
+    LabLocationExt1 nvarchar(10) NULL, LabLocationExt2 nvarchar(10) NULL, LabLocationRemarks nvarchar(max) NULL, Active bit NOT NULL DEFAULT 1
 )
+GO
+-- frmLabLocation: adds a lab location and returns its ID.
+CREATE PROCEDURE Create_LabLocationInfo @LabLocation nvarchar(100), @Address1 nvarchar(100) = NULL, @Address2 nvarchar(100) = NULL,
+    @City nvarchar(50) = NULL, @State nvarchar(20) = NULL, @ZipCode nvarchar(20) = NULL, @Phone nvarchar(30) = NULL,
+    @Phone2 nvarchar(30) = NULL, @Ext1 nvarchar(10) = NULL, @Ext2 nvarchar(10) = NULL, @Active bit = 1,
+    @Contacts nvarchar(100) = NULL, @Remarks nvarchar(max) = NULL AS
+INSERT INTO LabLocations (LabLocation, LabLocationAddress1, LabLocationAddress2, LabLocationCity, LabLocationState, ZipCode,
+    LabLocationPhone, LabLocationPhone2, LabLocationExt1, LabLocationExt2, Active, LabLocationContact, LabLocationRemarks)
+VALUES (@LabLocation, @Address1, @Address2, @City, @State, @ZipCode, @Phone, @Phone2, @Ext1, @Ext2, @Active, @Contacts, @Remarks);
+SELECT SCOPE_IDENTITY();
 GO
 CREATE PROCEDURE usp_Get_LabLocation_Information_By_LabLocation_or_LabID @LabLocationID int AS
 SELECT * FROM LabLocations WHERE LabLocationID = @LabLocationID;
@@ -889,7 +1023,7 @@ GO
 CREATE PROCEDURE uspRetrieveLegacyNotes @Id int AS
 SELECT NoteId, NoteDate, PatientId, Note FROM PatientsNotesLegacy WHERE PatientId = @Id ORDER BY NoteDate DESC;
 GO
-CREATE PROCEDURE InsertPatientsNotesLegacy @PatientId int, @Note nvarchar(max) AS
+CREATE PROCEDURE AddPatientsNotesLegacy @PatientId int, @Note nvarchar(max) AS
 INSERT INTO PatientsNotesLegacy (PatientId, Note) VALUES (@PatientId, @Note);
 GO
 CREATE PROCEDURE UpdatePatientsNotesLegacy @NoteId int, @Note nvarchar(max) AS
@@ -917,6 +1051,25 @@ GO
 CREATE TABLE TreatmentType (TreatmentTypeID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ColumnName nvarchar(100) NULL)
 GO
 CREATE TABLE TPLGroup (GroupID int IDENTITY(1,1) NOT NULL PRIMARY KEY, ColumnName nvarchar(100) NULL)
+GO
+-- frmTreatmentPlanDelete: removes the entry of that text from one treatment plan pick list.
+CREATE PROCEDURE sp_DeletePlanName @RecordID nvarchar(100) = NULL AS
+DELETE FROM TreatmentPlanName WHERE ColumnName = @RecordID;
+GO
+CREATE PROCEDURE sp_DeletePlanGroup @RecordID nvarchar(100) AS
+DELETE FROM TPLGroup WHERE ColumnName = @RecordID;
+GO
+CREATE PROCEDURE sp_DeletePlanType @RecordID nvarchar(100) AS
+DELETE FROM TreatmentType WHERE ColumnName = @RecordID;
+GO
+CREATE PROCEDURE sp_DeletePlanDos @RecordID nvarchar(100) AS
+DELETE FROM Dosage WHERE ColumnName = @RecordID;
+GO
+CREATE PROCEDURE sp_DeletePlanFreq @RecordID nvarchar(100) AS
+DELETE FROM Frequency WHERE ColumnName = @RecordID;
+GO
+CREATE PROCEDURE sp_DeletePlanDur @RecordID nvarchar(100) AS
+DELETE FROM Duration WHERE ColumnName = @RecordID;
 GO
 CREATE TABLE tblTreatmentPlanGroups (recGroupsID int IDENTITY(1,1) NOT NULL PRIMARY KEY, Groups nvarchar(100) NULL)
 GO
@@ -958,6 +1111,15 @@ CREATE TABLE Images (
     ScannedBy nvarchar(50) NULL, ImagesPath nvarchar(255) NULL, ImagesName nvarchar(255) NULL
 )
 GO
+-- frmScanDocs: the scanned document's file, filed under a patient and category.
+CREATE PROCEDURE AddImagePath @PatientID int, @DepartmentID int, @Description nvarchar(255), @EnteredBy nvarchar(50),
+    @PathName nvarchar(255), @DocumentDescription nvarchar(255) AS
+INSERT INTO Images (PatientId, ImagesCategoryId, ImagesRemarks, ScanDate, ScannedBy, ImagesPath, ImagesName)
+VALUES (@PatientID, @DepartmentID, @Description, GETDATE(), @EnteredBy, @PathName, @DocumentDescription);
+GO
+CREATE PROCEDURE GetScanningCategory AS
+SELECT ImagesCategoryId, ImagesCategoryName FROM ImagesCategory ORDER BY ImagesCategoryName;
+GO
 CREATE TABLE DocumentImages (
     DocumentImageID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     ImageCategory nvarchar(100) NULL
@@ -973,12 +1135,13 @@ GO
 CREATE TABLE tree_categories (
     category_id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     parent_id int NULL, contact_no nvarchar(30) NULL, created_date datetime NULL DEFAULT (GETDATE()),
-    patient_file_id nvarchar(50) NULL, username nvarchar(50) NULL, description nvarchar(255) NULL, category_type_id int NULL
+    patient_file_id nvarchar(50) NULL, username nvarchar(50) NULL, description nvarchar(255) NULL, category_type_id int NULL,
+    category_name nvarchar(100) NOT NULL DEFAULT ''
 )
 GO
 CREATE PROCEDURE sp_get_tree_parent_nodes_categories @category_type_id int AS
-SELECT category_id, parent_id, contact_no, created_date, patient_file_id, username, description
-FROM tree_categories WHERE parent_id IS NULL AND category_type_id = @category_type_id;
+SELECT category_id, parent_id, contact_no, created_date, patient_file_id, username, description, category_name
+FROM tree_categories WHERE parent_id IS NULL AND category_type_id = @category_type_id ORDER BY category_name;
 GO
 CREATE TABLE SMT_PDF_PRINT_CONTROL (
     PDF_Author nvarchar(100) NULL, PDF_Creator nvarchar(100) NULL, PDF_Producer nvarchar(100) NULL,
@@ -993,16 +1156,27 @@ CREATE TABLE Email_exclusions (id nvarchar(50) NOT NULL PRIMARY KEY)
 GO
 CREATE TABLE EmailLog (
     EmailLogID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    AppointmentID int NULL, Email nvarchar(100) NULL, SentDate datetime NULL DEFAULT (GETDATE()), Status nvarchar(50) NULL
+    PracticeActivityID int NULL, ResourceID int NULL, PatientID int NULL, EmailSent nvarchar(10) NULL,
+    EmailError nvarchar(max) NULL, EmailAddress nvarchar(100) NULL, SentDate datetime NULL DEFAULT (GETDATE())
 )
 GO
-CREATE PROCEDURE spSelEmailAppts @FirstDate datetime, @SecondDate datetime, @ThirdDate datetime = NULL AS
-SELECT a.UniqueID, a.StartDate, a.Subject, p.PatientID, p.FirstName, p.LastName, p.Email
-FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId
-WHERE a.StartDate BETWEEN @FirstDate AND @SecondDate AND p.Email IS NOT NULL AND p.Email <> '';
+-- The day @FirstDate's appointments, and those from @ThirdDate to @SecondDate, not yet e-mailed; in frmEmail's column order.
+CREATE PROCEDURE spSelEmailAppts @FirstDate datetime, @SecondDate datetime = NULL, @ThirdDate datetime = NULL AS
+SELECT ISNULL(p.FirstName, '') + ' ' + ISNULL(p.LastName, '') AS Patient_name, a.StartDate AS [date], p.Email AS email1,
+    a.UniqueID AS PracticeActivityID, p.PatientID AS pid, ISNULL(r.Provider, '') AS location, a.ResourceID, p.Email2 AS CC
+FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId LEFT JOIN providers r ON r.Resource_ID = a.ResourceID
+WHERE (CAST(a.StartDate AS date) = CAST(@FirstDate AS date) OR a.StartDate BETWEEN @ThirdDate AND @SecondDate)
+    AND a.Samedaycheck_Email = 0 AND p.Email <> ''
+ORDER BY a.StartDate;
 GO
-CREATE PROCEDURE spInsEmailLog @AppointmentID int, @Email nvarchar(100), @Status nvarchar(50) = NULL AS
-INSERT INTO EmailLog (AppointmentID, Email, Status) VALUES (@AppointmentID, @Email, @Status);
+-- frmEmail sends the name alone as a text command, so the parameters have defaults.
+CREATE PROCEDURE spInsEmailLog @practiceactivityid int = NULL, @resourceid int = NULL, @patientid int = NULL,
+    @emailsent nvarchar(10) = NULL, @emailerror nvarchar(max) = NULL, @EmailAdd nvarchar(100) = NULL AS
+INSERT INTO EmailLog (PracticeActivityID, ResourceID, PatientID, EmailSent, EmailError, EmailAddress)
+VALUES (@practiceactivityid, @resourceid, @patientid, @emailsent, @emailerror, @EmailAdd);
+GO
+CREATE PROCEDURE spUpdateSamedaycheck_Email @practiceactivityid int AS
+UPDATE Appointments SET Samedaycheck_Email = 1 WHERE UniqueID = @practiceactivityid;
 GO
 CREATE TABLE tblEmailCampaigns (
     lID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -1025,8 +1199,10 @@ CREATE TABLE tblReports (
     strReportDescription nvarchar(255) NULL
 )
 GO
+-- frmDataCenter keys the rows by contact_id and reads the e-mail address at column 16.
 CREATE VIEW vwDataCenter AS
-SELECT p.PatientID, p.FirstName, p.LastName, p.Email, p.City, p.State, p.ZipCode, a.StartDate, a.Subject
+SELECT p.PatientID AS contact_id, p.PatientNumber, p.FirstName, p.LastName, p.MiddleName, p.Gender, p.DateOfBirth,
+    p.Address1, p.Address2, p.City, p.State, p.ZipCode, p.HomePhone, p.CellPhone, p.WorkPhone, a.StartDate, p.Email, a.Subject
 FROM Patient p LEFT JOIN Appointments a ON a.PatientId = p.PatientID
 GO
 CREATE PROCEDURE spDataCenter @Start datetime = NULL, @End datetime = NULL AS
@@ -1039,21 +1215,33 @@ CREATE PROCEDURE ReptPatientList @PatientId int = NULL AS
 SELECT PatientID, PatientNumber, LastName, FirstName, Address1, City, State, ZipCode, HomePhone FROM Patient
 WHERE @PatientId IS NULL OR @PatientId = 0 OR PatientID = @PatientId ORDER BY LastName, FirstName;
 GO
-CREATE TABLE Charity (
-    CharityID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+-- Admissions the label reports of frmReportDates print, by type ('OV', 'IP', 'AR', 'CNSSDIP', 'Charity', 'Gene').
+CREATE TABLE Admissions (
+    AdmissionID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     Name nvarchar(100) NULL, FullAddress nvarchar(255) NULL, CityStateZip nvarchar(100) NULL,
-    AccountNo nvarchar(50) NULL, AdmitDate datetime NULL
+    AccountNo nvarchar(50) NULL, AdmitDate datetime NULL, AdmitType nvarchar(20) NULL
 )
 GO
 CREATE PROCEDURE rs_Charity @Month int AS
-SELECT Name, FullAddress, CityStateZip, AccountNo, AdmitDate FROM Charity WHERE MONTH(AdmitDate) = @Month;
+SELECT Name, FullAddress, CityStateZip, AccountNo, AdmitDate FROM Admissions WHERE AdmitType = 'Charity' AND MONTH(AdmitDate) = @Month;
+GO
+CREATE PROCEDURE rs_Gene @Month int AS
+SELECT Name, FullAddress, CityStateZip, AccountNo, AdmitDate FROM Admissions WHERE AdmitType = 'Gene' AND MONTH(AdmitDate) = @Month;
+GO
+CREATE PROCEDURE rs_Billing @FromDate datetime, @ToDate datetime, @Type nvarchar(20) AS
+SELECT Name, FullAddress, CityStateZip, AccountNo, AdmitDate FROM Admissions WHERE AdmitType = @Type AND AdmitDate BETWEEN @FromDate AND @ToDate;
+GO
+CREATE PROCEDURE rs_Community @FromDate datetime, @ToDate datetime, @Type nvarchar(20) AS
+SELECT Name, FullAddress, CityStateZip, AccountNo, AdmitDate FROM Admissions WHERE AdmitType = @Type AND AdmitDate BETWEEN @FromDate AND @ToDate;
 GO
 
 -- ============================================================ options, settings, misc
+-- Columns in the order LoadFormLayout reads them (2 name, 3 text, 4 visible, 5-8 bounds, 9 tab index).
 CREATE TABLE form_details (
-    form_name nvarchar(100) NOT NULL, control_name nvarchar(100) NOT NULL,
-    control_visible bit NULL, control_text nvarchar(255) NULL, control_left int NULL, control_top int NULL,
-    control_width int NULL, control_height int NULL
+    form_detail_id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    form_name nvarchar(100) NOT NULL, control_name nvarchar(100) NOT NULL, control_text nvarchar(255) NULL,
+    control_visible int NULL, control_left int NULL, control_top int NULL, control_width int NULL, control_height int NULL,
+    control_tab_index int NULL
 )
 GO
 CREATE TABLE License_tbl (
@@ -1156,4 +1344,28 @@ SELECT COUNT(DISTINCT MACAddress) FROM ClientMovements WHERE cicoid = @cicoid;
 GO
 CREATE PROCEDURE getMACAddress @pid int AS
 SELECT MACAddress FROM ClientMovements WHERE pid = @pid ORDER BY MovementDate DESC;
+GO
+-- The practice limits and display settings frmOptions.loadpatlim20 reads (first row only).
+CREATE TABLE mod20days (
+    PLfromdate datetime NULL, PLtodate datetime NULL, PL2fromdate datetime NULL, PL2todate datetime NULL,
+    praclinicname nvarchar(100) NULL, Days nvarchar(7) NOT NULL DEFAULT '0000000', chk20reCare bit NOT NULL DEFAULT 0,
+    chk20SHC bit NOT NULL DEFAULT 0, drawmin20 nvarchar(20) NULL, drawmin01_20 bit NOT NULL DEFAULT 0, agechild20 nvarchar(20) NULL,
+    drawmin02_20 bit NOT NULL DEFAULT 0, drawinfo20 nvarchar(255) NOT NULL DEFAULT '', drawtype20 nvarchar(20) NULL,
+    hctype20 bit NOT NULL DEFAULT 0, limitperhc20 bit NOT NULL DEFAULT 0,
+    cc1 int NOT NULL DEFAULT -1, cc2 int NOT NULL DEFAULT -1, cc3 int NOT NULL DEFAULT -1, cc4 int NOT NULL DEFAULT -1,
+    cc5 int NOT NULL DEFAULT -1, cc6 int NOT NULL DEFAULT -1, cc7 int NOT NULL DEFAULT -1, cc8 int NOT NULL DEFAULT -1,
+    cc9 int NOT NULL DEFAULT -1, cc10 int NOT NULL DEFAULT -1, cc11 int NOT NULL DEFAULT -1, cc12 int NOT NULL DEFAULT -1,
+    cc13 int NOT NULL DEFAULT -1, cc14 int NOT NULL DEFAULT -1, cc15 int NOT NULL DEFAULT -1, cc16 int NOT NULL DEFAULT -1,
+    pl20scheduleset nvarchar(20) NULL, chkpl220namestart bit NOT NULL DEFAULT 0, rdpl220minute bit NOT NULL DEFAULT 0,
+    chkpl220namerange bit NOT NULL DEFAULT 0, pl20stagesplit bit NOT NULL DEFAULT 0, chklisttodrfilter_filter20 nvarchar(50) NULL,
+    chkdblclk20stockmgmt bit NOT NULL DEFAULT 0, cblisttodrcurrentdate20 bit NOT NULL DEFAULT 0, chkenablestock20 bit NOT NULL DEFAULT 0,
+    chksendstockup20 bit NOT NULL DEFAULT 0, chk20bloodping_bloodtest bit NOT NULL DEFAULT 0, txt20bloodping_remark nvarchar(255) NULL,
+    chk20bloodping_blooddraw bit NOT NULL DEFAULT 0, info20_1 nvarchar(255) NULL, info20_2 nvarchar(255) NULL,
+    option20 bit NOT NULL DEFAULT 0, info20_3 nvarchar(255) NULL, info20_4 nvarchar(255) NULL, chkexport2xls_num bit NOT NULL DEFAULT 0,
+    flag20 nvarchar(10) NULL, chkenable20updater bit NOT NULL DEFAULT 0, dtp20updatestamp datetime NULL, dtp20updatestamp2 datetime NULL,
+    chkexport2xls_wi bit NOT NULL DEFAULT 0
+)
+GO
+CREATE PROCEDURE getmod20days AS
+SELECT * FROM mod20days;
 GO

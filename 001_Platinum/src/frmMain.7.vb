@@ -180,7 +180,7 @@ Partial Public Class frmMain
 
             '--- Patients
             FillPatientComboBox()
-            cboPatients.SelectedIndex = 0
+            cboPatient.SelectedIndex = 0
             strLocation = "" : lngLocationID = 0
             ' Each selection list gets a blank entry with ID 0 before combo_selectitem is called.
             cboSelection1.Items.Add(New Combo_Item(lngLocationID, strLocation))

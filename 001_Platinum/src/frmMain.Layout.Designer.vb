@@ -1417,7 +1417,6 @@ Partial Class frmMain
         Me.grpPatient = New DevExpress.XtraEditors.GroupControl With {.Name = "grpPatient", .Text = "Patient"}
         Me.lblQVPatient = New Label With {.Name = "lblQVPatient", .Text = "QV Patient"}
         Me.btnAddPatient = New Button With {.Name = "btnAddPatient", .Text = "Add Patient"}
-        Me.cboPatient = New ComboBox With {.Name = "cboPatient"}
         Me.btnSearch = New Button With {.Name = "btnSearch", .Text = "Search"}
         Me.txtPhoneSearch = New MaskedTextBox With {.Name = "txtPhoneSearch"}
         Me.optPatientNumber = New RadioButton With {.Name = "optPatientNumber", .Text = "Patient Number"}
@@ -3919,6 +3918,7 @@ Partial Class frmMain
         Me.cbScheduler = Me.SchedulerControl1
         Me.schedDoctor = Me.SchedulerControl1
         Me.schedStorage1 = Me.SchedulerStorage1
+        Me.cboPatient = Me.cboPatients
         Me.tabPatient = Me.tabPatientInformation
         Me.tcPatientTabs = Me.tabPatientInformation
         Me.txtLocation = Me.ccLocation
@@ -3968,6 +3968,20 @@ Partial Class frmMain
         Me.ViewSelector1.SchedulerControl = Me.SchedulerControl1
         Me.AppointmentsBindingSource.DataSource = Me.PlatinumDataSet
         Me.AppointmentsBindingSource.DataMember = "Appointments"
+        Me.TblProvidersTempBindingSource.DataSource = Me.PlatinumDataSet
+        Me.TblProvidersTempBindingSource.DataMember = "tblProvidersTemp"
+        Me.SchedulerStorage1.Appointments.DataSource = Me.AppointmentsBindingSource
+        With Me.SchedulerStorage1.Appointments.Mappings
+            .AppointmentId = "UniqueID" : .Type = "Type" : .Start = "StartDate" : .End = "EndDate" : .AllDay = "AllDay"
+            .Subject = "Subject" : .Location = "Location" : .Description = "Description" : .Status = "Status" : .Label = "Label"
+            .ResourceId = "ResourceID" : .ReminderInfo = "ReminderInfo" : .RecurrenceInfo = "RecurrenceInfo"
+        End With
+        For Each field As String In New String() {"PatientId", "UserId", "DateEntered", "Transportation", "RecurrenceId", "LocationId", "TransportationRemarks", "TransportationAddress", "OrigStartDate", "OrigEndDate", "Alert", "AlertRemarks", "AlertActive"}
+            Me.SchedulerStorage1.Appointments.CustomFieldMappings.Add(New DevExpress.XtraScheduler.AppointmentCustomFieldMapping(field, field))
+        Next
+        Me.SchedulerStorage1.Resources.DataSource = Me.TblProvidersTempBindingSource
+        Me.SchedulerStorage1.Resources.Mappings.Id = "ProviderId"
+        Me.SchedulerStorage1.Resources.Mappings.Caption = "Provider"
         Me.gcDiagnosis.MainView = Me.GridView1
         Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colTransId, Me.colDiagnosis, Me.colDiagDate})
         Me.gcPrescriptions.MainView = Me.GridView3
@@ -4063,7 +4077,7 @@ Partial Class frmMain
         'patient panel: search and quick view, appointment, insurance, and the patient tabs
         '
         Me.txtDOB.Mask = "00/00/0000"
-        Arrange(Me.grpPatient, Me.lblPatientSearch, Me.txtNameSearch, Me.txtPhoneSearch, Me.btnSearch, Me.optLastName, Me.optFirstName, Me.optPhone, Me.optPatientNumber, Me.lblSelectPatient, Me.cboPatient, Me.cboPatients, Me.btnAddPatient, Me.btnPin, Me.dgvSearch, _
+        Arrange(Me.grpPatient, Me.lblPatientSearch, Me.txtNameSearch, Me.txtPhoneSearch, Me.btnSearch, Me.optLastName, Me.optFirstName, Me.optPhone, Me.optPatientNumber, Me.lblSelectPatient, Me.cboPatients, Me.btnAddPatient, Me.btnPin, Me.dgvSearch, _
             Me.lblQVPatient, Me.lblQVAddress, Me.lblQVCity, Me.lblQVHomePhone, Me.lblQVWorkPhone, Me.lblQVCellPhone, Me.lblQVOtherPhone, Me.lblQVEmail, Me.txtQVPatientRemarks)
         Arrange(Me.GroupControl2, Me.Label2, Me.lblApptStartDate, Me.txtApptStartDate, Me.lblApptDescription, Me.txtApptDescription, Me.lblApptProvider, Me.cboApptProvider, Me.btnGoToDay, Me.btnDeleteAppt, Me.dgvApptList)
         Arrange(Me.gcAppointment, Me.Label77, Me.lblQVApptType, Me.Label80, Me.lblQVApptStatus, Me.Label87, Me.lblQVApptCreatedBy, Me.Label88, Me.lblQVApptCreatedDate, Me.lblQVApptTransportation, Me.lblQVApptTransportationAddr, Me.txtQVApptRemark)

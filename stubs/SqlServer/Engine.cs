@@ -91,7 +91,7 @@ public sealed class Engine
 
     public int CallProcedure(string name, List<Param> ps, TdsSession s)
     {
-        name = Regex.Replace(name, @"^(\[?\w+\]?\.)*\[?|\]$", "");
+        name = Regex.Replace(name.Trim(), @"^(\[?\w+\]?\.)*\[?|\]$", "");
         string decl, body;
         using (var cmd = Command("SELECT params, body FROM __procs WHERE name = @n"))
         {
@@ -162,6 +162,11 @@ public sealed class Engine
     void Statement(List<string> t, Vars vars, TdsSession s)
     {
         string w = t[0].ToUpperInvariant();
+        // a batch may start with a procedure's name and its arguments, without EXEC
+        if (w is not ("SELECT" or "INSERT" or "UPDATE" or "DELETE" or "DECLARE" or "SET" or "EXEC" or "EXECUTE" or "RETURN" or "PRINT" or "BEGIN" or "COMMIT" or "ROLLBACK")
+            && Regex.IsMatch(t[0], @"^[A-Za-z_]\w*$") && Query("SELECT 1 FROM __procs WHERE name = @n", new Vars { ["@n"] = t[0] }).Rows.Count > 0)
+        { t.Insert(0, "EXEC"); w = "EXEC"; }
+        if (w == "DELETE" && t.Count > 1 && !Tsql.Is(t[1], "FROM")) t.Insert(1, "FROM"); // DELETE table WHERE ...
         if (w == "DECLARE")
         {
             foreach (var part in Tsql.SplitTop(t.Skip(1).ToList(), ","))
@@ -185,7 +190,7 @@ public sealed class Engine
         if (w == "PRINT" || w == "BEGIN" || w == "COMMIT" || w == "ROLLBACK") return;
         if (w == "EXEC" || w == "EXECUTE")
         {
-            var args = Tsql.SplitTop(t.Skip(2).ToList(), ",").Select(a =>
+            var args = Tsql.SplitTop(t.Skip(2).ToList(), ",").Where(a => a.Count > 0).Select(a =>
             {
                 int eq = a.Count > 1 && a[0].StartsWith("@") && a[1] == "=" ? 1 : -1;
                 return new Param { Name = eq > 0 ? a[0] : "", Value = Eval(Tsql.Join(a.Skip(eq + 1)), vars) };

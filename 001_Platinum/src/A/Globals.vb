@@ -218,11 +218,11 @@ End Class
 
 ''' <summary>
 ''' The scheduler's appointment loading: bClosed stops further loads, bFullFetch forces the next
-''' one to reload the visible range.
+''' one to reload the visible range (set at start: the first load has no cached range to compare).
 ''' </summary>
 Public NotInheritable Class conn
     Public Shared bClosed As Boolean
-    Public Shared bFullFetch As Boolean
+    Public Shared bFullFetch As Boolean = True
     Public Shared Sub ShowThatCalendar()
         FormAlreadyOpen(My.Forms.frmCalendar, False)
         My.Forms.frmCalendar.Show()

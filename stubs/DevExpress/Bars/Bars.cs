@@ -172,13 +172,38 @@ namespace DevExpress.XtraBars
         }
         protected override ToolStripItem CreateStripItem(bool inMenu)
         {
-            if (Edit is RepositoryItemComboBox || Edit is RepositoryItemCheckedComboBoxEdit)
+            if (Edit is RepositoryItemCheckedComboBoxEdit k)
+            {
+                // A drop-down of check items; ticking one sets its CheckState and shows the checked values.
+                var d = new ToolStripDropDownButton { AutoSize = false, Width = Width };
+                void Fill()
+                {
+                    d.DropDownItems.Clear();
+                    foreach (CheckedListBoxItem it in k.Items)
+                    {
+                        var m = new ToolStripMenuItem(it.ToString()) { CheckOnClick = true };
+                        m.CheckedChanged += (s, e) =>
+                        {
+                            it.CheckState = m.Checked ? CheckState.Checked : CheckState.Unchecked;
+                            var on = new List<string>();
+                            foreach (CheckedListBoxItem i in k.Items) if (i.CheckState == CheckState.Checked) on.Add(i.ToString());
+                            EditValue = string.Join(", ", on);
+                        };
+                        d.DropDownItems.Add(m);
+                    }
+                }
+                Fill();
+                Edit.Changed += (s, e) => Fill();
+                d.DropDownOpening += (s, e) => { for (int i = 0; i < k.Items.Count; i++) ((ToolStripMenuItem)d.DropDownItems[i]).Checked = k.Items[i].CheckState == CheckState.Checked; };
+                host = d;
+            }
+            else if (Edit is RepositoryItemComboBox)
             {
                 var c = new ToolStripComboBox { AutoSize = false, Width = Width };
                 void Fill()
                 {
                     c.Items.Clear();
-                    if (Edit is RepositoryItemComboBox r) foreach (var o in r.Items) c.Items.Add(o);
+                    foreach (var o in ((RepositoryItemComboBox)Edit).Items) c.Items.Add(o);
                 }
                 Fill();
                 Edit.Changed += (s, e) => Fill();

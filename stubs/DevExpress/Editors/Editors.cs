@@ -216,19 +216,39 @@ namespace DevExpress.XtraEditors
             Format = DateTimePickerFormat.Custom;
             CustomFormat = "HH:mm";
             ShowUpDown = true;
+            time = Value;
             Properties.Changed += (s, e) => { if (Properties.Mask.EditMask.Length > 0) CustomFormat = Properties.Mask.EditMask; };
         }
         public RepositoryItemTimeEdit Properties { get; } = new RepositoryItemTimeEdit();
         public object MenuManager { get; set; }
         public event EventHandler EditValueChanged;
         public event SpinEventHandler Spin;
-        public DateTime Time { get => Value; set { if (value >= MinDate && value <= MaxDate) Value = value; } }
+        // Holds any DateTime (the program keeps times of day on 0001-01-01, below the picker's range);
+        // the picker shows its time of day, and editing there changes only the time of day.
+        DateTime time; bool showing;
+        public DateTime Time
+        {
+            get => time;
+            set
+            {
+                if (value == time) return;
+                time = value;
+                showing = true; Value = Value.Date + value.TimeOfDay; showing = false;
+                EditValueChanged?.Invoke(this, EventArgs.Empty);
+            }
+        }
         public object EditValue
         {
-            get => Value;
+            get => Time;
             set { if (value != null && !(value is DBNull)) Time = value is TimeSpan t ? DateTime.Today + t : Convert.ToDateTime(value); }
         }
-        protected override void OnValueChanged(EventArgs e) { base.OnValueChanged(e); EditValueChanged?.Invoke(this, EventArgs.Empty); }
+        protected override void OnValueChanged(EventArgs e)
+        {
+            base.OnValueChanged(e);
+            if (showing) return;
+            time = time.Date + Value.TimeOfDay;
+            EditValueChanged?.Invoke(this, EventArgs.Empty);
+        }
         bool RaiseSpin(bool up)
         {
             var a = new SpinEventArgs(up);

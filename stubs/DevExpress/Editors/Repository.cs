@@ -39,6 +39,28 @@ namespace DevExpress.XtraEditors.Controls
         public void Clear() { list.Clear(); OnChanged(); }
         public object this[int index] => list[index];
         public int Count => list.Count;
+        public int IndexOf(object item) => list.IndexOf(item);
+        public IEnumerator GetEnumerator() => list.GetEnumerator();
+    }
+
+    // One entry of a checked drop-down: its value and check state.
+    public class CheckedListBoxItem
+    {
+        public CheckedListBoxItem(object value) { Value = value; }
+        public object Value { get; set; }
+        public System.Windows.Forms.CheckState CheckState { get; set; }
+        public override string ToString() => Value?.ToString() ?? "";
+    }
+
+    public class CheckedListBoxItemCollection : IEnumerable
+    {
+        readonly List<CheckedListBoxItem> list = new List<CheckedListBoxItem>();
+        public event EventHandler Changed;
+        public void Add(object value) { list.Add(new CheckedListBoxItem(value)); Changed?.Invoke(this, EventArgs.Empty); }
+        public CheckedListBoxItem this[int index] => list[index];
+        // The item whose value reads as the text; null where none does.
+        public CheckedListBoxItem this[string text] => list.Find(i => i.ToString() == text);
+        public int Count => list.Count;
         public IEnumerator GetEnumerator() => list.GetEnumerator();
     }
 
@@ -114,7 +136,11 @@ namespace DevExpress.XtraEditors.Repository
         public bool Sorted { get => sorted; set { sorted = value; OnChanged(); } }
     }
 
-    public class RepositoryItemCheckedComboBoxEdit : RepositoryItemPopupBase { }
+    public class RepositoryItemCheckedComboBoxEdit : RepositoryItemPopupBase
+    {
+        public RepositoryItemCheckedComboBoxEdit() { Items.Changed += (s, e) => OnChanged(); }
+        public CheckedListBoxItemCollection Items { get; } = new CheckedListBoxItemCollection();
+    }
     public class RepositoryItemFontEdit : RepositoryItemComboBox { }
 
     public class RepositoryItemSpinEdit : RepositoryItemButtonEdit
