@@ -318,17 +318,24 @@ CREATE TABLE AppointmentHistory (
     AppointmentStatus int NULL, Deleted bit NOT NULL DEFAULT 0, DeleteReason nvarchar(255) NULL
 )
 GO
+-- frmAppointmentHistory's grid columns; the status by name ('Deleted' for a deleted one), as its totals count them.
+CREATE VIEW vAppointmentHistoryGrid AS
+SELECT h.PatientId, h.AppointmentId AS intAppointmentId, h.StartDate AS tiStartDate, h.EndDate AS tiEndDate,
+    CASE WHEN h.Deleted = 1 THEN 'Deleted' ELSE s.StatusName END AS Status, h.Subject AS Location, h.Provider AS chvresource,
+    h.AppointmentStatus, h.Deleted
+FROM AppointmentHistory h LEFT JOIN AppointmentStatuses s ON s.StatusID = h.AppointmentStatus
+GO
 CREATE PROCEDURE usp_GetAllAppointmentHistory @intPatientId int AS
-SELECT * FROM AppointmentHistory WHERE PatientId = @intPatientId ORDER BY StartDate DESC;
+SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId ORDER BY tiStartDate DESC;
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistoryAllNoDelete @intPatientId int, @intAppointmentStatus int = NULL AS
-SELECT * FROM AppointmentHistory WHERE PatientId = @intPatientId AND Deleted = 0 ORDER BY StartDate DESC;
+SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND Deleted = 0 ORDER BY tiStartDate DESC;
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistoryByStatus @intPatientId int, @intAppointmentStatus int AS
-SELECT * FROM AppointmentHistory WHERE PatientId = @intPatientId AND AppointmentStatus = @intAppointmentStatus ORDER BY StartDate DESC;
+SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND AppointmentStatus = @intAppointmentStatus ORDER BY tiStartDate DESC;
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistoryDelete @intPatientId int AS
-SELECT * FROM AppointmentHistory WHERE PatientId = @intPatientId AND Deleted = 1 ORDER BY StartDate DESC;
+SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND Deleted = 1 ORDER BY tiStartDate DESC;
 GO
 CREATE TABLE appointment (
     AptNum int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -381,7 +388,9 @@ GO
 CREATE TABLE tblAppointments (
     FldAppointmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     FldPatientID int NULL, FldAppointmentDate datetime NULL, FldPatientName nvarchar(100) NULL,
-    FldEmail nvarchar(100) NULL, FldProvider nvarchar(100) NULL
+    FldEmail nvarchar(100) NULL, FldProvider nvarchar(100) NULL,
+    FldAppointmentTime nvarchar(10) NULL, FldAppointmentType nvarchar(100) NULL, FldModifiedDate datetime NULL,
+    FldStage nvarchar(100) NULL, [Stage Last Updated] datetime NULL
 )
 GO
 CREATE TABLE billingDate (
@@ -1169,7 +1178,6 @@ WHERE (CAST(a.StartDate AS date) = CAST(@FirstDate AS date) OR a.StartDate BETWE
     AND a.Samedaycheck_Email = 0 AND p.Email <> ''
 ORDER BY a.StartDate;
 GO
--- frmEmail sends the name alone as a text command, so the parameters have defaults.
 CREATE PROCEDURE spInsEmailLog @practiceactivityid int = NULL, @resourceid int = NULL, @patientid int = NULL,
     @emailsent nvarchar(10) = NULL, @emailerror nvarchar(max) = NULL, @EmailAdd nvarchar(100) = NULL AS
 INSERT INTO EmailLog (PracticeActivityID, ResourceID, PatientID, EmailSent, EmailError, EmailAddress)

@@ -299,6 +299,7 @@ Public Class frmEmail
 
         Try
             cm = New SqlCommand(qu, gConnection)
+            cm.CommandType = CommandType.StoredProcedure
             Dim prmaid As SqlParameter = cm.Parameters.AddWithValue("@practiceactivityid", practiceactivityid)
             Dim prmresid As SqlParameter = cm.Parameters.AddWithValue("@resourceid", resourceid)
             Dim prmpid As SqlParameter = cm.Parameters.AddWithValue("@patientid", patientid)

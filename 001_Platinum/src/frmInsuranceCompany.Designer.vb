@@ -103,6 +103,7 @@ Partial Class frmInsuranceCompany
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.cboExistingICName = New System.Windows.Forms.ComboBox()
         Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.txtInsuranceCompany = New System.Windows.Forms.TextBox()
         CType(Me.ErrorProvider, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -936,6 +937,12 @@ Partial Class frmInsuranceCompany
         Me.Controls.Add(Me.txtNotes)
         Me.Controls.Add(Me.CheckBox2)
         Me.Controls.Add(Me.cboExistingICName)
+        '
+        'txtInsuranceCompany
+        '
+        Me.txtInsuranceCompany.Location = New System.Drawing.Point(357, 666)
+        Me.txtInsuranceCompany.Name = "txtInsuranceCompany"
+        Me.Controls.Add(Me.txtInsuranceCompany)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -458,12 +458,11 @@ Partial Public Class frmLocations
     End Sub
 
     ''' <summary>
-    ''' The number of locations is licensed (gintLocations). With every licensed location in use,
-    ''' the form warns and its Update button is switched off.
+    ''' The number of locations is licensed (gintLocations, read from the licence when frmMain
+    ''' starts). With every licensed location in use, the form warns and its Update button is
+    ''' switched off.
     ''' </summary>
     Private Sub CheckActivation(ByVal frm As Form)
-        Dim licence As New clsProgLic
-        licence.GetLicenseInformation()
         Dim count As Integer
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()

@@ -1,0 +1,44 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports A
+
+' frmMain as frmSplash opens it once the licence check has passed, on the stand-in's database.
+Public Class MainFormTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        ' What the start has set by then: the shared connection, the default user, the data sets' connection.
+        gConnection = New SqlConnection(fixture.ConnectionString)
+        gLoginID = 0 : gUserName = "Admin"
+        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
+    End Sub
+
+    <Fact>
+    Public Sub MainFormLoadsItsLocationsAndCalendar()
+        ' A location of the clinic frmMain asks for (0) and an appointment over the month the calendar opens on.
+        Dim cmd As New SqlCommand("INSERT INTO Locations (Name, ClinicID) VALUES (@n, 0); INSERT INTO Appointments (Type, StartDate, EndDate, Subject) VALUES (0, @s, @e, @j)", gConnection)
+        cmd.Parameters.AddWithValue("@n", "North Clinic")
+        cmd.Parameters.AddWithValue("@s", Today.AddDays(-40))
+        cmd.Parameters.AddWithValue("@e", Today.AddDays(40))
+        cmd.Parameters.AddWithValue("@j", "Check-up")
+        gConnection.Open() : cmd.ExecuteNonQuery() : gConnection.Close()
+
+        ' The load reports in message boxes what it cannot do here (no licence, hidden SQL): a timer closes them.
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                        f.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Dim main As Global.Platinum.frmMain = Global.Platinum.My.MyProject.Forms.frmMain
+        main.Show()
+        main.SchedulerControl1.Refresh() ' drawn now, the calendar fetches the appointments it shows
+        closer.Stop()
+        Dim locations = main.ccLocation.Properties.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList()
+        Dim subjects = main.SchedulerStorage1.Appointments.Items.Select(Function(a) a.Subject).ToList()
+        main.Hide() ' not closed: its FormClosed ends the process (End)
+        Assert.Contains("North Clinic", locations)
+        Assert.Contains("Check-up", subjects)
+    End Sub
+End Class

@@ -1,0 +1,24 @@
+' The zip code table (I4) through frmZipCodes on the SQL Server stand-in.
+Public Class MaintenanceJobTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        UseDatabase(fixture)
+    End Sub
+
+    <Fact>
+    Public Sub ZipCodeIsLookedUpAndDeletedWithItsCities()
+        Sql("INSERT INTO CityStateZip (ZipCode, State, City) VALUES ('75001', 'TX', 'ADDISON'), ('75001', 'TX', 'DALLAS'), ('75002', 'TX', 'ALLEN')")
+        Dim f As New Platinum.frmZipCodes
+        Assert.Empty(Answered(Sub() f.Show()))
+        f.txtZipCode.Focus()
+        f.txtZipCode.Text = "75001"
+        Assert.Empty(Answered(Sub() f.cboCity.Focus()))
+        Assert.Equal({"ADDISON", "DALLAS"}, f.cboCity.Items.Cast(Of String)())
+        Assert.Equal("TX", f.txtState.Text)
+        Assert.Equal("Confirm", Answered(Sub() f.btnDeleteZipCode.PerformClick(), "Yes").First())
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM CityStateZip")))
+        Assert.Empty(f.cboCity.Items)
+        f.Close()
+    End Sub
+End Class
