@@ -305,7 +305,7 @@ Partial Public Class frmMain
             cboQuickClick.Items.Add(New Combo_Item(CategId, ""))
             CategId = 1
             cboQuickClick.Items.Add(New Combo_Item(CategId, "AMERICAN EXPRESS"))
-            cmdSQL.CommandType = System.Data.CommandType.StoredProcedure
+            cmdSQL.CommandType = System.Data.CommandType.Text
             ' The connection is opened only if it is closed, but it is always closed after
             ' loading, including on error.
             If gConnection.State = ConnectionState.Closed Then

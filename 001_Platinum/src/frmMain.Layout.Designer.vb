@@ -3910,8 +3910,8 @@ Partial Class frmMain
         Me.gridViewAppointments = New DevExpress.XtraGrid.Views.Grid.GridView()
         ' frmMain.34.vb
         Me.AutoComplete1 = New TextBox With {.Name = "AutoComplete1"}
-        Me.adaAvailability = New System.Data.SqlClient.SqlDataAdapter()
-        Me.dtsAvailability = New System.Data.DataSet()
+        Me.adaAvailability = Me.AppointmentsTableAdapter.Adapter
+        Me.dtsAvailability = Me.PlatinumDataSet
         ' One calendar, one storage, one patient tab control, one location and one resource list,
         ' one grid view per grid, under the other names the code parts use for them.
         Me.dayAppointmentView = Me.SchedulerControl1

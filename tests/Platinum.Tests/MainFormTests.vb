@@ -31,6 +31,7 @@ Public Class MainFormTests
                                     Next
                                 End Sub
         closer.Start()
+        Global.Platinum.My.MyProject.Forms.frmMain = Nothing ' a fresh main window, as at a start
         Dim main As Global.Platinum.frmMain = Global.Platinum.My.MyProject.Forms.frmMain
         main.Show()
         main.SchedulerControl1.Refresh() ' drawn now, the calendar fetches the appointments it shows

@@ -44,6 +44,9 @@ Namespace PlatinumDataSetTableAdapters
             End Get
             Set
                 Me._connection = value
+                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                    Me.Adapter.InsertCommand.Connection = value
+                End If
                 Dim i As Integer = 0
                 Do While (i < Me.CommandCollection.Length)
                     Me.CommandCollection(i).Connection = value
@@ -102,6 +105,13 @@ Namespace PlatinumDataSetTableAdapters
             tableMapping.ColumnMappings.Add("AlertRemarks", "AlertRemarks")
             tableMapping.ColumnMappings.Add("AlertActive", "AlertActive")
             Me._adapter.TableMappings.Add(tableMapping)
+            Dim columns As String() = {"Type", "StartDate", "EndDate", "AllDay", "Subject", "Location", "Description", "Status", "Label", "ResourceID", "ReminderInfo", "RecurrenceInfo", "PatientId", "UserId", "DateEntered", "Transportation", "RecurrenceId", "LocationId", "TransportationRemarks", "TransportationAddress", "OrigStartDate", "OrigEndDate", "Alert", "AlertRemarks", "AlertActive"}
+            Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand
+            Me._adapter.InsertCommand.Connection = Me.Connection
+            Me._adapter.InsertCommand.CommandText = "INSERT INTO dbo.Appointments (" & String.Join(", ", columns) & ") VALUES (@" & String.Join(", @", columns) & "); SELECT UniqueID FROM dbo.Appointments WHERE UniqueID = SCOPE_IDENTITY()"
+            For Each column As String In columns
+                Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter With {.ParameterName = "@" & column, .SourceColumn = column})
+            Next
         End Sub
         
         Private Sub InitConnection()

@@ -1,0 +1,94 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports DevExpress.XtraScheduler
+Imports A
+Imports A.Basic_Validation_Module
+
+' The calendar: booking an appointment (frmAppointmentCustom) and adding a patient to the waiting list (frmAddWaitingList).
+Public Class CalendarTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        gConnection = New SqlConnection(fixture.ConnectionString)
+    End Sub
+
+    Private Shared Function Scalar(sql As String, ParamArray values() As Object) As Object
+        Dim cmd As New SqlCommand(sql, gConnection)
+        For i As Integer = 0 To values.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, values(i))
+        Next
+        gConnection.Open()
+        Try
+            Return cmd.ExecuteScalar()
+        Finally
+            gConnection.Close()
+        End Try
+    End Function
+
+    ' Runs the step and closes every other window it opens (prompts, message boxes).
+    Private Shared Sub Run(stepToRun As Action, keep As Form)
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot keep).ToList()
+                                        f.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        stepToRun()
+        closer.Stop()
+    End Sub
+
+    Private Shared Function NewPatient(lastName As String) As Integer
+        Return CInt(Scalar("INSERT INTO Patient (FirstName, LastName) VALUES (@p0, @p1); SELECT SCOPE_IDENTITY()", "Jane", lastName))
+    End Function
+
+    <Fact>
+    Public Sub BookingFromTheCalendarSavesTheAppointment()
+        Dim patientId As Integer = NewPatient("Doe")
+        Platinum.My.MyProject.Forms.frmMain = Nothing ' a fresh main window, as at a start
+        Dim main As Platinum.frmMain = Platinum.My.MyProject.Forms.frmMain
+        main.AppointmentsTableAdapter.Connection = New SqlConnection(gConnection.ConnectionString)
+        ' frmMain fills its labels from the categories table (RefreshOptions, run by other tests on another database).
+        main.SchedulerStorage1.Appointments.Labels.Add(New AppointmentLabel(System.Drawing.Color.White, "Visit", "Visit"))
+        main.ccLocation.Properties.Items.Add(New Combo_Item(1, "Clinic"))
+        main.ccLocation.SelectedIndex = 0
+        ' The timeline view books without the opening-hours check.
+        main.SchedulerControl1.ActiveViewType = SchedulerViewType.Timeline
+        Dim apt As Appointment = main.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
+        apt.Start = Today.AddDays(1).AddHours(10)
+        apt.End = apt.Start.AddMinutes(30)
+
+        Dim form As New Platinum.frmAppointmentCustom(main.SchedulerControl1, apt, False)
+        Run(Sub() form.Show(), form)
+        ' The patient list is read through a hidden table name, so the patient is put in it here.
+        form.cmbLocation.SelectedIndex = form.cmbLocation.Items.Add(New Combo_Item(patientId, "Doe, Jane"))
+        form.teStart.Time = apt.Start
+        form.teEnd.Time = apt.End
+        Run(Sub() form.btnSave.PerformClick(), form)
+
+        Dim booked As Appointment = main.SchedulerStorage1.Appointments.Items.Single(Function(a) CInt(a.CustomFields("PatientId")) = patientId)
+        Assert.Equal("Doe, Jane", booked.Subject)
+        Assert.Equal(apt.Start, booked.Start)
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Appointments WHERE PatientId = @p0 AND StartDate = @p1 AND LocationId = 1", patientId, apt.Start)))
+    End Sub
+
+    <Fact>
+    Public Sub AddingAPatientToTheWaitingListStoresTheEntry()
+        Dim patientId As Integer = NewPatient("Roe")
+        Dim locationId As Integer = CInt(Scalar("INSERT INTO Locations (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", "North"))
+        Scalar("INSERT INTO tblresoursename (resourcename, location_id) VALUES (@p0, @p1)", "Dr Smith", locationId)
+        Scalar("INSERT INTO AppointmentTypes (AppointmentType) VALUES (@p0)", "Check-up")
+
+        Dim form As New Platinum.frmAddWaitingList
+        Run(Sub() form.Show(), form)
+        form.cboPatient.SelectedIndex = form.cboPatient.FindString("Roe, Jane")
+        form.cboLocations.SelectedIndex = form.cboLocations.FindStringExact("North")
+        form.cboResource.SelectedIndex = 0
+        form.cboApptType.SelectedIndex = 0
+        form.deExpires.DateTime = Today.AddDays(30)
+        form.txtRemarks.Text = "mornings only"
+        Run(Sub() form.btnUpdate.PerformClick(), form)
+
+        Assert.Equal("mornings only", Scalar("SELECT Remarks FROM Schedule_WaitingList WHERE PatientID = @p0", patientId))
+    End Sub
+End Class
