@@ -1633,8 +1633,7 @@ Partial Class frmMain
         Me.DsActivity = New Platinum.dsActivity
         Me.Usp_GetPatientActivityBindingSource = New BindingSource(Me.components)
         Me.Usp_GetPatientActivityTableAdapter = New Platinum.dsActivityTableAdapters.usp_GetPatientActivityTableAdapter
-        ' DsPrescriptions is not created: its data set and table names come from the numbered string table
-        ' (""), so New dsPrescriptions throws; GetPatientPrescriptions fails at use and reports it.
+        Me.DsPrescriptions = New Platinum.dsPrescriptions
         Me.Usp_PrescriptionBindingSource = New BindingSource(Me.components)
         Me.Usp_PrescriptionTableAdapter = New Platinum.dsPrescriptionsTableAdapters.usp_GetPatientActivityTableAdapter
         Me.DsProcedures = New Platinum.dsProcedures

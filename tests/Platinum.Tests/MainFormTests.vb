@@ -41,5 +41,6 @@ Public Class MainFormTests
         main.Hide() ' not closed: its FormClosed ends the process (End)
         Assert.Contains("North Clinic", locations)
         Assert.Contains("Check-up", subjects)
+        Assert.StartsWith("Missing Invoices : ", main.barStaticMissingInvoices.Caption) ' the load ran to its end
     End Sub
 End Class

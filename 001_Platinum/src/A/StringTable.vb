@@ -3,11 +3,12 @@ Imports Platinum
 Namespace Global.A
 ''' <summary>
 ''' The program's numbered string table (captions, messages, SQL) is not in the source, so the
-''' look-up finds no entry and returns an empty string for every number.
+''' look-up finds no entry and returns its number in brackets, "[n]": no text, but as many
+''' different strings as the table has, so names and keys read from it stay apart.
 ''' </summary>
 Public NotInheritable Class cd671dbd84d95aafa0006cf54b7f6c778
     Public Shared Function c493182bd664b80d52e6bd152a35f9b22(ByVal n As Integer) As String
-        Return String.Empty
+        Return "[" & n & "]"
     End Function
 End Class
 
