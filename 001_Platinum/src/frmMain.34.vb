@@ -9,8 +9,8 @@ Partial Public Class frmMain
     Private g_strInsurerContact As String = ""
     Private g_strWordClinic As String = ""
     ' Custom fields holding an appointment's times as last saved.
-    Private Const FLD_APPOINTMENT_STARTDATE As String = "StartDate"
-    Private Const FLD_APPOINTMENT_ENDDATE As String = "EndDate"
+    Private Const FLD_APPOINTMENT_STARTDATE As String = "OrigStartDate"
+    Private Const FLD_APPOINTMENT_ENDDATE As String = "OrigEndDate"
     ' The lists LoadItemSearch loads.
     Private Const LS_PATIENTS As String = "Patients"
     Private Const LS_PATIENT_NAME As String = "PatientName"

@@ -285,6 +285,45 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
+    Private Sub mnuTodaysApptsAllRpt_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTodaysApptsAllRpt.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        ShowTodaysApptsAllResourcesBill()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub mnuApptsResourceGrp_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuApptsResourceGrp.ItemClick
+        Me.Cursor = Cursors.WaitCursor
+        ShowTodaysApptsAllResourcesAlternate()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    ' The transportation and alerts reports run over today, as the claims reports open on it; the
+    ' keys are those each report's Select Case takes.
+    Private Sub mnuTransAllRes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTransAllRes.ItemClick
+        ShowTransportationReport(Today, Today, StringResources.GetString(142384))
+    End Sub
+
+    Private Sub mnuTransPageBreak_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTransPageBreak.ItemClick
+        ShowTransportationReport(Today, Today, StringResources.GetString(211490))
+    End Sub
+
+    Private Sub mnuUserAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuUserAlerts.ItemClick
+        ShowAlertsReport(Today, Today, StringResources.GetString(136757))
+    End Sub
+
+    Private Sub mnuGeneralAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuGeneralAlerts.ItemClick
+        ShowAlertsReport(Today, Today, StringResources.GetString(211495))
+    End Sub
+
+    Private Sub mnuAppointmentAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAppointmentAlerts.ItemClick
+        ShowAlertsReport(Today, Today, StringResources.GetString(52141))
+    End Sub
+
+    Private Sub mnuBirthdayReport_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuBirthdayReport.ItemClick
+        ' The birthdays of this month.
+        ShowPatientBirthdayReport(Today.Month)
+    End Sub
+
 #End Region
 
 End Class

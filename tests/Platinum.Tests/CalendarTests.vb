@@ -73,6 +73,22 @@ Public Class CalendarTests
     End Sub
 
     <Fact>
+    Public Sub MovingAndDeletingAnAppointmentOnTheCalendarIsSaved()
+        Dim start As Date = Today.AddDays(2).AddHours(9)
+        Dim id As Integer = CInt(Scalar("INSERT INTO Appointments (Type, StartDate, EndDate, OrigStartDate, OrigEndDate, Subject) VALUES (0, @p0, @p1, @p0, @p1, 'Move me'); SELECT SCOPE_IDENTITY()", start, start.AddMinutes(30)))
+        Platinum.My.MyProject.Forms.frmMain = Nothing
+        Dim main As Platinum.frmMain = Platinum.My.MyProject.Forms.frmMain
+        main.AppointmentsTableAdapter.Connection = New SqlConnection(gConnection.ConnectionString)
+        main.AppointmentsTableAdapter.FillByFetch(main.PlatinumDataSet.Appointments, Today, Today.AddDays(7))
+        Dim apt As Appointment = main.SchedulerStorage1.Appointments.Items.Single(Function(a) a.Subject = "Move me")
+
+        Run(Sub() apt.Start = start.AddHours(1), main) ' dragged an hour later (the insurer's notice box is closed)
+        Assert.Equal(start.AddHours(1), CDate(Scalar("SELECT StartDate FROM Appointments WHERE UniqueID = @p0", id)))
+        main.SchedulerStorage1.Appointments.Remove(apt)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Appointments WHERE UniqueID = @p0", id)))
+    End Sub
+
+    <Fact>
     Public Sub AddingAPatientToTheWaitingListStoresTheEntry()
         Dim patientId As Integer = NewPatient("Roe")
         Dim locationId As Integer = CInt(Scalar("INSERT INTO Locations (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", "North"))

@@ -47,6 +47,12 @@ Namespace PlatinumDataSetTableAdapters
                 If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
                     Me.Adapter.InsertCommand.Connection = value
                 End If
+                If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
+                    Me.Adapter.DeleteCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                    Me.Adapter.UpdateCommand.Connection = value
+                End If
                 Dim i As Integer = 0
                 Do While (i < Me.CommandCollection.Length)
                     Me.CommandCollection(i).Connection = value
@@ -109,9 +115,16 @@ Namespace PlatinumDataSetTableAdapters
             Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand
             Me._adapter.InsertCommand.Connection = Me.Connection
             Me._adapter.InsertCommand.CommandText = "INSERT INTO dbo.Appointments (" & String.Join(", ", columns) & ") VALUES (@" & String.Join(", @", columns) & "); SELECT UniqueID FROM dbo.Appointments WHERE UniqueID = SCOPE_IDENTITY()"
+            Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand
+            Me._adapter.UpdateCommand.Connection = Me.Connection
+            Me._adapter.UpdateCommand.CommandText = "UPDATE dbo.Appointments SET " & String.Join(", ", Array.ConvertAll(columns, Function(c) c & " = @" & c)) & " WHERE UniqueID = @Original_UniqueID"
             For Each column As String In columns
                 Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter With {.ParameterName = "@" & column, .SourceColumn = column})
+                Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter With {.ParameterName = "@" & column, .SourceColumn = column})
             Next
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter With {.ParameterName = "@Original_UniqueID", .SourceColumn = "UniqueID", .SourceVersion = Global.System.Data.DataRowVersion.Original})
+            Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand("DELETE FROM dbo.Appointments WHERE UniqueID = @Original_UniqueID", Me.Connection)
+            Me._adapter.DeleteCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter With {.ParameterName = "@Original_UniqueID", .SourceColumn = "UniqueID", .SourceVersion = Global.System.Data.DataRowVersion.Original})
         End Sub
         
         Private Sub InitConnection()
