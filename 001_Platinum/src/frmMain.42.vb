@@ -297,26 +297,26 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    ' The transportation and alerts reports run over today, as the claims reports open on it; the
-    ' keys are those each report's Select Case takes.
+    ' The transportation and alerts reports run over today, 12:00 AM to 11:59 PM as frmReportDates
+    ' takes a day; the keys are those each report's Select Case takes.
     Private Sub mnuTransAllRes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTransAllRes.ItemClick
-        ShowTransportationReport(Today, Today, StringResources.GetString(142384))
+        ShowTransportationReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(142384))
     End Sub
 
     Private Sub mnuTransPageBreak_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTransPageBreak.ItemClick
-        ShowTransportationReport(Today, Today, StringResources.GetString(211490))
+        ShowTransportationReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(211490))
     End Sub
 
     Private Sub mnuUserAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuUserAlerts.ItemClick
-        ShowAlertsReport(Today, Today, StringResources.GetString(136757))
+        ShowAlertsReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(136757))
     End Sub
 
     Private Sub mnuGeneralAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuGeneralAlerts.ItemClick
-        ShowAlertsReport(Today, Today, StringResources.GetString(211495))
+        ShowAlertsReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(211495))
     End Sub
 
     Private Sub mnuAppointmentAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAppointmentAlerts.ItemClick
-        ShowAlertsReport(Today, Today, StringResources.GetString(52141))
+        ShowAlertsReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(52141))
     End Sub
 
     Private Sub mnuBirthdayReport_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuBirthdayReport.ItemClick
