@@ -212,4 +212,25 @@ Partial Public Class frmAppointmentCustom
     End Sub
 #End Region
 
+#Region "Repeat, transportation and travel"
+    ' The save reads the repeat pattern from the default frmRecurrenceCustom; its OK sets
+    ' CancelButtonClicked.
+    Private Sub btnRecurrence_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecurrence.Click
+        frmRecurrenceCustom.CancelButtonClicked = False
+        frmRecurrenceCustom.ShowDialog()
+        blnIsRepeatingAppointment = frmRecurrenceCustom.CancelButtonClicked
+    End Sub
+
+    ' frmTransportation saves the address for the patient in its hidden txtPatientId and puts it in
+    ' this form's transportation address.
+    Private Sub btnGetAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetAddress.Click
+        frmTransportation.txtPatientId.Text = CType(txtPatient.SelectedItem, Combo_Item).Item_Value
+        frmTransportation.ShowDialog()
+    End Sub
+
+    Private Sub btnTravel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTravel.Click
+        frmTravelAppointment.ShowDialog()
+    End Sub
+#End Region
+
 End Class

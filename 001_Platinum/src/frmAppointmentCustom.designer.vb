@@ -546,6 +546,12 @@ Partial Class frmAppointmentCustom
         Me.Controls.Add(Me.lblCustName)
         Me.Controls.Add(Me.cboSearchType)
         Me.Controls.Add(Me.txtSourceAddr)
+        ' The repeat, transportation-address and travel buttons, in a row under the addresses.
+        Me.ckNeedsTransportation = Me.ceTransportation
+        Me.btnRecurrence = New System.Windows.Forms.Button : Me.btnGetAddress = New System.Windows.Forms.Button : Me.btnTravel = New System.Windows.Forms.Button
+        Me.btnRecurrence.Text = "Recurrence" : Me.btnGetAddress.Text = "Get Address" : Me.btnTravel.Text = "Travel"
+        Me.btnRecurrence.SetBounds(17, 328, 81, 25) : Me.btnGetAddress.SetBounds(119, 328, 81, 25) : Me.btnTravel.SetBounds(219, 328, 81, 25)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnRecurrence, Me.btnGetAddress, Me.btnTravel})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MaximumSize = New System.Drawing.Size(372, 500)

@@ -73,6 +73,46 @@ Public Class CalendarTests
     End Sub
 
     <Fact>
+    Public Sub BookingWithADailyRepeatSavesEachDay()
+        Dim patientId As Integer = NewPatient("Daily")
+        Platinum.My.MyProject.Forms.frmMain = Nothing
+        Dim main As Platinum.frmMain = Platinum.My.MyProject.Forms.frmMain
+        main.AppointmentsTableAdapter.Connection = New SqlConnection(gConnection.ConnectionString)
+        main.SchedulerStorage1.Appointments.Labels.Add(New AppointmentLabel(System.Drawing.Color.White, "Visit", "Visit"))
+        main.ccLocation.Properties.Items.Add(New Combo_Item(1, "Clinic"))
+        main.ccLocation.SelectedIndex = 0
+        main.SchedulerControl1.ActiveViewType = SchedulerViewType.Timeline
+        Dim apt As Appointment = main.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
+        apt.Start = Today.AddDays(1).AddHours(10)
+        apt.End = apt.Start.AddMinutes(30)
+        Dim form As New Platinum.frmAppointmentCustom(main.SchedulerControl1, apt, False)
+        Run(Sub() form.Show(), form)
+        form.cmbLocation.SelectedIndex = form.cmbLocation.Items.Add(New Combo_Item(patientId, "Daily, Jane"))
+        form.teStart.Time = apt.Start
+        form.teEnd.Time = apt.End
+
+        ' The repeat dialog: every day, three times, from tomorrow.
+        Dim picker As New Timer With {.Interval = 200}
+        AddHandler picker.Tick, Sub()
+                                    Dim r = Platinum.My.MyProject.Forms.frmRecurrenceCustom
+                                    If Not r.Visible Then Return
+                                    picker.Stop()
+                                    r.dteStartDate.DateTime = apt.Start.Date
+                                    r.optDaily.Checked = True
+                                    r.optEndAfter.Checked = True
+                                    r.seOccurrences.Text = "3"
+                                    r.btnOK.PerformClick()
+                                End Sub
+        picker.Start()
+        form.btnRecurrence.PerformClick()
+        form.Enabled = True ' Mono leaves the owner disabled when a dialog ends by hiding
+        Run(Sub() form.btnSave.PerformClick(), form)
+
+        Dim days = CInt(Scalar("SELECT COUNT(DISTINCT CAST(StartDate AS date)) FROM Appointments WHERE PatientId = @p0", patientId))
+        Assert.Equal(3, days)
+    End Sub
+
+    <Fact>
     Public Sub MovingAndDeletingAnAppointmentOnTheCalendarIsSaved()
         Dim start As Date = Today.AddDays(2).AddHours(9)
         Dim id As Integer = CInt(Scalar("INSERT INTO Appointments (Type, StartDate, EndDate, OrigStartDate, OrigEndDate, Subject) VALUES (0, @p0, @p1, @p0, @p1, 'Move me'); SELECT SCOPE_IDENTITY()", start, start.AddMinutes(30)))

@@ -217,7 +217,8 @@ namespace DevExpress.XtraEditors
             CustomFormat = "HH:mm";
             ShowUpDown = true;
             time = Value;
-            Properties.Changed += (s, e) => { if (Properties.Mask.EditMask.Length > 0) CustomFormat = Properties.Mask.EditMask; };
+            // A one-letter mask is a standard format ("t": the culture's short time).
+            Properties.Changed += (s, e) => { var m = Properties.Mask.EditMask; if (m.Length > 0) CustomFormat = m.Length == 1 ? System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.GetAllDateTimePatterns(m[0])[0] : m; };
         }
         public RepositoryItemTimeEdit Properties { get; } = new RepositoryItemTimeEdit();
         public object MenuManager { get; set; }
