@@ -434,14 +434,10 @@ Public Class dsAlerts
             MyBase.Columns.Add(Me.columnAlertRemarks)
             Me.columnAlertTypeResourceId = New Global.System.Data.DataColumn("AlertTypeResourceId", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAlertTypeResourceId)
-            Me.columnAlertId.AllowDBNull = false
-            Me.columnAlertType.AllowDBNull = false
             Me.columnAlertType.MaxLength = 11
             Me.columnResourceName.MaxLength = 50
-            Me.columnEnteredBy.AllowDBNull = false
             Me.columnEnteredBy.MaxLength = 41
             Me.columnAlertRemarks.MaxLength = 500
-            Me.columnAlertTypeResourceId.AllowDBNull = false
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
