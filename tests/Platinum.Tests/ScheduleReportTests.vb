@@ -5,8 +5,10 @@ Public Class ScheduleReportTests
     Implements IClassFixture(Of SqlServerFixture)
 
     Public Sub New(fixture As SqlServerFixture)
+        ' What a start has set: the database, the default user, and the calendar's first load in full.
         UseDatabase(fixture)
         A.modGeneral.gLoginID = 0
+        A.conn.bFullFetch = True
         Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
     End Sub
 
@@ -26,6 +28,7 @@ Public Class ScheduleReportTests
         Dim printed = preview.Controls.OfType(Of TextBox).Single().Text
         preview.Close()
         main.Hide() ' not closed: its FormClosed ends the process (End)
+        A.conn.bFullFetch = True ' as the next fresh main window's first load expects it
         Assert.Contains("10:00", printed)
         Assert.Contains("Crown fitting", printed)
     End Sub
