@@ -27,6 +27,7 @@ Public Class ReportJobTests
         Dim report = Platinum.My.MyProject.Forms.frmReports
         Dim rows = CType(report.ReportViewer1.LocalReport.DataSources(0).Value, DataTable).Rows.Cast(Of DataRow)()
         Assert.Equal({ann}, rows.Select(Function(r) CInt(r("contact_id"))).Distinct())
+        Assert.NotNull(GetType(Platinum.frmDataCenter).Assembly.GetManifestResourceStream(report.ReportViewer1.LocalReport.ReportEmbeddedResource)) ' the layout ships
         report.Close()
         f.Close()
     End Sub
