@@ -11,6 +11,7 @@ Public Class MainFormTests
         gConnection = New SqlConnection(fixture.ConnectionString)
         gLoginID = 0 : gUserName = "Admin"
         Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
+        A.conn.bFullFetch = True ' as at a start: the first calendar load fetches everything
     End Sub
 
     <Fact>
