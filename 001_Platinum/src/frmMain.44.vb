@@ -21,7 +21,7 @@ Partial Public Class frmMain
     Friend WithEvents cboPatientProceduresSelect As System.Windows.Forms.ComboBox
     Friend WithEvents cmdPatientProcedures As System.Windows.Forms.Button
 
-    Private Sub cmdPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDiagnosis.Click
+    Private Sub cmdPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDiagnosis.Click, btnAddProcedure.Click, mnuAddProcedure.ItemClick
         ' A list item whose Item is 0 stands for "no patient", so the diagnosis form is never
         ' opened without a patient.
         Dim PatientID As Long = CLng(CType(cboSelectPatients.SelectedItem, Combo_Item).Item_Value)
@@ -94,6 +94,24 @@ Partial Public Class frmMain
         ' The grid is reloaded whether or not the delete succeeded, so it shows what is actually
         ' in the database.
         GetPatientProcedures()
+    End Sub
+
+    ' GetPatients lists active patients only, so the patient is made inactive and the list refilled.
+    Private Sub btnDeletePatient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePatient.Click, BtnPatientDelete.ItemClick, DeletePatientToolStripMenuItem.Click
+        If ValidatePatient() = False Then Exit Sub
+        If MsgBox("Delete patient - " + CurrentPatient + "?", MsgBoxStyle.YesNo, strApplication) = MsgBoxResult.No Then Exit Sub
+        Dim cmdWrite As New SqlCommand("UPDATE Patient SET Active = 0 WHERE PatientID = @PatientID", gConnection)
+        cmdWrite.Parameters.AddWithValue("@PatientID", CType(cboPatients.SelectedItem, Combo_Item).Item_Value)
+        Try
+            If gConnection.State = ConnectionState.Closed Then cmdWrite.Connection.Open()
+            cmdWrite.ExecuteNonQuery()
+            gConnection.Close()
+        Catch ex As Exception
+            gConnection.Close()
+            Call CreateErrorEMailMessage(Me, "btnDeletePatient_Click", ex.Message, True, "")
+        End Try
+        FillPatientComboBox()
+        cboPatients.SelectedIndex = 0
     End Sub
 
     Private Sub cmdPatientDiagnosis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnViewPatientDiagInfo.Click, bbDiagnosis.ItemClick

@@ -35,7 +35,7 @@ Partial Class frmMain
         Dim dr As SqlDataReader
         Dim strTemp As String
         Dim strText As String
-        Dim strSQL As String = ""
+        Dim strSQL As String = "GetPatients"
         strTemp = ""
         cmd = New SqlCommand(strSQL, gConnection)
         cboPatients.Items.Clear()

@@ -2184,7 +2184,6 @@ Partial Class frmMain
         ' frmMain.44.vb
         Me.TabPage6 = New TabPage With {.Name = "TabPage6", .Text = "TabPage6", .AutoScroll = True}
         Me.tabPatientProcedures = New TabPage With {.Name = "tabPatientProcedures", .Text = "Patient Procedures", .AutoScroll = True}
-        Me.cboSelectPatients = New ComboBox With {.Name = "cboSelectPatients"}
         Me.cmdPatientProceduresPrint = New Button With {.Name = "cmdPatientProceduresPrint", .Text = "Patient Procedures Print"}
         Me.cboPatientProceduresSelect = New ComboBox With {.Name = "cboPatientProceduresSelect"}
         Me.cmdPatientProcedures = New Button With {.Name = "cmdPatientProcedures", .Text = "Patient Procedures"}
@@ -3918,6 +3917,7 @@ Partial Class frmMain
         Me.schedDoctor = Me.SchedulerControl1
         Me.schedStorage1 = Me.SchedulerStorage1
         Me.cboPatient = Me.cboPatients
+        Me.cboSelectPatients = Me.cboPatients
         Me.tabPatient = Me.tabPatientInformation
         Me.tcPatientTabs = Me.tabPatientInformation
         Me.txtLocation = Me.ccLocation
@@ -3986,6 +3986,9 @@ Partial Class frmMain
         Me.gcPrescriptions.MainView = Me.GridView3
         Me.GridView3.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3})
         Me.gcProcedures.MainView = Me.GridView5
+        Me.Usp_ProceduresBindingSource.DataSource = Me.DsProcedures
+        Me.Usp_ProceduresBindingSource.DataMember = "usp_GetPatientActivity"
+        Me.gcProcedures.DataSource = Me.Usp_ProceduresBindingSource
         Me.GridView5.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn4, Me.GridColumn5, Me.GridColumn6})
         Me.gcLabs.MainView = Me.gvLabs
         Me.gvLabs.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colLabId, Me.colLabType, Me.colDateOrdered, Me.colLabDescription, Me.colDatePerformed, Me.colDateResultsReceived, Me.colLabResults})
