@@ -70,6 +70,19 @@ Partial Public Class frmMain
         End Select
     End Sub
 
+    ' Saves where each field of the button's page stands and what it reads, in form_details.
+    Private Sub btnSaveLayout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSaveLayout.Click, btnSaveLayoutGeneral.Click
+        For Each ctl As Control In CType(sender, Control).Parent.Controls
+            SaveControlLayout(Me, ctl, ctl.Text)
+        Next
+    End Sub
+
+    ' Hides the field the menu was opened on, and keeps it hidden in form_details.
+    Private Sub Remove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Remove.Click
+        cmsUserDefined.SourceControl.Visible = False
+        SetControlVisible(0, Me, cmsUserDefined.SourceControl)
+    End Sub
+
     ' Makes room at tab position newIndex: the other controls of the field's container from that
     ' position on move one place on.
     Private Sub ReorderTabIndex(ByVal newIndex As Integer, ByVal frm As Form, ByVal field As Control)
