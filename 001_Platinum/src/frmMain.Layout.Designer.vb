@@ -3985,11 +3985,22 @@ Partial Class frmMain
         Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colTransId, Me.colDiagnosis, Me.colDiagDate})
         Me.gcPrescriptions.MainView = Me.GridView3
         Me.GridView3.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3})
+        Me.Usp_GetPatientActivityBindingSource.DataSource = Me.DsActivity
+        Me.Usp_GetPatientActivityBindingSource.DataMember = "usp_GetPatientActivity"
+        Me.gcDiagnosis.DataSource = Me.Usp_GetPatientActivityBindingSource
+        Me.Usp_PrescriptionBindingSource.DataSource = Me.DsPrescriptions.usp_GetPatientActivity
+        Me.gcPrescriptions.DataSource = Me.Usp_PrescriptionBindingSource
         Me.gcProcedures.MainView = Me.GridView5
         Me.Usp_ProceduresBindingSource.DataSource = Me.DsProcedures
         Me.Usp_ProceduresBindingSource.DataMember = "usp_GetPatientActivity"
         Me.gcProcedures.DataSource = Me.Usp_ProceduresBindingSource
         Me.GridView5.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn4, Me.GridColumn5, Me.GridColumn6})
+        ' The diagnosis, prescription and procedure lists show their table's id, description and date.
+        For Each list In {Tuple.Create(Me.GridView1, CType(Me.DsActivity.usp_GetPatientActivity, DataTable)), Tuple.Create(Me.GridView3, CType(Me.DsPrescriptions.usp_GetPatientActivity, DataTable)), Tuple.Create(Me.GridView5, CType(Me.DsProcedures.usp_GetPatientActivity, DataTable))}
+            For i As Integer = 0 To 2
+                list.Item1.Columns(i).FieldName = list.Item2.Columns(i).ColumnName : list.Item1.Columns(i).Visible = True
+            Next
+        Next
         Me.gcLabs.MainView = Me.gvLabs
         Me.gvLabs.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colLabId, Me.colLabType, Me.colDateOrdered, Me.colLabDescription, Me.colDatePerformed, Me.colDateResultsReceived, Me.colLabResults})
         Me.dgvSearch.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.PatientId, Me.LastName, Me.FirstName, Me.Phone, Me.Address})

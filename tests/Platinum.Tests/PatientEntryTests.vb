@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Patient jobs (B1, B6, E4) through frmMain's own pick list, buttons and menus on the SQL Server stand-in.
+' Patient jobs (B1, B6, E3, E4) through frmMain's own pick list, buttons and menus on the SQL Server stand-in.
 Public Class PatientEntryTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -58,6 +58,18 @@ Public Class PatientEntryTests
         Answered(Sub() main.btnSaveLayout.PerformClick())
         main.Hide()
         Assert.Equal("Allergy 40 60 120", Sql("SELECT control_text + ' ' + CAST(control_left AS nvarchar) + ' ' + CAST(control_top AS nvarchar) + ' ' + CAST(control_width AS nvarchar) FROM form_details WHERE control_name = 'txtUD1'"))
+    End Sub
+
+    <Fact>
+    Public Sub PrescriptionOfThePickedPatientIsDeletedOnceConfirmed()
+        Dim id = AddPatient("Kim", "Al")
+        Sql("INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) VALUES (@p0, 'Amoxicillin', @p1)", id, Today)
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPrescriptions ' its list shows the patient's prescription
+        Answered(Sub() main.btnDeletePrescription.PerformClick(), "Yes")
+        main.Hide()
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Prescriptions WHERE PatientID = @p0", id)))
     End Sub
 
     <Fact>
