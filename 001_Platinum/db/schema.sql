@@ -529,7 +529,7 @@ UPDATE Patient SET XPos = @XPos, YPos = @YPos WHERE PatientID = @PatientID;
 GO
 CREATE PROCEDURE MGM_PATIENT_ADDRESS_SAVE @PatientId int, @Address nvarchar(255) AS
 INSERT INTO PatientAddresses (PatientId, Address) VALUES (@PatientId, @Address);
-SELECT SCOPE_IDENTITY();
+SELECT 1;
 GO
 CREATE TABLE PatientAddresses (
     AddressId int IDENTITY(1,1) NOT NULL PRIMARY KEY,

@@ -113,6 +113,31 @@ Public Class CalendarTests
     End Sub
 
     <Fact>
+    Public Sub PickUpAddressIsSavedForTheAppointmentsPatient()
+        Dim patientId As Integer = NewPatient("Ride")
+        Platinum.My.MyProject.Forms.frmMain = Nothing
+        Dim main As Platinum.frmMain = Platinum.My.MyProject.Forms.frmMain
+        Dim apt As Appointment = main.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
+        apt.Start = Today.AddDays(1).AddHours(10) : apt.End = apt.Start.AddMinutes(30)
+        Dim form As New Platinum.frmAppointmentCustom(main.SchedulerControl1, apt, False)
+        Run(Sub() form.Show(), form)
+        form.cmbLocation.SelectedIndex = form.cmbLocation.Items.Add(New Combo_Item(patientId, "Ride, Jane"))
+
+        Dim filler As New Timer With {.Interval = 200}
+        AddHandler filler.Tick, Sub()
+                                    Dim t = Platinum.My.MyProject.Forms.frmTransportation
+                                    Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f IsNot t)
+                                    If box IsNot Nothing Then box.Close() : t.Close() : Return ' "Address successfully added."
+                                    If t.Visible AndAlso t.cboAddress.Text = "" Then t.cboAddress.Text = "12 Elm St" : t.BeginInvoke(New Action(AddressOf t.btnOK1.PerformClick))
+                                End Sub
+        filler.Start()
+        form.btnGetAddress.PerformClick()
+        filler.Stop()
+        form.Close()
+        Assert.Equal("12 Elm St", Scalar("SELECT Address FROM PatientAddresses WHERE PatientId = @p0", patientId))
+    End Sub
+
+    <Fact>
     Public Sub MovingAndDeletingAnAppointmentOnTheCalendarIsSaved()
         Dim start As Date = Today.AddDays(2).AddHours(9)
         Dim id As Integer = CInt(Scalar("INSERT INTO Appointments (Type, StartDate, EndDate, OrigStartDate, OrigEndDate, Subject) VALUES (0, @p0, @p1, @p0, @p1, 'Move me'); SELECT SCOPE_IDENTITY()", start, start.AddMinutes(30)))
