@@ -1140,17 +1140,11 @@ CREATE TABLE MetaData (
     ukey nvarchar(10) NULL
 )
 GO
--- Document tree: id, parent, contact number, created date, patient file id, user name, description.
-CREATE TABLE tree_categories (
-    category_id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    parent_id int NULL, contact_no nvarchar(30) NULL, created_date datetime NULL DEFAULT (GETDATE()),
-    patient_file_id nvarchar(50) NULL, username nvarchar(50) NULL, description nvarchar(255) NULL, category_type_id int NULL,
-    category_name nvarchar(100) NOT NULL DEFAULT ''
-)
-GO
+-- frmViewer: the patient's filed documents by category; column 5 is the file under the images path.
 CREATE PROCEDURE sp_get_tree_parent_nodes_categories @category_type_id int AS
-SELECT category_id, parent_id, contact_no, created_date, patient_file_id, username, description, category_name
-FROM tree_categories WHERE parent_id IS NULL AND category_type_id = @category_type_id ORDER BY category_name;
+SELECT i.ImagesId, NULL, i.ImagesRemarks, i.ScanDate, ISNULL(i.ImagesName, ''), i.ImagesPath, i.ImagesRemarks, c.ImagesCategoryName
+FROM Images i JOIN ImagesCategory c ON c.ImagesCategoryId = i.ImagesCategoryId WHERE i.PatientId = @category_type_id
+ORDER BY c.ImagesCategoryName, i.ImagesId;
 GO
 CREATE TABLE SMT_PDF_PRINT_CONTROL (
     PDF_Author nvarchar(100) NULL, PDF_Creator nvarchar(100) NULL, PDF_Producer nvarchar(100) NULL,

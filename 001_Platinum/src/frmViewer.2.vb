@@ -10,9 +10,6 @@ Partial Public Class frmViewer
     Inherits DevExpress.XtraEditors.XtraForm
 
 
-    Private categoryIndex As Integer()
-
-
     Private Sub frmViewer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ReleaseViewer()
     End Sub
@@ -142,7 +139,8 @@ Partial Public Class frmViewer
                         ' Records each category node's position in flat append order. index2
                         ' counts category nodes here and document nodes below. Category A with two
                         ' documents, then B, gives positions 0 and 3.
-                        categoryIndex(ccc) = index2
+                        ReDim Preserve NodesList(ccc)
+                        NodesList(ccc) = index2
                         ccc = ccc + 1
                         index2 = index2 + 1
 

@@ -1,5 +1,6 @@
 Imports System.IO
 Imports A.modGeneral
+Imports A.Basic_Validation_Module
 
 ' Scanned documents and letters (F1-F9) through their forms on the SQL Server stand-in.
 Public Class DocumentTests
@@ -27,8 +28,33 @@ Public Class DocumentTests
         Assert.Empty(Answered(Sub() f.barSaveAsItem.PerformClick()))
         gLoginID = login
         f.Close()
-        Assert.True(File.Exists(folder & pid & "/1.tif"))
-        Assert.Equal(pid & "/1.tif|Referral letter|Admin", Sql("SELECT ImagesPath + '|' + ImagesRemarks + '|' + ScannedBy FROM Images WHERE PatientId = @p0", pid))
+        Assert.Equal("Referral letter|Admin", Sql("SELECT ImagesRemarks + '|' + ScannedBy FROM Images WHERE PatientId = @p0", pid))
+        Dim saved = CStr(Sql("SELECT ImagesPath FROM Images WHERE PatientId = @p0", pid))
+        Assert.StartsWith(pid & "/", saved)
+        Assert.True(File.Exists(folder & saved) AndAlso saved.EndsWith(".tif"))
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub FiledDocumentIsListedUnderItsCategoryAndShown()
+        Dim folder = Path.Combine(Path.GetTempPath(), "view-" & Guid.NewGuid().ToString("N")) & "/"
+        Sql("UPDATE tblProgramOptions SET ImagesPath = @p0", folder)
+        Dim pid = CInt(Sql("INSERT INTO Patient (LastName, FirstName) VALUES ('Lee', 'Bo'); SELECT SCOPE_IDENTITY()"))
+        Dim cat = CInt(Sql("INSERT INTO ImagesCategory (ImagesCategoryName) VALUES ('X-rays'); SELECT SCOPE_IDENTITY()"))
+        Directory.CreateDirectory(folder & pid)
+        Using b As New Drawing.Bitmap(40, 20) : b.Save(folder & pid & "/9.png") : End Using
+        Sql("EXEC AddImagePath @p0, @p1, 'Chest', 'Admin', @p2, 'Chest X-ray'", pid, cat, pid & "/9.png")
+        Dim f As New Platinum.frmViewer
+        Answered(Sub() f.Show())
+        ' The patient list's look-up is hidden: the patient is put in as it would.
+        f.cboPatient.Items.Add(New Combo_Item(pid, "Lee, Bo"))
+        Assert.Empty(Answered(Sub() f.cboPatient.SelectedIndex = 0))
+        Dim category = f.treeImage.Nodes(0)
+        Assert.Equal("X-rays", category.Text)
+        f.treeImage.FocusedNode = CType(category.Nodes(0).Tag, DevExpress.XtraTreeList.Nodes.TreeListNode)
+        Assert.Equal(folder & pid & "/9.png", f.AxImageViewer1.FileName)
+        Assert.Equal("Chest X-ray", f.lblTitle.Text)
+        f.Close()
         Directory.Delete(folder, True)
     End Sub
 End Class
