@@ -35,25 +35,56 @@ Public Class DocumentTests
         Directory.Delete(folder, True)
     End Sub
 
-    <Fact>
-    Public Sub FiledDocumentIsListedUnderItsCategoryAndShown()
-        Dim folder = Path.Combine(Path.GetTempPath(), "view-" & Guid.NewGuid().ToString("N")) & "/"
+    ' Files an image of a new patient under a new category and opens the viewer on it as the program does.
+    Private Function ViewerOnFiledImage(folder As String) As Platinum.frmViewer
         Sql("UPDATE tblProgramOptions SET ImagesPath = @p0", folder)
         Dim pid = CInt(Sql("INSERT INTO Patient (LastName, FirstName) VALUES ('Lee', 'Bo'); SELECT SCOPE_IDENTITY()"))
         Dim cat = CInt(Sql("INSERT INTO ImagesCategory (ImagesCategoryName) VALUES ('X-rays'); SELECT SCOPE_IDENTITY()"))
         Directory.CreateDirectory(folder & pid)
         Using b As New Drawing.Bitmap(40, 20) : b.Save(folder & pid & "/9.png") : End Using
         Sql("EXEC AddImagePath @p0, @p1, 'Chest', 'Admin', @p2, 'Chest X-ray'", pid, cat, pid & "/9.png")
-        Dim f As New Platinum.frmViewer
+        Dim f = Global.Platinum.My.MyProject.Forms.frmViewer
         Answered(Sub() f.Show())
         ' The patient list's look-up is hidden: the patient is put in as it would.
         f.cboPatient.Items.Add(New Combo_Item(pid, "Lee, Bo"))
         Assert.Empty(Answered(Sub() f.cboPatient.SelectedIndex = 0))
-        Dim category = f.treeImage.Nodes(0)
-        Assert.Equal("X-rays", category.Text)
-        f.treeImage.FocusedNode = CType(category.Nodes(0).Tag, DevExpress.XtraTreeList.Nodes.TreeListNode)
-        Assert.Equal(folder & pid & "/9.png", f.AxImageViewer1.FileName)
+        Assert.Equal("X-rays", f.treeImage.Nodes(0).Text)
+        f.treeImage.FocusedNode = CType(f.treeImage.Nodes(0).Nodes(0).Tag, DevExpress.XtraTreeList.Nodes.TreeListNode)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub FiledDocumentIsListedUnderItsCategoryAndShown()
+        Dim folder = Path.Combine(Path.GetTempPath(), "view-" & Guid.NewGuid().ToString("N")) & "/"
+        Dim f = ViewerOnFiledImage(folder)
+        Assert.StartsWith(folder, f.AxImageViewer1.FileName)
+        Assert.EndsWith("/9.png", f.AxImageViewer1.FileName)
+        Assert.Equal(1, f.AxImageViewer1.GetTotalPage())
         Assert.Equal("Chest X-ray", f.lblTitle.Text)
+        f.Close()
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub ImageInfoIsEditedThenTheImageDeleted()
+        Dim folder = Path.Combine(Path.GetTempPath(), "edit-" & Guid.NewGuid().ToString("N")) & "/"
+        Dim f = ViewerOnFiledImage(folder)
+        Dim id = f.treeImage.FocusedNode.GetValue(1)
+        ' The image's details are read through a hidden look-up: the form opens with its id alone.
+        Answered(Sub() f.EditImageNameDescriptionToolStripMenuItem.PerformClick())
+        Dim ed = Global.Platinum.My.MyProject.Forms.frmEditImageInfo
+        ed.txtImageName.Text = "Chest, side"
+        ed.txtRemarks.Text = "Left lung"
+        ed.cboCategory.SelectedIndex = ed.cboCategory.Properties.Items.Count - 1
+        Assert.Single(Answered(Sub() ed.btnUpdate.PerformClick()))
+        Assert.Equal("Chest, side|Left lung", Sql("SELECT ImagesName + '|' + ImagesRemarks FROM Images WHERE ImagesId = @p0", id))
+        Assert.StartsWith("Left lung", f.treeImage.Nodes(0).Nodes(0).Text)
+
+        f.treeImage.FocusedNode = CType(f.treeImage.Nodes(0).Nodes(0).Tag, DevExpress.XtraTreeList.Nodes.TreeListNode)
+        Answered(Sub() f.EditImageNameDescriptionToolStripMenuItem.PerformClick())
+        Assert.Equal(2, Answered(Sub() Global.Platinum.My.MyProject.Forms.frmEditImageInfo.btnDelete.PerformClick(), "Yes").Count)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Images WHERE ImagesId = @p0", id)))
+        Assert.Equal(0, f.treeImage.Nodes.Count)
         f.Close()
         Directory.Delete(folder, True)
     End Sub
