@@ -92,7 +92,7 @@ SELECT UID, BusinessType, PasswordExpires, PasswordExpireDays, GridStartTime, Gr
     DisplayAddrOnAppt, DisplayPhOnAppt, DisplayApptTypeOnAppt, AlertsCancelled, AlertCancelledNum, AlertsNoShow,
     AlertsNoShowNum, NULL, ImagesPath, NULL, ScannerDefault, ScannerShowTwain, ScannerClearImageBuffer,
     ScannerEnableFeeder, ScannerEnableDuplex, ScannerDPI, ScannerPixelType, ScannerOutputType, ScannerTIFCompression,
-    ScannerAnnotation, ScannerAnnotationAdd, ScannerAnnotationAlign, NULL, NULL, NULL, UserFriendlyName,
+    (SELECT MAX(ScannerAnnotation) FROM ProgramOptions), ScannerAnnotationAdd, ScannerAnnotationAlign, NULL, NULL, NULL, UserFriendlyName,
     DatabaseInterfaceOnly, NULL, LunchSchedule, LunchStartTime, LunchEndTime, NULL, NULL, EnableLocalRecodeWarnings
 FROM tblProgramOptions WHERE UID = 'platinum';
 GO
@@ -1370,4 +1370,7 @@ CREATE TABLE mod20days (
 GO
 CREATE PROCEDURE getmod20days AS
 SELECT * FROM mod20days;
+GO
+-- The one row of the image options that frmMain's Images menu sets (the scan annotation is read back by usp_CheckProgramOptions).
+INSERT INTO ProgramOptions (ImageCategories, ScannerAnnotation) VALUES (NULL, NULL)
 GO

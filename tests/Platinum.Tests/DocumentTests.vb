@@ -88,4 +88,33 @@ Public Class DocumentTests
         f.Close()
         Directory.Delete(folder, True)
     End Sub
+
+    ' Runs the step, typing the text into the input box it opens and pressing OK; other boxes are closed. Returns their captions.
+    Private Shared Function Typed(stepToRun As Action, text As String) As List(Of String)
+        Dim captions As New List(Of String)
+        Dim t As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                   captions.Add(f.Text)
+                                   Dim box = f.Controls.OfType(Of Windows.Forms.TextBox).FirstOrDefault()
+                                   If box Is Nothing Then f.Close() : Continue For
+                                   box.Text = text
+                                   f.Controls.OfType(Of Windows.Forms.Button).First(Function(b) b.Text = "OK").PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        stepToRun()
+        t.Stop()
+        Return captions
+    End Function
+
+    <Fact>
+    Public Sub ScanAnnotationIsStored()
+        Global.Platinum.My.MyProject.Forms.frmMain = Nothing
+        Dim main = Global.Platinum.My.MyProject.Forms.frmMain
+        Assert.Equal({"User Defined Image Categories", "Platinum"}, Typed(Sub() main.mnuAnnotation.PerformClick(), "Copy - Rowe clinic"))
+        Dim options As New Platinum.clsProgramOptions
+        options.GetProgramOptions()
+        Assert.Equal("Copy - Rowe clinic", options.ScannerAnnotation)
+    End Sub
 End Class
