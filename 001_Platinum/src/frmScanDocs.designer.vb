@@ -905,6 +905,7 @@ Partial Class frmScanDocs
         Me.cmbScanForm.Location = New System.Drawing.Point(1000, 125)
         Me.cmbScanForm.Name = "cmbScanForm"
         Me.cmbScanForm.Size = New System.Drawing.Size(110, 21)
+        Me.cmbScanForm.Properties.Items.AddRange(New Object() {"tif", "pdf", "docx"})
         Me.cboOutput = New DevExpress.XtraEditors.ComboBoxEdit
         Me.cboOutput.Location = New System.Drawing.Point(1118, 125)
         Me.cboOutput.Name = "cboOutput"

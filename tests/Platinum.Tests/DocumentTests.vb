@@ -2,7 +2,7 @@ Imports System.IO
 Imports A.modGeneral
 Imports A.Basic_Validation_Module
 
-' Scanned documents and letters (F1-F9) through their forms on the SQL Server stand-in.
+' Scanned documents (F1, F2, F3, F5) through their forms on the SQL Server stand-in: files under the images path, rows in Images.
 Public Class DocumentTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -23,7 +23,7 @@ Public Class DocumentTests
         f.cmb_Physicians.SelectedIndex = f.cmbsearchName.FindString(pid)
         f.cmbSCategory.SelectedIndex = 0
         f.BarButtonItem6.PerformClick()
-        f.cmbScanForm.EditValue = "tif"
+        f.cmbScanForm.SelectedIndex = 0
         f.txtSDesc.Text = "Referral letter"
         Assert.Empty(Answered(Sub() f.barSaveAsItem.PerformClick()))
         gLoginID = login
