@@ -120,7 +120,7 @@ Public Class frmAppointmentReminders
             ' When no data row is focused, such as on a group row, the lookup throws and the click
             ' is ignored.
             Dim dr As Data.DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-            n = dr.Item(7)
+            n = dr.Item(0)
         Catch
             Exit Sub
         End Try
@@ -140,7 +140,7 @@ Public Class frmAppointmentReminders
         Dim n As String
         Try
             Dim dr As Data.DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-            n = dr.Item(7)
+            n = dr.Item(0)
         Catch
             Exit Sub
         End Try
@@ -158,7 +158,7 @@ Public Class frmAppointmentReminders
         Dim n As String
         Try
             Dim dr As Data.DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-            n = dr.Item(7)
+            n = dr.Item(0)
         Catch
             Exit Sub
         End Try
@@ -176,7 +176,7 @@ Public Class frmAppointmentReminders
         Dim n As String
         Try
             Dim dr As Data.DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-            n = dr.Item(7)
+            n = dr.Item(0)
         Catch
             Exit Sub
         End Try
@@ -194,7 +194,7 @@ Public Class frmAppointmentReminders
         Dim n As String
         Try
             Dim dr As Data.DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-            n = dr.Item(7)
+            n = dr.Item(0)
         Catch
             Exit Sub
         End Try
