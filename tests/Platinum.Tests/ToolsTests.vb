@@ -7,13 +7,10 @@ Public Class ToolsTests
         Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
     End Sub
 
-    ' A fresh main window, as at a start; hidden, never closed (its FormClosed ends the process).
+    ' A fresh main window, as at a start; never shown, so never closed (its FormClosed ends the process).
     Private Shared Function Main() As Platinum.frmMain
         Global.Platinum.My.MyProject.Forms.frmMain = Nothing
-        Dim m = Global.Platinum.My.MyProject.Forms.frmMain
-        Answered(Sub() m.Show())
-        m.Hide()
-        Return m
+        Return Global.Platinum.My.MyProject.Forms.frmMain
     End Function
 
     <Fact>
@@ -27,6 +24,23 @@ Public Class ToolsTests
         Answered(Sub() f.ConfirmedToolStripMenuItem.PerformClick()) ' frmMain's calendar refresh reports its unfilled user list
         Assert.Equal(2, CInt(Sql("SELECT Published FROM Appointments WHERE Appt_id = 41")))
         Assert.Equal(0, f.GridView1.RowCount) ' no longer unconfirmed
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditingACampaignShowsItAndDeletesTheChosenLink()
+        Dim id = Sql("INSERT INTO tblEmailCampaigns (sCampaignName, sEmailDescription, sEmailMessage, sEmailSignature, sName) VALUES ('Flu jabs', 'Book now', 'Jabs are in', 'The clinic', 'Reply STOP'); SELECT SCOPE_IDENTITY()")
+        Sql("INSERT INTO tblEmailCampaignLinks (lCampaignID, sLinkDescription, sLink) VALUES (@p0, 'Book', 'http://book'), (@p0, 'Map', 'http://map')", id)
+        Answered(Sub() Main().mnuEditEmailCampaign.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmEmailCampaign
+        f.cboName.SelectedIndex = f.cboName.FindStringExact("Flu jabs")
+        Assert.Equal("Jabs are in", f.txtMessage.Text)
+        Assert.Equal("Reply STOP", f.txtDisclaimer.Text)
+        Assert.Equal(2, f.gridLinks.Rows.Count)
+        f.gridLinks.CurrentCell = f.gridLinks.Rows(0).Cells(0)
+        Answered(Sub() f.btnDeleteLink.PerformClick(), "Yes")
+        Assert.Equal("Map", f.gridLinks.Rows(0).Cells(0).Value)
+        Assert.Equal("Map", Sql("SELECT group_concat(sLinkDescription) FROM tblEmailCampaignLinks WHERE lCampaignID = @p0", id))
         f.Close()
     End Sub
 End Class
