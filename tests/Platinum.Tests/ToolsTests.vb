@@ -43,4 +43,23 @@ Public Class ToolsTests
         Assert.Equal("Map", Sql("SELECT group_concat(sLinkDescription) FROM tblEmailCampaignLinks WHERE lCampaignID = @p0", id))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub SavingAnAppointmentWithEmailTickedPutsItOnTheReminderList()
+        Dim p = CInt(Sql("INSERT INTO Patient (FirstName, LastName, Email) VALUES ('Di', 'Ames', 'di@example.com'); SELECT SCOPE_IDENTITY()"))
+        Dim m = Main()
+        m.AppointmentsTableAdapter.Connection = New SqlClient.SqlConnection(A.modGeneral.gConnection.ConnectionString)
+        m.SchedulerStorage1.Appointments.Labels.Add(New DevExpress.XtraScheduler.AppointmentLabel(Drawing.Color.White, "Visit", "Visit"))
+        m.ccLocation.SelectedIndex = m.ccLocation.Properties.Items.Add(New A.Basic_Validation_Module.Combo_Item(1, "Clinic"))
+        m.SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Timeline ' books without the opening-hours check
+        Dim apt = m.SchedulerStorage1.CreateAppointment(DevExpress.XtraScheduler.AppointmentType.Normal)
+        apt.Start = Today.AddDays(1).AddHours(10) : apt.End = apt.Start.AddMinutes(30)
+        Dim f As New Platinum.frmAppointmentCustom(m.SchedulerControl1, apt, False)
+        Answered(Sub() f.Show())
+        f.cmbLocation.SelectedIndex = f.cmbLocation.Items.Add(New A.Basic_Validation_Module.Combo_Item(p, "Ames, Di")) ' the patient list's SQL is hidden
+        f.teStart.Time = apt.Start : f.teEnd.Time = apt.End
+        f.chkSendEmail.Checked = True
+        Answered(Sub() f.btnSave.PerformClick())
+        Assert.Equal("di@example.com", Sql("SELECT FldEmail FROM tblAppointments WHERE FldPatientID = @p0 AND FldAppointmentDate = @p1", p, apt.Start))
+    End Sub
 End Class
