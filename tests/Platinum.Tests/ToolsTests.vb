@@ -62,4 +62,14 @@ Public Class ToolsTests
         Answered(Sub() f.btnSave.PerformClick())
         Assert.Equal("di@example.com", Sql("SELECT FldEmail FROM tblAppointments WHERE FldPatientID = @p0 AND FldAppointmentDate = @p1", p, apt.Start))
     End Sub
+
+    <Fact>
+    Public Sub ChoosingASkinDrawsWithItAndKeepsItForTheNextStart()
+        Dim skin = DevExpress.LookAndFeel.UserLookAndFeel.Default, settings = Global.Platinum.My.MySettings.Default
+        Dim before = {skin.SkinName, CStr(settings("DXSkinManagerSkinsCode"))}
+        Answered(Sub() Main().bbPlatinum.PerformClick()) ' the skin's colours are read through a hidden procedure name
+        Assert.Equal("Platinum", skin.SkinName)
+        Assert.Equal("Platinum", settings("DXSkinManagerSkinsCode"))
+        skin.SkinName = before(0) : settings("DXSkinManagerSkinsCode") = before(1)
+    End Sub
 End Class
