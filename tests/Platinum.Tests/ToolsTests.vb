@@ -2,7 +2,10 @@
 Public Class ToolsTests
     Implements IClassFixture(Of SqlServerFixture)
 
+    Private ReadOnly mFixture As SqlServerFixture
+
     Public Sub New(fixture As SqlServerFixture)
+        mFixture = fixture
         UseDatabase(fixture)
         Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
     End Sub
@@ -71,5 +74,29 @@ Public Class ToolsTests
         Assert.Equal("Platinum", skin.SkinName)
         Assert.Equal("Platinum", settings("DXSkinManagerSkinsCode"))
         skin.SkinName = before(0) : settings("DXSkinManagerSkinsCode") = before(1)
+    End Sub
+
+    <Fact>
+    Public Sub FirstRunSetupKeepsTheChosenServerAndConnectsToIt()
+        Dim b As New SqlClient.SqlConnectionStringBuilder(A.modGeneral.gConnection.ConnectionString)
+        Sql("INSERT INTO tblUser (LoginName) VALUES ('Admin')")
+        Dim before = Environment.CurrentDirectory, work = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N")))
+        Environment.CurrentDirectory = work.FullName ' the settings files are written beside the program
+        Try
+            ' frmSplash opens it when there is no connection file yet.
+            Dim f = Global.Platinum.My.MyProject.Forms.frmFirstDatabaseConnection
+            Answered(Sub() f.Show()) ' no servers are announced on this network
+            f.cboServers.Text = b.DataSource
+            f.cboDatabases.Text = b.InitialCatalog
+            Answered(Sub() f.btnUpdate.PerformClick())
+            Assert.Equal(b.DataSource, A.modGeneral.gConnection.DataSource)
+            Assert.Contains("Initial Catalog=" & b.InitialCatalog, IO.File.ReadAllText("cString.SQLStudio"))
+            Assert.True(Global.Platinum.My.MyProject.Forms.frmLogin.Visible)
+            Global.Platinum.My.MyProject.Forms.frmLogin.Close()
+        Finally
+            Environment.CurrentDirectory = before
+            work.Delete(True)
+            UseDatabase(mFixture) : A.modGeneral.gConnectionString = Nothing : A.modGeneral.gSQLServer = "" : Platinum.IsSQLLocal = False
+        End Try
     End Sub
 End Class
