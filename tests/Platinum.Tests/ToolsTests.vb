@@ -1,4 +1,4 @@
-' Tools jobs (G3-G6, I2-I8) through the program's own forms on the SQL Server stand-in.
+' Tools jobs (G3, G4, G5, I3, I5) through the program's own menus and forms on the SQL Server stand-in.
 Public Class ToolsTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -7,7 +7,6 @@ Public Class ToolsTests
     Public Sub New(fixture As SqlServerFixture)
         mFixture = fixture
         UseDatabase(fixture)
-        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
     End Sub
 
     ' A fresh main window, as at a start; never shown, so never closed (its FormClosed ends the process).
