@@ -2138,7 +2138,6 @@ Partial Class frmMain
         Me.rbOauth2User = New RadioButton With {.Name = "rbOauth2User", .Text = "Oauth 2User"}
         Me.cbCustLedger = New ComboBox With {.Name = "cbCustLedger"}
         ' frmMain.36.vb
-        Me.ComboUser = New DevExpress.XtraEditors.ComboBoxEdit With {.Name = "ComboUser"}
         Me.barStaticUserEntered = New DevExpress.XtraBars.BarStaticItem With {.Name = "barStaticUserEntered", .Caption = "Static User Entered"}
         Me.txtDeductible = New Label With {.Name = "txtDeductible", .Text = "txt Deductible"}
         Me.txtInsurance = New Label With {.Name = "txtInsurance", .Text = "txt Insurance"}
@@ -3921,6 +3920,7 @@ Partial Class frmMain
         Me.tabPatient = Me.tabPatientInformation
         Me.tcPatientTabs = Me.tabPatientInformation
         Me.txtLocation = Me.ccLocation
+        Me.ComboUser = Me.ccLocation ' the location whose providers the calendar shows
         Me.cboLocations = Me.ccLocation
         Me.txtApptCalendar = Me.resourcesCheckedComboBoxControl1
         Me.CheckListCalendarViewCommunities = Me.resourcesCheckedComboBoxControl1
