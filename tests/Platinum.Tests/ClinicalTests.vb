@@ -1,0 +1,43 @@
+Imports System.Windows.Forms
+Imports A.Basic_Validation_Module
+
+' Clinical jobs (E2, E5-E8, E10-E14) through frmMain's menus and the forms they open, on the SQL Server stand-in.
+Public Class ClinicalTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        UseDatabase(fixture)
+        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
+        If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
+    End Sub
+
+    ' A fresh main window with a new patient picked in its list; hidden, never closed.
+    Private Shared Function MainWithPatient(ByRef id As Integer) As Global.Platinum.frmMain
+        id = CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES ('Ann', 'Rowe', '5551234567'); SELECT SCOPE_IDENTITY()"))
+        Global.Platinum.My.MyProject.Forms.frmMain = Nothing
+        Dim main = Global.Platinum.My.MyProject.Forms.frmMain
+        Answered(Sub() main.Show())
+        main.Hide()
+        Dim pid = id
+        Dim i = main.cboPatients.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = pid)
+        Assert.Empty(Answered(Sub() main.cboPatients.SelectedIndex = i))
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub NewCodeIsMadeAndAddedToTheCodeList()
+        Dim id As Integer
+        Dim main = MainWithPatient(id)
+        main.bbiAddNewAllergyCurrentDiagnosis.PerformClick()
+        Dim f = Global.Platinum.My.MyProject.Forms.frmAddDiagnosis
+        f.txtCode.Text = "J45"
+        f.txtDescription.Text = "Asthma"
+        Assert.Empty(Answered(Sub() f.btnUpdate.PerformClick()))
+        main.bbiAddNewAllergyPastDiagnosis.PerformClick()
+        f = Global.Platinum.My.MyProject.Forms.frmAddDiagnosis
+        Assert.Equal("J45 - Asthma", f.cboCode.Items(0).ToString())
+        f.cboCode.SelectedIndex = 0
+        Answered(Sub() f.btnUpdate.PerformClick(), "Yes")
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM CodeList_Screening l JOIN CodeValue_Screening v ON v.CodeValueId = l.CodeValueId WHERE v.CodeTEXT = 'J45' AND v.CodeTypeId = 1")))
+    End Sub
+End Class
