@@ -11,23 +11,24 @@ Public Class ClinicalTests
         If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
     End Sub
 
-    ' A fresh main window with a new patient picked in its list; hidden, never closed.
-    Private Shared Function MainWithPatient(ByRef id As Integer) As Global.Platinum.frmMain
-        id = CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES ('Ann', 'Rowe', '5551234567'); SELECT SCOPE_IDENTITY()"))
+    Private Shared Function AddPatient() As Integer
+        Return CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES ('Ann', 'Rowe', '5551234567'); SELECT SCOPE_IDENTITY()"))
+    End Function
+
+    ' A fresh main window with the patient picked in its list; hidden, never closed.
+    Private Shared Function MainWithPatient(id As Integer) As Global.Platinum.frmMain
         Global.Platinum.My.MyProject.Forms.frmMain = Nothing
         Dim main = Global.Platinum.My.MyProject.Forms.frmMain
         Answered(Sub() main.Show())
         main.Hide()
-        Dim pid = id
-        Dim i = main.cboPatients.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = pid)
+        Dim i = main.cboPatients.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
         Assert.Empty(Answered(Sub() main.cboPatients.SelectedIndex = i))
         Return main
     End Function
 
     <Fact>
     Public Sub NewCodeIsMadeAndAddedToTheCodeList()
-        Dim id As Integer
-        Dim main = MainWithPatient(id)
+        Dim main = MainWithPatient(AddPatient())
         main.bbiAddNewAllergyCurrentDiagnosis.PerformClick()
         Dim f = Global.Platinum.My.MyProject.Forms.frmAddDiagnosis
         f.txtCode.Text = "J45"
@@ -39,5 +40,19 @@ Public Class ClinicalTests
         f.cboCode.SelectedIndex = 0
         Answered(Sub() f.btnUpdate.PerformClick(), "Yes")
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM CodeList_Screening l JOIN CodeValue_Screening v ON v.CodeValueId = l.CodeValueId WHERE v.CodeTEXT = 'J45' AND v.CodeTypeId = 1")))
+    End Sub
+    <Fact>
+    Public Sub LabOfThePickedPatientIsRemovedOnceConfirmed()
+        Dim id = AddPatient()
+        Sql("INSERT INTO tblLabTypes (LabType) VALUES ('CBC')")
+        Dim labId = CInt(Sql("INSERT INTO ClientLabs (LabId, PatientId) SELECT MAX(LabTypeID), @p0 FROM tblLabTypes; SELECT SCOPE_IDENTITY()", id))
+        Sql("INSERT INTO Rels (idx) VALUES (@p0)", labId) ' the lab's entry in the list of records
+        Dim main = MainWithPatient(id)
+        Assert.Equal("CBC", main.gvLabs.GetDataRow(main.gvLabs.FocusedRowHandle)("Lab_Name"))
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabLabs ' a hidden button takes no click
+        Answered(Sub() main.btnDeleteLab.PerformClick(), "Yes")
+        main.Hide()
+        Assert.True(CBool(Sql("SELECT deleted FROM Rels WHERE idx = @p0", labId)))
     End Sub
 End Class
