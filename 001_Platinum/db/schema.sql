@@ -1377,3 +1377,8 @@ GO
 CREATE PROCEDURE getmod20days AS
 SELECT * FROM mod20days;
 GO
+-- frmLabTypes: adds a lab type and returns its ID.
+CREATE PROCEDURE Modalities_Add_New @LabTypeName nvarchar(100), @Remarks nvarchar(255) AS
+INSERT INTO tblLabTypes (LabType, Remarks) VALUES (@LabTypeName, @Remarks);
+SELECT SCOPE_IDENTITY();
+GO

@@ -55,4 +55,21 @@ Public Class ClinicalTests
         main.Hide()
         Assert.True(CBool(Sql("SELECT deleted FROM Rels WHERE idx = @p0", labId)))
     End Sub
+
+    <Fact>
+    Public Sub LabTypeAndLabLocationAreAddedFromTheMenu()
+        Dim main = MainWithPatient(AddPatient())
+        main.mnuLabTypes.PerformClick()
+        Dim types = Global.Platinum.My.MyProject.Forms.frmLabTypes
+        types.txtType.Text = "Lipid panel"
+        Assert.Empty(Answered(Sub() types.btnUpdate.PerformClick()))
+        Assert.Contains(types.cboLabType.Items.Cast(Of Combo_Item), Function(c) c.ToString() = "Lipid panel")
+        Answered(Sub() types.Close())
+        main.mnuLabLocation.PerformClick()
+        Dim locations = Global.Platinum.My.MyProject.Forms.frmLabLocation
+        locations.txtLocation.Text = "Quest Labs"
+        Assert.Empty(Answered(Sub() locations.btnUpdate.PerformClick()))
+        Answered(Sub() locations.Close())
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM LabLocations WHERE LabLocation = 'Quest Labs' AND Active = 1")))
+    End Sub
 End Class
