@@ -23,7 +23,7 @@ Public Class frmAddHeightWeight
         End If
 
         'get form data
-        Dim nPatientID As Long = CType(frmMain.cmbPatients.SelectedItem, Combo_Item).Item_Value
+        Dim nPatientID As Long = CType(frmMain.cboPatients.SelectedItem, Combo_Item).Item_Value
         Dim dRecordDate As Date = deRecordDate.DateTime
         Dim strHeight As String = "" & Trim(txtHeight.Text)
         Dim strWeight As String = "" & Trim(txtWeight.Text)

@@ -98,7 +98,7 @@ Partial Public Class frmMain
         Dim intPatientID As Long
         ' An ItemData of 0 marks the entry that is not a patient, so the entry form opens only for
         ' a real patient.
-        intPatientID = CType(cmbPatients.SelectedItem, Combo_Item).Item_Value
+        intPatientID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
         If intPatientID = 0 Then
             MsgBox(GetLocalResourceObject("str_selectPatient"), MsgBoxStyle.Exclamation, GetLocalResourceObject("str_invalidSelection"))
         Else
@@ -110,7 +110,7 @@ Partial Public Class frmMain
 
     Private Sub AddVitalsSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddVitals.Click
         Dim intPatientID As Long
-        intPatientID = CType(cmbPatients.SelectedItem, Combo_Item).Item_Value
+        intPatientID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
         If intPatientID = 0 Then
             MsgBox(GetLocalResourceObject("str_selectPatient"), MsgBoxStyle.Exclamation, GetLocalResourceObject("str_invalidSelection"))
         Else
@@ -165,7 +165,7 @@ Partial Public Class frmMain
 
         Dim intScanID As Integer
         Dim intPatID As Long
-        intPatID = CType(cmbPatients.SelectedItem, Combo_Item).Item_Value
+        intPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
 
         Dim intSelectedindex As Integer = dgvHeightWeight.CurrentCell.RowIndex
         Dim sVitalDescription As String
@@ -208,7 +208,7 @@ Partial Public Class frmMain
     Private Sub dgvVitals_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvVitals.CellDoubleClick
         Dim intScanID As Integer
         Dim intPatID As Long
-        intPatID = CType(cmbPatients.SelectedItem, Combo_Item).Item_Value
+        intPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
 
         Dim intSelectedindex As Integer = dgvVitals.CurrentCell.RowIndex
         Dim sVitalDescription As String

@@ -44,7 +44,7 @@ Public Class frmVitals
         End If
 
         'Get variables
-        iPnrSid = CType(frmMain.cmbPatients.SelectedItem, Combo_Item).Item_Value
+        iPnrSid = CType(frmMain.cboPatients.SelectedItem, Combo_Item).Item_Value
         ' The date is set to Today at load, which is midnight, so adding the time of day gives the
         ' full timestamp; for example midnight plus 09:30:00 gives 09:30:00 on that day.
         dtRecordDate = deRecordDate.DateTime + teTime.Time.TimeOfDay

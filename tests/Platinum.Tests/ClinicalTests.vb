@@ -26,6 +26,20 @@ Public Class ClinicalTests
         Return main
     End Function
 
+    ' Runs the step; the modal dialog of type T it opens is filled in and saved by fill.
+    Private Shared Sub InDialog(Of T As Form)(stepToRun As Action, fill As Action(Of T))
+        Dim filler As New Timer With {.Interval = 200}
+        AddHandler filler.Tick, Sub()
+                                    Dim d = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                    If d Is Nothing Then Return
+                                    filler.Stop()
+                                    fill(d)
+                                End Sub
+        filler.Start()
+        stepToRun()
+        filler.Stop()
+    End Sub
+
     <Fact>
     Public Sub NewCodeIsMadeAndAddedToTheCodeList()
         Dim main = MainWithPatient(AddPatient())
@@ -71,5 +85,22 @@ Public Class ClinicalTests
         Assert.Empty(Answered(Sub() locations.btnUpdate.PerformClick()))
         Answered(Sub() locations.Close())
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM LabLocations WHERE LabLocation = 'Quest Labs' AND Active = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub HeightAndWeightAreAddedToThePickedPatient()
+        Dim id = AddPatient()
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPrescriptions
+        InDialog(Of Global.Platinum.frmAddHeightWeight)(Sub() main.btnAddHeightWeight.PerformClick(),
+                                                      Sub(d)
+                                                          d.txtHeight.Text = "170"
+                                                          d.txtWeight.Text = "65"
+                                                          d.btnUpdate.PerformClick()
+                                                      End Sub)
+        main.Hide()
+        Assert.Equal("170 65", Sql("SELECT strHeight + ' ' + strWeight FROM patientHeightWeight WHERE nPatientID = @p0", id))
+        Assert.Equal("0 / 170 65", main.ceHeightWeight.Text)
     End Sub
 End Class
