@@ -279,12 +279,12 @@ Partial Public Class frmMain
         Dim strPatient As String
 
         'check for patient selected
-        If cmbPatient.Text = "" Or cmbPatient.Text = clsGeneral.NO_PATIENT_SELECTED Then
+        If cboPatients.Text = "" Or cboPatients.Text = clsGeneral.NO_PATIENT_SELECTED Then
             Return
         End If
 
         'get patient
-        intPatient = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
+        intPatient = CInt(CType(cboPatients.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmNotesLegacy1
         FormAlreadyOpen(frmNotesLegacy1, False)
@@ -319,12 +319,12 @@ Partial Public Class frmMain
         Dim strPatient As String
 
         'check for patient selected
-        If cmbPatient.Text = "" Or cmbPatient.Text = clsGeneral.NO_PATIENT_SELECTED Then
+        If cboPatients.Text = "" Or cboPatients.Text = clsGeneral.NO_PATIENT_SELECTED Then
             Return
         End If
 
         'get patient
-        intPos = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
+        intPos = CInt(CType(cboPatients.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmPatientAlerts form
         FormAlreadyOpen(frmPatientAlerts, True)

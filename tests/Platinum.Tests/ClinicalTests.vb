@@ -103,4 +103,23 @@ Public Class ClinicalTests
         Assert.Equal("170 65", Sql("SELECT strHeight + ' ' + strWeight FROM patientHeightWeight WHERE nPatientID = @p0", id))
         Assert.Equal("0 / 170 65", main.ceHeightWeight.Text)
     End Sub
+
+    <Fact>
+    Public Sub LegacyNoteIsAddedForThePickedPatient()
+        Dim id = AddPatient()
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        main.btnPatientNotesLegacy.PerformClick()
+        main.Hide()
+        Dim notes = Global.Platinum.My.MyProject.Forms.frmNotesLegacy1
+        Assert.Equal(id, CInt(CType(notes.cboPatient.SelectedItem, Combo_Item).Item_Value))
+        notes.btnUpdate.PerformClick()
+        Dim add = Global.Platinum.My.MyProject.Forms.frmNotesLegacyAdd
+        add.txtNote.Text = "Seen for asthma review"
+        Assert.Empty(Answered(Sub() add.btnUpdate.PerformClick()))
+        Assert.Equal("Seen for asthma review", notes.dgvNotes(2, 0).Value)
+        notes.Close()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM PatientsNotesLegacy WHERE PatientId = @p0", id)))
+    End Sub
 End Class
