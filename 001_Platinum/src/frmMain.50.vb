@@ -10,12 +10,12 @@ Partial Public Class frmMain
     Friend WithEvents cmbEstimateQuickClick As System.Windows.Forms.ComboBox
 
     Private Sub btnNewTreatmentPlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTreatmentPlan.Click
-        If (cmbEstimateQuickClick.Text = "" Or cmbEstimateQuickClick.Text = "Select Patient") Then
+        If (cboPatients.Text = "" Or cboPatients.Text = "Select Patient") Then
             Exit Sub
         End If
 
         ' The patient ID comes from the selected item's data, not from the displayed text.
-        Dim MyID As Integer = CType(cmbEstimateQuickClick.SelectedItem, Combo_Item).Item_Value
+        Dim MyID As Integer = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
 
         Dim TempString As String
         TempString = "" & txtName.Text & " - " & txtDoctor.Text & " - " & txtPhone.Text
@@ -36,15 +36,15 @@ Partial Public Class frmMain
 
     Private Sub btnDeleteEstimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteEstimate.Click
 
-        If (cmbEstimateQuickClick.Text = "Select Patient") Then
+        If (cboPatients.Text = "Select Patient") Then
             Exit Sub
         End If
 
-        If MsgBox("Are you sure you want to remove the patient estimate: " & Trim(cmbEstimateQuickClick.Text) & "?", MsgBoxStyle.YesNo, "Warning") = MsgBoxResult.No Then
+        If MsgBox("Are you sure you want to remove the patient estimate: " & Trim(cboPatients.Text) & "?", MsgBoxStyle.YesNo, "Warning") = MsgBoxResult.No Then
             Exit Sub
         End If
 
-        Dim MyID As Integer = CType(cmbEstimateQuickClick.SelectedItem, Combo_Item).Item_Value
+        Dim MyID As Integer = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
 
         Dim strCmd As String
 
@@ -66,7 +66,7 @@ Partial Public Class frmMain
 
         ' These refreshes run whether or not the delete succeeded; a failure is only logged.
         FillPatientComboBox()
-        cmbEstimateQuickClick.SelectedIndex = 0
+        cboPatients.SelectedIndex = 0
         FillComboBoxQuickClick()
 
     End Sub

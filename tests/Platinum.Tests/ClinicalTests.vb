@@ -122,4 +122,14 @@ Public Class ClinicalTests
         notes.Close()
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM PatientsNotesLegacy WHERE PatientId = @p0", id)))
     End Sub
+
+    <Fact>
+    Public Sub EstimateOfThePickedPatientIsDeletedOnceConfirmed()
+        Dim id = AddPatient()
+        Sql("INSERT INTO tbl_estimate (patient_id) VALUES (@p0)", id)
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.btnDeleteEstimate.PerformClick(), "Yes")
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tbl_estimate WHERE patient_id = @p0", id)))
+        Assert.Equal(0, main.cboPatients.SelectedIndex)
+    End Sub
 End Class
