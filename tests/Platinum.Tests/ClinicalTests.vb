@@ -132,4 +132,25 @@ Public Class ClinicalTests
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tbl_estimate WHERE patient_id = @p0", id)))
         Assert.Equal(0, main.cboPatients.SelectedIndex)
     End Sub
+
+    <Fact>
+    Public Sub TreatmentPlanGroupIsDeletedFromItsPickList()
+        Sql("INSERT INTO tblTreatmentPlanGroups (Groups) VALUES ('Physiotherapy')")
+        Dim main = MainWithPatient(AddPatient())
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        Answered(Sub() main.btnTreatmentPlan.PerformClick()) ' the patient's own plans are read through hidden SQL
+        main.Hide()
+        Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
+        Dim listed As New List(Of String)
+        InDialog(Of Global.Platinum.frmDropdownDelete)(Sub() plan.ce5c2c63573d343b0535a244bc15b6787.PerformClick(),
+                          Sub(d)
+                              listed.AddRange(d.cboItems.Items.Cast(Of String))
+                              d.cboItems.SelectedIndex = 0
+                              Answered(Sub() d.btnDelete.PerformClick(), "Yes")
+                          End Sub)
+        plan.Close()
+        Assert.Equal({"Physiotherapy"}, listed)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tblTreatmentPlanGroups")))
+    End Sub
 End Class
