@@ -435,10 +435,10 @@ SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subj
     ap.StartDate AS ApptStart, ap.EndDate AS ApptEnd
 FROM tblAlerts a LEFT JOIN Appointments ap ON ap.UniqueID = a.intAppointmentID LEFT JOIN providers p ON p.Resource_ID = ap.ResourceID
 GO
-CREATE PROCEDURE spAddAlert @intAlertType int = 0, @intPatientID int = NULL, @intAppointmentID int = NULL, @intToUser int = NULL,
-    @intAddedBy int = NULL, @dtmAlertDate datetime = NULL, @dtmAlertEnd datetime = NULL, @strRemarks nvarchar(max) = NULL AS
-INSERT INTO tblAlerts (intAlertType, intPatientID, intAppointmentID, intToUser, intAddedBy, dtmAlertDate, dtmAlertEnd, strRemarks)
-VALUES (@intAlertType, @intPatientID, @intAppointmentID, @intToUser, @intAddedBy, @dtmAlertDate, @dtmAlertEnd, @strRemarks);
+-- frmAlerts: status 1 is a general alert, 4 one for the user in @intAddedBy; @intCenterId is who adds it.
+CREATE PROCEDURE spAddAlert @dtmAlert datetime, @intAlertStatus int, @intAddedBy int, @bitActive bit, @strRemarks nvarchar(max), @intCenterId int AS
+INSERT INTO tblAlerts (intAlertType, intToUser, intAddedBy, dtmAlertDate, strRemarks, bitActive)
+VALUES (CASE WHEN @intAlertStatus = 4 THEN 1 ELSE 0 END, @intAddedBy, @intCenterId, @dtmAlert, @strRemarks, @bitActive);
 SELECT SCOPE_IDENTITY();
 GO
 CREATE PROCEDURE spGetUserAlerts @intAddedBy int AS
@@ -454,8 +454,10 @@ GO
 CREATE PROCEDURE spGetPatientAlerts @intPatientID int AS
 SELECT * FROM tblAlerts WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = 1;
 GO
+-- frmAlerts' list: the grid's columns.
 CREATE PROCEDURE spGetGeneralAlerts AS
-SELECT * FROM tblAlerts WHERE intAlertType = 0 AND bitActive = 1;
+SELECT intAlertId AS intAlertID, bitActive AS Active, 'General' AS strAlertType, '' AS strName, dtmAlertDate AS dtmAlert,
+    intAddedBy AS [strEntered By], strRemarks FROM tblAlerts WHERE intAlertType = 0 AND bitActive = 1;
 GO
 CREATE PROCEDURE spGetAppointmentAlerts @intAppointmentID int = NULL AS
 SELECT * FROM tblAlerts WHERE intAlertType = 3 AND bitActive = 1 AND (@intAppointmentID IS NULL OR intAppointmentID = @intAppointmentID);

@@ -197,6 +197,7 @@ Public Class frmAlerts
             intAlertStatusID = 4
             strSQL = "spAddAlert"
             sqlcomm = New SqlClient.SqlCommand(strSQL, gConnection)
+            sqlcomm.CommandType = CommandType.StoredProcedure
             sqlcomm.Parameters.AddWithValue("@dtmAlert", dtmAlertDateTime)
             Dim para2 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAlertStatus", intAlertStatusID)
             Dim para3 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAddedBy", intUserId)
@@ -238,6 +239,7 @@ Public Class frmAlerts
             End If
             strSQL = "spAddAlert"
             sqlcomm = New SqlClient.SqlCommand(strSQL, gConnection)
+            sqlcomm.CommandType = CommandType.StoredProcedure
             Dim para1 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@dtmAlert", dtmAlertDateTime)
             sqlcomm.Parameters.AddWithValue("@intAlertStatus", intAlertStatusID)
             Dim para3 As SqlClient.SqlParameter = sqlcomm.Parameters.AddWithValue("@intAddedBy", intAddedBy)

@@ -153,4 +153,21 @@ Public Class ClinicalTests
         Assert.Equal({"Physiotherapy"}, listed)
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tblTreatmentPlanGroups")))
     End Sub
+
+    <Fact>
+    Public Sub GeneralAlertIsAddedListedAndUpdated()
+        Dim main = MainWithPatient(AddPatient())
+        main.bbViewAlerts.PerformClick()
+        Dim alerts = Global.Platinum.My.MyProject.Forms.frmAlerts
+        alerts.txtRemarks.Text = "Fire drill at noon"
+        Answered(Sub() alerts.btnUpdate.PerformClick()) ' it tells "OK"
+        main.statusAlertsGeneral.PerformClick()
+        alerts = Global.Platinum.My.MyProject.Forms.frmAlerts
+        Dim row = alerts.dgvAlerts.Rows(0)
+        Assert.Equal("Fire drill at noon", row.Cells("colRemarks").Value)
+        row.Cells("colRemarks").Value = "Fire drill at one"
+        Answered(Sub() alerts.btnUpdateGrid.PerformClick())
+        alerts.Close()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblAlerts WHERE strRemarks = 'Fire drill at one' AND intAlertType = 0")))
+    End Sub
 End Class
