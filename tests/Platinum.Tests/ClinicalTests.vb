@@ -1,0 +1,187 @@
+Imports System.Windows.Forms
+Imports A.Basic_Validation_Module
+
+' Clinical jobs (E2, E5-E8, E10-E14) through frmMain's menus and the forms they open, on the SQL Server stand-in.
+Public Class ClinicalTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        UseDatabase(fixture)
+        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
+        If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
+    End Sub
+
+    Private Shared Function AddPatient() As Integer
+        Return CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES ('Ann', 'Rowe', '5551234567'); SELECT SCOPE_IDENTITY()"))
+    End Function
+
+    ' A fresh main window with the patient picked in its list; hidden, never closed.
+    Private Shared Function MainWithPatient(id As Integer) As Global.Platinum.frmMain
+        Global.Platinum.My.MyProject.Forms.frmMain = Nothing
+        Dim main = Global.Platinum.My.MyProject.Forms.frmMain
+        Answered(Sub() main.Show())
+        main.Hide()
+        Dim i = main.cboPatients.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
+        Assert.Empty(Answered(Sub() main.cboPatients.SelectedIndex = i))
+        Return main
+    End Function
+
+    ' Runs the step; the modal dialog of type T it opens is filled in and saved by fill.
+    Private Shared Sub InDialog(Of T As Form)(stepToRun As Action, fill As Action(Of T))
+        Dim filler As New Timer With {.Interval = 200}
+        AddHandler filler.Tick, Sub()
+                                    Dim d = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                    If d Is Nothing Then Return
+                                    filler.Stop()
+                                    fill(d)
+                                End Sub
+        filler.Start()
+        stepToRun()
+        filler.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub NewCodeIsMadeAndAddedToTheCodeList()
+        Dim main = MainWithPatient(AddPatient())
+        main.bbiAddNewAllergyCurrentDiagnosis.PerformClick()
+        Dim f = Global.Platinum.My.MyProject.Forms.frmAddDiagnosis
+        f.txtCode.Text = "J45"
+        f.txtDescription.Text = "Asthma"
+        Assert.Empty(Answered(Sub() f.btnUpdate.PerformClick()))
+        main.bbiAddNewAllergyPastDiagnosis.PerformClick()
+        f = Global.Platinum.My.MyProject.Forms.frmAddDiagnosis
+        Assert.Equal("J45 - Asthma", f.cboCode.Items(0).ToString())
+        f.cboCode.SelectedIndex = 0
+        Answered(Sub() f.btnUpdate.PerformClick(), "Yes")
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM CodeList_Screening l JOIN CodeValue_Screening v ON v.CodeValueId = l.CodeValueId WHERE v.CodeTEXT = 'J45' AND v.CodeTypeId = 1")))
+    End Sub
+    <Fact>
+    Public Sub LabOfThePickedPatientIsRemovedOnceConfirmed()
+        Dim id = AddPatient()
+        Sql("INSERT INTO tblLabTypes (LabType) VALUES ('CBC')")
+        Dim labId = CInt(Sql("INSERT INTO ClientLabs (LabId, PatientId) SELECT MAX(LabTypeID), @p0 FROM tblLabTypes; SELECT SCOPE_IDENTITY()", id))
+        Sql("INSERT INTO Rels (idx) VALUES (@p0)", labId) ' the lab's entry in the list of records
+        Dim main = MainWithPatient(id)
+        Assert.Equal("CBC", main.gvLabs.GetDataRow(main.gvLabs.FocusedRowHandle)("Lab_Name"))
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabLabs ' a hidden button takes no click
+        Answered(Sub() main.btnDeleteLab.PerformClick(), "Yes")
+        main.Hide()
+        Assert.True(CBool(Sql("SELECT deleted FROM Rels WHERE idx = @p0", labId)))
+    End Sub
+
+    <Fact>
+    Public Sub LabTypeAndLabLocationAreAddedFromTheMenu()
+        Dim main = MainWithPatient(AddPatient())
+        main.mnuLabTypes.PerformClick()
+        Dim types = Global.Platinum.My.MyProject.Forms.frmLabTypes
+        types.txtType.Text = "Lipid panel"
+        Assert.Empty(Answered(Sub() types.btnUpdate.PerformClick()))
+        Assert.Contains(types.cboLabType.Items.Cast(Of Combo_Item), Function(c) c.ToString() = "Lipid panel")
+        Answered(Sub() types.Close())
+        main.mnuLabLocation.PerformClick()
+        Dim locations = Global.Platinum.My.MyProject.Forms.frmLabLocation
+        locations.txtLocation.Text = "Quest Labs"
+        Assert.Empty(Answered(Sub() locations.btnUpdate.PerformClick()))
+        Answered(Sub() locations.Close())
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM LabLocations WHERE LabLocation = 'Quest Labs' AND Active = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub HeightAndWeightAreAddedToThePickedPatient()
+        Dim id = AddPatient()
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPrescriptions
+        InDialog(Of Global.Platinum.frmAddHeightWeight)(Sub() main.btnAddHeightWeight.PerformClick(),
+                                                      Sub(d)
+                                                          d.txtHeight.Text = "170"
+                                                          d.txtWeight.Text = "65"
+                                                          d.btnUpdate.PerformClick()
+                                                      End Sub)
+        main.Hide()
+        Assert.Equal("170 65", Sql("SELECT strHeight + ' ' + strWeight FROM patientHeightWeight WHERE nPatientID = @p0", id))
+        Assert.Equal("0 / 170 65", main.ceHeightWeight.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LegacyNoteIsAddedForThePickedPatient()
+        Dim id = AddPatient()
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        main.btnPatientNotesLegacy.PerformClick()
+        main.Hide()
+        Dim notes = Global.Platinum.My.MyProject.Forms.frmNotesLegacy1
+        Assert.Equal(id, CInt(CType(notes.cboPatient.SelectedItem, Combo_Item).Item_Value))
+        notes.btnUpdate.PerformClick()
+        Dim add = Global.Platinum.My.MyProject.Forms.frmNotesLegacyAdd
+        add.txtNote.Text = "Seen for asthma review"
+        Assert.Empty(Answered(Sub() add.btnUpdate.PerformClick()))
+        Assert.Equal("Seen for asthma review", notes.dgvNotes(2, 0).Value)
+        notes.Close()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM PatientsNotesLegacy WHERE PatientId = @p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub EstimateOfThePickedPatientIsDeletedOnceConfirmed()
+        Dim id = AddPatient()
+        Sql("INSERT INTO tbl_estimate (patient_id) VALUES (@p0)", id)
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.btnDeleteEstimate.PerformClick(), "Yes")
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tbl_estimate WHERE patient_id = @p0", id)))
+        Assert.Equal(0, main.cboPatients.SelectedIndex)
+    End Sub
+
+    <Fact>
+    Public Sub TreatmentPlanGroupIsDeletedFromItsPickList()
+        Sql("INSERT INTO tblTreatmentPlanGroups (Groups) VALUES ('Physiotherapy')")
+        Dim main = MainWithPatient(AddPatient())
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        Answered(Sub() main.btnTreatmentPlan.PerformClick()) ' the patient's own plans are read through hidden SQL
+        main.Hide()
+        Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
+        Dim listed As New List(Of String)
+        InDialog(Of Global.Platinum.frmDropdownDelete)(Sub() plan.ce5c2c63573d343b0535a244bc15b6787.PerformClick(),
+                          Sub(d)
+                              listed.AddRange(d.cboItems.Items.Cast(Of String))
+                              d.cboItems.SelectedIndex = 0
+                              Answered(Sub() d.btnDelete.PerformClick(), "Yes")
+                          End Sub)
+        plan.Close()
+        Assert.Equal({"Physiotherapy"}, listed)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tblTreatmentPlanGroups")))
+    End Sub
+
+    <Fact>
+    Public Sub GeneralAlertIsAddedListedAndUpdated()
+        Dim main = MainWithPatient(AddPatient())
+        main.bbViewAlerts.PerformClick()
+        Dim alerts = Global.Platinum.My.MyProject.Forms.frmAlerts
+        alerts.txtRemarks.Text = "Fire drill at noon"
+        Answered(Sub() alerts.btnUpdate.PerformClick()) ' it tells "OK"
+        main.statusAlertsGeneral.PerformClick()
+        alerts = Global.Platinum.My.MyProject.Forms.frmAlerts
+        Dim row = alerts.dgvAlerts.Rows(0)
+        Assert.Equal("Fire drill at noon", row.Cells("colRemarks").Value)
+        row.Cells("colRemarks").Value = "Fire drill at one"
+        Answered(Sub() alerts.btnUpdateGrid.PerformClick())
+        alerts.Close()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblAlerts WHERE strRemarks = 'Fire drill at one' AND intAlertType = 0")))
+    End Sub
+
+    <Fact>
+    Public Sub PickedPatientsAlertsAreShown()
+        Dim id = AddPatient()
+        Sql("INSERT INTO tblAlerts (intAlertType, intPatientID, strRemarks) VALUES (2, @p0, 'Allergic to latex'), (2, @p0 + 1, 'Other patient')", id)
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        main.btnPatientAlerts.PerformClick()
+        main.Hide()
+        Dim shown = CType(Global.Platinum.My.MyProject.Forms.frmPatientAlerts.gcPatientAlerts.DataSource, DataTable)
+        Global.Platinum.My.MyProject.Forms.frmPatientAlerts.Close()
+        Assert.Equal({"Allergic to latex"}, shown.Rows.Cast(Of DataRow).Select(Function(r) r("Remarks")))
+    End Sub
+End Class
