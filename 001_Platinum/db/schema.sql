@@ -1377,3 +1377,13 @@ GO
 CREATE PROCEDURE getmod20days AS
 SELECT * FROM mod20days;
 GO
+-- ============================================================ patient import (frmImport): the Patient columns its insert names
+ALTER TABLE Patient ADD Nombre1 nvarchar(20) NULL; ALTER TABLE Patient ADD Nombre2 nvarchar(20) NULL; ALTER TABLE Patient ADD inicial nvarchar(1) NULL;
+ALTER TABLE Patient ADD ssid nvarchar(50) NULL; ALTER TABLE Patient ADD telefono nvarchar(30) NULL;
+ALTER TABLE Patient ADD SSex nvarchar(2) NULL; ALTER TABLE Patient ADD sBirth nvarchar(10) NULL; ALTER TABLE Patient ADD sAddress1 nvarchar(100) NULL;
+ALTER TABLE Patient ADD sAddress2 nvarchar(100) NULL; ALTER TABLE Patient ADD sAddress3 nvarchar(100) NULL; ALTER TABLE Patient ADD sCity nvarchar(10) NULL;
+ALTER TABLE Patient ADD sOccupation nvarchar(100) NULL; ALTER TABLE Patient ADD sInsurance nvarchar(100) NULL; ALTER TABLE Patient ADD sNotes nvarchar(100) NULL;
+ALTER TABLE Patient ADD sEmergencyName nvarchar(50) NULL; ALTER TABLE Patient ADD refFrom nvarchar(100) NULL; ALTER TABLE Patient ADD refTo nvarchar(6) NULL;
+ALTER TABLE Patient ADD sState nvarchar(50) NULL; ALTER TABLE Patient ADD sZip nvarchar(100) NULL; ALTER TABLE Patient ADD sEmergencyPhone nvarchar(50) NULL;
+ALTER TABLE Patient ADD sCountry nvarchar(100) NULL;
+GO

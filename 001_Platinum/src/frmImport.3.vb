@@ -334,7 +334,7 @@ Partial Public Class frmImport
                 ' The main window's lists are reloaded only after every row has been committed.
                 ' Setting SelectedIndex to 0 requires the patient combo to hold at least one item.
                 frmMain.FillPatientComboBox()
-                frmMain.cmbPatient.SelectedIndex = 0
+                frmMain.cboPatients.SelectedIndex = 0
                 frmMain.FillComboBoxQuickClick()
             Catch ex As Exception
                 lTrans.Rollback()
