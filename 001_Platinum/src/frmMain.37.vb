@@ -8,7 +8,7 @@ Partial Public Class frmMain
     Private gSkinStyle As String
 
     Dim firstchk As Boolean
-    Dim strArray As String()
+    Dim strArray As String() = {}
     Dim loadingResources As Boolean
     Dim allintervals As TimeInterval
 

@@ -69,6 +69,7 @@ Partial Public Class frmMain
             ' on a free time.
             If dteStartTime <> #12:00:00 AM# Then
                 SchedulerControl1.ContextMenuStrip = ContextMenuStrip1
+                LoadApptTypes()
                 cboApptType.SelectedText = Nothing
             Else
                 SchedulerControl1.ContextMenuStrip = Nothing
@@ -189,6 +190,24 @@ Partial Public Class frmMain
             cboApptType.SelectedIndex = 0
             ContextMenuStrip1.Close()
         End If
+    End Sub
+
+    ' The appointment types the quick booking offers, then "<Add New>".
+    Private Sub LoadApptTypes()
+        Dim cmd As New SqlCommand("SELECT AppointmentTypeID, AppointmentType FROM AppointmentTypes ORDER BY AppointmentType", gConnection)
+        cboApptType.Items.Clear()
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim dr As SqlDataReader = cmd.ExecuteReader()
+            While dr.Read()
+                cboApptType.Items.Add(New Combo_Item(CLng(dr.GetValue(0)), dr.GetString(1)))
+            End While
+            dr.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        cboApptType.Items.Add("<Add New>")
     End Sub
 
     Private Sub ContextMenuStrip1_Click(sender As Object, e As EventArgs) Handles ContextMenuStrip1.Click
