@@ -303,11 +303,11 @@ SELECT a.UniqueID, a.Type, a.StartDate, a.EndDate, a.AllDay, a.Subject, a.Locati
     a.ResourceID, a.ReminderInfo, a.RecurrenceInfo, a.PatientId, a.UserId, a.DateEntered, a.Transportation, a.RecurrenceId, a.LocationId
 FROM Appointments a WHERE a.UniqueID = @UniqueId;
 GO
--- Columns 0-17 as clsAppointment.GetAppointmentByID reads them; the patient has no other phone or insurance here.
+-- Columns 0-17 as clsAppointment.GetAppointmentByID reads them for the patient its callers pass; the patient has no other phone or insurance here.
 CREATE PROCEDURE qsp_s_GetAppointmentByRecurrencePatternId @id1 int AS
 SELECT p.FirstName + ' ' + p.LastName, p.Address1, p.City, p.State, p.ZipCode, p.HomePhone, p.CellPhone, p.WorkPhone,
     p.WorkPhoneExt, p.Email, ISNULL(p.LastName, '') + ', ' + ISNULL(p.FirstName, ''), NULL, NULL, NULL, NULL, NULL, NULL, NULL
-FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId WHERE a.UniqueID = @id1;
+FROM Patient p WHERE p.PatientID = @id1;
 GO
 CREATE TABLE AppointmentHistory (
     HistoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,

@@ -286,6 +286,9 @@ Public Class frmAddAppointmentWaiting
                 Dim prmres1color As SqlParameter = acmdInsert1.Parameters.AddWithValue("@Res1Color", "White")
                 Dim prmTextPublish As SqlParameter = acmdInsert1.Parameters.AddWithValue("@TextPublish", "")
                 Dim prmres2color As SqlParameter = acmdInsert1.Parameters.AddWithValue("@Res2Color", "White")
+                acmdInsert1.Parameters.AddWithValue("@WaitingListId", _waitingListId)
+                acmdInsert1.Parameters.AddWithValue("@AptNum", DBNull.Value)
+                acmdInsert1.Parameters.AddWithValue("@ConfirmedByUtilizer", DBNull.Value)
                 acmdInsert1.CommandType = CommandType.Text
                 acmdInsert1.ExecuteNonQuery()
                 gConnection.Close()
