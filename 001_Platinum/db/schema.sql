@@ -969,9 +969,9 @@ CREATE TABLE pnrpvs (
     changedorig nvarchar(255) NULL, changednew nvarchar(255) NULL, changedprompt nvarchar(255) NULL
 )
 GO
--- Vitals: ID, note, date text, time text, value.
+-- Vitals as frmMain shows the latest: ID, date, time text, blood pressure, heart rate.
 CREATE PROCEDURE prgetVitals @patid int AS
-SELECT pnrpvsid, changedprompt, CONVERT(varchar(10), createddate, 120), CONVERT(varchar(8), createddate, 108), changednew
+SELECT pnrpvsid, createddate, CONVERT(varchar(8), createddate, 108), changedorig, changednew
 FROM pnrpvs WHERE pnrsid = @patid AND status = 1 ORDER BY createddate DESC;
 GO
 CREATE TABLE ClientLabs (

@@ -1,0 +1,42 @@
+Imports System.Windows.Forms
+Imports A.Basic_Validation_Module
+
+' Patient record jobs (B2, B3, B5, B7, B9, C6) through the program's own forms on the SQL Server stand-in.
+Public Class PatientRecordTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        UseDatabase(fixture)
+        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
+        Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") ' the load stops where the clinic has none
+    End Sub
+
+    Private Shared Function AddPatient(lastName As String, firstName As String) As Integer
+        Return CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES (@p0, @p1, '5551234567'); SELECT SCOPE_IDENTITY()", firstName, lastName))
+    End Function
+
+    ' A fresh main window, as at a start, hidden; the patient (when given) picked in its list.
+    Private Shared Function Main(Optional id As Integer = 0) As Global.Platinum.frmMain
+        Global.Platinum.My.MyProject.Forms.frmMain = Nothing
+        Dim f = Global.Platinum.My.MyProject.Forms.frmMain
+        Answered(Sub() f.Show())
+        f.Hide()
+        If id = 0 Then Return f
+        Dim i = f.cboPatients.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
+        Assert.Empty(Answered(Sub() f.cboPatients.SelectedIndex = i))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PickedPatientShowsLabsLatestHeightWeightAndVitals()
+        Dim id = AddPatient("Orr", "Eve")
+        Sql("INSERT INTO ClientLabs (PatientId, LabDescription, LabResults) VALUES (@p0, 'Lipid panel', 'Normal')", id)
+        Sql("INSERT INTO patientHeightWeight (nPatientID, dRecordDate, strHeight, strWeight) VALUES (@p0, @p1, '170', '65 kg')", id, Today)
+        Sql("INSERT INTO pnrpvs (pnrsid, createddate, status, changedorig, changednew, changedprompt) VALUES (@p0, @p1, 1, '120/80', '72', '37.0')", id, New Date(2024, 3, 5, 9, 30, 0))
+        Dim f = Main(id)
+        Assert.Equal("Lipid panel", CType(f.gcLabs.DataSource, DataTable).Rows(0)("TestLink"))
+        Assert.Equal("0 170 cm, 65 kg", f.txtLatestHeightWeight.Text)
+        Assert.StartsWith("05-Mar-2024", f.txtLatestVitals.Text)
+        Assert.Contains("120/80", f.txtLatestVitals.Text)
+    End Sub
+End Class
