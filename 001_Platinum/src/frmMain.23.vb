@@ -56,17 +56,17 @@ Partial Public Class frmMain
             End If
         End If
         ClearPatientDetails()
-        ' This needs at least one item in the list, or setting index 0 throws.
-        cbCustLedger.SelectedIndex = 0
+        ' Entry 0 of the patient list is the blank one: no patient is picked, so the save adds one.
+        cboPatients.SelectedIndex = 0
         txtLastName.Focus()
     End Sub
 
     ''' <summary>
-    ''' Saves the patient on the tabs: a new patient while none is picked in cboPatient, else the
-    ''' picked one.
+    ''' Saves the patient on the tabs: a new patient while none (or the blank entry 0) is picked in
+    ''' cboPatient, else the picked one.
     ''' </summary>
     Private Sub btnSaveChk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUpdate.Click, btnUpdate2.Click, btnUpdate3.Click, btnUpdate4.Click, btnUpdate5.Click
-        If cboPatient.SelectedItem Is Nothing Then
+        If cboPatient.SelectedIndex <= 0 Then
             SaveNewPatient()
         Else
             UpdatePatient()

@@ -39,4 +39,19 @@ Public Class PatientRecordTests
         Assert.StartsWith("05-Mar-2024", f.txtLatestVitals.Text)
         Assert.Contains("120/80", f.txtLatestVitals.Text)
     End Sub
+    <Fact>
+    Public Sub NewPatientFromThePatientTabIsSaved()
+        Dim f = Main(AddPatient("Orr", "Eve"))
+        Answered(Sub() f.Show()) ' hidden buttons take no click
+        Answered(Sub() f.btnAddPatient.PerformClick())
+        f.txtFirstName.Text = "Ned"
+        f.txtLastName.Text = "Pike"
+        f.txtAddress1.Text = "1 Elm St"
+        f.txtDOB.Text = "02/03/1980"
+        ' Saved; the list then picks the patient of the new ID and asks whether to save the fields still shown: No.
+        Assert.Contains(f.Text, Answered(Sub() f.btnUpdate.PerformClick(), "No"))
+        f.Hide()
+        Assert.Equal("1 Elm St 1980", Sql("SELECT AddressLine1 + ' ' + CAST(YEAR(DateOfBirth) AS nvarchar) FROM tblPatientDetails WHERE Firstname = 'Ned' AND Lastname = 'Pike'"))
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblPatientDetails")))
+    End Sub
 End Class
