@@ -54,4 +54,22 @@ Public Class PatientRecordTests
         Assert.Equal("1 Elm St 1980", Sql("SELECT AddressLine1 + ' ' + CAST(YEAR(DateOfBirth) AS nvarchar) FROM tblPatientDetails WHERE Firstname = 'Ned' AND Lastname = 'Pike'"))
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblPatientDetails")))
     End Sub
+    <Fact>
+    Public Sub PatientNumberPatternChosenReachesTheOptions()
+        Dim opts = Global.Platinum.My.MyProject.Forms.frmOptions
+        Answered(Sub() opts.Show())
+        ' The pattern dialog opens modal: the four-digit-year pattern is chosen and saved.
+        Dim saver As New Timer With {.Interval = 200}
+        AddHandler saver.Tick, Sub()
+                                   For Each d In Application.OpenForms.OfType(Of Global.Platinum.frmPatientNumberPattern).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                       d.optFourDigitYear.Checked = True
+                                       d.btnUpdate.PerformClick()
+                                   Next
+                               End Sub
+        saver.Start()
+        opts.btnPatientNumbers.PerformClick()
+        saver.Stop()
+        Assert.Equal("2", opts.txtPatientNumberPattern.Text)
+        opts.Close()
+    End Sub
 End Class
