@@ -755,7 +755,7 @@ CREATE TABLE tOrganization (
 )
 GO
 CREATE PROCEDURE selProviderColor @LocationID int AS
-SELECT ID, Color, ScopeID, ScopeName, Ordinal FROM tOrganization WHERE LocationID = @LocationID ORDER BY Ordinal;
+SELECT ID, Color, Ordinal, ScopeName FROM tOrganization WHERE LocationID = @LocationID ORDER BY Ordinal;
 GO
 CREATE TABLE Resource_details (
     ResourceID int NOT NULL PRIMARY KEY,

@@ -106,8 +106,10 @@ Public Class frmProviderColors
                 intScopeID = CInt(r.GetValue(2))
                 strScopeName = r.GetString(3)
                 ccolor = Color.FromArgb(b)
-                ' The shared template is restyled before each Add. Each new row's provider cell is
-                ' created from the template, so it takes the colour of its own row.
+                ' Each new row's provider cell is created from the template, so it takes the colour
+                ' of its own row. A fresh template per row, as a cloned cell may share its
+                ' template's style (Mono's grid does).
+                bcelltemplate = New DataGridViewTextBoxCell()
                 bcelltemplate.Style.BackColor = ccolor
                 MyColumn.CellTemplate = bcelltemplate
                 ' Cell order is ID, name, ordinal, matching colID, colResource and colOrdinal.

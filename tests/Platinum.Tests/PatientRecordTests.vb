@@ -72,4 +72,21 @@ Public Class PatientRecordTests
         Assert.Equal("2", opts.txtPatientNumberPattern.Text)
         opts.Close()
     End Sub
+    <Fact>
+    Public Sub ProviderMovedDownIsSavedWithItsNewOrderAndColour()
+        Dim loc = CInt(Sql("SELECT MAX(LocationID) FROM Locations"))
+        Sql("INSERT INTO tOrganization (LocationID, ScopeName, Color, Ordinal) VALUES (@p0, 'Dr Ash', -65536, 0), (@p0, 'Dr Birch', -16776961, 1)", loc)
+        Dim f = Main()
+        f.bbProviderColors.PerformClick()
+        Dim pc = Global.Platinum.My.MyProject.Forms.frmProviderColors
+        pc.cboLocation.SelectedIndex = pc.cboLocation.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = loc)
+        Assert.Equal("Dr Ash", pc.dgvProviders.Rows(0).Cells(1).Value)
+        pc.dgvProviders.CurrentCell = pc.dgvProviders.Rows(0).Cells(1)
+        pc.btnDown.PerformClick()
+        ' The save then refreshes the main calendar, which reports an error here (its user list ComboUser is never filled).
+        Answered(Sub() pc.btnUpdate.PerformClick())
+        Const saved = "SELECT CAST(Ordinal AS nvarchar) + ' ' + CAST(Color AS nvarchar) FROM tOrganization WHERE ScopeName = @p0"
+        Assert.Equal("0 -16776961", Sql(saved, "Dr Birch"))
+        Assert.Equal("1 -65536", Sql(saved, "Dr Ash"))
+    End Sub
 End Class
