@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Patient record jobs (B2, B3, B5, B7, B9, C6) through the program's own forms on the SQL Server stand-in.
+' Patient record jobs (B2, B3, B9, C6) through the program's own forms on the SQL Server stand-in.
 Public Class PatientRecordTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -39,6 +39,7 @@ Public Class PatientRecordTests
         Assert.StartsWith("05-Mar-2024", f.txtLatestVitals.Text)
         Assert.Contains("120/80", f.txtLatestVitals.Text)
     End Sub
+
     <Fact>
     Public Sub NewPatientFromThePatientTabIsSaved()
         Dim f = Main(AddPatient("Orr", "Eve"))
@@ -54,6 +55,7 @@ Public Class PatientRecordTests
         Assert.Equal("1 Elm St 1980", Sql("SELECT AddressLine1 + ' ' + CAST(YEAR(DateOfBirth) AS nvarchar) FROM tblPatientDetails WHERE Firstname = 'Ned' AND Lastname = 'Pike'"))
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblPatientDetails")))
     End Sub
+
     <Fact>
     Public Sub PatientNumberPatternChosenReachesTheOptions()
         Dim opts = Global.Platinum.My.MyProject.Forms.frmOptions
@@ -72,6 +74,7 @@ Public Class PatientRecordTests
         Assert.Equal("2", opts.txtPatientNumberPattern.Text)
         opts.Close()
     End Sub
+
     <Fact>
     Public Sub ProviderMovedDownIsSavedWithItsNewOrderAndColour()
         Dim loc = CInt(Sql("SELECT MAX(LocationID) FROM Locations"))
