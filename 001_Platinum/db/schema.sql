@@ -492,7 +492,7 @@ CREATE TABLE Patient (
 GO
 -- Patient pick lists read ID, name and phone (column 2 as 10 digits).
 CREATE PROCEDURE GetPatients AS
-SELECT PatientID, LastName + ', ' + FirstName, HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
+SELECT PatientID, ISNULL(LastName, '') + ', ' + ISNULL(FirstName, ''), HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
 GO
 CREATE PROCEDURE GetPatientIndexesWithDescription AS
 SELECT PatientID, LastName + ', ' + FirstName, HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
