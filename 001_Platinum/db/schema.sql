@@ -985,7 +985,8 @@ GO
 CREATE PROCEDURE usp_GetPatientLabs @par_intPatietntID int AS
 SELECT c.ClientLabId AS LbID, c.LabDateOrdered AS Meta_LastDateSaved, NULL AS Meta_LastUser, t.LabType AS Lab_Name,
     c.LabDescription AS TestLink, NULL AS Learn_More, c.LabDateResultsRecieved AS Date_Results_Saved, c.LabResults AS Lab_Result
-FROM ClientLabs c LEFT JOIN tblLabTypes t ON t.LabTypeID = c.LabId WHERE c.PatientId = @par_intPatietntID;
+FROM ClientLabs c LEFT JOIN tblLabTypes t ON t.LabTypeID = c.LabId WHERE c.PatientId = @par_intPatietntID
+    AND NOT EXISTS (SELECT 1 FROM Rels r WHERE r.idx = c.ClientLabId AND r.deleted = 1);
 GO
 CREATE TABLE Rels (
     idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,

@@ -121,13 +121,13 @@ Partial Public Class frmMain
         Dim intPatient As Integer
 
         'check for patient selected
-        If cmbPatient.Text = "" Or cmbPatient.Text = clsGeneral.NO_PATIENT_SELECTED Then
+        If cboPatients.Text = "" Or cboPatients.Text = clsGeneral.NO_PATIENT_SELECTED Then
             Return
         End If
 
 
         'get patient
-        intPatient = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
+        intPatient = CInt(CType(cboPatients.SelectedItem, Combo_Item).Item_Value)
 
         'move patient to frmAppointmentHistory
         FormAlreadyOpen(frmAppointmentHistory, True)
@@ -160,12 +160,12 @@ Partial Public Class frmMain
         Dim rng As DevExpress.XtraRichEdit.API.Native.DocumentRange
 
         'check for patient selected
-        If cmbPatient.Text = "" Or cmbPatient.Text = clsGeneral.NO_PATIENT_SELECTED Then
+        If cboPatients.Text = "" Or cboPatients.Text = clsGeneral.NO_PATIENT_SELECTED Then
             Return
         End If
 
         'get patient
-        intPatient = CInt(CType(cmbPatient.SelectedItem, Combo_Item).Item_Value)
+        intPatient = CInt(CType(cboPatients.SelectedItem, Combo_Item).Item_Value)
 
         'patient header text
         strPatient = "" & Me.txtFirstName.Text & " " & Me.txtLastName.Text & " - " & Me.txtDOB.Text

@@ -68,6 +68,7 @@ Public Class ClinicalTests
         Answered(Sub() main.btnDeleteLab.PerformClick(), "Yes")
         main.Hide()
         Assert.True(CBool(Sql("SELECT deleted FROM Rels WHERE idx = @p0", labId)))
+        Assert.Equal(0, main.gvLabs.RowCount) ' the reloaded list leaves it out
     End Sub
 
     <Fact>
