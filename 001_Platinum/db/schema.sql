@@ -429,6 +429,13 @@ CREATE TABLE tblAlerts (
     strRemarks nvarchar(max) NULL, bitActive bit NOT NULL DEFAULT 1
 )
 GO
+-- frmAlerts' list columns (its grid's DataPropertyNames) beside the columns its lists filter on.
+CREATE VIEW vAlertList AS
+SELECT intAlertId AS intAlertID, bitActive AS Active, CASE intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patient' ELSE 'Appointment' END AS strAlertType,
+    '' AS strName, dtmAlertDate AS dtmAlert, intAddedBy AS [strEntered By], strRemarks,
+    intAlertType, intPatientID, intAppointmentID, intToUser, intAddedBy, dtmAlertDate, dtmAlertEnd, bitActive
+FROM tblAlerts
+GO
 CREATE VIEW vAlerts AS
 SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
     a.intToUser AS ToUser, a.bitActive AS Alert, a.dtmAlertDate AS AlertStart, a.dtmAlertEnd AS AlertEnd,
@@ -442,17 +449,17 @@ VALUES (CASE WHEN @intAlertStatus = 4 THEN 1 ELSE 0 END, @intAddedBy, @intCenter
 SELECT SCOPE_IDENTITY();
 GO
 CREATE PROCEDURE spGetUserAlerts @intAddedBy int AS
-SELECT * FROM tblAlerts WHERE intAlertType = 1 AND (intToUser = @intAddedBy OR intAddedBy = @intAddedBy) AND bitActive = 1;
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 1 AND (intToUser = @intAddedBy OR intAddedBy = @intAddedBy) AND bitActive = 1;
 GO
 CREATE PROCEDURE spGetExpiredAlerts @intAddedBy int = NULL, @intPatientID int = NULL, @bitActive bit = NULL, @dteStart datetime = NULL, @dteEnd datetime = NULL AS
-SELECT * FROM tblAlerts WHERE dtmAlertEnd < GETDATE();
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE dtmAlertEnd < GETDATE();
 GO
 CREATE PROCEDURE spGetPatientAlertsByPatientID @intPatientID int, @bitActive bit, @dteStart datetime, @dteEnd datetime AS
-SELECT * FROM tblAlerts WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = @bitActive
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = @bitActive
     AND dtmAlertDate BETWEEN @dteStart AND @dteEnd;
 GO
 CREATE PROCEDURE spGetPatientAlerts @intPatientID int AS
-SELECT * FROM tblAlerts WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = 1;
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = 1;
 GO
 -- frmAlerts' list: the grid's columns.
 CREATE PROCEDURE spGetGeneralAlerts AS
@@ -460,10 +467,10 @@ SELECT intAlertId AS intAlertID, bitActive AS Active, 'General' AS strAlertType,
     intAddedBy AS [strEntered By], strRemarks FROM tblAlerts WHERE intAlertType = 0 AND bitActive = 1;
 GO
 CREATE PROCEDURE spGetAppointmentAlerts @intAppointmentID int = NULL AS
-SELECT * FROM tblAlerts WHERE intAlertType = 3 AND bitActive = 1 AND (@intAppointmentID IS NULL OR intAppointmentID = @intAppointmentID);
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 3 AND bitActive = 1 AND (@intAppointmentID IS NULL OR intAppointmentID = @intAppointmentID);
 GO
 CREATE PROCEDURE spGetAlertsToUpdate @intAddedBy int, @dteStart datetime, @dteEnd datetime, @bitActive bit AS
-SELECT * FROM tblAlerts WHERE intAddedBy = @intAddedBy AND bitActive = @bitActive AND dtmAlertDate BETWEEN @dteStart AND @dteEnd;
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAddedBy = @intAddedBy AND bitActive = @bitActive AND dtmAlertDate BETWEEN @dteStart AND @dteEnd;
 GO
 CREATE PROCEDURE spUpdatePatientAlert @intAlertId int, @strRemarks nvarchar(max), @bitActive bit = 1 AS
 UPDATE tblAlerts SET strRemarks = @strRemarks, bitActive = @bitActive WHERE intAlertId = @intAlertId;
