@@ -11,21 +11,6 @@ Public Class ClinicalTests
         If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
     End Sub
 
-    Private Shared Function AddPatient() As Integer
-        Return CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES ('Ann', 'Rowe', '5551234567'); SELECT SCOPE_IDENTITY()"))
-    End Function
-
-    ' A fresh main window with the patient picked in its list; hidden, never closed.
-    Private Shared Function MainWithPatient(id As Integer) As Global.Platinum.frmMain
-        Global.Platinum.My.MyProject.Forms.frmMain = Nothing
-        Dim main = Global.Platinum.My.MyProject.Forms.frmMain
-        Answered(Sub() main.Show())
-        main.Hide()
-        Dim i = main.cboPatients.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
-        Assert.Empty(Answered(Sub() main.cboPatients.SelectedIndex = i))
-        Return main
-    End Function
-
     ' Runs the step; the modal dialog of type T it opens is filled in and saved by fill.
     Private Shared Sub InDialog(Of T As Form)(stepToRun As Action, fill As Action(Of T))
         Dim filler As New Timer With {.Interval = 200}
@@ -42,7 +27,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub NewCodeIsMadeAndAddedToTheCodeList()
-        Dim main = MainWithPatient(AddPatient())
+        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
         main.bbiAddNewAllergyCurrentDiagnosis.PerformClick()
         Dim f = Global.Platinum.My.MyProject.Forms.frmAddDiagnosis
         f.txtCode.Text = "J45"
@@ -57,7 +42,7 @@ Public Class ClinicalTests
     End Sub
     <Fact>
     Public Sub LabOfThePickedPatientIsRemovedOnceConfirmed()
-        Dim id = AddPatient()
+        Dim id = AddPatient("Rowe", "Ann")
         Sql("INSERT INTO tblLabTypes (LabType) VALUES ('CBC')")
         Dim labId = CInt(Sql("INSERT INTO ClientLabs (LabId, PatientId) SELECT MAX(LabTypeID), @p0 FROM tblLabTypes; SELECT SCOPE_IDENTITY()", id))
         Sql("INSERT INTO Rels (idx) VALUES (@p0)", labId) ' the lab's entry in the list of records
@@ -73,7 +58,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub LabTypeAndLabLocationAreAddedFromTheMenu()
-        Dim main = MainWithPatient(AddPatient())
+        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
         main.mnuLabTypes.PerformClick()
         Dim types = Global.Platinum.My.MyProject.Forms.frmLabTypes
         types.txtType.Text = "Lipid panel"
@@ -90,7 +75,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub HeightAndWeightAreAddedToThePickedPatient()
-        Dim id = AddPatient()
+        Dim id = AddPatient("Rowe", "Ann")
         Dim main = MainWithPatient(id)
         Answered(Sub() main.Show())
         main.tabPatientInformation.SelectedTab = main.tabPrescriptions
@@ -107,7 +92,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub LegacyNoteIsAddedForThePickedPatient()
-        Dim id = AddPatient()
+        Dim id = AddPatient("Rowe", "Ann")
         Dim main = MainWithPatient(id)
         Answered(Sub() main.Show())
         main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
@@ -126,7 +111,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub EstimateOfThePickedPatientIsDeletedOnceConfirmed()
-        Dim id = AddPatient()
+        Dim id = AddPatient("Rowe", "Ann")
         Sql("INSERT INTO tbl_estimate (patient_id) VALUES (@p0)", id)
         Dim main = MainWithPatient(id)
         Answered(Sub() main.btnDeleteEstimate.PerformClick(), "Yes")
@@ -137,7 +122,7 @@ Public Class ClinicalTests
     <Fact>
     Public Sub TreatmentPlanGroupIsDeletedFromItsPickList()
         Sql("INSERT INTO tblTreatmentPlanGroups (Groups) VALUES ('Physiotherapy')")
-        Dim main = MainWithPatient(AddPatient())
+        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
         Answered(Sub() main.Show())
         main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
         Answered(Sub() main.btnTreatmentPlan.PerformClick()) ' the patient's own plans are read through hidden SQL
@@ -157,7 +142,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub GeneralAlertIsAddedListedAndUpdated()
-        Dim main = MainWithPatient(AddPatient())
+        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
         main.bbViewAlerts.PerformClick()
         Dim alerts = Global.Platinum.My.MyProject.Forms.frmAlerts
         alerts.txtRemarks.Text = "Fire drill at noon"
@@ -174,7 +159,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub PickedPatientsAlertsAreShown()
-        Dim id = AddPatient()
+        Dim id = AddPatient("Rowe", "Ann")
         Sql("INSERT INTO tblAlerts (intAlertType, intPatientID, strRemarks) VALUES (2, @p0, 'Allergic to latex'), (2, @p0 + 1, 'Other patient')", id)
         Dim main = MainWithPatient(id)
         Answered(Sub() main.Show())

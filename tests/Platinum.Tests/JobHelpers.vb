@@ -25,6 +25,23 @@ Friend Module JobHelpers
         End Using
     End Function
 
+    ' A patient with a phone, in the stand-in's database.
+    Function AddPatient(lastName As String, firstName As String) As Integer
+        Return CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES (@p0, @p1, '5551234567'); SELECT SCOPE_IDENTITY()", firstName, lastName))
+    End Function
+
+    ' A fresh main window, as at a start, hidden (never closed: its FormClosed ends the process); the patient, when given, picked in its list.
+    Function MainWithPatient(Optional id As Integer = 0) As Global.Platinum.frmMain
+        Global.Platinum.My.MyProject.Forms.frmMain = Nothing
+        Dim main = Global.Platinum.My.MyProject.Forms.frmMain
+        Answered(Sub() main.Show())
+        main.Hide()
+        If id = 0 Then Return main
+        Dim i = main.cboPatients.Items.Cast(Of A.Basic_Validation_Module.Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
+        Assert.Empty(Answered(Sub() main.cboPatients.SelectedIndex = i))
+        Return main
+    End Function
+
     ' Runs the step; every modal window it opens is answered with the button of that text, or closed. Returns their captions.
     Function Answered(stepToRun As Action, Optional answer As String = "") As List(Of String)
         Dim captions As New List(Of String)

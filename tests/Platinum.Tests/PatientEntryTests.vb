@@ -11,21 +11,6 @@ Public Class PatientEntryTests
         Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") ' the load stops where the clinic has none
     End Sub
 
-    Private Shared Function AddPatient(lastName As String, firstName As String) As Integer
-        Return CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES (@p0, @p1, '5551234567'); SELECT SCOPE_IDENTITY()", firstName, lastName))
-    End Function
-
-    ' A fresh main window, as at a start, with the patient picked in its list; hidden, never closed.
-    Private Shared Function MainWithPatient(id As Integer) As Global.Platinum.frmMain
-        Global.Platinum.My.MyProject.Forms.frmMain = Nothing
-        Dim main = Global.Platinum.My.MyProject.Forms.frmMain
-        Answered(Sub() main.Show())
-        main.Hide()
-        Dim i = main.cboPatients.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
-        Assert.Empty(Answered(Sub() main.cboPatients.SelectedIndex = i))
-        Return main
-    End Function
-
     <Fact>
     Public Sub PickListFillsFromTheDatabaseAndPickingAPatientShowsItsDiagnoses()
         Dim id = AddPatient("Rowe", "Ann")

@@ -11,29 +11,13 @@ Public Class PatientRecordTests
         Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") ' the load stops where the clinic has none
     End Sub
 
-    Private Shared Function AddPatient(lastName As String, firstName As String) As Integer
-        Return CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone) VALUES (@p0, @p1, '5551234567'); SELECT SCOPE_IDENTITY()", firstName, lastName))
-    End Function
-
-    ' A fresh main window, as at a start, hidden; the patient (when given) picked in its list.
-    Private Shared Function Main(Optional id As Integer = 0) As Global.Platinum.frmMain
-        Global.Platinum.My.MyProject.Forms.frmMain = Nothing
-        Dim f = Global.Platinum.My.MyProject.Forms.frmMain
-        Answered(Sub() f.Show())
-        f.Hide()
-        If id = 0 Then Return f
-        Dim i = f.cboPatients.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
-        Assert.Empty(Answered(Sub() f.cboPatients.SelectedIndex = i))
-        Return f
-    End Function
-
     <Fact>
     Public Sub PickedPatientShowsLabsLatestHeightWeightAndVitals()
         Dim id = AddPatient("Orr", "Eve")
         Sql("INSERT INTO ClientLabs (PatientId, LabDescription, LabResults) VALUES (@p0, 'Lipid panel', 'Normal')", id)
         Sql("INSERT INTO patientHeightWeight (nPatientID, dRecordDate, strHeight, strWeight) VALUES (@p0, @p1, '170', '65 kg')", id, Today)
         Sql("INSERT INTO pnrpvs (pnrsid, createddate, status, changedorig, changednew, changedprompt) VALUES (@p0, @p1, 1, '120/80', '72', '37.0')", id, New Date(2024, 3, 5, 9, 30, 0))
-        Dim f = Main(id)
+        Dim f = MainWithPatient(id)
         Assert.Equal("Lipid panel", CType(f.gcLabs.DataSource, DataTable).Rows(0)("TestLink"))
         Assert.Equal("0 170 cm, 65 kg", f.txtLatestHeightWeight.Text)
         Assert.StartsWith("05-Mar-2024", f.txtLatestVitals.Text)
@@ -42,7 +26,7 @@ Public Class PatientRecordTests
 
     <Fact>
     Public Sub NewPatientFromThePatientTabIsSaved()
-        Dim f = Main(AddPatient("Orr", "Eve"))
+        Dim f = MainWithPatient(AddPatient("Orr", "Eve"))
         Answered(Sub() f.Show()) ' hidden buttons take no click
         Answered(Sub() f.btnAddPatient.PerformClick())
         f.txtFirstName.Text = "Ned"
@@ -79,7 +63,7 @@ Public Class PatientRecordTests
     Public Sub ProviderMovedDownIsSavedWithItsNewOrderAndColour()
         Dim loc = CInt(Sql("SELECT MAX(LocationID) FROM Locations"))
         Sql("INSERT INTO tOrganization (LocationID, ScopeName, Color, Ordinal) VALUES (@p0, 'Dr Ash', -65536, 0), (@p0, 'Dr Birch', -16776961, 1)", loc)
-        Dim f = Main()
+        Dim f = MainWithPatient()
         f.bbProviderColors.PerformClick()
         Dim pc = Global.Platinum.My.MyProject.Forms.frmProviderColors
         pc.cboLocation.SelectedIndex = pc.cboLocation.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = loc)
