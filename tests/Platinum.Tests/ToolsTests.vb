@@ -1,4 +1,4 @@
-' Tools jobs (G3, G4, G5, I3, I5) through the program's own menus and forms on the SQL Server stand-in.
+' Tools jobs (G3, G4, G5, I3, I5, I9) through the program's own menus and forms on the SQL Server stand-in.
 Public Class ToolsTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -97,5 +97,12 @@ Public Class ToolsTests
             work.Delete(True)
             UseDatabase(mFixture) : A.modGeneral.gConnectionString = Nothing : A.modGeneral.gSQLServer = "" : Platinum.IsSQLLocal = False
         End Try
+    End Sub
+    <Fact>
+    Public Sub AboutBoxShowsTheProgramsVersion()
+        Answered(Sub() Main().bbAbout.PerformClick())
+        Dim about = Global.Platinum.My.MyProject.Forms.frmAbout
+        Assert.Equal("Version " & GetType(Platinum.frmAbout).Assembly.GetName().Version.ToString(), about.lblVersion.Text)
+        about.Close()
     End Sub
 End Class
