@@ -439,198 +439,63 @@ Partial Public Class frmUsers
 
 
 #Region "Profile Tab Events"
-    Private Sub UserID_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.GotFocus
-        OldValue = c0b431ec5c82dbab684ed9a2292a5f3e7.Text
+    ' The profile's text boxes: Escape puts back the text they had when they took focus; the text
+    ' is trimmed when they are left.
+    Private Sub ProfileText_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.GotFocus, c128c2b71d94718d99c9644caec965509.GotFocus, c151a271fefb74f1be851bed4dd79379c.GotFocus, _
+            c467f22cc4153fac0e5bde48d041b135c.GotFocus, c5f840d50ed4d0952c8eb429d3e75831c.GotFocus, c7685420b28fa883bbb386230b3b2c233.GotFocus, _
+            c9c7edd44119043ea5def849f2a468ec5.GotFocus, cc30714d3d77098d643641fbcc831b032.GotFocus, ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
+        OldValue = CType(sender, Control).Text
     End Sub
-    Private Sub UserID_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.KeyDown
-        RestoreTextOnEscape(c0b431ec5c82dbab684ed9a2292a5f3e7, e)
+    Private Sub ProfileText_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.KeyDown, c128c2b71d94718d99c9644caec965509.KeyDown, c151a271fefb74f1be851bed4dd79379c.KeyDown, _
+            c467f22cc4153fac0e5bde48d041b135c.KeyDown, c5f840d50ed4d0952c8eb429d3e75831c.KeyDown, c7685420b28fa883bbb386230b3b2c233.KeyDown, _
+            c9c7edd44119043ea5def849f2a468ec5.KeyDown, cc30714d3d77098d643641fbcc831b032.KeyDown, ce871cdf0bd92df09f4362ca5ae988f95.KeyDown, _
+            c233723b2bdfca0a3a3d1d0cf7385d86f.KeyDown, c636045057bdf995133fff3634ca91d80.KeyDown, cbbe464355e6451e56a27b21d08b83a25.KeyDown, _
+            ce38624b37cdb6ec5a8ff4e2139b8b35f.KeyDown, cf4912f7d48cf0f78323e603b386bb7e6.KeyDown, cbb39bf5d13ec75bef7990bd4e6f3d73d.KeyDown
+        RestoreTextOnEscape(CType(sender, Control), e)
     End Sub
-    Private Sub UserID_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.Leave
-        c0b431ec5c82dbab684ed9a2292a5f3e7.Text = "" & FormatText(c0b431ec5c82dbab684ed9a2292a5f3e7.Text)
-    End Sub
-    Private Sub MiddleInitial_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c128c2b71d94718d99c9644caec965509.GotFocus
-        OldValue = c128c2b71d94718d99c9644caec965509.Text
-    End Sub
-    Private Sub MiddleInitial_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c128c2b71d94718d99c9644caec965509.KeyDown
-        RestoreTextOnEscape(c128c2b71d94718d99c9644caec965509, e)
-    End Sub
-    Private Sub MiddleInitial_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c128c2b71d94718d99c9644caec965509.Leave
-        c128c2b71d94718d99c9644caec965509.Text = "" & FormatText(c128c2b71d94718d99c9644caec965509.Text)
-    End Sub
-    Private Sub FirstName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c151a271fefb74f1be851bed4dd79379c.GotFocus
-        OldValue = c151a271fefb74f1be851bed4dd79379c.Text
-    End Sub
-    Private Sub FirstName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c151a271fefb74f1be851bed4dd79379c.KeyDown
-        RestoreTextOnEscape(c151a271fefb74f1be851bed4dd79379c, e)
-    End Sub
-    Private Sub FirstName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c151a271fefb74f1be851bed4dd79379c.Leave
-        c151a271fefb74f1be851bed4dd79379c.Text = "" & FormatText(c151a271fefb74f1be851bed4dd79379c.Text)
-    End Sub
-    Private Sub Role_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.GotFocus
-        OldValue = c467f22cc4153fac0e5bde48d041b135c.Text
-    End Sub
-    Private Sub Role_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.KeyDown
-        RestoreTextOnEscape(c467f22cc4153fac0e5bde48d041b135c, e)
-    End Sub
-    Private Sub Role_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.Leave
-        c467f22cc4153fac0e5bde48d041b135c.Text = "" & FormatText(c467f22cc4153fac0e5bde48d041b135c.Text)
-    End Sub
-    Private Sub LastName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c5f840d50ed4d0952c8eb429d3e75831c.GotFocus
-        OldValue = c5f840d50ed4d0952c8eb429d3e75831c.Text
-    End Sub
-    Private Sub LastName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c5f840d50ed4d0952c8eb429d3e75831c.KeyDown
-        RestoreTextOnEscape(c5f840d50ed4d0952c8eb429d3e75831c, e)
-    End Sub
-    Private Sub LastName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c5f840d50ed4d0952c8eb429d3e75831c.Leave
-        c5f840d50ed4d0952c8eb429d3e75831c.Text = "" & FormatText(c5f840d50ed4d0952c8eb429d3e75831c.Text)
-    End Sub
-    Private Sub UserText_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.GotFocus
-        OldValue = c7685420b28fa883bbb386230b3b2c233.Text
-    End Sub
-    Private Sub UserText_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c7685420b28fa883bbb386230b3b2c233.KeyDown
-        RestoreTextOnEscape(c7685420b28fa883bbb386230b3b2c233, e)
-    End Sub
-    Private Sub UserText_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.Leave
-        c7685420b28fa883bbb386230b3b2c233.Text = "" & FormatText(c7685420b28fa883bbb386230b3b2c233.Text)
-    End Sub
-    Private Sub Password_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.GotFocus
-        OldValue = c9c7edd44119043ea5def849f2a468ec5.Text
-    End Sub
-    Private Sub Password_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.KeyDown
-        RestoreTextOnEscape(c9c7edd44119043ea5def849f2a468ec5, e)
-    End Sub
-    Private Sub Password_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.Leave
-        c9c7edd44119043ea5def849f2a468ec5.Text = "" & FormatText(c9c7edd44119043ea5def849f2a468ec5.Text)
-    End Sub
-    Private Sub LoginName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cc30714d3d77098d643641fbcc831b032.GotFocus
-        OldValue = cc30714d3d77098d643641fbcc831b032.Text
-    End Sub
-    Private Sub LoginName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cc30714d3d77098d643641fbcc831b032.KeyDown
-        RestoreTextOnEscape(cc30714d3d77098d643641fbcc831b032, e)
-    End Sub
-    Private Sub LoginName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cc30714d3d77098d643641fbcc831b032.Leave
-        cc30714d3d77098d643641fbcc831b032.Text = "" & FormatText(cc30714d3d77098d643641fbcc831b032.Text)
-    End Sub
-    Private Sub ProfileName_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
-        OldValue = ce871cdf0bd92df09f4362ca5ae988f95.Text
-    End Sub
-    Private Sub ProfileName_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.KeyDown
-        RestoreTextOnEscape(ce871cdf0bd92df09f4362ca5ae988f95, e)
-    End Sub
-    Private Sub ProfileName_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.Leave
-        ce871cdf0bd92df09f4362ca5ae988f95.Text = "" & FormatText(ce871cdf0bd92df09f4362ca5ae988f95.Text)
+    Private Sub ProfileText_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.Leave, c128c2b71d94718d99c9644caec965509.Leave, c151a271fefb74f1be851bed4dd79379c.Leave, _
+            c467f22cc4153fac0e5bde48d041b135c.Leave, c5f840d50ed4d0952c8eb429d3e75831c.Leave, c7685420b28fa883bbb386230b3b2c233.Leave, _
+            c9c7edd44119043ea5def849f2a468ec5.Leave, cc30714d3d77098d643641fbcc831b032.Leave, ce871cdf0bd92df09f4362ca5ae988f95.Leave, _
+            cbb39bf5d13ec75bef7990bd4e6f3d73d.Leave
+        CType(sender, Control).Text = "" & FormatText(CType(sender, Control).Text)
     End Sub
     Private Sub FirstName_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles c151a271fefb74f1be851bed4dd79379c.MouseClick
         c151a271fefb74f1be851bed4dd79379c.SelectAll()
     End Sub
-    Private Sub LastNPI_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.GotFocus
-        c233723b2bdfca0a3a3d1d0cf7385d86f.SelectAll()
-        OldValue = c233723b2bdfca0a3a3d1d0cf7385d86f.Text
+    ' The five 10-digit numbers (NPIs, certification, specialty): the whole number is selected on
+    ' entry, and a filled one must be 10 digits.
+    Private Sub TenDigits_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.GotFocus, c636045057bdf995133fff3634ca91d80.GotFocus, cbbe464355e6451e56a27b21d08b83a25.GotFocus, _
+            ce38624b37cdb6ec5a8ff4e2139b8b35f.GotFocus, cf4912f7d48cf0f78323e603b386bb7e6.GotFocus
+        CType(sender, TextBoxBase).SelectAll()
+        OldValue = CType(sender, Control).Text
     End Sub
-    Private Sub LastNPI_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.KeyDown
-        RestoreTextOnEscape(c233723b2bdfca0a3a3d1d0cf7385d86f, e)
+    Private Sub TenDigits_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validating, c636045057bdf995133fff3634ca91d80.Validating, cbbe464355e6451e56a27b21d08b83a25.Validating, _
+            ce38624b37cdb6ec5a8ff4e2139b8b35f.Validating, cf4912f7d48cf0f78323e603b386bb7e6.Validating
+        Dim box As TextBoxBase = CType(sender, TextBoxBase)
+        If Trim(box.Text) <> "" AndAlso (Len(box.Text) <> 10 Or Not IsNumeric(box.Text)) Then
+            e.Cancel = True
+            box.SelectAll()
+            ErrorProvider1.SetError(box, "Enter 10 digits")
+        End If
+    End Sub
+    Private Sub Checked_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validated, c636045057bdf995133fff3634ca91d80.Validated, cbbe464355e6451e56a27b21d08b83a25.Validated, _
+            ce38624b37cdb6ec5a8ff4e2139b8b35f.Validated, cf4912f7d48cf0f78323e603b386bb7e6.Validated, cbb39bf5d13ec75bef7990bd4e6f3d73d.Validated
+        ErrorProvider1.SetError(CType(sender, Control), "")
     End Sub
     Private Sub LastNPI_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.TextChanged
         If c233723b2bdfca0a3a3d1d0cf7385d86f.MaskCompleted Then c636045057bdf995133fff3634ca91d80.Focus()
     End Sub
-    Private Sub LastNPI_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validated
-        ErrorProvider1.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, "")
-    End Sub
-    Private Sub LastNPI_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validating
-        If Trim(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) <> "" AndAlso (Len(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) <> 10 Or Not IsNumeric(c233723b2bdfca0a3a3d1d0cf7385d86f.Text)) Then
-            e.Cancel = True
-            c233723b2bdfca0a3a3d1d0cf7385d86f.SelectAll()
-            ErrorProvider1.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, "Enter 10 digits")
-        End If
-    End Sub
-    Private Sub GroupNPI_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.GotFocus
-        c636045057bdf995133fff3634ca91d80.SelectAll()
-        OldValue = c636045057bdf995133fff3634ca91d80.Text
-    End Sub
-    Private Sub GroupNPI_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c636045057bdf995133fff3634ca91d80.KeyDown
-        RestoreTextOnEscape(c636045057bdf995133fff3634ca91d80, e)
-    End Sub
     Private Sub GroupNPI_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.TextChanged
         If c636045057bdf995133fff3634ca91d80.MaskCompleted Then c0b431ec5c82dbab684ed9a2292a5f3e7.Focus()
-    End Sub
-    Private Sub GroupNPI_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.Validated
-        ErrorProvider1.SetError(c636045057bdf995133fff3634ca91d80, "")
-    End Sub
-    Private Sub GroupNPI_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c636045057bdf995133fff3634ca91d80.Validating
-        If Trim(c636045057bdf995133fff3634ca91d80.Text) <> "" AndAlso (Len(c636045057bdf995133fff3634ca91d80.Text) <> 10 Or Not IsNumeric(c636045057bdf995133fff3634ca91d80.Text)) Then
-            e.Cancel = True
-            c636045057bdf995133fff3634ca91d80.SelectAll()
-            ErrorProvider1.SetError(c636045057bdf995133fff3634ca91d80, "Enter 10 digits")
-        End If
-    End Sub
-    Private Sub Certification_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.GotFocus
-        cbbe464355e6451e56a27b21d08b83a25.SelectAll()
-        OldValue = cbbe464355e6451e56a27b21d08b83a25.Text
-    End Sub
-    Private Sub Certification_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.KeyDown
-        RestoreTextOnEscape(cbbe464355e6451e56a27b21d08b83a25, e)
     End Sub
     Private Sub Certification_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.TextChanged
         If cbbe464355e6451e56a27b21d08b83a25.MaskCompleted Then c467f22cc4153fac0e5bde48d041b135c.Focus()
     End Sub
-    Private Sub Certification_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.Validated
-        ErrorProvider1.SetError(cbbe464355e6451e56a27b21d08b83a25, "")
-    End Sub
-    Private Sub Certification_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.Validating
-        If Trim(cbbe464355e6451e56a27b21d08b83a25.Text) <> "" AndAlso (Len(cbbe464355e6451e56a27b21d08b83a25.Text) <> 10 Or Not IsNumeric(cbbe464355e6451e56a27b21d08b83a25.Text)) Then
-            e.Cancel = True
-            cbbe464355e6451e56a27b21d08b83a25.SelectAll()
-            ErrorProvider1.SetError(cbbe464355e6451e56a27b21d08b83a25, "Enter 10 digits")
-        End If
-    End Sub
-    Private Sub FirstNPI_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.GotFocus
-        ce38624b37cdb6ec5a8ff4e2139b8b35f.SelectAll()
-        OldValue = ce38624b37cdb6ec5a8ff4e2139b8b35f.Text
-    End Sub
-    Private Sub FirstNPI_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.KeyDown
-        RestoreTextOnEscape(ce38624b37cdb6ec5a8ff4e2139b8b35f, e)
-    End Sub
     Private Sub FirstNPI_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.TextChanged
         If ce38624b37cdb6ec5a8ff4e2139b8b35f.MaskCompleted Then c636045057bdf995133fff3634ca91d80.Focus()
     End Sub
-    Private Sub FirstNPI_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.Validated
-        ErrorProvider1.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, "")
-    End Sub
-    Private Sub FirstNPI_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.Validating
-        If Trim(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) <> "" AndAlso (Len(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) <> 10 Or Not IsNumeric(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text)) Then
-            e.Cancel = True
-            ce38624b37cdb6ec5a8ff4e2139b8b35f.SelectAll()
-            ErrorProvider1.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, "Enter 10 digits")
-        End If
-    End Sub
-    Private Sub Specialty_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.GotFocus
-        cf4912f7d48cf0f78323e603b386bb7e6.SelectAll()
-        OldValue = cf4912f7d48cf0f78323e603b386bb7e6.Text
-    End Sub
-    Private Sub Specialty_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.KeyDown
-        RestoreTextOnEscape(cf4912f7d48cf0f78323e603b386bb7e6, e)
-    End Sub
     Private Sub Specialty_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.TextChanged
         If cf4912f7d48cf0f78323e603b386bb7e6.MaskCompleted Then c233723b2bdfca0a3a3d1d0cf7385d86f.Focus()
-    End Sub
-    Private Sub Specialty_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.Validated
-        ErrorProvider1.SetError(cf4912f7d48cf0f78323e603b386bb7e6, "")
-    End Sub
-    Private Sub Specialty_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.Validating
-        If Trim(cf4912f7d48cf0f78323e603b386bb7e6.Text) <> "" AndAlso (Len(cf4912f7d48cf0f78323e603b386bb7e6.Text) <> 10 Or Not IsNumeric(cf4912f7d48cf0f78323e603b386bb7e6.Text)) Then
-            e.Cancel = True
-            cf4912f7d48cf0f78323e603b386bb7e6.SelectAll()
-            ErrorProvider1.SetError(cf4912f7d48cf0f78323e603b386bb7e6, "Enter 10 digits")
-        End If
-    End Sub
-    Private Sub Email_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.KeyDown
-        RestoreTextOnEscape(cbb39bf5d13ec75bef7990bd4e6f3d73d, e)
-    End Sub
-    Private Sub Email_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Leave
-        cbb39bf5d13ec75bef7990bd4e6f3d73d.Text = "" & FormatText(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text)
-    End Sub
-    Private Sub Email_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validated
-        ErrorProvider1.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, "")
     End Sub
     Private Sub Email_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validating
         If Trim(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) <> "" AndAlso Not cbb39bf5d13ec75bef7990bd4e6f3d73d.Text.Contains("@") Then
