@@ -42,10 +42,10 @@ Public Class CalendarTests
         Return CInt(Scalar("INSERT INTO Patient (FirstName, LastName) VALUES (@p0, @p1); SELECT SCOPE_IDENTITY()", "Jane", lastName))
     End Function
 
-    <Fact>
-    Public Sub BookingFromTheCalendarSavesTheAppointment()
-        Dim patientId As Integer = NewPatient("Doe")
-        Platinum.My.MyProject.Forms.frmMain = Nothing ' a fresh main window, as at a start
+    ' A fresh main window, as at a start, and the appointment form opened on a new booking of tomorrow
+    ' 10:00-10:30 with the patient picked.
+    Private Shared Function BookingForm(patientId As Integer, name As String, ByRef apt As Appointment) As Platinum.frmAppointmentCustom
+        Platinum.My.MyProject.Forms.frmMain = Nothing
         Dim main As Platinum.frmMain = Platinum.My.MyProject.Forms.frmMain
         main.AppointmentsTableAdapter.Connection = New SqlConnection(gConnection.ConnectionString)
         ' frmMain fills its labels from the categories table (RefreshOptions, run by other tests on another database).
@@ -54,16 +54,25 @@ Public Class CalendarTests
         main.ccLocation.SelectedIndex = 0
         ' The timeline view books without the opening-hours check.
         main.SchedulerControl1.ActiveViewType = SchedulerViewType.Timeline
-        Dim apt As Appointment = main.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
+        apt = main.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
         apt.Start = Today.AddDays(1).AddHours(10)
         apt.End = apt.Start.AddMinutes(30)
 
         Dim form As New Platinum.frmAppointmentCustom(main.SchedulerControl1, apt, False)
         Run(Sub() form.Show(), form)
         ' The patient list is read through a hidden table name, so the patient is put in it here.
-        form.cmbLocation.SelectedIndex = form.cmbLocation.Items.Add(New Combo_Item(patientId, "Doe, Jane"))
+        form.cmbLocation.SelectedIndex = form.cmbLocation.Items.Add(New Combo_Item(patientId, name))
         form.teStart.Time = apt.Start
         form.teEnd.Time = apt.End
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub BookingFromTheCalendarSavesTheAppointment()
+        Dim patientId As Integer = NewPatient("Doe")
+        Dim apt As Appointment = Nothing
+        Dim form = BookingForm(patientId, "Doe, Jane", apt)
+        Dim main As Platinum.frmMain = Platinum.My.MyProject.Forms.frmMain
         Run(Sub() form.btnSave.PerformClick(), form)
 
         Dim booked As Appointment = main.SchedulerStorage1.Appointments.Items.Single(Function(a) CInt(a.CustomFields("PatientId")) = patientId)
@@ -74,22 +83,9 @@ Public Class CalendarTests
 
     <Fact>
     Public Sub BookingWithADailyRepeatSavesEachDay()
+        Dim apt As Appointment = Nothing
         Dim patientId As Integer = NewPatient("Daily")
-        Platinum.My.MyProject.Forms.frmMain = Nothing
-        Dim main As Platinum.frmMain = Platinum.My.MyProject.Forms.frmMain
-        main.AppointmentsTableAdapter.Connection = New SqlConnection(gConnection.ConnectionString)
-        main.SchedulerStorage1.Appointments.Labels.Add(New AppointmentLabel(System.Drawing.Color.White, "Visit", "Visit"))
-        main.ccLocation.Properties.Items.Add(New Combo_Item(1, "Clinic"))
-        main.ccLocation.SelectedIndex = 0
-        main.SchedulerControl1.ActiveViewType = SchedulerViewType.Timeline
-        Dim apt As Appointment = main.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
-        apt.Start = Today.AddDays(1).AddHours(10)
-        apt.End = apt.Start.AddMinutes(30)
-        Dim form As New Platinum.frmAppointmentCustom(main.SchedulerControl1, apt, False)
-        Run(Sub() form.Show(), form)
-        form.cmbLocation.SelectedIndex = form.cmbLocation.Items.Add(New Combo_Item(patientId, "Daily, Jane"))
-        form.teStart.Time = apt.Start
-        form.teEnd.Time = apt.End
+        Dim form = BookingForm(patientId, "Daily, Jane", apt)
 
         ' The repeat dialog: every day, three times, from tomorrow.
         Dim picker As New Timer With {.Interval = 200}
@@ -115,13 +111,7 @@ Public Class CalendarTests
     <Fact>
     Public Sub PickUpAddressIsSavedForTheAppointmentsPatient()
         Dim patientId As Integer = NewPatient("Ride")
-        Platinum.My.MyProject.Forms.frmMain = Nothing
-        Dim main As Platinum.frmMain = Platinum.My.MyProject.Forms.frmMain
-        Dim apt As Appointment = main.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
-        apt.Start = Today.AddDays(1).AddHours(10) : apt.End = apt.Start.AddMinutes(30)
-        Dim form As New Platinum.frmAppointmentCustom(main.SchedulerControl1, apt, False)
-        Run(Sub() form.Show(), form)
-        form.cmbLocation.SelectedIndex = form.cmbLocation.Items.Add(New Combo_Item(patientId, "Ride, Jane"))
+        Dim form = BookingForm(patientId, "Ride, Jane", Nothing)
 
         Dim filler As New Timer With {.Interval = 200}
         AddHandler filler.Tick, Sub()
