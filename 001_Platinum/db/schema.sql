@@ -1144,11 +1144,18 @@ CREATE TABLE DocumentImages (
     ImageCategory nvarchar(100) NULL
 )
 GO
-CREATE TABLE MetaData (
-    MetaDataID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    MetaData nvarchar(255) NULL,
-    ukey nvarchar(10) NULL
-)
+-- The image categories are one store, ImagesCategory, which the scan form lists (GetScanningCategory).
+-- Images > Add category writes ProgramOptions.ImageCategories: each value written is a new category.
+CREATE TRIGGER trgImageCategoryAdded ON ProgramOptions AFTER UPDATE AS
+IF UPDATE(ImageCategories)
+INSERT INTO ImagesCategory (ImagesCategoryName) SELECT ImageCategories FROM inserted WHERE ImageCategories <> ''
+GO
+-- Images > Delete category lists and deletes the categories as MetaData rows of key '23'.
+CREATE VIEW MetaData AS
+SELECT ImagesCategoryId AS MetaDataID, ImagesCategoryName AS MetaData, '23' AS ukey FROM ImagesCategory
+GO
+CREATE TRIGGER trgImageCategoryDeleted ON MetaData INSTEAD OF DELETE AS
+DELETE FROM ImagesCategory WHERE ImagesCategoryId IN (SELECT MetaDataID FROM deleted)
 GO
 -- frmViewer: the patient's filed documents by category; column 5 is the file under the images path.
 CREATE PROCEDURE sp_get_tree_parent_nodes_categories @category_type_id int AS
@@ -1160,6 +1167,9 @@ CREATE TABLE SMT_PDF_PRINT_CONTROL (
     PDF_Author nvarchar(100) NULL, PDF_Creator nvarchar(100) NULL, PDF_Producer nvarchar(100) NULL,
     PDF_Title nvarchar(255) NULL, PDF_Subject nvarchar(255) NULL
 )
+GO
+-- Its one row: frmPDFProperties updates it, frmScanDocs writes it into each PDF (empty author, title, subject: the practice's or document's own).
+INSERT INTO SMT_PDF_PRINT_CONTROL (PDF_Author, PDF_Creator, PDF_Producer, PDF_Title, PDF_Subject) VALUES ('', 'lorvaNix', 'lorvaNix', '', '')
 GO
 CREATE TABLE TEMP_FILES (FILE_BASE_NAME nvarchar(255) NULL)
 GO

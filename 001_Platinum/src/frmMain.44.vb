@@ -200,7 +200,7 @@ Partial Public Class frmMain
         FormAlreadyOpen(frmScanDocs, True)
 
         objAppointment = New clsAppointment
-        objAppointment.GetAppointmentByUniqueID(AppointmentID)
+        objAppointment.GetAppointmentByUniqueID(GetAppointmentId())
         intPatientID = objAppointment.PatientId
         strPatientName = objAppointment.PatientName
         frmScanDocs.Show()

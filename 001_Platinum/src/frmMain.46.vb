@@ -45,6 +45,10 @@ Partial Public Class frmMain
         FormAlreadyOpen(frmPatientEmailReminders, True)
         frmPatientEmailReminders.Show()
         frmPatientEmailReminders.lblTitle.Text = GetLocalResourceObject("str_SendPatientEmail")
+        ' From the Reminders Reports menu the list stays open to every patient and date; from the
+        ' calendar's menu it is fixed to the selected appointment's patient.
+        If sender IsNot EmailRemindersToolStripMenuItem Then Exit Sub
+        intCurrentAppointmentUniqueID = GetAppointmentId()
         Try
             Dim intRecipientID As Integer, intMatchIndex As Integer, i As Integer = 0
             Dim objAppointment As New clsAppointment

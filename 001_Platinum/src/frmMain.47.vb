@@ -72,12 +72,13 @@ Partial Public Class frmMain
                 'Send email
                 Try
                     With mSMTP
-                        .Server = "smtp.gmail.com"
+                        ' The error mail server is a setting of the program (127.0.0.1 unless set).
+                        .Server = My.Settings.ErrorMailServer
                         .MailFrom = "mailer@vendor.example"
                         .SendTo = "helpdesk@vendor.example"
                         .MessageSubject = "Error log from customer"
                         .MessageText = strBodyText
-                        .Port = 26
+                        .Port = My.Settings.ErrorMailPort
                         .Username = "mailer@vendor.example"
                         .Password = "SMTP_PASSWORD"
                         .AuthenticationType = CType(2, OSSMTP_Plus.SMTPSession.authentication_type)

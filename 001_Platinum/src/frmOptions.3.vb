@@ -144,6 +144,7 @@ Partial Public Class frmOptions
         ' Changing this order changes which controls end up stored.
         SaveLetterContent()
         SaveLetterOptions()
+        SaveImagesPath()
         SaveProgramOptions()
         saveRoomOptions()
         If chkDisableInsurance.CheckState = CheckState.Unchecked Then

@@ -142,6 +142,7 @@ Partial Public Class frmOptions
         ckAutoGeneratePatientNumbers.Checked = Options.AutoGeneratePatientNumbers
         txtPatientNumberPattern.Text = CStr(Options.PatientNumberStyle)
         ckEnableUserDefinedFields.Checked = Options.EnableUserDefinedFields
+        txtImagesPath.Text = Options.ImagesPath
     End Sub
 
     Private Sub GetAppointmentOptions()
@@ -190,6 +191,19 @@ Partial Public Class frmOptions
 
     Private Sub SaveLetterOptions()
         SaveSetting(applicationName, "Letters", "Title", "" & txtLetterTitle.Text)
+    End Sub
+
+    ''' <summary>The folder scanned documents are filed under, read back by clsProgramOptions.ImagesPath.</summary>
+    Private Sub SaveImagesPath()
+        Dim cmd As New SqlCommand("UPDATE tblProgramOptions SET ImagesPath = @ImagesPath WHERE UID = 'platinum'", gConnection)
+        cmd.Parameters.AddWithValue("@ImagesPath", "" & Trim(txtImagesPath.Text))
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, "SaveImagesPath", ex.Message, True, "")
+        End Try
+        gConnection.Close()
     End Sub
 
     ''' <summary>Runs the procedure with the id as its one parameter.</summary>

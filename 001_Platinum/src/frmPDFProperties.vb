@@ -6,6 +6,37 @@ Public Class frmPDFProperties
         MsgBox(Message.Replace("&", ""), MsgBoxStyle.Information, Me.Text)
     End Sub
 
+    ''' <summary>
+    ''' The stored PDF properties: author, creator, producer, title and subject, empty when not set.
+    ''' </summary>
+    Public Shared Function ReadPdfProperties() As String()
+        Dim values() As String = {"", "", "", "", ""}
+        Dim cmd As New SqlCommand("SELECT PDF_Author, PDF_Creator, PDF_Producer, PDF_Title, PDF_Subject FROM SMT_PDF_PRINT_CONTROL", gConnection)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Using dr As SqlDataReader = cmd.ExecuteReader()
+                If dr.Read() Then
+                    For i As Integer = 0 To 4
+                        values(i) = "" & dr.GetValue(i).ToString()
+                    Next
+                End If
+            End Using
+        Catch ex As Exception
+            CreateErrorEMailMessage("ReadPdfProperties", ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        Return values
+    End Function
+
+    Private Sub frmPDFProperties_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim values() As String = ReadPdfProperties()
+        txtAuthor.Text = values(0)
+        txtCreator.Text = values(1)
+        txtProducer.Text = values(2)
+        txtTitle.Text = values(3)
+        txtSubject.Text = values(4)
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub

@@ -274,12 +274,15 @@ Partial Public Class frmScanDocs
         PatInf = New clsPatient
         PatInf.GetPatientInformation(iPatId)
 
-        scnDocs.PDFAuthor = frmMain.barheaderAssign.Caption
-        scnDocs.PDFCreator = "lorvaNix"
+        ' The properties set in frmPDFProperties; an empty author, title or subject gives the
+        ' practice's or the document's own.
+        Dim PdfProperties() As String = frmPDFProperties.ReadPdfProperties()
+        scnDocs.PDFAuthor = IIf(PdfProperties(0) = "", frmMain.barheaderAssign.Caption, PdfProperties(0))
+        scnDocs.PDFCreator = PdfProperties(1)
         scnDocs.PDFKeyword = cmbSCategory.EditValue.ToString
-        scnDocs.PDFProducer = "lorvaNix"
-        scnDocs.PDFTitle = "" & PatInf.FullName & " " & cmbSCategory.EditValue.ToString & " " & Today.Date
-        scnDocs.PDFSubject = cmbSCategory.EditValue.ToString
+        scnDocs.PDFProducer = PdfProperties(2)
+        scnDocs.PDFTitle = IIf(PdfProperties(3) = "", "" & PatInf.FullName & " " & cmbSCategory.EditValue.ToString & " " & Today.Date, PdfProperties(3))
+        scnDocs.PDFSubject = IIf(PdfProperties(4) = "", cmbSCategory.EditValue.ToString, PdfProperties(4))
         ' Without this flag the output is a plain PDF, not PDF/A.
         scnDocs.PDFOutputPDFA = True
     End Sub

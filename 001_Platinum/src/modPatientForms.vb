@@ -47,10 +47,11 @@ End Module
 
 Partial Public Class clsSecurity
     ''' <summary>
-    ''' True for an active user. The database keeps no per-key grants, so every key is open to
-    ''' active users.
+    ''' True for an active user, and for the Admin session of a start without login (user 0). The
+    ''' database keeps no per-key grants, so every key is open to active users.
     ''' </summary>
     Public Shared Function HasPermission(ByVal PermissionKey As String, ByVal UserId As Integer) As Boolean
+        If UserId = 0 Then Return True
         Dim cmd As New SqlClient.SqlCommand("SELECT COUNT(*) FROM tblUser WHERE UserId = @UserId AND Active = 1", gConnection)
         cmd.Parameters.AddWithValue("@UserId", UserId)
         Try

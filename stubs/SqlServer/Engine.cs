@@ -82,6 +82,27 @@ public sealed class Engine
             Run("INSERT OR REPLACE INTO __procs VALUES (@n, @p, @b)", ("@n", m.Groups[1].Value), ("@p", m.Groups[2].Value), ("@b", m.Groups[3].Value));
             return;
         }
+        // CREATE TRIGGER name ON table {AFTER|FOR|INSTEAD OF} event AS [IF UPDATE(col)] statement: a SQLite
+        // row trigger, the T-SQL tables inserted and deleted being the row's NEW and OLD values.
+        var tr = Regex.Match(sql, @"^\s*CREATE\s+TRIGGER\s+(\w+)\s+ON\s+(\w+)\s+(AFTER|FOR|INSTEAD\s+OF)\s+(INSERT|UPDATE|DELETE)\s+AS\s+(?:IF\s+UPDATE\s*\(\s*(\w+)\s*\)\s+)?(.*)$", RegexOptions.Singleline | RegexOptions.IgnoreCase);
+        if (tr.Success)
+        {
+            var cols = new List<string>();
+            using (var cmd = Command("SELECT name FROM pragma_table_info(@t)"))
+            {
+                cmd.Parameters.AddWithValue("@t", tr.Groups[2].Value);
+                using var r = cmd.ExecuteReader();
+                while (r.Read()) cols.Add(r.GetString(0));
+            }
+            string Row(string side) => "(SELECT " + string.Join(", ", cols.Select(c => $"{side}.\"{c}\" AS \"{c}\"")) + ")";
+            string body = Tsql.Sqlite(tr.Groups[6].Value.Trim().TrimEnd(';'));
+            body = Regex.Replace(body, @"\binserted\b", Row("NEW") + " AS inserted", RegexOptions.IgnoreCase);
+            body = Regex.Replace(body, @"\bdeleted\b", Row("OLD") + " AS deleted", RegexOptions.IgnoreCase);
+            string when = tr.Groups[3].Value.StartsWith("INSTEAD", StringComparison.OrdinalIgnoreCase) ? "INSTEAD OF" : "AFTER";
+            string of = tr.Groups[5].Success ? " OF " + tr.Groups[5].Value : "";
+            Run($"CREATE TRIGGER {tr.Groups[1].Value} {when} {tr.Groups[4].Value}{of} ON {tr.Groups[2].Value} FOR EACH ROW BEGIN {body}; END");
+            return;
+        }
         var vars = new Vars();
         foreach (var p in ps) vars[p.Name] = p.Value;
         try { RunBlock(Tsql.Tokenize(sql), 0, out _, vars, s, false); }

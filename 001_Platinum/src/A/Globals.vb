@@ -174,9 +174,9 @@ Public NotInheritable Class clsGeneral
 End Class
 
 ''' <summary>
-''' The start-up settings frmMain reads when it loads. No file or table of the program holds
-''' them, so they keep these values: no enterprise mail or HICAPS, the plain (not service
-''' delivery) wording, the least task-pane size, and no forced password prompt.
+''' The start-up settings frmMain reads when it loads. Enterprise mail is a setting of the
+''' program; no file or table holds the others, so they keep these values: no HICAPS, the plain
+''' (not service delivery) wording, the least task-pane size, and no forced password prompt.
 ''' </summary>
 Public NotInheritable Class Initialisation
     ' The task pane rows set for start-up; GetMaxRowsIntoTaskPaneOnStartup gives the least allowed.
@@ -188,8 +188,9 @@ Public NotInheritable Class Initialisation
     Public Shared Function GetMaxRowsIntoTaskPaneOnStartup() As Integer
         Return 50
     End Function
+    ' The heartbeat to the vendor goes out at start when the program's settings say so.
     Public Shared Function IsEnterpriseSendMail() As Boolean
-        Return False
+        Return Global.Platinum.My.Settings.EnterpriseSendMail
     End Function
     Public Shared Function IsHICAPSOn() As Boolean
         Return False

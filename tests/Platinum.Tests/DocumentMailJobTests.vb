@@ -1,0 +1,162 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading.Tasks
+Imports System.Windows.Forms
+Imports System.Data.SqlClient
+
+' The document and mail jobs of issue 26 (F1, F4, F6, F7, F8, F9, G1, G2, G5, G7) from frmMain's controls on the SQL Server stand-in.
+Public Class DocumentMailJobTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        UseDatabase(fixture)
+    End Sub
+
+    ' Runs the step, typing the text into each input box it opens and pressing OK; other boxes are closed. Returns their captions.
+    Private Shared Function Typed(stepToRun As Action, text As String) As List(Of String)
+        Dim captions As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                   captions.Add(f.Text)
+                                   Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
+                                   If box Is Nothing Then f.Close() : Continue For
+                                   box.Text = text
+                                   f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        stepToRun()
+        t.Stop()
+        Return captions
+    End Function
+
+    ' A one-message SMTP listener on 127.0.0.1 (SmtpTests') and its port.
+    Private Shared Function Listen(ByRef port As Integer, ByRef listener As TcpListener) As Task(Of String)
+        listener = New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        port = CType(listener.LocalEndpoint, IPEndPoint).Port
+        Return CType(GetType(SmtpTests).GetMethod("Receive", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {listener}), Task(Of String))
+    End Function
+
+    ' A patient's appointment tomorrow, on the main window's calendar and selected as by a click on it.
+    Private Shared Function Booked(main As Platinum.frmMain, patientId As Integer) As Integer
+        Dim start As Date = Today.AddDays(1).AddHours(9)
+        Dim id = CInt(Sql("INSERT INTO Appointments (Type, StartDate, EndDate, OrigStartDate, OrigEndDate, Subject, PatientId, Label, Status, LocationId, RecurrenceId, Transportation, TransportationAddress, TransportationRemarks, Alert, AlertActive, AlertRemarks) " &
+                          "VALUES (0, @p0, @p1, @p0, @p1, 'Visit', @p2, 0, 0, 1, 0, 0, '', '', 0, 0, ''); SELECT SCOPE_IDENTITY()", start, start.AddMinutes(30), patientId))
+        main.AppointmentsTableAdapter.FillByFetch(main.PlatinumDataSet.Appointments, Today, Today.AddDays(7))
+        main.SchedulerControl1.SelectedAppointments.Add(main.SchedulerStorage1.Appointments.Items.Single(Function(a) CInt(a.Id) = id))
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub ScanDocsFilesThePageOfTheSelectedAppointmentUnderTheOptionsImagesPath()
+        Dim folder = Path.Combine(Path.GetTempPath(), "scan-" & Guid.NewGuid().ToString("N")) & "/"
+        Dim opts = Global.Platinum.My.MyProject.Forms.frmOptions
+        Answered(Sub() opts.Show())
+        ' The OK button checks these three before it saves.
+        opts.txtSystemName.Text = "Clinic" : opts.txtRingTime.Text = "5" : opts.txtStamp.Text = "S"
+        opts.txtImagesPath.Text = folder
+        Answered(Sub() opts.btnUpdate.PerformClick())
+        opts.Close()
+        Dim pid = AddPatient("Rowe", "Ann")
+        Dim main = MainWithPatient()
+        Typed(Sub() main.mnuAddDocCategory.PerformClick(), "Referrals")
+        Booked(main, pid)
+        ' The session of a start without login: user 0, "Admin".
+        A.modGeneral.gLoginID = 0
+        Assert.Empty(Answered(Sub() main.bbScanDocs.PerformClick()))
+        Dim f = Global.Platinum.My.MyProject.Forms.frmScanDocs
+        Assert.False(f.cmb_Physicians.Enabled)
+        Assert.Equal(pid, CInt(f.cmbsearchName.Items(f.cmb_Physicians.SelectedIndex)))
+        f.cmbSCategory.SelectedIndex = 0
+        f.BarButtonItem6.PerformClick()
+        f.cmbScanForm.SelectedIndex = 0
+        f.txtSDesc.Text = "Referral letter"
+        Assert.Empty(Answered(Sub() f.barSaveAsItem.PerformClick()))
+        f.Close()
+        Assert.Equal("Referral letter|Admin", Sql("SELECT ImagesRemarks + '|' + ScannedBy FROM Images WHERE PatientId = @p0", pid))
+        Dim saved = CStr(Sql("SELECT ImagesPath FROM Images WHERE PatientId = @p0", pid))
+        Assert.True(File.Exists(folder & saved))
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub ImageCategoryAddedIsOfferedByTheScanFormAndDeleted()
+        Dim main = MainWithPatient()
+        Typed(Sub() main.mnuAddDocCategory.PerformClick(), "X-rays")
+        Dim scan As New Platinum.frmScanDocs
+        Answered(Sub() scan.Show())
+        Assert.Contains("X-rays", scan.cmbSCategory.Properties.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+        scan.Close()
+        Answered(Sub() main.mnuDeleteCategory.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmDeleteImageCategory
+        f.cboCategory.SelectedIndex = 0
+        Assert.Equal("X-rays", f.cboCategory.Text)
+        Assert.Equal({"Confirm"}, Answered(Sub() f.btnUpdate.PerformClick(), "Yes"))
+        f.Close()
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM ImagesCategory WHERE ImagesCategoryName = 'X-rays'")))
+    End Sub
+
+    <Fact>
+    Public Sub PdfPropertiesAreLoadedStoredAndWrittenIntoTheScannedPdf()
+        Dim main = MainWithPatient()
+        Answered(Sub() main.mnuPDFProperties.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmPDFProperties
+        Assert.Equal("lorvaNix", f.txtCreator.Text)
+        f.txtAuthor.Text = "Dr Rowe"
+        f.txtTitle.Text = "Referral"
+        Assert.Single(Answered(Sub() f.btnUpdate.PerformClick()))
+        Assert.Equal("Dr Rowe|Referral", Sql("SELECT PDF_Author + '|' + PDF_Title FROM SMT_PDF_PRINT_CONTROL"))
+        Assert.True(f.IsDisposed)
+
+        Dim pid = AddPatient("Lee", "Bo")
+        Dim scan As New Platinum.frmScanDocs
+        Answered(Sub() scan.Show())
+        scan.cmb_Physicians.SelectedIndex = scan.cmbsearchName.FindString(pid)
+        scan.cmbSCategory.Properties.Items.Add(New A.Basic_Validation_Module.Combo_Item(1, "Letters"))
+        scan.cmbSCategory.SelectedIndex = 0
+        scan.PdfSecureSetting()
+        Assert.Equal("Dr Rowe", scan.scnDocs.PDFAuthor)
+        Assert.Equal("Referral", scan.scnDocs.PDFTitle)
+        Assert.Equal("Letters", scan.scnDocs.PDFSubject)
+        scan.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RemindersListIsFixedToThePatientOnlyFromTheCalendar()
+        Dim pid = CInt(Sql("INSERT INTO Patient (FirstName, LastName, Email, HomePhone) VALUES ('Cy', 'Hart', 'cy@example.com', '5551234567'); SELECT SCOPE_IDENTITY()"))
+        Dim main = MainWithPatient()
+        Answered(Sub() main.mnuEmailRemindersReport.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmPatientEmailReminders
+        Assert.True(f.cboPatient.Enabled)
+        Assert.True(f.SendEmailButton.Visible)
+        f.Close()
+
+        Booked(main, pid)
+        Answered(Sub() main.EmailRemindersToolStripMenuItem.PerformClick())
+        f = Global.Platinum.My.MyProject.Forms.frmPatientEmailReminders
+        Assert.False(f.cboPatient.Enabled)
+        Assert.StartsWith("Hart, Cy", f.cboPatient.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ErrorLogIsMailedAtStartToTheServerTheSettingsName()
+        Dim port As Integer, listener As TcpListener = Nothing
+        Dim received = Listen(port, listener)
+        Global.Platinum.My.Settings.ErrorMailPort = port
+        File.WriteAllText("PlatinumErrorLog.txt", "an error")
+        ' The main window's start needs the practice's location (the Locations job writes it).
+        Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
+        MainWithPatient()
+        Assert.True(received.Wait(10000))
+        Dim seen = received.Result
+        listener.Stop()
+        Assert.Contains("Subject: Error log from customer", seen)
+        Assert.Contains("PlatinumErrorLog.txt", seen)
+        Assert.False(File.Exists("PlatinumErrorLog.txt"))
+    End Sub
+End Class
