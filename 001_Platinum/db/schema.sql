@@ -150,7 +150,7 @@ CREATE TABLE Locations (
     Name nvarchar(100) NOT NULL,
     Line1 nvarchar(100) NULL, Line2 nvarchar(100) NULL, City nvarchar(50) NULL, County nvarchar(50) NULL,
     PostalCode nvarchar(20) NULL, Telephone nvarchar(30) NULL, Fax nvarchar(30) NULL,
-    ClinicID int NULL, DefaultDuration int NULL, SurchargePercent decimal(9,2) NULL, TaxCode nvarchar(20) NULL,
+    ClinicID int NULL DEFAULT 0, DefaultDuration int NULL, SurchargePercent decimal(9,2) NULL, TaxCode nvarchar(20) NULL,
     Country nvarchar(50) NULL, IsDefault bit NOT NULL DEFAULT 0
 )
 GO

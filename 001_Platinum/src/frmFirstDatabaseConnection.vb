@@ -104,6 +104,7 @@ Public Class frmFirstDatabaseConnection
 
             gConnectionString = GetConnectionString()
             gConnection = New SqlConnection(gConnectionString)
+            My.Settings.SetUserOverride("PlatinumConnectionString", gConnectionString)
 
             IsSQLLocal = True
 

@@ -107,4 +107,9 @@ Partial Public Class frmMain
         gConnection.Close()
     End Sub
 
+    ' Picking another location shows the calendar of that location's providers.
+    Private Sub ccLocation_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ccLocation.SelectedIndexChanged
+        RefreshSchedulerData()
+    End Sub
+
 End Class

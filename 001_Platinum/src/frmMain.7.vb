@@ -280,6 +280,7 @@ Partial Public Class frmMain
         End If
 
         tmrCheckSQLConnection.Enabled = True
+        tmrMenuTimer.Enabled = True
 
     End Sub
 

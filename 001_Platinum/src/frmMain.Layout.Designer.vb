@@ -2194,7 +2194,7 @@ Partial Class frmMain
         Me.lblDays = New DevExpress.XtraEditors.LabelControl With {.Name = "lblDays", .Text = "Days"}
         Me.lblTo = New DevExpress.XtraEditors.LabelControl With {.Name = "lblTo", .Text = "To"}
         Me.PrintEditToolStripMenuItem = New DevExpress.XtraBars.BarButtonItem With {.Name = "PrintEditToolStripMenuItem", .Caption = "Print Edit"}
-        Me.tmrMenuTimer = New Timer(Me.components)
+        Me.tmrMenuTimer = New Timer(Me.components) With {.Interval = 60000}
         Me.cboPatientID = New ComboBox With {.Name = "cboPatientID"}
         ' frmMain.46.vb
         Me.cmbPatients = New ComboBox With {.Name = "cmbPatients"}

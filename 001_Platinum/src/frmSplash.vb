@@ -43,6 +43,7 @@ Public Class frmSplash
             ' assigned here first.
             gConnectionString = GetConnectionstring()
             gConnection = New SqlClient.SqlConnection(gConnectionString)
+            My.Settings.SetUserOverride("PlatinumConnectionString", gConnectionString)
 
             sCommand = "Select Name From [master].dbo.sysdatabases"
 

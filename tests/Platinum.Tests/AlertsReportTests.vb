@@ -4,7 +4,6 @@ Public Class AlertsReportTests
 
     Public Sub New(fixture As SqlServerFixture)
         UseDatabase(fixture)
-        Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
     End Sub
 
     <Fact>

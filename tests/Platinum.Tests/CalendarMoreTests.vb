@@ -45,10 +45,10 @@ Public Class CalendarMoreTests
     Public Sub RightClickOnAFreeSlotBooksTheChosenType()
         Sql("INSERT INTO AppointmentTypes (AppointmentType) VALUES ('Fitting')")
         Dim main = NewMain()
-        main.PlatinumDataSet.tblProvidersTemp.AddtblProvidersTempRow("Dr Lee")
-        Dim doctor = main.SchedulerStorage1.Resources.Items.Single()
         main.ccLocation.Properties.Items.Add(New Combo_Item(3, "Clinic"))
         main.ccLocation.SelectedIndex = 0
+        main.PlatinumDataSet.tblProvidersTemp.AddtblProvidersTempRow("Dr Lee")
+        Dim doctor = main.SchedulerStorage1.Resources.Items.Single()
         main.resourcesCheckedComboBoxControl1.Text = "Dr Lee"
         main.SchedulerControl1.Size = New System.Drawing.Size(600, 600)
         main.SchedulerControl1.Start = Today.AddDays(1)

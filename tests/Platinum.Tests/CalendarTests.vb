@@ -9,7 +9,7 @@ Public Class CalendarTests
     Implements IClassFixture(Of SqlServerFixture)
 
     Public Sub New(fixture As SqlServerFixture)
-        gConnection = New SqlConnection(fixture.ConnectionString)
+        UseDatabase(fixture)
     End Sub
 
     Private Shared Function Scalar(sql As String, ParamArray values() As Object) As Object

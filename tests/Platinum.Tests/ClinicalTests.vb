@@ -7,7 +7,6 @@ Public Class ClinicalTests
 
     Public Sub New(fixture As SqlServerFixture)
         UseDatabase(fixture)
-        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
         If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
     End Sub
 

@@ -6,11 +6,23 @@ Friend Module JobHelpers
 
     Private mCs As String
 
-    ' Points the program's shared connection at the stand-in of the test class.
+    ' Starts the program on the stand-in of the test class as a user does: the set-up dialog of a
+    ' first run writes the settings for the server typed in, then the splash's start step reads them
+    ' (connection, program options, session) up to its licence check, which is not run.
     Sub UseDatabase(fixture As SqlServerFixture)
         mCs = fixture.ConnectionString
-        A.modGeneral.gConnection = New SqlConnection(mCs)
-        A.modGeneral.gUserName = "Admin"
+        If IO.Directory.Exists(Global.Platinum.PlatinumConfigPath) Then IO.Directory.Delete(Global.Platinum.PlatinumConfigPath, True)
+        Dim setup As New Global.Platinum.frmFirstDatabaseConnection
+        Answered(Sub() setup.Show())
+        setup.cboServers.Text = New SqlConnectionStringBuilder(mCs).DataSource
+        setup.cboDatabases.Text = "Platinum"
+        Answered(Sub() setup.btnUpdate.PerformClick())
+        setup.Dispose()
+        Dim splash As New Global.Platinum.frmSplash
+        splash.Timer2.Enabled = False
+        Answered(Sub() GetType(Global.Platinum.frmSplash).GetMethod("CheckLicension", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(splash, Nothing))
+        splash.Timer1.Enabled = False
+        splash.Dispose()
     End Sub
 
     ' Runs one batch with the values as @p0, @p1, ... and returns its first value.

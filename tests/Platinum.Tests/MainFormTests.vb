@@ -7,17 +7,14 @@ Public Class MainFormTests
     Implements IClassFixture(Of SqlServerFixture)
 
     Public Sub New(fixture As SqlServerFixture)
-        ' What the start has set by then: the shared connection, the default user, the data sets' connection.
-        gConnection = New SqlConnection(fixture.ConnectionString)
-        gLoginID = 0 : gUserName = "Admin"
-        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
+        UseDatabase(fixture)
         A.conn.bFullFetch = True ' as at a start: the first calendar load fetches everything
     End Sub
 
     <Fact>
     Public Sub MainFormLoadsItsLocationsAndCalendar()
-        ' A location of the clinic frmMain asks for (0) and an appointment over the month the calendar opens on.
-        Dim cmd As New SqlCommand("INSERT INTO Locations (Name, ClinicID) VALUES (@n, 0); INSERT INTO Appointments (Type, StartDate, EndDate, Subject) VALUES (0, @s, @e, @j)", gConnection)
+        ' A location as frmLocations saves it (no clinic) and an appointment over the month the calendar opens on.
+        Dim cmd As New SqlCommand("INSERT INTO Locations (Name) VALUES (@n); INSERT INTO Appointments (Type, StartDate, EndDate, Subject) VALUES (0, @s, @e, @j)", gConnection)
         cmd.Parameters.AddWithValue("@n", "North Clinic")
         cmd.Parameters.AddWithValue("@s", Today.AddDays(-40))
         cmd.Parameters.AddWithValue("@e", Today.AddDays(40))
@@ -43,5 +40,6 @@ Public Class MainFormTests
         Assert.Contains("North Clinic", locations)
         Assert.Contains("Check-up", subjects)
         Assert.StartsWith("Missing Invoices : ", main.barStaticMissingInvoices.Caption) ' the load ran to its end
+        Assert.True(main.tmrMenuTimer.Enabled) ' the housekeeping runs from now on
     End Sub
 End Class

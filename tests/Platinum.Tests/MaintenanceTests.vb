@@ -11,8 +11,7 @@ Public Class MaintenanceTests
 
     Public Sub New(fixture As SqlServerFixture)
         mCs = fixture.ConnectionString
-        A.modGeneral.gConnection = New SqlConnection(mCs)
-        A.modGeneral.gUserName = "Admin"
+        UseDatabase(fixture)
     End Sub
 
     Private Function Scalar(sql As String) As Object

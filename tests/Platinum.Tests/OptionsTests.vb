@@ -9,7 +9,7 @@ Public Class OptionsTests
 
     Public Sub New(fixture As SqlServerFixture)
         mCs = fixture.ConnectionString
-        A.modGeneral.gConnection = New SqlConnection(mCs)
+        UseDatabase(fixture)
     End Sub
 
     Private Function Scalar(sql As String) As Object

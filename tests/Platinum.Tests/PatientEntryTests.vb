@@ -7,7 +7,6 @@ Public Class PatientEntryTests
 
     Public Sub New(fixture As SqlServerFixture)
         UseDatabase(fixture)
-        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
         Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") ' the load stops where the clinic has none
     End Sub
 

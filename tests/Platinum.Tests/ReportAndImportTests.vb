@@ -7,7 +7,6 @@ Public Class ReportAndImportTests
 
     Public Sub New(fixture As SqlServerFixture)
         UseDatabase(fixture)
-        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
         Global.Platinum.My.MyProject.Forms.frmMain = Nothing
         mMain = Global.Platinum.My.MyProject.Forms.frmMain
     End Sub

@@ -7,8 +7,7 @@ Public Class ReportFormsTests
     Private ReadOnly mPatientId As Integer
 
     Public Sub New(fixture As SqlServerFixture)
-        A.modGeneral.gConnection = New SqlConnection(fixture.ConnectionString)
-        Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
+        UseDatabase(fixture)
         Using cn As New SqlConnection(fixture.ConnectionString)
             cn.Open()
             mPatientId = CInt(New SqlCommand("INSERT INTO Patient (FirstName, LastName, Active) VALUES ('Ivy', 'Lane', 1); SELECT SCOPE_IDENTITY()", cn).ExecuteScalar())

@@ -9,7 +9,6 @@ Public Class ScheduleReportTests
         UseDatabase(fixture)
         A.modGeneral.gLoginID = 0
         A.conn.bFullFetch = True
-        Global.Platinum.My.MySettings.Default.SetUserOverride("PlatinumConnectionString", fixture.ConnectionString)
     End Sub
 
     <Fact>

@@ -7,7 +7,7 @@ Public Class StartupTests
     Implements IClassFixture(Of SqlServerFixture)
 
     Public Sub New(fixture As SqlServerFixture)
-        gConnection = New SqlConnection(fixture.ConnectionString)
+        UseDatabase(fixture)
     End Sub
 
     ' Runs the step and closes every window it opens (message boxes); returns their captions.
