@@ -91,13 +91,19 @@ Public Class DocumentMailJobTests
         Answered(Sub() scan.Show())
         Assert.Contains("X-rays", scan.cmbSCategory.Properties.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         scan.Close()
-        Answered(Sub() main.mnuDeleteCategory.PerformClick())
-        Dim f = Global.Platinum.My.MyProject.Forms.frmDeleteImageCategory
-        f.cboCategory.SelectedIndex = 0
-        Assert.Equal("X-rays", f.cboCategory.Text)
-        Assert.Equal({"Confirm"}, Answered(Sub() f.btnUpdate.PerformClick(), "Yes"))
-        f.Close()
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM ImagesCategory WHERE ImagesCategoryName = 'X-rays'")))
+        ' The delete form lists the first category left (its given SQL lists one): each is deleted in turn.
+        Dim deleted As New List(Of String)
+        Do
+            Answered(Sub() main.mnuDeleteCategory.PerformClick())
+            Dim f = Global.Platinum.My.MyProject.Forms.frmDeleteImageCategory
+            If f.cboCategory.Properties.Items.Count = 0 Then f.Close() : Exit Do
+            f.cboCategory.SelectedIndex = 0
+            deleted.Add(f.cboCategory.Text)
+            Assert.Contains("Confirm", Answered(Sub() f.btnUpdate.PerformClick(), "Yes"))
+            f.Close()
+        Loop
+        Assert.Contains("X-rays", deleted)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM ImagesCategory")))
     End Sub
 
     <Fact>
@@ -117,7 +123,7 @@ Public Class DocumentMailJobTests
         Answered(Sub() scan.Show())
         scan.cmb_Physicians.SelectedIndex = scan.cmbsearchName.FindString(pid)
         scan.cmbSCategory.Properties.Items.Add(New A.Basic_Validation_Module.Combo_Item(1, "Letters"))
-        scan.cmbSCategory.SelectedIndex = 0
+        scan.cmbSCategory.SelectedIndex = scan.cmbSCategory.Properties.Items.Count - 1
         scan.PdfSecureSetting()
         Assert.Equal("Dr Rowe", scan.scnDocs.PDFAuthor)
         Assert.Equal("Referral", scan.scnDocs.PDFTitle)

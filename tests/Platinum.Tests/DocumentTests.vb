@@ -2,37 +2,12 @@ Imports System.IO
 Imports A.modGeneral
 Imports A.Basic_Validation_Module
 
-' Scanned documents (F1, F2, F3, F5) through their forms on the SQL Server stand-in: files under the images path, rows in Images.
+' Scanned documents (F2, F3, F5; F1 in DocumentMailJobTests) through their forms on the SQL Server stand-in: files under the images path, rows in Images.
 Public Class DocumentTests
     Implements IClassFixture(Of SqlServerFixture)
 
     Public Sub New(fixture As SqlServerFixture)
         UseDatabase(fixture)
-    End Sub
-
-    <Fact>
-    Public Sub ScannedPageIsFiledInThePatientsFolder()
-        Dim folder = Path.Combine(Path.GetTempPath(), "scan-" & Guid.NewGuid().ToString("N")) & "/"
-        Sql("UPDATE tblProgramOptions SET ImagesPath = @p0", folder)
-        Dim pid = CInt(Sql("INSERT INTO Patient (LastName, FirstName) VALUES ('Rowe', 'Ann'); SELECT SCOPE_IDENTITY()"))
-        Sql("INSERT INTO ImagesCategory (ImagesCategoryName) VALUES ('Referrals')")
-        Dim login = gLoginID
-        gLoginID = CInt(Sql("INSERT INTO tblUser (LoginName) VALUES ('scan'); SELECT SCOPE_IDENTITY()"))
-        Dim f As New Platinum.frmScanDocs
-        Assert.Empty(Answered(Sub() f.Show()))
-        f.cmb_Physicians.SelectedIndex = f.cmbsearchName.FindString(pid)
-        f.cmbSCategory.SelectedIndex = 0
-        f.BarButtonItem6.PerformClick()
-        f.cmbScanForm.SelectedIndex = 0
-        f.txtSDesc.Text = "Referral letter"
-        Assert.Empty(Answered(Sub() f.barSaveAsItem.PerformClick()))
-        gLoginID = login
-        f.Close()
-        Assert.Equal("Referral letter|Admin", Sql("SELECT ImagesRemarks + '|' + ScannedBy FROM Images WHERE PatientId = @p0", pid))
-        Dim saved = CStr(Sql("SELECT ImagesPath FROM Images WHERE PatientId = @p0", pid))
-        Assert.StartsWith(pid & "/", saved)
-        Assert.True(File.Exists(folder & saved) AndAlso saved.EndsWith(".tif"))
-        Directory.Delete(folder, True)
     End Sub
 
     ' Files an image of a new patient under a new category and opens the viewer on it as the program does.
