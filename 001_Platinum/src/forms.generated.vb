@@ -64,6 +64,7 @@ Partial Class frmFormLetters
         Me.richEditToggleFontSubscriptItem = New DevExpress.XtraRichEdit.UI.ToggleFontSubscriptItem() With {.Name = "richEditToggleFontSubscriptItem", .Caption = "Toggle Font Subscript"}
         Me.richEditChangeTextCaseItem = New DevExpress.XtraRichEdit.UI.ChangeTextCaseItem() With {.Name = "richEditChangeTextCaseItem", .Caption = "Change Text Case"}
         Me.richEditMakeTextUpperCaseItem = New DevExpress.XtraRichEdit.UI.MakeTextUpperCaseItem() With {.Name = "richEditMakeTextUpperCaseItem", .Caption = "Make Text Upper Case"}
+        Me.richEditControl = New DevExpress.XtraRichEdit.RichEditControl() With {.Name = "richEditControl", .Dock = System.Windows.Forms.DockStyle.Fill}
         Me.designerBarManager = New DevExpress.XtraReports.UserDesigner.XRDesignBarManager(Me.components)
         CType(Me.designerBarManager, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -95,6 +96,32 @@ Partial Class frmFormLetters
         Me.designerZoomBarEditItem.Edit = Me.designerRepositoryComboBox2
         Me.richEditChangeFontNameItem.Edit = Me.richEditRepositoryFontEdit
         Me.richEditChangeFontSizeItem.Edit = Me.richEditRepositoryFontSizeEdit
+        Me.richEditFileNewItem.RichEditControl = Me.richEditControl
+        Me.richEditFileOpenItem.RichEditControl = Me.richEditControl
+        Me.richEditFileSaveItem.RichEditControl = Me.richEditControl
+        Me.richEditFileSaveAsItem.RichEditControl = Me.richEditControl
+        Me.richEditQuickPrintItem.RichEditControl = Me.richEditControl
+        Me.richEditPrintItem.RichEditControl = Me.richEditControl
+        Me.richEditPrintPreviewItem.RichEditControl = Me.richEditControl
+        Me.richEditUndoItem.RichEditControl = Me.richEditControl
+        Me.richEditRedoItem.RichEditControl = Me.richEditControl
+        Me.richEditCutItem.RichEditControl = Me.richEditControl
+        Me.richEditCopyItem.RichEditControl = Me.richEditControl
+        Me.richEditPasteItem.RichEditControl = Me.richEditControl
+        Me.richEditChangeFontNameItem.RichEditControl = Me.richEditControl
+        Me.richEditChangeFontSizeItem.RichEditControl = Me.richEditControl
+        Me.richEditChangeFontColorItem.RichEditControl = Me.richEditControl
+        Me.richEditChangeFontBackColorItem.RichEditControl = Me.richEditControl
+        Me.richEditToggleFontBoldItem.RichEditControl = Me.richEditControl
+        Me.richEditToggleFontItalicItem.RichEditControl = Me.richEditControl
+        Me.richEditToggleFontUnderlineItem.RichEditControl = Me.richEditControl
+        Me.richEditToggleFontDoubleUnderlineItem.RichEditControl = Me.richEditControl
+        Me.richEditToggleFontStrikeoutItem.RichEditControl = Me.richEditControl
+        Me.richEditToggleFontDoubleStrikeoutItem.RichEditControl = Me.richEditControl
+        Me.richEditToggleFontSuperscriptItem.RichEditControl = Me.richEditControl
+        Me.richEditToggleFontSubscriptItem.RichEditControl = Me.richEditControl
+        Me.richEditChangeTextCaseItem.RichEditControl = Me.richEditControl
+        Me.richEditMakeTextUpperCaseItem.RichEditControl = Me.richEditControl
         Me.designerDockControl1.Dock = System.Windows.Forms.DockStyle.Top
         Me.designerDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.designerDockControl3.Dock = System.Windows.Forms.DockStyle.Left
@@ -103,7 +130,7 @@ Partial Class frmFormLetters
         'frmFormLetters
         '
         Me.ClientSize = New System.Drawing.Size(900, 620)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.designerDockControl4, Me.designerDockControl3, Me.designerDockControl2, Me.designerDockControl1})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.richEditControl, Me.designerDockControl4, Me.designerDockControl3, Me.designerDockControl2, Me.designerDockControl1})
         Me.IsMdiContainer = True
         Me.Name = "frmFormLetters"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -164,6 +191,7 @@ Partial Class frmFormLetters
     Friend WithEvents xrDesignMdiController As DevExpress.XtraReports.UserDesigner.XRDesignMdiController
     Friend WithEvents xtraTabbedMdiManager As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager
     Friend WithEvents designerBarManager As DevExpress.XtraReports.UserDesigner.XRDesignBarManager
+    Friend WithEvents richEditControl As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents richEditCommonBar As DevExpress.XtraRichEdit.UI.CommonBar
     Friend WithEvents richEditFileNewItem As DevExpress.XtraRichEdit.UI.FileNewItem
     Friend WithEvents richEditFileOpenItem As DevExpress.XtraRichEdit.UI.FileOpenItem

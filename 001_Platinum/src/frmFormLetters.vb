@@ -17,10 +17,13 @@ Partial Public Class frmFormLetters
     End Sub
 
     ''' <summary>
-    ''' The form is the container the letter designer opens its design windows in.
+    ''' The form is the container the letter designer opens its design windows in. The letter the
+    ''' program options keep (title and body) opens in its editor, for the text bars to edit and print.
     ''' </summary>
     Private Sub frmFormLetters_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         xrDesignMdiController.ContainerControl = Me
+        Me.Text = "Form Letters - " & GetSetting(applicationName, "Letters", "Title", "")
+        richEditControl.Text = GetSetting(applicationName, "Letters", "Body", "")
     End Sub
 
 End Class

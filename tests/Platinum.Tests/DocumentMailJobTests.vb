@@ -165,4 +165,31 @@ Public Class DocumentMailJobTests
         Assert.Contains("PlatinumErrorLog.txt", seen)
         Assert.False(File.Exists("PlatinumErrorLog.txt"))
     End Sub
+
+    <Fact>
+    Public Sub PatientLettersButtonOpensTheLetterOfTheOptionsToEditAndPrint()
+        Dim opts = Global.Platinum.My.MyProject.Forms.frmOptions
+        Answered(Sub() opts.Show())
+        opts.txtSystemName.Text = "Clinic" : opts.txtRingTime.Text = "5" : opts.txtStamp.Text = "S"
+        opts.txtLetterTitle.Text = "Recall"
+        opts.txtLetterBody.Text = "Your check-up is due."
+        Answered(Sub() opts.btnUpdate.PerformClick())
+        opts.Close()
+        Dim main = MainWithPatient()
+        Assert.Same(main.tabPatientGeneral, main.cmdPatientLetters.Parent)
+        Assert.Same(main.tabPatientGeneral, main.cmdPatientDoctorsLetters.Parent)
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral ' a hidden button takes no click
+        Answered(Sub() main.cmdPatientLetters.PerformClick())
+        main.Hide()
+        Dim f = Global.Platinum.My.MyProject.Forms.frmFormLetters
+        Assert.Equal("Form Letters - Recall", f.Text)
+        Assert.Equal("Your check-up is due.", f.richEditControl.Text)
+        f.richEditControl.TextBox.Select(0, 4)
+        f.richEditMakeTextUpperCaseItem.PerformClick()
+        Assert.Equal("YOUR check-up is due.", f.richEditControl.Text)
+        ' The print preview opens (with no printer here, the printing system's own error box too).
+        Assert.NotEmpty(Answered(Sub() f.richEditPrintPreviewItem.PerformClick()))
+        f.Close()
+    End Sub
 End Class
