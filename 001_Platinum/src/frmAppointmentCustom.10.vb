@@ -97,7 +97,8 @@ Partial Public Class frmAppointmentCustom
     End Function
 
     ''' <summary>
-    ''' With the e-mail reminder ticked, the appointment goes on the patients' e-mail reminder list.
+    ''' With the e-mail reminder ticked, the appointment goes on the patients' e-mail reminder list
+    ''' and its confirmation is mailed to the patient through the server of the e-mail options.
     ''' </summary>
     Private Sub SendAppointmentNotifs(ByVal blnSend As Boolean, ByVal intAppointmentId As Integer)
         If Not blnSend OrElse intAppointmentId = 0 Then Exit Sub
@@ -111,6 +112,27 @@ Partial Public Class frmAppointmentCustom
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         gConnection.Close()
+
+        Dim objAppointment As New clsAppointment
+        objAppointment.GetAppointmentByUniqueID(intAppointmentId)
+        Dim options As New clsEmailOptions
+        options.GetEmailOptions()
+        ' The options hold server|port|username|password, as frmEmail reads them.
+        Dim settings() As String = ("" & clsSecurity.DecryptString(options.EmailLicense, gEncryptionKey)).Split("|"c)
+        If settings.Length < 4 OrElse Trim("" & objAppointment.Email) = "" Then Exit Sub
+        Dim smtp As New OSSMTP_Plus.SMTPSession
+        With smtp
+            .Server = settings(0)
+            .Port = CInt(settings(1))
+            .Username = settings(2)
+            .Password = settings(3)
+            .AuthenticationType = OSSMTP_Plus.SMTPSession.authentication_type.AuthLogin
+            .MailFrom = options.ReplyAddress
+            .SendTo = objAppointment.Email
+            .MessageSubject = options.Subject
+            .MessageText = "Dear " & objAppointment.PatientName & "," & vbCrLf & options.Message & vbCrLf & vbCrLf & objAppointment.AppointmentStartDate & vbCrLf & vbCrLf & options.Signature & vbCrLf & vbCrLf & options.Disclaimer
+            .SendEmail()
+        End With
     End Sub
 
     ' The program has no SMS gateway, so the text messages have nowhere to go.

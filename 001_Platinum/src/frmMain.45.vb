@@ -296,6 +296,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub mnuEmailReminders_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuSendEmailReminders.ItemClick
+        ' frmEmail lists the reminders due and mails them once its timer starts the send.
+        FormAlreadyOpen(frmEmail, True)
+        frmEmail.Show()
         Dim StartDate As DateTime
         Dim EndDate As DateTime
         Dim EmailOptions As New clsEmailOptions

@@ -39,6 +39,8 @@ Partial Public Class frmMain
         frmReportDates.deTo.DateTime = Today
         frmReportDates.ceTo.Text = GetLocalResourceObject("str_SendPatientRemindersforToday")
         frmReportDates.Text = GetLocalResourceObject("str_Todaysreminders")
+        ' OK sends the day's reminders again through frmEmail.
+        frmReportDates.txtSource.Text = "Re Send Reminders"
     End Sub
 
     Private Sub sendEmailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailRemindersToolStripMenuItem.Click, mnuEmailRemindersReport.ItemClick

@@ -36,6 +36,9 @@ Public Class frmReportDates
                 PrintGene(GetMonthNumber(cboMonth.Text))
             Case "Print Charity"
                 PrintCharity()
+            Case "Re Send Reminders"
+                FormAlreadyOpen(frmEmail, True)
+                frmEmail.Show()
         End Select
         Me.Close()
     End Sub

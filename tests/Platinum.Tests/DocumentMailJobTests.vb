@@ -192,4 +192,24 @@ Public Class DocumentMailJobTests
         Assert.NotEmpty(Answered(Sub() f.richEditPrintPreviewItem.PerformClick()))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub RemindersMenuOpensTheReminderSenderWithTheDaysAppointments()
+        Dim pid = CInt(Sql("INSERT INTO Patient (FirstName, LastName, Email, HomePhone) VALUES ('Ann', 'Rowe', 'ann@example.com', '5551234567'); SELECT SCOPE_IDENTITY()"))
+        Sql("INSERT INTO Appointments (StartDate, PatientId, ResourceID) VALUES (@p0, @p1, 0)", Today.AddHours(9), pid)
+        Dim main = MainWithPatient()
+        Answered(Sub() main.mnuSendEmailReminders.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmEmail
+        f.Timer1.Enabled = False
+        Assert.Equal("Ann Rowe", f.gwEmail.GetRowCellValue(0, "Patient_name"))
+        f.Close()
+
+        Answered(Sub() main.mnuReSendReminderEmails.PerformClick())
+        Answered(Sub() Global.Platinum.My.MyProject.Forms.frmReportDates.btnUpdate.PerformClick())
+        f = Global.Platinum.My.MyProject.Forms.frmEmail
+        Assert.True(f.Visible)
+        f.Timer1.Enabled = False
+        Assert.Equal(1, f.gwEmail.RowCount)
+        f.Close()
+    End Sub
 End Class
