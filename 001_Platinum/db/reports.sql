@@ -2,16 +2,15 @@
 -- dsPatientAlertsActive), over the tables of schema.sql. AppointmentStatuses names the values of
 -- Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...).
 
+-- The rows of frmAppointmentHistory's grid (vAppointmentHistoryGrid), with the patient's name and address.
 CREATE VIEW dbo.vAppointmentHistoryReport AS
-SELECT a.PatientId, ISNULL(p.FirstName, '') + ' ' + ISNULL(p.LastName, '') AS FullName,
-       a.StartDate, a.EndDate, ISNULL(s.StatusName, '') AS Status, ISNULL(a.Location, '') AS Location,
-       ISNULL(r.Provider, '') AS Provider, ISNULL(u.LoginName, '') AS EnteredBy, p.Address1 AS Address,
+SELECT g.PatientId, ISNULL(p.FirstName, '') + ' ' + ISNULL(p.LastName, '') AS FullName,
+       g.tiStartDate AS StartDate, g.tiEndDate AS EndDate, ISNULL(g.Status, '') AS Status, ISNULL(g.Location, '') AS Location,
+       ISNULL(g.chvresource, '') AS Provider, ISNULL(u.LoginName, '') AS EnteredBy, p.Address1 AS Address,
        ISNULL(p.City, '') + ', ' + ISNULL(p.State, '') + ' ' + ISNULL(p.ZipCode, '') AS CityStateZip
-FROM dbo.Appointments a
-JOIN dbo.Patient p ON p.PatientID = a.PatientId
-LEFT JOIN dbo.AppointmentStatuses s ON s.StatusID = a.Status
-LEFT JOIN dbo.providers r ON r.Resource_ID = a.ResourceID
-LEFT JOIN dbo.tblUser u ON u.UserId = a.UserId
+FROM dbo.vAppointmentHistoryGrid g
+JOIN dbo.Patient p ON p.PatientID = g.PatientId
+LEFT JOIN dbo.tblUser u ON u.UserId = g.UserId
 GO
 
 CREATE VIEW dbo.vAppointmentHistoryReportPrevAppt AS

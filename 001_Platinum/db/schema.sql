@@ -276,11 +276,13 @@ CREATE TABLE Appointments (
     Doctors_Dorder int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0
 )
 GO
--- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...).
+-- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...); 1-4 by the codes frmAppointmentHistory's filters use, 0 (none) unnamed.
 CREATE TABLE AppointmentStatuses (
     StatusID int NOT NULL PRIMARY KEY,
     StatusName nvarchar(50) NULL
 )
+GO
+INSERT INTO AppointmentStatuses (StatusID, StatusName) VALUES (1, 'Cancelled'), (2, 'Confirmed'), (3, 'Attended'), (4, 'No Show')
 GO
 CREATE TABLE DOCTORS (
     DoctorId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -318,12 +320,15 @@ CREATE TABLE AppointmentHistory (
     AppointmentStatus int NULL, Deleted bit NOT NULL DEFAULT 0, DeleteReason nvarchar(255) NULL
 )
 GO
--- frmAppointmentHistory's grid columns; the status by name ('Deleted' for a deleted one), as its totals count them.
+-- frmAppointmentHistory's grid columns: the booked appointments, and the deleted ones kept in AppointmentHistory; the
+-- status by name ('Deleted' for a deleted one), as its totals count them. vAppointmentHistoryReport prints these rows.
 CREATE VIEW vAppointmentHistoryGrid AS
-SELECT h.PatientId, h.AppointmentId AS intAppointmentId, h.StartDate AS tiStartDate, h.EndDate AS tiEndDate,
-    CASE WHEN h.Deleted = 1 THEN 'Deleted' ELSE s.StatusName END AS Status, h.Subject AS Location, h.Provider AS chvresource,
-    h.AppointmentStatus, h.Deleted
-FROM AppointmentHistory h LEFT JOIN AppointmentStatuses s ON s.StatusID = h.AppointmentStatus
+SELECT a.PatientId, a.UniqueID AS intAppointmentId, a.StartDate AS tiStartDate, a.EndDate AS tiEndDate,
+    s.StatusName AS Status, a.Location, r.Provider AS chvresource, a.Status AS AppointmentStatus, 0 AS Deleted, a.UserId
+FROM Appointments a LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status LEFT JOIN providers r ON r.Resource_ID = a.ResourceID
+UNION ALL
+SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', h.Subject, h.Provider, h.AppointmentStatus, h.Deleted, NULL
+FROM AppointmentHistory h WHERE h.Deleted = 1
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistory @intPatientId int AS
 SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId ORDER BY tiStartDate DESC;
@@ -439,7 +444,7 @@ GO
 CREATE VIEW vAlerts AS
 SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
     a.intToUser AS ToUser, a.bitActive AS Alert, a.dtmAlertDate AS AlertStart, a.dtmAlertEnd AS AlertEnd,
-    ap.StartDate AS ApptStart, ap.EndDate AS ApptEnd
+    ap.StartDate AS ApptStart, ap.EndDate AS ApptEnd, a.intAlertType AS AlertType
 FROM tblAlerts a LEFT JOIN Appointments ap ON ap.UniqueID = a.intAppointmentID LEFT JOIN providers p ON p.Resource_ID = ap.ResourceID
 GO
 -- frmAlerts: status 1 is a general alert, 4 one for the user in @intAddedBy; @intCenterId is who adds it.

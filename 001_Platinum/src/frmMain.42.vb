@@ -9,11 +9,6 @@ Partial Public Class frmMain
     Private CurrentPage As String = ""
     Private _CurrentCtx As String = ""
 
-    ''' <summary>
-    ''' Unique ID of the appointment that the history, patient alerts and header report handlers use
-    ''' to find the patient. Each handler reads it as it stands at the moment of the click.
-    ''' </summary>
-    Dim _HotID As Integer
     Friend WithEvents cboDoctors As System.Windows.Forms.ComboBox
     Friend WithEvents GridViewIcd As DevExpress.XtraGrid.Views.Grid.GridView
 
@@ -43,9 +38,9 @@ Partial Public Class frmMain
         FormAlreadyOpen(frmAppointmentHistory, True)
         Me.Cursor = Cursors.WaitCursor
         Dim oAppointment As New clsAppointment
-        ' The patient comes from the appointment in _HotID, not from a patient picker, so these
-        ' screens always follow that appointment.
-        oAppointment.GetAppointmentByUniqueID(_HotID)
+        ' The patient comes from the appointment the calendar menu was opened on, not from a patient
+        ' picker, so these screens always follow that appointment.
+        oAppointment.GetAppointmentByUniqueID(AppointmentID)
         Dim _PatientId As Integer = oAppointment.PatientId
         frmAppointmentHistory.GetAllAppointmentHistoryAll(_PatientId)
         frmAppointmentHistory.txtPId.Text = _PatientId
@@ -83,7 +78,7 @@ Partial Public Class frmMain
         FormAlreadyOpen(frmPatientAlerts, True)
         Me.Cursor = Cursors.WaitCursor
         Dim oAppointment As New clsAppointment
-        oAppointment.GetAppointmentByUniqueID(_HotID)
+        oAppointment.GetAppointmentByUniqueID(AppointmentID)
         frmPatientAlerts.Show()
         GetAllPatientAlerts(oAppointment.PatientId)
         frmPatientAlerts.lblPatient.Text = oAppointment.PatientName
@@ -93,12 +88,20 @@ Partial Public Class frmMain
 
 #Region "Patient Header Report"
 
-    Private Sub barbtnPatientHeaderReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PatientHeaderToolStripMenuItem.Click, mnuPatientHeader.ItemClick
+    Private Sub barbtnPatientHeaderReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PatientHeaderToolStripMenuItem.Click
         Dim objAppointment As New clsAppointment
-        objAppointment.GetAppointmentByUniqueID(_HotID)
+        objAppointment.GetAppointmentByUniqueID(AppointmentID)
         Dim _PatientId As Integer = objAppointment.PatientId
         frmPatientsForReports.PatientHeaderReport(_PatientId)
 
+    End Sub
+
+    ' From the Reports menu the patient is picked in the report patient chooser; its OK runs the
+    ' report its source names.
+    Private Sub mnuPatientHeader_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPatientHeader.ItemClick, mnuMasterPatientList.ItemClick
+        FormAlreadyOpen(frmPatientsForReports, True)
+        frmPatientsForReports.Show()
+        frmPatientsForReports.txtSource.Text = If(e.Item Is mnuMasterPatientList, "MasterPatientList", "PHReport")
     End Sub
 #End Region
 
@@ -272,6 +275,11 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
+    Private Sub mnuScheduleReportMonth_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuScheduleReportMonth.ItemClick
+        FormAlreadyOpen(frmReportMonth, True)
+        frmReportMonth.Show()
+    End Sub
+
     Private Sub mnuTodaysApptsAll_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTodaysApptsAll.ItemClick
         Me.Cursor = Cursors.WaitCursor
         ShowTodaysApptsAllResources()
@@ -291,14 +299,15 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub mnuApptsResourceGrp_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuApptsResourceGrp.ItemClick
+    Private Sub mnuApptsResourceGrp_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuApptsResourceGrp.ItemClick, mnuAllResourceRptPages.ItemClick
         Me.Cursor = Cursors.WaitCursor
         ShowTodaysApptsAllResourcesAlternate()
         Me.Cursor = Cursors.Default
     End Sub
 
-    ' The transportation and alerts reports run over today, 12:00 AM to 11:59 PM as frmReportDates
-    ' takes a day; the keys are those each report's Select Case takes.
+    ' The transportation reports run over today, 12:00 AM to 11:59 PM as frmReportDates takes a day;
+    ' the alerts reports over the dates chosen in frmReportDates. The keys are those each report's
+    ' Select Case takes.
     Private Sub mnuTransAllRes_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuTransAllRes.ItemClick
         ShowTransportationReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(142384))
     End Sub
@@ -307,21 +316,30 @@ Partial Public Class frmMain
         ShowTransportationReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(211490))
     End Sub
 
-    Private Sub mnuUserAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuUserAlerts.ItemClick
-        ShowAlertsReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(136757))
-    End Sub
-
-    Private Sub mnuGeneralAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuGeneralAlerts.ItemClick
-        ShowAlertsReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(211495))
-    End Sub
-
-    Private Sub mnuAppointmentAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAppointmentAlerts.ItemClick
-        ShowAlertsReport(Today, Today.AddDays(1).AddMinutes(-1), StringResources.GetString(52141))
+    Private Sub mnuAlerts_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuUserAlerts.ItemClick, mnuGeneralAlerts.ItemClick, mnuAppointmentAlerts.ItemClick
+        FormAlreadyOpen(frmReportDates, True)
+        frmReportDates.Show()
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
+        frmReportDates.Text = e.Item.Caption
+        frmReportDates.txtSource.Text = e.Item.Caption
     End Sub
 
     Private Sub mnuBirthdayReport_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuBirthdayReport.ItemClick
         ' The birthdays of this month.
         ShowPatientBirthdayReport(Today.Month)
+    End Sub
+
+    Private Sub mnuBirthdayLabels_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuBirthdayLabels.ItemClick
+        ' This month's birthdays, filled as the birthday report fills them, on mailing labels.
+        Dim birthdays As New dsAppointmentHistory.vPatientBirthdayReportDataTable
+        Call New dsAppointmentHistoryTableAdapters.vPatientBirthdayReportTableAdapter().Fill(birthdays, Today.Month)
+        Dim xrReport As New Labels
+        xrReport.DataSource = birthdays
+        xrReport.XrLabel34.DataBindings.Add("Text", birthdays, "FullName")
+        xrReport.XrLabel50.DataBindings.Add("Text", birthdays, "PatientAddress")
+        xrReport.XrLabel19.DataBindings.Add("Text", birthdays, "CityStateZip")
+        xrReport.ShowPreview()
     End Sub
 
 #End Region

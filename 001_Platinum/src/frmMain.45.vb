@@ -366,6 +366,7 @@ Partial Public Class frmMain
         frmReportDates.txtDays.Visible = True
         frmReportDates.txtDays.Text = ""
         frmReportDates.Text = ""
+        frmReportDates.txtSource.Text = "Report Days"
     End Sub
 
 End Class

@@ -138,8 +138,9 @@ Partial Public Class frmMain
         frmAppointmentHistory.txtPId.Text = CStr(intPatient)
 
         frmAppointmentHistory.Show()
-        ' The label is filled after Show so the history form displays the patient's name and DOB.
-        frmAppointmentHistory.lblPatient.Text = "" & Me.txtFirstName.Text & " " & Me.txtLastName.Text & " - " & Me.txtDOB.Text
+        ' The label is filled after Show so the history form displays the picked patient's name (the
+        ' list pads names to 25 characters before the phone).
+        frmAppointmentHistory.lblPatient.Text = Trim(Strings.Left(cboPatients.Text, 25))
 
         Me.Cursor = Cursors.Default
 

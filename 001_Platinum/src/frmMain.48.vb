@@ -181,11 +181,11 @@ Partial Public Class frmMain
 
     Private Sub btnReports1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientReports.Click, ReportsToolStripMenuItem.Click
 
-        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
+        If Me.cboPatients.Text = "" Or Me.cboPatients.Text = GetSQL(60093) Then
             Exit Sub
         End If
 
-        Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
+        Dim id As Integer = CInt(DirectCast(Me.cboPatients.SelectedItem, Combo_Item).Item_Value)
         Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
 
         FormAlreadyOpen(frmReportSelector, True)

@@ -1513,6 +1513,7 @@ Partial Class frmMain
         Me.mnuPrintScheduleCurrentView = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuPrintScheduleCurrentView", .Caption = "Print Schedule Current View"}
         Me.mnuScheduleReportDayView = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuScheduleReportDayView", .Caption = "Schedule Report Day View"}
         Me.mnuScheduleReportWeek = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuScheduleReportWeek", .Caption = "Schedule Report Week"}
+        Me.mnuScheduleReportMonth = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuScheduleReportMonth", .Caption = "Schedule Report Month"}
         Me.mnuReportCurrentView = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuReportCurrentView", .Caption = "Report Current View"}
         Me.lblQVOtherPhone = New Label With {.Name = "lblQVOtherPhone", .Text = "QV Other Phone"}
         Me.grpInsurance = New DevExpress.XtraEditors.GroupControl With {.Name = "grpInsurance", .Text = "Insurance"}
@@ -1540,6 +1541,7 @@ Partial Class frmMain
         Me.bbThemeAsphalt = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbThemeAsphalt", .Caption = "Theme Asphalt"}
         Me.mnuPatientReports = New DevExpress.XtraBars.BarSubItem With {.Name = "mnuPatientReports", .Caption = "Patient Reports"}
         Me.mnuPatientHeader = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuPatientHeader", .Caption = "Patient Header"}
+        Me.mnuMasterPatientList = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuMasterPatientList", .Caption = "Master Patient List"}
         Me.btnPin = New Button With {.Name = "btnPin", .Text = "Pin"}
         Me.txtQVPatientRemarks = New TextBox With {.Name = "txtQVPatientRemarks"}
         Me.bbRightSpacer = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbRightSpacer", .Caption = "Right Spacer"}
@@ -4048,9 +4050,9 @@ Partial Class frmMain
         Links(Me.mnuReminders.LinksPersistInfo, Me.mnuSendEmailReminders, Me.mnuReSendReminderEmails, Me.mnuReminderCallList)
         Links(Me.BarSubItem5.LinksPersistInfo, Me.mnuCreateEmailCampaign, Me.mnuEditEmailCampaign)
         Links(Me.bbReports.LinksPersistInfo, Me.mnuScheduleReports, Me.mnuTodaysApptRpts, Me.mnuPatientReports, Me.mnuMiscReports, Me.mnuAlertRpts, Me.mnuBirthdayRpts, Me.mnuRemindersReports, Me.BarSubItem3, Me.bbDataCentr, Me.btnCalendarAppointmentItem)
-        Links(Me.mnuScheduleReports.LinksPersistInfo, Me.mnuPrintScheduleCurrentView, Me.mnuScheduleReportDayView, Me.mnuScheduleReportWeek, Me.mnuReportCurrentView, Me.mnuReportDays)
+        Links(Me.mnuScheduleReports.LinksPersistInfo, Me.mnuPrintScheduleCurrentView, Me.mnuScheduleReportDayView, Me.mnuScheduleReportWeek, Me.mnuScheduleReportMonth, Me.mnuReportCurrentView, Me.mnuReportDays)
         Links(Me.mnuTodaysApptRpts.LinksPersistInfo, Me.mnuTodaysApptsAll, Me.mnuTodaysApptsAllRpt, Me.mnuApptsResourceGrp, Me.mnuAllResourceRptPages)
-        Links(Me.mnuPatientReports.LinksPersistInfo, Me.mnuPatientHeader)
+        Links(Me.mnuPatientReports.LinksPersistInfo, Me.mnuPatientHeader, Me.mnuMasterPatientList)
         Links(Me.mnuMiscReports.LinksPersistInfo, Me.mnuTransMenu, Me.barbtnDailyAttendance, Me.barbtnGrabLost, Me.barbtnExcessPayment, Me.barbtnReport)
         Links(Me.mnuTransMenu.LinksPersistInfo, Me.mnuTransAllRes, Me.mnuTransPageBreak)
         Links(Me.mnuAlertRpts.LinksPersistInfo, Me.mnuActivePatientAlertsRpt, Me.mnuAppointmentAlerts, Me.mnuGeneralAlerts, Me.mnuUserAlerts)

@@ -346,12 +346,17 @@ Partial Public Class frmMain
         ShowTodaysApptsAllResources()
     End Sub
 
-    ' No report definition or data for these two ships with the program: frmReports opens on its
-    ' own report.
+    ' The patients with no visit between the dates chosen in frmReportDates.
     Private Sub GrabLostReport()
-        LoadReport("")
+        FormAlreadyOpen(frmReportDates, True)
+        frmReportDates.Show()
+        frmReportDates.deFrom.DateTime = Today
+        frmReportDates.deTo.DateTime = Today
+        frmReportDates.Text = "Grab Lost"
+        frmReportDates.txtSource.Text = "Grab Lost"
     End Sub
 
+    ' The program stores no payments: frmReports opens on its own report.
     Private Sub ExcessPaymentReport()
         LoadReport("")
     End Sub

@@ -409,6 +409,7 @@ Partial Public Class frmMain
     Friend WithEvents mnuPrintScheduleCurrentView As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents mnuScheduleReportDayView As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents mnuScheduleReportWeek As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuScheduleReportMonth As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents mnuReportCurrentView As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents lblQVOtherPhone As System.Windows.Forms.Label
     Friend WithEvents grpInsurance As DevExpress.XtraEditors.GroupControl
@@ -436,6 +437,7 @@ Partial Public Class frmMain
     Friend WithEvents bbThemeAsphalt As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents mnuPatientReports As DevExpress.XtraBars.BarSubItem
     Friend WithEvents mnuPatientHeader As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuMasterPatientList As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnPin As System.Windows.Forms.Button
     Friend WithEvents txtQVPatientRemarks As System.Windows.Forms.TextBox
     Friend WithEvents bbRightSpacer As DevExpress.XtraBars.BarButtonItem

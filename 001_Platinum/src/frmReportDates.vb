@@ -36,6 +36,22 @@ Public Class frmReportDates
                 PrintGene(GetMonthNumber(cboMonth.Text))
             Case "Print Charity"
                 PrintCharity()
+            Case "User Alerts"
+                ShowAlertsReport(dFromDate, dToDate, StringResources.GetString(136757))
+            Case "General Alerts"
+                ShowAlertsReport(dFromDate, dToDate, StringResources.GetString(211495))
+            Case "Appointment Alerts"
+                ShowAlertsReport(dFromDate, dToDate, StringResources.GetString(52141))
+            Case "Grab Lost"
+                ShowLostPatientsReport(dFromDate, dToDate)
+            Case "Report Days"
+                ' The calendar's day view shows the number of days typed from the From day, loads
+                ' them, and its day print prints them.
+                frmMain.SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Day
+                frmMain.SchedulerControl1.DayView.DayCount = CInt(Val(txtDays.Text))
+                frmMain.SchedulerControl1.Start = dFromDate
+                frmMain.SchedulerControl1.Refresh()
+                frmMain.ShowDayReport()
         End Select
         Me.Close()
     End Sub

@@ -24,6 +24,11 @@ Public Class frmReportMonth
     End Sub
 
     Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
+        ' The calendar's month view shows the month and year chosen, loads it, and its month print
+        ' prints it.
+        My.Forms.frmMain.SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Month
+        My.Forms.frmMain.SchedulerControl1.Start = New Date(CInt(cboYear.Text), cboMonth.Items.IndexOf(cboMonth.Text) + 1, 1)
+        My.Forms.frmMain.SchedulerControl1.Refresh()
         My.Forms.frmMain.ShowMonthReport()
     End Sub
 End Class

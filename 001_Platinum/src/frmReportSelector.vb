@@ -25,19 +25,18 @@ Public Class frmReportSelector
     End Sub
 
     Private Sub dgvReports_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvReports.CellDoubleClick
-        If frmMain.cAssessor.Text = "" Or _
-            frmMain.cAssessor.Text = "Select a Report" Then
+        If frmMain.cboPatients.Text = "" Or _
+            frmMain.cboPatients.Text = "Select a Report" Then
 
         Else
             ' The report id comes from the main form's patient selector, not from this grid's
             ' hidden column; with no patient chosen there, a double-click does nothing.
-            Dim iReportId As Integer = CType(frmMain.cAssessor.SelectedItem, Combo_Item).Item_Value
+            Dim iReportId As Integer = CType(frmMain.cboPatients.SelectedItem, Combo_Item).Item_Value
 
-            ' Rows are dispatched by their exact display text in the first column, so renaming a
-            ' row's text stops it opening anything.
-            If Me.dgvReports.Item(0, Me.dgvReports.CurrentCellAddress.Y).Value = "Patient Header Report" Then
+            ' Rows are dispatched by the display text frmMain gives them in the first column.
+            If Me.dgvReports.Item(0, Me.dgvReports.CurrentCellAddress.Y).Value = GetSQL(75696) Then
                 frmPatientsForReports.PatientHeaderReport(iReportId)
-            ElseIf Me.dgvReports.Item(0, Me.dgvReports.CurrentCellAddress.Y).Value = "Email Reminders" Then
+            ElseIf Me.dgvReports.Item(0, Me.dgvReports.CurrentCellAddress.Y).Value = GetSQL(70966) Then
                 LoadPatientEmailReminders(iReportId)
             End If
 

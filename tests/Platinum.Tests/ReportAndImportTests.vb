@@ -1,4 +1,4 @@
-' Reports opened from frmMain's report menus on frmReports (H2, H4, H10), the report selector (H12) and the
+' Reports opened from frmMain's report menus on frmReports (H2, H4), the report selector (H12) and the
 ' patient import (J1), over the SQL Server stand-in.
 Public Class ReportAndImportTests
     Implements IClassFixture(Of SqlServerFixture)
@@ -33,22 +33,6 @@ Public Class ReportAndImportTests
         report.Close()
         Assert.Equal({"Latex allergy"}, report.dsPatientAlertsActive.vPatientAlerts.Select(Function(r) r.PatientAlert))
         Assert.Same(report.dsPatientAlertsActive.vPatientAlerts, shown)
-    End Sub
-
-    <Fact>
-    Public Sub GrabLostReportOpensOnTheCompanyHeader()
-        ' Daily attendance takes the today's appointments path above; grab lost, excess payments and the generic report open this one.
-        Sql("INSERT INTO tblCompany (CompanyId, CompanyName, CompanyCity) VALUES (1, 'Bright Smiles', 'Akron')")
-        Assert.Empty(Answered(Sub() mMain.barbtnGrabLost.PerformClick()))
-        Dim report = Global.Platinum.My.MyProject.Forms.frmReports
-        Dim source = Assert.Single(report.ReportViewer1.LocalReport.DataSources)
-        Dim layout = report.ReportViewer1.LocalReport.ReportEmbeddedResource
-        report.Close()
-        Assert.Equal("Bright Smiles", Assert.Single(report.dsCompanyInformation.tblCompany).CompanyName)
-        Assert.Same(report.dsCompanyInformation.tblCompany, source.Value)
-        Using rdl As New IO.StreamReader(GetType(Platinum.frmReports).Assembly.GetManifestResourceStream(layout))
-            Assert.Contains("<DataSet Name=""" & source.Name & """>", rdl.ReadToEnd()) ' the layout ships and names the source
-        End Using
     End Sub
 
     <Fact>

@@ -257,6 +257,42 @@ Module modEmployeePatientReports
             MsgBox(ex.Message)
         End Try
     End Sub
+    ''' <summary>
+    ''' The patients with no appointment from startDate to endDate, as patient header rows, with
+    ''' the company header.
+    ''' </summary>
+    Public Sub ShowLostPatientsReport(ByVal startDate As Date, ByVal endDate As Date)
+        Try
+            frmReports.Show()
+            Dim rdsMain As New Microsoft.Reporting.WinForms.ReportDataSource
+            Dim rdsCompany As New Microsoft.Reporting.WinForms.ReportDataSource
+
+            rdsMain.Name = "daTableEncounterHeader"
+            rdsMain.Value = frmReports.dsEncounterHeader.vPatientEncounterHeaderReport
+            rdsCompany.Name = "daTableCompany"
+            rdsCompany.Value = frmReports.DsCompanyInformation.tblCompany
+
+            frmReports.TblCompanyTableAdapter.Fill(frmReports.DsCompanyInformation.tblCompany)
+
+            Dim da As New SqlClient.SqlDataAdapter("SELECT * FROM vPatientEncounterHeaderReport v WHERE NOT EXISTS " &
+                "(SELECT 1 FROM Appointments a WHERE a.PatientId = v.PatientId AND a.StartDate BETWEEN @StartDate AND @EndDate)", gConnection)
+            da.SelectCommand.Parameters.AddWithValue("@StartDate", startDate)
+            da.SelectCommand.Parameters.AddWithValue("@EndDate", endDate)
+            frmReports.dsEncounterHeader.vPatientEncounterHeaderReport.Clear()
+            da.Fill(frmReports.dsEncounterHeader.vPatientEncounterHeaderReport)
+
+            frmReports.ReportViewer1.LocalReport.DataSources.Clear()
+            frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsMain)
+            frmReports.ReportViewer1.LocalReport.DataSources.Add(rdsCompany)
+
+            frmReports.ReportViewer1.LocalReport.ReportEmbeddedResource = "Platinum.rptLostPatients.rdlc"
+            frmReports.ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
+
+            frmReports.ReportViewer1.RefreshReport()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
 
 End Module
 End Namespace
