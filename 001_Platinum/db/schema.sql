@@ -444,7 +444,7 @@ GO
 CREATE VIEW vAlerts AS
 SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
     a.intToUser AS ToUser, a.bitActive AS Alert, a.dtmAlertDate AS AlertStart, a.dtmAlertEnd AS AlertEnd,
-    ap.StartDate AS ApptStart, ap.EndDate AS ApptEnd, a.intAlertType AS AlertType
+    ap.StartDate AS ApptStart, ap.EndDate AS ApptEnd
 FROM tblAlerts a LEFT JOIN Appointments ap ON ap.UniqueID = a.intAppointmentID LEFT JOIN providers p ON p.Resource_ID = ap.ResourceID
 GO
 -- frmAlerts: status 1 is a general alert, 4 one for the user in @intAddedBy; @intCenterId is who adds it.

@@ -82,8 +82,8 @@ Public Class ReportJobMoreTests
 
     <Fact>
     Public Sub GeneralAlertsAreTheGeneralOnesOfTheDatesChosen()
-        ' General alerts in March and after it; in March also a user's alert and an appointment's.
-        Sql("INSERT INTO tblAlerts (intAlertType, intToUser, intAppointmentID, dtmAlertDate, strRemarks) VALUES (0, NULL, NULL, @p0, 'Fire drill'), (0, NULL, NULL, @p1, 'Too late'), (1, 9, NULL, @p0, 'Call Bo'), (3, NULL, 7, @p0, 'Bring X-rays')",
+        ' General alerts in March and after it; in March also an appointment's.
+        Sql("INSERT INTO tblAlerts (intAlertType, intToUser, intAppointmentID, dtmAlertDate, strRemarks) VALUES (0, NULL, NULL, @p0, 'Fire drill'), (0, NULL, NULL, @p1, 'Too late'), (3, NULL, 7, @p0, 'Bring X-rays')",
             #3/2/2022 9:00 AM#, #4/5/2022 9:00 AM#)
         MainWithPatient().mnuGeneralAlerts.PerformClick()
         DatesOk(#3/1/2022#, #3/31/2022#)

@@ -160,7 +160,7 @@ Namespace dsAlertsTableAdapters
             Me._commandCollection(2).Connection = Me.Connection
             Me._commandCollection(2).CommandText = "SELECT ApptID, PtID, Provider, Subj, Note, ToUser, Alert, AlertStart, AlertEnd, Ap"& _ 
                 "ptStart, ApptEnd FROM dbo.vAlerts where (AlertStart between @StartDate and @EndD"& _ 
-                "ate) and ApptID is null and AlertType = 0"
+                "ate) and ApptID is null"
             Me._commandCollection(2).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@StartDate", Global.System.Data.SqlDbType.SmallDateTime, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "AlertStart", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EndDate", Global.System.Data.SqlDbType.SmallDateTime, 4, Global.System.Data.ParameterDirection.Input, 0, 0, "AlertStart", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
