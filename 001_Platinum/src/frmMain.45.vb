@@ -118,7 +118,7 @@ Partial Public Class frmMain
         End If
 
         nowtime = TimeValue(Now)
-        currentnowtime = nowtime.ToString(Space(11))
+        currentnowtime = nowtime.ToString("HH:mm:ss")
         nownow = Now()
 
 
