@@ -211,6 +211,12 @@ GO
 CREATE PROCEDURE sp_User_Info @key int AS
 SELECT idx, usersName, usersLname, usersFname, usersMname, loginName, email, mobile, fax, branch, activestatus FROM userlist WHERE idx = @key;
 GO
+CREATE PROCEDURE usp_UserLoginNameDupes @login_name nvarchar(50) AS
+SELECT COUNT(*) FROM userlist WHERE loginName = @login_name;
+GO
+CREATE PROCEDURE usp_UserLoginNameDupesUpdate @login_name nvarchar(50), @User_ID int AS
+SELECT COUNT(*) FROM userlist WHERE loginName = @login_name AND idx <> @User_ID;
+GO
 CREATE TABLE user_Locations (
     Key_value int NOT NULL,
     Location nvarchar(100) NULL
@@ -276,6 +282,15 @@ CREATE TABLE Appointments (
     Doctors_Dorder int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0
 )
 GO
+-- Deleted appointments as they were, with the reason given (frmMain's Delete Appointment).
+CREATE TABLE DeletedAppointments (
+    DeletedAppointmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    UniqueID int NOT NULL, StartDate datetime NULL, EndDate datetime NULL, AllDay bit NULL,
+    Subject nvarchar(255) NULL, Description nvarchar(max) NULL, Status int NULL, Label int NULL, ResourceID bigint NULL,
+    PatientId bigint NULL, UserId int NULL, DateEntered datetime NULL, Transportation bit NULL, RecurrenceId int NULL,
+    LocationId int NULL, ReasonToDelete nvarchar(50) NOT NULL, AccountID int NULL, DateDeleted datetime NOT NULL DEFAULT (GETDATE())
+)
+GO
 -- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...).
 CREATE TABLE AppointmentStatuses (
     StatusID int NOT NULL PRIMARY KEY,
@@ -289,14 +304,20 @@ CREATE TABLE DOCTORS (
     Dorder int NULL
 )
 GO
+-- The calendar's labels: an appointment's Label is its category's position in CategoryID order (from 0).
 CREATE TABLE AppointmentCategories (
     CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     Category nvarchar(100) NOT NULL,
-    Color int NOT NULL DEFAULT 0
+    Color int NOT NULL DEFAULT 0,
+    Duration int NOT NULL DEFAULT 0,
+    DefaultCategory bit NOT NULL DEFAULT 0
 )
 GO
 CREATE PROCEDURE qsp_d_GetAppointmentCategory @Label int = NULL AS
-SELECT CategoryID, Category, Color FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label;
+SELECT CategoryID, Category, Color, Duration, DefaultCategory FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label ORDER BY CategoryID;
+GO
+CREATE PROCEDURE usp_DeleteAppointmentCategory @CategoryID int AS
+DELETE FROM AppointmentCategories WHERE CategoryID = @CategoryID;
 GO
 CREATE PROCEDURE qsp_s_GetAppointmentByUniqueID @UniqueId int AS
 SELECT a.UniqueID, a.Type, a.StartDate, a.EndDate, a.AllDay, a.Subject, a.Location, a.Description, a.Status, a.Label,
@@ -887,6 +908,10 @@ CREATE TABLE tblInsuranceCo (
 GO
 CREATE PROCEDURE usp_Select_Concurrent_Data @ikey int AS
 SELECT * FROM tblInsuranceCo WHERE [key] = @ikey;
+GO
+-- frmInsuranceCompany's pick list (A.CommonModule.FillComboBox "tblInsuranceCo").
+CREATE PROCEDURE tblInsuranceCo_S @user_id int = NULL AS
+SELECT [key], tblInsuranceCo FROM tblInsuranceCo ORDER BY tblInsuranceCo;
 GO
 CREATE TABLE Insurance_Plan (
     PlanID int IDENTITY(1,1) NOT NULL PRIMARY KEY,

@@ -135,12 +135,11 @@ Module StringLookups
 End Module
 
 ''' <summary>
-''' The strings the code reads by key: their resource file is not in the source either, so every
-''' key gives an empty string.
+''' The strings the code reads by key: the project's resources (A/Resources.resx).
 ''' </summary>
 Public NotInheritable Class KeyedStrings
     Public Function GetString(ByVal key As String) As String
-        Return String.Empty
+        Return Global.A.Resources.ResourceManager.GetString(key)
     End Function
 End Class
 

@@ -104,8 +104,9 @@ namespace DevExpress.XtraScheduler.UI
         public AppointmentLabelEdit() { DropDownStyle = ComboBoxStyle.DropDownList; }
         protected override RepositoryItemComboBox CreateProperties() => new RepositoryItemAppointmentLabel();
         public new RepositoryItemAppointmentLabel Properties => (RepositoryItemAppointmentLabel)base.Properties;
-        public SchedulerStorage Storage { get => storage; set { storage = value; Items.Clear(); if (value != null) foreach (var l in value.Appointments.Labels) Items.Add(l); } }
-        public AppointmentLabel Label { get => SelectedItem as AppointmentLabel; set => SelectedIndex = value == null ? -1 : Items.IndexOf(value); }
+        AppointmentLabel label; // the label set before the storage lists them, as the edit value keeps it
+        public SchedulerStorage Storage { get => storage; set { storage = value; Items.Clear(); if (value != null) foreach (var l in value.Appointments.Labels) Items.Add(l); Label = label; } }
+        public AppointmentLabel Label { get => SelectedItem as AppointmentLabel; set { label = value; SelectedIndex = value == null ? -1 : Items.IndexOf(value); } }
     }
 
     public class AppointmentStatusEdit : ComboBoxEdit
