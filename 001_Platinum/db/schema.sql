@@ -860,6 +860,10 @@ GO
 CREATE PROCEDURE GetReferringProviders @pResourceNumber int AS
 SELECT * FROM ReferringProviders WHERE ResourceNumber = @pResourceNumber;
 GO
+-- The stored row, beside the edited one in frmReferringProvider's list of changes.
+CREATE PROCEDURE spGetHistoryReferringProviders @RefPrvID int AS
+SELECT * FROM ReferringProviders WHERE ResourceNumber = @RefPrvID;
+GO
 CREATE PROCEDURE spLKUP_REFERRINGPROVIDER @REFERRINGPROVIDERNAME nvarchar(100) AS
 SELECT * FROM CityStateZip WHERE ZipCode IN (SELECT ZipCode FROM ReferringProviders WHERE ReferringProviderName LIKE @REFERRINGPROVIDERNAME + '%');
 GO

@@ -21,52 +21,52 @@ Public NotInheritable Class ResourceSQL
 End Class
 
 ''' <summary>
-''' The resource names frmReferringProvider reads its table names, procedure names and messages by.
+''' The resources frmReferringProvider reads its table names, procedure names and messages by.
 ''' </summary>
 Public NotInheritable Class RESX
     Public Shared ReadOnly Property ReferringProviders As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("ReferringProviders")
         End Get
     End Property
     Public Shared ReadOnly Property DB_Update As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("DB_Update")
         End Get
     End Property
     Public Shared ReadOnly Property WithAudit As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("WithAudit")
         End Get
     End Property
     Public Shared ReadOnly Property NO As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("NO")
         End Get
     End Property
     Public Shared ReadOnly Property APPDATA_UPDATE_REJECTED As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("APPDATA_UPDATE_REJECTED")
         End Get
     End Property
     Public Shared ReadOnly Property MODULE_MIX As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("MODULE_MIX")
         End Get
     End Property
     Public Shared ReadOnly Property ReferringProviderMix As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("ReferringProviderMix")
         End Get
     End Property
     Public Shared ReadOnly Property HistoryReferringProviders As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("HistoryReferringProviders")
         End Get
     End Property
     Public Shared ReadOnly Property SP_getHistoryReferringProviders As String
         Get
-            Return String.Empty
+            Return Global.A.Resources.ResourceManager.GetString("SP_getHistoryReferringProviders")
         End Get
     End Property
 End Class
