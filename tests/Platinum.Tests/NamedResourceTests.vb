@@ -58,7 +58,7 @@ Public Class NamedResourceTests
     End Sub
 
     <Fact>
-    Public Sub DeletedAppointmentIsArchivedWithItsReason()
+    Public Sub DeletedAppointmentIsKeptInTheHistoryWithItsReason()
         Dim id As Integer
         Dim main = MainWithAppointment("Deleted", id)
         Dim captions As New List(Of String)
@@ -77,6 +77,6 @@ Public Class NamedResourceTests
         reason.Stop()
         Assert.Equal({"Delete Appointment"}, captions)
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Appointments WHERE UniqueID = @p0", id)))
-        Assert.Equal("moved away|knee pain|1", CStr(Sql("SELECT ReasonToDelete + '|' + Description + '|' + CAST(Label AS varchar(5)) FROM DeletedAppointments WHERE UniqueID = @p0", id)))
+        Assert.Equal("moved away|Deleted, Jane", CStr(Sql("SELECT DeleteReason + '|' + Subject FROM AppointmentHistory WHERE AppointmentId = @p0 AND Deleted = 1", id)))
     End Sub
 End Class
