@@ -9,8 +9,8 @@ Public Class NamedResourceTests
         UseDatabase(fixture)
     End Sub
 
-    ' The practice's location and categories (the categories written by frmOptions' hidden SQL), a patient's appointment of today
-    ' with the second one, and frmMain started with the appointment clicked.
+    ' The practice's location and categories (the categories are written by frmOptions' hidden SQL),
+    ' a patient's appointment of today with the second one, and frmMain started with it clicked.
     Private Shared Function MainWithAppointment(last As String, ByRef id As Integer) As Global.Platinum.frmMain
         If CInt(Sql("SELECT COUNT(*) FROM AppointmentCategories")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") : Sql("INSERT INTO AppointmentCategories (Category, Color, Duration, DefaultCategory) VALUES ('Visit', -1, 30, 1), ('Urgent', -65536, 15, 0), ('Review', -16776961, 20, 0)")
         Dim start As Date = Today.AddHours(9)
