@@ -271,22 +271,18 @@ CREATE TABLE Appointments (
     PatientId bigint NULL, UserId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()), Transportation bit NULL,
     RecurrenceId int NULL, LocationId int NULL, TransportationRemarks nvarchar(255) NULL, TransportationAddress nvarchar(255) NULL,
     OrigStartDate datetime NULL, OrigEndDate datetime NULL, Alert bit NULL, AlertRemarks nvarchar(255) NULL, AlertActive bit NULL,
-    Appt_id int NULL, Patient_id int NULL, PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL,
-    PatientSurname nvarchar(50) NULL, Start datetime NULL, Published int NULL, ApptEntryTime datetime NULL, DoctorId int NULL,
-    Doctors_Dorder int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0
+    PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL, Published int NOT NULL DEFAULT 0, DoctorId int NULL,
+    Samedaycheck_Email bit NOT NULL DEFAULT 0,
+    -- The reminder call list's names for the calendar's columns (the calendar writes the patient's name as the subject);
+    -- Published is the call's mark (0 unconfirmed, 1 cancelled, 2 confirmed, 3 kept, 4 no-show).
+    Appt_id AS (UniqueID), Patient_id AS (PatientId), PatientSurname AS (Subject), Start AS (StartDate),
+    ApptEntryTime AS (DateEntered), Doctors_Dorder AS (ResourceID)
 )
 GO
 -- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...).
 CREATE TABLE AppointmentStatuses (
     StatusID int NOT NULL PRIMARY KEY,
     StatusName nvarchar(50) NULL
-)
-GO
-CREATE TABLE DOCTORS (
-    DoctorId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    DoctorsShortName nvarchar(50) NULL,
-    TITLE nvarchar(20) NULL,
-    Dorder int NULL
 )
 GO
 CREATE TABLE AppointmentCategories (
@@ -343,7 +339,7 @@ CREATE TABLE appointment (
 )
 GO
 CREATE TABLE Scheduler (
-    AppointmentId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SchedulerId int IDENTITY(1,1) NOT NULL PRIMARY KEY, AppointmentId int NULL,
     AppointmentDate datetime NULL, Confirmed bit NULL, CheckedIn bit NULL, PatientID int NULL, Appointment nvarchar(255) NULL,
     Location nvarchar(100) NULL, Res2 nvarchar(100) NULL, Res1Color nvarchar(20) NULL, Res2Color nvarchar(20) NULL,
     ResourceId int NULL, ConfirmedById int NULL, AppointmentTypeId int NULL, AMA bit NULL, PreviousApptWarning nvarchar(255) NULL,
@@ -355,8 +351,15 @@ GO
 CREATE TABLE Schedule_WaitingList (
     WaitingListId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     PatientID int NULL, ResourceId int NULL, LocationId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()),
-    ExpiryDate datetime NULL, Remarks nvarchar(max) NULL
+    ExpiryDate datetime NULL, Remarks nvarchar(max) NULL, AppointmentType nvarchar(100) NULL, Resource nvarchar(100) NULL
 )
+GO
+-- frmWaitingList's grid (gc_ReportRunSWaitingList): columns 0-6 as it names them, then the ids it hides (7 patient, 8 type, 9 resource, 10 location).
+CREATE PROCEDURE ReportRunSWaitingList AS
+SELECT w.WaitingListId AS ID, ISNULL(p.LastName, '') + ', ' + ISNULL(p.FirstName, '') AS Name, w.AppointmentType, w.Resource AS Provider,
+    w.DateEntered, w.ExpiryDate AS ExpirationDate, w.Remarks AS [Patient Remarks], w.PatientID, t.AppointmentTypeID, w.ResourceId, w.LocationId
+FROM Schedule_WaitingList w LEFT JOIN Patient p ON p.PatientID = w.PatientID LEFT JOIN AppointmentTypes t ON t.AppointmentType = w.AppointmentType
+ORDER BY w.DateEntered;
 GO
 CREATE TABLE SYSTEM_DEFAULTS (
     NumberID int NOT NULL PRIMARY KEY,
@@ -709,6 +712,10 @@ CREATE TABLE providers (
     Value22 decimal(18,2) NULL, Value23 decimal(18,2) NULL, Value24 decimal(18,2) NULL, Value25 decimal(18,2) NULL,
     Value26 decimal(18,2) NULL, Value27 decimal(18,2) NULL, Value28 decimal(18,2) NULL
 )
+GO
+-- The calendar's doctors (Appointments.ResourceID) as the reminder call list reads them.
+CREATE VIEW DOCTORS AS
+SELECT ProviderID AS DoctorId, Provider AS DoctorsShortName, ProviderTitle AS TITLE, Resource_ID AS Dorder FROM providers
 GO
 -- Combo lists of providers and their scopes: key, text.
 CREATE PROCEDURE spDALVIRENGetProviderList AS

@@ -28,7 +28,6 @@ Public Class frmAddWaitingList
         SetComboSelection(cboLocations, "", 0)
         cboResource.SelectedIndex = -1
         cboApptType.SelectedIndex = -1
-        cboLocations.SelectedIndex = -1
         ' The location is preselected by matching the main window's location text.
         cboLocations.Text = frmMain.cboLocations.Text
 
@@ -141,7 +140,7 @@ Public Class frmAddWaitingList
                     Dim dtpResource As SqlParameter = SqlCmd.Parameters.AddWithValue("@Resource", strResource)
 
                     Dim dtpResourceId As SqlParameter = SqlCmd.Parameters.AddWithValue("@ResourceId", intResId)
-                    SqlCmd.Parameters.AddWithValue("@LocId", intApptTypeId)
+                    SqlCmd.Parameters.AddWithValue("@LocId", intLocId)
 
                     If gConnection.State = ConnectionState.Closed Then
                         SqlCmd.Connection.Open()
@@ -316,10 +315,10 @@ Public Class frmAddWaitingList
     Private Function GetLocalSqlCommand(ByVal strKey As String) As String
         Select Case strKey
             Case "strSqlWaitingLstAdd"
-                Return "INSERT INTO Schedule_WaitingList (PatientID, ResourceId, LocationId, ExpiryDate, Remarks) VALUES (@PatIndex, @ResourceId, @LocId, @ExpiryDate, @Remarks)"
+                Return "INSERT INTO Schedule_WaitingList (PatientID, ResourceId, LocationId, ExpiryDate, Remarks, AppointmentType, Resource) VALUES (@PatIndex, @ResourceId, @LocId, @ExpiryDate, @Remarks, @SchedId, @Resource)"
             Case "strSqlWaitingLstUpdate"
                 ' The caller appends the waiting id.
-                Return "UPDATE Schedule_WaitingList SET PatientID = @PatIndex, ResourceId = @ResourceId, LocationId = @LocId, ExpiryDate = @ExpiryDate, Remarks = @Remarks WHERE WaitingListId = "
+                Return "UPDATE Schedule_WaitingList SET PatientID = @PatIndex, ResourceId = @ResourceId, LocationId = @LocId, ExpiryDate = @ExpiryDate, Remarks = @Remarks, AppointmentType = @SchedId, Resource = @Resource WHERE WaitingListId = "
             Case "strSqlReadClinicLocations"
                 Return "SELECT LocationID, Name FROM Locations ORDER BY Name"
         End Select

@@ -228,8 +228,18 @@ Partial Public Class frmAppointmentCustom
         frmTransportation.ShowDialog()
     End Sub
 
+    ' frmTravelAppointment opens on this appointment's dates and times (its dates are fixed there) and
+    ' hands back in Globals the range to clear for the travel; the calendar's other appointments
+    ' within it are deleted.
     Private Sub btnTravel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTravel.Click
+        frmTravelAppointment.dtStart.DateTime = dtDate.DateTime.Date : frmTravelAppointment.timeStart.Time = cmbStartTime.Time
+        frmTravelAppointment.dtEnd.DateTime = dtDateEnd.DateTime.Date : frmTravelAppointment.timeEnd.Time = cmbEndTime.Time
+        Globals.dtStart = Nothing
         frmTravelAppointment.ShowDialog()
+        If Not TypeOf Globals.dtStart Is Date Then Exit Sub
+        For Each apt As Appointment In Me.Appointments.Items.Where(Function(a) a IsNot Me.editedAppointment AndAlso a.Start >= CDate(Globals.dtStart) AndAlso a.End <= CDate(Globals.dtEnd)).ToList()
+            Me.Appointments.Remove(apt)
+        Next
     End Sub
 #End Region
 

@@ -78,11 +78,11 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' The same action is used by btnWaitingList2 to btnWaitingList5. It does nothing while no
-    ''' assessor is chosen or the box shows the text GetSQL(60093).
+    ''' patient is picked or the box shows the text GetSQL(60093).
     ''' </summary>
     Private Sub btnWaitingList1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddWaitingList.Click
 
-        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
+        If Me.cboPatients.Text = "" Or Me.cboPatients.Text = GetSQL(60093) Then
             Exit Sub
         End If
 
@@ -90,17 +90,16 @@ Partial Public Class frmMain
 
             ' DirectCast throws unless the selected item is a ComboValue, for example when the
             ' text was typed in. That error is reported by the handler below.
-            Dim id As Integer = CInt(DirectCast(Me.cAssessor.SelectedItem, Combo_Item).Item_Value)
+            Dim id As Integer = CInt(DirectCast(Me.cboPatients.SelectedItem, Combo_Item).Item_Value)
             Dim assid As Integer = id
 
             FormAlreadyOpen(frmAddWaitingList, True)
 
             Call frmAddWaitingList.Show()
 
-            Dim q As String = "" & Me.ejAd.Text & GetSQL(844) & Me.ejAdd.Text & GetSQL(430) & Me.ejTitle.Text
-            ' FindString matches a prefix and ignores case, and it returns -1 when nothing
-            ' matches. In that case the current selection is left as it is.
-            Dim ST As Integer = frmAddWaitingList.cboPatient.FindString(q)
+            ' The patient's id is found in cbopatientIndex, which lists the patients in
+            ' cboPatient's order; -1 (not found) leaves the current selection as it is.
+            Dim ST As Integer = frmAddWaitingList.cbopatientIndex.FindStringExact(CStr(assid))
 
             If ST <> -1 Then
                 frmAddWaitingList.cboPatient.SelectedIndex = ST
@@ -108,7 +107,7 @@ Partial Public Class frmMain
 
             frmAddWaitingList.deExpires.DateTime = Today
 
-            ' The assessor is locked so the new entry stays tied to the one chosen here.
+            ' The patient is locked so the new entry stays tied to the one picked here.
             frmAddWaitingList.cboPatient.Enabled = False
 
 

@@ -29,10 +29,9 @@ Public Class frmTransportation
             Showvar = t.ExecuteScalar()
             gConnection.Close()
             t.Dispose()
-            ' Only a scalar result of 1 counts as success and ends the handler here.
+            ' Only a scalar result of 1 counts as success.
             If Showvar = 1 Then
                 MsgBox("Address successfully added.", MsgBoxStyle.Information, "Transportation")
-                Exit Sub
             End If
 
         Catch ex As Exception
@@ -46,12 +45,28 @@ Public Class frmTransportation
 
         ' The address goes to the transportation address of the appointment form that is open.
         If TypeOf clsFormsLibrary.frmApptCust Is frmAppointmentCustom Then CType(clsFormsLibrary.frmApptCust, frmAppointmentCustom).txtTransportationAddress.Text = cboAddress.Text
+        Me.Close()
 
     End Sub
 
     Private Sub frmTransportation_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        ' cboAddress is Sorted, so "Add New" takes its alphabetical place among the addresses
-        ' rather than staying last.
+        ' The addresses saved for the patient in txtPatientId, then "Add New". cboAddress is Sorted,
+        ' so "Add New" takes its alphabetical place among the addresses rather than staying last.
+        cboAddress.Items.Clear()
+        Dim t As New SqlClient.SqlCommand("SELECT DISTINCT Address FROM PatientAddresses WHERE PatientId = @PatientId", gConnection)
+        t.Parameters.AddWithValue("@PatientId", Val(txtPatientId.Text))
+        Try
+            If gConnection.State = ConnectionState.Open Then Else gConnection.Open()
+            Dim r As SqlClient.SqlDataReader = t.ExecuteReader()
+            While r.Read()
+                If Not r.IsDBNull(0) Then cboAddress.Items.Add(r.GetString(0))
+            End While
+            r.Close()
+            gConnection.Close()
+        Catch ex As Exception
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
         Dim q = cboAddress.Items.Add("Add New")
     End Sub
 
@@ -60,7 +75,10 @@ Public Class frmTransportation
         If cboAddress.Text = "Add New" Then
             frmInput.Text = "Add Address"
             frmInput.Label1.Text = "Address:"
+            frmInput.txtInput.Text = ""
             Dim r = frmInput.ShowDialog()
+            ' The address typed is listed and chosen, for SAVE to store.
+            If r = DialogResult.OK Then cboAddress.SelectedIndex = cboAddress.Items.Add(frmInput.txtInput.Text)
 
         End If
 

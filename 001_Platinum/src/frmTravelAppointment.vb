@@ -1,5 +1,13 @@
 Public Class frmTravelAppointment
 
+    ' The travel time (minutes, lookup TravelTime) is added before the start and after the end the
+    ' caller sets.
+    Private Sub frmTravelAppointment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim v As Integer = getVal()
+        timeStart.Time = timeStart.Time.AddMinutes(-v)
+        timeEnd.Time = timeEnd.Time.AddMinutes(v)
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
@@ -9,10 +17,9 @@ Public Class frmTravelAppointment
         Dim s, e2 As DateTime
         Dim b1, b2 As Boolean
 
-        ' Date and time are joined as text and converted back, so parsing follows the current
-        ' culture's date format.
-        s = dtStart.DateTime.Date + " " + timeStart.Time
-        e2 = dtEnd.DateTime.Date + " " + timeEnd.Time
+        ' The date of the date box and the time of day of the time box (which keeps a date of its own).
+        s = dtStart.DateTime.Date + timeStart.Time.TimeOfDay
+        e2 = dtEnd.DateTime.Date + timeEnd.Time.TimeOfDay
 
         b1 = DateTime.Compare(s, Globals.minAppointDate) < 0 Or _
             DateTime.Compare(s, Globals.maxAppointDate) > 0

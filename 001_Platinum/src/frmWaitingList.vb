@@ -8,9 +8,10 @@ Public Class frmWaitingList
     Private intLastFocused As Integer
     ' The patient of the row under the mouse, shown in the quick-view panel.
     Private mv_WaitingListAppID As Integer
-    ' The waiting-list statements are not in the source.
-    Private Const gc_ReportRunSWaitingList As String = "", gc_UpdateDeleteWaitingList As String = ""
-    Private Const gc_SelectUserNameById As String = "", gc_GetAppointmentByid As String = ""
+    ' The waiting-list statements; the callers append the id to the last three.
+    Private Const gc_ReportRunSWaitingList As String = "ReportRunSWaitingList", gc_UpdateDeleteWaitingList As String = "DELETE FROM Schedule_WaitingList WHERE WaitingListId = "
+    Private Const gc_SelectUserNameById As String = "SELECT User_Login_Name FROM Users WHERE User_ID = "
+    Private Const gc_GetAppointmentByid As String = "SELECT w.WaitingListId, w.PatientID, w.ExpiryDate, w.Remarks, w.DateEntered, l.Name, w.PatientID, w.ResourceId FROM Schedule_WaitingList w LEFT JOIN Locations l ON l.LocationID = w.LocationId WHERE w.WaitingListId = "
 
     ''' <summary>
     ''' The number of entries on the waiting list; 0 when it cannot be read.
@@ -101,11 +102,12 @@ Public Class frmWaitingList
             gvWaitingList.Columns("ExpirationDate").AppearanceCell.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Top
             gvWaitingList.Columns("Patient Remarks").Width = 240
             gvWaitingList.Columns("Patient Remarks").ColumnEdit = RepositoryItemMemoEdit1
-            ' Hidden by position, so the procedure must return at least ten columns. Positions 7,
-            ' 8 and 9 are the ones the hover panel and the create-appointment menu read.
+            ' Hidden by position, so the procedure must return at least eleven columns. Positions 7
+            ' to 10 are the ids the hover panel and the create-appointment menu read.
             gvWaitingList.Columns(7).Visible = False
             gvWaitingList.Columns(8).Visible = False
             gvWaitingList.Columns(9).Visible = False
+            gvWaitingList.Columns(10).Visible = False
 
         Catch ex As Exception
             gConnection.Close()
@@ -252,47 +254,28 @@ Public Class frmWaitingList
         frmMain.SchedulerControl1.Focus()
     End Sub
 
+    ''' <summary>
+    ''' Books the chosen entry: frmAddAppointmentWaiting gets its ids (patient 7, type 8, resource 9,
+    ''' location 10, entry 0) and shows its patient, type and provider.
+    ''' </summary>
     Private Sub mnuCreateAppointment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCreateAppointment.Click
         Dim objDR As DataRow
-        Dim strPatient As String
-        Dim strStartDate As String
-        Dim strType As String
-        Dim iApptId As Integer
-        Dim iProvider As Integer
-        Dim iLocationID As Integer
-        Dim strLocation As String
-        Dim iDuration As Integer
-        Dim iLocId As Integer
 
-        ' The context menu only opens on a focused row handle of zero or more, so a data row is
-        ' expected here.
         objDR = gvWaitingList.GetDataRow(gvWaitingList.FocusedRowHandle)
+        If objDR Is Nothing Then
+            Exit Sub
+        End If
         ' Concatenating with "" turns a DBNull into an empty string.
-        strPatient = "" & objDR(1)
-        strStartDate = "" & objDR(3)
-        strType = "" & objDR(2)
-        iApptId = "" & objDR(0)
-        iLocationID = objDR(9) 'this is the Schedule Template...NOT locid!
-        Dim s As String = CStr(iLocationID)
-        ' Takes characters 5 to 8 of the template's decimal text. For example, 10020031 gives 31
-        ' after conversion to Integer. The template needs at least eight digits or Substring
-        ' throws.
-        iProvider = s.Substring(4, 4)
-        strLocation = GetLocationById(iProvider)
-        iLocId = objDR(7)
-        iDuration = objDR(8)
-
-        frmAppointment.txtAppointmentId.Text = CStr(iApptId)
-        frmAppointment.txtPatient.Text = strPatient
-        frmAppointment.txtStartDateTime.Text = strStartDate
-        frmAppointment.txtType.Text = strType
-        frmAppointment.txtLocationName.Text = strLocation
-        frmAppointment.txtDuration.Text = CStr(iDuration)
-        frmAppointment.txtProvider.Text = CStr(iProvider)
-        frmAppointment.txtLocationId.Text = CStr(iLocId)
-        frmAppointment.txtChair.Text = CStr(iLocationID)
+        frmAddAppointmentWaiting.txtWaitingListID.Text = "" & objDR(0)
+        frmAddAppointmentWaiting.lblPatient.Text = "" & objDR(1)
+        frmAddAppointmentWaiting.lblApptType.Text = "" & objDR(2)
+        frmAddAppointmentWaiting.lblRes.Text = "" & objDR(3)
+        frmAddAppointmentWaiting.txtPatientId.Text = "" & objDR(7)
+        frmAddAppointmentWaiting.txtAppointmentTypeId.Text = "" & objDR(8)
+        frmAddAppointmentWaiting.txtResourceId.Text = "" & objDR(9)
+        frmAddAppointmentWaiting.txtLocationId.Text = "" & objDR(10)
         Dim dlgResult As DialogResult
-        dlgResult = frmAppointment.ShowDialog()
+        dlgResult = frmAddAppointmentWaiting.ShowDialog()
     End Sub
     ''' <summary>
     ''' Looks up a name by id with gc_SelectUserNameById. Returns "" when no row matches, when the

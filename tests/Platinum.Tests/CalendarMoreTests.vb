@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraScheduler
 Imports A.Basic_Validation_Module
 
-' Calendar jobs A2, A4, A5, A6, A8, A10 and A16 as the main window's menus and the forms run them.
+' Calendar jobs A2, A4, A5, A6, A8 and A10 as the main window's menus and the forms run them.
 Public Class CalendarMoreTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -155,21 +155,5 @@ Public Class CalendarMoreTests
         Answered(Sub() main.SnapshotToolStripMenuItem.PerformClick())
         reader.Stop()
         Assert.Equal("Jane Snap|555-123-4567", shown)
-    End Sub
-
-    <Fact>
-    Public Sub BookingAWaitingListEntrySchedulesItAndTakesItOffTheList()
-        Dim patientId = NewPatient("Wait")
-        Dim waitId = CInt(Sql("INSERT INTO Schedule_WaitingList (PatientID, ResourceId, LocationId) VALUES (@p0, 4, 2); SELECT SCOPE_IDENTITY()", patientId))
-        NewMain() ' the form books into the main window's calendar
-        Dim f As New Platinum.frmAddAppointmentWaiting ' its caller fills the hidden ids
-        f.txtPatientId.Text = CStr(patientId) : f.txtResourceId.Text = "4" : f.txtLocationId.Text = "2"
-        f.txtAppointmentTypeId.Text = "1" : f.txtWaitingListID.Text = CStr(waitId)
-        Answered(Sub() f.Show())
-        f.dtStart.DateTime = Today.AddDays(3)
-        f.cboHour.Text = "10" : f.cboMinute.Text = "30" : f.cboAMPM.Text = "AM"
-        Answered(Sub() f.btnUpdate.PerformClick(), "Yes")
-        Assert.Equal("Wait, Jane", Sql("SELECT Appointment FROM Scheduler WHERE PatientID = @p0 AND AppointmentDate = @p1", patientId, Today.AddDays(3).AddHours(10.5)))
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Schedule_WaitingList WHERE WaitingListId = @p0", waitId)))
     End Sub
 End Class

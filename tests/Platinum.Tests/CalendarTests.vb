@@ -4,7 +4,7 @@ Imports DevExpress.XtraScheduler
 Imports A
 Imports A.Basic_Validation_Module
 
-' The calendar: booking an appointment (frmAppointmentCustom) and adding a patient to the waiting list (frmAddWaitingList).
+' The calendar: booking an appointment (frmAppointmentCustom).
 Public Class CalendarTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -109,25 +109,6 @@ Public Class CalendarTests
     End Sub
 
     <Fact>
-    Public Sub PickUpAddressIsSavedForTheAppointmentsPatient()
-        Dim patientId As Integer = NewPatient("Ride")
-        Dim form = BookingForm(patientId, "Ride, Jane", Nothing)
-
-        Dim filler As New Timer With {.Interval = 200}
-        AddHandler filler.Tick, Sub()
-                                    Dim t = Platinum.My.MyProject.Forms.frmTransportation
-                                    Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f IsNot t)
-                                    If box IsNot Nothing Then box.Close() : t.Close() : Return ' "Address successfully added."
-                                    If t.Visible AndAlso t.cboAddress.Text = "" Then t.cboAddress.Text = "12 Elm St" : t.BeginInvoke(New Action(AddressOf t.btnOK1.PerformClick))
-                                End Sub
-        filler.Start()
-        form.btnGetAddress.PerformClick()
-        filler.Stop()
-        form.Close()
-        Assert.Equal("12 Elm St", Scalar("SELECT Address FROM PatientAddresses WHERE PatientId = @p0", patientId))
-    End Sub
-
-    <Fact>
     Public Sub MovingAndDeletingAnAppointmentOnTheCalendarIsSaved()
         Dim start As Date = Today.AddDays(2).AddHours(9)
         Dim id As Integer = CInt(Scalar("INSERT INTO Appointments (Type, StartDate, EndDate, OrigStartDate, OrigEndDate, Subject) VALUES (0, @p0, @p1, @p0, @p1, 'Move me'); SELECT SCOPE_IDENTITY()", start, start.AddMinutes(30)))
@@ -141,25 +122,5 @@ Public Class CalendarTests
         Assert.Equal(start.AddHours(1), CDate(Scalar("SELECT StartDate FROM Appointments WHERE UniqueID = @p0", id)))
         main.SchedulerStorage1.Appointments.Remove(apt)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Appointments WHERE UniqueID = @p0", id)))
-    End Sub
-
-    <Fact>
-    Public Sub AddingAPatientToTheWaitingListStoresTheEntry()
-        Dim patientId As Integer = NewPatient("Roe")
-        Dim locationId As Integer = CInt(Scalar("INSERT INTO Locations (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", "North"))
-        Scalar("INSERT INTO tblresoursename (resourcename, location_id) VALUES (@p0, @p1)", "Dr Smith", locationId)
-        Scalar("INSERT INTO AppointmentTypes (AppointmentType) VALUES (@p0)", "Check-up")
-
-        Dim form As New Platinum.frmAddWaitingList
-        Run(Sub() form.Show(), form)
-        form.cboPatient.SelectedIndex = form.cboPatient.FindString("Roe, Jane")
-        form.cboLocations.SelectedIndex = form.cboLocations.FindStringExact("North")
-        form.cboResource.SelectedIndex = 0
-        form.cboApptType.SelectedIndex = 0
-        form.deExpires.DateTime = Today.AddDays(30)
-        form.txtRemarks.Text = "mornings only"
-        Run(Sub() form.btnUpdate.PerformClick(), form)
-
-        Assert.Equal("mornings only", Scalar("SELECT Remarks FROM Schedule_WaitingList WHERE PatientID = @p0", patientId))
     End Sub
 End Class

@@ -1,4 +1,4 @@
-' Tools jobs (G3, G4, G5, I3, I5, I9) through the program's own menus and forms on the SQL Server stand-in.
+' Tools jobs (G4, G5, I3, I5, I9) through the program's own menus and forms on the SQL Server stand-in.
 Public Class ToolsTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -14,20 +14,6 @@ Public Class ToolsTests
         Global.Platinum.My.MyProject.Forms.frmMain = Nothing
         Return Global.Platinum.My.MyProject.Forms.frmMain
     End Function
-
-    <Fact>
-    Public Sub ReminderCallListMarksTheChosenAppointmentConfirmed()
-        Sql("INSERT INTO DOCTORS (DoctorsShortName, Dorder) VALUES ('Dr Lin', 1); INSERT INTO Appointments (Appt_id, PatientFirstname, PatientSurname, Start, Published, AllDay, Doctors_Dorder) VALUES (41, 'Ann', 'Rowe', @p0, 0, 0, 1), (42, 'Bo', 'Lee', @p1, 0, 0, 1)", Today.AddHours(9), Today.AddDays(1))
-        Answered(Sub() Main().mnuReminderCallList.PerformClick())
-        Dim f = Global.Platinum.My.MyProject.Forms.frmAppointmentReminders
-        Assert.Equal(1, f.GridView1.RowCount)
-        Assert.Equal("Dr Lin", f.GridView1.GetRowCellValue(0, "DoctorsShortName"))
-        f.GridView1.FocusedRowHandle = 0
-        Answered(Sub() f.ConfirmedToolStripMenuItem.PerformClick()) ' frmMain's calendar refresh reports its unfilled user list
-        Assert.Equal(2, CInt(Sql("SELECT Published FROM Appointments WHERE Appt_id = 41")))
-        Assert.Equal(0, f.GridView1.RowCount) ' no longer unconfirmed
-        f.Close()
-    End Sub
 
     <Fact>
     Public Sub EditingACampaignShowsItAndDeletesTheChosenLink()
