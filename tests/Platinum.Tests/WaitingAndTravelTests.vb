@@ -24,13 +24,19 @@ Public Class WaitingAndTravelTests
         closer.Stop()
     End Sub
 
+    ' The location North Clinic with its doctor Dr Lee, and the appointment type Check-up (as maintenance saves them).
+    Private Shared Sub NorthClinic()
+        If CInt(Sql("SELECT COUNT(*) FROM Locations")) > 0 Then Return
+        Dim loc = Sql("INSERT INTO Locations (Name) VALUES ('North Clinic'); SELECT SCOPE_IDENTITY()")
+        Sql("INSERT INTO tblresoursename (resourcename, location_id) VALUES ('Dr Lee', @p0)", loc)
+        Sql("INSERT INTO AppointmentTypes (AppointmentType, Duration) VALUES ('Check-up', 30)")
+    End Sub
+
     ' The main window with the patient picked, and the appointment form on a new booking of theirs tomorrow 10:00-10:30.
     Private Shared Function BookingForm(patientId As Integer, name As String) As Platinum.frmAppointmentCustom
+        NorthClinic()
         Dim main = MainWithPatient(patientId)
-        main.AppointmentsTableAdapter.Connection = New SqlConnection(A.modGeneral.gConnection.ConnectionString)
-        main.SchedulerStorage1.Appointments.Labels.Add(New AppointmentLabel(System.Drawing.Color.White, "Visit", "Visit"))
-        main.ccLocation.Properties.Items.Add(New Combo_Item(1, "North Clinic"))
-        main.ccLocation.SelectedIndex = 0
+        main.SchedulerStorage1.Appointments.Labels.Add(New AppointmentLabel(System.Drawing.Color.White, "Visit", "Visit")) ' as CalendarTests.BookingForm
         main.SchedulerControl1.ActiveViewType = SchedulerViewType.Timeline ' books without the opening-hours check
         Dim apt = main.SchedulerStorage1.CreateAppointment(AppointmentType.Normal)
         apt.Start = Today.AddDays(1).AddHours(10)
@@ -102,13 +108,8 @@ Public Class WaitingAndTravelTests
 
     ' The main window with the patient picked, then its Add Waiting button; the form filled and added. Returns the main window.
     Private Shared Function AddedToWaitingList(last As String, first As String) As Platinum.frmMain
-        Dim p = AddPatient(last, first)
-        If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then
-            Dim loc = Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0); SELECT SCOPE_IDENTITY()")
-            Sql("INSERT INTO tblresoursename (resourcename, location_id) VALUES ('Dr Lee', @p0)", loc)
-            Sql("INSERT INTO AppointmentTypes (AppointmentType, Duration) VALUES ('Check-up', 30)")
-        End If
-        Dim main = MainWithPatient(p)
+        NorthClinic()
+        Dim main = MainWithPatient(AddPatient(last, first))
         Answered(Sub() main.Show()) ' a hidden button takes no click
         main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
         Assert.Empty(Answered(Sub() main.btnAddWaitingList.PerformClick()))
