@@ -134,14 +134,17 @@ Public Class WaitingAndTravelTests
     End Sub
 
     <Fact>
-    Public Sub WaitingListShowsTheEntriesAdded()
+    Public Sub WaitingListShowsTheEntriesAddedAndDeletesTheChosenOne()
         AddedToWaitingList("Wait", "Ann")
         Dim main = AddedToWaitingList("Wait", "Bo")
         Platinum.My.MyProject.Forms.frmWaitingList.Close()
         Assert.Empty(Answered(Sub() main.bbWaitingList.PerformClick()))
         Dim w = Platinum.My.MyProject.Forms.frmWaitingList
-        Dim rows = Enumerable.Range(0, w.gvWaitingList.RowCount).Select(Function(i) w.gvWaitingList.GetDataRow(i)).Where(Function(r) CStr(r("Name")).StartsWith("Wait")).ToList()
-        Assert.Equal({"Wait, Ann|Check-up|Dr Lee", "Wait, Bo|Check-up|Dr Lee"}, rows.Select(Function(r) r("Name") & "|" & r("AppointmentType") & "|" & r("Provider")))
+        Dim shown = Function() Enumerable.Range(0, w.gvWaitingList.RowCount).Select(Function(i) w.gvWaitingList.GetDataRow(i)).Where(Function(r) CStr(r("Name")).StartsWith("Wait")).Select(Function(r) r("Name") & "|" & r("AppointmentType") & "|" & r("Provider")).ToList()
+        Assert.Equal({"Wait, Ann|Check-up|Dr Lee", "Wait, Bo|Check-up|Dr Lee"}, shown())
+        w.gvWaitingList.FocusedRowHandle = Enumerable.Range(0, w.gvWaitingList.RowCount).Single(Function(i) CStr(w.gvWaitingList.GetDataRow(i)("Name")) = "Wait, Ann")
+        Answered(Sub() w.btnDelete.PerformClick(), "Yes")
+        Assert.Equal({"Wait, Bo|Check-up|Dr Lee"}, shown())
         w.Close()
     End Sub
 
