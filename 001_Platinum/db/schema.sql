@@ -271,19 +271,20 @@ CREATE TABLE Appointments (
     PatientId bigint NULL, UserId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()), Transportation bit NULL,
     RecurrenceId int NULL, LocationId int NULL, TransportationRemarks nvarchar(255) NULL, TransportationAddress nvarchar(255) NULL,
     OrigStartDate datetime NULL, OrigEndDate datetime NULL, Alert bit NULL, AlertRemarks nvarchar(255) NULL, AlertActive bit NULL,
-    PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL, Published int NOT NULL DEFAULT 0, DoctorId int NULL,
-    Samedaycheck_Email bit NOT NULL DEFAULT 0,
-    -- The reminder call list's names for the calendar's columns (the calendar writes the patient's name as the subject);
-    -- Published is the call's mark (0 unconfirmed, 1 cancelled, 2 confirmed, 3 kept, 4 no-show).
-    Appt_id AS (UniqueID), Patient_id AS (PatientId), PatientSurname AS (Subject), Start AS (StartDate),
+    PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL, DoctorId int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0,
+    -- The reminder call list's names for the calendar's columns (the calendar writes the patient's name as the subject;
+    -- the status, 0 none, is Published there).
+    Appt_id AS (UniqueID), Patient_id AS (PatientId), PatientSurname AS (Subject), Start AS (StartDate), Published AS (ISNULL(Status, 0)),
     ApptEntryTime AS (DateEntered), Doctors_Dorder AS (ResourceID)
 )
 GO
--- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...).
+-- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...); 1-4 by the codes frmAppointmentHistory's filters use, 0 (none) unnamed.
 CREATE TABLE AppointmentStatuses (
     StatusID int NOT NULL PRIMARY KEY,
     StatusName nvarchar(50) NULL
 )
+GO
+INSERT INTO AppointmentStatuses (StatusID, StatusName) VALUES (1, 'Cancelled'), (2, 'Confirmed'), (3, 'Attended'), (4, 'No Show')
 GO
 CREATE TABLE AppointmentCategories (
     CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -314,12 +315,15 @@ CREATE TABLE AppointmentHistory (
     AppointmentStatus int NULL, Deleted bit NOT NULL DEFAULT 0, DeleteReason nvarchar(255) NULL
 )
 GO
--- frmAppointmentHistory's grid columns; the status by name ('Deleted' for a deleted one), as its totals count them.
+-- frmAppointmentHistory's grid columns: the booked appointments, and the deleted ones kept in AppointmentHistory; the
+-- status by name ('Deleted' for a deleted one), as its totals count them. vAppointmentHistoryReport prints these rows.
 CREATE VIEW vAppointmentHistoryGrid AS
-SELECT h.PatientId, h.AppointmentId AS intAppointmentId, h.StartDate AS tiStartDate, h.EndDate AS tiEndDate,
-    CASE WHEN h.Deleted = 1 THEN 'Deleted' ELSE s.StatusName END AS Status, h.Subject AS Location, h.Provider AS chvresource,
-    h.AppointmentStatus, h.Deleted
-FROM AppointmentHistory h LEFT JOIN AppointmentStatuses s ON s.StatusID = h.AppointmentStatus
+SELECT a.PatientId, a.UniqueID AS intAppointmentId, a.StartDate AS tiStartDate, a.EndDate AS tiEndDate,
+    s.StatusName AS Status, a.Location, r.Provider AS chvresource, a.Status AS AppointmentStatus, 0 AS Deleted, a.UserId
+FROM Appointments a LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status LEFT JOIN providers r ON r.Resource_ID = a.ResourceID
+UNION ALL
+SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', h.Subject, h.Provider, h.AppointmentStatus, h.Deleted, NULL
+FROM AppointmentHistory h WHERE h.Deleted = 1
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistory @intPatientId int AS
 SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId ORDER BY tiStartDate DESC;

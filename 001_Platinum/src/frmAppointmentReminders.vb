@@ -10,11 +10,11 @@ Public Class frmAppointmentReminders
     Private newSched As Boolean
 
     ''' <summary>
-    ''' Sets the confirmation code (0 unconfirmed, 1 cancelled, 2 confirmed, 3 kept, 4 no-show) of an
-    ''' appointment.
+    ''' Sets the status (0 unconfirmed, 1 cancelled, 2 confirmed, 3 kept, 4 no-show) of an
+    ''' appointment, which the list reads as Published.
     ''' </summary>
     Private Sub SetAppointmentMark(ByVal intApptId As Integer, ByVal intMark As Integer)
-        Dim cmd As New SqlClient.SqlCommand("UPDATE Appointments SET Published = @Published WHERE Appt_id = @Appt_id", gConnection)
+        Dim cmd As New SqlClient.SqlCommand("UPDATE Appointments SET Status = @Published WHERE UniqueID = @Appt_id", gConnection)
         cmd.Parameters.AddWithValue("@Published", intMark)
         cmd.Parameters.AddWithValue("@Appt_id", intApptId)
         If gConnection.State = ConnectionState.Closed Then gConnection.Open()

@@ -190,7 +190,7 @@ Public Class WaitingAndTravelTests
         Assert.Equal(Today.AddDays(1).AddHours(10), CDate(r.GridView1.GetRowCellValue(row, "Start")))
         r.GridView1.FocusedRowHandle = row
         Answered(Sub() r.ConfirmedToolStripMenuItem.PerformClick())
-        Assert.Equal(2, CInt(Sql("SELECT Published FROM Appointments WHERE PatientId = @p0", p)))
+        Assert.Equal(2, CInt(Sql("SELECT Status FROM Appointments WHERE PatientId = @p0", p))) ' Confirmed
         Assert.Empty(shown()) ' no longer unconfirmed
         r.Close()
     End Sub
