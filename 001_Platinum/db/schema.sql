@@ -932,24 +932,6 @@ UNION ALL SELECT PrescriptionID, Prescription, PrescriptionDate FROM Prescriptio
 UNION ALL SELECT ProcedureID, ProcedureName, ProcedureDate FROM Procedures WHERE PatientID = @PatientId AND @ActivityType = 3
 ORDER BY [Date] DESC;
 GO
-CREATE TABLE Codes_Activity (
-    CodeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    ActivityId int NOT NULL, -- 1 diagnoses, 2 prescriptions, 3 procedures
-    Code nvarchar(255) NOT NULL
-)
-GO
-CREATE PROCEDURE spGetCodes_Activity_Version @x_id int AS
-SELECT CodeID, Code FROM Codes_Activity WHERE ActivityId = @x_id ORDER BY Code;
-GO
--- frmDiagnosis: allocates code @alternative_id of activity type @track_activity_id to patient @inv_id.
-CREATE PROCEDURE spUpdateAllocatedActivities @inv_id int, @track_activity_id int, @alternative_id int, @date_exam datetime AS
-IF @track_activity_id = 1
-    INSERT INTO ZItemPtDiagnosis (PatientID, Diagnosis, DiagnosisDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-IF @track_activity_id = 2
-    INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-IF @track_activity_id = 3
-    INSERT INTO Procedures (PatientID, ProcedureName, ProcedureDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-GO
 CREATE TABLE CodeValue_Screening (
     CodeValueId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     CodeTEXT nvarchar(50) NULL, CodeDESCRIPTION nvarchar(255) NULL, CodeTypeId int NULL
@@ -963,14 +945,27 @@ GO
 CREATE PROCEDURE LoadCodes_Screenings @CodeTypeId int AS
 SELECT CodeValueId, CodeTEXT + ' - ' + CodeDESCRIPTION FROM CodeValue_Screening WHERE CodeTypeId = @CodeTypeId ORDER BY CodeTEXT;
 GO
+-- frmDiagnosis offers the codes made through the "Add New..." items (types 1 diagnoses, 2 prescriptions, 3 procedures).
+CREATE PROCEDURE spGetCodes_Activity_Version @x_id int AS
+SELECT CodeValueId, CodeTEXT + ' - ' + CodeDESCRIPTION FROM CodeValue_Screening WHERE CodeTypeId = @x_id ORDER BY CodeTEXT;
+GO
+-- frmDiagnosis: allocates code @alternative_id of activity type @track_activity_id to patient @inv_id.
+CREATE PROCEDURE spUpdateAllocatedActivities @inv_id int, @track_activity_id int, @alternative_id int, @date_exam datetime AS
+IF @track_activity_id = 1
+    INSERT INTO ZItemPtDiagnosis (PatientID, Diagnosis, DiagnosisDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+IF @track_activity_id = 2
+    INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+IF @track_activity_id = 3
+    INSERT INTO Procedures (PatientID, ProcedureName, ProcedureDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+GO
 CREATE TABLE patientHeightWeight (
     nID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     nPatientID int NULL, dRecordDate datetime NULL, strHeight nvarchar(20) NULL, strWeight nvarchar(20) NULL
 )
 GO
--- Height (feet, inches) and the metric / imperial texts of the latest record.
+-- The latest record: its ID, date, height and weight, as frmMain's height/weight grid shows them.
 CREATE PROCEDURE usp_GetLatestHeightWeight @par_intPatietntID int AS
-SELECT TOP 1 0, 0, strHeight, strWeight FROM patientHeightWeight WHERE nPatientID = @par_intPatietntID ORDER BY dRecordDate DESC;
+SELECT TOP 1 nID, dRecordDate, strHeight, strWeight FROM patientHeightWeight WHERE nPatientID = @par_intPatietntID ORDER BY dRecordDate DESC;
 GO
 CREATE TABLE pnrpvs (
     pnrpvsid int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -996,7 +991,7 @@ FROM ClientLabs c LEFT JOIN tblLabTypes t ON t.LabTypeID = c.LabId WHERE c.Patie
     AND NOT EXISTS (SELECT 1 FROM Rels r WHERE r.idx = c.ClientLabId AND r.deleted = 1);
 GO
 CREATE TABLE Rels (
-    idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    idx int NOT NULL PRIMARY KEY, -- the lab's ClientLabId: frmAddLab adds one per new lab
     deleted bit NOT NULL DEFAULT 0
 )
 GO

@@ -70,7 +70,7 @@ Public Class frmAddHeightWeight
 
         ' Reached only after a successful insert. On error the dialog stays open so the entry can
         ' be retried.
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -39,7 +39,6 @@ Partial Class frmAddLab
         Me.btnCancel = New System.Windows.Forms.Button
         Me.btnUpdate = New System.Windows.Forms.Button
         Me.txtLabId = New System.Windows.Forms.TextBox
-        Me.tbIdx = New System.Windows.Forms.TextBox
         Me.tbIdentifier = New System.Windows.Forms.TextBox
         Me.tbSaver = New System.Windows.Forms.TextBox
         Me.btnAddDiagnosis = New System.Windows.Forms.Button
@@ -292,10 +291,8 @@ Partial Class frmAddLab
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(550, 395)
         '
-        'tbIdx, tbIdentifier, tbSaver: the lab, its identifier and who saved it, set by frmMain
+        'tbIdentifier, tbSaver: the lab's identifier and who saved it, set by frmMain
         '
-        Me.tbIdx.Name = "tbIdx"
-        Me.tbIdx.Visible = False
         Me.tbIdentifier.Name = "tbIdentifier"
         Me.tbIdentifier.Visible = False
         Me.tbSaver.Name = "tbSaver"
@@ -303,7 +300,6 @@ Partial Class frmAddLab
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.btnAddDiagnosis)
         Me.Controls.Add(Me.txtLabId)
-        Me.Controls.Add(Me.tbIdx)
         Me.Controls.Add(Me.tbIdentifier)
         Me.Controls.Add(Me.tbSaver)
         Me.Controls.Add(Me.btnCancel)
@@ -356,7 +352,6 @@ Partial Class frmAddLab
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents btnUpdate As System.Windows.Forms.Button
     Friend WithEvents txtLabId As System.Windows.Forms.TextBox
-    Friend WithEvents tbIdx As System.Windows.Forms.TextBox
     Friend WithEvents tbIdentifier As System.Windows.Forms.TextBox
     Friend WithEvents tbSaver As System.Windows.Forms.TextBox
     Friend WithEvents btnAddDiagnosis As System.Windows.Forms.Button

@@ -141,6 +141,12 @@ Public Class frmAddLab
             End If
 
             Dim NumberOfRows As Integer = Command.ExecuteNonQuery
+            ' A new lab gets its entry in the list of records, which its removal flags.
+            If txtLabId.Text = "" Then
+                Dim cmdRel As New SqlClient.SqlCommand("INSERT INTO Rels (idx) SELECT MAX(ClientLabId) FROM ClientLabs WHERE PatientId = @PatientId", gConnection)
+                cmdRel.Parameters.AddWithValue("@PatientId", PatientId)
+                cmdRel.ExecuteNonQuery()
+            End If
             gConnection.Close()
 
         Catch ex As Exception

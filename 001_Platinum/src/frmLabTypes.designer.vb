@@ -76,7 +76,6 @@ Partial Class frmLabTypes
         Me.cboLabType.Location = New System.Drawing.Point(103, 21)
         Me.cboLabType.Name = "cboLabType"
         Me.cboLabType.Size = New System.Drawing.Size(212, 22)
-        Me.cboLabType.Sorted = True
         Me.cboLabType.TabIndex = 161
         Me.cboLabType.TabStop = False
         Me.cboLabType.Tag = "113"

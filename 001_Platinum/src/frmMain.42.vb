@@ -194,11 +194,10 @@ Partial Public Class frmMain
 
 #Region "Diagnosis Add"
 
-    Private Sub barbtnPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbAddDiagnosis.ItemClick
+    Private Sub barbtnPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbAddDiagnosis.ItemClick, btnAddDiagnosis.Click
         Dim Id As Long
-        ' Reads the group ID from the selected cboDoctors item, which must be a Combo_Item. Any
-        ' other item type makes the cast throw before the form is opened.
-        Id = CType(cboDoctors.SelectedItem, Combo_Item).Item_Value
+        ' The picked patient.
+        Id = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
 
 
         Me.Cursor = Cursors.WaitCursor

@@ -205,7 +205,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ButtonPrescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddPrescription.Click
+    Private Sub ButtonPrescription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddPrescription.Click, mnuAddPrescription.ItemClick
         ' The ID stays 0 both when nothing is selected and when the selected item's value is 0.
         ' Either case shows the message below.
         Dim PrescriptionID As Long = 0
@@ -218,15 +218,15 @@ Partial Public Class frmMain
         End If
         Me.Cursor = Cursors.WaitCursor
         FormAlreadyOpen(frmAddDiagnosis, True)
-        ' The prescription ID and class "2" are set before LoadPrescriptions is called.
-        frmPrescription.txtPrescriptionID.Text = CStr(PrescriptionID)
-        frmPrescription.icdClass.Text = "2"
-        frmPrescription.LoadPrescriptions()
-        frmPrescription.Text = "prescription for " & vbCrLf & "patient: " & CurrentPatient & " on date: "
+        ' The patient ID and type "2" are set before LoadPrescriptions is called.
+        frmDiagnosis.txtPatientId.Text = CStr(PrescriptionID)
+        frmDiagnosis.txtActivityTypeId.Text = "2"
+        frmDiagnosis.LoadPrescriptions()
+        frmDiagnosis.Text = "prescription for " & vbCrLf & "patient: " & CurrentPatient & " on date: "
         ' The cursor is reset before ShowDialog, because ShowDialog blocks until the window is
         ' closed.
         Me.Cursor = Cursors.Default
-        frmPrescription.ShowDialog()
+        frmDiagnosis.ShowDialog()
     End Sub
 
     Private ReadOnly Property CurrentPatient() As String

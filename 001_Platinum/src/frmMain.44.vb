@@ -21,7 +21,7 @@ Partial Public Class frmMain
     Friend WithEvents cboPatientProceduresSelect As System.Windows.Forms.ComboBox
     Friend WithEvents cmdPatientProcedures As System.Windows.Forms.Button
 
-    Private Sub cmdPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddDiagnosis.Click, btnAddProcedure.Click, mnuAddProcedure.ItemClick
+    Private Sub cmdPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddProcedure.Click, mnuAddProcedure.ItemClick
         ' A list item whose Item is 0 stands for "no patient", so the diagnosis form is never
         ' opened without a patient.
         Dim PatientID As Long = CLng(CType(cboSelectPatients.SelectedItem, Combo_Item).Item_Value)
@@ -183,10 +183,6 @@ Partial Public Class frmMain
 
     Private Sub cboPatientProceduresSelect_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPatientProceduresSelect.SelectedIndexChanged
         PopulatePatientPage(cboPatientProceduresSelect, tabPatientProcedures)
-    End Sub
-
-    Private Sub mnuPatientPrescriptions_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddPrescription.ItemClick
-        frmPrescription.Show()
     End Sub
 
     Private Sub cmdScanDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuScanDocs.Click, bbScanDocs.ItemClick

@@ -112,9 +112,9 @@ Partial Public Class frmMain
 
         FormAlreadyOpen(F.frmAddLab, True)
 
-        ' The selected lab's value is passed to the add form through tbIdx before the form is
+        ' The picked patient is passed to the add form through txtPatientId before the form is
         ' shown modally.
-        F.frmAddLab.tbIdx.Text = test
+        F.frmAddLab.txtPatientId.Text = test
 
         Me.Text = Literal.p901
 
@@ -143,11 +143,11 @@ Partial Public Class frmMain
         LabName = CType(cbLabNames.SelectedItem, Combo_Item).Item_Value
 
         Me.Cursor = Cursors.WaitCursor
-        ' The form is shown before tbIdx and txtLabId are set and before EditThisLab loads its
+        ' The form is shown before txtPatientId and txtLabId are set and before EditThisLab loads its
         ' fields.
         FormAlreadyOpen(My.Forms.frmAddLab, True)
         My.Forms.frmAddLab.Show()
-        My.Forms.frmAddLab.tbIdx.Text = LabName
+        My.Forms.frmAddLab.txtPatientId.Text = LabName
         My.Forms.frmAddLab.txtLabId.Text = myIndex
         Me.Text = Literal.p902
 

@@ -2178,10 +2178,8 @@ Partial Class frmMain
         Me.SplitContainer5 = New SplitContainer With {.Name = "SplitContainer5"}
         Me.SplitContainer12 = New SplitContainer With {.Name = "SplitContainer12"}
         Me.Timer2 = New Timer(Me.components)
-        Me.ComboBoxPatientPrescriptions = New ComboBox With {.Name = "ComboBoxPatientPrescriptions"}
         Me.btnCollapsePatientInformationPanel = New Button With {.Name = "btnCollapsePatientInformationPanel", .Text = "Collapse Patient Information Panel"}
         ' frmMain.44.vb
-        Me.TabPage6 = New TabPage With {.Name = "TabPage6", .Text = "TabPage6", .AutoScroll = True}
         Me.tabPatientProcedures = New TabPage With {.Name = "tabPatientProcedures", .Text = "Patient Procedures", .AutoScroll = True}
         Me.cmdPatientProceduresPrint = New Button With {.Name = "cmdPatientProceduresPrint", .Text = "Patient Procedures Print"}
         Me.cboPatientProceduresSelect = New ComboBox With {.Name = "cboPatientProceduresSelect"}
@@ -2232,7 +2230,6 @@ Partial Class frmMain
         Me.tbLarsFIPS = New MaskedTextBox With {.Name = "tbLarsFIPS"}
         Me.tbLarsId = New MaskedTextBox With {.Name = "tbLarsId"}
         Me.tbLabTypes = New MaskedTextBox With {.Name = "tbLabTypes"}
-        Me.cbLabNames = New ComboBox With {.Name = "cbLabNames"}
         ' frmMain.50.vb
         Me.txtName = New TextBox With {.Name = "txtName"}
         Me.txtDoctor = New TextBox With {.Name = "txtDoctor"}
@@ -3917,7 +3914,10 @@ Partial Class frmMain
         Me.schedStorage1 = Me.SchedulerStorage1
         Me.cboPatient = Me.cboPatients
         Me.cboSelectPatients = Me.cboPatients
+        Me.ComboBoxPatientPrescriptions = Me.cboPatients
+        Me.cbLabNames = Me.cboPatients
         Me.tabPatient = Me.tabPatientInformation
+        Me.TabPage6 = Me.tabPatientProcedures ' the procedures page that cmdPatientProceduresPrint prints
         Me.tcPatientTabs = Me.tabPatientInformation
         Me.txtLocation = Me.ccLocation
         Me.ComboUser = Me.ccLocation ' the location whose providers the calendar shows
@@ -4099,7 +4099,7 @@ Partial Class frmMain
             Me.Label40, Me.txtAddress, Me.txtApt, Me.cboPatientCity, Me.txtPatientState, Me.txtZipCode, Me.btnAddZipCode, Me.btnMailingAddr, Me.txtSilentMedCallSQL, Me.Label20, Me.txtHPhone, Me.txtCPhone, Me.Label21, Me.txtWPhone, Me.Label23, Me.txtWorkExtension, Me.Label22, Me.txtOPhone, Me.txtFax, _
             Me.Label42, Me.txtEmail, Me.ckEmailReminders, Me.ckSMSReminders, Me.ckTeleReminders, Me.Label41, Me.txtSpouse, Me.txtSpousePhone, Me.Label43, Me.txtParent, Me.txtParentPhone, Me.Label44, Me.Label46, Me.txtEmergencyContact, Me.txtEmergencyPhone, _
             Me.Label47, Me.Label50, Me.cboPatientProvider, Me.cboReferringProvider, Me.btnReferredBy, Me.lblPatientAlert, Me.txtPatientAlert, Me.Label75, Me.txtRemarks, _
-            Me.cboControlTypeGeneral, Me.btnAddControlGeneral, Me.btnSaveLayoutGeneral, Me.btnTreatmentPlan, Me.btnDeletePatient, Me.btnUpdate, Me.btnCancel, _
+            Me.cboControlTypeGeneral, Me.btnAddControlGeneral, Me.btnSaveLayoutGeneral, Me.btnTreatmentPlan, Me.btnDeleteEstimate, Me.btnDeletePatient, Me.btnUpdate, Me.btnCancel, _
             Me.btnPatientNotesBasic, Me.btnApptHistory, Me.btnPatientNotesLegacy, Me.btnPatientAlerts, Me.btnAddWaitingList, Me.btnViewDocs, Me.btnScan, Me.btnPatientReports)
         Arrange(Me.GroupBox3, Me.Label63, Me.cboPrimaryInsuranceCompany, Me.btnInsuranceCompany, Me.Label64, Me.txtPrimaryInsuranceGroup, Me.Label65, Me.txtPrimaryInsurancePolicy, _
             Me.Label70, Me.cboSecondaryInsuranceCompany, Me.btnSecondaryInsuranceCompany, Me.Label69, Me.txtSecondaryInsuranceGroup, Me.Label68, Me.txtSecondaryInsurancePolicy, _
@@ -4121,7 +4121,8 @@ Partial Class frmMain
             Me.btnPatientNotesBasic4, Me.btnApptHistory4, Me.btnPatientNotesLegacy4, Me.btnPatientAlerts4, Me.btnAddWaitingList4, Me.btnViewDocs4, Me.btnScan4, Me.btnPatientReports4)
         Arrange(Me.tabLabs, Me.Label48, Me.btnAddLab, Me.btnEditLab, Me.btnDeleteLab, Me.gcLabs, Me.btnUpdate5, _
             Me.btnPatientNotesBasic5, Me.btnApptHistory5, Me.btnPatientNotesLegacy5, Me.btnPatientAlerts5, Me.btnAddWaitingList5, Me.btnViewDocs5, Me.btnScan5, Me.btnPatientReports5)
-        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs})
+        Arrange(Me.tabPatientProcedures, Me.cmdPatientProcedures, Me.cboPatientProceduresSelect, Me.cmdPatientProceduresPrint)
+        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs, Me.tabPatientProcedures})
         Me.tabPatientInformation.Dock = System.Windows.Forms.DockStyle.Fill
         '
         'main layout: calendar on the left, patient information on the right

@@ -101,6 +101,6 @@ Public Class frmVitals
             frmMain.ceVitals.Text = "<<No Vitals Found>>"
         End If
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -41,56 +41,6 @@ Public Class ClinicalTests
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM CodeList_Screening l JOIN CodeValue_Screening v ON v.CodeValueId = l.CodeValueId WHERE v.CodeTEXT = 'J45' AND v.CodeTypeId = 1")))
     End Sub
     <Fact>
-    Public Sub LabOfThePickedPatientIsRemovedOnceConfirmed()
-        Dim id = AddPatient("Rowe", "Ann")
-        Sql("INSERT INTO tblLabTypes (LabType) VALUES ('CBC')")
-        Dim labId = CInt(Sql("INSERT INTO ClientLabs (LabId, PatientId) SELECT MAX(LabTypeID), @p0 FROM tblLabTypes; SELECT SCOPE_IDENTITY()", id))
-        Sql("INSERT INTO Rels (idx) VALUES (@p0)", labId) ' the lab's entry in the list of records
-        Dim main = MainWithPatient(id)
-        Assert.Equal("CBC", main.gvLabs.GetDataRow(main.gvLabs.FocusedRowHandle)("Lab_Name"))
-        Answered(Sub() main.Show())
-        main.tabPatientInformation.SelectedTab = main.tabLabs ' a hidden button takes no click
-        Answered(Sub() main.btnDeleteLab.PerformClick(), "Yes")
-        main.Hide()
-        Assert.True(CBool(Sql("SELECT deleted FROM Rels WHERE idx = @p0", labId)))
-        Assert.Equal(0, main.gvLabs.RowCount) ' the reloaded list leaves it out
-    End Sub
-
-    <Fact>
-    Public Sub LabTypeAndLabLocationAreAddedFromTheMenu()
-        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
-        main.mnuLabTypes.PerformClick()
-        Dim types = Global.Platinum.My.MyProject.Forms.frmLabTypes
-        types.txtType.Text = "Lipid panel"
-        Assert.Empty(Answered(Sub() types.btnUpdate.PerformClick()))
-        Assert.Contains(types.cboLabType.Items.Cast(Of Combo_Item), Function(c) c.ToString() = "Lipid panel")
-        Answered(Sub() types.Close())
-        main.mnuLabLocation.PerformClick()
-        Dim locations = Global.Platinum.My.MyProject.Forms.frmLabLocation
-        locations.txtLocation.Text = "Quest Labs"
-        Assert.Empty(Answered(Sub() locations.btnUpdate.PerformClick()))
-        Answered(Sub() locations.Close())
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM LabLocations WHERE LabLocation = 'Quest Labs' AND Active = 1")))
-    End Sub
-
-    <Fact>
-    Public Sub HeightAndWeightAreAddedToThePickedPatient()
-        Dim id = AddPatient("Rowe", "Ann")
-        Dim main = MainWithPatient(id)
-        Answered(Sub() main.Show())
-        main.tabPatientInformation.SelectedTab = main.tabPrescriptions
-        InDialog(Of Global.Platinum.frmAddHeightWeight)(Sub() main.btnAddHeightWeight.PerformClick(),
-                                                      Sub(d)
-                                                          d.txtHeight.Text = "170"
-                                                          d.txtWeight.Text = "65"
-                                                          d.btnUpdate.PerformClick()
-                                                      End Sub)
-        main.Hide()
-        Assert.Equal("170 65", Sql("SELECT strHeight + ' ' + strWeight FROM patientHeightWeight WHERE nPatientID = @p0", id))
-        Assert.Equal("0 / 170 65", main.ceHeightWeight.Text)
-    End Sub
-
-    <Fact>
     Public Sub LegacyNoteIsAddedForThePickedPatient()
         Dim id = AddPatient("Rowe", "Ann")
         Dim main = MainWithPatient(id)
@@ -107,16 +57,6 @@ Public Class ClinicalTests
         Assert.Equal("Seen for asthma review", notes.dgvNotes(2, 0).Value)
         notes.Close()
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM PatientsNotesLegacy WHERE PatientId = @p0", id)))
-    End Sub
-
-    <Fact>
-    Public Sub EstimateOfThePickedPatientIsDeletedOnceConfirmed()
-        Dim id = AddPatient("Rowe", "Ann")
-        Sql("INSERT INTO tbl_estimate (patient_id) VALUES (@p0)", id)
-        Dim main = MainWithPatient(id)
-        Answered(Sub() main.btnDeleteEstimate.PerformClick(), "Yes")
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tbl_estimate WHERE patient_id = @p0", id)))
-        Assert.Equal(0, main.cboPatients.SelectedIndex)
     End Sub
 
     <Fact>

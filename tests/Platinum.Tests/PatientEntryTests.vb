@@ -59,7 +59,7 @@ Public Class PatientEntryTests
 
     <Fact>
     Public Sub ProcedureIsAddedToThePickedPatientAndDeleted()
-        Sql("INSERT INTO Codes_Activity (ActivityId, Code) VALUES (3, 'Appendectomy')")
+        Sql("INSERT INTO CodeValue_Screening (CodeTEXT, CodeDESCRIPTION, CodeTypeId) VALUES ('44950', 'Appendectomy', 3)") ' as "Add New Procedure" makes it
         Dim id = AddPatient("Day", "Cy")
         Dim main = MainWithPatient(id)
         ' The procedure dialog opens modal: its one code is chosen and saved.
@@ -73,7 +73,7 @@ Public Class PatientEntryTests
         saver.Start()
         main.mnuAddProcedure.PerformClick()
         saver.Stop()
-        Assert.Equal("Appendectomy", Sql("SELECT ProcedureName FROM Procedures WHERE PatientID = @p0", id))
+        Assert.Equal("44950 - Appendectomy", Sql("SELECT ProcedureName FROM Procedures WHERE PatientID = @p0", id))
         Assert.Equal(1, main.DsProcedures.usp_GetPatientActivity.Rows.Count)
         Answered(Sub() main.mnuDeleteProcedure.PerformClick(), "Yes")
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Procedures WHERE PatientID = @p0", id)))

@@ -19,7 +19,7 @@ Public Class PatientRecordTests
         Sql("INSERT INTO pnrpvs (pnrsid, createddate, status, changedorig, changednew, changedprompt) VALUES (@p0, @p1, 1, '120/80', '72', '37.0')", id, New Date(2024, 3, 5, 9, 30, 0))
         Dim f = MainWithPatient(id)
         Assert.Equal("Lipid panel", CType(f.gcLabs.DataSource, DataTable).Rows(0)("TestLink"))
-        Assert.Equal("0 170 cm, 65 kg", f.txtLatestHeightWeight.Text)
+        Assert.Equal(CStr(Today) & " 170 cm, 65 kg", f.txtLatestHeightWeight.Text)
         Assert.StartsWith("05-Mar-2024", f.txtLatestVitals.Text)
         Assert.Contains("120/80", f.txtLatestVitals.Text)
     End Sub

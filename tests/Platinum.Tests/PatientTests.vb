@@ -47,24 +47,4 @@ Public Class PatientTests
         End Using
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Patient WHERE FirstName = 'Ann' AND LastName = 'Rowe'")))
     End Sub
-
-    <Fact>
-    Public Sub DiagnosisIsAllocatedToThePatient()
-        Scalar("INSERT INTO Codes_Activity (ActivityId, Code) VALUES (1, 'J45 Asthma')")
-        Using f As New Platinum.frmDiagnosis
-            Run(f, AddressOf f.Show)
-            f.txtPatientId.Text = "7"
-            f.txtActivityTypeId.Text = "1"
-            Run(f, Sub() f.LoadDiagnosis(1))
-            f.cboCode.SelectedIndex = 0
-            ' After the save the dialog refreshes the lists of frmMain's selected patient, which fails here: none
-            ' can be selected (the prescriptions' data set takes its names from the string table, ""), and the main
-            ' window left by another test reads another database.
-            Try
-                Run(f, AddressOf f.btnUpdate.PerformClick)
-            Catch ex As Exception When TypeOf ex Is NullReferenceException OrElse TypeOf ex Is SqlException
-            End Try
-        End Using
-        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM ZItemPtDiagnosis WHERE PatientID = 7 AND Diagnosis = 'J45 Asthma'")))
-    End Sub
 End Class
