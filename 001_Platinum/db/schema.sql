@@ -429,12 +429,18 @@ CREATE TABLE tblAlerts (
     strRemarks nvarchar(max) NULL, bitActive bit NOT NULL DEFAULT 1
 )
 GO
--- frmAlerts' list columns (its grid's DataPropertyNames) beside the columns its lists filter on.
+-- frmAlerts' list columns (its grid's DataPropertyNames) beside the columns its lists filter on; the type names
+-- are the ones frmAlerts' update tells apart. Appointment alerts are the ones typed on the appointment form
+-- (Appointments.Alert, AlertActive, AlertRemarks), under the appointment's ID.
 CREATE VIEW vAlertList AS
-SELECT intAlertId AS intAlertID, bitActive AS Active, CASE intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patient' ELSE 'Appointment' END AS strAlertType,
+SELECT intAlertId AS intAlertID, bitActive AS Active, CASE intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patients' ELSE 'Appointments' END AS strAlertType,
     '' AS strName, dtmAlertDate AS dtmAlert, intAddedBy AS [strEntered By], strRemarks,
     intAlertType, intPatientID, intAppointmentID, intToUser, intAddedBy, dtmAlertDate, dtmAlertEnd, bitActive
-FROM tblAlerts
+FROM tblAlerts WHERE intAlertType <> 3
+UNION ALL
+SELECT UniqueID, ISNULL(AlertActive, 0), 'Appointments', ISNULL(Subject, ''), StartDate, UserId, AlertRemarks,
+    3, PatientId, UniqueID, NULL, UserId, StartDate, EndDate, ISNULL(AlertActive, 0)
+FROM Appointments WHERE Alert = 1
 GO
 CREATE VIEW vAlerts AS
 SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
@@ -458,8 +464,8 @@ CREATE PROCEDURE spGetPatientAlertsByPatientID @intPatientID int, @bitActive bit
 SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = @bitActive
     AND dtmAlertDate BETWEEN @dteStart AND @dteEnd;
 GO
-CREATE PROCEDURE spGetPatientAlerts @intPatientID int AS
-SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = 1;
+CREATE PROCEDURE spGetPatientAlerts @intPatientID int = NULL AS
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND (@intPatientID IS NULL OR intPatientID = @intPatientID) AND bitActive = 1;
 GO
 -- frmAlerts' list: the grid's columns.
 CREATE PROCEDURE spGetGeneralAlerts AS
@@ -476,8 +482,9 @@ CREATE PROCEDURE spUpdatePatientAlert @intAlertId int, @strRemarks nvarchar(max)
 UPDATE tblAlerts SET strRemarks = @strRemarks, bitActive = @bitActive WHERE intAlertId = @intAlertId;
 SELECT @intAlertId;
 GO
+-- frmAlerts: an appointment alert (the appointment form's alert fields) changed in the list.
 CREATE PROCEDURE spUpdateAlert @intAlertId int, @bitActive bit, @strRemarks nvarchar(max), @dtmAlertDate datetime = NULL AS
-UPDATE tblAlerts SET bitActive = @bitActive, strRemarks = @strRemarks, dtmAlertDate = ISNULL(@dtmAlertDate, dtmAlertDate) WHERE intAlertId = @intAlertId;
+UPDATE Appointments SET AlertActive = @bitActive, AlertRemarks = @strRemarks WHERE UniqueID = @intAlertId;
 GO
 CREATE PROCEDURE spUpdateGeneralAlert @intAlertId int, @bitActive bit, @strRemarks nvarchar(max), @dtmAlertDate datetime AS
 UPDATE tblAlerts SET bitActive = @bitActive, strRemarks = @strRemarks, dtmAlertDate = @dtmAlertDate WHERE intAlertId = @intAlertId AND intAlertType = 0;

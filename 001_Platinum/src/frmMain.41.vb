@@ -117,6 +117,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
         frmAlerts.lblAlertDescription.Text = "Today's "
+        frmAlerts.txtSource.Text = "Appointments" ' the list its Update reloads
         frmAlerts.GetAppointmentAlerts()
         frmAlerts.LabelControl1.Text = "Appointment Alerts"
         Me.Cursor = Cursors.Default
@@ -127,6 +128,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
         frmAlerts.lblAlertDescription.Text = "Today's Patients' "
+        frmAlerts.txtSource.Text = "Patients" ' the list its Update reloads
         frmAlerts.GetPatientAlerts()
         ' The alert type column is made read-only only here. The other alert items do not reset it,
         ' so it stays read-only after switching lists.
@@ -141,6 +143,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
         frmAlerts.lblAlertDescription.Text = "All General "
+        frmAlerts.txtSource.Text = "General" ' the list its Update reloads
         frmAlerts.GetGeneralAlerts()
         frmAlerts.LabelControl1.Text = "General Alerts"
         Me.Cursor = Cursors.Default
@@ -152,6 +155,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frmAlerts.Show()
         frmAlerts.lblAlertDescription.Text = "My "
+        frmAlerts.txtSource.Text = "User" ' the list its Update reloads
         frmAlerts.GetUserAlerts()
         frmAlerts.LabelControl1.Text = "My Alerts"
         Me.Cursor = Cursors.Default

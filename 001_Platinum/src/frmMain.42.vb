@@ -82,11 +82,10 @@ Partial Public Class frmMain
     Private Sub barbtnPatientAlerts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PatientAlertsToolStripMenuItem.Click, bbPatientAlerts.ItemClick
         FormAlreadyOpen(frmPatientAlerts, True)
         Me.Cursor = Cursors.WaitCursor
-        Dim oAppointment As New clsAppointment
-        oAppointment.GetAppointmentByUniqueID(_HotID)
         frmPatientAlerts.Show()
-        GetAllPatientAlerts(oAppointment.PatientId)
-        frmPatientAlerts.lblPatient.Text = oAppointment.PatientName
+        ' The picked patient.
+        GetAllPatientAlerts(CInt(CType(cboPatients.SelectedItem, Combo_Item).Item_Value))
+        frmPatientAlerts.lblPatient.Text = Trim(cboPatients.Text)
         Me.Cursor = Cursors.Default
     End Sub
 #End Region

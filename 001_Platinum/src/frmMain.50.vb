@@ -4,9 +4,6 @@ Partial Public Class frmMain
     Private Const cERR_MODIFY_PATIENT As String = "The patient could not be modified."
     Private Const strNewTreatmentPlanString As String = "<New Treatment Plan>"
 
-    Friend WithEvents txtName As System.Windows.Forms.TextBox
-    Friend WithEvents txtDoctor As System.Windows.Forms.TextBox
-    Friend WithEvents txtPhone As System.Windows.Forms.TextBox
     Friend WithEvents cmbEstimateQuickClick As System.Windows.Forms.ComboBox
 
     Private Sub btnNewTreatmentPlan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTreatmentPlan.Click
@@ -18,7 +15,7 @@ Partial Public Class frmMain
         Dim MyID As Integer = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
 
         Dim TempString As String
-        TempString = "" & txtName.Text & " - " & txtDoctor.Text & " - " & txtPhone.Text
+        TempString = "" & Trim(cboPatients.Text) ' the picked patient: name and phone
         FormAlreadyOpen(frmTreatmentPlan, True)
         frmTreatmentPlan.Show()
 

@@ -2231,9 +2231,6 @@ Partial Class frmMain
         Me.tbLarsId = New MaskedTextBox With {.Name = "tbLarsId"}
         Me.tbLabTypes = New MaskedTextBox With {.Name = "tbLabTypes"}
         ' frmMain.50.vb
-        Me.txtName = New TextBox With {.Name = "txtName"}
-        Me.txtDoctor = New TextBox With {.Name = "txtDoctor"}
-        Me.txtPhone = New TextBox With {.Name = "txtPhone"}
         Me.cmbEstimateQuickClick = New ComboBox With {.Name = "cmbEstimateQuickClick"}
         ' frmMain.52.vb
         Me.lblStatus = New Label With {.Name = "lblStatus", .Text = "Status"}

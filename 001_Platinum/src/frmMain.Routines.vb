@@ -375,11 +375,11 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    ' The patient's active alerts, into frmPatientAlerts.
+    ' The patient's active alerts (patient and appointment alerts), into frmPatientAlerts.
     Private Sub GetAllPatientAlerts(ByVal patientId As Integer)
-        Dim da As New SqlDataAdapter("SELECT a.intAlertType AS AlertType, a.dtmAlertDate AS AlertDate, u.LoginName AS EnteredByWho, a.strRemarks AS Remarks " &
-                                     "FROM tblAlerts a LEFT JOIN tblUser u ON u.UserId = a.intAddedBy " &
-                                     "WHERE a.intAlertType = 2 AND a.intPatientID = @PatientID AND a.bitActive = 1", gConnection)
+        Dim da As New SqlDataAdapter("SELECT a.strAlertType AS AlertType, a.dtmAlertDate AS AlertDate, u.LoginName AS EnteredByWho, a.strRemarks AS Remarks " &
+                                     "FROM vAlertList a LEFT JOIN tblUser u ON u.UserId = a.intAddedBy " &
+                                     "WHERE a.intAlertType IN (2, 3) AND a.intPatientID = @PatientID AND a.bitActive = 1", gConnection)
         da.SelectCommand.Parameters.AddWithValue("@PatientID", patientId)
         Dim dt As New DataTable
         Try

@@ -615,6 +615,29 @@ Partial Public Class frmTreatmentPlan
         Me.gridNotes.Location = New System.Drawing.Point(625, 30)
         Me.gridNotes.Name = "gridNotes"
         Me.gridNotes.Size = New System.Drawing.Size(360, 92)
+        Me.lblPlanNameLabel = New System.Windows.Forms.Label
+        Me.lblPlanNameLabel.Location = New System.Drawing.Point(515, 8)
+        Me.lblPlanNameLabel.Name = "lblPlanNameLabel"
+        Me.lblPlanNameLabel.Size = New System.Drawing.Size(105, 18)
+        Me.lblPlanNameLabel.Text = "Treatment Sheet:"
+        Me.cboPlanComboBoxEdit = New System.Windows.Forms.ComboBox
+        Me.cboPlanComboBoxEdit.Name = "cboPlanComboBoxEdit"
+        Me.cboPlanComboBoxEdit.Visible = False
+        Me.btnSavePlan = New DevExpress.XtraEditors.SimpleButton
+        Me.btnSavePlan.Location = New System.Drawing.Point(625, 225)
+        Me.btnSavePlan.Name = "btnSavePlan"
+        Me.btnSavePlan.Size = New System.Drawing.Size(90, 23)
+        Me.btnSavePlan.Text = "Save Sheet"
+        Me.btnNewPlan = New System.Windows.Forms.Button
+        Me.btnNewPlan.Location = New System.Drawing.Point(720, 225)
+        Me.btnNewPlan.Name = "btnNewPlan"
+        Me.btnNewPlan.Size = New System.Drawing.Size(90, 23)
+        Me.btnNewPlan.Text = "New Sheet"
+        Me.btnSelectAll = New System.Windows.Forms.Button
+        Me.btnSelectAll.Location = New System.Drawing.Point(815, 225)
+        Me.btnSelectAll.Name = "btnSelectAll"
+        Me.btnSelectAll.Size = New System.Drawing.Size(90, 23)
+        Me.btnSelectAll.Text = "Select All"
         Me.gridTreatment = New System.Windows.Forms.DataGridView
         Me.gridTreatment.AllowUserToAddRows = False
         Me.gridTreatment.ColumnCount = 8
@@ -635,6 +658,11 @@ Partial Public Class frmTreatmentPlan
         Me.pnlPlans.Controls.Add(Me.btnPrintTreatmentPlan)
         Me.pnlPlans.Controls.Add(Me.gridNotes)
         Me.pnlPlans.Controls.Add(Me.gridTreatment)
+        Me.pnlPlans.Controls.Add(Me.lblPlanNameLabel)
+        Me.pnlPlans.Controls.Add(Me.cboPlanComboBoxEdit)
+        Me.pnlPlans.Controls.Add(Me.btnSavePlan)
+        Me.pnlPlans.Controls.Add(Me.btnNewPlan)
+        Me.pnlPlans.Controls.Add(Me.btnSelectAll)
         '
         'plan bar: plan list, patient, and the add / delete items of the plan lists
         '
@@ -645,6 +673,11 @@ Partial Public Class frmTreatmentPlan
         Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e.Edit = Me.c6a41ecf0708939d96952b7642915bb67
         Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e.Id = 28
         Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e.Width = 200
+        Me.barPlansToolBar = New DevExpress.XtraBars.BarEditItem
+        Me.barPlansToolBar.Caption = "Treatment Sheets:"
+        Me.barPlansToolBar.Edit = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+        Me.barPlansToolBar.Id = 43
+        Me.barPlansToolBar.Width = 200
         Me.cd043e0c2c88c3a13f40a8d97783121e2 = New DevExpress.XtraBars.BarStaticItem
         Me.cd043e0c2c88c3a13f40a8d97783121e2.Caption = "0"
         Me.cd043e0c2c88c3a13f40a8d97783121e2.Id = 29
@@ -691,12 +724,13 @@ Partial Public Class frmTreatmentPlan
         Me.barPlans.DockCol = 0
         Me.barPlans.DockRow = 1
         Me.barPlans.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.barPlans.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e), New DevExpress.XtraBars.LinkPersistInfo(Me.lblPatient), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuAddPlan, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewTreatment), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewDosage), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewFrequency), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewDuration), New DevExpress.XtraBars.LinkPersistInfo(Me.ce5c2c63573d343b0535a244bc15b6787, True), New DevExpress.XtraBars.LinkPersistInfo(Me.cd956da992bf7d036965d47d8aeb9e34b), New DevExpress.XtraBars.LinkPersistInfo(Me.c79811258a8e52a1181883fcd62cc4afe), New DevExpress.XtraBars.LinkPersistInfo(Me.c65ce8229ef3a0c409b75b5b3203e1aa6), New DevExpress.XtraBars.LinkPersistInfo(Me.c18b9047cc3c327ab1f4af75e90a6db89), New DevExpress.XtraBars.LinkPersistInfo(Me.c2174b0bd58676eb05cdeef85c00cb2fb), New DevExpress.XtraBars.LinkPersistInfo(Me.c59b5117d5197e578c43ebf19b8e7acda)})
+        Me.barPlans.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e), New DevExpress.XtraBars.LinkPersistInfo(Me.lblPatient), New DevExpress.XtraBars.LinkPersistInfo(Me.barPlansToolBar), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuAddPlan, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewTreatment), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewDosage), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewFrequency), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewDuration), New DevExpress.XtraBars.LinkPersistInfo(Me.ce5c2c63573d343b0535a244bc15b6787, True), New DevExpress.XtraBars.LinkPersistInfo(Me.cd956da992bf7d036965d47d8aeb9e34b), New DevExpress.XtraBars.LinkPersistInfo(Me.c79811258a8e52a1181883fcd62cc4afe), New DevExpress.XtraBars.LinkPersistInfo(Me.c65ce8229ef3a0c409b75b5b3203e1aa6), New DevExpress.XtraBars.LinkPersistInfo(Me.c18b9047cc3c327ab1f4af75e90a6db89), New DevExpress.XtraBars.LinkPersistInfo(Me.c2174b0bd58676eb05cdeef85c00cb2fb), New DevExpress.XtraBars.LinkPersistInfo(Me.c59b5117d5197e578c43ebf19b8e7acda)})
         Me.barPlans.Text = "Plans"
         Me.barManagerTxPlan.Bars.Add(Me.barPlans)
-        Me.barManagerTxPlan.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e, Me.cd043e0c2c88c3a13f40a8d97783121e2, Me.lblPatient, Me.mnuAddPlan, Me.btnNewTreatment, Me.btnNewDosage, Me.btnNewFrequency, Me.btnNewDuration, Me.ce5c2c63573d343b0535a244bc15b6787, Me.cd956da992bf7d036965d47d8aeb9e34b, Me.c79811258a8e52a1181883fcd62cc4afe, Me.c65ce8229ef3a0c409b75b5b3203e1aa6, Me.c18b9047cc3c327ab1f4af75e90a6db89, Me.c2174b0bd58676eb05cdeef85c00cb2fb, Me.c59b5117d5197e578c43ebf19b8e7acda})
+        Me.barManagerTxPlan.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e, Me.cd043e0c2c88c3a13f40a8d97783121e2, Me.lblPatient, Me.barPlansToolBar, Me.mnuAddPlan, Me.btnNewTreatment, Me.btnNewDosage, Me.btnNewFrequency, Me.btnNewDuration, Me.ce5c2c63573d343b0535a244bc15b6787, Me.cd956da992bf7d036965d47d8aeb9e34b, Me.c79811258a8e52a1181883fcd62cc4afe, Me.c65ce8229ef3a0c409b75b5b3203e1aa6, Me.c18b9047cc3c327ab1f4af75e90a6db89, Me.c2174b0bd58676eb05cdeef85c00cb2fb, Me.c59b5117d5197e578c43ebf19b8e7acda})
         Me.barManagerTxPlan.RepositoryItems.Add(Me.c6a41ecf0708939d96952b7642915bb67)
-        Me.barManagerTxPlan.MaxItemId = 43
+        Me.barManagerTxPlan.RepositoryItems.Add(Me.barPlansToolBar.Edit)
+        Me.barManagerTxPlan.MaxItemId = 44
         Me.Controls.Add(Me.pnlPlans)
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)

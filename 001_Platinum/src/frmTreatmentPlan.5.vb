@@ -238,13 +238,14 @@ Partial Public Class frmTreatmentPlan
                 Dim command As New System.Data.SqlClient.SqlCommand(strQuery, gConnection)
                 command.CommandType = CommandType.Text
 
-                Dim pName As SqlParameter = command.Parameters.AddWithValue("@PracticeID", iItemNumber)
-                Dim pPracticeID As SqlParameter = command.Parameters.AddWithValue("@ItemNumber", iReferenceNo)
-                Dim pReferenceNo As SqlParameter = command.Parameters.AddWithValue("@ReferenceNo", sTitle)
-                Dim pTitle As SqlParameter = command.Parameters.AddWithValue("@Title", 1)
-                Dim pDate As SqlParameter = command.Parameters.AddWithValue("@Date", sTitle)
-                Dim pTreatMember As SqlParameter = command.Parameters.AddWithValue("@TreatMember", sComment)
-                command.Parameters.AddWithValue("@Comment", sCommentedBy)
+                Dim pPracticeID As SqlParameter = command.Parameters.AddWithValue("@PracticeID", iItemNumber)
+                Dim pItemNumber As SqlParameter = command.Parameters.AddWithValue("@ItemNumber", iX + 1)
+                Dim pReferenceNo As SqlParameter = command.Parameters.AddWithValue("@ReferenceNo", iReferenceNo)
+                Dim pTitle As SqlParameter = command.Parameters.AddWithValue("@Title", sTitle)
+                Dim pDate As SqlParameter = command.Parameters.AddWithValue("@Date", dDate)
+                Dim pTreatMember As SqlParameter = command.Parameters.AddWithValue("@TreatMember", sTreating)
+                command.Parameters.AddWithValue("@Comment", sComment)
+                command.Parameters.AddWithValue("@CommentedBy", sCommentedBy)
                 ' An empty cell is stored as NULL. Otherwise the text is converted by VB's
                 ' implicit String-to-Date conversion, and text that cannot be parsed throws into
                 ' the Catch below.
@@ -258,8 +259,8 @@ Partial Public Class frmTreatmentPlan
                 Dim pGroupName As SqlParameter = command.Parameters.AddWithValue("@Assessment", sInterventionPlan)
                 Dim pAssessment As SqlParameter = command.Parameters.AddWithValue("@InterventionPlan", sServiceSource)
                 Dim pInterventionPlan As SqlParameter = command.Parameters.AddWithValue("@ServiceSource", sServiceSen)
-                Dim pServiceSource As SqlParameter = command.Parameters.AddWithValue("@SessionNo", dDate)
-                command.Parameters.AddWithValue("@ICDCode", sTreating)
+                Dim pSessionNo As SqlParameter = command.Parameters.AddWithValue("@SessionNo", 1)
+                command.Parameters.AddWithValue("@ICDCode", DBNull.Value)
 
                 Dim tempProgramID As Object = command.ExecuteScalar
                 command = Nothing

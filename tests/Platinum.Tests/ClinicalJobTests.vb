@@ -160,6 +160,62 @@ Public Class ClinicalJobTests
     End Sub
 
     <Fact>
+    Public Sub TreatmentPlanOfThePickedPatientIsSaved()
+        Dim id = AddPatient("Lee", "Bo")
+        Dim main = MainOnTab(id, Function(m) m.tabPatientGeneral)
+        Answered(Sub() main.btnTreatmentPlan.PerformClick()) ' the patient's own plans are read through hidden SQL
+        main.Hide()
+        Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
+        Assert.StartsWith("Lee, Bo", plan.lblPatient.Caption)
+        plan.c57d8a9d856afd8d74e94c3d9b4959bfa.Text = "Asthma plan"
+        Dim grid = plan.c3180ca08d6d2c8e3e2124022446f4baf
+        While grid.RowCount < 2
+            grid.Rows.Add()
+        End While
+        grid.Rows(0).Cells(0).Value = "Use inhaler"
+        grid.Rows(1).Cells(0).Value = "Review in May"
+        ' Saved; the patient's plans are then read again through hidden SQL, which reports an error, and the save is told.
+        Assert.Equal({"Platinum Error", "Platinum"}, Answered(Sub() plan.cdea2fb8e46ef09e013442e387d123fb6.PerformClick()))
+        Answered(Sub() plan.Close(), "No")
+        Assert.Equal("Review in May|Use inhaler", Sql("SELECT MIN(recComment) + '|' + MAX(recComment) FROM tblTreatmentPlans WHERE recPracticeID = @p0 AND recTitle = 'Asthma plan'", id))
+    End Sub
+
+    ' Two appointments of the patient booked with the appointment form's alert fields (the calendar's booking writes them).
+    Private Shared Sub BookWithAlerts(id As Integer, remarks1 As String, remarks2 As String)
+        Sql("INSERT INTO Appointments (Type, StartDate, EndDate, Subject, PatientId, Alert, AlertActive, AlertRemarks) VALUES (0, @p1, @p2, 'Rowe, Ann', @p0, 1, 1, @p4), (0, @p2, @p3, 'Rowe, Ann', @p0, 1, 1, @p5)",
+            id, Today.AddHours(9), Today.AddHours(10), Today.AddHours(11), remarks1, remarks2)
+    End Sub
+
+    <Fact>
+    Public Sub AppointmentAlertsAreListedAndUpdated()
+        Dim id = AddPatient("Rowe", "Ann")
+        BookWithAlerts(id, "Bring X-rays", "Fasting")
+        Dim main = MainWithPatient(id)
+        main.statusAlertsAppointments.PerformClick()
+        Dim alerts = Global.Platinum.My.MyProject.Forms.frmAlerts
+        Dim remarks = Function() alerts.dgvAlerts.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("colRemarks").Value)).Where(Function(x) x.StartsWith("Bring") OrElse x.StartsWith("Fasting")).OrderBy(Function(x) x).ToArray()
+        Assert.Equal({"Bring X-rays", "Fasting"}, remarks())
+        alerts.dgvAlerts.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("colRemarks").Value) = "Fasting").Cells("colRemarks").Value = "Fasting from midnight"
+        Answered(Sub() alerts.btnUpdateGrid.PerformClick())
+        Assert.Equal({"Bring X-rays", "Fasting from midnight"}, remarks()) ' the list is read again
+        alerts.Close()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Appointments WHERE PatientId = @p0 AND AlertRemarks = 'Fasting from midnight'", id)))
+    End Sub
+
+    <Fact>
+    Public Sub PickedPatientsAlertsAreShownFromThePatientMenu()
+        Dim id = AddPatient("Rowe", "Ann")
+        BookWithAlerts(id, "Latex allergy", "Needs interpreter")
+        BookWithAlerts(AddPatient("Lee", "Bo"), "Other patient", "Other patient")
+        Dim main = MainWithPatient(id)
+        main.bbPatientAlerts.PerformClick()
+        Dim shown = Global.Platinum.My.MyProject.Forms.frmPatientAlerts
+        Assert.Equal({"Latex allergy", "Needs interpreter"}, CType(shown.gcPatientAlerts.DataSource, DataTable).Select("", "Remarks").Select(Function(r) r("Remarks")))
+        Assert.StartsWith("Rowe, Ann", shown.lblPatient.Text)
+        shown.Close()
+    End Sub
+
+    <Fact>
     Public Sub EstimateOfThePickedPatientIsDeletedOnceConfirmed()
         Dim id = AddPatient("Rowe", "Ann")
         Sql("INSERT INTO tbl_estimate (patient_id) VALUES (@p0)", id) ' no job of the program makes an estimate

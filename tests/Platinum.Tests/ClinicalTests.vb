@@ -96,18 +96,4 @@ Public Class ClinicalTests
         alerts.Close()
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblAlerts WHERE strRemarks = 'Fire drill at one' AND intAlertType = 0")))
     End Sub
-
-    <Fact>
-    Public Sub PickedPatientsAlertsAreShown()
-        Dim id = AddPatient("Rowe", "Ann")
-        Sql("INSERT INTO tblAlerts (intAlertType, intPatientID, strRemarks) VALUES (2, @p0, 'Allergic to latex'), (2, @p0 + 1, 'Other patient')", id)
-        Dim main = MainWithPatient(id)
-        Answered(Sub() main.Show())
-        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
-        main.btnPatientAlerts.PerformClick()
-        main.Hide()
-        Dim shown = CType(Global.Platinum.My.MyProject.Forms.frmPatientAlerts.gcPatientAlerts.DataSource, DataTable)
-        Global.Platinum.My.MyProject.Forms.frmPatientAlerts.Close()
-        Assert.Equal({"Allergic to latex"}, shown.Rows.Cast(Of DataRow).Select(Function(r) r("Remarks")))
-    End Sub
 End Class
