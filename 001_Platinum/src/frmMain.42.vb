@@ -80,7 +80,7 @@ Partial Public Class frmMain
         frmPatientAlerts.Show()
         ' The picked patient.
         GetAllPatientAlerts(CInt(CType(cboPatients.SelectedItem, Combo_Item).Item_Value))
-        frmPatientAlerts.lblPatient.Text = Trim(cboPatients.Text)
+        frmPatientAlerts.lblPatient.Text = Trim(Strings.Left(cboPatients.Text, 25))
         Me.Cursor = Cursors.Default
     End Sub
 #End Region

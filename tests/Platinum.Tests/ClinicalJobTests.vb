@@ -211,7 +211,7 @@ Public Class ClinicalJobTests
         main.bbPatientAlerts.PerformClick()
         Dim shown = Global.Platinum.My.MyProject.Forms.frmPatientAlerts
         Assert.Equal({"Latex allergy", "Needs interpreter"}, CType(shown.gcPatientAlerts.DataSource, DataTable).Select("", "Remarks").Select(Function(r) r("Remarks")))
-        Assert.StartsWith("Rowe, Ann", shown.lblPatient.Text)
+        Assert.Equal("Rowe, Ann", shown.lblPatient.Text)
         shown.Close()
     End Sub
 
