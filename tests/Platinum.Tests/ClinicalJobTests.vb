@@ -176,6 +176,13 @@ Public Class ClinicalJobTests
         grid.Rows(1).Cells(0).Value = "Review in May"
         ' Saved; the patient's plans are then read again through hidden SQL, which reports an error, and the save is told.
         Assert.Equal({"Platinum Error", "Platinum"}, Answered(Sub() plan.cdea2fb8e46ef09e013442e387d123fb6.PerformClick()))
+        ' A new treatment sheet with a row is printed under its name: the print form (its company details read
+        ' through hidden SQL, which reports an error) asks for the printer.
+        plan.btnNewPlan.PerformClick()
+        plan.gridNotes.Rows(0).Cells(6).Value = "Scale and polish"
+        plan.cboPlanNames.Text = "Sheet A"
+        Assert.Equal({"Platinum Error", "Print"}, Answered(Sub() plan.btnPrintTreatmentPlan.PerformClick()))
+        Assert.Equal("Sheet A", plan.SelectedPlanName)
         Answered(Sub() plan.Close(), "No")
         Assert.Equal("Review in May|Use inhaler", Sql("SELECT MIN(recComment) + '|' + MAX(recComment) FROM tblTreatmentPlans WHERE recPracticeID = @p0 AND recTitle = 'Asthma plan'", id))
     End Sub
