@@ -1513,6 +1513,7 @@ Partial Class frmMain
         Me.mnuPrintScheduleCurrentView = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuPrintScheduleCurrentView", .Caption = "Print Schedule Current View"}
         Me.mnuScheduleReportDayView = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuScheduleReportDayView", .Caption = "Schedule Report Day View"}
         Me.mnuScheduleReportWeek = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuScheduleReportWeek", .Caption = "Schedule Report Week"}
+        Me.mnuScheduleReportMonth = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuScheduleReportMonth", .Caption = "Schedule Report Month"}
         Me.mnuReportCurrentView = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuReportCurrentView", .Caption = "Report Current View"}
         Me.lblQVOtherPhone = New Label With {.Name = "lblQVOtherPhone", .Text = "QV Other Phone"}
         Me.grpInsurance = New DevExpress.XtraEditors.GroupControl With {.Name = "grpInsurance", .Text = "Insurance"}
@@ -1540,6 +1541,7 @@ Partial Class frmMain
         Me.bbThemeAsphalt = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbThemeAsphalt", .Caption = "Theme Asphalt"}
         Me.mnuPatientReports = New DevExpress.XtraBars.BarSubItem With {.Name = "mnuPatientReports", .Caption = "Patient Reports"}
         Me.mnuPatientHeader = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuPatientHeader", .Caption = "Patient Header"}
+        Me.mnuMasterPatientList = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuMasterPatientList", .Caption = "Master Patient List"}
         Me.btnPin = New Button With {.Name = "btnPin", .Text = "Pin"}
         Me.txtQVPatientRemarks = New TextBox With {.Name = "txtQVPatientRemarks"}
         Me.bbRightSpacer = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbRightSpacer", .Caption = "Right Spacer"}
@@ -2178,10 +2180,8 @@ Partial Class frmMain
         Me.SplitContainer5 = New SplitContainer With {.Name = "SplitContainer5"}
         Me.SplitContainer12 = New SplitContainer With {.Name = "SplitContainer12"}
         Me.Timer2 = New Timer(Me.components)
-        Me.ComboBoxPatientPrescriptions = New ComboBox With {.Name = "ComboBoxPatientPrescriptions"}
         Me.btnCollapsePatientInformationPanel = New Button With {.Name = "btnCollapsePatientInformationPanel", .Text = "Collapse Patient Information Panel"}
         ' frmMain.44.vb
-        Me.TabPage6 = New TabPage With {.Name = "TabPage6", .Text = "TabPage6", .AutoScroll = True}
         Me.tabPatientProcedures = New TabPage With {.Name = "tabPatientProcedures", .Text = "Patient Procedures", .AutoScroll = True}
         Me.cmdPatientProceduresPrint = New Button With {.Name = "cmdPatientProceduresPrint", .Text = "Patient Procedures Print"}
         Me.cboPatientProceduresSelect = New ComboBox With {.Name = "cboPatientProceduresSelect"}
@@ -2232,11 +2232,7 @@ Partial Class frmMain
         Me.tbLarsFIPS = New MaskedTextBox With {.Name = "tbLarsFIPS"}
         Me.tbLarsId = New MaskedTextBox With {.Name = "tbLarsId"}
         Me.tbLabTypes = New MaskedTextBox With {.Name = "tbLabTypes"}
-        Me.cbLabNames = New ComboBox With {.Name = "cbLabNames"}
         ' frmMain.50.vb
-        Me.txtName = New TextBox With {.Name = "txtName"}
-        Me.txtDoctor = New TextBox With {.Name = "txtDoctor"}
-        Me.txtPhone = New TextBox With {.Name = "txtPhone"}
         Me.cmbEstimateQuickClick = New ComboBox With {.Name = "cmbEstimateQuickClick"}
         ' frmMain.52.vb
         Me.lblStatus = New Label With {.Name = "lblStatus", .Text = "Status"}
@@ -3917,7 +3913,10 @@ Partial Class frmMain
         Me.schedStorage1 = Me.SchedulerStorage1
         Me.cboPatient = Me.cboPatients
         Me.cboSelectPatients = Me.cboPatients
+        Me.ComboBoxPatientPrescriptions = Me.cboPatients
+        Me.cbLabNames = Me.cboPatients
         Me.tabPatient = Me.tabPatientInformation
+        Me.TabPage6 = Me.tabPatientProcedures ' the procedures page that cmdPatientProceduresPrint prints
         Me.tcPatientTabs = Me.tabPatientInformation
         Me.txtLocation = Me.ccLocation
         Me.ComboUser = Me.ccLocation ' the location whose providers the calendar shows
@@ -4048,9 +4047,9 @@ Partial Class frmMain
         Links(Me.mnuReminders.LinksPersistInfo, Me.mnuSendEmailReminders, Me.mnuReSendReminderEmails, Me.mnuReminderCallList)
         Links(Me.BarSubItem5.LinksPersistInfo, Me.mnuCreateEmailCampaign, Me.mnuEditEmailCampaign)
         Links(Me.bbReports.LinksPersistInfo, Me.mnuScheduleReports, Me.mnuTodaysApptRpts, Me.mnuPatientReports, Me.mnuMiscReports, Me.mnuAlertRpts, Me.mnuBirthdayRpts, Me.mnuRemindersReports, Me.BarSubItem3, Me.bbDataCentr, Me.btnCalendarAppointmentItem)
-        Links(Me.mnuScheduleReports.LinksPersistInfo, Me.mnuPrintScheduleCurrentView, Me.mnuScheduleReportDayView, Me.mnuScheduleReportWeek, Me.mnuReportCurrentView, Me.mnuReportDays)
+        Links(Me.mnuScheduleReports.LinksPersistInfo, Me.mnuPrintScheduleCurrentView, Me.mnuScheduleReportDayView, Me.mnuScheduleReportWeek, Me.mnuScheduleReportMonth, Me.mnuReportCurrentView, Me.mnuReportDays)
         Links(Me.mnuTodaysApptRpts.LinksPersistInfo, Me.mnuTodaysApptsAll, Me.mnuTodaysApptsAllRpt, Me.mnuApptsResourceGrp, Me.mnuAllResourceRptPages)
-        Links(Me.mnuPatientReports.LinksPersistInfo, Me.mnuPatientHeader)
+        Links(Me.mnuPatientReports.LinksPersistInfo, Me.mnuPatientHeader, Me.mnuMasterPatientList)
         Links(Me.mnuMiscReports.LinksPersistInfo, Me.mnuTransMenu, Me.barbtnDailyAttendance, Me.barbtnGrabLost, Me.barbtnExcessPayment, Me.barbtnReport)
         Links(Me.mnuTransMenu.LinksPersistInfo, Me.mnuTransAllRes, Me.mnuTransPageBreak)
         Links(Me.mnuAlertRpts.LinksPersistInfo, Me.mnuActivePatientAlertsRpt, Me.mnuAppointmentAlerts, Me.mnuGeneralAlerts, Me.mnuUserAlerts)
@@ -4099,8 +4098,13 @@ Partial Class frmMain
             Me.Label40, Me.txtAddress, Me.txtApt, Me.cboPatientCity, Me.txtPatientState, Me.txtZipCode, Me.btnAddZipCode, Me.btnMailingAddr, Me.txtSilentMedCallSQL, Me.Label20, Me.txtHPhone, Me.txtCPhone, Me.Label21, Me.txtWPhone, Me.Label23, Me.txtWorkExtension, Me.Label22, Me.txtOPhone, Me.txtFax, _
             Me.Label42, Me.txtEmail, Me.ckEmailReminders, Me.ckSMSReminders, Me.ckTeleReminders, Me.Label41, Me.txtSpouse, Me.txtSpousePhone, Me.Label43, Me.txtParent, Me.txtParentPhone, Me.Label44, Me.Label46, Me.txtEmergencyContact, Me.txtEmergencyPhone, _
             Me.Label47, Me.Label50, Me.cboPatientProvider, Me.cboReferringProvider, Me.btnReferredBy, Me.lblPatientAlert, Me.txtPatientAlert, Me.Label75, Me.txtRemarks, _
+<<<<<<< HEAD
             Me.cboControlTypeGeneral, Me.btnAddControlGeneral, Me.btnSaveLayoutGeneral, Me.btnTreatmentPlan, Me.btnDeletePatient, Me.btnUpdate, Me.btnCancel, _
             Me.btnPatientNotesBasic, Me.btnApptHistory, Me.btnPatientNotesLegacy, Me.btnPatientAlerts, Me.btnAddWaitingList, Me.btnViewDocs, Me.btnScan, Me.btnPatientReports, Me.cmdPatientLetters, Me.cmdPatientDoctorsLetters)
+=======
+            Me.cboControlTypeGeneral, Me.btnAddControlGeneral, Me.btnSaveLayoutGeneral, Me.btnTreatmentPlan, Me.btnDeleteEstimate, Me.btnDeletePatient, Me.btnUpdate, Me.btnCancel, _
+            Me.btnPatientNotesBasic, Me.btnApptHistory, Me.btnPatientNotesLegacy, Me.btnPatientAlerts, Me.btnAddWaitingList, Me.btnViewDocs, Me.btnScan, Me.btnPatientReports)
+>>>>>>> main
         Arrange(Me.GroupBox3, Me.Label63, Me.cboPrimaryInsuranceCompany, Me.btnInsuranceCompany, Me.Label64, Me.txtPrimaryInsuranceGroup, Me.Label65, Me.txtPrimaryInsurancePolicy, _
             Me.Label70, Me.cboSecondaryInsuranceCompany, Me.btnSecondaryInsuranceCompany, Me.Label69, Me.txtSecondaryInsuranceGroup, Me.Label68, Me.txtSecondaryInsurancePolicy, _
             Me.Label71, Me.Label72, Me.Label73, Me.txtCoPay, Me.Label74, Me.txtDeductable, Me.Label76, Me.txtInsuranceRemarks, Me.cboInsPlan1, Me.cboClass)
@@ -4121,7 +4125,8 @@ Partial Class frmMain
             Me.btnPatientNotesBasic4, Me.btnApptHistory4, Me.btnPatientNotesLegacy4, Me.btnPatientAlerts4, Me.btnAddWaitingList4, Me.btnViewDocs4, Me.btnScan4, Me.btnPatientReports4)
         Arrange(Me.tabLabs, Me.Label48, Me.btnAddLab, Me.btnEditLab, Me.btnDeleteLab, Me.gcLabs, Me.btnUpdate5, _
             Me.btnPatientNotesBasic5, Me.btnApptHistory5, Me.btnPatientNotesLegacy5, Me.btnPatientAlerts5, Me.btnAddWaitingList5, Me.btnViewDocs5, Me.btnScan5, Me.btnPatientReports5)
-        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs})
+        Arrange(Me.tabPatientProcedures, Me.cmdPatientProcedures, Me.cboPatientProceduresSelect, Me.cmdPatientProceduresPrint)
+        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs, Me.tabPatientProcedures})
         Me.tabPatientInformation.Dock = System.Windows.Forms.DockStyle.Fill
         '
         'main layout: calendar on the left, patient information on the right
