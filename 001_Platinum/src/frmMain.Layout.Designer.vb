@@ -4098,13 +4098,8 @@ Partial Class frmMain
             Me.Label40, Me.txtAddress, Me.txtApt, Me.cboPatientCity, Me.txtPatientState, Me.txtZipCode, Me.btnAddZipCode, Me.btnMailingAddr, Me.txtSilentMedCallSQL, Me.Label20, Me.txtHPhone, Me.txtCPhone, Me.Label21, Me.txtWPhone, Me.Label23, Me.txtWorkExtension, Me.Label22, Me.txtOPhone, Me.txtFax, _
             Me.Label42, Me.txtEmail, Me.ckEmailReminders, Me.ckSMSReminders, Me.ckTeleReminders, Me.Label41, Me.txtSpouse, Me.txtSpousePhone, Me.Label43, Me.txtParent, Me.txtParentPhone, Me.Label44, Me.Label46, Me.txtEmergencyContact, Me.txtEmergencyPhone, _
             Me.Label47, Me.Label50, Me.cboPatientProvider, Me.cboReferringProvider, Me.btnReferredBy, Me.lblPatientAlert, Me.txtPatientAlert, Me.Label75, Me.txtRemarks, _
-<<<<<<< HEAD
-            Me.cboControlTypeGeneral, Me.btnAddControlGeneral, Me.btnSaveLayoutGeneral, Me.btnTreatmentPlan, Me.btnDeletePatient, Me.btnUpdate, Me.btnCancel, _
-            Me.btnPatientNotesBasic, Me.btnApptHistory, Me.btnPatientNotesLegacy, Me.btnPatientAlerts, Me.btnAddWaitingList, Me.btnViewDocs, Me.btnScan, Me.btnPatientReports, Me.cmdPatientLetters, Me.cmdPatientDoctorsLetters)
-=======
             Me.cboControlTypeGeneral, Me.btnAddControlGeneral, Me.btnSaveLayoutGeneral, Me.btnTreatmentPlan, Me.btnDeleteEstimate, Me.btnDeletePatient, Me.btnUpdate, Me.btnCancel, _
-            Me.btnPatientNotesBasic, Me.btnApptHistory, Me.btnPatientNotesLegacy, Me.btnPatientAlerts, Me.btnAddWaitingList, Me.btnViewDocs, Me.btnScan, Me.btnPatientReports)
->>>>>>> main
+            Me.btnPatientNotesBasic, Me.btnApptHistory, Me.btnPatientNotesLegacy, Me.btnPatientAlerts, Me.btnAddWaitingList, Me.btnViewDocs, Me.btnScan, Me.btnPatientReports, Me.cmdPatientLetters, Me.cmdPatientDoctorsLetters)
         Arrange(Me.GroupBox3, Me.Label63, Me.cboPrimaryInsuranceCompany, Me.btnInsuranceCompany, Me.Label64, Me.txtPrimaryInsuranceGroup, Me.Label65, Me.txtPrimaryInsurancePolicy, _
             Me.Label70, Me.cboSecondaryInsuranceCompany, Me.btnSecondaryInsuranceCompany, Me.Label69, Me.txtSecondaryInsuranceGroup, Me.Label68, Me.txtSecondaryInsurancePolicy, _
             Me.Label71, Me.Label72, Me.Label73, Me.txtCoPay, Me.Label74, Me.txtDeductable, Me.Label76, Me.txtInsuranceRemarks, Me.cboInsPlan1, Me.cboClass)
