@@ -121,10 +121,13 @@ Public Class DocumentMailJobTests
         Dim pid = AddPatient("Lee", "Bo")
         Dim scan As New Platinum.frmScanDocs
         Answered(Sub() scan.Show())
-        scan.cmb_Physicians.SelectedIndex = scan.cmbsearchName.FindString(pid)
         scan.cmbSCategory.Properties.Items.Add(New A.Basic_Validation_Module.Combo_Item(1, "Letters"))
         scan.cmbSCategory.SelectedIndex = scan.cmbSCategory.Properties.Items.Count - 1
-        scan.PdfSecureSetting()
+        ' The patient's details are read through a hidden look-up (its error box is answered).
+        Answered(Sub()
+                                  scan.cmb_Physicians.SelectedIndex = scan.cmbsearchName.FindString(pid)
+                                  scan.PdfSecureSetting()
+                              End Sub)
         Assert.Equal("Dr Rowe", scan.scnDocs.PDFAuthor)
         Assert.Equal("Referral", scan.scnDocs.PDFTitle)
         Assert.Equal("Letters", scan.scnDocs.PDFSubject)
