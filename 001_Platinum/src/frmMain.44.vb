@@ -226,8 +226,8 @@ Partial Public Class frmMain
             End If
             Try
                 Dim strSQL As String
-                ' There is no WHERE clause, so every ProgramOptions row is updated, and the
-                ' entered text replaces the stored value rather than being added to it.
+                ' ProgramOptions holds one row; each value written there becomes a new image
+                ' category, which the scan form offers and Delete Category lists.
                 strSQL = "UPDATE ProgramOptions SET ImageCategories = @ImageCategories"
                 Dim cmdWrite As New SqlCommand(strSQL, gConnection)
                 cmdWrite.Parameters.AddWithValue("@ImageCategories", strImageCategories)

@@ -156,6 +156,8 @@ Public Class DocumentMailJobTests
     Public Sub ErrorLogIsMailedAtStartToTheServerTheSettingsName()
         Dim port As Integer, listener As TcpListener = Nothing
         Dim received = Listen(port, listener)
+        ' The practice's mail server for the error log, as the user sets it: this machine's listener.
+        Global.Platinum.My.Settings.ErrorMailServer = "127.0.0.1"
         Global.Platinum.My.Settings.ErrorMailPort = port
         File.WriteAllText("PlatinumErrorLog.txt", "an error")
         ' The main window's start needs the practice's location (the Locations job writes it).
