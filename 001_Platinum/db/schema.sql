@@ -494,12 +494,73 @@ CREATE TABLE Patient (
     MailingAddress1 nvarchar(100) NULL, MailingAddress2 nvarchar(100) NULL, MailingCity nvarchar(50) NULL,
     MailingState nvarchar(20) NULL, MailingZip nvarchar(20) NULL,
     HomePhone nvarchar(20) NULL, CellPhone nvarchar(20) NULL, WorkPhone nvarchar(20) NULL, WorkPhoneExt nvarchar(10) NULL,
-    Email nvarchar(100) NULL, Email2 nvarchar(100) NULL, Active bit NOT NULL DEFAULT 1, XPos int NULL, YPos int NULL
+    Email nvarchar(100) NULL, Email2 nvarchar(100) NULL, Active bit NOT NULL DEFAULT 1, XPos int NULL, YPos int NULL,
+    -- as the patient tab's new-patient save writes them (tblPatientDetails)
+    BatchFlag nvarchar(10) NULL, Password nvarchar(255) NULL,
+    Title nvarchar(20) NULL, ProfessionID int NULL, Work nvarchar(30) NULL, Home nvarchar(30) NULL, Mobile nvarchar(30) NULL,
+    Counselling bit NULL, Couns nvarchar(50) NULL, Rebate money NULL, Rebate2 money NULL,
+    CounsContDB nvarchar(50) NULL, CounsMOB nvarchar(50) NULL, ReferralDate datetime NULL, Referrer nvarchar(100) NULL,
+    ReferrerID int NULL, AuthorisationStatus nvarchar(50) NULL, PaymentTypeID int NULL, FundingIPIPIndicator nvarchar(10) NULL,
+    RedMedNo nvarchar(50) NULL, AuthNo nvarchar(50) NULL, ReviewDate datetime NULL, MedicareNo nvarchar(50) NULL,
+    MedicareNoExpiry datetime NULL, MedicareIndex nvarchar(10) NULL, DVA bit NULL, DVANo nvarchar(50) NULL,
+    DVAIndex nvarchar(10) NULL, DVAExpiry datetime NULL, DVAContactNumber nvarchar(30) NULL, DVAFirstname nvarchar(50) NULL,
+    DVALastname nvarchar(50) NULL, ProviderLocationID int NULL, FolderNo nvarchar(50) NULL, InsCorpClassName nvarchar(100) NULL,
+    AuthNumber nvarchar(50) NULL, AuthRefDate datetime NULL, AltRefNumber nvarchar(50) NULL, WCNumber nvarchar(50) NULL,
+    WCRefDate datetime NULL, ConsultingStatus nvarchar(50) NULL, PaymentProfileID int NULL, MVANo nvarchar(50) NULL,
+    MVAExpiryDate datetime NULL, MVAIndex nvarchar(10) NULL, ScriptGPLocationID int NULL, ScriptSpecialistLocationID int NULL,
+    RedMedIssuedByGP bit NULL, AccidentDate datetime NULL, AccidentTime nvarchar(20) NULL, AtWork bit NULL, WithoutFault bit NULL,
+    HealthInsuranceNumber nvarchar(50) NULL, HealthInsuranceExpiry datetime NULL, AccidentCompanyID int NULL,
+    IsHitAndRun bit NULL, ReferralTypeID int NULL, PatientStatus nvarchar(50) NULL, StatusComment nvarchar(255) NULL,
+    AddressLine1 nvarchar(100) NULL, AddressLine2 nvarchar(100) NULL, Suburb nvarchar(50) NULL, Postcode nvarchar(20) NULL,
+    CorrespondenceAddressLine1 nvarchar(100) NULL, CorrespondenceAddressLine2 nvarchar(100) NULL,
+    CorrespondenceSuburb nvarchar(50) NULL, CorrespondencePostcode nvarchar(20) NULL, CorrespondenceState nvarchar(20) NULL,
+    LocationID int NULL, ClientTypeID int NULL, TypeOfClient nvarchar(50) NULL, ClientType nvarchar(50) NULL,
+    NumberhistoryScheduled int NULL, ScheduledLocation nvarchar(100) NULL, AcceptingCharges bit NULL,
+    ReferrerFirstname nvarchar(50) NULL, ReferrerLastname nvarchar(50) NULL, ReferrerTitle nvarchar(20) NULL,
+    ReferrerPhone nvarchar(30) NULL, DoNotPhone bit NULL, DoNotSendAccountings bit NULL, DoNotSendMarketingInfo bit NULL,
+    DoNotSendSMS bit NULL, ReceiveMonthlySatisfactionSurvey bit NULL, IsOHSReferral bit NULL, RegardsTo nvarchar(100) NULL,
+    AtFault bit NULL, AtFaultAgreed bit NULL, SettlementReceived bit NULL, FromQBE bit NULL, Reversal bit NULL,
+    Diagnosis nvarchar(max) NULL, Prognosis nvarchar(max) NULL, MedicareCardName nvarchar(100) NULL, DVACardName nvarchar(100) NULL,
+    ACDNo nvarchar(50) NULL, ACDPaymentProfileID int NULL, DNRComment nvarchar(255) NULL,
+    InitialContactDate datetime NULL, AppointmentDate datetime NULL, LastWorkoverCostContainmentDate datetime NULL,
+    DNRDate datetime NULL, ACDExpiryDate datetime NULL, ReceivedCompleteFiles bit NULL, ReceivedIncompleteFiles bit NULL,
+    ReceivedMedNotes bit NULL, RemovedNotes bit NULL, BrokenAppointment int NULL, RescheduledAppointment int NULL,
+    -- as the patient tab's update writes them (frmMain.26)
+    IsStaff bit NULL, Salutation nvarchar(20) NULL, NickName nvarchar(50) NULL, PreferredName nvarchar(50) NULL, KnownAs nvarchar(50) NULL,
+    Next_of_Kin nvarchar(100) NULL, Emergency_Contact nvarchar(100) NULL, Carer nvarchar(100) NULL,
+    ResponsiblePersonSalutation nvarchar(20) NULL, ResponsiblePersonFirstName nvarchar(50) NULL, ResponsiblePersonSurname nvarchar(50) NULL,
+    ResponsiblePersonPhone nvarchar(30) NULL, ResponsiblePersonMobile nvarchar(30) NULL, ResponsiblePersonEmail nvarchar(100) NULL,
+    Children int NULL, F10 nvarchar(50) NULL, Clinic int NULL, GP int NULL, Pager nvarchar(30) NULL, EmailDoctor nvarchar(100) NULL,
+    AllergySummary nvarchar(max) NULL, OthersummaryofRisk nvarchar(max) NULL, PatientNotes1 nvarchar(max) NULL,
+    PatientNotes2 nvarchar(max) NULL, PatientNotes3 nvarchar(max) NULL, Nexttaskitems nvarchar(max) NULL,
+    Initialauditnotes nvarchar(max) NULL, Celebrateddate datetime NULL, YoungerchildrenAt int NULL, Copyservice nvarchar(100) NULL,
+    Copybattery nvarchar(100) NULL, Skypeprefeence1 int NULL, Skypeprefeence2 int NULL, Title2 nvarchar(20) NULL,
+    Firstname2 nvarchar(50) NULL, Lastname2 nvarchar(50) NULL, Medication nvarchar(max) NULL, AHSHubCode int NULL,
+    PersonNumber int NULL, Reference nvarchar(100) NULL, Dateofdeath datetime NULL, Notes nvarchar(max) NULL,
+    MightRequireDuty bit NULL, MightRequireCBT bit NULL, MightRequireRehab bit NULL
+)
+GO
+-- The deletion record of a patient, kept beside it by the patient tab's update (frmMain.26).
+CREATE TABLE PatientDeletion (
+    PatientID int NOT NULL PRIMARY KEY,
+    FirstName nvarchar(50) NULL, Surname nvarchar(50) NULL, MiddleName nvarchar(50) NULL, NickName nvarchar(50) NULL,
+    PreferredName nvarchar(50) NULL, KnownAs nvarchar(50) NULL, Next_of_Kin nvarchar(100) NULL, Emergency_Contact nvarchar(100) NULL,
+    Carer nvarchar(100) NULL, ResponsiblePersonFirstName nvarchar(50) NULL, ResponsiblePersonSurname nvarchar(50) NULL,
+    ResponsiblePersonPhone nvarchar(30) NULL, ResponsiblePersonMobile nvarchar(30) NULL, ResponsiblePersonEmail nvarchar(100) NULL,
+    Street nvarchar(100) NULL, Town nvarchar(50) NULL, County nvarchar(50) NULL, Postcode nvarchar(20) NULL,
+    Telephone nvarchar(30) NULL, Mobile nvarchar(30) NULL, Pager nvarchar(30) NULL, Email nvarchar(100) NULL,
+    Item1 bit NULL, Item2 bit NULL, Item3 bit NULL, Item4 bit NULL, Item5 bit NULL, Item6 bit NULL,
+    Item7 bit NULL, Item8 bit NULL, Item9 bit NULL, Item10 bit NULL, Item11 bit NULL, Item12 bit NULL,
+    Reason nvarchar(255) NULL, Status nvarchar(50) NULL, NINO nvarchar(20) NULL, RehabDetails nvarchar(max) NULL,
+    NHSNo nvarchar(20) NULL, Gender nvarchar(10) NULL, Age nvarchar(10) NULL,
+    ItemDate1 datetime NULL, ItemDate2 datetime NULL, ItemDate3 datetime NULL, ItemDate4 datetime NULL, ItemDate5 datetime NULL,
+    ItemDate6 datetime NULL, ItemDate7 datetime NULL, ItemDate8 datetime NULL, ItemDate9 datetime NULL, ItemDate10 datetime NULL,
+    ItemDate11 datetime NULL, ItemDate12 datetime NULL
 )
 GO
 -- Patient pick lists read ID, name and phone (column 2 as 10 digits).
 CREATE PROCEDURE GetPatients AS
-SELECT PatientID, ISNULL(LastName, '') + ', ' + ISNULL(FirstName, ''), HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
+SELECT PatientID, ISNULL(LastName, '') + ', ' + ISNULL(FirstName, ''), ISNULL(HomePhone, Home) FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
 GO
 CREATE PROCEDURE GetPatientIndexesWithDescription AS
 SELECT PatientID, LastName + ', ' + FirstName, HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
@@ -554,38 +615,8 @@ CREATE TABLE Patients (
     PatientType int NULL
 )
 GO
-CREATE TABLE tblPatientDetails (
-    PatientID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    BatchFlag nvarchar(10) NULL, Password nvarchar(255) NULL, Firstname nvarchar(50) NULL, Lastname nvarchar(50) NULL,
-    Title nvarchar(20) NULL, ProfessionID int NULL, Work nvarchar(30) NULL, Home nvarchar(30) NULL, Mobile nvarchar(30) NULL,
-    Email nvarchar(100) NULL, Counselling bit NULL, Couns nvarchar(50) NULL, Rebate money NULL, Rebate2 money NULL,
-    CounsContDB nvarchar(50) NULL, CounsMOB nvarchar(50) NULL, ReferralDate datetime NULL, Referrer nvarchar(100) NULL,
-    ReferrerID int NULL, AuthorisationStatus nvarchar(50) NULL, PaymentTypeID int NULL, FundingIPIPIndicator nvarchar(10) NULL,
-    RedMedNo nvarchar(50) NULL, AuthNo nvarchar(50) NULL, ReviewDate datetime NULL, MedicareNo nvarchar(50) NULL,
-    MedicareNoExpiry datetime NULL, MedicareIndex nvarchar(10) NULL, DVA bit NULL, DVANo nvarchar(50) NULL,
-    DVAIndex nvarchar(10) NULL, DVAExpiry datetime NULL, DVAContactNumber nvarchar(30) NULL, DVAFirstname nvarchar(50) NULL,
-    DVALastname nvarchar(50) NULL, ProviderLocationID int NULL, FolderNo nvarchar(50) NULL, InsCorpClassName nvarchar(100) NULL,
-    AuthNumber nvarchar(50) NULL, AuthRefDate datetime NULL, AltRefNumber nvarchar(50) NULL, WCNumber nvarchar(50) NULL,
-    WCRefDate datetime NULL, ConsultingStatus nvarchar(50) NULL, PaymentProfileID int NULL, MVANo nvarchar(50) NULL,
-    MVAExpiryDate datetime NULL, MVAIndex nvarchar(10) NULL, ScriptGPLocationID int NULL, ScriptSpecialistLocationID int NULL,
-    RedMedIssuedByGP bit NULL, AccidentDate datetime NULL, AccidentTime nvarchar(20) NULL, AtWork bit NULL, WithoutFault bit NULL,
-    HealthInsuranceNumber nvarchar(50) NULL, HealthInsuranceExpiry datetime NULL, AccidentCompanyID int NULL,
-    IsHitAndRun bit NULL, ReferralTypeID int NULL, PatientStatus nvarchar(50) NULL, StatusComment nvarchar(255) NULL,
-    AddressLine1 nvarchar(100) NULL, AddressLine2 nvarchar(100) NULL, Suburb nvarchar(50) NULL, Postcode nvarchar(20) NULL,
-    State nvarchar(20) NULL, CorrespondenceAddressLine1 nvarchar(100) NULL, CorrespondenceAddressLine2 nvarchar(100) NULL,
-    CorrespondenceSuburb nvarchar(50) NULL, CorrespondencePostcode nvarchar(20) NULL, CorrespondenceState nvarchar(20) NULL,
-    Gender nvarchar(10) NULL, LocationID int NULL, ClientTypeID int NULL, TypeOfClient nvarchar(50) NULL, ClientType nvarchar(50) NULL,
-    NumberhistoryScheduled int NULL, ScheduledLocation nvarchar(100) NULL, AcceptingCharges bit NULL,
-    ReferrerFirstname nvarchar(50) NULL, ReferrerLastname nvarchar(50) NULL, ReferrerTitle nvarchar(20) NULL,
-    ReferrerPhone nvarchar(30) NULL, DoNotPhone bit NULL, DoNotSendAccountings bit NULL, DoNotSendMarketingInfo bit NULL,
-    DoNotSendSMS bit NULL, ReceiveMonthlySatisfactionSurvey bit NULL, IsOHSReferral bit NULL, RegardsTo nvarchar(100) NULL,
-    AtFault bit NULL, AtFaultAgreed bit NULL, SettlementReceived bit NULL, FromQBE bit NULL, Reversal bit NULL,
-    Diagnosis nvarchar(max) NULL, Prognosis nvarchar(max) NULL, MedicareCardName nvarchar(100) NULL, DVACardName nvarchar(100) NULL,
-    ACDNo nvarchar(50) NULL, ACDPaymentProfileID int NULL, DNRComment nvarchar(255) NULL, DateOfBirth datetime NULL,
-    InitialContactDate datetime NULL, AppointmentDate datetime NULL, LastWorkoverCostContainmentDate datetime NULL,
-    DNRDate datetime NULL, ACDExpiryDate datetime NULL, ReceivedCompleteFiles bit NULL, ReceivedIncompleteFiles bit NULL,
-    ReceivedMedNotes bit NULL, RemovedNotes bit NULL, BrokenAppointment int NULL, RescheduledAppointment int NULL
-)
+-- The patient tab's new-patient save (frmMain.22) writes this name: one patient record with the lists and the quick add.
+CREATE SYNONYM tblPatientDetails FOR Patient
 GO
 CREATE TABLE PatientMaster (
     [identifier] nvarchar(50) NULL, [First Name] nvarchar(50) NULL, [Last Name] nvarchar(50) NULL,

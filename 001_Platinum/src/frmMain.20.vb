@@ -63,6 +63,7 @@ Partial Public Class frmMain
         ' SelectedItem must be a Combo_Item. Each loader above reads it again on its own rather
         ' than taking this value.
         lngPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
+        LoadPatientRecord(lngPatID)
         ' CInt narrows the Long ID and throws an OverflowException if it falls outside the Integer
         ' range.
         Dim CurrRowAccount As Integer = modGlobal.GetPatientAccountCount(CInt(lngPatID))
@@ -77,8 +78,8 @@ Partial Public Class frmMain
 
         Dim blnsuccess As Boolean
         ' GetHeightWeight clears the grid first and logs its own errors, so a failed load shows
-        ' the no-anthropometrics text, the same as an empty result.
-        blnsuccess = IIf(dgvHeightWeight.RowCount > 0, True, False)
+        ' the no-anthropometrics text, the same as an empty result. The grid's new-row line is no record.
+        blnsuccess = IIf(dgvHeightWeight.RowCount > 0 AndAlso Not dgvHeightWeight.Rows(0).IsNewRow, True, False)
         If blnsuccess = True Then
             ' Row 0 is the first row the procedure returned. Column 0, the feet value, is left out
             ' of this summary.
@@ -87,7 +88,7 @@ Partial Public Class frmMain
             txtLatestHeightWeight.Text = "No anthropometrics on file."
         End If
         GetVitals(CInt(lngPatID))
-        blnsuccess = IIf(dgvVitals.RowCount > 0, True, False)
+        blnsuccess = IIf(dgvVitals.RowCount > 0 AndAlso Not dgvVitals.Rows(0).IsNewRow, True, False)
         If blnsuccess = True Then
             ' Cell 1 must hold a Date for the dd-MMM-yyyy pattern to apply. Any other type is
             ' formatted differently.
@@ -102,6 +103,46 @@ Partial Public Class frmMain
 
         lblPatientAccount.Enabled = True
 
+    End Sub
+
+    ' Reads the picked patient's record and its deletion record, as UpdatePatient saves them, and
+    ' shows its name, address, date of birth and phones on the General tab. Where the quick add and
+    ' the patient tab keep one value under two names, the quick add's is shown first.
+    Private Sub LoadPatientRecord(ByVal lngPatID As Long)
+        DataSet_Patient = New DataSet
+        DataSet_PatientDeletion = New DataSet
+        DataAdaptor_Patient = New SqlDataAdapter("SELECT * FROM Patient WHERE PatientID = @PatientID", gConnection)
+        DataAdaptor_Patient.SelectCommand.Parameters.AddWithValue("@PatientID", lngPatID)
+        Try
+            DataAdaptor_Patient.Fill(DataSet_Patient, TableName_Patient)
+            ' A patient without a deletion record gets an empty one, which UpdatePatient then updates.
+            DataAdaptor_Patient.SelectCommand.CommandText = "INSERT INTO PatientDeletion (PatientID) SELECT PatientID FROM Patient WHERE PatientID = @PatientID " &
+                "AND NOT EXISTS (SELECT 1 FROM PatientDeletion WHERE PatientID = @PatientID); SELECT * FROM PatientDeletion WHERE PatientID = @PatientID"
+            DataAdaptor_Patient.Fill(DataSet_PatientDeletion, TableName_PatientDeletion)
+        Catch ex As Exception
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, "LoadPatientRecord", ex.Message, True, "")
+            Exit Sub
+        End Try
+        ' No patient (the blank entry): the fields are emptied.
+        Dim row As DataRow = DataSet_Patient.Tables(TableName_Patient).NewRow()
+        If DataSet_Patient.Tables(TableName_Patient).Rows.Count > 0 Then row = DataSet_Patient.Tables(TableName_Patient).Rows(0)
+        Dim value = Function(name As String, other As String) ("" & If(IsDBNull(row(name)), row(other), row(name)).ToString).Trim()
+        txtLastName.Text = value("LastName", "LastName")
+        txtFirstName.Text = value("FirstName", "FirstName")
+        txtMI.Text = value("MiddleName", "MiddleName")
+        txtTitle.Text = value("Title", "Title")
+        txtPatientNumber.Text = value("PatientNumber", "Password")
+        txtAddress1.Text = value("Address1", "AddressLine1")
+        txtAddress2.Text = value("Address2", "AddressLine2")
+        txtCity.Text = value("City", "Suburb")
+        txtState.Text = value("State", "State")
+        txtZipCode.Text = value("ZipCode", "Postcode")
+        txtDOB.Text = If(IsDBNull(row("DateOfBirth")), "", Format(CDate(row("DateOfBirth")), "MM/dd/yyyy"))
+        txtHomePhone.Text = value("HomePhone", "Home")
+        txtWorkPhone.Text = value("WorkPhone", "Work")
+        txtMobilePhone.Text = value("CellPhone", "Mobile")
+        txtEmail.Text = value("Email", "Email")
     End Sub
 
     Public Sub GetLabs()

@@ -22,6 +22,9 @@ Partial Public Class frmMain
         Dim strSQL As String
         Dim PatientNumber As String
 
+        'Test to see if required fields are filled in
+        If Not basic_Validate.sub_Text_Box(txtFirstName, "First Name") Then Exit Sub
+        If Not basic_Validate.sub_Text_Box(txtLastName, "Last Name") Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -360,6 +363,12 @@ Partial Public Class frmMain
 
         ShowInfoMessageBox("Patient saved")
 
+    End Sub
+
+    ' Add Patient: the quick entry form, which adds the patient to this window's lists.
+    Private Sub btnAddPatient_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddPatient.Click
+        frmAddPatientQuick.txtSource.Text = "Patient"
+        frmAddPatientQuick.Show()
     End Sub
 
     ' Value of the RedMedIssuedByGP column of a new patient.

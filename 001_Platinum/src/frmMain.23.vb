@@ -47,7 +47,7 @@ Partial Public Class frmMain
     End Function
 
 #Region "Patient Ledger"
-    Private Sub btnNewPatient_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddPatient.Click
+    Private Sub btnNewPatient_Click(ByVal sender As Object, ByVal e As EventArgs)
         If PatientDirty() Then
             If MsgBox("There are unsaved changes to this " & PatientLabel & ". Save Changes?", MsgBoxStyle.YesNo, PatientLabel & " Save Work") = MsgBoxResult.Yes Then
                 ' The save must run before ClearChk below, which empties the fields; answering No

@@ -14,7 +14,7 @@ Partial Public Class frmMain
 	Private Const Field_Patient_Salutation As String = "Salutation"
 	Private Const Field_Patient_Title As String = "Title"
 	Private Const Field_Patient_FirstName As String = "FirstName"
-	Private Const Field_Patient_Surname As String = "Surname"
+	Private Const Field_Patient_Surname As String = "LastName"
 	Private Const Field_Patient_MiddleName As String = "MiddleName"
 	Private Const Field_Patient_NickName As String = "NickName"
 	Private Const Field_Patient_PreferredName As String = "PreferredName"
@@ -30,15 +30,15 @@ Partial Public Class frmMain
 	Private Const Field_Patient_DateOfBirth As String = "DateOfBirth"
 	Private Const Field_Patient_ResponsiblePersonEmail As String = "ResponsiblePersonEmail"
 	Private Const Field_Patient_Children As String = "Children"
-	Private Const Field_Patient_Street As String = "Street"
-	Private Const Field_Patient_Town As String = "Town"
-	Private Const Field_Patient_County As String = "County"
-	Private Const Field_Patient_Postcode As String = "Postcode"
-	Private Const Field_Patient_Telephone As String = "Telephone"
+	Private Const Field_Patient_Street As String = "Address1"
+	Private Const Field_Patient_Town As String = "City"
+	Private Const Field_Patient_County As String = "State"
+	Private Const Field_Patient_Postcode As String = "ZipCode"
+	Private Const Field_Patient_Telephone As String = "HomePhone"
 	Private Const Field_Patient_F10 As String = "F10"
 	Private Const Field_Patient_Clinic As String = "Clinic"
 	Private Const Field_Patient_GP As String = "GP"
-	Private Const Field_Patient_Mobile As String = "Mobile"
+	Private Const Field_Patient_Mobile As String = "CellPhone"
 	Private Const Field_Patient_Pager As String = "Pager"
 	Private Const Field_Patient_Email As String = "Email"
 	Private Const Field_Patient_EmailDoctor As String = "EmailDoctor"
@@ -460,6 +460,13 @@ Partial Public Class frmMain
 
 		ShowStatus(StatusMsg_PatientSaved)
 
+	End Sub
+
+	' Edit Patient: the picked patient's record on the General tab, saved by its Update buttons.
+	Private Sub barButtonEditPatient_ItemClick(ByVal sender As Object, ByVal e As EventArgs) Handles barButtonEditPatient.ItemClick, EditPatientToolStripMenuItem.Click
+		If ValidatePatient() = False Then Exit Sub
+		tabPatientInformation.SelectedTab = tabPatientGeneral
+		txtLastName.Focus()
 	End Sub
 
 	' The UPDATE of the changed columns of a table's first row, keyed on keyField; for a row without

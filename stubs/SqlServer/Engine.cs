@@ -40,6 +40,7 @@ public sealed class Engine
         using var tx = _cn.BeginTransaction();
         _tx = tx;
         Run("CREATE TABLE __procs (name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT)");
+        Run("CREATE TABLE __synonyms (name TEXT PRIMARY KEY COLLATE NOCASE, target TEXT)");
         // schema.sql (the tables) first, then the other files (report views over them) by name
         foreach (var f in Directory.GetFiles(SchemaDir, "*.sql").OrderBy(x => Path.GetFileName(x) != "schema.sql").ThenBy(x => x, StringComparer.Ordinal))
             foreach (var chunk in Regex.Split(File.ReadAllText(f), @"^\s*GO\s*$", RegexOptions.Multiline | RegexOptions.IgnoreCase))
@@ -159,9 +160,16 @@ public sealed class Engine
 
     static bool Truth(object v) => v != null && !(v is DBNull) && Convert.ToDouble(v, Inv) != 0;
 
+    Dictionary<string, string> _synonyms;
+
     void Statement(List<string> t, Vars vars, TdsSession s)
     {
         string w = t[0].ToUpperInvariant();
+        // CREATE SYNONYM name FOR table: the name stands for the table in every later statement
+        _synonyms ??= Query("SELECT 1 FROM sqlite_master WHERE name = '__synonyms'", new Vars()).Rows.Count == 0 ? new(StringComparer.OrdinalIgnoreCase)
+            : Query("SELECT name, target FROM __synonyms", new Vars()).Rows.ToDictionary(r => (string)r[0], r => (string)r[1], StringComparer.OrdinalIgnoreCase);
+        if (w == "CREATE" && t.Count == 5 && Tsql.Is(t[1], "SYNONYM")) { Run("INSERT OR REPLACE INTO __synonyms VALUES (@n, @t)", ("@n", t[2].Trim('"')), ("@t", t[4].Trim('"'))); _synonyms[t[2].Trim('"')] = t[4].Trim('"'); return; }
+        for (int k = 0; k < t.Count; k++) if (_synonyms.TryGetValue(t[k].Trim('"'), out var target)) t[k] = target;
         // a batch may start with a procedure's name and its arguments, without EXEC
         if (w is not ("SELECT" or "INSERT" or "UPDATE" or "DELETE" or "DECLARE" or "SET" or "EXEC" or "EXECUTE" or "RETURN" or "PRINT" or "BEGIN" or "COMMIT" or "ROLLBACK")
             && Regex.IsMatch(t[0], @"^[A-Za-z_]\w*$") && Query("SELECT 1 FROM __procs WHERE name = @n", new Vars { ["@n"] = t[0] }).Rows.Count > 0)

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Patient record jobs (B2, B3, B9, C6) through the program's own forms on the SQL Server stand-in.
+' Patient record jobs (B2, B9, C6) through the program's own forms on the SQL Server stand-in.
 Public Class PatientRecordTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -22,22 +22,6 @@ Public Class PatientRecordTests
         Assert.Equal("0 170 cm, 65 kg", f.txtLatestHeightWeight.Text)
         Assert.StartsWith("05-Mar-2024", f.txtLatestVitals.Text)
         Assert.Contains("120/80", f.txtLatestVitals.Text)
-    End Sub
-
-    <Fact>
-    Public Sub NewPatientFromThePatientTabIsSaved()
-        Dim f = MainWithPatient(AddPatient("Orr", "Eve"))
-        Answered(Sub() f.Show()) ' hidden buttons take no click
-        Answered(Sub() f.btnAddPatient.PerformClick())
-        f.txtFirstName.Text = "Ned"
-        f.txtLastName.Text = "Pike"
-        f.txtAddress1.Text = "1 Elm St"
-        f.txtDOB.Text = "02/03/1980"
-        ' Saved; the list then picks the patient of the new ID and asks whether to save the fields still shown: No.
-        Assert.Contains(f.Text, Answered(Sub() f.btnUpdate.PerformClick(), "No"))
-        f.Hide()
-        Assert.Equal("1 Elm St 1980", Sql("SELECT AddressLine1 + ' ' + CAST(YEAR(DateOfBirth) AS nvarchar) FROM tblPatientDetails WHERE Firstname = 'Ned' AND Lastname = 'Pike'"))
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblPatientDetails")))
     End Sub
 
     <Fact>

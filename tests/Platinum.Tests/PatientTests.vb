@@ -37,18 +37,6 @@ Public Class PatientTests
     End Sub
 
     <Fact>
-    Public Sub QuickAddSavesThePatient()
-        Using f As New Platinum.frmAddPatientQuick
-            Run(f, AddressOf f.Show)
-            f.txtFirstName.Text = "Ann"
-            f.txtLastName.Text = "Rowe"
-            f.txtSource.Text = "Patient"
-            Run(f, AddressOf f.btnUpdate.PerformClick)
-        End Using
-        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Patient WHERE FirstName = 'Ann' AND LastName = 'Rowe'")))
-    End Sub
-
-    <Fact>
     Public Sub DiagnosisIsAllocatedToThePatient()
         Scalar("INSERT INTO Codes_Activity (ActivityId, Code) VALUES (1, 'J45 Asthma')")
         Using f As New Platinum.frmDiagnosis

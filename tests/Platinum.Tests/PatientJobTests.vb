@@ -1,0 +1,74 @@
+Imports System.Windows.Forms
+Imports A.Basic_Validation_Module
+
+' Patient and insurance jobs (B1-B8, D1, D2) from frmMain's own controls on the SQL Server stand-in.
+Public Class PatientJobTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        UseDatabase(fixture)
+        Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") ' the load stops where the clinic has none
+    End Sub
+
+    Private Shared Function Listed(main As Global.Platinum.frmMain) As List(Of String)
+        Return main.cboPatients.Items.Cast(Of Combo_Item).Select(Function(c) c.Item_Text.Trim()).ToList()
+    End Function
+
+    <Fact>
+    Public Sub PickedPatientShowsItsRecordAndNoEmptySummaries()
+        Dim id = CInt(Sql("INSERT INTO Patient (FirstName, LastName, Address1, City, State, ZipCode, DateOfBirth, HomePhone, CellPhone) VALUES ('Tom', 'Baker', '4 Oak Rd', 'Salem', 'OR', '97301', '1975-06-01', '5550001111', '5550002222'); SELECT SCOPE_IDENTITY()"))
+        Dim main = MainWithPatient(id)
+        Assert.Equal("Baker Tom 4 Oak Rd Salem OR 97301 06/01/1975 5550001111 5550002222",
+                     String.Join(" ", main.txtLastName.Text, main.txtFirstName.Text, main.txtAddress1.Text, main.txtCity.Text, main.txtState.Text, main.txtZipCode.Text, main.txtDOB.Text, main.txtHomePhone.Text, main.txtMobilePhone.Text))
+        Assert.Equal("Patient has no vitals on file.", main.txtLatestVitals.Text)
+        Assert.Equal("No anthropometrics on file.", main.txtLatestHeightWeight.Text)
+    End Sub
+
+    <Fact>
+    Public Sub NewPatientFromThePatientTabAppearsInTheListAndNeedsItsName()
+        Dim main = MainWithPatient(AddPatient("Orr", "Eve"))
+        Answered(Sub() main.Show()) ' hidden buttons take no click
+        Answered(Sub() main.NewPatientToolStripMenuItem.PerformClick(), "No")
+        Dim before = CInt(Sql("SELECT COUNT(*) FROM Patient"))
+        main.txtFirstName.Text = "Ned"
+        Assert.NotEmpty(Answered(Sub() main.btnUpdate.PerformClick())) ' "Last Name is required"
+        Assert.Equal(before, CInt(Sql("SELECT COUNT(*) FROM Patient")))
+        main.txtLastName.Text = "Pike"
+        main.txtAddress1.Text = "1 Elm St"
+        main.txtDOB.Text = "02/03/1980"
+        Answered(Sub() main.btnUpdate.PerformClick(), "No")
+        main.Hide()
+        Assert.Equal("1 Elm St 1980", Sql("SELECT AddressLine1 + ' ' + CAST(YEAR(DateOfBirth) AS nvarchar) FROM tblPatientDetails WHERE Firstname = 'Ned' AND Lastname = 'Pike'"))
+        Assert.Contains("Pike, Ned", Listed(main))
+        Assert.Equal("Pike", main.txtLastName.Text)
+    End Sub
+
+    <Fact>
+    Public Sub QuickAddFromAddPatientFillsThePickList()
+        Dim main = MainWithPatient()
+        Answered(Sub() main.Show())
+        main.btnAddPatient.PerformClick()
+        Dim quick = Global.Platinum.My.MyProject.Forms.frmAddPatientQuick
+        quick.txtFirstName.Text = "Ann"
+        quick.txtLastName.Text = "Rowe"
+        quick.txtHPhone.Text = "5559876543"
+        Answered(Sub() quick.btnUpdate.PerformClick())
+        main.Hide()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Patient WHERE FirstName = 'Ann' AND LastName = 'Rowe'")))
+        Assert.Contains("Rowe, Ann".PadRight(25) & "5559876543", Listed(main))
+    End Sub
+
+    <Fact>
+    Public Sub EditedPatientIsSavedToItsRecordAndList()
+        Dim id = AddPatient("Orr", "Eva")
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.Show())
+        main.barButtonEditPatient.PerformClick()
+        main.txtFirstName.Text = "Eve"
+        main.txtAddress1.Text = "9 Bay St"
+        Answered(Sub() main.btnUpdate.PerformClick(), "No")
+        main.Hide()
+        Assert.Equal("Eve 9 Bay St", Sql("SELECT FirstName + ' ' + Address1 FROM Patient WHERE PatientID = @p0", id))
+        Assert.Contains("Orr, Eve".PadRight(25) & "5551234567", Listed(main))
+    End Sub
+End Class
