@@ -301,6 +301,46 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Click Events"
+    ' Patient search: the active patients whose last name, first name, patient number or (from the
+    ' phone box) phone starts with the text typed, as the option buttons choose, fill the grid.
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
+        Dim strColumn As String = "LastName"
+        Dim strParam As String = Trim(txtNameSearch.Text)
+        If optFirstName.Checked Then strColumn = "FirstName"
+        If optPatientNumber.Checked Then strColumn = "ISNULL(PatientNumber, Password)"
+        If optPhone.Checked Then
+            strColumn = "ISNULL(HomePhone, Home)"
+            strParam = Trim(txtPhoneSearch.Text)
+        End If
+        dgvSearch.Rows.Clear()
+        Dim cmd As New SqlCommand("SELECT PatientID, LastName, FirstName, ISNULL(HomePhone, Home), ISNULL(Address1, AddressLine1) FROM Patient " &
+            "WHERE Active = 1 AND " & strColumn & " LIKE @Param1 + '%' ORDER BY LastName, FirstName", gConnection)
+        cmd.Parameters.AddWithValue("@Param1", strParam)
+        Try
+            If gConnection.State <> ConnectionState.Open Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader()
+            While reader.Read()
+                dgvSearch.Rows.Add(reader.GetValue(0), "" & reader(1).ToString, "" & reader(2).ToString, "" & reader(3).ToString, "" & reader(4).ToString)
+            End While
+            reader.Close()
+            dgvSearch.ClearSelection()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, LANG_MSG_ERROR_LOADING_LIST, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
+    ' A patient chosen in the search grid is picked in the patient list.
+    Private Sub dgvSearch_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvSearch.CellDoubleClick
+        If e.RowIndex < 0 OrElse dgvSearch.Rows(e.RowIndex).IsNewRow Then Exit Sub
+        For intCounter = 0 To cboPatients.Items.Count - 1
+            If CLng(CType(cboPatients.Items(intCounter), Combo_Item).Item_Value) = CLng(dgvSearch.Rows(e.RowIndex).Cells(0).Value) Then
+                cboPatients.SelectedIndex = intCounter
+                Exit For
+            End If
+        Next
+    End Sub
+
     Private Sub ModifyReferringContactInfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Modify Referring contact information.
         FormAlreadyOpen(frmReferringProvider, False)

@@ -15,6 +15,31 @@ Public Class PatientJobTests
     End Function
 
     <Fact>
+    Public Sub SearchByNameNumberOrPhoneFillsTheGridAndPicksTheChosenPatient()
+        Dim id = CInt(Sql("INSERT INTO Patient (PatientNumber, FirstName, LastName, HomePhone) VALUES ('P-77', 'Ned', 'Pike', '5557770000'); SELECT SCOPE_IDENTITY()"))
+        AddPatient("Rowe", "Ann")
+        Dim main = MainWithPatient()
+        Answered(Sub() main.Show()) ' hidden buttons take no click
+        Dim found = Function(opt As RadioButton, text As String) As List(Of Object)
+                        opt.Checked = True
+                        main.txtNameSearch.Text = text
+                        main.txtPhoneSearch.Text = text
+                        Assert.Empty(Answered(Sub() main.btnSearch.PerformClick()))
+                        Return main.dgvSearch.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value).ToList()
+                    End Function
+        Assert.Equal({CObj(CLng(id))}, found(main.optLastName, "Pi").Select(Function(v) CObj(CLng(v))))
+        Assert.Equal(1, found(main.optFirstName, "Ne").Count)
+        Assert.Equal(1, found(main.optPatientNumber, "P-7").Count)
+        Assert.Equal(1, found(main.optPhone, "555777").Count)
+        Dim choose = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Answered(Sub() choose.Invoke(main.dgvSearch, {New DataGridViewCellEventArgs(1, 0)}), "No") ' the list, focused, asks to save the fields shown
+
+        main.Hide()
+        Assert.Equal(id, CInt(CType(main.cboPatients.SelectedItem, Combo_Item).Item_Value))
+        Assert.Equal("Pike", main.txtLastName.Text)
+    End Sub
+
+    <Fact>
     Public Sub PickedPatientShowsItsRecordAndNoEmptySummaries()
         Dim id = CInt(Sql("INSERT INTO Patient (FirstName, LastName, Address1, City, State, ZipCode, DateOfBirth, HomePhone, CellPhone) VALUES ('Tom', 'Baker', '4 Oak Rd', 'Salem', 'OR', '97301', '1975-06-01', '5550001111', '5550002222'); SELECT SCOPE_IDENTITY()"))
         Dim main = MainWithPatient(id)
