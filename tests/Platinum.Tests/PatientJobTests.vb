@@ -16,8 +16,8 @@ Public Class PatientJobTests
 
     <Fact>
     Public Sub SearchByNameNumberOrPhoneFillsTheGridAndPicksTheChosenPatient()
-        Dim id = CInt(Sql("INSERT INTO Patient (PatientNumber, FirstName, LastName, HomePhone) VALUES ('P-77', 'Ned', 'Pike', '5557770000'); SELECT SCOPE_IDENTITY()"))
-        AddPatient("Rowe", "Ann")
+        Dim id = CInt(Sql("INSERT INTO Patient (PatientNumber, FirstName, LastName, HomePhone) VALUES ('Q-77', 'Zed', 'Quill', '5557770000'); SELECT SCOPE_IDENTITY()"))
+        AddPatient("Ames", "Bo")
         Dim main = MainWithPatient()
         Answered(Sub() main.Show()) ' hidden buttons take no click
         Dim found = Function(opt As RadioButton, text As String) As List(Of Object)
@@ -27,16 +27,16 @@ Public Class PatientJobTests
                         Assert.Empty(Answered(Sub() main.btnSearch.PerformClick()))
                         Return main.dgvSearch.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value).ToList()
                     End Function
-        Assert.Equal({CObj(CLng(id))}, found(main.optLastName, "Pi").Select(Function(v) CObj(CLng(v))))
-        Assert.Equal(1, found(main.optFirstName, "Ne").Count)
-        Assert.Equal(1, found(main.optPatientNumber, "P-7").Count)
+        Assert.Equal({CObj(CLng(id))}, found(main.optLastName, "Qu").Select(Function(v) CObj(CLng(v))))
+        Assert.Equal(1, found(main.optFirstName, "Ze").Count)
+        Assert.Equal(1, found(main.optPatientNumber, "Q-7").Count)
         Assert.Equal(1, found(main.optPhone, "555777").Count)
         Dim choose = GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         Answered(Sub() choose.Invoke(main.dgvSearch, {New DataGridViewCellEventArgs(1, 0)}), "No") ' the list, focused, asks to save the fields shown
 
         main.Hide()
         Assert.Equal(id, CInt(CType(main.cboPatients.SelectedItem, Combo_Item).Item_Value))
-        Assert.Equal("Pike", main.txtLastName.Text)
+        Assert.Equal("Quill", main.txtLastName.Text)
     End Sub
 
     <Fact>
