@@ -864,6 +864,10 @@ GO
 CREATE PROCEDURE spCheckRefProvName @ReferringProvFName nvarchar(50) AS
 SELECT ReferringProviderID FROM tblReferringProvider WHERE ReferringProvFName = @ReferringProvFName;
 GO
+-- The referring provider lists (FillComboBox "Referring Provider"): ID and name.
+CREATE PROCEDURE Referring_Provider_S @user_id int = 0 AS
+SELECT ReferringProviderID, LTRIM(ISNULL(ReferringProvFName, '') + ' ' + ISNULL(ReferringProvLName, '')) FROM tblReferringProvider ORDER BY ReferringProvLName, ReferringProvFName;
+GO
 CREATE TABLE ReferringProviders (
     ResourceNumber int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     ReferringProviderName nvarchar(100) NULL, Credentials nvarchar(50) NULL, Title nvarchar(20) NULL, Active bit NOT NULL DEFAULT 1,

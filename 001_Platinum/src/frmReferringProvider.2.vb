@@ -82,6 +82,11 @@ Partial Public Class frmReferringProvider
             End Select
 
             LoadReferringProvidersToDropdown()
+            ' The save reads the referring provider picked here: its placeholder first, as the save leaves it.
+            cmbReferringSignature.Items.Clear()
+            cmbReferringSignature.Items.Add(New Combo_Item(referringProviderID, "[Select a Referring Provider]"))
+            FillComboBox(cmbReferringSignature, "Referring Provider", 0)
+            cmbReferringSignature.SelectedIndex = 0
 
             If IsDemoMode = True Then
                 ' Demo mode allows longer zip codes than the five characters accepted otherwise.
@@ -287,11 +292,11 @@ Partial Public Class frmReferringProvider
         referringProviderID = 0
         ' Each list is rebuilt with a blank first entry of ID 0 ahead of the loaded providers.
         frmMain.cboReferringProvider1.Items.Add(New Combo_Item(referringProviderID, myStr))
-        FillComboBox(frmMain.cboReferringProvider1, "", 0)
+        FillComboBox(frmMain.cboReferringProvider1, "Referring Provider", 0)
         myStr = ""
         referringProviderID = 0
         frmMain.cboReferringProvider2.Items.Add(New Combo_Item(referringProviderID, myStr))
-        FillComboBox(frmMain.cboReferringProvider2, "", 0)
+        FillComboBox(frmMain.cboReferringProvider2, "Referring Provider", 0)
 
         frmMain.cboReferringProvider1.Text = x
         frmMain.cboReferringProvider2.Text = y

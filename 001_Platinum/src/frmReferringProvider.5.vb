@@ -157,17 +157,17 @@ Partial Public Class frmReferringProvider
         Return (isDirty)
     End Function
     ''' <summary>
-    ''' Leaves the list holding only the placeholder entry, whose ID is 0.
+    ''' Fills the record selector: the new-entry placeholder (ID 0), then the referring providers.
     ''' </summary>
     Public Sub LoadReferringProvidersToDropdown()
         Dim refid As Long = 0
         Dim refname As String = ""
-        Me.ReferringProviderNameComboBox.Items.Clear()
+        Me.cboProviders.Items.Clear()
 
         refname = "Tab Here to add new referring provider."
 
-        Me.ReferringProviderNameComboBox.Items.Add(New Combo_Item(refid, refname))
-        FillComboBox(Me.ReferringProviderNameComboBox, "", 0)
+        Me.cboProviders.Items.Add(New Combo_Item(refid, refname))
+        FillComboBox(Me.cboProviders, "Referring Provider", 0)
     End Sub
 
     Private Sub addReferringProv_Click(sender As System.Object, e As System.EventArgs) Handles btnOpenAddForm.Click

@@ -96,4 +96,22 @@ Public Class PatientJobTests
         Assert.Equal("Eve 9 Bay St", Sql("SELECT FirstName + ' ' + Address1 FROM Patient WHERE PatientID = @p0", id))
         Assert.Contains("Orr, Eve".PadRight(25) & "5551234567", Listed(main))
     End Sub
+
+    <Fact>
+    Public Sub ReferringProviderNeedsItsNameAndIsSaved()
+        Dim main = MainWithPatient()
+        Assert.Empty(Answered(Sub() main.bbReferringResources.PerformClick()))
+        Dim f = Global.Platinum.My.MyProject.Forms.frmReferringProvider
+        Assert.Equal(0, f.cboProviders.SelectedIndex)
+        Assert.NotEmpty(Answered(Sub() f.Button3.PerformClick())) ' "Provider Name is required"
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider")))
+        f.txtProviderName.Text = "Dr Lee"
+        f.txtReferringProvFName.Text = "Ann"
+        f.txtReferringProvLName.Text = "Lee"
+        Answered(Sub() f.Button3.PerformClick())
+        f.Hide()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider WHERE ReferringProvFName = 'Ann' AND ReferringProvLName = 'Lee'")))
+        Assert.Contains(f.cmbReferringSignature.Items.Cast(Of Combo_Item), Function(c) c.Item_Text = "Ann Lee")
+        Assert.Contains(main.cboReferringProvider1.Items.Cast(Of Combo_Item), Function(c) c.Item_Text = "Ann Lee")
+    End Sub
 End Class

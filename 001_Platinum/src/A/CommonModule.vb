@@ -36,6 +36,7 @@ Partial Module CommonModule
                 Case "ONT_SERVICE_STATUS" : procName = "ONT_SERVICE_STATUS_S"
                 Case "document_types" : procName = "document_types_S"
                 Case "prepare_measures" : procName = "prepare_measures_S"
+                Case "Referring Provider" : procName = "Referring_Provider_S"
             End Select
             ' A table name not listed in the Select leaves procName empty, so ExecuteReader throws
             ' and the error path below runs.
