@@ -53,6 +53,10 @@ Partial Public Class frmInsuranceCompany
                 txtInsComAccNo.MaxLength = 5
             End If
 
+            ' The record selector and the save's company list: a blank new entry, then the companies.
+            LoadCompanyList(cboInsComInsType)
+            LoadCompanyList(cboExistingICName)
+            cboExistingICName.SelectedIndex = 0
             ' Setting index 0 raises SelectedIndexChanged, which clears the fields and loads the
             ' record for the first entry.
             cboInsComInsType.SelectedIndex = 0
@@ -81,6 +85,24 @@ Partial Public Class frmInsuranceCompany
         DisplayRecord()
         txtInsComName.Focus()
 
+    End Sub
+
+    ' A blank entry (ID 0, a new company) and the insurance companies saved.
+    Private Sub LoadCompanyList(ByVal cbo As ComboBox)
+        cbo.Items.Clear()
+        cbo.Items.Add(New Combo_Item(0, ""))
+        Dim cmd As New SqlCommand("SELECT InsID, IC FROM Insurance_Maintenance ORDER BY IC", gConnection)
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Dim reader As SqlDataReader = cmd.ExecuteReader
+            While reader.Read
+                cbo.Items.Add(New Combo_Item(reader.GetValue(0), "" & reader.GetValue(1)))
+            End While
+            reader.Close()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
     End Sub
 
     Private Sub ClearFields()

@@ -114,4 +114,18 @@ Public Class PatientJobTests
         Assert.Contains(f.cmbReferringSignature.Items.Cast(Of Combo_Item), Function(c) c.Item_Text = "Ann Lee")
         Assert.Contains(main.cboReferringProvider1.Items.Cast(Of Combo_Item), Function(c) c.Item_Text = "Ann Lee")
     End Sub
+
+    <Fact>
+    Public Sub InsuranceCompanyListedIsShown()
+        ' Its save is hidden SQL (DataAccess.FetchUserData(105131...)): the company is put in the stand-in.
+        Dim id = CInt(Sql("INSERT INTO Insurance_Maintenance (IC, ICemail, ICpanel_ID, ICpanel, ICaccountno, ICIcCode, ICcode, ICacode, ICsalestel1, ICtel1, ICstafftel1, ICpic1, ICfax1, ICmtel1, ICadd1, ICadd4) " &
+                              "VALUES ('Acme Health', 'claims@acme.test', 'P1', 1, '', 'AC', 'A1', 'X1', '', '5550100', '', 'Jo', '', '', '1 Main St', ''); SELECT SCOPE_IDENTITY()"))
+        Dim main = MainWithPatient()
+        Answered(Sub() main.bbInsuranceCompanies.PerformClick()) ' cboList's fill reports an error until the resource strInsuranceCoLoad has its value (issue 21)
+        Dim f = Global.Platinum.My.MyProject.Forms.frmInsuranceCompany
+        Assert.Equal(0, f.cboInsComInsType.SelectedIndex)
+        f.cboInsComInsType.SelectedIndex = f.cboInsComInsType.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
+        f.Hide()
+        Assert.Equal("Acme Health claims@acme.test 1 Main St", String.Join(" ", f.txtInsComName.Text, f.txtInsComEmail.Text, f.txtInsComAdd2.Text))
+    End Sub
 End Class
