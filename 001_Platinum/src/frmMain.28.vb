@@ -111,6 +111,37 @@ Partial Public Class frmMain
     Private Const CONSENT_DATE_11 As String = "ConsentDate11"
     Private Const CONSENT_DATE_12 As String = "ConsentDate12"
 
+    ' The user-defined fields' layout saved in form_details is put back when the window opens.
+    Private Sub frmMain_LoadFormLayout(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        LoadFormLayout(Me, tabUserDefined)
+        LoadFormLayout(Me, tabPatientGeneral)
+    End Sub
+
+    ' Add Control: the first hidden user-defined field of the kind picked (with its caption) is
+    ' shown again, and its row in form_details kept.
+    Private Sub btnAddControl_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddControl.Click
+        Dim kinds() As String = {"txtUD", "dteUD", "txtPhUD", "ckUD", "txtBigUD"}
+        If cboControlType.SelectedIndex < 0 Then Exit Sub
+        Dim field = tabUserDefined.Controls.Cast(Of Control).FirstOrDefault(Function(c) Not c.Visible AndAlso
+            System.Text.RegularExpressions.Regex.IsMatch(c.Name, "^" & kinds(cboControlType.SelectedIndex) & "\d+$"))
+        If field Is Nothing Then Exit Sub
+        field.Visible = True
+        SaveControlLayout(Me, field, field.Text)
+        Dim captions() As String = {"lblUD", "lblDate", "LblPh", "", "lblBigUD"}
+        Dim captionName = captions(cboControlType.SelectedIndex) & field.Name.Substring(kinds(cboControlType.SelectedIndex).Length)
+        Dim caption = tabUserDefined.Controls.Cast(Of Control).FirstOrDefault(Function(c) c.Name = captionName)
+        If caption IsNot Nothing Then
+            caption.Visible = True
+            SaveControlLayout(Me, caption, caption.Text)
+        End If
+    End Sub
+
+    ' Patient > User Defined: the user-defined fields' tab, or the insurance (extended) tab.
+    Private Sub mnuUserDefined_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuUserDefinedTab.ItemClick, mnuUserDefinedInsurance.ItemClick
+        If ValidatePatient() = False Then Exit Sub
+        tabPatientInformation.SelectedTab = If(e.Item Is mnuUserDefinedTab, tabUserDefined, tabPatientExtended)
+    End Sub
+
     ''' <summary>
     ''' Returns True when any field on screen differs from the first row of dsPatient's
     ''' PATIENT_TABLE. With no such row, it returns True when anything has been entered. Only row 0

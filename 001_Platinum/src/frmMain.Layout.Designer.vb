@@ -1403,7 +1403,8 @@ Partial Class frmMain
         Me.lblUD2 = New Label With {.Name = "lblUD2", .Text = "UD2"}
         Me.txtUD1 = New TextBox With {.Name = "txtUD1"}
         Me.lblUD1 = New Label With {.Name = "lblUD1", .Text = "UD1"}
-        Me.cboControlType = New ComboBox With {.Name = "cboControlType"}
+        Me.cboControlType = New ComboBox With {.Name = "cboControlType", .DropDownStyle = ComboBoxStyle.DropDownList}
+        Me.cboControlType.Items.AddRange(New Object() {"Text", "Date", "Phone", "Check Box", "Memo"})
         Me.btnAddControl = New Button With {.Name = "btnAddControl", .Text = "Add Control"}
         Me.dgvSearch = New DataGridView With {.Name = "dgvSearch", .Size = New System.Drawing.Size(560, 150)}
         Me.PatientId = New DataGridViewTextBoxColumn With {.Name = "PatientId"}

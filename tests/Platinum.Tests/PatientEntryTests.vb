@@ -32,19 +32,6 @@ Public Class PatientEntryTests
     End Sub
 
     <Fact>
-    Public Sub UserDefinedFieldsLayoutIsSaved()
-        Sql("INSERT INTO form_details (form_name, control_name, control_visible) VALUES ('frmMain', 'txtUD1', -1)")
-        Dim main = MainWithPatient(AddPatient("Fay", "Di"))
-        Answered(Sub() main.Show()) ' a hidden button takes no click
-        main.tabPatientInformation.SelectedTab = main.tabUserDefined
-        main.txtUD1.SetBounds(40, 60, 120, 20)
-        main.txtUD1.Text = "Allergy"
-        Answered(Sub() main.btnSaveLayout.PerformClick())
-        main.Hide()
-        Assert.Equal("Allergy 40 60 120", Sql("SELECT control_text + ' ' + CAST(control_left AS nvarchar) + ' ' + CAST(control_top AS nvarchar) + ' ' + CAST(control_width AS nvarchar) FROM form_details WHERE control_name = 'txtUD1'"))
-    End Sub
-
-    <Fact>
     Public Sub PrescriptionOfThePickedPatientIsDeletedOnceConfirmed()
         Dim id = AddPatient("Kim", "Al")
         Sql("INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) VALUES (@p0, 'Amoxicillin', @p1)", id, Today)

@@ -128,4 +128,24 @@ Public Class PatientJobTests
         f.Hide()
         Assert.Equal("Acme Health claims@acme.test 1 Main St", String.Join(" ", f.txtInsComName.Text, f.txtInsComEmail.Text, f.txtInsComAdd2.Text))
     End Sub
+
+    <Fact>
+    Public Sub UserDefinedFieldAddedAndPlacedIsBackInTheNextWindow()
+        Dim main = MainWithPatient(AddPatient("Fay", "Di"))
+        Answered(Sub() main.Show()) ' a hidden button takes no click
+        Answered(Sub() main.mnuUserDefinedTab.PerformClick())
+        Assert.Same(main.tabUserDefined, main.tabPatientInformation.SelectedTab)
+        main.txtUD2.Visible = False ' as the tab's Remove leaves it (its menu's source control is not set here)
+        main.cboControlType.SelectedItem = "Text"
+        Answered(Sub() main.btnAddControl.PerformClick())
+        Assert.True(main.txtUD2.Visible)
+        main.txtUD2.SetBounds(40, 60, 120, 20)
+        main.txtUD2.Text = "Allergy"
+        Answered(Sub() main.btnSaveLayout.PerformClick())
+        main.Hide()
+        Assert.Equal("Allergy 40 60 120", Sql("SELECT control_text + ' ' + CAST(control_left AS nvarchar) + ' ' + CAST(control_top AS nvarchar) + ' ' + CAST(control_width AS nvarchar) FROM form_details WHERE form_name = 'frmMain' AND control_name = 'txtUD2'"))
+        Dim again = MainWithPatient()
+        Assert.Equal(New Drawing.Rectangle(40, 60, 120, 20), again.txtUD2.Bounds)
+        Assert.Equal("Allergy", again.txtUD2.Text)
+    End Sub
 End Class

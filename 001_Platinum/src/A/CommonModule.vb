@@ -164,8 +164,7 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
     ByVal controlText As String)
         Dim adapter As New SqlClient.SqlDataAdapter, sql As String
         Try
-            ' This is an UPDATE only. If form_details has no row for this form and control,
-            ' nothing is saved and no error is raised.
+            ' The control's row is updated; a control with no row yet has it stored by this first save.
             sql = "UPDATE form_details SET control_visible = @control_visible, control_text = @control_text, control_left = @control_left, control_top = @control_top, control_width = @control_width, control_height = @control_height" & _
                   " WHERE form_name = @form_name and control_name = @control_name"
             If SqlConn.State <> ConnectionState.Open Then SqlConn.Open()
@@ -183,7 +182,12 @@ ByVal tableName As String, Optional ByVal userId As Long = 0)
                 .AddWithValue("@form_name", "" & frm.Name)
                 .AddWithValue("@control_name", "" & ctl.Name)
             End With
-            adapter.UpdateCommand.ExecuteScalar()
+            If adapter.UpdateCommand.ExecuteNonQuery() = 0 Then
+                adapter.UpdateCommand.CommandText = "INSERT INTO form_details (form_name, control_name, control_text, control_visible, control_left, control_top, control_width, control_height, control_tab_index)" & _
+                    " VALUES (@form_name, @control_name, @control_text, @control_visible, @control_left, @control_top, @control_width, @control_height, @control_tab_index)"
+                adapter.UpdateCommand.Parameters.AddWithValue("@control_tab_index", ctl.TabIndex)
+                adapter.UpdateCommand.ExecuteNonQuery()
+            End If
             adapter.Dispose()
             SqlConn.Close()
         Catch ex As Exception
