@@ -211,6 +211,12 @@ GO
 CREATE PROCEDURE sp_User_Info @key int AS
 SELECT idx, usersName, usersLname, usersFname, usersMname, loginName, email, mobile, fax, branch, activestatus FROM userlist WHERE idx = @key;
 GO
+CREATE PROCEDURE usp_UserLoginNameDupes @login_name nvarchar(50) AS
+SELECT COUNT(*) FROM userlist WHERE loginName = @login_name;
+GO
+CREATE PROCEDURE usp_UserLoginNameDupesUpdate @login_name nvarchar(50), @User_ID int AS
+SELECT COUNT(*) FROM userlist WHERE loginName = @login_name AND idx <> @User_ID;
+GO
 CREATE TABLE user_Locations (
     Key_value int NOT NULL,
     Location nvarchar(100) NULL
@@ -271,9 +277,11 @@ CREATE TABLE Appointments (
     PatientId bigint NULL, UserId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()), Transportation bit NULL,
     RecurrenceId int NULL, LocationId int NULL, TransportationRemarks nvarchar(255) NULL, TransportationAddress nvarchar(255) NULL,
     OrigStartDate datetime NULL, OrigEndDate datetime NULL, Alert bit NULL, AlertRemarks nvarchar(255) NULL, AlertActive bit NULL,
-    Appt_id int NULL, Patient_id int NULL, PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL,
-    PatientSurname nvarchar(50) NULL, Start datetime NULL, Published int NULL, ApptEntryTime datetime NULL, DoctorId int NULL,
-    Doctors_Dorder int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0
+    PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL, DoctorId int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0,
+    -- The reminder call list's names for the calendar's columns (the calendar writes the patient's name as the subject;
+    -- the status, 0 none, is Published there).
+    Appt_id AS (UniqueID), Patient_id AS (PatientId), PatientSurname AS (Subject), Start AS (StartDate), Published AS (ISNULL(Status, 0)),
+    ApptEntryTime AS (DateEntered), Doctors_Dorder AS (ResourceID)
 )
 GO
 -- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...); 1-4 by the codes frmAppointmentHistory's filters use, 0 (none) unnamed.
@@ -284,21 +292,20 @@ CREATE TABLE AppointmentStatuses (
 GO
 INSERT INTO AppointmentStatuses (StatusID, StatusName) VALUES (1, 'Cancelled'), (2, 'Confirmed'), (3, 'Attended'), (4, 'No Show')
 GO
-CREATE TABLE DOCTORS (
-    DoctorId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    DoctorsShortName nvarchar(50) NULL,
-    TITLE nvarchar(20) NULL,
-    Dorder int NULL
-)
-GO
+-- The calendar's labels: an appointment's Label is its category's position in CategoryID order (from 0).
 CREATE TABLE AppointmentCategories (
     CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     Category nvarchar(100) NOT NULL,
-    Color int NOT NULL DEFAULT 0
+    Color int NOT NULL DEFAULT 0,
+    Duration int NOT NULL DEFAULT 0,
+    DefaultCategory bit NOT NULL DEFAULT 0
 )
 GO
 CREATE PROCEDURE qsp_d_GetAppointmentCategory @Label int = NULL AS
-SELECT CategoryID, Category, Color FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label;
+SELECT CategoryID, Category, Color, Duration, DefaultCategory FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label ORDER BY CategoryID;
+GO
+CREATE PROCEDURE usp_DeleteAppointmentCategory @CategoryID int AS
+DELETE FROM AppointmentCategories WHERE CategoryID = @CategoryID;
 GO
 CREATE PROCEDURE qsp_s_GetAppointmentByUniqueID @UniqueId int AS
 SELECT a.UniqueID, a.Type, a.StartDate, a.EndDate, a.AllDay, a.Subject, a.Location, a.Description, a.Status, a.Label,
@@ -348,7 +355,7 @@ CREATE TABLE appointment (
 )
 GO
 CREATE TABLE Scheduler (
-    AppointmentId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SchedulerId int IDENTITY(1,1) NOT NULL PRIMARY KEY, AppointmentId int NULL,
     AppointmentDate datetime NULL, Confirmed bit NULL, CheckedIn bit NULL, PatientID int NULL, Appointment nvarchar(255) NULL,
     Location nvarchar(100) NULL, Res2 nvarchar(100) NULL, Res1Color nvarchar(20) NULL, Res2Color nvarchar(20) NULL,
     ResourceId int NULL, ConfirmedById int NULL, AppointmentTypeId int NULL, AMA bit NULL, PreviousApptWarning nvarchar(255) NULL,
@@ -360,8 +367,15 @@ GO
 CREATE TABLE Schedule_WaitingList (
     WaitingListId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     PatientID int NULL, ResourceId int NULL, LocationId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()),
-    ExpiryDate datetime NULL, Remarks nvarchar(max) NULL
+    ExpiryDate datetime NULL, Remarks nvarchar(max) NULL, AppointmentType nvarchar(100) NULL, Resource nvarchar(100) NULL
 )
+GO
+-- frmWaitingList's grid (gc_ReportRunSWaitingList): columns 0-6 as it names them, then the ids it hides (7 patient, 8 type, 9 resource, 10 location).
+CREATE PROCEDURE ReportRunSWaitingList AS
+SELECT w.WaitingListId AS ID, ISNULL(p.LastName, '') + ', ' + ISNULL(p.FirstName, '') AS Name, w.AppointmentType, w.Resource AS Provider,
+    w.DateEntered, w.ExpiryDate AS ExpirationDate, w.Remarks AS [Patient Remarks], w.PatientID, t.AppointmentTypeID, w.ResourceId, w.LocationId
+FROM Schedule_WaitingList w LEFT JOIN Patient p ON p.PatientID = w.PatientID LEFT JOIN AppointmentTypes t ON t.AppointmentType = w.AppointmentType
+ORDER BY w.DateEntered;
 GO
 CREATE TABLE SYSTEM_DEFAULTS (
     NumberID int NOT NULL PRIMARY KEY,
@@ -434,12 +448,18 @@ CREATE TABLE tblAlerts (
     strRemarks nvarchar(max) NULL, bitActive bit NOT NULL DEFAULT 1
 )
 GO
--- frmAlerts' list columns (its grid's DataPropertyNames) beside the columns its lists filter on.
+-- frmAlerts' list columns (its grid's DataPropertyNames) beside the columns its lists filter on; the type names
+-- are the ones frmAlerts' update tells apart. Appointment alerts are the ones typed on the appointment form
+-- (Appointments.Alert, AlertActive, AlertRemarks), under the appointment's ID.
 CREATE VIEW vAlertList AS
-SELECT intAlertId AS intAlertID, bitActive AS Active, CASE intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patient' ELSE 'Appointment' END AS strAlertType,
+SELECT intAlertId AS intAlertID, bitActive AS Active, CASE intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patients' ELSE 'Appointments' END AS strAlertType,
     '' AS strName, dtmAlertDate AS dtmAlert, intAddedBy AS [strEntered By], strRemarks,
     intAlertType, intPatientID, intAppointmentID, intToUser, intAddedBy, dtmAlertDate, dtmAlertEnd, bitActive
-FROM tblAlerts
+FROM tblAlerts WHERE intAlertType <> 3
+UNION ALL
+SELECT UniqueID, ISNULL(AlertActive, 0), 'Appointments', ISNULL(Subject, ''), StartDate, UserId, AlertRemarks,
+    3, PatientId, UniqueID, NULL, UserId, StartDate, EndDate, ISNULL(AlertActive, 0)
+FROM Appointments WHERE Alert = 1
 GO
 CREATE VIEW vAlerts AS
 SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
@@ -463,8 +483,8 @@ CREATE PROCEDURE spGetPatientAlertsByPatientID @intPatientID int, @bitActive bit
 SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = @bitActive
     AND dtmAlertDate BETWEEN @dteStart AND @dteEnd;
 GO
-CREATE PROCEDURE spGetPatientAlerts @intPatientID int AS
-SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = 1;
+CREATE PROCEDURE spGetPatientAlerts @intPatientID int = NULL AS
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND (@intPatientID IS NULL OR intPatientID = @intPatientID) AND bitActive = 1;
 GO
 -- frmAlerts' list: the grid's columns.
 CREATE PROCEDURE spGetGeneralAlerts AS
@@ -481,8 +501,9 @@ CREATE PROCEDURE spUpdatePatientAlert @intAlertId int, @strRemarks nvarchar(max)
 UPDATE tblAlerts SET strRemarks = @strRemarks, bitActive = @bitActive WHERE intAlertId = @intAlertId;
 SELECT @intAlertId;
 GO
+-- frmAlerts: an appointment alert (the appointment form's alert fields) changed in the list.
 CREATE PROCEDURE spUpdateAlert @intAlertId int, @bitActive bit, @strRemarks nvarchar(max), @dtmAlertDate datetime = NULL AS
-UPDATE tblAlerts SET bitActive = @bitActive, strRemarks = @strRemarks, dtmAlertDate = ISNULL(@dtmAlertDate, dtmAlertDate) WHERE intAlertId = @intAlertId;
+UPDATE Appointments SET AlertActive = @bitActive, AlertRemarks = @strRemarks WHERE UniqueID = @intAlertId;
 GO
 CREATE PROCEDURE spUpdateGeneralAlert @intAlertId int, @bitActive bit, @strRemarks nvarchar(max), @dtmAlertDate datetime AS
 UPDATE tblAlerts SET bitActive = @bitActive, strRemarks = @strRemarks, dtmAlertDate = @dtmAlertDate WHERE intAlertId = @intAlertId AND intAlertType = 0;
@@ -746,6 +767,10 @@ CREATE TABLE providers (
     Value26 decimal(18,2) NULL, Value27 decimal(18,2) NULL, Value28 decimal(18,2) NULL
 )
 GO
+-- The calendar's doctors (Appointments.ResourceID) as the reminder call list reads them.
+CREATE VIEW DOCTORS AS
+SELECT ProviderID AS DoctorId, Provider AS DoctorsShortName, ProviderTitle AS TITLE, Resource_ID AS Dorder FROM providers
+GO
 -- Combo lists of providers and their scopes: key, text.
 CREATE PROCEDURE spDALVIRENGetProviderList AS
 SELECT ProviderID, Provider FROM providers ORDER BY Provider;
@@ -879,6 +904,10 @@ GO
 CREATE PROCEDURE GetReferringProviders @pResourceNumber int AS
 SELECT * FROM ReferringProviders WHERE ResourceNumber = @pResourceNumber;
 GO
+-- The stored row, beside the edited one in frmReferringProvider's list of changes.
+CREATE PROCEDURE spGetHistoryReferringProviders @RefPrvID int AS
+SELECT * FROM ReferringProviders WHERE ResourceNumber = @RefPrvID;
+GO
 CREATE PROCEDURE spLKUP_REFERRINGPROVIDER @REFERRINGPROVIDERNAME nvarchar(100) AS
 SELECT * FROM CityStateZip WHERE ZipCode IN (SELECT ZipCode FROM ReferringProviders WHERE ReferringProviderName LIKE @REFERRINGPROVIDERNAME + '%');
 GO
@@ -928,6 +957,10 @@ GO
 CREATE PROCEDURE usp_Select_Concurrent_Data @ikey int AS
 SELECT * FROM tblInsuranceCo WHERE [key] = @ikey;
 GO
+-- frmInsuranceCompany's pick list (A.CommonModule.FillComboBox "tblInsuranceCo").
+CREATE PROCEDURE tblInsuranceCo_S @user_id int = NULL AS
+SELECT [key], tblInsuranceCo FROM tblInsuranceCo ORDER BY tblInsuranceCo;
+GO
 CREATE TABLE Insurance_Plan (
     PlanID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     iCompany int NULL, PlanName nvarchar(100) NULL
@@ -972,24 +1005,6 @@ UNION ALL SELECT PrescriptionID, Prescription, PrescriptionDate FROM Prescriptio
 UNION ALL SELECT ProcedureID, ProcedureName, ProcedureDate FROM Procedures WHERE PatientID = @PatientId AND @ActivityType = 3
 ORDER BY [Date] DESC;
 GO
-CREATE TABLE Codes_Activity (
-    CodeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    ActivityId int NOT NULL, -- 1 diagnoses, 2 prescriptions, 3 procedures
-    Code nvarchar(255) NOT NULL
-)
-GO
-CREATE PROCEDURE spGetCodes_Activity_Version @x_id int AS
-SELECT CodeID, Code FROM Codes_Activity WHERE ActivityId = @x_id ORDER BY Code;
-GO
--- frmDiagnosis: allocates code @alternative_id of activity type @track_activity_id to patient @inv_id.
-CREATE PROCEDURE spUpdateAllocatedActivities @inv_id int, @track_activity_id int, @alternative_id int, @date_exam datetime AS
-IF @track_activity_id = 1
-    INSERT INTO ZItemPtDiagnosis (PatientID, Diagnosis, DiagnosisDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-IF @track_activity_id = 2
-    INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-IF @track_activity_id = 3
-    INSERT INTO Procedures (PatientID, ProcedureName, ProcedureDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-GO
 CREATE TABLE CodeValue_Screening (
     CodeValueId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     CodeTEXT nvarchar(50) NULL, CodeDESCRIPTION nvarchar(255) NULL, CodeTypeId int NULL
@@ -1003,14 +1018,27 @@ GO
 CREATE PROCEDURE LoadCodes_Screenings @CodeTypeId int AS
 SELECT CodeValueId, CodeTEXT + ' - ' + CodeDESCRIPTION FROM CodeValue_Screening WHERE CodeTypeId = @CodeTypeId ORDER BY CodeTEXT;
 GO
+-- frmDiagnosis offers the codes made through the "Add New..." items (types 1 diagnoses, 2 prescriptions, 3 procedures).
+CREATE PROCEDURE spGetCodes_Activity_Version @x_id int AS
+SELECT CodeValueId, CodeTEXT + ' - ' + CodeDESCRIPTION FROM CodeValue_Screening WHERE CodeTypeId = @x_id ORDER BY CodeTEXT;
+GO
+-- frmDiagnosis: allocates code @alternative_id of activity type @track_activity_id to patient @inv_id.
+CREATE PROCEDURE spUpdateAllocatedActivities @inv_id int, @track_activity_id int, @alternative_id int, @date_exam datetime AS
+IF @track_activity_id = 1
+    INSERT INTO ZItemPtDiagnosis (PatientID, Diagnosis, DiagnosisDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+IF @track_activity_id = 2
+    INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+IF @track_activity_id = 3
+    INSERT INTO Procedures (PatientID, ProcedureName, ProcedureDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+GO
 CREATE TABLE patientHeightWeight (
     nID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     nPatientID int NULL, dRecordDate datetime NULL, strHeight nvarchar(20) NULL, strWeight nvarchar(20) NULL
 )
 GO
--- Height (feet, inches) and the metric / imperial texts of the latest record.
+-- The latest record: its ID, date, height and weight, as frmMain's height/weight grid shows them.
 CREATE PROCEDURE usp_GetLatestHeightWeight @par_intPatietntID int AS
-SELECT TOP 1 0, 0, strHeight, strWeight FROM patientHeightWeight WHERE nPatientID = @par_intPatietntID ORDER BY dRecordDate DESC;
+SELECT TOP 1 nID, dRecordDate, strHeight, strWeight FROM patientHeightWeight WHERE nPatientID = @par_intPatietntID ORDER BY dRecordDate DESC;
 GO
 CREATE TABLE pnrpvs (
     pnrpvsid int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -1036,7 +1064,7 @@ FROM ClientLabs c LEFT JOIN tblLabTypes t ON t.LabTypeID = c.LabId WHERE c.Patie
     AND NOT EXISTS (SELECT 1 FROM Rels r WHERE r.idx = c.ClientLabId AND r.deleted = 1);
 GO
 CREATE TABLE Rels (
-    idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    idx int NOT NULL PRIMARY KEY, -- the lab's ClientLabId: frmAddLab adds one per new lab
     deleted bit NOT NULL DEFAULT 0
 )
 GO

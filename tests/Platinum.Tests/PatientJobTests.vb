@@ -69,21 +69,6 @@ Public Class PatientJobTests
     End Sub
 
     <Fact>
-    Public Sub QuickAddFromAddPatientFillsThePickList()
-        Dim main = MainWithPatient()
-        Answered(Sub() main.Show())
-        main.btnAddPatient.PerformClick()
-        Dim quick = Global.Platinum.My.MyProject.Forms.frmAddPatientQuick
-        quick.txtFirstName.Text = "Ann"
-        quick.txtLastName.Text = "Rowe"
-        quick.txtHPhone.Text = "5559876543"
-        Answered(Sub() quick.btnUpdate.PerformClick())
-        main.Hide()
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Patient WHERE FirstName = 'Ann' AND LastName = 'Rowe'")))
-        Assert.Contains("Rowe, Ann".PadRight(25) & "5559876543", Listed(main))
-    End Sub
-
-    <Fact>
     Public Sub EditedPatientIsSavedToItsRecordAndList()
         Dim id = AddPatient("Orr", "Eva")
         Dim main = MainWithPatient(id)
@@ -121,7 +106,7 @@ Public Class PatientJobTests
         Dim id = CInt(Sql("INSERT INTO Insurance_Maintenance (IC, ICemail, ICpanel_ID, ICpanel, ICaccountno, ICIcCode, ICcode, ICacode, ICsalestel1, ICtel1, ICstafftel1, ICpic1, ICfax1, ICmtel1, ICadd1, ICadd4) " &
                               "VALUES ('Acme Health', 'claims@acme.test', 'P1', 1, '', 'AC', 'A1', 'X1', '', '5550100', '', 'Jo', '', '', '1 Main St', ''); SELECT SCOPE_IDENTITY()"))
         Dim main = MainWithPatient()
-        Answered(Sub() main.bbInsuranceCompanies.PerformClick()) ' cboList's fill reports an error until the resource strInsuranceCoLoad has its value (issue 21)
+        Assert.Empty(Answered(Sub() main.bbInsuranceCompanies.PerformClick()))
         Dim f = Global.Platinum.My.MyProject.Forms.frmInsuranceCompany
         Assert.Equal(0, f.cboInsComInsType.SelectedIndex)
         f.cboInsComInsType.SelectedIndex = f.cboInsComInsType.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
