@@ -115,6 +115,7 @@ Partial Public Class frmMain
         DataAdaptor_Patient.SelectCommand.Parameters.AddWithValue("@PatientID", lngPatID)
         Try
             DataAdaptor_Patient.Fill(DataSet_Patient, TableName_Patient)
+            dsPatient = DataSet_Patient ' the stored record the unsaved-edit check compares with
             ' A patient without a deletion record gets an empty one, which UpdatePatient then updates.
             DataAdaptor_Patient.SelectCommand.CommandText = "INSERT INTO PatientDeletion (PatientID) SELECT PatientID FROM Patient WHERE PatientID = @PatientID " &
                 "AND NOT EXISTS (SELECT 1 FROM PatientDeletion WHERE PatientID = @PatientID); SELECT * FROM PatientDeletion WHERE PatientID = @PatientID"

@@ -47,6 +47,7 @@ Public Class PatientJobTests
                      String.Join(" ", main.txtLastName.Text, main.txtFirstName.Text, main.txtAddress1.Text, main.txtCity.Text, main.txtState.Text, main.txtZipCode.Text, main.txtDOB.Text, main.txtHomePhone.Text, main.txtMobilePhone.Text))
         Assert.Equal("Patient has no vitals on file.", main.txtLatestVitals.Text)
         Assert.Equal("No anthropometrics on file.", main.txtLatestHeightWeight.Text)
+        Assert.False(main.PatientDirty()) ' the record as loaded asks for no save
     End Sub
 
     <Fact>
