@@ -354,15 +354,23 @@ CREATE TABLE appointment (
     AptReasonNotes nvarchar(max) NULL
 )
 GO
+-- A booking from the waiting list (frmAddAppointmentWaiting); CheckedIn holds the end it computes.
 CREATE TABLE Scheduler (
     SchedulerId int IDENTITY(1,1) NOT NULL PRIMARY KEY, AppointmentId int NULL,
-    AppointmentDate datetime NULL, Confirmed bit NULL, CheckedIn bit NULL, PatientID int NULL, Appointment nvarchar(255) NULL,
+    AppointmentDate datetime NULL, Confirmed bit NULL, CheckedIn datetime NULL, PatientID int NULL, Appointment nvarchar(255) NULL,
     Location nvarchar(100) NULL, Res2 nvarchar(100) NULL, Res1Color nvarchar(20) NULL, Res2Color nvarchar(20) NULL,
     ResourceId int NULL, ConfirmedById int NULL, AppointmentTypeId int NULL, AMA bit NULL, PreviousApptWarning nvarchar(255) NULL,
     WaitingListId int NULL, AptNum int NULL, TextPublish nvarchar(255) NULL, ConfirmedByUtilizer bit NULL, ClickProceed bit NULL,
     Resource nvarchar(100) NULL, AppointmentType nvarchar(100) NULL, LocationId int NULL, AppointmentColor nvarchar(20) NULL,
     PatientCell nvarchar(30) NULL
 )
+GO
+-- The calendar reads Appointments: each booking goes there as the calendar books (AddAppt), at the waiting entry's location.
+CREATE TRIGGER Scheduler_Appointments ON Scheduler AFTER INSERT AS
+INSERT INTO Appointments (Type, Status, Label, AllDay, StartDate, EndDate, Subject, Location, PatientId, ResourceID, LocationId)
+SELECT 0, 0, 0, 0, inserted.AppointmentDate, inserted.CheckedIn, inserted.Appointment, inserted.Location, inserted.PatientID, inserted.ResourceId,
+    (SELECT w.LocationId FROM Schedule_WaitingList w WHERE w.WaitingListId = inserted.WaitingListId)
+FROM inserted
 GO
 CREATE TABLE Schedule_WaitingList (
     WaitingListId int IDENTITY(1,1) NOT NULL PRIMARY KEY,

@@ -142,6 +142,10 @@ public static class Tsql
     public static string Sqlite(string sql)
     {
         var t = Tokenize(sql);
+        // CREATE TRIGGER name ON table AFTER INSERT AS statement: the inserted row is NEW, its FROM inserted dropped
+        if (t.Count > 8 && Is(t[0], "CREATE") && Is(t[1], "TRIGGER") && Is(t[7], "AS"))
+            return $"CREATE TRIGGER {t[2]} {t[5]} {t[6]} ON {t[4]} BEGIN "
+                + Regex.Replace(Regex.Replace(Sqlite(Join(t.Skip(8))), @"\binserted \.", "NEW .", RegexOptions.IgnoreCase), @"\bFROM inserted\b", "", RegexOptions.IgnoreCase) + " ; END";
         var o = new List<string>();
         var limits = new Dictionary<int, string>(); // paren depth -> LIMIT of a TOP at that depth
         int depth = 0;

@@ -150,6 +150,7 @@ Public Class WaitingAndTravelTests
 
     <Fact>
     Public Sub CreateAppointmentOnAWaitingEntryBooksItAndTakesItOffTheList()
+        A.conn.bFullFetch = True ' as at a start: the new main window's first calendar load fetches everything
         Dim main = AddedToWaitingList("Book", "Cy")
         Dim w = Platinum.My.MyProject.Forms.frmWaitingList ' shown by the add
         Dim row = Enumerable.Range(0, w.gvWaitingList.RowCount).Single(Function(i) CStr(w.gvWaitingList.GetDataRow(i)("Name")) = "Book, Cy")
@@ -172,6 +173,14 @@ Public Class WaitingAndTravelTests
         Dim p = CInt(Sql("SELECT PatientID FROM Patient WHERE LastName = 'Book'"))
         Assert.Equal("Book, Cy", Sql("SELECT Appointment FROM Scheduler WHERE PatientID = @p0 AND AppointmentDate = @p1", p, Today.AddDays(3).AddHours(10.5)))
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Schedule_WaitingList WHERE PatientID = @p0", p)))
+        ' The main window's calendar, on that day, shows the booking.
+        Answered(Sub() main.Show())
+        main.SchedulerControl1.Start = Today.AddDays(3)
+        main.SchedulerControl1.Refresh()
+        main.Hide()
+        Dim booked = main.SchedulerStorage1.Appointments.Items.Single(Function(a) a.Subject = "Book, Cy")
+        Assert.Equal(Today.AddDays(3).AddHours(10.5), booked.Start)
+        Assert.Equal(p, CInt(booked.CustomFields("PatientId")))
         w.Close()
     End Sub
 
