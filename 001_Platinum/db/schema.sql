@@ -169,23 +169,6 @@ CREATE PROCEDURE mpLocationsUpd @LocationID int, @Name nvarchar(100), @Line1 nva
 UPDATE Locations SET Name = @Name, Line1 = @Line1, Line2 = @Line2, City = @City, County = @County, PostalCode = @PostalCode,
     Telephone = @Telephone, Fax = @Fax WHERE LocationID = @LocationID;
 GO
-CREATE TABLE tblUserProfile (
-    UserId int NOT NULL PRIMARY KEY,
-    LocationId int NULL,
-    ActiveView int NOT NULL DEFAULT 0,
-    DaysVisibleProviders int NOT NULL DEFAULT 1,
-    WeekVisibleProviders int NOT NULL DEFAULT 1,
-    WorkWeekVisibleProviders int NOT NULL DEFAULT 1,
-    MonthVisibleProviders int NOT NULL DEFAULT 1,
-    TimeLineVisibleProviders int NOT NULL DEFAULT 1,
-    Theme nvarchar(50) NOT NULL DEFAULT ''
-)
-GO
-CREATE PROCEDURE GetUserProfile @UserId int AS
-SELECT p.UserId, p.LocationId, l.Name, p.ActiveView, p.DaysVisibleProviders, p.WeekVisibleProviders,
-    p.WorkWeekVisibleProviders, p.MonthVisibleProviders, p.TimeLineVisibleProviders, p.Theme
-FROM tblUserProfile p LEFT JOIN Locations l ON l.LocationID = p.LocationId WHERE p.UserId = @UserId;
-GO
 -- Per-user calendar view settings and the providers shown (typed dataset tblProvidersTemp).
 CREATE TABLE tblProvidersTemp (
     UserID int NOT NULL,
@@ -194,6 +177,18 @@ CREATE TABLE tblProvidersTemp (
     SkinName nvarchar(50) NULL,
     ProviderId bigint IDENTITY(1,1) NOT NULL PRIMARY KEY, Provider nvarchar(50) NOT NULL DEFAULT ''
 )
+GO
+-- The user's profile read at start: the view row the calendar stores in tblProvidersTemp (no provider).
+CREATE VIEW tblUserProfile AS
+SELECT UserID AS UserId, ScheduleID AS LocationId, CalendarViewTypeID AS ActiveView, ResourcesPerPage AS DaysVisibleProviders,
+    WeekResourcesPerPage AS WeekVisibleProviders, WorkWeekResourcesPerPage AS WorkWeekVisibleProviders,
+    MonthResourcesPerPage AS MonthVisibleProviders, TimelineResourcesPerPage AS TimeLineVisibleProviders, SkinName AS Theme
+FROM tblProvidersTemp WHERE Provider = '';
+GO
+CREATE PROCEDURE GetUserProfile @UserId int AS
+SELECT p.UserId, p.LocationId, l.Name, p.ActiveView, p.DaysVisibleProviders, p.WeekVisibleProviders,
+    p.WorkWeekVisibleProviders, p.MonthVisibleProviders, p.TimeLineVisibleProviders, p.Theme
+FROM tblUserProfile p LEFT JOIN Locations l ON l.LocationID = p.LocationId WHERE p.UserId = @UserId;
 GO
 CREATE PROCEDURE sp_GetCommunitiesForProviders @UserId int AS
 SELECT UserID, ProviderId, Provider FROM tblProvidersTemp WHERE UserID = @UserId AND Provider <> '';
@@ -380,9 +375,9 @@ CREATE PROCEDURE AddAppt @apptStatus int = NULL, @apptStartDateTime datetime = N
     @apptSynchID nvarchar(50) = NULL, @CreatedBy int = NULL, @apptAppointmentTypeID int = NULL, @apptRecurring bit = NULL,
     @Duration int = NULL, @apptInstructorId int = NULL, @apptRecurrenceInfo nvarchar(max) = NULL, @apptReminderInfo nvarchar(max) = NULL,
     @DateCreated nvarchar(30) = NULL, @ModifiedBy nvarchar(30) = NULL, @DateModified nvarchar(30) = NULL AS
-INSERT INTO Appointments (Type, Status, StartDate, EndDate, AllDay, Subject, Location, TransportationAddress, Label, PatientId,
+INSERT INTO Appointments (Type, Status, StartDate, EndDate, OrigStartDate, OrigEndDate, AllDay, Subject, Location, TransportationAddress, Label, PatientId,
     ResourceID, UserId, LocationId, RecurrenceInfo, ReminderInfo)
-VALUES (0, @apptStatus, @apptStartDateTime, @apptEndDateTime, @apptAllDay, @apptSubject, @apptLocation, @apptAddress, @apptLabel,
+VALUES (0, @apptStatus, @apptStartDateTime, @apptEndDateTime, @apptStartDateTime, @apptEndDateTime, @apptAllDay, @apptSubject, @apptLocation, @apptAddress, @apptLabel,
     @apptClientID, @apptInstructorResourceID, @CreatedBy, @apptInstructorId, @apptRecurrenceInfo, @apptReminderInfo);
 GO
 CREATE TABLE tblAppointments (

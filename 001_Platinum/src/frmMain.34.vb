@@ -350,10 +350,10 @@ Partial Public Class frmMain
                 strMessage = LoadResString(LANG_BOOKED_APPOINTMENT_MOVED) & vbNewLine & LoadResString(LANG_ORIGINAL_DATETIME) & _
                                    appointment.CustomFields(FLD_APPOINTMENT_STARTDATE).ToString & " - " & appointment.CustomFields(FLD_APPOINTMENT_ENDDATE).ToString & _
                                    vbNewLine & LoadResString(LANG_NEW_DATETIME) & appointment.Start & " - " & appointment.End
-                lngInsurerCompanyId = GetInsurerCompanyId()
+                lngInsurerCompanyId = GetInsurerCompanyId(appointment)
                 SendEmailMessage(strCaption, strMessage, lngInsurerCompanyId)
                 If blnDossier Then
-                    lngResult = GetInsurerCompanyId()
+                    lngResult = GetInsurerCompanyId(appointment)
                     gLoadInsurerContact(lngResult)
                     ' The insurer is notified only when a contact is non-empty after loading, so
                     ' an insurer with no contact gets the e-mail but no notice.

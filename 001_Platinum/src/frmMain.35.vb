@@ -32,11 +32,13 @@ Partial Public Class frmMain
         If IsCalendarLocked() Then
             End
         End If
-        ' All three fields are checked. A phone box still holding gPhoneInvalidText counts as
-        ' empty.
-        If CType(txtApptPatientName, TextEdit).Text = "" Or
-            CType(txtApptPatientPhone, TextEdit).Text = gPhoneInvalidText Or
-            CType(txtApptPatientPhone, TextEdit).Text = "" Then
+        ' The patient picked in cboPatients and the home phone on file for them are checked (clsAppointment
+        ' reads it by the patient id). A phone still holding gPhoneInvalidText counts as empty.
+        Dim picked As New clsAppointment
+        If cboPatients.SelectedIndex > 0 Then picked.GetAppointmentByID(CType(cboPatients.SelectedItem, Combo_Item).Item_Value)
+        If cboPatients.SelectedIndex <= 0 Or
+            picked.HomePhone = gPhoneInvalidText Or
+            picked.HomePhone = "" Then
             ' Handled stops the scheduler from opening its own appointment form.
             e.Handled = True
             MsgBox("Please insure the Patient Name and Phone fields are Populated." & vbCrLf & vbCrLf &

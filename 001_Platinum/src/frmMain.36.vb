@@ -126,6 +126,9 @@ Partial Public Class frmMain
             Exit Sub
         End If
         Dim lngUserSelected As Integer
+        ' The appointments are read again, over the whole range shown, when the calendar next draws.
+        conn.bFullFetch = True
+        schedDoctor.RefreshData()
 
         Try
             With ComboUser
@@ -235,7 +238,7 @@ Partial Public Class frmMain
             strEntered = strEntered & " " & vobjUser.LastName
 
             frmScheduleAppointmentInfo.barStaticUserEntered.Caption = vbNullString & strEntered
-            frmScheduleAppointmentInfo.barStaticDateEntered.Caption = vbNullString & Format(dtmDateEntered, "m/d/yyyy hh:mm AM/PM")
+            frmScheduleAppointmentInfo.barStaticDateEntered.Caption = vbNullString & Format(dtmDateEntered, "M/d/yyyy hh:mm tt")
 
 
             Dim dlgResults As System.Windows.Forms.DialogResult = frmScheduleAppointmentInfo.ShowDialog()
@@ -333,6 +336,11 @@ Partial Public Class frmMain
         ' This runs even when saving failed, because the Catch does not leave the method.
         ApplyResourcesToScheduleEvents()
         Me.Cursor = Cursors.Default
+    End Sub
+
+    ' A view chosen in the view bar is stored for the user, and comes back at the next start.
+    Private Sub ViewSelectorItem_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles viewSelectorItem1.ItemClick, ViewSelectorItem2.ItemClick, ViewSelectorItem3.ItemClick, ViewSelectorItem4.ItemClick, ViewSelectorItem5.ItemClick
+        CleanResourcesCalendarView()
     End Sub
 
     Private Sub LoadScheduleEvents()
@@ -469,7 +477,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub AddScheduleEvent(ByVal community As String)
-        RunUserProvidersCommand("INSERT INTO tblProvidersTemp (UserID, Provider) VALUES (@UserID, @Provider)", community)
+        ' Stored under the location of the user's view row, where the calendar reads its providers.
+        RunUserProvidersCommand("INSERT INTO tblProvidersTemp (UserID, ScheduleID, Provider) SELECT @UserID, MAX(ScheduleID), @Provider FROM tblProvidersTemp WHERE UserID = @UserID AND Provider = ''", community)
     End Sub
 
     Private Function RunUserProvidersCommand(ByVal sql As String, ByVal provider As String) As Object

@@ -119,6 +119,8 @@ Partial Public Class frmMain
                             dteStartTime = _ClsAppt.GetAppointmentStartTime(e)
                             _Resource = New Resource
                             _Resource = _ClsAppt.GetAppointmentResource(e)
+                            ' The doctor of the clicked slot, whom the quick booking is made for.
+                            InstructorID = CInt(_Resource.Id)
                             ' The selection is IntervalMinutes long. For example, 30 minutes from
                             ' 9:00 selects 9:00 to 9:30.
                             _Interval = New TimeInterval(dteStartTime, dteStartTime.AddMinutes(IntervalMinutes))

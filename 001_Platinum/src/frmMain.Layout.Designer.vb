@@ -180,8 +180,6 @@ Partial Class frmMain
     Friend WithEvents panelLeft As System.Windows.Forms.SplitContainer
     Friend WithEvents splcPatientInformationMaximized As System.Windows.Forms.SplitContainer
     Friend WithEvents splcPatientInformation As System.Windows.Forms.SplitContainer
-    Friend WithEvents txtApptPatientName As System.Windows.Forms.TextBox
-    Friend WithEvents txtApptPatientPhone As System.Windows.Forms.TextBox
     Friend WithEvents chkAutoHidePatientInfo As System.Windows.Forms.CheckBox
     Friend WithEvents HTAbtn As System.Windows.Forms.Button
     Friend WithEvents plcHldrOutstandingBilling As System.Windows.Forms.SplitContainer
@@ -2032,8 +2030,6 @@ Partial Class frmMain
         Me.panelLeft = New SplitContainer With {.Name = "panelLeft"}
         Me.splcPatientInformationMaximized = New SplitContainer With {.Name = "splcPatientInformationMaximized"}
         Me.splcPatientInformation = New SplitContainer With {.Name = "splcPatientInformation"}
-        Me.txtApptPatientName = New TextBox With {.Name = "txtApptPatientName"}
-        Me.txtApptPatientPhone = New TextBox With {.Name = "txtApptPatientPhone"}
         Me.chkAutoHidePatientInfo = New CheckBox With {.Name = "chkAutoHidePatientInfo", .Text = "Auto Hide Patient Info"}
         Me.HTAbtn = New Button With {.Name = "HTAbtn", .Text = "HT Abtn"}
         Me.plcHldrOutstandingBilling = New SplitContainer With {.Name = "plcHldrOutstandingBilling"}

@@ -312,10 +312,9 @@ Partial Public Class frmMain
 
 #Region "Insurer notices"
 
-    ' The accident insurer of the patient shown in the patient panel (0 when none).
-    Private Function GetInsurerCompanyId() As Integer
-        If cboPatient.SelectedItem Is Nothing Then Return 0
-        Return CInt(If(QueryValue("SELECT AccidentCompanyID FROM tblPatientDetails WHERE PatientID = @PatientID", "@PatientID", CType(cboPatient.SelectedItem, Combo_Item).Item_Value), 0))
+    ' The accident insurer of the appointment's patient (0 when none).
+    Private Function GetInsurerCompanyId(ByVal appointment As DevExpress.XtraScheduler.Appointment) As Integer
+        Return CInt(If(QueryValue("SELECT AccidentCompanyID FROM tblPatientDetails WHERE PatientID = @PatientID", "@PatientID", appointment.CustomFields("PatientId")), 0))
     End Function
 
     ' Mails the insurer at its address on file.

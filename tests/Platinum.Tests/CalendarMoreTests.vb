@@ -37,7 +37,7 @@ Public Class CalendarMoreTests
     End Function
 
     ' Raises a control's protected event (mouse, keys) as the user's input does.
-    Private Shared Sub Raise(target As Object, method As String, e As EventArgs)
+    Friend Shared Sub Raise(target As Object, method As String, e As EventArgs)
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {e})
     End Sub
 

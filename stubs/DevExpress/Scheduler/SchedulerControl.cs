@@ -30,7 +30,7 @@ namespace DevExpress.XtraScheduler
         public SchedulerStorage Storage
         {
             get => storage;
-            set { if (storage != null) storage.Changed -= OnStorageChanged; storage = value; if (storage != null) storage.Changed += OnStorageChanged; lastFetch = null; Invalidate(); }
+            set { if (storage != null) storage.Changed -= OnStorageChanged; storage = value; if (storage != null) storage.Changed += OnStorageChanged; lastFetch = null; Invalidate(); StorageChanged?.Invoke(this, EventArgs.Empty); }
         }
         public SchedulerViewRepository Views { get; }
         public DayView DayView => Views.DayView;
@@ -66,7 +66,9 @@ namespace DevExpress.XtraScheduler
         public void BeginInit() { }
         public void EndInit() { }
         void Changed() { lastFetch = null; if (updateCount == 0) Invalidate(); }
-        void OnStorageChanged(object s, EventArgs e) { if (updateCount == 0) Invalidate(); }
+        void OnStorageChanged(object s, EventArgs e) { if (updateCount == 0) Invalidate(); StorageChanged?.Invoke(this, e); }
+        // Raised when the storage or its data changes (the resource list follows its resources).
+        internal event EventHandler StorageChanged;
 
         // Opens the edit form of an appointment through EditAppointmentFormShowing, which the program handles.
         public DialogResult ShowEditAppointmentForm(Appointment apt)

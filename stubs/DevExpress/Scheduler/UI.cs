@@ -136,14 +136,26 @@ namespace DevExpress.XtraScheduler.UI
     {
         SchedulerControl scheduler;
         public ResourcesCheckedListBoxControl() { CheckOnClick = true; }
-        public SchedulerControl SchedulerControl { get => scheduler; set { scheduler = value; Reload(); } }
+        public SchedulerControl SchedulerControl
+        {
+            get => scheduler;
+            set { if (scheduler != null) scheduler.StorageChanged -= OnStorageChanged; scheduler = value; if (scheduler != null) scheduler.StorageChanged += OnStorageChanged; Reload(); }
+        }
         public int ItemCount => Items.Count;
         public new object SelectedValue => (SelectedItem as ResourceCheckedListBoxItem)?.Value;
+        internal event EventHandler Reloaded;
+        // The list follows the storage: when its resources are loaded again, the list is too.
+        void OnStorageChanged(object s, EventArgs e)
+        {
+            var now = scheduler?.Storage?.Resources.Items.ToList() ?? new List<Resource>();
+            if (!now.SequenceEqual(Items.Cast<ResourceCheckedListBoxItem>().Select(i => i.Value))) Reload();
+        }
         internal void Reload()
         {
             Items.Clear();
-            if (scheduler?.Storage == null) return;
-            foreach (var r in scheduler.Storage.Resources.Items) Items.Add(new ResourceCheckedListBoxItem(this, r), r.Visible);
+            if (scheduler?.Storage != null)
+                foreach (var r in scheduler.Storage.Resources.Items) Items.Add(new ResourceCheckedListBoxItem(this, r), r.Visible);
+            Reloaded?.Invoke(this, EventArgs.Empty);
         }
         protected override void OnItemCheck(ItemCheckEventArgs e)
         {
@@ -161,6 +173,7 @@ namespace DevExpress.XtraScheduler.UI
             ResourcesCheckedListBoxControl = new ResourcesCheckedListBoxControl { Width = 200, Height = 160 };
             popup.Items.Add(new ToolStripControlHost(ResourcesCheckedListBoxControl) { Padding = Padding.Empty });
             ResourcesCheckedListBoxControl.ItemCheck += (s, e) => BeginInvokeIfCreated(UpdateText);
+            ResourcesCheckedListBoxControl.Reloaded += (s, e) => UpdateText();
         }
         public ResourcesCheckedListBoxControl ResourcesCheckedListBoxControl { get; }
         public SchedulerControl SchedulerControl { get => ResourcesCheckedListBoxControl.SchedulerControl; set { ResourcesCheckedListBoxControl.SchedulerControl = value; UpdateText(); } }
