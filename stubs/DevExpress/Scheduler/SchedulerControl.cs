@@ -321,16 +321,73 @@ namespace DevExpress.XtraScheduler
         }
     }
 
-    public class DateNavigator : MonthCalendar
+    // The month grid beside the calendar: the month with its arrows, the day names, six weeks of days (those the
+    // scheduler shows are marked) and "Today: ...". A click, or a drag over several days, shows those days.
+    // Drawn here rather than by MonthCalendar, whose day grid Mono leaves blank at the usual font sizes.
+    public class DateNavigator : Control
     {
         SchedulerControl scheduler;
-        public SchedulerControl SchedulerControl { get => scheduler; set { scheduler = value; if (value != null) SetDate(value.Start); } }
-        protected override void OnDateSelected(DateRangeEventArgs e)
+        DateTime month = new DateTime(DateTime.Today.Year, DateTime.Today.Month, 1);
+        DateTime? pressed;
+        public DateNavigator() { DoubleBuffered = true; ResizeRedraw = true; BackColor = SystemColors.Window; Size = new Size(180, 160); }
+        public SchedulerControl SchedulerControl
         {
-            base.OnDateSelected(e);
-            if (scheduler == null) return;
-            scheduler.Start = e.Start;
-            if (e.End > e.Start && scheduler.ActiveView is DayView dv && !(dv is WorkWeekView)) dv.DayCount = (int)(e.End - e.Start).TotalDays + 1;
+            get => scheduler;
+            set
+            {
+                if (scheduler != null) { scheduler.VisibleIntervalChanged -= OnShown; scheduler.ActiveViewChanged -= OnShown; }
+                scheduler = value;
+                if (value != null) { value.VisibleIntervalChanged += OnShown; value.ActiveViewChanged += OnShown; OnShown(value, EventArgs.Empty); }
+            }
+        }
+        void OnShown(object s, EventArgs e) { month = new DateTime(scheduler.Start.Year, scheduler.Start.Month, 1); Invalidate(); }
+        int HeadH => Font.Height + 6;
+        DateTime First => month.AddDays(-(int)month.DayOfWeek);
+        Rectangle Cell(int i) { int w = ClientSize.Width / 7, h = Math.Max(1, (ClientSize.Height - 3 * HeadH) / 6); return new Rectangle(i % 7 * w, 2 * HeadH + i / 7 * h, w, h); }
+        DateTime? DayAt(Point p) { for (int i = 0; i < 42; i++) if (Cell(i).Contains(p)) return First.AddDays(i); return null; }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            var g = e.Graphics; int w = ClientSize.Width;
+            const TextFormatFlags center = TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.NoPadding;
+            var shown = scheduler?.ActiveView.GetVisibleIntervals();
+            using (var bold = new Font(Font, FontStyle.Bold))
+            using (var mark = new SolidBrush(Color.FromArgb(180, 210, 255)))
+            {
+                g.FillRectangle(SystemBrushes.ActiveCaption, 0, 0, w, HeadH);
+                TextRenderer.DrawText(g, "<", bold, new Rectangle(0, 0, HeadH, HeadH), SystemColors.ActiveCaptionText, center);
+                TextRenderer.DrawText(g, ">", bold, new Rectangle(w - HeadH, 0, HeadH, HeadH), SystemColors.ActiveCaptionText, center);
+                TextRenderer.DrawText(g, month.ToString("MMMM yyyy"), bold, new Rectangle(HeadH, 0, w - 2 * HeadH, HeadH), SystemColors.ActiveCaptionText, center);
+                for (int d = 0; d < 7; d++)
+                    TextRenderer.DrawText(g, First.AddDays(d).ToString("ddd").Substring(0, 2), Font, new Rectangle(Cell(d).X, HeadH, Cell(d).Width, HeadH), ForeColor, center);
+                g.DrawLine(SystemPens.ControlDark, 0, 2 * HeadH - 1, w, 2 * HeadH - 1);
+                for (int i = 0; i < 42; i++)
+                {
+                    var day = First.AddDays(i); var r = Cell(i);
+                    if (shown != null && shown.Count > 0 && day >= shown.Start.Date && day < shown.End) g.FillRectangle(mark, r);
+                    if (day == DateTime.Today) g.DrawRectangle(Pens.Red, r.X, r.Y, r.Width - 1, r.Height - 1);
+                    TextRenderer.DrawText(g, day.Day.ToString(), Font, r, day.Month == month.Month ? ForeColor : SystemColors.GrayText, center);
+                }
+                TextRenderer.DrawText(g, "Today: " + DateTime.Today.ToShortDateString(), bold, new Rectangle(0, ClientSize.Height - HeadH, w, HeadH), ForeColor, center);
+            }
+        }
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            base.OnMouseDown(e);
+            pressed = null;
+            if (e.Y < HeadH) { if (e.X < HeadH) month = month.AddMonths(-1); else if (e.X >= ClientSize.Width - HeadH) month = month.AddMonths(1); Invalidate(); return; }
+            pressed = DayAt(e.Location);
+        }
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            var end = DayAt(e.Location);
+            if (pressed == null || end == null || scheduler == null) { pressed = null; return; }
+            var a = pressed.Value < end.Value ? pressed.Value : end.Value; var b = pressed.Value < end.Value ? end.Value : pressed.Value;
+            pressed = null;
+            scheduler.Start = a;
+            if (b > a && scheduler.ActiveView is DayView dv && !(dv is WorkWeekView)) dv.DayCount = (int)(b - a).TotalDays + 1;
         }
     }
 }
