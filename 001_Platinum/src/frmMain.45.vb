@@ -118,7 +118,7 @@ Partial Public Class frmMain
         End If
 
         nowtime = TimeValue(Now)
-        currentnowtime = nowtime.ToString(Space(11))
+        currentnowtime = nowtime.ToString("HH:mm:ss")
         nownow = Now()
 
 
@@ -366,6 +366,7 @@ Partial Public Class frmMain
         frmReportDates.txtDays.Visible = True
         frmReportDates.txtDays.Text = ""
         frmReportDates.Text = ""
+        frmReportDates.txtSource.Text = "Report Days"
     End Sub
 
 End Class

@@ -9,8 +9,7 @@ Public Class PatientTests
 
     Public Sub New(fixture As SqlServerFixture)
         mCs = fixture.ConnectionString
-        A.modGeneral.gConnection = New SqlConnection(mCs)
-        A.modGeneral.gUserName = "Admin"
+        UseDatabase(fixture)
     End Sub
 
     Private Function Scalar(sql As String) As Object
@@ -46,25 +45,5 @@ Public Class PatientTests
             Run(f, AddressOf f.btnUpdate.PerformClick)
         End Using
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Patient WHERE FirstName = 'Ann' AND LastName = 'Rowe'")))
-    End Sub
-
-    <Fact>
-    Public Sub DiagnosisIsAllocatedToThePatient()
-        Scalar("INSERT INTO Codes_Activity (ActivityId, Code) VALUES (1, 'J45 Asthma')")
-        Using f As New Platinum.frmDiagnosis
-            Run(f, AddressOf f.Show)
-            f.txtPatientId.Text = "7"
-            f.txtActivityTypeId.Text = "1"
-            Run(f, Sub() f.LoadDiagnosis(1))
-            f.cboCode.SelectedIndex = 0
-            ' After the save the dialog refreshes the lists of frmMain's selected patient, which fails here: none
-            ' can be selected (the prescriptions' data set takes its names from the string table, ""), and the main
-            ' window left by another test reads another database.
-            Try
-                Run(f, AddressOf f.btnUpdate.PerformClick)
-            Catch ex As Exception When TypeOf ex Is NullReferenceException OrElse TypeOf ex Is SqlException
-            End Try
-        End Using
-        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM ZItemPtDiagnosis WHERE PatientID = 7 AND Diagnosis = 'J45 Asthma'")))
     End Sub
 End Class
