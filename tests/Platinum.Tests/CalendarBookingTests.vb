@@ -123,6 +123,28 @@ Public Class CalendarBookingTests
     End Sub
 
     <Fact>
+    Public Sub SnapshotShowsTheDateTheAppointmentWasEntered()
+        Sql("INSERT INTO AppointmentTypes (AppointmentType) VALUES ('Fitting')")
+        Dim main = Calendar()
+        QuickBook(main, LeeSlot)
+        Dim entered = CDate(Sql("SELECT DateEntered FROM Appointments WHERE UniqueID = (SELECT MAX(UniqueID) FROM Appointments)"))
+        Mouse(main, "OnMouseDown", MouseButtons.Left, LeeSlot)
+        Mouse(main, "OnMouseUp", MouseButtons.Left, LeeSlot)
+        Dim shown As String = Nothing
+        Dim reader As New Timer With {.Interval = 200}
+        AddHandler reader.Tick, Sub()
+                                    Dim f = Application.OpenForms.OfType(Of Global.Platinum.frmScheduleAppointmentInfo).FirstOrDefault(Function(x) x.Visible)
+                                    If f Is Nothing Then Return
+                                    shown = f.barStaticDateEntered.Caption
+                                    f.Close()
+                                End Sub
+        reader.Start()
+        Answered(Sub() main.SnapshotToolStripMenuItem.PerformClick())
+        reader.Stop()
+        Assert.Equal(entered.AddSeconds(-entered.Second).AddMilliseconds(-entered.Millisecond), Date.ParseExact(shown, "M/d/yyyy hh:mm tt", Globalization.CultureInfo.InvariantCulture))
+    End Sub
+
+    <Fact>
     Public Sub ViewChosenInTheViewBarComesBackAtTheNextStart()
         Dim main = Calendar()
         Answered(Sub() main.ViewSelectorItem4.PerformClick())
