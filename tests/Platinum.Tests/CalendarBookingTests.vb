@@ -7,7 +7,8 @@ Imports DevExpress.XtraScheduler
 Public Class CalendarBookingTests
     Implements IClassFixture(Of SqlServerFixture)
 
-    Private Shared ReadOnly LeeSlot As New Point(200, 300), RaySlot As New Point(500, 300)
+    ' Free slots of tomorrow, one per test that books (the tests of the class share the database).
+    Private Shared ReadOnly LeeSlot As New Point(200, 300), RaySlot As New Point(500, 300), LeeLateSlot As New Point(200, 500)
 
     Public Sub New(fixture As SqlServerFixture)
         UseDatabase(fixture)
@@ -126,10 +127,10 @@ Public Class CalendarBookingTests
     Public Sub SnapshotShowsTheDateTheAppointmentWasEntered()
         Sql("INSERT INTO AppointmentTypes (AppointmentType) VALUES ('Fitting')")
         Dim main = Calendar()
-        QuickBook(main, LeeSlot)
+        QuickBook(main, LeeLateSlot)
         Dim entered = CDate(Sql("SELECT DateEntered FROM Appointments WHERE UniqueID = (SELECT MAX(UniqueID) FROM Appointments)"))
-        Mouse(main, "OnMouseDown", MouseButtons.Left, LeeSlot)
-        Mouse(main, "OnMouseUp", MouseButtons.Left, LeeSlot)
+        Mouse(main, "OnMouseDown", MouseButtons.Left, LeeLateSlot)
+        Mouse(main, "OnMouseUp", MouseButtons.Left, LeeLateSlot)
         Dim shown As String = Nothing
         Dim reader As New Timer With {.Interval = 200}
         AddHandler reader.Tick, Sub()
