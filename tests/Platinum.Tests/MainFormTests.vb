@@ -44,12 +44,13 @@ Public Class MainFormTests
 
         ' An appointment booked elsewhere afterwards shows at the housekeeping's next tick.
         cmd = New SqlCommand("INSERT INTO Appointments (Type, StartDate, EndDate, Subject, DateEntered) VALUES (0, @s, @e, 'Fitting', @d)", gConnection)
-        cmd.Parameters.AddWithValue("@s", Today.AddHours(10))
-        cmd.Parameters.AddWithValue("@e", Today.AddHours(11))
+        cmd.Parameters.AddWithValue("@s", Today.AddDays(-40))
+        cmd.Parameters.AddWithValue("@e", Today.AddDays(40))
         cmd.Parameters.AddWithValue("@d", Now.AddMinutes(1))
         gConnection.Open() : cmd.ExecuteNonQuery() : gConnection.Close()
         Assert.Empty(Answered(Sub() GetType(Global.Platinum.frmMain).GetMethod("tmrMenuTimer_Ticked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, Nothing)))
-        main.SchedulerControl1.Refresh() ' drawn again
+        main.Show() : main.SchedulerControl1.Refresh() : main.Hide() ' drawn again
+        Assert.Contains("Fitting", main.SchedulerStorage1.Appointments.Items.Select(Function(a) a.Subject))
         Assert.True(main.tmrMenuTimer.Enabled)
     End Sub
 End Class
