@@ -140,7 +140,9 @@ CREATE PROCEDURE GetUserInfoByUserId @UserId int AS
 SELECT UserId, LoginName, FirstName, LastName, MiddleInitial, Password, PasswordExpirationDate FROM tblUser WHERE UserId = @UserId;
 GO
 CREATE PROCEDURE spSatisfyChange @UserId nvarchar(50), @Password nvarchar(255) AS
-UPDATE tblUser SET Password = @Password WHERE LoginName = @UserId;
+UPDATE tblUser SET Password = @Password,
+    PasswordExpirationDate = DATEADD(day, (SELECT PasswordExpireDays FROM tblProgramOptions WHERE UID = 'platinum'), GETDATE())
+WHERE LoginName = @UserId;
 GO
 CREATE PROCEDURE spGetAllUsers @dtmAlert datetime = NULL, @intAddedBy int = NULL, @intAlertStatus int = NULL AS
 SELECT UserId, LoginName, FirstName, LastName FROM tblUser WHERE Active = 1 ORDER BY LastName, FirstName;

@@ -177,7 +177,7 @@ public static class Tsql
                 continue;
             }
             if (w == "+" && (next.StartsWith("'") || o.Count > 0 && o[^1].StartsWith("'"))) { o.Add("||"); continue; }
-            if (IsAny(w, "CONVERT", "CAST", "DATEDIFF", "YEAR", "MONTH", "DAY") && next == "(")
+            if (IsAny(w, "CONVERT", "CAST", "DATEDIFF", "DATEADD", "YEAR", "MONTH", "DAY") && next == "(")
             {
                 int close = i + 2, d = 1;
                 for (; close < t.Count && d > 0; close++) d += t[close] == "(" ? 1 : t[close] == ")" ? -1 : 0;
@@ -187,6 +187,8 @@ public static class Tsql
                 if (Is(w, "DATEDIFF"))
                     o.Add(part is "year" or "yy" ? $"(CAST(strftime('%Y',{args[2]}) AS INTEGER) - CAST(strftime('%Y',{args[1]}) AS INTEGER))"
                         : $"CAST(julianday(date({args[2]})) - julianday(date({args[1]})) AS INTEGER)");
+                else if (Is(w, "DATEADD"))
+                    o.Add($"strftime('%Y-%m-%d %H:%M:%f',{args[2]},({args[1]}) || '{(part is "month" or "mm" or "m" ? " months" : part is "year" or "yy" or "yyyy" ? " years" : " days")}')");
                 else if (!IsAny(w, "CONVERT", "CAST"))
                     o.Add($"CAST(strftime('{(Is(w, "YEAR") ? "%Y" : Is(w, "MONTH") ? "%m" : "%d")}',{args[0]}) AS INTEGER)");
                 else

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Changing a password (frmChangePassword, as frmLogin opens it) saves it encrypted through spSatisfyChange.
+' Changing a password (frmChangePassword, as frmLogin opens it) saves it encrypted through spSatisfyChange, with its new expiry date.
 Public Class PasswordTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -9,9 +9,10 @@ Public Class PasswordTests
     End Sub
 
     <Fact>
-    Public Sub ChangedPasswordIsStoredEncrypted()
-        Dim id = CInt(Sql("INSERT INTO tblUser (LoginName, Password) VALUES ('clerk', @p0); SELECT SCOPE_IDENTITY()",
-                          Platinum.clsSecurity.EncryptString("password", A.gEncryptionKey)))
+    Public Sub ChangedPasswordIsStoredEncryptedAndExpiresLater()
+        Sql("UPDATE tblProgramOptions SET PasswordExpires = 1, PasswordExpireDays = 30") ' as Options' OK stores them
+        Dim id = CInt(Sql("INSERT INTO tblUser (LoginName, Password, PasswordExpirationDate) VALUES ('clerk', @p0, @p1); SELECT SCOPE_IDENTITY()",
+                          Platinum.clsSecurity.EncryptString("password", A.gEncryptionKey), Today.AddDays(-1)))
         Dim dlg As New Platinum.frmChangePassword
         dlg.Visible = False
         dlg.txtUserName.Text = "clerk"
@@ -37,5 +38,6 @@ Public Class PasswordTests
         Assert.Empty(others)
         Dim stored = CStr(Sql("SELECT Password FROM tblUser WHERE UserId = @p0", id))
         Assert.Equal("Fresh42", Platinum.clsSecurity.DecryptString(stored, A.gEncryptionKey))
+        Assert.Equal(Today.AddDays(30), CDate(Sql("SELECT PasswordExpirationDate FROM tblUser WHERE UserId = @p0", id)).Date) ' not asked again at the next login
     End Sub
 End Class
