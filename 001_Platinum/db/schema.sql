@@ -75,7 +75,8 @@ CREATE TABLE tblProgramOptions (
     LunchStartTime datetime NULL,
     LunchEndTime datetime NULL,
     EnableLocalRecodeWarnings bit NOT NULL DEFAULT 0,
-    ImageCategories nvarchar(max) NULL
+    ImageCategories nvarchar(max) NULL,
+    BackupFolder nvarchar(255) NULL
 )
 GO
 INSERT INTO tblProgramOptions (UID, GridStartTime, GridEndTime, WorkStartTime, WorkEndTime)
@@ -93,7 +94,7 @@ SELECT UID, BusinessType, PasswordExpires, PasswordExpireDays, GridStartTime, Gr
     AlertsNoShowNum, NULL, ImagesPath, NULL, ScannerDefault, ScannerShowTwain, ScannerClearImageBuffer,
     ScannerEnableFeeder, ScannerEnableDuplex, ScannerDPI, ScannerPixelType, ScannerOutputType, ScannerTIFCompression,
     (SELECT MAX(ScannerAnnotation) FROM ProgramOptions), ScannerAnnotationAdd, ScannerAnnotationAlign, NULL, NULL, NULL, UserFriendlyName,
-    DatabaseInterfaceOnly, NULL, LunchSchedule, LunchStartTime, LunchEndTime, NULL, NULL, EnableLocalRecodeWarnings
+    DatabaseInterfaceOnly, NULL, LunchSchedule, LunchStartTime, LunchEndTime, BackupFolder, NULL, EnableLocalRecodeWarnings
 FROM tblProgramOptions WHERE UID = 'platinum';
 GO
 CREATE TABLE maProgramOptions (

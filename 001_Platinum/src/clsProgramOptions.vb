@@ -57,6 +57,8 @@ Public Class clsProgramOptions
     ''' Not assigned by GetProgramOptions, so it stays False unless a caller sets it.
     ''' </summary>
     Public Property TravelAppointments() As Boolean
+    ''' <summary>The folder the database backups go to (Options, Files tab).</summary>
+    Public Property BackupFolder() As String = ""
     Public Property GridStartTime() As DateTime
         Get
             Return mStartTime
@@ -716,6 +718,8 @@ Public Class clsProgramOptions
                             gLunchEndTime = LunchEndTime
                         End Try
                         
+
+                        BackupFolder = "" & dtrProgramOptions.GetValue(73)
 
                         Try
                             ' Column 75 is optional in the same way: any failure to read or

@@ -293,9 +293,11 @@ Partial Public Class frmMain
         Return CDate(value)
     End Function
 
-    ' Backs the database up into the program's folder, in a file named after it and the time.
+    ' Backs the database up into the backup folder of the options (else the program's folder), in a file named after it and the time.
     Private Sub BackupDatabase()
-        Dim file As String = IO.Path.Combine(Application.StartupPath, gConnection.Database & Format(Now, "yyyyMMddHHmm") & ".bak")
+        Dim po As New clsProgramOptions
+        po.GetProgramOptions()
+        Dim file As String = IO.Path.Combine(If(po.BackupFolder = "", Application.StartupPath, po.BackupFolder), gConnection.Database & Format(Now, "yyyyMMddHHmm") & ".bak")
         QueryValue("BACKUP DATABASE @Db TO DISK = @File", "@Db", gConnection.Database, "@File", file)
     End Sub
 

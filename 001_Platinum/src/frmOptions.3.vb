@@ -146,12 +146,13 @@ Partial Public Class frmOptions
         SaveLetterOptions()
         SaveProgramOptions()
         saveRoomOptions()
+        SaveSessionOptions()
         If chkDisableInsurance.CheckState = CheckState.Unchecked Then
             gblFocusOnCalendar = False
         Else
             gblFocusOnCalendar = True
         End If
-        ' The reload comes after all four saves. SaveProgramOptions and saveRoomOptions catch and
+        ' The reload comes after all the saves. SaveProgramOptions and saveRoomOptions catch and
         ' report their own errors, so the reload still runs after either update fails.
         frmMain.RefreshOptions()
         CenterForm(gstrFormTitle)

@@ -235,12 +235,11 @@ Partial Public Class frmOptions
         End If
     End Sub
     ''' <summary>
-    ''' Precondition: the text must convert to an integer. CInt throws before any statement runs,
-    ''' and the throw reaches the caller because it sits outside the Try.
+    ''' The id box is empty for a new category, which counts as id 0.
     ''' </summary>
     Private Sub cda64151c11a6eb2f6293456c86c4a711()
         Dim c9788f4ffd8fe761128af02e31c03272b As Integer
-        c9788f4ffd8fe761128af02e31c03272b = CInt(Me.txtAppointmentCategoryId.Text)
+        c9788f4ffd8fe761128af02e31c03272b = CInt(Val(Me.txtAppointmentCategoryId.Text))
         Dim cdb3db89c388f4a9190f2446138710d0c As Boolean = False
         ' Concatenating a Boolean inserts the text "False" into the SQL.
         Dim c3643f201d23d7aa517892c9035b279f7 As String = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187212) & cdb3db89c388f4a9190f2446138710d0c & A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(68543)
@@ -300,8 +299,8 @@ Partial Public Class frmOptions
         Dim c0271059025a7ad080aef311d8408d0b2 As String = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187421)
         Dim cd6cc73d5459732187c815ef96ef79d53 As String = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187450)
         Dim c9788f4ffd8fe761128af02e31c03272b As Integer
-        ' Outside the Try, so non-numeric text throws to the caller.
-        c9788f4ffd8fe761128af02e31c03272b = CInt(Me.txtAppointmentCategoryId.Text)
+        ' A new category's id box is empty: id 0.
+        c9788f4ffd8fe761128af02e31c03272b = CInt(Val(Me.txtAppointmentCategoryId.Text))
         Dim c59ec00a1747b76b97cd721cab9d77068 As String
         c59ec00a1747b76b97cd721cab9d77068 = ("" + Me.txtName.Text).Replace("'", "''")
         Dim c9826888cf59043f0996587277e14b2c7 As Integer

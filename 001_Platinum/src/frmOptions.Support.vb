@@ -178,9 +178,66 @@ Partial Public Class frmOptions
     ''' The out-of-office, consolidation and backup controls follow their check boxes from the start.
     ''' </summary>
     Private Sub GetMailOptions()
+        Dim Options As New clsProgramOptions
+        Options.GetProgramOptions()
+        txtBackupFolder.Text = Options.BackupFolder
         chkOutOfOffice_CheckedChanged(chkOutOfOffice, EventArgs.Empty)
         chkConsolidation_CheckedChanged(chkConsolidation, EventArgs.Empty)
         chkAutoBackup_CheckedChanged(chkAutoBackup, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Writes what GetSessionOptions, GetAppointmentOptions and GetMailOptions show back to the
+    ''' options row that usp_CheckProgramOptions reads.
+    ''' </summary>
+    Private Sub SaveSessionOptions()
+        Dim days() As CheckBox = {ckSun, ckMon, ckTue, ckWed, ckThur, ckFri, ckSat}
+        Dim cmd As New SqlCommand("UPDATE tblProgramOptions SET UsersMustLogin = @UsersMustLogin, PasswordExpires = @PasswordExpires, " &
+            "PasswordExpireDays = @PasswordExpireDays, AutoLogOutUsers = @AutoLogOutUsers, LogOutMinutes = @LogOutMinutes, " &
+            "AutoGeneratePatientNumbers = @AutoGeneratePatientNumbers, PatientNumberStyle = @PatientNumberStyle, " &
+            "EnableUserDefinedFields = @EnableUserDefinedFields, GridStartTime = @GridStartTime, GridEndTime = @GridEndTime, " &
+            "WorkStartTime = @WorkStartTime, WorkEndTime = @WorkEndTime, AppointmentGridInterval = @AppointmentGridInterval, " &
+            "Weekdays = @Weekdays, EnforcePatientTypeDurations = @EnforcePatientTypeDurations, AllowDragging = @AllowDragging, " &
+            "AllowDraggingResources = @AllowDraggingResources, AllowResizing = @AllowResizing, DisplayAddrOnAppt = @DisplayAddrOnAppt, " &
+            "DisplayPhOnAppt = @DisplayPhOnAppt, DisplayApptTypeOnAppt = @DisplayApptTypeOnAppt, AlertsCancelled = @AlertsCancelled, " &
+            "AlertCancelledNum = @AlertCancelledNum, AlertsNoShow = @AlertsNoShow, AlertsNoShowNum = @AlertsNoShowNum, " &
+            "LunchSchedule = @LunchSchedule, BackupFolder = @BackupFolder WHERE UID = 'platinum'", gConnection)
+        With cmd.Parameters
+            .AddWithValue("@UsersMustLogin", ckUserMustLogin.Checked)
+            .AddWithValue("@PasswordExpires", ckPasswordExpires.Checked)
+            .AddWithValue("@PasswordExpireDays", CShort(Val(cboExpireDays.Text)))
+            .AddWithValue("@AutoLogOutUsers", ckAutoLogoutUsers.Checked)
+            .AddWithValue("@LogOutMinutes", CShort(Val(cboLogoutMinutes.Text)))
+            .AddWithValue("@AutoGeneratePatientNumbers", ckAutoGeneratePatientNumbers.Checked)
+            .AddWithValue("@PatientNumberStyle", CShort(Val(txtPatientNumberPattern.Text)))
+            .AddWithValue("@EnableUserDefinedFields", ckEnableUserDefinedFields.Checked)
+            .AddWithValue("@GridStartTime", dtpStart.Value)
+            .AddWithValue("@GridEndTime", dtpEnd.Value)
+            .AddWithValue("@WorkStartTime", dtpWorkStart.Value)
+            .AddWithValue("@WorkEndTime", dtpWorkEnd.Value)
+            .AddWithValue("@AppointmentGridInterval", CShort(Val(cboInterval.Text)))
+            .AddWithValue("@Weekdays", String.Concat(days.Select(Function(d) If(d.Checked, "T", "F"))))
+            .AddWithValue("@EnforcePatientTypeDurations", ckEnforceAppointmentTypeDurations.Checked)
+            .AddWithValue("@AllowDragging", ckDragAppointments.Checked)
+            .AddWithValue("@AllowDraggingResources", ckDragAppointmentsResources.Checked)
+            .AddWithValue("@AllowResizing", ckAllowResizing.Checked)
+            .AddWithValue("@DisplayAddrOnAppt", ckDisplayAddrOnAppt.Checked)
+            .AddWithValue("@DisplayPhOnAppt", ckDisplayPhoneOnAppt.Checked)
+            .AddWithValue("@DisplayApptTypeOnAppt", ckDisplayCategory.Checked)
+            .AddWithValue("@AlertsCancelled", ckAlertCancelled.Checked)
+            .AddWithValue("@AlertCancelledNum", CShort(Val(txtCancelAlert.Text)))
+            .AddWithValue("@AlertsNoShow", ckAlertNoShow.Checked)
+            .AddWithValue("@AlertsNoShowNum", CShort(Val(txtNoShowAlert.Text)))
+            .AddWithValue("@LunchSchedule", ckLunchSchedule.Checked)
+            .AddWithValue("@BackupFolder", "" & txtBackupFolder.Text)
+        End With
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, "SaveSessionOptions", ex.Message, True, "")
+        End Try
+        gConnection.Close()
     End Sub
 
     ''' <summary>The letter text and title are kept in the program's user settings.</summary>
