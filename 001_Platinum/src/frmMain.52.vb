@@ -76,7 +76,7 @@ Partial Public Class frmMain
 
         result = Nothing
         Try
-            Dim httpRequest As HttpWebRequest = WebRequest.Create("https://updates.example/update.html")
+            Dim httpRequest As HttpWebRequest = WebRequest.Create(My.Settings.UpdateAddress)
             httpRequest.KeepAlive = True
             httpRequest.Headers.Set(HttpRequestHeader.CacheControl, "max-age=0")
             httpRequest.Accept = "text/html,application/xhtml+xml,application/xml;q=0.9,*/*;q=0.8"
@@ -152,3 +152,18 @@ Partial Public Class frmMain
 
     End Sub
 End Class
+
+Namespace My
+    Partial Friend NotInheritable Class MySettings
+        ' The page UpdateAvailable reads the current version from (between <table> and </table>).
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/update.html")>
+        Public Property UpdateAddress() As String
+            Get
+                Return CType(Me("UpdateAddress"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("UpdateAddress") = value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -281,6 +281,7 @@ Partial Public Class frmMain
 
         tmrCheckSQLConnection.Enabled = True
 
+        UpdateAvailable() ' offers the newer version the update page names
     End Sub
 
     ''' <summary>

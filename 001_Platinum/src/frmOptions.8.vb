@@ -127,8 +127,6 @@ Partial Public Class frmOptions
 
         Dim strTempl As String = cDBTEMPL
 
-        FileCopy(strFile, strTempl)
-
         ' The connection is closed before the archive is extracted and refreshed only afterwards.
         TryCloseDBConnection()
         Call InitializeConnection()
@@ -136,8 +134,9 @@ Partial Public Class frmOptions
         Dim strZip As String = cDBTEMPL
         Dim strDir As String = cDBUPDATEFILE
 
-        ' An extraction error is shown, but the attach step below still runs.
+        ' A missing update file or an extraction error is shown, but the attach step below still runs.
         Try
+            FileCopy(strFile, strTempl)
             Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(strZip)
                 Dim e2 As Ionic.Zip.ZipEntry
 
@@ -181,11 +180,8 @@ Partial Public Class frmOptions
             x = MsgBox(ex.Message, 0, Nothing)
         End Try
 
-        ' The progress form is closed whichever path the attach took.
-        Me.Close()
-
-        Dim y As MsgBoxResult
-        y = MsgBox("Nothing updated.", 0, Nothing)
+        ' The teeth table of the update file is read next; it closes the progress form whichever path the attach took.
+        updateteeth()
 
     End Sub
 

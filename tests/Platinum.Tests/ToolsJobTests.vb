@@ -1,3 +1,6 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading.Tasks
 Imports System.Windows.Forms
 
 ' Providers, users, options, patient numbers, categories, clock, update check, import, export,
@@ -5,7 +8,10 @@ Imports System.Windows.Forms
 Public Class ToolsJobTests
     Implements IClassFixture(Of SqlServerFixture)
 
+    Private ReadOnly mFixture As SqlServerFixture
+
     Public Sub New(fixture As SqlServerFixture)
+        mFixture = fixture
         UseDatabase(fixture)
         Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") ' frmLocations' job; the main window's load stops where the clinic has none
     End Sub
@@ -63,5 +69,44 @@ Public Class ToolsJobTests
         Answered(Sub() main.btnUpdate.PerformClick(), "No")
         main.Hide()
         Assert.StartsWith(Today.Year & "-", CStr(Sql("SELECT Password FROM tblPatientDetails WHERE Firstname = 'Ned'")))
+    End Sub
+
+    <Fact>
+    Public Sub StartOffersTheNewerVersionTheLocalUpdatePageNames()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim served = Task.Run(Function()
+                                  Using client = listener.AcceptTcpClient(), stream = client.GetStream()
+                                      Dim request = New IO.StreamReader(stream).ReadLine()
+                                      Dim body = Text.Encoding.UTF8.GetBytes("<html><table>99.0.0.0</table></html>")
+                                      Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Type: text/html" & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                                      stream.Write(head, 0, head.Length) : stream.Write(body, 0, body.Length)
+                                      Return request
+                                  End Using
+                              End Function)
+        Dim settings = Global.Platinum.My.MySettings.Default, before = settings.UpdateAddress
+        settings.UpdateAddress = "http://127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port & "/update.html"
+        Try
+            Global.Platinum.My.MyProject.Forms.frmMain = Nothing
+            Dim main = Global.Platinum.My.MyProject.Forms.frmMain
+            Assert.Contains("Update", Answered(Sub() main.Show())) ' frmUpdate, over the main window as it starts
+            main.Hide()
+            Assert.StartsWith("GET /update.html", served.Result)
+        Finally
+            settings.UpdateAddress = before
+            listener.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TestExpiryWithoutAnUpdateFileReportsAndReadsTheTeethTable()
+        Dim f = OpenOptions(MainWithPatient())
+        f.tabOptions.SelectedTab = f.tabDatabase
+        f.chkTestExpiry.Checked = True
+        Dim shown = Answered(Sub() f.btnTestExpiry.PerformClick(), "Yes") ' no AppData.db, no AppTemplate.zip here
+        Assert.Equal("Expiry", shown.First()) ' asked, then the missing file and the attach reported, not thrown
+        Assert.Equal("Starting...", f.lblProgress.Text) ' updateteeth ran: its Access file can't be read here, so no row
+        Assert.True(f.IsDisposed)
+        UseDatabase(mFixture) ' the sync reconnects from the connection settings
     End Sub
 End Class
