@@ -4082,6 +4082,8 @@ Partial Class frmMain
         Me.mnuAppointmentStatus.DropDown = Me.cmsAppointmentStatus
         Me.AppointmentTypeToolStripMenuItem.DropDownItems.Add(Me.cmbContextMenuCategory)
         Me.ContextMenuStrip1.Items.Add(Me.cboApptType)
+        Me.cboSchool.Items.Add("1") ' set this computer's clock to the clicked slot's time
+        Me.ContextMenuStrip1.Items.Add(Me.cboSchool)
         Me.cmsCategory.Items.Add(Me.cmbCategory)
         Me.menustripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ts_cboPatients, Me.mnuQuickClick, Me.mnuRefreshQuickClick})
         Me.cmsUserDefined.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Remove, Me.TabOrder})
@@ -4121,7 +4123,8 @@ Partial Class frmMain
             Me.btnPatientNotesBasic4, Me.btnApptHistory4, Me.btnPatientNotesLegacy4, Me.btnPatientAlerts4, Me.btnAddWaitingList4, Me.btnViewDocs4, Me.btnScan4, Me.btnPatientReports4)
         Arrange(Me.tabLabs, Me.Label48, Me.btnAddLab, Me.btnEditLab, Me.btnDeleteLab, Me.gcLabs, Me.btnUpdate5, _
             Me.btnPatientNotesBasic5, Me.btnApptHistory5, Me.btnPatientNotesLegacy5, Me.btnPatientAlerts5, Me.btnAddWaitingList5, Me.btnViewDocs5, Me.btnScan5, Me.btnPatientReports5)
-        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs})
+        Arrange(Me.tbpgxStrips, Me.foo) ' licences: the activation window
+        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs, Me.tbpgxStrips})
         Me.tabPatientInformation.Dock = System.Windows.Forms.DockStyle.Fill
         '
         'main layout: calendar on the left, patient information on the right

@@ -109,4 +109,41 @@ Public Class ToolsJobTests
         Assert.True(f.IsDisposed)
         UseDatabase(mFixture) ' the sync reconnects from the connection settings
     End Sub
+
+    <Fact>
+    Public Sub CalendarMenuOpensTheSetClockWindowWithoutSettingIt()
+        Dim main = MainWithPatient()
+        Assert.Contains(main.cboSchool, main.SchedulerControl1.ContextMenuStrip.Items.Cast(Of ToolStripItem)()) ' the calendar's right-click menu
+        Dim before = Now
+        Assert.Equal({"Set Time"}, Answered(Sub() main.cboSchool.SelectedIndex = main.cboSchool.Items.IndexOf("1"), "Cancel"))
+        Assert.InRange(Now, before, before.AddMinutes(1)) ' cancelled: the clock is untouched
+    End Sub
+
+    <Fact>
+    Public Sub ActivationWindowIsReachedAndRefusesAKey()
+        Dim main = MainWithPatient()
+        Answered(Sub() main.Show()) ' hidden buttons take no click
+        main.tabPatientInformation.SelectedTab = main.tbpgxStrips
+        Dim dlg = Global.Platinum.My.MyProject.Forms.frmActivateSoftware
+        Dim refused As New List(Of String), tried = False
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                        If f IsNot dlg Then
+                                            refused.Add(f.Text) : f.Close()
+                                        ElseIf Not tried Then
+                                            tried = True
+                                            dlg.txtCode.Text = "ABCD-1234-EFGH"
+                                            dlg.BeginInvoke(New Action(AddressOf dlg.btnCode.PerformClick))
+                                        ElseIf refused.Count > 0 Then
+                                            dlg.btnCancel.PerformClick()
+                                        End If
+                                    Next
+                                End Sub
+        closer.Start()
+        main.foo.PerformClick()
+        closer.Stop()
+        main.Hide()
+        Assert.Equal({"License code"}, refused) ' no key is made here: every one is refused
+    End Sub
 End Class
