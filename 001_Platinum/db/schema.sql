@@ -123,16 +123,22 @@ CREATE TABLE tblError64 (
 GO
 
 -- ============================================================ users, profiles, locations
-CREATE TABLE tblUser (
-    UserId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    LoginName nvarchar(50) NOT NULL,
-    FirstName nvarchar(50) NOT NULL DEFAULT '',
-    LastName nvarchar(50) NOT NULL DEFAULT '',
-    MiddleInitial nvarchar(5) NULL,
-    Password nvarchar(255) NULL,
-    PasswordExpirationDate datetime NOT NULL DEFAULT (GETDATE()),
-    Active bit NOT NULL DEFAULT 1
+-- The users frmUsers keeps (userlist) are the users who log in: tblUser is their view.
+CREATE TABLE userlist (
+    idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    usersName nvarchar(50) NULL, usersLname nvarchar(50) NULL, usersFname nvarchar(50) NULL, usersMname nvarchar(50) NULL,
+    signature nvarchar(255) NULL, loginName nvarchar(50) NULL, branchAccess nvarchar(50) NULL, fax nvarchar(30) NULL,
+    email nvarchar(100) NULL, activestatus bit NOT NULL DEFAULT 1, zip nvarchar(20) NULL, pass nvarchar(255) NULL,
+    employeeID nvarchar(50) NULL, cityTown nvarchar(50) NULL, houseStreet nvarchar(100) NULL, barangay nvarchar(50) NULL,
+    branch nvarchar(50) NULL, provinceState nvarchar(50) NULL, loginPassword nvarchar(255) NULL,
+    dateregistered datetime NULL, mobile nvarchar(30) NULL,
+    PasswordExpirationDate datetime NOT NULL DEFAULT (GETDATE())
 )
+GO
+CREATE VIEW tblUser AS
+SELECT idx AS UserId, loginName AS LoginName, ISNULL(usersFname, '') AS FirstName, ISNULL(usersLname, '') AS LastName,
+    usersMname AS MiddleInitial, loginPassword AS Password, PasswordExpirationDate, activestatus AS Active
+FROM userlist;
 GO
 CREATE PROCEDURE GetUserInfoByLoginName @LoginName nvarchar(50) AS
 SELECT UserId, LoginName, FirstName, LastName, MiddleInitial, Password, PasswordExpirationDate FROM tblUser WHERE LoginName = @LoginName;
@@ -141,9 +147,9 @@ CREATE PROCEDURE GetUserInfoByUserId @UserId int AS
 SELECT UserId, LoginName, FirstName, LastName, MiddleInitial, Password, PasswordExpirationDate FROM tblUser WHERE UserId = @UserId;
 GO
 CREATE PROCEDURE spSatisfyChange @UserId nvarchar(50), @Password nvarchar(255) AS
-UPDATE tblUser SET Password = @Password,
+UPDATE userlist SET loginPassword = @Password,
     PasswordExpirationDate = DATEADD(day, (SELECT PasswordExpireDays FROM tblProgramOptions WHERE UID = 'platinum'), GETDATE())
-WHERE LoginName = @UserId;
+WHERE loginName = @UserId;
 GO
 CREATE PROCEDURE spGetAllUsers @dtmAlert datetime = NULL, @intAddedBy int = NULL, @intAlertStatus int = NULL AS
 SELECT UserId, LoginName, FirstName, LastName FROM tblUser WHERE Active = 1 ORDER BY LastName, FirstName;
@@ -200,16 +206,6 @@ CREATE TABLE tblProvidersTemp (
 GO
 CREATE PROCEDURE sp_GetCommunitiesForProviders @UserId int AS
 SELECT UserID, ProviderId, Provider FROM tblProvidersTemp WHERE UserID = @UserId AND Provider <> '';
-GO
-CREATE TABLE userlist (
-    idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    usersName nvarchar(50) NULL, usersLname nvarchar(50) NULL, usersFname nvarchar(50) NULL, usersMname nvarchar(50) NULL,
-    signature nvarchar(255) NULL, loginName nvarchar(50) NULL, branchAccess nvarchar(50) NULL, fax nvarchar(30) NULL,
-    email nvarchar(100) NULL, activestatus nvarchar(20) NULL, zip nvarchar(20) NULL, pass nvarchar(255) NULL,
-    employeeID nvarchar(50) NULL, cityTown nvarchar(50) NULL, houseStreet nvarchar(100) NULL, barangay nvarchar(50) NULL,
-    branch nvarchar(50) NULL, provinceState nvarchar(50) NULL, loginPassword nvarchar(255) NULL,
-    dateregistered datetime NULL, mobile nvarchar(30) NULL
-)
 GO
 CREATE PROCEDURE sp_User_Info @key int AS
 SELECT idx, usersName, usersLname, usersFname, usersMname, loginName, email, mobile, fax, branch, activestatus FROM userlist WHERE idx = @key;

@@ -124,6 +124,10 @@ Partial Public Class frmUsers
             End If
 
             cbo_UserGroup.SelectedIndex = 0
+            ' The user list's first entry (id 0: a new user), as after a save.
+            cboGroup.Items.Add(New Combo_Item(val_UserID, modTranslator.Translate(559)))
+            FillComboBox(cboGroup, "" & "", 0)
+            cboGroup.SelectedIndex = 0
             txtFind.Focus()
 
         Catch ex As Exception

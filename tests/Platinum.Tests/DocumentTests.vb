@@ -17,7 +17,7 @@ Public Class DocumentTests
         Dim pid = CInt(Sql("INSERT INTO Patient (LastName, FirstName) VALUES ('Rowe', 'Ann'); SELECT SCOPE_IDENTITY()"))
         Sql("INSERT INTO ImagesCategory (ImagesCategoryName) VALUES ('Referrals')")
         Dim login = gLoginID
-        gLoginID = CInt(Sql("INSERT INTO tblUser (LoginName) VALUES ('scan'); SELECT SCOPE_IDENTITY()"))
+        gLoginID = CInt(Sql("INSERT INTO userlist (loginName) VALUES ('scan'); SELECT SCOPE_IDENTITY()"))
         Dim f As New Platinum.frmScanDocs
         Assert.Empty(Answered(Sub() f.Show()))
         f.cmb_Physicians.SelectedIndex = f.cmbsearchName.FindString(pid)

@@ -47,20 +47,6 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub SavingANewUserAddsItsRow()
-        Using f As New Platinum.frmUsers
-            Run(f, AddressOf f.Show)
-            f.cboGroup.Items.Add(New Combo_Item(0, ""))
-            f.cboGroup.SelectedIndex = 0
-            f.txtUsername.Text = "jdoe"
-            f.txtLastname.Text = "Doe"
-            f.txtMiddlename.Text = "Q"
-            Run(f, AddressOf f.btnUpdate.PerformClick)
-        End Using
-        Assert.Equal("Doe", Scalar("SELECT usersLname FROM userlist WHERE usersName = 'jdoe'"))
-    End Sub
-
-    <Fact>
     Public Sub SavingANewProviderAddsItsRow()
         Using f As New Platinum.frmProviders
             Run(f, AddressOf f.Show)

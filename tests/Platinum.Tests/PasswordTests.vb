@@ -11,7 +11,7 @@ Public Class PasswordTests
     <Fact>
     Public Sub ChangedPasswordIsStoredEncryptedAndExpiresLater()
         Sql("UPDATE tblProgramOptions SET PasswordExpires = 1, PasswordExpireDays = 30") ' as Options' OK stores them
-        Dim id = CInt(Sql("INSERT INTO tblUser (LoginName, Password, PasswordExpirationDate) VALUES ('clerk', @p0, @p1); SELECT SCOPE_IDENTITY()",
+        Dim id = CInt(Sql("INSERT INTO userlist (loginName, loginPassword, PasswordExpirationDate) VALUES ('clerk', @p0, @p1); SELECT SCOPE_IDENTITY()",
                           Platinum.clsSecurity.EncryptString("password", A.gEncryptionKey), Today.AddDays(-1)))
         Dim dlg As New Platinum.frmChangePassword
         dlg.Visible = False

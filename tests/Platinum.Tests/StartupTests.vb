@@ -28,7 +28,7 @@ Public Class StartupTests
 
     <Fact>
     Public Sub LoginRefusesAWrongPasswordAndSignsInWithTheRightOne()
-        Dim cmd As New SqlCommand("INSERT INTO tblUser (LoginName, Password, PasswordExpirationDate) VALUES (@n, @p, @d); SELECT SCOPE_IDENTITY()", gConnection)
+        Dim cmd As New SqlCommand("INSERT INTO userlist (loginName, loginPassword, PasswordExpirationDate) VALUES (@n, @p, @d); SELECT SCOPE_IDENTITY()", gConnection)
         cmd.Parameters.AddWithValue("@n", "nurse")
         cmd.Parameters.AddWithValue("@p", Global.Platinum.clsSecurity.EncryptString("Secret1", gEncryptionKey))
         cmd.Parameters.AddWithValue("@d", Today.AddDays(30))

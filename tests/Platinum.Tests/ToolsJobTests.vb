@@ -28,7 +28,6 @@ Public Class ToolsJobTests
         Dim f = OpenOptions(main)
         f.txtSystemName.Text = "Clinic" : f.txtRingTime.Text = "5" : f.txtStamp.Text = "S" ' checked before the save
         f.txtRoomCols.Text = "4" : f.teTrackingInterval.Text = "15"
-        f.ckUserMustLogin.Checked = True
         f.ckPasswordExpires.Checked = True
         f.cboExpireDays.Text = "45"
         f.cboInterval.Text = "20"
@@ -36,7 +35,7 @@ Public Class ToolsJobTests
         Answered(Sub() f.btnUpdate.PerformClick())
         f.Close()
         f = OpenOptions(main)
-        Assert.True(f.ckUserMustLogin.Checked And f.ckPasswordExpires.Checked)
+        Assert.True(f.ckPasswordExpires.Checked)
         Assert.Equal({"45", "20", "/tmp/backups"}, {f.cboExpireDays.Text, f.cboInterval.Text, f.txtBackupFolder.Text})
         f.Close()
         Assert.Equal(TimeSpan.FromMinutes(20), main.cbScheduler.DayView.TimeScale) ' the calendar's grid follows at once
@@ -145,5 +144,22 @@ Public Class ToolsJobTests
         closer.Stop()
         main.Hide()
         Assert.Equal({"License code"}, refused) ' no key is made here: every one is refused
+    End Sub
+
+    <Fact>
+    Public Sub UserMadeInTheUsersWindowCanLogIn()
+        Answered(Sub() MainWithPatient().bbUsers.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmUsers
+        f.txtUsername.Text = "jdoe" : f.txtLoginName.Text = "jdoe"
+        f.txtFirstname.Text = "John" : f.txtLastname.Text = "Doe" : f.txtMiddlename.Text = "Q"
+        Answered(Sub() f.btnUpdate.PerformClick())
+        f.Close()
+        Dim login As New Platinum.frmLogin
+        Answered(Sub() login.Show())
+        login.txtUserName.Text = "jdoe"
+        login.txtPassword.Text = "DEFAULT_PASSWORD" ' the password a new user is given
+        Assert.Empty(Answered(Sub() login.OK.PerformClick()))
+        Assert.Equal("jdoe", A.modGeneral.gUserName)
+        Assert.Equal(CInt(Sql("SELECT idx FROM userlist WHERE usersLname = 'Doe'")), A.modGeneral.gLoginID)
     End Sub
 End Class

@@ -78,7 +78,7 @@ Public Class ToolsTests
     <Fact>
     Public Sub FirstRunSetupKeepsTheChosenServerAndConnectsToIt()
         Dim b As New SqlClient.SqlConnectionStringBuilder(A.modGeneral.gConnection.ConnectionString)
-        Sql("INSERT INTO tblUser (LoginName) VALUES ('Admin')")
+        Sql("INSERT INTO userlist (loginName) VALUES ('Admin')")
         Dim before = Environment.CurrentDirectory, work = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N")))
         Environment.CurrentDirectory = work.FullName ' the settings files are written beside the program
         Try
