@@ -106,8 +106,19 @@ Partial Public Class frmProviders
             cmd.Parameters.AddWithValue("@Disabled", Not rdoActive.Checked)
             cmd.Parameters.AddWithValue("@ProviderScopeListID", iScope)
             If cmd.ExecuteNonQuery() = 0 Then
-                cmd.CommandText = "INSERT INTO providers (Provider, NPI, Disabled, ProviderScopeListID) VALUES (@Provider, @NPI, @Disabled, @ProviderScopeListID)"
-                cmd.ExecuteNonQuery()
+                cmd.CommandText = "INSERT INTO providers (Provider, NPI, Disabled, ProviderScopeListID) VALUES (@Provider, @NPI, @Disabled, @ProviderScopeListID); SELECT SCOPE_IDENTITY()"
+                cmd.Parameters.AddWithValue("@ProviderID", CLng(cmd.ExecuteScalar()))
+                cmd.Parameters.AddWithValue("@UserID", gLoginID)
+                cmd.Parameters.AddWithValue("@LocationID", 0)
+                ' A new provider is one of the calendar's resources and one of the colour screen's rows
+                ' at each location ticked, last in its order.
+                cmd.CommandText = "INSERT INTO tOrganization (LocationID, ScopeID, ScopeName, Color, Ordinal) " &
+                    "SELECT @LocationID, @ProviderID, @Provider, -1, COUNT(*) FROM tOrganization WHERE LocationID = @LocationID; " &
+                    "INSERT INTO tblProvidersTemp (UserID, ScheduleID, Provider) VALUES (@UserID, @LocationID, @Provider)"
+                For Each item As Combo_Item In lstLocationWorksAt.CheckedItems
+                    cmd.Parameters("@LocationID").Value = item.Item_Value
+                    cmd.ExecuteNonQuery()
+                Next
             End If
             IsSaved = True
             CollectProviderLocations()
@@ -115,6 +126,16 @@ Partial Public Class frmProviders
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
         gConnection.Close()
+        FillProviderList()
+    End Sub
+
+    ''' <summary>
+    ''' The provider picker: the "Select a Provider" entry, then the saved providers.
+    ''' </summary>
+    Private Sub FillProviderList()
+        cboProvider.Items.Clear()
+        cboProvider.Items.Add(New Combo_Item(0, "Select a Provider"))
+        LoadComboBox(cboProvider, "spDALVIRENGetProviderList", 0)
     End Sub
 
     Private Sub CollectProviderLocations()
@@ -199,6 +220,7 @@ Warning:
             cboScope.Items.Add(New Combo_Item(ProviderScopeListID, ProviderScopeListDesc))
             LoadComboBox(cboScope, "ProviderScopeList_sp", 0)
             LoadCheckedListBox(lstLocationWorksAt, "spIS_GetLocationList")
+            FillProviderList()
             ' Every location starts checked.
             For i As Integer = 0 To lstLocationWorksAt.Items.Count - 1
                 lstLocationWorksAt.SetItemChecked(i, True)

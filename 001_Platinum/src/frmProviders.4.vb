@@ -42,9 +42,9 @@ Partial Public Class frmProviders
 
         For Each ctl As Control In Panel2.Controls
 
-            ' Date pickers are reset by giving them the blank mask text rather than a date.
+            ' Date pickers are reset to blank text, as the form's load does (a picker takes no mask text).
             If TypeOf ctl Is DateTimePicker Then
-                ctl.Text = "__/__/____"
+                ctl.Text = ""
             End If
 
         Next

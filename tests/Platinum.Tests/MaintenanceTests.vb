@@ -47,16 +47,6 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub SavingANewProviderAddsItsRow()
-        Using f As New Platinum.frmProviders
-            Run(f, AddressOf f.Show)
-            f.txtProviderName.Text = "Dr Ann Lee"
-            Run(f, AddressOf f.btnUnassign.PerformClick)
-        End Using
-        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM providers WHERE Provider = 'Dr Ann Lee'")))
-    End Sub
-
-    <Fact>
     Public Sub SavingANewReferringProviderAddsItsRow()
         Using f As New Platinum.frmReferringProvider
             Run(f, AddressOf f.Show)

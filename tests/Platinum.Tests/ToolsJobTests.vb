@@ -162,4 +162,24 @@ Public Class ToolsJobTests
         Assert.Equal("jdoe", A.modGeneral.gUserName)
         Assert.Equal(CInt(Sql("SELECT idx FROM userlist WHERE usersLname = 'Doe'")), A.modGeneral.gLoginID)
     End Sub
+
+    <Fact>
+    Public Sub ProviderSavedIsPickedAgainAndShownByTheCalendarAndTheColourScreen()
+        Dim main = MainWithPatient()
+        Answered(Sub() main.bbResources.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmProviders
+        f.txtProviderName.Text = "Dr Ann Lee" ' every location starts ticked
+        Dim shown = Answered(Sub() f.btnUnassign.PerformClick())
+        Assert.Empty(shown)
+        f.txtProviderName.Text = ""
+        Assert.Empty(Answered(Sub() f.cboProvider.SelectedIndex = f.cboProvider.FindStringExact("Dr Ann Lee"))) ' picked again
+        Assert.Equal("Dr Ann Lee", f.txtProviderName.Text)
+        f.Close()
+        Assert.Contains("Dr Ann Lee", main.PlatinumDataSet.tblProvidersTemp.Select(Function(r) r.Provider)) ' the calendar's resources
+        Answered(Sub() main.bbProviderColors.PerformClick())
+        Dim colours = Global.Platinum.My.MyProject.Forms.frmProviderColors
+        colours.cboLocation.SelectedIndex = 0
+        Assert.Equal("Dr Ann Lee", colours.dgvProviders.Rows(0).Cells(1).Value)
+        colours.Close()
+    End Sub
 End Class
