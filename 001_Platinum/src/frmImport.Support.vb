@@ -11,10 +11,24 @@ Partial Public Class frmImport
     Private Const gsUpdate As String = "Import"
 
     ''' <summary>
-    ''' The Patient column an import field is written to. The columns carry the import's field names,
-    ''' so each "@" placeholder matches the parameter added under the same name.
+    ''' The Patient column an import field is written to: the columns the rest of the program reads,
+    ''' in the order of the mapping grid's rows; fields with no such column keep their own.
     ''' </summary>
     Private Function gFunFieldName(ByVal strField As String) As String
+        Select Case strField
+            Case "Nombre1" : Return "LastName"
+            Case "Nombre2" : Return "FirstName"
+            Case "inicial" : Return "MiddleName"
+            Case "email" : Return "Email"
+            Case "telefono" : Return "HomePhone"
+            Case "SSex" : Return "Gender"
+            Case "sBirth" : Return "DateOfBirth"
+            Case "sAddress1" : Return "Address1"
+            Case "sAddress2" : Return "Address2"
+            Case "sCity" : Return "City"
+            Case "sState" : Return "State"
+            Case "sZip" : Return "ZipCode"
+        End Select
         Return strField
     End Function
 
