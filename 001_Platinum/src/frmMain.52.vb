@@ -9,6 +9,7 @@ Partial Public Class frmMain
 
     Private intUniqueID As Integer
     Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents sfdExport As System.Windows.Forms.SaveFileDialog
 
     Private Function UpdateAvailable() As Boolean
 
@@ -144,6 +145,35 @@ Partial Public Class frmMain
 
     Private Sub teWebSMSPassword_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles teWebSMSPassword.TextChanged
 
+    End Sub
+
+    ''' <summary>
+    ''' Tools > Data Transfer > Data Export: writes the patients to a text file as Data Import reads
+    ''' one, tab-separated, with the import's field names on the first line.
+    ''' </summary>
+    Private Sub bbDataExport_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbDataExport.ItemClick
+        If sfdExport.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Dim cmd As New SqlCommand("SELECT LastName, FirstName, MiddleName, Email, HomePhone, Gender, DateOfBirth, Address1, Address2, City, State, ZipCode " &
+            "FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName", gConnection)
+        Dim intCount As Integer = 0
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Using dr As SqlDataReader = cmd.ExecuteReader(), writer As New StreamWriter(sfdExport.FileName)
+                writer.WriteLine(String.Join(vbTab, {"LastName", "FirstName", "MiddleInitial", "EMailAddress", "Phone", "Sex", "BirthDate", "Address1", "Address2", "City", "State", "Zip"}))
+                While dr.Read()
+                    Dim values(dr.FieldCount - 1) As String
+                    For i As Integer = 0 To dr.FieldCount - 1
+                        values(i) = If(TypeOf dr.GetValue(i) Is Date, Format(dr.GetValue(i), "yyyy-MM-dd"), "" & dr.GetValue(i).ToString())
+                    Next
+                    writer.WriteLine(String.Join(vbTab, values))
+                    intCount += 1
+                End While
+            End Using
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        MsgBox(intCount & " patients exported.", MsgBoxStyle.Information, "Export")
     End Sub
 
     Private Sub brThemeEditor_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles brThemeEditor.ItemClick

@@ -1472,6 +1472,7 @@ Partial Class frmMain
         Me.bbReports = New DevExpress.XtraBars.BarSubItem With {.Name = "bbReports", .Caption = "Reports"}
         Me.bbDataTransfer = New DevExpress.XtraBars.BarSubItem With {.Name = "bbDataTransfer", .Caption = "Data Transfer"}
         Me.bbDataExport = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbDataExport", .Caption = "Data Export"}
+        Me.sfdExport = New SaveFileDialog With {.Filter = "Text files (*.txt)|*.txt", .FileName = "patients.txt"}
         Me.bbDataImport = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbDataImport", .Caption = "Data Import"}
         Me.bbCalendar = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbCalendar", .Caption = "Calendar"}
         Me.bbRefreshOptions = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbRefreshOptions", .Caption = "Refresh Options"}

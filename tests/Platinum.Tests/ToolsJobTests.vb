@@ -204,4 +204,18 @@ Public Class ToolsJobTests
         Assert.Contains("Reed, Max", main.cboPatients.Items.Cast(Of Object).Select(Function(i) i.ToString().Trim()))
         IO.Directory.Delete(IO.Path.GetDirectoryName(file), True)
     End Sub
+
+    <Fact>
+    Public Sub ExportWritesThePatientsAsTheImportReadsThem()
+        Dim id = AddPatient("Chan", "Bo")
+        Sql("UPDATE Patient SET City = 'Austin' WHERE PatientID = @p0", id)
+        Dim main = MainWithPatient()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName() & ".txt")
+        main.sfdExport.FileName = file
+        Assert.Equal("Export", Answered(Sub() main.bbDataExport.PerformClick(), "Save").Last())
+        Dim lines = IO.File.ReadAllLines(file)
+        IO.File.Delete(file)
+        Dim head = lines(0).Split(CChar(vbTab)), row = lines(1).Split(CChar(vbTab)) ' the import's field names, then the patient
+        Assert.Equal({"Chan", "Bo", "Austin"}, {"LastName", "FirstName", "City"}.Select(Function(n) row(Array.IndexOf(head, n))))
+    End Sub
 End Class
