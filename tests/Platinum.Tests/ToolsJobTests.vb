@@ -218,4 +218,15 @@ Public Class ToolsJobTests
         Dim head = lines(0).Split(CChar(vbTab)), row = lines(1).Split(CChar(vbTab)) ' the import's field names, then the patient
         Assert.Equal({"Chan", "Bo", "Austin"}, {"LastName", "FirstName", "City"}.Select(Function(n) row(Array.IndexOf(head, n))))
     End Sub
+
+    <Fact>
+    Public Sub NewCategoryIsAddedWithoutAnIdYet()
+        Dim f = OpenOptions(MainWithPatient())
+        f.tabOptions.SelectedTab = f.tabAppointments
+        f.txtName.Enabled = True : f.txtName.Text = "Checkup"
+        f.cboCategoryHours.SelectedIndex = 0 : f.cboCategoryMinutes.SelectedIndex = 6
+        Answered(Sub() f.btnAddColor.PerformClick()) ' its statements are hidden look-ups here: reported, not run
+        Assert.Equal("", f.txtName.Text) ' went through: the entry is cleared for the next one
+        f.Close()
+    End Sub
 End Class
