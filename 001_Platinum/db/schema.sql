@@ -210,6 +210,12 @@ GO
 CREATE PROCEDURE sp_User_Info @key int AS
 SELECT idx, usersName, usersLname, usersFname, usersMname, loginName, email, mobile, fax, branch, activestatus FROM userlist WHERE idx = @key;
 GO
+CREATE PROCEDURE usp_UserLoginNameDupes @login_name nvarchar(50) AS
+SELECT COUNT(*) FROM userlist WHERE loginName = @login_name;
+GO
+CREATE PROCEDURE usp_UserLoginNameDupesUpdate @login_name nvarchar(50), @User_ID int AS
+SELECT COUNT(*) FROM userlist WHERE loginName = @login_name AND idx <> @User_ID;
+GO
 CREATE TABLE user_Locations (
     Key_value int NOT NULL,
     Location nvarchar(100) NULL
@@ -270,9 +276,11 @@ CREATE TABLE Appointments (
     PatientId bigint NULL, UserId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()), Transportation bit NULL,
     RecurrenceId int NULL, LocationId int NULL, TransportationRemarks nvarchar(255) NULL, TransportationAddress nvarchar(255) NULL,
     OrigStartDate datetime NULL, OrigEndDate datetime NULL, Alert bit NULL, AlertRemarks nvarchar(255) NULL, AlertActive bit NULL,
-    Appt_id int NULL, Patient_id int NULL, PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL,
-    PatientSurname nvarchar(50) NULL, Start datetime NULL, Published int NULL, ApptEntryTime datetime NULL, DoctorId int NULL,
-    Doctors_Dorder int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0
+    PatientTitle nvarchar(20) NULL, PatientFirstname nvarchar(50) NULL, DoctorId int NULL, Samedaycheck_Email bit NOT NULL DEFAULT 0,
+    -- The reminder call list's names for the calendar's columns (the calendar writes the patient's name as the subject;
+    -- the status, 0 none, is Published there).
+    Appt_id AS (UniqueID), Patient_id AS (PatientId), PatientSurname AS (Subject), Start AS (StartDate), Published AS (ISNULL(Status, 0)),
+    ApptEntryTime AS (DateEntered), Doctors_Dorder AS (ResourceID)
 )
 GO
 -- Names of the values of Appointments.Status ('Attended', 'Confirmed', 'Cancelled', 'No Show', 'Deleted', ...); 1-4 by the codes frmAppointmentHistory's filters use, 0 (none) unnamed.
@@ -283,21 +291,20 @@ CREATE TABLE AppointmentStatuses (
 GO
 INSERT INTO AppointmentStatuses (StatusID, StatusName) VALUES (1, 'Cancelled'), (2, 'Confirmed'), (3, 'Attended'), (4, 'No Show')
 GO
-CREATE TABLE DOCTORS (
-    DoctorId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    DoctorsShortName nvarchar(50) NULL,
-    TITLE nvarchar(20) NULL,
-    Dorder int NULL
-)
-GO
+-- The calendar's labels: an appointment's Label is its category's position in CategoryID order (from 0).
 CREATE TABLE AppointmentCategories (
     CategoryID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     Category nvarchar(100) NOT NULL,
-    Color int NOT NULL DEFAULT 0
+    Color int NOT NULL DEFAULT 0,
+    Duration int NOT NULL DEFAULT 0,
+    DefaultCategory bit NOT NULL DEFAULT 0
 )
 GO
 CREATE PROCEDURE qsp_d_GetAppointmentCategory @Label int = NULL AS
-SELECT CategoryID, Category, Color FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label;
+SELECT CategoryID, Category, Color, Duration, DefaultCategory FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label ORDER BY CategoryID;
+GO
+CREATE PROCEDURE usp_DeleteAppointmentCategory @CategoryID int AS
+DELETE FROM AppointmentCategories WHERE CategoryID = @CategoryID;
 GO
 CREATE PROCEDURE qsp_s_GetAppointmentByUniqueID @UniqueId int AS
 SELECT a.UniqueID, a.Type, a.StartDate, a.EndDate, a.AllDay, a.Subject, a.Location, a.Description, a.Status, a.Label,
@@ -347,7 +354,7 @@ CREATE TABLE appointment (
 )
 GO
 CREATE TABLE Scheduler (
-    AppointmentId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SchedulerId int IDENTITY(1,1) NOT NULL PRIMARY KEY, AppointmentId int NULL,
     AppointmentDate datetime NULL, Confirmed bit NULL, CheckedIn bit NULL, PatientID int NULL, Appointment nvarchar(255) NULL,
     Location nvarchar(100) NULL, Res2 nvarchar(100) NULL, Res1Color nvarchar(20) NULL, Res2Color nvarchar(20) NULL,
     ResourceId int NULL, ConfirmedById int NULL, AppointmentTypeId int NULL, AMA bit NULL, PreviousApptWarning nvarchar(255) NULL,
@@ -359,8 +366,15 @@ GO
 CREATE TABLE Schedule_WaitingList (
     WaitingListId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     PatientID int NULL, ResourceId int NULL, LocationId int NULL, DateEntered datetime NULL DEFAULT (GETDATE()),
-    ExpiryDate datetime NULL, Remarks nvarchar(max) NULL
+    ExpiryDate datetime NULL, Remarks nvarchar(max) NULL, AppointmentType nvarchar(100) NULL, Resource nvarchar(100) NULL
 )
+GO
+-- frmWaitingList's grid (gc_ReportRunSWaitingList): columns 0-6 as it names them, then the ids it hides (7 patient, 8 type, 9 resource, 10 location).
+CREATE PROCEDURE ReportRunSWaitingList AS
+SELECT w.WaitingListId AS ID, ISNULL(p.LastName, '') + ', ' + ISNULL(p.FirstName, '') AS Name, w.AppointmentType, w.Resource AS Provider,
+    w.DateEntered, w.ExpiryDate AS ExpirationDate, w.Remarks AS [Patient Remarks], w.PatientID, t.AppointmentTypeID, w.ResourceId, w.LocationId
+FROM Schedule_WaitingList w LEFT JOIN Patient p ON p.PatientID = w.PatientID LEFT JOIN AppointmentTypes t ON t.AppointmentType = w.AppointmentType
+ORDER BY w.DateEntered;
 GO
 CREATE TABLE SYSTEM_DEFAULTS (
     NumberID int NOT NULL PRIMARY KEY,
@@ -433,12 +447,18 @@ CREATE TABLE tblAlerts (
     strRemarks nvarchar(max) NULL, bitActive bit NOT NULL DEFAULT 1
 )
 GO
--- frmAlerts' list columns (its grid's DataPropertyNames) beside the columns its lists filter on.
+-- frmAlerts' list columns (its grid's DataPropertyNames) beside the columns its lists filter on; the type names
+-- are the ones frmAlerts' update tells apart. Appointment alerts are the ones typed on the appointment form
+-- (Appointments.Alert, AlertActive, AlertRemarks), under the appointment's ID.
 CREATE VIEW vAlertList AS
-SELECT intAlertId AS intAlertID, bitActive AS Active, CASE intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patient' ELSE 'Appointment' END AS strAlertType,
+SELECT intAlertId AS intAlertID, bitActive AS Active, CASE intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patients' ELSE 'Appointments' END AS strAlertType,
     '' AS strName, dtmAlertDate AS dtmAlert, intAddedBy AS [strEntered By], strRemarks,
     intAlertType, intPatientID, intAppointmentID, intToUser, intAddedBy, dtmAlertDate, dtmAlertEnd, bitActive
-FROM tblAlerts
+FROM tblAlerts WHERE intAlertType <> 3
+UNION ALL
+SELECT UniqueID, ISNULL(AlertActive, 0), 'Appointments', ISNULL(Subject, ''), StartDate, UserId, AlertRemarks,
+    3, PatientId, UniqueID, NULL, UserId, StartDate, EndDate, ISNULL(AlertActive, 0)
+FROM Appointments WHERE Alert = 1
 GO
 CREATE VIEW vAlerts AS
 SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
@@ -462,8 +482,8 @@ CREATE PROCEDURE spGetPatientAlertsByPatientID @intPatientID int, @bitActive bit
 SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = @bitActive
     AND dtmAlertDate BETWEEN @dteStart AND @dteEnd;
 GO
-CREATE PROCEDURE spGetPatientAlerts @intPatientID int AS
-SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND intPatientID = @intPatientID AND bitActive = 1;
+CREATE PROCEDURE spGetPatientAlerts @intPatientID int = NULL AS
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 2 AND (@intPatientID IS NULL OR intPatientID = @intPatientID) AND bitActive = 1;
 GO
 -- frmAlerts' list: the grid's columns.
 CREATE PROCEDURE spGetGeneralAlerts AS
@@ -480,8 +500,9 @@ CREATE PROCEDURE spUpdatePatientAlert @intAlertId int, @strRemarks nvarchar(max)
 UPDATE tblAlerts SET strRemarks = @strRemarks, bitActive = @bitActive WHERE intAlertId = @intAlertId;
 SELECT @intAlertId;
 GO
+-- frmAlerts: an appointment alert (the appointment form's alert fields) changed in the list.
 CREATE PROCEDURE spUpdateAlert @intAlertId int, @bitActive bit, @strRemarks nvarchar(max), @dtmAlertDate datetime = NULL AS
-UPDATE tblAlerts SET bitActive = @bitActive, strRemarks = @strRemarks, dtmAlertDate = ISNULL(@dtmAlertDate, dtmAlertDate) WHERE intAlertId = @intAlertId;
+UPDATE Appointments SET AlertActive = @bitActive, AlertRemarks = @strRemarks WHERE UniqueID = @intAlertId;
 GO
 CREATE PROCEDURE spUpdateGeneralAlert @intAlertId int, @bitActive bit, @strRemarks nvarchar(max), @dtmAlertDate datetime AS
 UPDATE tblAlerts SET bitActive = @bitActive, strRemarks = @strRemarks, dtmAlertDate = @dtmAlertDate WHERE intAlertId = @intAlertId AND intAlertType = 0;
@@ -498,12 +519,73 @@ CREATE TABLE Patient (
     MailingAddress1 nvarchar(100) NULL, MailingAddress2 nvarchar(100) NULL, MailingCity nvarchar(50) NULL,
     MailingState nvarchar(20) NULL, MailingZip nvarchar(20) NULL,
     HomePhone nvarchar(20) NULL, CellPhone nvarchar(20) NULL, WorkPhone nvarchar(20) NULL, WorkPhoneExt nvarchar(10) NULL,
-    Email nvarchar(100) NULL, Email2 nvarchar(100) NULL, Active bit NOT NULL DEFAULT 1, XPos int NULL, YPos int NULL
+    Email nvarchar(100) NULL, Email2 nvarchar(100) NULL, Active bit NOT NULL DEFAULT 1, XPos int NULL, YPos int NULL,
+    -- as the patient tab's new-patient save writes them (tblPatientDetails)
+    BatchFlag nvarchar(10) NULL, Password nvarchar(255) NULL,
+    Title nvarchar(20) NULL, ProfessionID int NULL, Work nvarchar(30) NULL, Home nvarchar(30) NULL, Mobile nvarchar(30) NULL,
+    Counselling bit NULL, Couns nvarchar(50) NULL, Rebate money NULL, Rebate2 money NULL,
+    CounsContDB nvarchar(50) NULL, CounsMOB nvarchar(50) NULL, ReferralDate datetime NULL, Referrer nvarchar(100) NULL,
+    ReferrerID int NULL, AuthorisationStatus nvarchar(50) NULL, PaymentTypeID int NULL, FundingIPIPIndicator nvarchar(10) NULL,
+    RedMedNo nvarchar(50) NULL, AuthNo nvarchar(50) NULL, ReviewDate datetime NULL, MedicareNo nvarchar(50) NULL,
+    MedicareNoExpiry datetime NULL, MedicareIndex nvarchar(10) NULL, DVA bit NULL, DVANo nvarchar(50) NULL,
+    DVAIndex nvarchar(10) NULL, DVAExpiry datetime NULL, DVAContactNumber nvarchar(30) NULL, DVAFirstname nvarchar(50) NULL,
+    DVALastname nvarchar(50) NULL, ProviderLocationID int NULL, FolderNo nvarchar(50) NULL, InsCorpClassName nvarchar(100) NULL,
+    AuthNumber nvarchar(50) NULL, AuthRefDate datetime NULL, AltRefNumber nvarchar(50) NULL, WCNumber nvarchar(50) NULL,
+    WCRefDate datetime NULL, ConsultingStatus nvarchar(50) NULL, PaymentProfileID int NULL, MVANo nvarchar(50) NULL,
+    MVAExpiryDate datetime NULL, MVAIndex nvarchar(10) NULL, ScriptGPLocationID int NULL, ScriptSpecialistLocationID int NULL,
+    RedMedIssuedByGP bit NULL, AccidentDate datetime NULL, AccidentTime nvarchar(20) NULL, AtWork bit NULL, WithoutFault bit NULL,
+    HealthInsuranceNumber nvarchar(50) NULL, HealthInsuranceExpiry datetime NULL, AccidentCompanyID int NULL,
+    IsHitAndRun bit NULL, ReferralTypeID int NULL, PatientStatus nvarchar(50) NULL, StatusComment nvarchar(255) NULL,
+    AddressLine1 nvarchar(100) NULL, AddressLine2 nvarchar(100) NULL, Suburb nvarchar(50) NULL, Postcode nvarchar(20) NULL,
+    CorrespondenceAddressLine1 nvarchar(100) NULL, CorrespondenceAddressLine2 nvarchar(100) NULL,
+    CorrespondenceSuburb nvarchar(50) NULL, CorrespondencePostcode nvarchar(20) NULL, CorrespondenceState nvarchar(20) NULL,
+    LocationID int NULL, ClientTypeID int NULL, TypeOfClient nvarchar(50) NULL, ClientType nvarchar(50) NULL,
+    NumberhistoryScheduled int NULL, ScheduledLocation nvarchar(100) NULL, AcceptingCharges bit NULL,
+    ReferrerFirstname nvarchar(50) NULL, ReferrerLastname nvarchar(50) NULL, ReferrerTitle nvarchar(20) NULL,
+    ReferrerPhone nvarchar(30) NULL, DoNotPhone bit NULL, DoNotSendAccountings bit NULL, DoNotSendMarketingInfo bit NULL,
+    DoNotSendSMS bit NULL, ReceiveMonthlySatisfactionSurvey bit NULL, IsOHSReferral bit NULL, RegardsTo nvarchar(100) NULL,
+    AtFault bit NULL, AtFaultAgreed bit NULL, SettlementReceived bit NULL, FromQBE bit NULL, Reversal bit NULL,
+    Diagnosis nvarchar(max) NULL, Prognosis nvarchar(max) NULL, MedicareCardName nvarchar(100) NULL, DVACardName nvarchar(100) NULL,
+    ACDNo nvarchar(50) NULL, ACDPaymentProfileID int NULL, DNRComment nvarchar(255) NULL,
+    InitialContactDate datetime NULL, AppointmentDate datetime NULL, LastWorkoverCostContainmentDate datetime NULL,
+    DNRDate datetime NULL, ACDExpiryDate datetime NULL, ReceivedCompleteFiles bit NULL, ReceivedIncompleteFiles bit NULL,
+    ReceivedMedNotes bit NULL, RemovedNotes bit NULL, BrokenAppointment int NULL, RescheduledAppointment int NULL,
+    -- as the patient tab's update writes them (frmMain.26)
+    IsStaff bit NULL, Salutation nvarchar(20) NULL, NickName nvarchar(50) NULL, PreferredName nvarchar(50) NULL, KnownAs nvarchar(50) NULL,
+    Next_of_Kin nvarchar(100) NULL, Emergency_Contact nvarchar(100) NULL, Carer nvarchar(100) NULL,
+    ResponsiblePersonSalutation nvarchar(20) NULL, ResponsiblePersonFirstName nvarchar(50) NULL, ResponsiblePersonSurname nvarchar(50) NULL,
+    ResponsiblePersonPhone nvarchar(30) NULL, ResponsiblePersonMobile nvarchar(30) NULL, ResponsiblePersonEmail nvarchar(100) NULL,
+    Children int NULL, F10 nvarchar(50) NULL, Clinic int NULL, GP int NULL, Pager nvarchar(30) NULL, EmailDoctor nvarchar(100) NULL,
+    AllergySummary nvarchar(max) NULL, OthersummaryofRisk nvarchar(max) NULL, PatientNotes1 nvarchar(max) NULL,
+    PatientNotes2 nvarchar(max) NULL, PatientNotes3 nvarchar(max) NULL, Nexttaskitems nvarchar(max) NULL,
+    Initialauditnotes nvarchar(max) NULL, Celebrateddate datetime NULL, YoungerchildrenAt int NULL, Copyservice nvarchar(100) NULL,
+    Copybattery nvarchar(100) NULL, Skypeprefeence1 int NULL, Skypeprefeence2 int NULL, Title2 nvarchar(20) NULL,
+    Firstname2 nvarchar(50) NULL, Lastname2 nvarchar(50) NULL, Medication nvarchar(max) NULL, AHSHubCode int NULL,
+    PersonNumber int NULL, Reference nvarchar(100) NULL, Dateofdeath datetime NULL, Notes nvarchar(max) NULL,
+    MightRequireDuty bit NULL, MightRequireCBT bit NULL, MightRequireRehab bit NULL
+)
+GO
+-- The deletion record of a patient, kept beside it by the patient tab's update (frmMain.26).
+CREATE TABLE PatientDeletion (
+    PatientID int NOT NULL PRIMARY KEY,
+    FirstName nvarchar(50) NULL, Surname nvarchar(50) NULL, MiddleName nvarchar(50) NULL, NickName nvarchar(50) NULL,
+    PreferredName nvarchar(50) NULL, KnownAs nvarchar(50) NULL, Next_of_Kin nvarchar(100) NULL, Emergency_Contact nvarchar(100) NULL,
+    Carer nvarchar(100) NULL, ResponsiblePersonFirstName nvarchar(50) NULL, ResponsiblePersonSurname nvarchar(50) NULL,
+    ResponsiblePersonPhone nvarchar(30) NULL, ResponsiblePersonMobile nvarchar(30) NULL, ResponsiblePersonEmail nvarchar(100) NULL,
+    Street nvarchar(100) NULL, Town nvarchar(50) NULL, County nvarchar(50) NULL, Postcode nvarchar(20) NULL,
+    Telephone nvarchar(30) NULL, Mobile nvarchar(30) NULL, Pager nvarchar(30) NULL, Email nvarchar(100) NULL,
+    Item1 bit NULL, Item2 bit NULL, Item3 bit NULL, Item4 bit NULL, Item5 bit NULL, Item6 bit NULL,
+    Item7 bit NULL, Item8 bit NULL, Item9 bit NULL, Item10 bit NULL, Item11 bit NULL, Item12 bit NULL,
+    Reason nvarchar(255) NULL, Status nvarchar(50) NULL, NINO nvarchar(20) NULL, RehabDetails nvarchar(max) NULL,
+    NHSNo nvarchar(20) NULL, Gender nvarchar(10) NULL, Age nvarchar(10) NULL,
+    ItemDate1 datetime NULL, ItemDate2 datetime NULL, ItemDate3 datetime NULL, ItemDate4 datetime NULL, ItemDate5 datetime NULL,
+    ItemDate6 datetime NULL, ItemDate7 datetime NULL, ItemDate8 datetime NULL, ItemDate9 datetime NULL, ItemDate10 datetime NULL,
+    ItemDate11 datetime NULL, ItemDate12 datetime NULL
 )
 GO
 -- Patient pick lists read ID, name and phone (column 2 as 10 digits).
 CREATE PROCEDURE GetPatients AS
-SELECT PatientID, ISNULL(LastName, '') + ', ' + ISNULL(FirstName, ''), HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
+SELECT PatientID, ISNULL(LastName, '') + ', ' + ISNULL(FirstName, ''), ISNULL(HomePhone, Home) FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
 GO
 CREATE PROCEDURE GetPatientIndexesWithDescription AS
 SELECT PatientID, LastName + ', ' + FirstName, HomePhone FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName;
@@ -558,38 +640,8 @@ CREATE TABLE Patients (
     PatientType int NULL
 )
 GO
-CREATE TABLE tblPatientDetails (
-    PatientID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    BatchFlag nvarchar(10) NULL, Password nvarchar(255) NULL, Firstname nvarchar(50) NULL, Lastname nvarchar(50) NULL,
-    Title nvarchar(20) NULL, ProfessionID int NULL, Work nvarchar(30) NULL, Home nvarchar(30) NULL, Mobile nvarchar(30) NULL,
-    Email nvarchar(100) NULL, Counselling bit NULL, Couns nvarchar(50) NULL, Rebate money NULL, Rebate2 money NULL,
-    CounsContDB nvarchar(50) NULL, CounsMOB nvarchar(50) NULL, ReferralDate datetime NULL, Referrer nvarchar(100) NULL,
-    ReferrerID int NULL, AuthorisationStatus nvarchar(50) NULL, PaymentTypeID int NULL, FundingIPIPIndicator nvarchar(10) NULL,
-    RedMedNo nvarchar(50) NULL, AuthNo nvarchar(50) NULL, ReviewDate datetime NULL, MedicareNo nvarchar(50) NULL,
-    MedicareNoExpiry datetime NULL, MedicareIndex nvarchar(10) NULL, DVA bit NULL, DVANo nvarchar(50) NULL,
-    DVAIndex nvarchar(10) NULL, DVAExpiry datetime NULL, DVAContactNumber nvarchar(30) NULL, DVAFirstname nvarchar(50) NULL,
-    DVALastname nvarchar(50) NULL, ProviderLocationID int NULL, FolderNo nvarchar(50) NULL, InsCorpClassName nvarchar(100) NULL,
-    AuthNumber nvarchar(50) NULL, AuthRefDate datetime NULL, AltRefNumber nvarchar(50) NULL, WCNumber nvarchar(50) NULL,
-    WCRefDate datetime NULL, ConsultingStatus nvarchar(50) NULL, PaymentProfileID int NULL, MVANo nvarchar(50) NULL,
-    MVAExpiryDate datetime NULL, MVAIndex nvarchar(10) NULL, ScriptGPLocationID int NULL, ScriptSpecialistLocationID int NULL,
-    RedMedIssuedByGP bit NULL, AccidentDate datetime NULL, AccidentTime nvarchar(20) NULL, AtWork bit NULL, WithoutFault bit NULL,
-    HealthInsuranceNumber nvarchar(50) NULL, HealthInsuranceExpiry datetime NULL, AccidentCompanyID int NULL,
-    IsHitAndRun bit NULL, ReferralTypeID int NULL, PatientStatus nvarchar(50) NULL, StatusComment nvarchar(255) NULL,
-    AddressLine1 nvarchar(100) NULL, AddressLine2 nvarchar(100) NULL, Suburb nvarchar(50) NULL, Postcode nvarchar(20) NULL,
-    State nvarchar(20) NULL, CorrespondenceAddressLine1 nvarchar(100) NULL, CorrespondenceAddressLine2 nvarchar(100) NULL,
-    CorrespondenceSuburb nvarchar(50) NULL, CorrespondencePostcode nvarchar(20) NULL, CorrespondenceState nvarchar(20) NULL,
-    Gender nvarchar(10) NULL, LocationID int NULL, ClientTypeID int NULL, TypeOfClient nvarchar(50) NULL, ClientType nvarchar(50) NULL,
-    NumberhistoryScheduled int NULL, ScheduledLocation nvarchar(100) NULL, AcceptingCharges bit NULL,
-    ReferrerFirstname nvarchar(50) NULL, ReferrerLastname nvarchar(50) NULL, ReferrerTitle nvarchar(20) NULL,
-    ReferrerPhone nvarchar(30) NULL, DoNotPhone bit NULL, DoNotSendAccountings bit NULL, DoNotSendMarketingInfo bit NULL,
-    DoNotSendSMS bit NULL, ReceiveMonthlySatisfactionSurvey bit NULL, IsOHSReferral bit NULL, RegardsTo nvarchar(100) NULL,
-    AtFault bit NULL, AtFaultAgreed bit NULL, SettlementReceived bit NULL, FromQBE bit NULL, Reversal bit NULL,
-    Diagnosis nvarchar(max) NULL, Prognosis nvarchar(max) NULL, MedicareCardName nvarchar(100) NULL, DVACardName nvarchar(100) NULL,
-    ACDNo nvarchar(50) NULL, ACDPaymentProfileID int NULL, DNRComment nvarchar(255) NULL, DateOfBirth datetime NULL,
-    InitialContactDate datetime NULL, AppointmentDate datetime NULL, LastWorkoverCostContainmentDate datetime NULL,
-    DNRDate datetime NULL, ACDExpiryDate datetime NULL, ReceivedCompleteFiles bit NULL, ReceivedIncompleteFiles bit NULL,
-    ReceivedMedNotes bit NULL, RemovedNotes bit NULL, BrokenAppointment int NULL, RescheduledAppointment int NULL
-)
+-- The patient tab's new-patient save (frmMain.22) writes this name: one patient record with the lists and the quick add.
+CREATE SYNONYM tblPatientDetails FOR Patient
 GO
 CREATE TABLE PatientMaster (
     [identifier] nvarchar(50) NULL, [First Name] nvarchar(50) NULL, [Last Name] nvarchar(50) NULL,
@@ -714,6 +766,10 @@ CREATE TABLE providers (
     Value26 decimal(18,2) NULL, Value27 decimal(18,2) NULL, Value28 decimal(18,2) NULL
 )
 GO
+-- The calendar's doctors (Appointments.ResourceID) as the reminder call list reads them.
+CREATE VIEW DOCTORS AS
+SELECT ProviderID AS DoctorId, Provider AS DoctorsShortName, ProviderTitle AS TITLE, Resource_ID AS Dorder FROM providers
+GO
 -- Combo lists of providers and their scopes: key, text.
 CREATE PROCEDURE spDALVIRENGetProviderList AS
 SELECT ProviderID, Provider FROM providers ORDER BY Provider;
@@ -832,6 +888,10 @@ GO
 CREATE PROCEDURE spCheckRefProvName @ReferringProvFName nvarchar(50) AS
 SELECT ReferringProviderID FROM tblReferringProvider WHERE ReferringProvFName = @ReferringProvFName;
 GO
+-- The referring provider lists (FillComboBox "Referring Provider"): ID and name.
+CREATE PROCEDURE Referring_Provider_S @user_id int = 0 AS
+SELECT ReferringProviderID, LTRIM(ISNULL(ReferringProvFName, '') + ' ' + ISNULL(ReferringProvLName, '')) FROM tblReferringProvider ORDER BY ReferringProvLName, ReferringProvFName;
+GO
 CREATE TABLE ReferringProviders (
     ResourceNumber int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     ReferringProviderName nvarchar(100) NULL, Credentials nvarchar(50) NULL, Title nvarchar(20) NULL, Active bit NOT NULL DEFAULT 1,
@@ -842,6 +902,10 @@ CREATE TABLE ReferringProviders (
 GO
 CREATE PROCEDURE GetReferringProviders @pResourceNumber int AS
 SELECT * FROM ReferringProviders WHERE ResourceNumber = @pResourceNumber;
+GO
+-- The stored row, beside the edited one in frmReferringProvider's list of changes.
+CREATE PROCEDURE spGetHistoryReferringProviders @RefPrvID int AS
+SELECT * FROM ReferringProviders WHERE ResourceNumber = @RefPrvID;
 GO
 CREATE PROCEDURE spLKUP_REFERRINGPROVIDER @REFERRINGPROVIDERNAME nvarchar(100) AS
 SELECT * FROM CityStateZip WHERE ZipCode IN (SELECT ZipCode FROM ReferringProviders WHERE ReferringProviderName LIKE @REFERRINGPROVIDERNAME + '%');
@@ -892,6 +956,10 @@ GO
 CREATE PROCEDURE usp_Select_Concurrent_Data @ikey int AS
 SELECT * FROM tblInsuranceCo WHERE [key] = @ikey;
 GO
+-- frmInsuranceCompany's pick list (A.CommonModule.FillComboBox "tblInsuranceCo").
+CREATE PROCEDURE tblInsuranceCo_S @user_id int = NULL AS
+SELECT [key], tblInsuranceCo FROM tblInsuranceCo ORDER BY tblInsuranceCo;
+GO
 CREATE TABLE Insurance_Plan (
     PlanID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     iCompany int NULL, PlanName nvarchar(100) NULL
@@ -936,24 +1004,6 @@ UNION ALL SELECT PrescriptionID, Prescription, PrescriptionDate FROM Prescriptio
 UNION ALL SELECT ProcedureID, ProcedureName, ProcedureDate FROM Procedures WHERE PatientID = @PatientId AND @ActivityType = 3
 ORDER BY [Date] DESC;
 GO
-CREATE TABLE Codes_Activity (
-    CodeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    ActivityId int NOT NULL, -- 1 diagnoses, 2 prescriptions, 3 procedures
-    Code nvarchar(255) NOT NULL
-)
-GO
-CREATE PROCEDURE spGetCodes_Activity_Version @x_id int AS
-SELECT CodeID, Code FROM Codes_Activity WHERE ActivityId = @x_id ORDER BY Code;
-GO
--- frmDiagnosis: allocates code @alternative_id of activity type @track_activity_id to patient @inv_id.
-CREATE PROCEDURE spUpdateAllocatedActivities @inv_id int, @track_activity_id int, @alternative_id int, @date_exam datetime AS
-IF @track_activity_id = 1
-    INSERT INTO ZItemPtDiagnosis (PatientID, Diagnosis, DiagnosisDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-IF @track_activity_id = 2
-    INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-IF @track_activity_id = 3
-    INSERT INTO Procedures (PatientID, ProcedureName, ProcedureDate) SELECT @inv_id, Code, @date_exam FROM Codes_Activity WHERE CodeID = @alternative_id;
-GO
 CREATE TABLE CodeValue_Screening (
     CodeValueId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     CodeTEXT nvarchar(50) NULL, CodeDESCRIPTION nvarchar(255) NULL, CodeTypeId int NULL
@@ -967,14 +1017,27 @@ GO
 CREATE PROCEDURE LoadCodes_Screenings @CodeTypeId int AS
 SELECT CodeValueId, CodeTEXT + ' - ' + CodeDESCRIPTION FROM CodeValue_Screening WHERE CodeTypeId = @CodeTypeId ORDER BY CodeTEXT;
 GO
+-- frmDiagnosis offers the codes made through the "Add New..." items (types 1 diagnoses, 2 prescriptions, 3 procedures).
+CREATE PROCEDURE spGetCodes_Activity_Version @x_id int AS
+SELECT CodeValueId, CodeTEXT + ' - ' + CodeDESCRIPTION FROM CodeValue_Screening WHERE CodeTypeId = @x_id ORDER BY CodeTEXT;
+GO
+-- frmDiagnosis: allocates code @alternative_id of activity type @track_activity_id to patient @inv_id.
+CREATE PROCEDURE spUpdateAllocatedActivities @inv_id int, @track_activity_id int, @alternative_id int, @date_exam datetime AS
+IF @track_activity_id = 1
+    INSERT INTO ZItemPtDiagnosis (PatientID, Diagnosis, DiagnosisDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+IF @track_activity_id = 2
+    INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+IF @track_activity_id = 3
+    INSERT INTO Procedures (PatientID, ProcedureName, ProcedureDate) SELECT @inv_id, CodeTEXT + ' - ' + CodeDESCRIPTION, @date_exam FROM CodeValue_Screening WHERE CodeValueId = @alternative_id;
+GO
 CREATE TABLE patientHeightWeight (
     nID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     nPatientID int NULL, dRecordDate datetime NULL, strHeight nvarchar(20) NULL, strWeight nvarchar(20) NULL
 )
 GO
--- Height (feet, inches) and the metric / imperial texts of the latest record.
+-- The latest record: its ID, date, height and weight, as frmMain's height/weight grid shows them.
 CREATE PROCEDURE usp_GetLatestHeightWeight @par_intPatietntID int AS
-SELECT TOP 1 0, 0, strHeight, strWeight FROM patientHeightWeight WHERE nPatientID = @par_intPatietntID ORDER BY dRecordDate DESC;
+SELECT TOP 1 nID, dRecordDate, strHeight, strWeight FROM patientHeightWeight WHERE nPatientID = @par_intPatietntID ORDER BY dRecordDate DESC;
 GO
 CREATE TABLE pnrpvs (
     pnrpvsid int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -1000,7 +1063,7 @@ FROM ClientLabs c LEFT JOIN tblLabTypes t ON t.LabTypeID = c.LabId WHERE c.Patie
     AND NOT EXISTS (SELECT 1 FROM Rels r WHERE r.idx = c.ClientLabId AND r.deleted = 1);
 GO
 CREATE TABLE Rels (
-    idx int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    idx int NOT NULL PRIMARY KEY, -- the lab's ClientLabId: frmAddLab adds one per new lab
     deleted bit NOT NULL DEFAULT 0
 )
 GO

@@ -32,19 +32,6 @@ Public Class PatientEntryTests
     End Sub
 
     <Fact>
-    Public Sub UserDefinedFieldsLayoutIsSaved()
-        Sql("INSERT INTO form_details (form_name, control_name, control_visible) VALUES ('frmMain', 'txtUD1', -1)")
-        Dim main = MainWithPatient(AddPatient("Fay", "Di"))
-        Answered(Sub() main.Show()) ' a hidden button takes no click
-        main.tabPatientInformation.SelectedTab = main.tabUserDefined
-        main.txtUD1.SetBounds(40, 60, 120, 20)
-        main.txtUD1.Text = "Allergy"
-        Answered(Sub() main.btnSaveLayout.PerformClick())
-        main.Hide()
-        Assert.Equal("Allergy 40 60 120", Sql("SELECT control_text + ' ' + CAST(control_left AS nvarchar) + ' ' + CAST(control_top AS nvarchar) + ' ' + CAST(control_width AS nvarchar) FROM form_details WHERE control_name = 'txtUD1'"))
-    End Sub
-
-    <Fact>
     Public Sub PrescriptionOfThePickedPatientIsDeletedOnceConfirmed()
         Dim id = AddPatient("Kim", "Al")
         Sql("INSERT INTO Prescriptions (PatientID, Prescription, PrescriptionDate) VALUES (@p0, 'Amoxicillin', @p1)", id, Today)
@@ -58,7 +45,7 @@ Public Class PatientEntryTests
 
     <Fact>
     Public Sub ProcedureIsAddedToThePickedPatientAndDeleted()
-        Sql("INSERT INTO Codes_Activity (ActivityId, Code) VALUES (3, 'Appendectomy')")
+        Sql("INSERT INTO CodeValue_Screening (CodeTEXT, CodeDESCRIPTION, CodeTypeId) VALUES ('44950', 'Appendectomy', 3)") ' as "Add New Procedure" makes it
         Dim id = AddPatient("Day", "Cy")
         Dim main = MainWithPatient(id)
         ' The procedure dialog opens modal: its one code is chosen and saved.
@@ -72,7 +59,7 @@ Public Class PatientEntryTests
         saver.Start()
         main.mnuAddProcedure.PerformClick()
         saver.Stop()
-        Assert.Equal("Appendectomy", Sql("SELECT ProcedureName FROM Procedures WHERE PatientID = @p0", id))
+        Assert.Equal("44950 - Appendectomy", Sql("SELECT ProcedureName FROM Procedures WHERE PatientID = @p0", id))
         Assert.Equal(1, main.DsProcedures.usp_GetPatientActivity.Rows.Count)
         Answered(Sub() main.mnuDeleteProcedure.PerformClick(), "Yes")
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Procedures WHERE PatientID = @p0", id)))

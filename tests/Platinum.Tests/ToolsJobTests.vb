@@ -62,12 +62,13 @@ Public Class ToolsJobTests
         Assert.Equal("2", f.txtPatientNumberPattern.Text)
         Answered(Sub() f.btnUpdate.PerformClick())
         f.Close()
-        Answered(Sub() main.Show())
-        Answered(Sub() main.btnAddPatient.PerformClick())
-        main.txtFirstName.Text = "Ned" : main.txtLastName.Text = "Pike"
-        Answered(Sub() main.btnUpdate.PerformClick(), "No")
+        Answered(Sub() main.Show()) ' hidden buttons take no click
+        main.btnAddPatient.PerformClick() ' the quick add
         main.Hide()
-        Assert.StartsWith(Today.Year & "-", CStr(Sql("SELECT Password FROM tblPatientDetails WHERE Firstname = 'Ned'")))
+        Dim quick = Global.Platinum.My.MyProject.Forms.frmAddPatientQuick
+        quick.txtFirstName.Text = "Ned" : quick.txtLastName.Text = "Pike"
+        Answered(Sub() quick.btnUpdate.PerformClick())
+        Assert.StartsWith(Today.Year & "-", CStr(Sql("SELECT PatientNumber FROM Patient WHERE FirstName = 'Ned'"))) ' style 2: the year in full
     End Sub
 
     <Fact>
@@ -200,7 +201,7 @@ Public Class ToolsJobTests
         Next
         f.optAppend.Checked = True
         Assert.Equal("Import", Answered(Sub() f.ca75fc91480b377fefc5bfa4f70d6750c.PerformClick()).Last()) ' the closing message: imported
-        Assert.Equal("Eve Stone Dallas|Max Reed Plano", Sql("SELECT group_concat(FirstName + ' ' + LastName + ' ' + City, '|') FROM (SELECT * FROM Patient WHERE City IS NOT NULL ORDER BY FirstName)"))
+        Assert.Equal("Eve Stone Dallas|Max Reed Plano", Sql("SELECT group_concat(FirstName + ' ' + LastName + ' ' + City, '|') FROM (SELECT * FROM Patient WHERE LastName IN ('Stone', 'Reed') ORDER BY FirstName)"))
         Assert.Contains("Reed, Max", main.cboPatients.Items.Cast(Of Object).Select(Function(i) i.ToString().Trim()))
         IO.Directory.Delete(IO.Path.GetDirectoryName(file), True)
     End Sub
