@@ -9,6 +9,7 @@ Partial Public Class frmMain
 
     Private intUniqueID As Integer
     Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents sfdExport As System.Windows.Forms.SaveFileDialog
 
     Private Function UpdateAvailable() As Boolean
 
@@ -76,7 +77,7 @@ Partial Public Class frmMain
 
         result = Nothing
         Try
-            Dim httpRequest As HttpWebRequest = WebRequest.Create("https://updates.example/update.html")
+            Dim httpRequest As HttpWebRequest = WebRequest.Create(My.Settings.UpdateAddress)
             httpRequest.KeepAlive = True
             httpRequest.Headers.Set(HttpRequestHeader.CacheControl, "max-age=0")
             httpRequest.Accept = "text/html,application/xhtml+xml,application/xml;q=0.9,*/*;q=0.8"
@@ -146,9 +147,53 @@ Partial Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Tools > Data Transfer > Data Export: writes the patients to a text file as Data Import reads
+    ''' one, tab-separated, with the import's field names on the first line.
+    ''' </summary>
+    Private Sub bbDataExport_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbDataExport.ItemClick
+        If sfdExport.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Dim cmd As New SqlCommand("SELECT LastName, FirstName, MiddleName, Email, HomePhone, Gender, DateOfBirth, Address1, Address2, City, State, ZipCode " &
+            "FROM Patient WHERE Active = 1 ORDER BY LastName, FirstName", gConnection)
+        Dim intCount As Integer = 0
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            Using dr As SqlDataReader = cmd.ExecuteReader(), writer As New StreamWriter(sfdExport.FileName)
+                writer.WriteLine(String.Join(vbTab, {"LastName", "FirstName", "MiddleInitial", "EMailAddress", "Phone", "Sex", "BirthDate", "Address1", "Address2", "City", "State", "Zip"}))
+                While dr.Read()
+                    Dim values(dr.FieldCount - 1) As String
+                    For i As Integer = 0 To dr.FieldCount - 1
+                        values(i) = If(TypeOf dr.GetValue(i) Is Date, Format(dr.GetValue(i), "yyyy-MM-dd"), "" & dr.GetValue(i).ToString())
+                    Next
+                    writer.WriteLine(String.Join(vbTab, values))
+                    intCount += 1
+                End While
+            End Using
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+        MsgBox(intCount & " patients exported.", MsgBoxStyle.Information, "Export")
+    End Sub
+
     Private Sub brThemeEditor_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles brThemeEditor.ItemClick
 
         Dim frmDialog As DialogResult = frmStyleEditor.ShowDialog()
 
     End Sub
 End Class
+
+Namespace My
+    Partial Friend NotInheritable Class MySettings
+        ' The page UpdateAvailable reads the current version from (between <table> and </table>).
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/update.html")>
+        Public Property UpdateAddress() As String
+            Get
+                Return CType(Me("UpdateAddress"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("UpdateAddress") = value
+            End Set
+        End Property
+    End Class
+End Namespace

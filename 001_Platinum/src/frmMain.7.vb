@@ -282,6 +282,7 @@ Partial Public Class frmMain
         tmrCheckSQLConnection.Enabled = True
         tmrMenuTimer.Enabled = True
 
+        UpdateAvailable() ' offers the newer version the update page names
     End Sub
 
     ''' <summary>

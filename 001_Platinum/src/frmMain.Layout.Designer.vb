@@ -1471,6 +1471,7 @@ Partial Class frmMain
         Me.bbReports = New DevExpress.XtraBars.BarSubItem With {.Name = "bbReports", .Caption = "Reports"}
         Me.bbDataTransfer = New DevExpress.XtraBars.BarSubItem With {.Name = "bbDataTransfer", .Caption = "Data Transfer"}
         Me.bbDataExport = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbDataExport", .Caption = "Data Export"}
+        Me.sfdExport = New SaveFileDialog With {.Filter = "Text files (*.txt)|*.txt", .FileName = "patients.txt"}
         Me.bbDataImport = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbDataImport", .Caption = "Data Import"}
         Me.bbCalendar = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbCalendar", .Caption = "Calendar"}
         Me.bbRefreshOptions = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbRefreshOptions", .Caption = "Refresh Options"}
@@ -4078,6 +4079,8 @@ Partial Class frmMain
         Me.mnuAppointmentStatus.DropDown = Me.cmsAppointmentStatus
         Me.AppointmentTypeToolStripMenuItem.DropDownItems.Add(Me.cmbContextMenuCategory)
         Me.ContextMenuStrip1.Items.Add(Me.cboApptType)
+        Me.cboSchool.Items.Add("1") ' set this computer's clock to the clicked slot's time
+        Me.ContextMenuStrip1.Items.Add(Me.cboSchool)
         Me.cmsCategory.Items.Add(Me.cmbCategory)
         Me.menustripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ts_cboPatients, Me.mnuQuickClick, Me.mnuRefreshQuickClick})
         Me.cmsUserDefined.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Remove, Me.TabOrder})
@@ -4118,7 +4121,8 @@ Partial Class frmMain
         Arrange(Me.tabLabs, Me.Label48, Me.btnAddLab, Me.btnEditLab, Me.btnDeleteLab, Me.gcLabs, Me.btnUpdate5, _
             Me.btnPatientNotesBasic5, Me.btnApptHistory5, Me.btnPatientNotesLegacy5, Me.btnPatientAlerts5, Me.btnAddWaitingList5, Me.btnViewDocs5, Me.btnScan5, Me.btnPatientReports5)
         Arrange(Me.tabPatientProcedures, Me.cmdPatientProcedures, Me.cboPatientProceduresSelect, Me.cmdPatientProceduresPrint)
-        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs, Me.tabPatientProcedures})
+        Arrange(Me.tbpgxStrips, Me.foo) ' licences: the activation window
+        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs, Me.tabPatientProcedures, Me.tbpgxStrips})
         Me.tabPatientInformation.Dock = System.Windows.Forms.DockStyle.Fill
         '
         'main layout: calendar on the left, patient information on the right
