@@ -107,18 +107,7 @@ Public Class CalendarBookingTests
         Assert.Equal(target, CDate(Sql("SELECT StartDate FROM Appointments WHERE UniqueID = @p0", id)))
         Assert.IsType(Of DevExpress.XtraScheduler.Drawing.AppointmentViewInfo)(Shown(main, later))
 
-        Dim reason As New Timer With {.Interval = 200}
-        AddHandler reason.Tick, Sub()
-                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-                                        Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
-                                        If box Is Nothing Then f.Close() : Continue For
-                                        box.Text = "moved away"
-                                        f.AcceptButton.PerformClick()
-                                    Next
-                                End Sub
-        reason.Start()
-        main.DeleteAppointmentToolStripMenuItem.PerformClick()
-        reason.Stop()
+        Typed(Sub() main.DeleteAppointmentToolStripMenuItem.PerformClick(), "moved away")
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Appointments WHERE UniqueID = @p0", id)))
         Assert.IsNotType(Of DevExpress.XtraScheduler.Drawing.AppointmentViewInfo)(Shown(main, later))
     End Sub

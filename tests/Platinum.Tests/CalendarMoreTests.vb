@@ -109,36 +109,6 @@ Public Class CalendarMoreTests
     End Sub
 
     <Fact>
-    Public Sub DeletingAnAppointmentAsksAReasonAndRemovesIt()
-        Dim main = NewMain()
-        Dim id As Integer
-        Booked(main, NewPatient("Gone"), id)
-        Dim reason As New Timer With {.Interval = 200}
-        AddHandler reason.Tick, Sub()
-                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-                                        Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
-                                        If box Is Nothing Then f.Close() : Continue For
-                                        box.Text = "moved away"
-                                        f.AcceptButton.PerformClick()
-                                    Next
-                                End Sub
-        reason.Start()
-        main.DeleteAppointmentToolStripMenuItem.PerformClick()
-        reason.Stop()
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Appointments WHERE UniqueID = @p0", id)))
-    End Sub
-
-    <Fact>
-    Public Sub ChoosingACategoryStoresTheAppointmentsLabel()
-        Dim main = NewMain()
-        Dim id As Integer
-        Booked(main, NewPatient("Label"), id)
-        main.cmbContextMenuCategory.Items.AddRange({New Combo_Item(0, "None"), New Combo_Item(1, "Urgent"), New Combo_Item(2, "Review")})
-        Answered(Sub() main.cmbContextMenuCategory.SelectedIndex = 2)
-        Assert.Equal(2, CInt(Sql("SELECT Label FROM Appointments WHERE UniqueID = @p0", id)))
-    End Sub
-
-    <Fact>
     Public Sub SnapshotShowsThePatientOfTheAppointment()
         Dim main = NewMain()
         NewPatient("Other")

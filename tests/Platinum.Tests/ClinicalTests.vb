@@ -10,20 +10,6 @@ Public Class ClinicalTests
         If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
     End Sub
 
-    ' Runs the step; the modal dialog of type T it opens is filled in and saved by fill.
-    Private Shared Sub InDialog(Of T As Form)(stepToRun As Action, fill As Action(Of T))
-        Dim filler As New Timer With {.Interval = 200}
-        AddHandler filler.Tick, Sub()
-                                    Dim d = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
-                                    If d Is Nothing Then Return
-                                    filler.Stop()
-                                    fill(d)
-                                End Sub
-        filler.Start()
-        stepToRun()
-        filler.Stop()
-    End Sub
-
     <Fact>
     Public Sub NewCodeIsMadeAndAddedToTheCodeList()
         Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))

@@ -54,6 +54,39 @@ Friend Module JobHelpers
         Return main
     End Function
 
+    ' Runs the step; the modal dialog of type T it opens is filled in and saved by fill.
+    Sub InDialog(Of T As Form)(stepToRun As Action, fill As Action(Of T))
+        Dim filler As New Timer With {.Interval = 200}
+        AddHandler filler.Tick, Sub()
+                                    Dim d = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                    If d Is Nothing Then Return
+                                    filler.Stop()
+                                    fill(d)
+                                End Sub
+        filler.Start()
+        stepToRun()
+        filler.Stop()
+    End Sub
+
+    ' Runs the step; every modal window it opens that asks for a text gets this one typed and accepted, the others are closed. Returns their captions.
+    Function Typed(stepToRun As Action, text As String) As List(Of String)
+        Dim captions As New List(Of String)
+        Dim typer As New Timer With {.Interval = 200}
+        AddHandler typer.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                       captions.Add(f.Text)
+                                       Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
+                                       If box Is Nothing Then f.Close() : Continue For
+                                       box.Text = text
+                                       f.AcceptButton.PerformClick()
+                                   Next
+                               End Sub
+        typer.Start()
+        stepToRun()
+        typer.Stop()
+        Return captions
+    End Function
+
     ' Runs the step; every modal window it opens is answered with the button of that text, or closed. Returns their captions.
     Function Answered(stepToRun As Action, Optional answer As String = "") As List(Of String)
         Dim captions As New List(Of String)

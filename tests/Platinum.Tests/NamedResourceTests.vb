@@ -61,20 +61,7 @@ Public Class NamedResourceTests
     Public Sub DeletedAppointmentIsKeptInTheHistoryWithItsReason()
         Dim id As Integer
         Dim main = MainWithAppointment("Deleted", id)
-        Dim captions As New List(Of String)
-        Dim reason As New Timer With {.Interval = 200}
-        AddHandler reason.Tick, Sub()
-                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-                                        captions.Add(f.Text)
-                                        Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
-                                        If box Is Nothing Then f.Close() : Continue For
-                                        box.Text = "moved away"
-                                        f.AcceptButton.PerformClick()
-                                    Next
-                                End Sub
-        reason.Start()
-        main.DeleteAppointmentToolStripMenuItem.PerformClick()
-        reason.Stop()
+        Dim captions = Typed(Sub() main.DeleteAppointmentToolStripMenuItem.PerformClick(), "moved away")
         Assert.Equal({"Delete Appointment"}, captions)
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Appointments WHERE UniqueID = @p0", id)))
         Assert.Equal("moved away|Deleted, Jane", CStr(Sql("SELECT DeleteReason + '|' + Subject FROM AppointmentHistory WHERE AppointmentId = @p0 AND Deleted = 1", id)))
