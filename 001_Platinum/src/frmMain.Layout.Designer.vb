@@ -180,8 +180,6 @@ Partial Class frmMain
     Friend WithEvents panelLeft As System.Windows.Forms.SplitContainer
     Friend WithEvents splcPatientInformationMaximized As System.Windows.Forms.SplitContainer
     Friend WithEvents splcPatientInformation As System.Windows.Forms.SplitContainer
-    Friend WithEvents txtApptPatientName As System.Windows.Forms.TextBox
-    Friend WithEvents txtApptPatientPhone As System.Windows.Forms.TextBox
     Friend WithEvents chkAutoHidePatientInfo As System.Windows.Forms.CheckBox
     Friend WithEvents HTAbtn As System.Windows.Forms.Button
     Friend WithEvents plcHldrOutstandingBilling As System.Windows.Forms.SplitContainer
@@ -1403,7 +1401,8 @@ Partial Class frmMain
         Me.lblUD2 = New Label With {.Name = "lblUD2", .Text = "UD2"}
         Me.txtUD1 = New TextBox With {.Name = "txtUD1"}
         Me.lblUD1 = New Label With {.Name = "lblUD1", .Text = "UD1"}
-        Me.cboControlType = New ComboBox With {.Name = "cboControlType"}
+        Me.cboControlType = New ComboBox With {.Name = "cboControlType", .DropDownStyle = ComboBoxStyle.DropDownList}
+        Me.cboControlType.Items.AddRange(New Object() {"Text", "Date", "Phone", "Check Box", "Memo"})
         Me.btnAddControl = New Button With {.Name = "btnAddControl", .Text = "Add Control"}
         Me.dgvSearch = New DataGridView With {.Name = "dgvSearch", .Size = New System.Drawing.Size(560, 150)}
         Me.PatientId = New DataGridViewTextBoxColumn With {.Name = "PatientId"}
@@ -1472,6 +1471,7 @@ Partial Class frmMain
         Me.bbReports = New DevExpress.XtraBars.BarSubItem With {.Name = "bbReports", .Caption = "Reports"}
         Me.bbDataTransfer = New DevExpress.XtraBars.BarSubItem With {.Name = "bbDataTransfer", .Caption = "Data Transfer"}
         Me.bbDataExport = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbDataExport", .Caption = "Data Export"}
+        Me.sfdExport = New SaveFileDialog With {.Filter = "Text files (*.txt)|*.txt", .FileName = "patients.txt"}
         Me.bbDataImport = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbDataImport", .Caption = "Data Import"}
         Me.bbCalendar = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbCalendar", .Caption = "Calendar"}
         Me.bbRefreshOptions = New DevExpress.XtraBars.BarButtonItem With {.Name = "bbRefreshOptions", .Caption = "Refresh Options"}
@@ -2034,8 +2034,6 @@ Partial Class frmMain
         Me.panelLeft = New SplitContainer With {.Name = "panelLeft"}
         Me.splcPatientInformationMaximized = New SplitContainer With {.Name = "splcPatientInformationMaximized"}
         Me.splcPatientInformation = New SplitContainer With {.Name = "splcPatientInformation"}
-        Me.txtApptPatientName = New TextBox With {.Name = "txtApptPatientName"}
-        Me.txtApptPatientPhone = New TextBox With {.Name = "txtApptPatientPhone"}
         Me.chkAutoHidePatientInfo = New CheckBox With {.Name = "chkAutoHidePatientInfo", .Text = "Auto Hide Patient Info"}
         Me.HTAbtn = New Button With {.Name = "HTAbtn", .Text = "HT Abtn"}
         Me.plcHldrOutstandingBilling = New SplitContainer With {.Name = "plcHldrOutstandingBilling"}
@@ -4081,6 +4079,8 @@ Partial Class frmMain
         Me.mnuAppointmentStatus.DropDown = Me.cmsAppointmentStatus
         Me.AppointmentTypeToolStripMenuItem.DropDownItems.Add(Me.cmbContextMenuCategory)
         Me.ContextMenuStrip1.Items.Add(Me.cboApptType)
+        Me.cboSchool.Items.Add("1") ' set this computer's clock to the clicked slot's time
+        Me.ContextMenuStrip1.Items.Add(Me.cboSchool)
         Me.cmsCategory.Items.Add(Me.cmbCategory)
         Me.menustripMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ts_cboPatients, Me.mnuQuickClick, Me.mnuRefreshQuickClick})
         Me.cmsUserDefined.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Remove, Me.TabOrder})
@@ -4121,7 +4121,8 @@ Partial Class frmMain
         Arrange(Me.tabLabs, Me.Label48, Me.btnAddLab, Me.btnEditLab, Me.btnDeleteLab, Me.gcLabs, Me.btnUpdate5, _
             Me.btnPatientNotesBasic5, Me.btnApptHistory5, Me.btnPatientNotesLegacy5, Me.btnPatientAlerts5, Me.btnAddWaitingList5, Me.btnViewDocs5, Me.btnScan5, Me.btnPatientReports5)
         Arrange(Me.tabPatientProcedures, Me.cmdPatientProcedures, Me.cboPatientProceduresSelect, Me.cmdPatientProceduresPrint)
-        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs, Me.tabPatientProcedures})
+        Arrange(Me.tbpgxStrips, Me.foo) ' licences: the activation window
+        Me.tabPatientInformation.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabPatientGeneral, Me.tabPatientExtended, Me.tabUserDefined, Me.tabPrescriptions, Me.tabLabs, Me.tabPatientProcedures, Me.tbpgxStrips})
         Me.tabPatientInformation.Dock = System.Windows.Forms.DockStyle.Fill
         '
         'main layout: calendar on the left, patient information on the right

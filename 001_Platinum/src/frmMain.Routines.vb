@@ -293,9 +293,11 @@ Partial Public Class frmMain
         Return CDate(value)
     End Function
 
-    ' Backs the database up into the program's folder, in a file named after it and the time.
+    ' Backs the database up into the backup folder of the options (else the program's folder), in a file named after it and the time.
     Private Sub BackupDatabase()
-        Dim file As String = IO.Path.Combine(Application.StartupPath, gConnection.Database & Format(Now, "yyyyMMddHHmm") & ".bak")
+        Dim po As New clsProgramOptions
+        po.GetProgramOptions()
+        Dim file As String = IO.Path.Combine(If(po.BackupFolder = "", Application.StartupPath, po.BackupFolder), gConnection.Database & Format(Now, "yyyyMMddHHmm") & ".bak")
         QueryValue("BACKUP DATABASE @Db TO DISK = @File", "@Db", gConnection.Database, "@File", file)
     End Sub
 
@@ -312,10 +314,9 @@ Partial Public Class frmMain
 
 #Region "Insurer notices"
 
-    ' The accident insurer of the patient shown in the patient panel (0 when none).
-    Private Function GetInsurerCompanyId() As Integer
-        If cboPatient.SelectedItem Is Nothing Then Return 0
-        Return CInt(If(QueryValue("SELECT AccidentCompanyID FROM tblPatientDetails WHERE PatientID = @PatientID", "@PatientID", CType(cboPatient.SelectedItem, Combo_Item).Item_Value), 0))
+    ' The accident insurer of the appointment's patient (0 when none).
+    Private Function GetInsurerCompanyId(ByVal appointment As DevExpress.XtraScheduler.Appointment) As Integer
+        Return CInt(If(QueryValue("SELECT AccidentCompanyID FROM tblPatientDetails WHERE PatientID = @PatientID", "@PatientID", appointment.CustomFields("PatientId")), 0))
     End Function
 
     ' Mails the insurer at its address on file.

@@ -142,6 +142,10 @@ public static class Tsql
     public static string Sqlite(string sql)
     {
         var t = Tokenize(sql);
+        // CREATE TRIGGER name ON table AFTER INSERT AS statement: the inserted row is NEW, its FROM inserted dropped
+        if (t.Count > 8 && Is(t[0], "CREATE") && Is(t[1], "TRIGGER") && Is(t[7], "AS"))
+            return $"CREATE TRIGGER {t[2]} {t[5]} {t[6]} ON {t[4]} BEGIN "
+                + Regex.Replace(Regex.Replace(Sqlite(Join(t.Skip(8))), @"\binserted \.", "NEW .", RegexOptions.IgnoreCase), @"\bFROM inserted\b", "", RegexOptions.IgnoreCase) + " ; END";
         var o = new List<string>();
         var limits = new Dictionary<int, string>(); // paren depth -> LIMIT of a TOP at that depth
         int depth = 0;
@@ -177,7 +181,7 @@ public static class Tsql
                 continue;
             }
             if (w == "+" && (next.StartsWith("'") || o.Count > 0 && o[^1].StartsWith("'"))) { o.Add("||"); continue; }
-            if (IsAny(w, "CONVERT", "CAST", "DATEDIFF", "YEAR", "MONTH", "DAY") && next == "(")
+            if (IsAny(w, "CONVERT", "CAST", "DATEDIFF", "DATEADD", "YEAR", "MONTH", "DAY") && next == "(")
             {
                 int close = i + 2, d = 1;
                 for (; close < t.Count && d > 0; close++) d += t[close] == "(" ? 1 : t[close] == ")" ? -1 : 0;
@@ -187,6 +191,8 @@ public static class Tsql
                 if (Is(w, "DATEDIFF"))
                     o.Add(part is "year" or "yy" ? $"(CAST(strftime('%Y',{args[2]}) AS INTEGER) - CAST(strftime('%Y',{args[1]}) AS INTEGER))"
                         : $"CAST(julianday(date({args[2]})) - julianday(date({args[1]})) AS INTEGER)");
+                else if (Is(w, "DATEADD"))
+                    o.Add($"strftime('%Y-%m-%d %H:%M:%f',{args[2]},({args[1]}) || '{(part is "month" or "mm" or "m" ? " months" : part is "year" or "yy" or "yyyy" ? " years" : " days")}')");
                 else if (!IsAny(w, "CONVERT", "CAST"))
                     o.Add($"CAST(strftime('{(Is(w, "YEAR") ? "%Y" : Is(w, "MONTH") ? "%m" : "%d")}',{args[0]}) AS INTEGER)");
                 else

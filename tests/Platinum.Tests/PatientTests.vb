@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 
-' Patient jobs run through the program's own forms against the SQL Server stand-in.
+' Patient jobs run through the program's own forms against the SQL Server stand-in: the quick add (B4) from frmMain's Add Patient.
 Public Class PatientTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -19,31 +19,18 @@ Public Class PatientTests
         End Using
     End Function
 
-    ' Runs the step, closing the message boxes it opens.
-    Private Shared Sub Run(f As Form, stepToRun As Action)
-        Dim closer As New Timer With {.Interval = 200}
-        AddHandler closer.Tick, Sub()
-                                    For Each other As Form In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot f AndAlso o.Modal).ToList()
-                                        other.Close()
-                                    Next
-                                End Sub
-        closer.Start()
-        Try
-            stepToRun()
-        Finally
-            closer.Stop()
-        End Try
-    End Sub
-
     <Fact>
-    Public Sub QuickAddSavesThePatient()
-        Using f As New Platinum.frmAddPatientQuick
-            Run(f, AddressOf f.Show)
-            f.txtFirstName.Text = "Ann"
-            f.txtLastName.Text = "Rowe"
-            f.txtSource.Text = "Patient"
-            Run(f, AddressOf f.btnUpdate.PerformClick)
-        End Using
+    Public Sub QuickAddFromAddPatientFillsThePickList()
+        Dim main = MainWithPatient()
+        Answered(Sub() main.Show())
+        main.btnAddPatient.PerformClick()
+        Dim quick = Global.Platinum.My.MyProject.Forms.frmAddPatientQuick
+        quick.txtFirstName.Text = "Ann"
+        quick.txtLastName.Text = "Rowe"
+        quick.txtHPhone.Text = "5559876543"
+        Answered(Sub() quick.btnUpdate.PerformClick())
+        main.Hide()
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Patient WHERE FirstName = 'Ann' AND LastName = 'Rowe'")))
+        Assert.Contains("Rowe, Ann".PadRight(25) & "5559876543", main.cboPatients.Items.Cast(Of A.Basic_Validation_Module.Combo_Item).Select(Function(c) c.Item_Text.Trim()).ToList())
     End Sub
 End Class
