@@ -97,8 +97,8 @@ public sealed class Engine
             }
             string Row(string side) => "(SELECT " + string.Join(", ", cols.Select(c => $"{side}.\"{c}\" AS \"{c}\"")) + ")";
             string body = Tsql.Sqlite(tr.Groups[6].Value.Trim().TrimEnd(';'));
-            body = Regex.Replace(body, @"\binserted\b", Row("NEW") + " AS inserted", RegexOptions.IgnoreCase);
-            body = Regex.Replace(body, @"\bdeleted\b", Row("OLD") + " AS deleted", RegexOptions.IgnoreCase);
+            body = Regex.Replace(body, @"\bFROM\s+inserted\b", "FROM " + Row("NEW") + " AS inserted", RegexOptions.IgnoreCase);
+            body = Regex.Replace(body, @"\bFROM\s+deleted\b", "FROM " + Row("OLD") + " AS deleted", RegexOptions.IgnoreCase);
             string when = tr.Groups[3].Value.StartsWith("INSTEAD", StringComparison.OrdinalIgnoreCase) ? "INSTEAD OF" : "AFTER";
             string of = tr.Groups[5].Success ? " OF " + tr.Groups[5].Value : "";
             Run($"CREATE TRIGGER {tr.Groups[1].Value} {when} {tr.Groups[4].Value}{of} ON {tr.Groups[2].Value} FOR EACH ROW BEGIN {body}; END");
