@@ -182,18 +182,3 @@ Partial Public Class frmMain
 
     End Sub
 End Class
-
-Namespace My
-    Partial Friend NotInheritable Class MySettings
-        ' The page UpdateAvailable reads the current version from (between <table> and </table>).
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/update.html")>
-        Public Property UpdateAddress() As String
-            Get
-                Return CType(Me("UpdateAddress"), String)
-            End Get
-            Set(ByVal value As String)
-                Me("UpdateAddress") = value
-            End Set
-        End Property
-    End Class
-End Namespace
