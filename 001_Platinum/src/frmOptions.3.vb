@@ -144,7 +144,6 @@ Partial Public Class frmOptions
         ' Changing this order changes which controls end up stored.
         SaveLetterContent()
         SaveLetterOptions()
-        SaveImagesPath()
         SaveProgramOptions()
         saveRoomOptions()
         SaveSessionOptions()

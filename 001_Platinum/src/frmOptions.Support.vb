@@ -189,7 +189,7 @@ Partial Public Class frmOptions
 
     ''' <summary>
     ''' Writes what GetSessionOptions, GetAppointmentOptions and GetMailOptions show back to the
-    ''' options row that usp_CheckProgramOptions reads.
+    ''' options row that usp_CheckProgramOptions reads, with the images folder of the scans.
     ''' </summary>
     Private Sub SaveSessionOptions()
         Dim days() As CheckBox = {ckSun, ckMon, ckTue, ckWed, ckThur, ckFri, ckSat}
@@ -202,7 +202,7 @@ Partial Public Class frmOptions
             "AllowDraggingResources = @AllowDraggingResources, AllowResizing = @AllowResizing, DisplayAddrOnAppt = @DisplayAddrOnAppt, " &
             "DisplayPhOnAppt = @DisplayPhOnAppt, DisplayApptTypeOnAppt = @DisplayApptTypeOnAppt, AlertsCancelled = @AlertsCancelled, " &
             "AlertCancelledNum = @AlertCancelledNum, AlertsNoShow = @AlertsNoShow, AlertsNoShowNum = @AlertsNoShowNum, " &
-            "LunchSchedule = @LunchSchedule, BackupFolder = @BackupFolder WHERE UID = 'platinum'", gConnection)
+            "LunchSchedule = @LunchSchedule, BackupFolder = @BackupFolder, ImagesPath = @ImagesPath WHERE UID = 'platinum'", gConnection)
         With cmd.Parameters
             .AddWithValue("@UsersMustLogin", ckUserMustLogin.Checked)
             .AddWithValue("@PasswordExpires", ckPasswordExpires.Checked)
@@ -231,6 +231,7 @@ Partial Public Class frmOptions
             .AddWithValue("@AlertsNoShowNum", CShort(Val(txtNoShowAlert.Text)))
             .AddWithValue("@LunchSchedule", ckLunchSchedule.Checked)
             .AddWithValue("@BackupFolder", "" & txtBackupFolder.Text)
+            .AddWithValue("@ImagesPath", "" & Trim(txtImagesPath.Text))
         End With
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
@@ -248,19 +249,6 @@ Partial Public Class frmOptions
 
     Private Sub SaveLetterOptions()
         SaveSetting(applicationName, "Letters", "Title", "" & txtLetterTitle.Text)
-    End Sub
-
-    ''' <summary>The folder scanned documents are filed under, read back by clsProgramOptions.ImagesPath.</summary>
-    Private Sub SaveImagesPath()
-        Dim cmd As New SqlCommand("UPDATE tblProgramOptions SET ImagesPath = @ImagesPath WHERE UID = 'platinum'", gConnection)
-        cmd.Parameters.AddWithValue("@ImagesPath", "" & Trim(txtImagesPath.Text))
-        Try
-            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
-            cmd.ExecuteNonQuery()
-        Catch ex As Exception
-            CreateErrorEMailMessage(Me, "SaveImagesPath", ex.Message, True, "")
-        End Try
-        gConnection.Close()
     End Sub
 
     ''' <summary>Runs the procedure with the id as its one parameter.</summary>

@@ -14,25 +14,6 @@ Public Class DocumentMailJobTests
         UseDatabase(fixture)
     End Sub
 
-    ' Runs the step, typing the text into each input box it opens and pressing OK; other boxes are closed. Returns their captions.
-    Private Shared Function Typed(stepToRun As Action, text As String) As List(Of String)
-        Dim captions As New List(Of String)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-                                   captions.Add(f.Text)
-                                   Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
-                                   If box Is Nothing Then f.Close() : Continue For
-                                   box.Text = text
-                                   f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-                               Next
-                           End Sub
-        t.Start()
-        stepToRun()
-        t.Stop()
-        Return captions
-    End Function
-
     ' A one-message SMTP listener on 127.0.0.1 (SmtpTests') and its port.
     Private Shared Function Listen(ByRef port As Integer, ByRef listener As TcpListener) As Task(Of String)
         listener = New TcpListener(IPAddress.Loopback, 0)
