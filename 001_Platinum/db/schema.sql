@@ -565,7 +565,22 @@ CREATE TABLE Patient (
     Copybattery nvarchar(100) NULL, Skypeprefeence1 int NULL, Skypeprefeence2 int NULL, Title2 nvarchar(20) NULL,
     Firstname2 nvarchar(50) NULL, Lastname2 nvarchar(50) NULL, Medication nvarchar(max) NULL, AHSHubCode int NULL,
     PersonNumber int NULL, Reference nvarchar(100) NULL, Dateofdeath datetime NULL, Notes nvarchar(max) NULL,
-    MightRequireDuty bit NULL, MightRequireCBT bit NULL, MightRequireRehab bit NULL
+    MightRequireDuty bit NULL, MightRequireCBT bit NULL, MightRequireRehab bit NULL,
+    -- as the overwrite after a clash writes them (frmMain.27)
+    Confidential bit NULL, MiddleInitials nvarchar(10) NULL, AlternateName nvarchar(100) NULL, Sex nvarchar(10) NULL,
+    MaritalStatus nvarchar(20) NULL, SocialSecurityNumber nvarchar(20) NULL, DOB nvarchar(20) NULL, DOD nvarchar(20) NULL,
+    SpouseFirstName nvarchar(50) NULL, SpouseLastName nvarchar(50) NULL, Accessories nvarchar(255) NULL, AllergicTo nvarchar(255) NULL,
+    PolicyGroup nvarchar(50) NULL, Comments nvarchar(max) NULL, Race nvarchar(50) NULL, InPatient decimal(18,2) NULL,
+    Height decimal(18,2) NULL, Weight nvarchar(20) NULL, BuildingName nvarchar(100) NULL, Floor nvarchar(20) NULL,
+    Ward nvarchar(50) NULL, Room nvarchar(20) NULL, Bed nvarchar(20) NULL, Address1FormatID int NULL, Address2FPCGroupID int NULL,
+    Address1Name nvarchar(100) NULL, Address1Street1 nvarchar(100) NULL, Address1Street2 nvarchar(100) NULL,
+    Address1Street3 nvarchar(100) NULL, Address1Street4 nvarchar(100) NULL, Address1City nvarchar(50) NULL,
+    Address1State nvarchar(20) NULL, Address1Postcode nvarchar(20) NULL, Address1Country nvarchar(50) NULL,
+    Address1Phone1 nvarchar(30) NULL, Address1Phone2 nvarchar(30) NULL, Address1Distance decimal(18,2) NULL,
+    Address1Rate decimal(18,2) NULL, Address1Fax nvarchar(30) NULL, Address1Mobile nvarchar(30) NULL, Address1TypeID int NULL,
+    Address1RegionID int NULL, Address1IsInPhoneBook nvarchar(10) NULL, Address1Email nvarchar(100) NULL,
+    Address1Contact nvarchar(100) NULL, Address1Website nvarchar(100) NULL, Address1PhoneBookPriority int NULL,
+    Address1PricePaidPriority int NULL, Address1WAN nvarchar(50) NULL, Address1FormattedName nvarchar(500) NULL
 )
 GO
 -- The deletion record of a patient, kept beside it by the patient tab's update (frmMain.26).
@@ -584,6 +599,24 @@ CREATE TABLE PatientDeletion (
     ItemDate1 datetime NULL, ItemDate2 datetime NULL, ItemDate3 datetime NULL, ItemDate4 datetime NULL, ItemDate5 datetime NULL,
     ItemDate6 datetime NULL, ItemDate7 datetime NULL, ItemDate8 datetime NULL, ItemDate9 datetime NULL, ItemDate10 datetime NULL,
     ItemDate11 datetime NULL, ItemDate12 datetime NULL
+)
+GO
+-- The second address of a patient, kept beside it by the overwrite after a clash (frmMain.27).
+CREATE TABLE PatientAddress (
+    PatientID int NOT NULL PRIMARY KEY,
+    Address2Name nvarchar(100) NULL, Address2Street1 nvarchar(100) NULL, Address2Street2 nvarchar(100) NULL,
+    Address2Street3 nvarchar(100) NULL, Address2Street4 nvarchar(100) NULL, Address2City nvarchar(50) NULL,
+    Address2State nvarchar(20) NULL, Address2Postcode nvarchar(20) NULL, Address2Country nvarchar(50) NULL,
+    Address2Phone1 nvarchar(30) NULL, Address2Phone2 nvarchar(30) NULL, Address2Phone3 nvarchar(30) NULL,
+    Address2Fax nvarchar(30) NULL, Address2Mobile nvarchar(30) NULL, Address2ContactName nvarchar(100) NULL,
+    Address2IsInPhoneBook nvarchar(10) NULL, Address2Email nvarchar(100) NULL, Address2WAN nvarchar(50) NULL,
+    Address2Directions nvarchar(max) NULL, Address2Region nvarchar(50) NULL, Address2Reference nvarchar(100) NULL,
+    Address2Notes nvarchar(max) NULL,
+    Period1Active bit NULL, Period2Active bit NULL, Period3Active bit NULL, Period4Active bit NULL, Period5Active bit NULL, Period6Active bit NULL,
+    Period7Active bit NULL, Period8Active bit NULL, Period9Active bit NULL, Period10Active bit NULL, Period11Active bit NULL, Period12Active bit NULL,
+    Note1 nvarchar(max) NULL, Note2 nvarchar(max) NULL, Note3 nvarchar(max) NULL, Note4 nvarchar(max) NULL, Note5 nvarchar(max) NULL, Note6 nvarchar(max) NULL, Note7 nvarchar(max) NULL,
+    Period1Amount decimal(18,2) NULL, Period2Amount decimal(18,2) NULL, Period3Amount decimal(18,2) NULL, Period4Amount decimal(18,2) NULL, Period5Amount decimal(18,2) NULL, Period6Amount decimal(18,2) NULL,
+    Period7Amount decimal(18,2) NULL, Period8Amount decimal(18,2) NULL, Period9Amount decimal(18,2) NULL, Period10Amount decimal(18,2) NULL, Period11Amount decimal(18,2) NULL, Period12Amount decimal(18,2) NULL
 )
 GO
 -- Patient pick lists read ID, name and phone (column 2 as 10 digits).

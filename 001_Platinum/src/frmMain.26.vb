@@ -412,7 +412,7 @@ Partial Public Class frmMain
 			Trans.Rollback()
 
 			Me.Cursor = Cursors.Default
-			ConcurrencyError()
+			PatientConcurrencyError()
 
 			'Close Connection
 			gConnection.Close()
@@ -470,23 +470,29 @@ Partial Public Class frmMain
 	End Sub
 
 	' The UPDATE of the changed columns of a table's first row, keyed on keyField; for a row without
-	' changes, a statement ending in NoChangesString. The adaptor gives it the row's values as its
-	' parameters when it runs it (AddRowParameters).
+	' changes, a statement ending in NoChangesString. It changes nothing where another user has changed
+	' those columns since they were read, so the adaptor raises DBConcurrencyException. The adaptor gives
+	' it the row's values, and as @Original_ the values read, as its parameters (AddRowParameters).
 	Private Function UpdateString(ByVal ds As DataSet, ByVal tableName As String, ByVal keyField As String, ByVal keyValue As Long) As String
 		Dim row As DataRow = ds.Tables(tableName).Rows(0)
 		Dim columns As New List(Of String)
+		Dim checks As New List(Of String)
 		If row.RowState = DataRowState.Modified Then
 			For Each col As DataColumn In row.Table.Columns
-				If col.ColumnName <> keyField AndAlso Not row(col, DataRowVersion.Original).Equals(row(col)) Then columns.Add("[" & col.ColumnName & "] = @" & col.ColumnName)
+				If col.ColumnName <> keyField AndAlso Not row(col, DataRowVersion.Original).Equals(row(col)) Then
+					columns.Add("[" & col.ColumnName & "] = @" & col.ColumnName)
+					checks.Add(" AND ([" & col.ColumnName & "] = @Original_" & col.ColumnName & " OR [" & col.ColumnName & "] IS NULL AND @Original_" & col.ColumnName & " IS NULL)")
+				End If
 			Next
 		End If
 		If columns.Count = 0 Then Return "-- " & NoChangesString
-		Return "UPDATE [" & tableName & "] SET " & String.Join(", ", columns) & " WHERE [" & keyField & "] = @" & keyField
+		Return "UPDATE [" & tableName & "] SET " & String.Join(", ", columns) & " WHERE [" & keyField & "] = @" & keyField & String.Join("", checks)
 	End Function
 
 	Private Sub AddRowParameters(ByVal sender As Object, ByVal e As SqlRowUpdatingEventArgs) Handles DataAdaptor_Patient.RowUpdating, daPatient.RowUpdating
 		For Each col As DataColumn In e.Row.Table.Columns
 			If e.Command.CommandText.Contains("@" & col.ColumnName) AndAlso Not e.Command.Parameters.Contains("@" & col.ColumnName) Then e.Command.Parameters.AddWithValue("@" & col.ColumnName, e.Row(col))
+			If e.Command.CommandText.Contains("@Original_" & col.ColumnName & " ") AndAlso Not e.Command.Parameters.Contains("@Original_" & col.ColumnName) Then e.Command.Parameters.AddWithValue("@Original_" & col.ColumnName, e.Row(col, DataRowVersion.Original))
 		Next
 	End Sub
 

@@ -231,7 +231,7 @@ Partial Public Class frmMain
             ' This branch leaves without releasing the record or reloading the list.
             SqlTransaction.Rollback()
             Me.Cursor = Cursors.Default
-            ConcurrencyError()
+            PatientConcurrencyError()
             daPatient.Dispose()
             dsPatient.Dispose()
             dsPatientAddress.Dispose()
@@ -281,6 +281,37 @@ Partial Public Class frmMain
         Next
         Return String.Join(", ", parts)
     End Function
+
+    ''' <summary>
+    ''' After a patient save clashes with another user's change, lists each column as read, as entered
+    ''' and as now stored. The stored values become the ones the save compares with, and Overwrite
+    ''' (frmConcurrency, "Patient") saves the entered record over them with its address record.
+    ''' </summary>
+    Private Sub PatientConcurrencyError()
+        Dim stored As New DataTable(PatientTable)
+        Dim read As DataTable = dsPatient.Tables(PatientTable)
+        daPatient = DataAdaptor_Patient
+        daPatient.SelectCommand.CommandText = "SELECT * FROM Patient WHERE PatientID = @PatientID"
+        daPatient.Fill(stored)
+        If stored.Rows.Count = 0 Then
+            MsgBox("Someone has already deleted this record on the server.", MsgBoxStyle.Information, LabTitle_Update_Failed)
+            Exit Sub
+        End If
+        dsPatientAddress = New DataSet
+        daPatient.SelectCommand.CommandText = "INSERT INTO PatientAddress (PatientID) SELECT @PatientID WHERE NOT EXISTS (SELECT 1 FROM PatientAddress WHERE PatientID = @PatientID); " &
+            "SELECT * FROM PatientAddress WHERE PatientID = @PatientID"
+        daPatient.Fill(dsPatientAddress, PatientAddressTable)
+        frmConcurrency.dgvConcurrency.Rows.Clear()
+        For Each col As DataColumn In read.Columns
+            frmConcurrency.dgvConcurrency.Rows.Add(col.ColumnName, "" & read.Rows(0)(col, DataRowVersion.Original).ToString, "" & read.Rows(0)(col).ToString, "" & stored.Rows(0)(col.ColumnName).ToString)
+        Next
+        read.PrimaryKey = New DataColumn() {read.Columns("PatientID")}
+        read.Merge(stored, True)
+        CurrentFormRef = PatientTable
+        frmConcurrency.txtUpdate.Text = "Patient"
+        frmConcurrency.btnSave.Text = "&Overwrite"
+        frmConcurrency.ShowDialog()
+    End Sub
 
     ' Enables the menu of the record just saved ("Patient": the patient menu).
     Private Sub SetMenu(ByVal area As String)

@@ -2203,7 +2203,6 @@ Partial Class frmMain
         Me.cmbPatientIDs = New ComboBox With {.Name = "cmbPatientIDs"}
         ' frmMain.47.vb
         Me.lblName2 = New Label With {.Name = "lblName2", .Text = "Name 2"}
-        Me.cmbPatient = New ComboBox With {.Name = "cmbPatient"}
         Me.lblName1 = New Label With {.Name = "lblName1", .Text = "Name 1"}
         Me.cmbPatientID = New ComboBox With {.Name = "cmbPatientID"}
         ' frmMain.48.vb
@@ -3910,6 +3909,7 @@ Partial Class frmMain
         Me.schedDoctor = Me.SchedulerControl1
         Me.schedStorage1 = Me.SchedulerStorage1
         Me.cboPatient = Me.cboPatients
+        Me.cmbPatient = Me.cboPatients
         Me.cboSelectPatients = Me.cboPatients
         Me.ComboBoxPatientPrescriptions = Me.cboPatients
         Me.cbLabNames = Me.cboPatients

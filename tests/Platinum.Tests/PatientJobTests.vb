@@ -84,6 +84,25 @@ Public Class PatientJobTests
     End Sub
 
     <Fact>
+    Public Sub PatientChangedMeanwhileShowsTheClashAndIsOverwrittenOnRequest()
+        Dim id = AddPatient("Orr", "Eva")
+        Dim main = MainWithPatient(id)
+        Answered(Sub() main.Show())
+        main.barButtonEditPatient.PerformClick()
+        main.txtFirstName.Text = "Eve"
+        Sql("UPDATE Patient SET FirstName = 'Ada' WHERE PatientID = @p0", id) ' another workstation's save
+        Dim shown As New List(Of String)
+        InDialog(Of Global.Platinum.frmConcurrency)(Sub() main.btnUpdate.PerformClick(),
+            Sub(d)
+                shown = d.dgvConcurrency.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) String.Join("/", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))).ToList()
+                d.btnSave.PerformClick() ' Overwrite
+            End Sub)
+        main.Hide()
+        Assert.Equal({"FirstName/Eva/Eve/Ada"}, shown)
+        Assert.Equal("Eve", Sql("SELECT FirstName FROM Patient WHERE PatientID = @p0", id))
+    End Sub
+
+    <Fact>
     Public Sub ReferringProviderNeedsItsNameAndIsSaved()
         Dim main = MainWithPatient()
         Assert.Empty(Answered(Sub() main.bbReferringResources.PerformClick()))
