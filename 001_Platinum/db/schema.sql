@@ -76,13 +76,14 @@ CREATE TABLE tblProgramOptions (
     LunchEndTime datetime NULL,
     EnableLocalRecodeWarnings bit NOT NULL DEFAULT 0,
     ImageCategories nvarchar(max) NULL,
-    BackupFolder nvarchar(255) NULL
+    BackupFolder nvarchar(255) NULL,
+    BackupComputer nvarchar(50) NULL
 )
 GO
 INSERT INTO tblProgramOptions (UID, GridStartTime, GridEndTime, WorkStartTime, WorkEndTime)
 VALUES ('platinum', '1900-01-01 07:00:00', '1900-01-01 19:00:00', '1900-01-01 08:00:00', '1900-01-01 17:00:00')
 GO
--- Column positions 0-75 as clsProgramOptions.GetProgramOptions reads them; positions it skips are NULL.
+-- Column positions 0-76 as clsProgramOptions.GetProgramOptions reads them; positions it skips are NULL.
 CREATE PROCEDURE usp_CheckProgramOptions AS
 SELECT UID, BusinessType, PasswordExpires, PasswordExpireDays, GridStartTime, GridEndTime, WorkStartTime, WorkEndTime,
     AppointmentGridInterval, Weekdays, UsersMustLogin, AutoGeneratePatientNumbers, NULL, PatientNumberStyle,
@@ -94,7 +95,8 @@ SELECT UID, BusinessType, PasswordExpires, PasswordExpireDays, GridStartTime, Gr
     AlertsNoShowNum, NULL, ImagesPath, NULL, ScannerDefault, ScannerShowTwain, ScannerClearImageBuffer,
     ScannerEnableFeeder, ScannerEnableDuplex, ScannerDPI, ScannerPixelType, ScannerOutputType, ScannerTIFCompression,
     (SELECT MAX(ScannerAnnotation) FROM ProgramOptions), ScannerAnnotationAdd, ScannerAnnotationAlign, NULL, NULL, NULL, UserFriendlyName,
-    DatabaseInterfaceOnly, NULL, LunchSchedule, LunchStartTime, LunchEndTime, BackupFolder, NULL, EnableLocalRecodeWarnings
+    DatabaseInterfaceOnly, NULL, LunchSchedule, LunchStartTime, LunchEndTime, BackupFolder, NULL, EnableLocalRecodeWarnings,
+    BackupComputer
 FROM tblProgramOptions WHERE UID = 'platinum';
 GO
 CREATE TABLE maProgramOptions (
@@ -104,6 +106,9 @@ CREATE TABLE maProgramOptions (
     TrackingInterval int NULL, Stamp nvarchar(255) NULL, SessionLength nvarchar(50) NULL,
     CheckInsuranceBenefit bit NULL, MaxResults nvarchar(50) NULL, SearchResults nvarchar(255) NULL, CheckEligibility bit NULL
 )
+GO
+-- The one row the options' OK button updates (its updates have no WHERE); room columns and tracking interval are numbers.
+INSERT INTO maProgramOptions (RoomSize, TrackingInterval) VALUES (1, 0)
 GO
 CREATE TABLE ProgramOptions (
     ImageCategories nvarchar(max) NULL,

@@ -59,6 +59,8 @@ Public Class clsProgramOptions
     Public Property TravelAppointments() As Boolean
     ''' <summary>The folder the database backups go to (Options, Files tab).</summary>
     Public Property BackupFolder() As String = ""
+    ''' <summary>The computer on which Options has the automatic backup ticked: the one whose timer backs the database up.</summary>
+    Public Property BackupComputer() As String = ""
     Public Property GridStartTime() As DateTime
         Get
             Return mStartTime
@@ -720,6 +722,7 @@ Public Class clsProgramOptions
                         
 
                         BackupFolder = "" & dtrProgramOptions.GetValue(73)
+                        BackupComputer = "" & dtrProgramOptions.GetValue(76)
 
                         Try
                             ' Column 75 is optional in the same way: any failure to read or

@@ -4,8 +4,8 @@ Imports DevExpress.XtraScheduler
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    ' The computer that backs the database up, the times the roster and zoom were last brought up
-    ' to date, and the state of the form and its print colour.
+    ' The computer that backs the database up (set from the options by RefreshOptions), the times
+    ' the roster and zoom were last brought up to date, and the state of the form and its print colour.
     Private BackupComputerName As String = ""
     Private fzoomrostertime As DateTime
     Private ZoomTime As DateTime

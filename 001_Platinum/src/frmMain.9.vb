@@ -62,6 +62,7 @@ Partial Public Class frmMain
 			Dim clsProgramOpt As New clsProgramOptions
 			Dim strDayList As String
 			clsProgramOpt.GetProgramOptions()
+			BackupComputerName = UCase(clsProgramOpt.BackupComputer) ' the computer Options has the automatic backup ticked on
 
 			'set Grid intervals and times.
 			Me.cbScheduler.WorkWeekView.TimeScale = New TimeSpan(0, clsProgramOpt.AppointmentGridInterval, 0)

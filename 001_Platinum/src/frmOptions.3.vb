@@ -162,7 +162,7 @@ Partial Public Class frmOptions
     ''' The update has no WHERE clause, so it writes every row of maProgramOptions.
     ''' </summary>
     Private Sub SaveProgramOptions()
-        Dim strSystemName As String = RemoveNonPrintables(txtSearchResults.Text)
+        Dim strSystemName As String = RemoveNonPrintables(txtSystemName.Text)
         Dim strSearchPath As String = RemoveNonPrintables(txtRoomName.Text)
         Dim strMobileAlert As String = RemoveNonPrintables(txtDateFormat.Text)
         Dim strUserID As String = mskSessionStart.Text
@@ -219,8 +219,8 @@ Partial Public Class frmOptions
             ' Control then goes to the Catch, and the update never runs.
             Dim intRoomSize As Integer = CType(txtRoomCols.Text, Integer)
             Dim intTrackingInterval As Integer = CType(teTrackingInterval.Text, Integer)
-            Dim strLabel As String = "" & Trim(txtDBID.Text)
-            Dim strWidth As String = "" & Trim(txtUserID.Text)
+            Dim strLabel As String = "" & Trim(txtStamp.Text)
+            Dim strWidth As String = "" & Trim(txtSystemName.Text)
             Dim strHeight As String = "" & Trim(txtFolderPath.Text)
             Dim strSessionLength As String = "" & Trim(txtDBPassword.Text)
             Dim blnBenefit As Boolean = chkCheck.Checked

@@ -95,8 +95,8 @@ Partial Public Class frmOptions
     End Function
 
     ''' <summary>
-    ''' Fills the controls that SaveProgramOptions and saveRoomOptions write from the stored
-    ''' maProgramOptions row; where both write one column, both controls get its value.
+    ''' Fills the controls that the OK button checks and SaveProgramOptions and saveRoomOptions write
+    ''' from the stored maProgramOptions row (the schema's one row).
     ''' </summary>
     Private Sub GetDatabaseOptions()
         Dim cmd As New SqlCommand("SELECT SystemName, SearchPath, MobileAlert, UserID, DBID, EncryptedPassword, CheckInsurance, StartupTime, RoomName, RoomSize, " &
@@ -105,7 +105,7 @@ Partial Public Class frmOptions
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
             Using dr As SqlDataReader = cmd.ExecuteReader()
                 If dr.Read() Then
-                    txtSearchResults.Text = "" & dr("SystemName") : txtUserID.Text = txtSearchResults.Text
+                    txtSystemName.Text = "" & dr("SystemName")
                     txtRoomName.Text = "" & dr("SearchPath") : txtFolderPath.Text = txtRoomName.Text
                     txtDateFormat.Text = "" & dr("MobileAlert")
                     mskSessionStart.Text = "" & dr("UserID")
@@ -116,7 +116,7 @@ Partial Public Class frmOptions
                     txtDisplayName.Text = "" & dr("RoomName")
                     txtRoomCols.Text = "" & dr("RoomSize")
                     teTrackingInterval.Text = "" & dr("TrackingInterval")
-                    txtDBID.Text = "" & dr("Stamp")
+                    txtStamp.Text = "" & dr("Stamp")
                     txtDBPassword.Text = "" & dr("SessionLength")
                     chkCheck.Checked = Not IsDBNull(dr("CheckInsuranceBenefit")) AndAlso CBool(dr("CheckInsuranceBenefit"))
                     txtMobileAlert.Text = "" & dr("MaxResults")
@@ -178,10 +178,15 @@ Partial Public Class frmOptions
     ''' <summary>
     ''' The out-of-office, consolidation and backup controls follow their check boxes from the start.
     ''' </summary>
+    ''' <summary>The computer that backs the database up, as stored: this one while chkAutoBackup is ticked here.</summary>
+    Private mBackupComputer As String = ""
+
     Private Sub GetMailOptions()
         Dim Options As New clsProgramOptions
         Options.GetProgramOptions()
         txtBackupFolder.Text = Options.BackupFolder
+        mBackupComputer = Options.BackupComputer
+        chkAutoBackup.Checked = UCase(mBackupComputer) = UCase(My.Computer.Name)
         chkOutOfOffice_CheckedChanged(chkOutOfOffice, EventArgs.Empty)
         chkConsolidation_CheckedChanged(chkConsolidation, EventArgs.Empty)
         chkAutoBackup_CheckedChanged(chkAutoBackup, EventArgs.Empty)
@@ -202,7 +207,7 @@ Partial Public Class frmOptions
             "AllowDraggingResources = @AllowDraggingResources, AllowResizing = @AllowResizing, DisplayAddrOnAppt = @DisplayAddrOnAppt, " &
             "DisplayPhOnAppt = @DisplayPhOnAppt, DisplayApptTypeOnAppt = @DisplayApptTypeOnAppt, AlertsCancelled = @AlertsCancelled, " &
             "AlertCancelledNum = @AlertCancelledNum, AlertsNoShow = @AlertsNoShow, AlertsNoShowNum = @AlertsNoShowNum, " &
-            "LunchSchedule = @LunchSchedule, BackupFolder = @BackupFolder, ImagesPath = @ImagesPath WHERE UID = 'platinum'", gConnection)
+            "LunchSchedule = @LunchSchedule, BackupFolder = @BackupFolder, BackupComputer = @BackupComputer, ImagesPath = @ImagesPath WHERE UID = 'platinum'", gConnection)
         With cmd.Parameters
             .AddWithValue("@UsersMustLogin", ckUserMustLogin.Checked)
             .AddWithValue("@PasswordExpires", ckPasswordExpires.Checked)
@@ -231,6 +236,7 @@ Partial Public Class frmOptions
             .AddWithValue("@AlertsNoShowNum", CShort(Val(txtNoShowAlert.Text)))
             .AddWithValue("@LunchSchedule", ckLunchSchedule.Checked)
             .AddWithValue("@BackupFolder", "" & txtBackupFolder.Text)
+            .AddWithValue("@BackupComputer", If(chkAutoBackup.Checked, UCase(My.Computer.Name), If(UCase(mBackupComputer) = UCase(My.Computer.Name), "", mBackupComputer)))
             .AddWithValue("@ImagesPath", "" & Trim(txtImagesPath.Text))
         End With
         Try

@@ -126,7 +126,7 @@ Partial Public Class frmUsers
             cbo_UserGroup.SelectedIndex = 0
             ' The user list's first entry (id 0: a new user), as after a save.
             cboGroup.Items.Add(New Combo_Item(val_UserID, modTranslator.Translate(559)))
-            FillComboBox(cboGroup, "" & "", 0)
+            SetComboBoxValue(cboGroup, "" & "", 0)
             cboGroup.SelectedIndex = 0
             txtFind.Focus()
 

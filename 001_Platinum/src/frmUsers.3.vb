@@ -238,7 +238,7 @@ Partial Public Class frmUsers
         sQuery = modTranslator.Translate(559)
         Dim iRow As Integer = cboGroup.Items.Add(New Combo_Item(userIDX, sQuery))
 
-        FillComboBox(cboGroup, "" & "", 0)
+        SetComboBoxValue(cboGroup, "" & "", 0)
 
         cboGroup.SelectedIndex = 0
 

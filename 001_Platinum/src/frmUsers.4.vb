@@ -58,7 +58,6 @@ Partial Public Class frmUsers
     Friend WithEvents c01f3c7689231d652ad9426f5ee2e578e As System.Windows.Forms.CheckedListBox
     Friend WithEvents c128c2b71d94718d99c9644caec965509 As System.Windows.Forms.TextBox
     Friend WithEvents c151a271fefb74f1be851bed4dd79379c As System.Windows.Forms.TextBox
-    Friend WithEvents cc30714d3d77098d643641fbcc831b032 As System.Windows.Forms.TextBox
     Friend WithEvents cbb39bf5d13ec75bef7990bd4e6f3d73d As System.Windows.Forms.TextBox
 
 #End Region
@@ -68,7 +67,7 @@ Partial Public Class frmUsers
         Dim sqlCmd As SqlCommand
         Dim myParam As SqlParameter
         Dim sqlText As String = ""
-        Dim uname As String = "" & Trim(Me.cc30714d3d77098d643641fbcc831b032.Text)
+        Dim uname As String = "" & Trim(Me.txtLoginName.Text)
         Dim id As Long = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value
 
 
@@ -97,7 +96,7 @@ Partial Public Class frmUsers
         Dim sqlCmd As SqlCommand
         Dim myParam As SqlParameter
         Dim sqlText As String = ""
-        Dim uname As String = "" & Trim(Me.cc30714d3d77098d643641fbcc831b032.Text)
+        Dim uname As String = "" & Trim(Me.txtLoginName.Text)
         Dim itemCount As Integer
 
         Try
@@ -200,7 +199,7 @@ Partial Public Class frmUsers
             .Item(USER_LAST_NAME) = Trim(Me.c5f840d50ed4d0952c8eb429d3e75831c.Text)
             .Item(USER_MIDDLE_INITIAL) = Trim(Me.c128c2b71d94718d99c9644caec965509.Text)
             .Item("User_First_Name") = Trim(Me.c151a271fefb74f1be851bed4dd79379c.Text)
-            .Item(USER_LOGIN_NAME) = Trim(Me.cc30714d3d77098d643641fbcc831b032.Text)
+            .Item(USER_LOGIN_NAME) = Trim(Me.txtLoginName.Text)
             .Item(USER_PROFILE_NAME) = Trim(Me.ce871cdf0bd92df09f4362ca5ae988f95.Text)
             .Item(USER_PASSWORD) = Trim(Me.c9c7edd44119043ea5def849f2a468ec5.Text)
             .Item(USER_TITLE) = Trim(Me.c06abaa8602996480fbfe77fabeaaa8ea.Text)
@@ -443,19 +442,19 @@ Partial Public Class frmUsers
     ' is trimmed when they are left.
     Private Sub ProfileText_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.GotFocus, c128c2b71d94718d99c9644caec965509.GotFocus, c151a271fefb74f1be851bed4dd79379c.GotFocus, _
             c467f22cc4153fac0e5bde48d041b135c.GotFocus, c5f840d50ed4d0952c8eb429d3e75831c.GotFocus, c7685420b28fa883bbb386230b3b2c233.GotFocus, _
-            c9c7edd44119043ea5def849f2a468ec5.GotFocus, cc30714d3d77098d643641fbcc831b032.GotFocus, ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
+            c9c7edd44119043ea5def849f2a468ec5.GotFocus, txtLoginName.GotFocus, ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
         OldValue = CType(sender, Control).Text
     End Sub
     Private Sub ProfileText_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.KeyDown, c128c2b71d94718d99c9644caec965509.KeyDown, c151a271fefb74f1be851bed4dd79379c.KeyDown, _
             c467f22cc4153fac0e5bde48d041b135c.KeyDown, c5f840d50ed4d0952c8eb429d3e75831c.KeyDown, c7685420b28fa883bbb386230b3b2c233.KeyDown, _
-            c9c7edd44119043ea5def849f2a468ec5.KeyDown, cc30714d3d77098d643641fbcc831b032.KeyDown, ce871cdf0bd92df09f4362ca5ae988f95.KeyDown, _
+            c9c7edd44119043ea5def849f2a468ec5.KeyDown, txtLoginName.KeyDown, ce871cdf0bd92df09f4362ca5ae988f95.KeyDown, _
             c233723b2bdfca0a3a3d1d0cf7385d86f.KeyDown, c636045057bdf995133fff3634ca91d80.KeyDown, cbbe464355e6451e56a27b21d08b83a25.KeyDown, _
             ce38624b37cdb6ec5a8ff4e2139b8b35f.KeyDown, cf4912f7d48cf0f78323e603b386bb7e6.KeyDown, cbb39bf5d13ec75bef7990bd4e6f3d73d.KeyDown
         RestoreTextOnEscape(CType(sender, Control), e)
     End Sub
     Private Sub ProfileText_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.Leave, c128c2b71d94718d99c9644caec965509.Leave, c151a271fefb74f1be851bed4dd79379c.Leave, _
             c467f22cc4153fac0e5bde48d041b135c.Leave, c5f840d50ed4d0952c8eb429d3e75831c.Leave, c7685420b28fa883bbb386230b3b2c233.Leave, _
-            c9c7edd44119043ea5def849f2a468ec5.Leave, cc30714d3d77098d643641fbcc831b032.Leave, ce871cdf0bd92df09f4362ca5ae988f95.Leave, _
+            c9c7edd44119043ea5def849f2a468ec5.Leave, txtLoginName.Leave, ce871cdf0bd92df09f4362ca5ae988f95.Leave, _
             cbb39bf5d13ec75bef7990bd4e6f3d73d.Leave
         CType(sender, Control).Text = "" & FormatText(CType(sender, Control).Text)
     End Sub

@@ -28,6 +28,15 @@ Partial Public Class frmUsers
         Return IsDate(value)
     End Function
 
+    ''' <summary>
+    ''' Selects the list's item shown as the text given, else the one at the index given.
+    ''' </summary>
+    Private Sub SetComboBoxValue(ByVal cbo As ComboBox, ByVal strText As String, ByVal intIndex As Integer)
+        Dim i As Integer = cbo.FindStringExact(strText)
+        If i < 0 AndAlso intIndex < cbo.Items.Count Then i = intIndex
+        cbo.SelectedIndex = i
+    End Sub
+
     Private Sub txtFirstName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFirstName.KeyDown
         RestoreTextOnEscape(txtFirstName, e)
     End Sub

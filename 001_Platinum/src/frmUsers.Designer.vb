@@ -122,7 +122,6 @@ Partial Public Class frmUsers
         Me.c01f3c7689231d652ad9426f5ee2e578e = New System.Windows.Forms.CheckedListBox()
         Me.c128c2b71d94718d99c9644caec965509 = New System.Windows.Forms.TextBox()
         Me.c151a271fefb74f1be851bed4dd79379c = New System.Windows.Forms.TextBox()
-        Me.cc30714d3d77098d643641fbcc831b032 = New System.Windows.Forms.TextBox()
         Me.cbb39bf5d13ec75bef7990bd4e6f3d73d = New System.Windows.Forms.TextBox()
         Me.TabControl3 = New System.Windows.Forms.TabControl()
         Me.TabPage4 = New System.Windows.Forms.TabPage()
@@ -1208,11 +1207,6 @@ Partial Public Class frmUsers
         Me.c151a271fefb74f1be851bed4dd79379c.Location = New System.Drawing.Point(264, 89)
         Me.c151a271fefb74f1be851bed4dd79379c.Name = "c151a271fefb74f1be851bed4dd79379c"
         '
-        'cc30714d3d77098d643641fbcc831b032
-        '
-        Me.cc30714d3d77098d643641fbcc831b032.Location = New System.Drawing.Point(372, 89)
-        Me.cc30714d3d77098d643641fbcc831b032.Name = "cc30714d3d77098d643641fbcc831b032"
-        '
         'cbb39bf5d13ec75bef7990bd4e6f3d73d
         '
         Me.cbb39bf5d13ec75bef7990bd4e6f3d73d.Location = New System.Drawing.Point(480, 89)
@@ -1580,7 +1574,6 @@ Partial Public Class frmUsers
         Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c01f3c7689231d652ad9426f5ee2e578e)
         Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c128c2b71d94718d99c9644caec965509)
         Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c151a271fefb74f1be851bed4dd79379c)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cc30714d3d77098d643641fbcc831b032)
         Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cbb39bf5d13ec75bef7990bd4e6f3d73d)
         Me.Controls.Add(Me.TabControl3)
         Me.TabControl3.Controls.Add(Me.TabPage4)

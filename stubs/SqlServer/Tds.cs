@@ -180,7 +180,7 @@ public sealed class TdsSession
         try
         {
             _doneToken = 0xFD;
-            Engine.Execute(sql, new List<Param>(), this);
+            if (!Backup.Run(Engine, sql, new List<Param>())) Engine.Execute(sql, new List<Param>(), this);
             Done(0xFD, 0, 0);
         }
         catch (Exception ex)
@@ -215,7 +215,7 @@ public sealed class TdsSession
                 if (name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase))
                 {
                     var args = ps.Skip(ps.Count > 1 && (ps[1].Name == "" || ps[1].Name == "@params") ? 2 : 1).ToList();
-                    Engine.Execute(ps[0].Value as string, args, this);
+                    if (!Backup.Run(Engine, ps[0].Value as string, args)) Engine.Execute(ps[0].Value as string, args, this);
                     WriteOutputs(args);
                 }
                 else

@@ -48,8 +48,8 @@ Public Class OptionsTests
             f.chkDoctor.Checked = True
             Run(f, AddressOf f.btnUpdate.PerformClick)
         End Using
-        ' saveRoomOptions runs after SaveProgramOptions, so its SystemName (txtUserID) is the one stored.
-        Assert.Equal("Main clinic", Scalar("SELECT SystemName FROM maProgramOptions"))
+        ' Both saves store the System Name box as SystemName.
+        Assert.Equal("Clinic", Scalar("SELECT SystemName FROM maProgramOptions"))
         Assert.Equal(4, CInt(Scalar("SELECT RoomSize FROM maProgramOptions")))
         Assert.True(CBool(Scalar("SELECT CheckEligibility FROM maProgramOptions")))
     End Sub

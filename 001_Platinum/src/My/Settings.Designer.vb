@@ -67,7 +67,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/update.html")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:14331/update.html")>  _
         Public Property UpdateAddress() As String
             Get
                 Return CType(Me("UpdateAddress"),String)
