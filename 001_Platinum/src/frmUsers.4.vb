@@ -58,6 +58,7 @@ Partial Public Class frmUsers
     Friend WithEvents c01f3c7689231d652ad9426f5ee2e578e As System.Windows.Forms.CheckedListBox
     Friend WithEvents c128c2b71d94718d99c9644caec965509 As System.Windows.Forms.TextBox
     Friend WithEvents c151a271fefb74f1be851bed4dd79379c As System.Windows.Forms.TextBox
+    Friend WithEvents cc30714d3d77098d643641fbcc831b032 As System.Windows.Forms.TextBox
     Friend WithEvents cbb39bf5d13ec75bef7990bd4e6f3d73d As System.Windows.Forms.TextBox
 
 #End Region
