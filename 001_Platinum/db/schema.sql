@@ -325,8 +325,8 @@ GO
 -- status by name ('Deleted' for a deleted one), as its totals count them. vAppointmentHistoryReport prints these rows.
 CREATE VIEW vAppointmentHistoryGrid AS
 SELECT a.PatientId, a.UniqueID AS intAppointmentId, a.StartDate AS tiStartDate, a.EndDate AS tiEndDate,
-    s.StatusName AS Status, a.Location, r.Provider AS chvresource, a.Status AS AppointmentStatus, 0 AS Deleted, a.UserId
-FROM Appointments a LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status LEFT JOIN providers r ON r.Resource_ID = a.ResourceID
+    ISNULL(s.StatusName, '') AS Status, a.Location, r.Provider AS chvresource, a.Status AS AppointmentStatus, 0 AS Deleted, a.UserId
+FROM Appointments a LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID
 UNION ALL
 SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', h.Subject, h.Provider, h.AppointmentStatus, h.Deleted, NULL
 FROM AppointmentHistory h WHERE h.Deleted = 1
@@ -359,10 +359,13 @@ CREATE TABLE Scheduler (
     PatientCell nvarchar(30) NULL
 )
 GO
--- The calendar reads Appointments: each booking goes there as the calendar books (AddAppt), at the waiting entry's location.
+-- The calendar reads Appointments: each booking goes there as the calendar books (AddAppt), at the waiting entry's location,
+-- in its doctor's column (the entry's resource at its location).
 CREATE TRIGGER Scheduler_Appointments ON Scheduler AFTER INSERT AS
 INSERT INTO Appointments (Type, Status, Label, AllDay, StartDate, EndDate, Subject, Location, PatientId, ResourceID, LocationId)
-SELECT 0, 0, 0, 0, inserted.AppointmentDate, inserted.CheckedIn, inserted.Appointment, inserted.Location, inserted.PatientID, inserted.ResourceId,
+SELECT 0, 0, 0, 0, inserted.AppointmentDate, inserted.CheckedIn, inserted.Appointment, inserted.Location, inserted.PatientID,
+    (SELECT r.resid FROM Schedule_WaitingList w INNER JOIN tblresoursename r ON r.resourcename = w.Resource AND r.location_id = w.LocationId
+     WHERE w.WaitingListId = inserted.WaitingListId),
     (SELECT w.LocationId FROM Schedule_WaitingList w WHERE w.WaitingListId = inserted.WaitingListId)
 FROM inserted
 GO
@@ -802,9 +805,11 @@ CREATE TABLE providers (
     Value26 decimal(18,2) NULL, Value27 decimal(18,2) NULL, Value28 decimal(18,2) NULL
 )
 GO
--- The calendar's doctors (Appointments.ResourceID) as the reminder call list reads them.
+-- The calendar's doctors (Appointments.ResourceID, their tblProvidersTemp rows) as the reminder call list reads them.
 CREATE VIEW DOCTORS AS
-SELECT ProviderID AS DoctorId, Provider AS DoctorsShortName, ProviderTitle AS TITLE, Resource_ID AS Dorder FROM providers
+SELECT (SELECT MIN(p.ProviderID) FROM providers p WHERE p.Provider = t.Provider) AS DoctorId, t.Provider AS DoctorsShortName,
+    (SELECT MAX(p.ProviderTitle) FROM providers p WHERE p.Provider = t.Provider) AS TITLE, t.ProviderId AS Dorder
+FROM tblProvidersTemp t WHERE t.Provider <> ''
 GO
 -- Combo lists of providers and their scopes: key, text.
 CREATE PROCEDURE spDALVIRENGetProviderList AS
@@ -867,10 +872,10 @@ CREATE TABLE Resource_details (
     email1 nvarchar(100) NULL
 )
 GO
-CREATE TABLE tblresoursename (
-    resid int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    resourcename nvarchar(100) NULL, location_id int NULL
-)
+-- The doctors per location, as the Providers form writes them for the calendar (tblProvidersTemp, ScheduleID the location).
+CREATE VIEW tblresoursename AS
+SELECT MIN(ProviderId) AS resid, Provider AS resourcename, ScheduleID AS location_id FROM tblProvidersTemp
+WHERE Provider <> '' GROUP BY Provider, ScheduleID
 GO
 CREATE TABLE tblResource (
     ResourceId int IDENTITY(1,1) NOT NULL PRIMARY KEY,

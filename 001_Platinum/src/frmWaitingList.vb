@@ -11,7 +11,10 @@ Public Class frmWaitingList
     ' The waiting-list statements; the callers append the id to the last three.
     Private Const gc_ReportRunSWaitingList As String = "ReportRunSWaitingList", gc_UpdateDeleteWaitingList As String = "DELETE FROM Schedule_WaitingList WHERE WaitingListId = "
     Private Const gc_SelectUserNameById As String = "SELECT User_Login_Name FROM Users WHERE User_ID = "
-    Private Const gc_GetAppointmentByid As String = "SELECT w.WaitingListId, w.PatientID, w.ExpiryDate, w.Remarks, w.DateEntered, l.Name, w.PatientID, w.ResourceId FROM Schedule_WaitingList w LEFT JOIN Locations l ON l.LocationID = w.LocationId WHERE w.WaitingListId = "
+    ' Column 7 is the entry's resource and type, four digits each ("00030002": resource 3, type 2).
+    Private Const gc_GetAppointmentByid As String = "SELECT w.WaitingListId, w.PatientID, w.ExpiryDate, w.Remarks, w.DateEntered, l.Name, w.PatientID, " &
+        "SUBSTRING(CAST(100000000 + ISNULL(r.resid, 0) * 10000 + ISNULL(t.AppointmentTypeID, 0) AS varchar(9)), 2, 8) FROM Schedule_WaitingList w LEFT JOIN Locations l ON l.LocationID = w.LocationId " &
+        "LEFT JOIN tblresoursename r ON r.resourcename = w.Resource AND r.location_id = w.LocationId LEFT JOIN AppointmentTypes t ON t.AppointmentType = w.AppointmentType WHERE w.WaitingListId = "
 
     ''' <summary>
     ''' The number of entries on the waiting list; 0 when it cannot be read.
@@ -388,8 +391,19 @@ Public Class frmWaitingList
             ' behave the same way.
             For x = 0 To _cboT.Items.Count - 1
                 frmAddWaitingList.cboApptType.SelectedIndex = x
-                If strLocationId = CStr(CType(frmAddWaitingList.cboApptType.SelectedItem, Combo_Item).Item_Value) Then
+                If strLocationId = Format(CType(frmAddWaitingList.cboApptType.SelectedItem, Combo_Item).Item_Value, "0000") Then
                     frmAddWaitingList.cboApptType.SelectedIndex = x
+                    Exit For
+                End If
+            Next
+
+            ' The location first: picking one refills its resources.
+            Dim _cboL As ComboBox = frmAddWaitingList.cboLocations
+            frmAddWaitingList.cboLocations.SelectedIndex = 0
+            For x = 0 To _cboL.Items.Count - 1
+                _cboL.SelectedIndex = x
+                If strType = frmAddWaitingList.cboLocations.Text Then
+                    frmAddWaitingList.cboLocations.SelectedIndex = x
                     Exit For
                 End If
             Next
@@ -398,18 +412,8 @@ Public Class frmWaitingList
             Dim _cboP As ComboBox = frmAddWaitingList.cboResource
             For x = 0 To _cboP.Items.Count - 1
                 frmAddWaitingList.cboResource.SelectedIndex = x
-                If strResource = CStr(CType(frmAddWaitingList.cboResource.SelectedItem, Combo_Item).Item_Value) Then
+                If strResource = Format(CType(frmAddWaitingList.cboResource.SelectedItem, Combo_Item).Item_Value, "0000") Then
                     frmAddWaitingList.cboResource.SelectedIndex = x
-                    Exit For
-                End If
-            Next
-
-            Dim _cboL As ComboBox = frmAddWaitingList.cboLocations
-            frmAddWaitingList.cboLocations.SelectedIndex = 0
-            For x = 0 To _cboL.Items.Count - 1
-                _cboL.SelectedIndex = x
-                If strType = frmAddWaitingList.cboLocations.Text Then
-                    frmAddWaitingList.cboLocations.SelectedIndex = x
                     Exit For
                 End If
             Next

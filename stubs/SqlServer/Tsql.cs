@@ -123,6 +123,12 @@ public static class Tsql
     public static string SchemaForm(string sql)
     {
         if (!Regex.IsMatch(sql, @"^\s*CREATE\s+TABLE", RegexOptions.IgnoreCase)) return sql;
+        // a computed column (name AS (expr)) has the type of the column its expression reads, as SQL Server gives it
+        sql = Regex.Replace(sql, @"([(,]\s*\w+)\s+(AS\s*\(\s*(?:\w+\s*\(\s*)?(\w+))", m =>
+        {
+            var col = Regex.Match(sql, @"[(,]\s*" + m.Groups[3].Value + @"\s+(\w+(?:\s*\(\s*(?:\d+|max)\s*\))?)", RegexOptions.IgnoreCase);
+            return col.Success && !Tsql.Is(col.Groups[1].Value, "AS") ? $"{m.Groups[1].Value} {col.Groups[1].Value} {m.Groups[2].Value}" : m.Value;
+        }, RegexOptions.IgnoreCase);
         sql = Regex.Replace(sql, @"\b(?:big)?int\s+IDENTITY\s*(\(\s*\d+\s*,\s*\d+\s*\))?", "Integer", RegexOptions.IgnoreCase);
         return Regex.Replace(sql, @"\b(n?varchar|n?char|n?text)\b(\s*\(\s*(\d+|max)\s*\))?", "$1 COLLATE NOCASE", RegexOptions.IgnoreCase);
     }

@@ -103,4 +103,17 @@ Friend Module JobHelpers
         closer.Stop()
         Return captions
     End Function
+
+    ' A doctor saved as the Providers form (Resources in the main window) saves one: the name typed, the locations named ticked.
+    Sub SaveProvider(name As String, ParamArray locations() As String)
+        Dim main = MainWithPatient()
+        Answered(Sub() main.bbResources.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmProviders
+        f.txtProviderName.Text = name
+        For i = 0 To f.lstLocationWorksAt.Items.Count - 1
+            f.lstLocationWorksAt.SetItemChecked(i, locations.Contains(f.lstLocationWorksAt.Items(i).ToString()))
+        Next
+        Assert.Empty(Answered(Sub() f.btnUnassign.PerformClick()))
+        f.Close()
+    End Sub
 End Module

@@ -24,11 +24,11 @@ Public Class WaitingAndTravelTests
         closer.Stop()
     End Sub
 
-    ' The location North Clinic with its doctor Dr Lee, and the appointment type Check-up (as maintenance saves them).
+    ' The location North Clinic with its doctor Dr Lee (saved in the Providers form), and the appointment type Check-up.
     Private Shared Sub NorthClinic()
         If CInt(Sql("SELECT COUNT(*) FROM Locations")) > 0 Then Return
-        Dim loc = Sql("INSERT INTO Locations (Name) VALUES ('North Clinic'); SELECT SCOPE_IDENTITY()")
-        Sql("INSERT INTO tblresoursename (resourcename, location_id) VALUES ('Dr Lee', @p0)", loc)
+        Sql("INSERT INTO Locations (Name) VALUES ('North Clinic')")
+        SaveProvider("Dr Lee", "North Clinic")
         Sql("INSERT INTO AppointmentTypes (AppointmentType, Duration) VALUES ('Check-up', 30)")
     End Sub
 
