@@ -184,7 +184,8 @@ CREATE TABLE tblProvidersTemp (
     ScheduleID int NULL, CalendarViewTypeID int NULL, ResourcesPerPage int NULL, WorkWeekResourcesPerPage int NULL,
     WeekResourcesPerPage int NULL, MonthResourcesPerPage int NULL, TimelineResourcesPerPage int NULL,
     SkinName nvarchar(50) NULL,
-    ProviderId bigint IDENTITY(1,1) NOT NULL PRIMARY KEY, Provider nvarchar(50) NOT NULL DEFAULT ''
+    ProviderId bigint IDENTITY(1,1) NOT NULL PRIMARY KEY, Provider nvarchar(50) NOT NULL DEFAULT '',
+    Shown bit NOT NULL DEFAULT 1 -- ticked in the calendar's list of doctors
 )
 GO
 -- The user's profile read at start: the view row the calendar stores in tblProvidersTemp (no provider).
@@ -200,7 +201,7 @@ SELECT p.UserId, p.LocationId, l.Name, p.ActiveView, p.DaysVisibleProviders, p.W
 FROM tblUserProfile p LEFT JOIN Locations l ON l.LocationID = p.LocationId WHERE p.UserId = @UserId;
 GO
 CREATE PROCEDURE sp_GetCommunitiesForProviders @UserId int AS
-SELECT UserID, ProviderId, Provider FROM tblProvidersTemp WHERE UserID = @UserId AND Provider <> '';
+SELECT UserID, ProviderId, Provider FROM tblProvidersTemp WHERE UserID = @UserId AND Provider <> '' AND Shown = 1;
 GO
 CREATE PROCEDURE sp_User_Info @key int AS
 SELECT idx, usersName, usersLname, usersFname, usersMname, loginName, email, mobile, fax, branch, activestatus FROM userlist WHERE idx = @key;
@@ -395,6 +396,7 @@ CREATE TABLE AppointmentTypes (
     Duration int NULL
 )
 GO
+-- The quick booking: no transport, alert or repeat, as the appointment form saves a visit without them.
 CREATE PROCEDURE AddAppt @apptStatus int = NULL, @apptStartDateTime datetime = NULL, @apptEndDateTime datetime = NULL,
     @apptAllDay bit = NULL, @apptSubject nvarchar(255) = NULL, @apptLocation nvarchar(255) = NULL, @apptAddress nvarchar(255) = NULL,
     @apptLabel int = NULL, @apptClientID int = NULL, @apptInstructorResourceID int = NULL, @apptResource nvarchar(max) = NULL,
@@ -402,9 +404,9 @@ CREATE PROCEDURE AddAppt @apptStatus int = NULL, @apptStartDateTime datetime = N
     @Duration int = NULL, @apptInstructorId int = NULL, @apptRecurrenceInfo nvarchar(max) = NULL, @apptReminderInfo nvarchar(max) = NULL,
     @DateCreated nvarchar(30) = NULL, @ModifiedBy nvarchar(30) = NULL, @DateModified nvarchar(30) = NULL AS
 INSERT INTO Appointments (Type, Status, StartDate, EndDate, OrigStartDate, OrigEndDate, AllDay, Subject, Location, TransportationAddress, Label, PatientId,
-    ResourceID, UserId, LocationId, RecurrenceInfo, ReminderInfo)
+    ResourceID, UserId, LocationId, RecurrenceInfo, ReminderInfo, Transportation, TransportationRemarks, Alert, AlertActive, AlertRemarks, RecurrenceId)
 VALUES (0, @apptStatus, @apptStartDateTime, @apptEndDateTime, @apptStartDateTime, @apptEndDateTime, @apptAllDay, @apptSubject, @apptLocation, @apptAddress, @apptLabel,
-    @apptClientID, @apptInstructorResourceID, @CreatedBy, @apptInstructorId, @apptRecurrenceInfo, @apptReminderInfo);
+    @apptClientID, @apptInstructorResourceID, @CreatedBy, @apptInstructorId, @apptRecurrenceInfo, @apptReminderInfo, 0, '', 0, 0, '', 0);
 GO
 CREATE TABLE tblAppointments (
     FldAppointmentID int IDENTITY(1,1) NOT NULL PRIMARY KEY,

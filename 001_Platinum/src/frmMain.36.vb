@@ -338,9 +338,10 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    ' A view chosen in the view bar is stored for the user, and comes back at the next start.
+    ' A view chosen in the view bar is stored for the user and location, and comes back at the next start; with no
+    ' location there is none to store it for.
     Private Sub ViewSelectorItem_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles viewSelectorItem1.ItemClick, ViewSelectorItem2.ItemClick, ViewSelectorItem3.ItemClick, ViewSelectorItem4.ItemClick, ViewSelectorItem5.ItemClick
-        CleanResourcesCalendarView()
+        If ComboUser.SelectedItem IsNot Nothing Then CleanResourcesCalendarView()
     End Sub
 
     Private Sub LoadScheduleEvents()
@@ -472,13 +473,14 @@ Partial Public Class frmMain
         Return CInt(RunUserProvidersCommand("SELECT COUNT(*) FROM tblProvidersTemp WHERE UserID = @UserID AND Provider = ''", "")) > 0
     End Function
 
+    ' The doctors' rows are the ones the Providers form saved: the calendar only marks which of them are ticked, at the
+    ' location of the user's view row.
     Private Sub PurgeScheduleEvents()
-        RunUserProvidersCommand("DELETE FROM tblProvidersTemp WHERE UserID = @UserID AND Provider <> ''", "")
+        RunUserProvidersCommand("UPDATE tblProvidersTemp SET Shown = 0 WHERE UserID = @UserID AND Provider <> '' AND ScheduleID = (SELECT MAX(ScheduleID) FROM tblProvidersTemp WHERE UserID = @UserID AND Provider = '')", "")
     End Sub
 
     Private Sub AddScheduleEvent(ByVal community As String)
-        ' Stored under the location of the user's view row, where the calendar reads its providers.
-        RunUserProvidersCommand("INSERT INTO tblProvidersTemp (UserID, ScheduleID, Provider) SELECT @UserID, MAX(ScheduleID), @Provider FROM tblProvidersTemp WHERE UserID = @UserID AND Provider = ''", community)
+        RunUserProvidersCommand("UPDATE tblProvidersTemp SET Shown = 1 WHERE UserID = @UserID AND Provider = @Provider AND ScheduleID = (SELECT MAX(ScheduleID) FROM tblProvidersTemp WHERE UserID = @UserID AND Provider = '')", community)
     End Sub
 
     Private Function RunUserProvidersCommand(ByVal sql As String, ByVal provider As String) As Object

@@ -15,17 +15,17 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ' Settings of the quick booking: the checks made, the text the new appointment gets, the
-    ' limits and the titles of the messages.
-    Private CheckDuration As Boolean
-    Private CheckWeek As Boolean
+    ' limits (in weeks, from the program's settings) and the titles of the messages.
+    Private CheckDuration As Boolean = My.Settings.CheckDuration
+    Private CheckWeek As Boolean = My.Settings.CheckWeek
     Private ShowInstructorName As Boolean
     Private ShowAddress As Boolean = True
     Private ShowPhone As Boolean = True
     Private GettingApts As Boolean
     Private RestartRequired As Boolean
     Private InstructorID As Integer
-    Private MaxDuration As Integer
-    Private MaxWeek As Integer
+    Private MaxDuration As Integer = My.Settings.MaxDuration
+    Private MaxWeek As Integer = My.Settings.MaxWeek
     Private Const MsgBoxTitle As String = "Platinum Scheduler"
     Private Const WeekTitle As String = "Duration"
 
