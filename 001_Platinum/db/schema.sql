@@ -188,6 +188,12 @@ CREATE TABLE tblProvidersTemp (
     Shown bit NOT NULL DEFAULT 1 -- ticked in the calendar's list of doctors
 )
 GO
+-- The calendar stores the user's view over every row of the user: the doctors keep the location they were saved at.
+CREATE TRIGGER trgProvidersTempKeepLocation ON tblProvidersTemp AFTER UPDATE AS
+IF UPDATE(ScheduleID)
+UPDATE tblProvidersTemp SET ScheduleID = (SELECT deleted.ScheduleID FROM deleted WHERE deleted.ProviderId = tblProvidersTemp.ProviderId)
+WHERE Provider <> '' AND ProviderId IN (SELECT ProviderId FROM deleted)
+GO
 -- The user's profile read at start: the view row the calendar stores in tblProvidersTemp (no provider).
 CREATE VIEW tblUserProfile AS
 SELECT UserID AS UserId, ScheduleID AS LocationId, CalendarViewTypeID AS ActiveView, ResourcesPerPage AS DaysVisibleProviders,

@@ -77,6 +77,7 @@ Public Class CalendarViewTests
         Application.DoEvents()
         CType(list.Parent, ToolStripDropDown).Close()
         Assert.Empty(Answered(Sub() main.ViewSelectorItem4.PerformClick()))
+        Assert.Empty(Answered(Sub() main.ViewSelectorItem3.PerformClick())) ' chosen again, the user's view is stored over
 
         Dim restarted = MainWithPatient()
         Assert.Equal({"Dr Lee", "Dr Ray"}, Captions(restarted))
