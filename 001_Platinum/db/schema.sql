@@ -684,7 +684,8 @@ CREATE TABLE PatientMaster (
     [Date] datetime NULL, [Patient OK] bit NULL, [Remark Ok] bit NULL
 )
 GO
-CREATE TABLE tblPatients (PatientNumber int NULL)
+-- The patient numbers in use, as GetLastPatientNumber reads them: the highest patient the program stores (0 before the first).
+CREATE VIEW tblPatients AS SELECT ISNULL(MAX(PatientID), 0) AS PatientNumber FROM Patient
 GO
 CREATE TABLE tblTreatment (TreatmentNumber int NULL)
 GO
@@ -692,6 +693,13 @@ CREATE TABLE tblOrtho (OrthoNumber int NULL)
 GO
 CREATE PROCEDURE spGetCurrentDBValues @DBID int AS
 SELECT * FROM tblPatientDetails WHERE PatientID = @DBID;
+GO
+-- clsPatient.GetPatientInformation (the mailing address form): the full name at 0, the patient at 1-17, the mailing address at 18-22, the second e-mail at 23.
+CREATE PROCEDURE GetPatientInformation @PatientID int AS
+SELECT ISNULL(FirstName, '') + ' ' + ISNULL(LastName, ''), FirstName, LastName, MiddleName, Title, Gender, DateOfBirth, PatientNumber,
+    Address1, Address2, City, State, ZipCode, HomePhone, CellPhone, WorkPhone, WorkPhoneExt, Email,
+    MailingAddress1, MailingAddress2, MailingCity, MailingState, MailingZip, Email2
+FROM Patient WHERE PatientID = @PatientID;
 GO
 CREATE VIEW vPatientEncounterHeaderReport AS
 SELECT p.FirstName + ' ' + p.LastName AS FullName, p.Address1 AS PatientAddress,
@@ -928,13 +936,16 @@ GO
 CREATE PROCEDURE Referring_Provider_S @user_id int = 0 AS
 SELECT ReferringProviderID, LTRIM(ISNULL(ReferringProvFName, '') + ' ' + ISNULL(ReferringProvLName, '')) FROM tblReferringProvider ORDER BY ReferringProvLName, ReferringProvFName;
 GO
-CREATE TABLE ReferringProviders (
-    ResourceNumber int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    ReferringProviderName nvarchar(100) NULL, Credentials nvarchar(50) NULL, Title nvarchar(20) NULL, Active bit NOT NULL DEFAULT 1,
-    ZipCode nvarchar(20) NULL, City nvarchar(50) NULL, State nvarchar(20) NULL, EmailAddress nvarchar(100) NULL,
-    OtherPhone nvarchar(30) NULL, Pager nvarchar(30) NULL, CellPhone nvarchar(30) NULL, Address1 nvarchar(100) NULL,
-    Address2 nvarchar(100) NULL, Fax nvarchar(30) NULL, WorkPhone nvarchar(30) NULL, NPI nvarchar(20) NULL, DEA nvarchar(20) NULL
-)
+-- The referring providers as frmReferringProvider's pick reads them: the rows its save writes (tblReferringProvider), one store.
+CREATE VIEW ReferringProviders AS
+SELECT ReferringProviderID AS ResourceNumber,
+    LTRIM(ISNULL(ReferringProvFName, '') + ' ' + ISNULL(ReferringProvLName, '')) AS ReferringProviderName,
+    ISNULL(ReferringSignature, '') AS Credentials, ISNULL(ReferringTitle, '') AS Title, ISNULL(ReferringActive, 1) AS Active,
+    '' AS ZipCode, '' AS City, ISNULL(ReferringState, '') AS State, ISNULL(ReferringEmail, '') AS EmailAddress,
+    ISNULL(ReferringHomePhone, '') AS OtherPhone, '' AS Pager, ISNULL(ReferringMobilePhone, '') AS CellPhone,
+    ISNULL(ReferringAddress, '') AS Address1, ISNULL(ReferringAddress2, '') AS Address2, ISNULL(ReferringFax, '') AS Fax,
+    ISNULL(ReferringOfficePhone, '') AS WorkPhone, ISNULL(ReferringNPI, '') AS NPI, '' AS DEA
+FROM tblReferringProvider
 GO
 CREATE PROCEDURE GetReferringProviders @pResourceNumber int AS
 SELECT * FROM ReferringProviders WHERE ResourceNumber = @pResourceNumber;
@@ -947,7 +958,7 @@ CREATE PROCEDURE spLKUP_REFERRINGPROVIDER @REFERRINGPROVIDERNAME nvarchar(100) A
 SELECT * FROM CityStateZip WHERE ZipCode IN (SELECT ZipCode FROM ReferringProviders WHERE ReferringProviderName LIKE @REFERRINGPROVIDERNAME + '%');
 GO
 CREATE PROCEDURE spINSERT_AdditionalReferringPhys @ADDREFPROVCHECK int AS
-INSERT INTO ReferringProviders (ReferringProviderName, Active) VALUES ('', @ADDREFPROVCHECK);
+INSERT INTO tblReferringProvider (ReferringActive) VALUES (@ADDREFPROVCHECK);
 SELECT SCOPE_IDENTITY();
 GO
 CREATE TABLE Referring_Providers (

@@ -269,7 +269,7 @@ Partial Public Class frmInsuranceCompany
         ' A blank entry with ID 0 goes first so the main screen can show no insurer selected.
         frmMain.cboAllInsurance.Items.Add(New Combo_Item(nID, strDesc))
 
-        FillComboBox(frmMain.cboAllInsurance, "tbl_insurance", 0)
+        FillComboBox(frmMain.cboAllInsurance, "tblInsuranceCo", 0)
 
         frmMain.cboAllInsurance.Text = tAllIns
 
@@ -278,7 +278,7 @@ Partial Public Class frmInsuranceCompany
         nID = 0
 
         frmMain.cboPreferInsurance.Items.Add(New Combo_Item(nID, strDesc))
-        FillComboBox(frmMain.cboPreferInsurance, "tbl_insurance", 0)
+        FillComboBox(frmMain.cboPreferInsurance, "tblInsuranceCo", 0)
 
         frmMain.cboPreferInsurance.Text = tPrefIns
 

@@ -181,6 +181,11 @@ Partial Public Class frmMain
             '--- Patients
             FillPatientComboBox()
             cboPatient.SelectedIndex = 0
+            ' The Extended tab's insurers: a blank entry (ID 0), then the insurance companies, as the company save refills them.
+            cboPrimaryInsuranceCompany.Items.Add(New Combo_Item(0, ""))
+            FillComboBox(cboPrimaryInsuranceCompany, "tblInsuranceCo", 0)
+            cboSecondaryInsuranceCompany.Items.Add(New Combo_Item(0, ""))
+            FillComboBox(cboSecondaryInsuranceCompany, "tblInsuranceCo", 0)
             strLocation = "" : lngLocationID = 0
             ' Each selection list gets a blank entry with ID 0 before combo_selectitem is called.
             cboSelection1.Items.Add(New Combo_Item(lngLocationID, strLocation))

@@ -356,7 +356,7 @@ Partial Public Class frmReferringProvider
     Private Sub LoadAdrForProvider(ByVal title As String, ByVal prompt As String, ByVal providerID As Long)
         Dim address As String = Trim(InputBox(prompt, title))
         If address = "" Then Exit Sub
-        Dim cmd As New SqlCommand("UPDATE ReferringProviders SET Address1 = @Address1 WHERE ResourceNumber = @ResourceNumber", gConnection)
+        Dim cmd As New SqlCommand("UPDATE tblReferringProvider SET ReferringAddress = @Address1 WHERE ReferringProviderID = @ResourceNumber", gConnection)
         cmd.Parameters.AddWithValue("@Address1", address)
         cmd.Parameters.AddWithValue("@ResourceNumber", providerID)
         Try

@@ -132,8 +132,8 @@ Public NotInheritable Class Scheduling
 End Class
 
 ''' <summary>
-''' Numbers of the stored procedures and parameters clsPatient calls; their names come from the
-''' program's numbered string table, which is not in the source.
+''' The stored procedures and parameters clsPatient calls, by name: each is the project's
+''' resource of that name (A/Resources.resx).
 ''' </summary>
 Public Enum aTPS
     Proc_clsPatient_GetPatientInformation
@@ -142,10 +142,10 @@ End Enum
 
 Public NotInheritable Class clsConstants
     Public Shared Function GetStoredProcedureName(ByVal procedure As aTPS) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(procedure)
+        Return Global.A.Resources.ResourceManager.GetString(procedure.ToString())
     End Function
     Public Shared Function GetParameterName(ByVal parameter As aTPS) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(parameter)
+        Return Global.A.Resources.ResourceManager.GetString(parameter.ToString())
     End Function
 End Class
 
