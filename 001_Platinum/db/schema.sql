@@ -1003,7 +1003,7 @@ GO
 CREATE PROCEDURE usp_Select_Concurrent_Data @ikey int AS
 SELECT * FROM tblInsuranceCo WHERE [key] = @ikey;
 GO
--- frmInsuranceCompany's pick list (A.CommonModule.FillComboBox "tblInsuranceCo").
+-- frmInsuranceCompany's pick list and the patient tab's insurers (A.CommonModule.FillComboBox "tblInsuranceCo").
 CREATE PROCEDURE tblInsuranceCo_S @user_id int = NULL AS
 SELECT [key], tblInsuranceCo FROM tblInsuranceCo ORDER BY tblInsuranceCo;
 GO

@@ -28,8 +28,9 @@ Public Class PatientInsuranceTests
         Answered(Sub() main.btnInsuranceCompany.PerformClick())
         main.Hide()
         Dim f = Global.Platinum.My.MyProject.Forms.frmInsuranceCompany
-        f.Hide()
-        Assert.Equal("Best Care", f.txtInsuranceCompany.Text)
+        Dim picked = f.txtInsuranceCompany.Text
+        Answered(Sub() f.Close(), "No")
+        Assert.Equal("Best Care", picked)
     End Sub
 
     <Fact>
@@ -88,7 +89,7 @@ Public Class PatientInsuranceTests
         f.txtInsName.Text = "Best Care"
         f.txtInsComName.Text = "Best Care"
         Answered(Sub() f.sbtnAccept.PerformClick(), "No")
-        f.Hide()
+        Answered(Sub() f.Close(), "No")
         Assert.Equal({"", "Acme Health", "Best Care"}, Texts(main.cboAllInsurance))
         Assert.Equal({"", "Acme Health", "Best Care"}, Texts(main.cboPreferInsurance))
     End Sub
@@ -112,7 +113,7 @@ Public Class PatientInsuranceTests
         f.cboProviders.SelectedIndex = f.cboProviders.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
         Assert.Equal("Ann Lee/Dr/1 Oak St/ann@lee.test", String.Join("/", f.txtProviderName.Text, f.txtProviderTitle.Text, f.txtProviderAddress1.Text, f.txtEmailAddress.Text))
         Dim shown = Answered(Sub() f.Button3.PerformClick())
-        f.Hide()
+        Answered(Sub() f.Close(), "No")
         Assert.Empty(shown) ' no "Provider Name is required"
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider")))
     End Sub
