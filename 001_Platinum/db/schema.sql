@@ -453,15 +453,16 @@ GO
 -- frmAlerts' list columns (its grid's DataPropertyNames) beside the columns its lists filter on; the type names
 -- are the ones frmAlerts' update tells apart. Appointment alerts are the ones typed on the appointment form
 -- (Appointments.Alert, AlertActive, AlertRemarks), under the appointment's ID.
+-- The alert's name is its patient's (an appointment's subject where it has none); Entered By is the login name of the user who added it.
 CREATE VIEW vAlertList AS
-SELECT intAlertId AS intAlertID, bitActive AS Active, CASE intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patients' ELSE 'Appointments' END AS strAlertType,
-    '' AS strName, dtmAlertDate AS dtmAlert, intAddedBy AS [strEntered By], strRemarks,
-    intAlertType, intPatientID, intAppointmentID, intToUser, intAddedBy, dtmAlertDate, dtmAlertEnd, bitActive
-FROM tblAlerts WHERE intAlertType <> 3
+SELECT a.intAlertId AS intAlertID, a.bitActive AS Active, CASE a.intAlertType WHEN 0 THEN 'General' WHEN 1 THEN 'User' WHEN 2 THEN 'Patients' ELSE 'Appointments' END AS strAlertType,
+    ISNULL(p.LastName + ', ' + p.FirstName, '') AS strName, a.dtmAlertDate AS dtmAlert, ISNULL(u.LoginName, '') AS [strEntered By], a.strRemarks,
+    a.intAlertType, a.intPatientID, a.intAppointmentID, a.intToUser, a.intAddedBy, a.dtmAlertDate, a.dtmAlertEnd, a.bitActive
+FROM tblAlerts a LEFT JOIN Patient p ON p.PatientID = a.intPatientID LEFT JOIN tblUser u ON u.UserId = a.intAddedBy WHERE a.intAlertType <> 3
 UNION ALL
-SELECT UniqueID, ISNULL(AlertActive, 0), 'Appointments', ISNULL(Subject, ''), StartDate, UserId, AlertRemarks,
-    3, PatientId, UniqueID, NULL, UserId, StartDate, EndDate, ISNULL(AlertActive, 0)
-FROM Appointments WHERE Alert = 1
+SELECT ap.UniqueID, ISNULL(ap.AlertActive, 0), 'Appointments', ISNULL(p.LastName + ', ' + p.FirstName, ISNULL(ap.Subject, '')), ap.StartDate, ISNULL(u.LoginName, ''), ap.AlertRemarks,
+    3, ap.PatientId, ap.UniqueID, NULL, ap.UserId, ap.StartDate, ap.EndDate, ISNULL(ap.AlertActive, 0)
+FROM Appointments ap LEFT JOIN Patient p ON p.PatientID = ap.PatientId LEFT JOIN tblUser u ON u.UserId = ap.UserId WHERE ap.Alert = 1
 GO
 CREATE VIEW vAlerts AS
 SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
@@ -490,8 +491,7 @@ SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], str
 GO
 -- frmAlerts' list: the grid's columns.
 CREATE PROCEDURE spGetGeneralAlerts AS
-SELECT intAlertId AS intAlertID, bitActive AS Active, 'General' AS strAlertType, '' AS strName, dtmAlertDate AS dtmAlert,
-    intAddedBy AS [strEntered By], strRemarks FROM tblAlerts WHERE intAlertType = 0 AND bitActive = 1;
+SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 0 AND bitActive = 1;
 GO
 CREATE PROCEDURE spGetAppointmentAlerts @intAppointmentID int = NULL AS
 SELECT intAlertID, Active, strAlertType, strName, dtmAlert, [strEntered By], strRemarks FROM vAlertList WHERE intAlertType = 3 AND bitActive = 1 AND (@intAppointmentID IS NULL OR intAppointmentID = @intAppointmentID);
@@ -1215,7 +1215,7 @@ CREATE TABLE tblTreatmentPlans (
 GO
 CREATE TABLE Notes (
     NoteID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    Pman_table nvarchar(50) NULL, Record int NULL, ToothNumb nvarchar(10) NULL, Sequence int NULL, [Date] nvarchar(30) NULL,
+    Pman_table nvarchar(50) NULL, Record nvarchar(100) NULL, ToothNumb nvarchar(10) NULL, Sequence int NULL, [Date] nvarchar(30) NULL,
     Type_ nvarchar(50) NULL, TxProviders nvarchar(100) NULL, TxPt nvarchar(100) NULL, Condition nvarchar(255) NULL,
     Tx nvarchar(255) NULL, Notes_ nvarchar(max) NULL, DateCreated datetime NULL DEFAULT (GETDATE())
 )

@@ -64,6 +64,7 @@ Partial Public Class frmMain
         ' than taking this value.
         lngPatID = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
         LoadPatientRecord(lngPatID)
+        _CurrentCtx = Trim(txtLastName.Text) & ", " & Trim(txtFirstName.Text) ' the picked patient, as the diagnosis form's title names it
         ' CInt narrows the Long ID and throws an OverflowException if it falls outside the Integer
         ' range.
         Dim CurrRowAccount As Integer = modGlobal.GetPatientAccountCount(CInt(lngPatID))
@@ -84,8 +85,10 @@ Partial Public Class frmMain
             ' Row 0 is the first row the procedure returned. Column 0, the feet value, is left out
             ' of this summary.
             txtLatestHeightWeight.Text = dgvHeightWeight.Rows(0).Cells(1).Value & " " + dgvHeightWeight.Rows(0).Cells(2).Value & " cm, " & dgvHeightWeight.Rows(0).Cells(3).Value
+            ceHeightWeight.Text = dgvHeightWeight.Rows(0).Cells(1).Value & " / " + dgvHeightWeight.Rows(0).Cells(2).Value & " " & dgvHeightWeight.Rows(0).Cells(3).Value
         Else
             txtLatestHeightWeight.Text = "No anthropometrics on file."
+            ceHeightWeight.Text = "...no data..."
         End If
         GetVitals(CInt(lngPatID))
         blnsuccess = IIf(dgvVitals.RowCount > 0 AndAlso Not dgvVitals.Rows(0).IsNewRow, True, False)
@@ -93,8 +96,10 @@ Partial Public Class frmMain
             ' Cell 1 must hold a Date for the dd-MMM-yyyy pattern to apply. Any other type is
             ' formatted differently.
             txtLatestVitals.Text = Format(dgvVitals.Rows(0).Cells(1).Value, "dd-MMM-yyyy") & " at " + dgvVitals.Rows(0).Cells(2).Value & ": BP " & dgvVitals.Rows(0).Cells(3).Value & " - Complaint " & dgvVitals.Rows(0).Cells(4).Value
+            ceVitals.Text = Format(dgvVitals.Rows(0).Cells(1).Value, "MM/dd/yyyy") & "                  " + dgvVitals.Rows(0).Cells(2).Value & " / " & dgvVitals.Rows(0).Cells(3).Value & "                  " & dgvVitals.Rows(0).Cells(4).Value
         Else
             txtLatestVitals.Text = "Patient has no vitals on file."
+            ceVitals.Text = "<<No Vitals Found>>"
         End If
         GetLabs()
         Dim bln As Boolean = cboPatients.Focus()

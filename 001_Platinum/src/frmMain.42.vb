@@ -5,7 +5,7 @@ Imports DevExpress.XtraGrid.Columns
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    ' The code page and the context the diagnosis form is opened for.
+    ' The code page and the context the diagnosis form is opened for (the picked patient's name).
     Private CurrentPage As String = ""
     Private _CurrentCtx As String = ""
 
@@ -209,7 +209,7 @@ Partial Public Class frmMain
         End If
 
         frmDiagnosis.txtPatientId.Text = Id
-        frmDiagnosis.Text = "Diagnosis for" + _CurrentCtx + "."
+        frmDiagnosis.Text = "Diagnosis for " + _CurrentCtx + "."
         frmDiagnosis.txtActivityTypeId.Text = 1
         frmDiagnosis.LoadDiagnosis(1)
         ' The cursor is reset before ShowDialog, because ShowDialog blocks until the diagnosis

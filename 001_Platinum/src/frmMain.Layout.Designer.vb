@@ -1707,9 +1707,7 @@ Partial Class frmMain
         Me.mnuEmailRemindersReport = New DevExpress.XtraBars.BarButtonItem With {.Name = "mnuEmailRemindersReport", .Caption = "Email Reminders Report"}
         Me.btnViewPatientDiagInfo = New Button With {.Name = "btnViewPatientDiagInfo", .Text = "View Patient Diag Info"}
         Me.btnAddVitals = New Button With {.Name = "btnAddVitals", .Text = "Add Vitals"}
-        Me.cboVitals = New DevExpress.XtraEditors.PopupContainerEdit With {.Name = "cboVitals"}
         Me.btnAddHeightWeight = New Button With {.Name = "btnAddHeightWeight", .Text = "Add Height Weight"}
-        Me.cboHeightWeight = New DevExpress.XtraEditors.PopupContainerEdit With {.Name = "cboHeightWeight"}
         Me.PopupContainerControl1 = New DevExpress.XtraEditors.PopupContainerControl With {.Name = "PopupContainerControl1"}
         Me.dgvHeightWeight = New DataGridView With {.Name = "dgvHeightWeight", .Size = New System.Drawing.Size(560, 150)}
         Me.PopupContainerControl2 = New DevExpress.XtraEditors.PopupContainerControl With {.Name = "PopupContainerControl2"}
@@ -2017,8 +2015,8 @@ Partial Class frmMain
         Me.txtDetail90 = New TextBox With {.Name = "txtDetail90"}
         Me.txtDetail91 = New TextBox With {.Name = "txtDetail91"}
         Me.lblPatientAccount = New Label With {.Name = "lblPatientAccount", .Text = "Patient Account"}
-        Me.txtLatestHeightWeight = New TextBox With {.Name = "txtLatestHeightWeight"}
-        Me.txtLatestVitals = New TextBox With {.Name = "txtLatestVitals"}
+        Me.txtLatestHeightWeight = New TextBox With {.Name = "txtLatestHeightWeight", .Width = 260}
+        Me.txtLatestVitals = New TextBox With {.Name = "txtLatestVitals", .Width = 260}
         Me.txtClinicSearch = New TextBox With {.Name = "txtClinicSearch"}
         Me.splMainView = New SplitContainer With {.Name = "splMainView"}
         Me.navScheduling = New SplitContainer With {.Name = "navScheduling"}
@@ -2198,8 +2196,8 @@ Partial Class frmMain
         Me.cmbPatients = New ComboBox With {.Name = "cmbPatients"}
         Me.gvHeightWeight = New DevExpress.XtraGrid.Views.Grid.GridView With {.Name = "gvHeightWeight"}
         Me.lblFrom = New DevExpress.XtraEditors.LabelControl With {.Name = "lblFrom", .Text = "From"}
-        Me.ceVitals = New DevExpress.XtraEditors.PopupContainerEdit With {.Name = "ceVitals"}
-        Me.ceHeightWeight = New DevExpress.XtraEditors.PopupContainerEdit With {.Name = "ceHeightWeight"}
+        Me.ceVitals = New DevExpress.XtraEditors.PopupContainerEdit With {.Name = "ceVitals", .Width = 260}
+        Me.ceHeightWeight = New DevExpress.XtraEditors.PopupContainerEdit With {.Name = "ceHeightWeight", .Width = 260}
         Me.cmbPatientIDs = New ComboBox With {.Name = "cmbPatientIDs"}
         ' frmMain.47.vb
         Me.lblName2 = New Label With {.Name = "lblName2", .Text = "Name 2"}
@@ -4116,7 +4114,7 @@ Partial Class frmMain
             Me.cboControlType, Me.btnAddControl, Me.btnSaveLayout, Me.btnUpdate3, Me.btnCancel3, _
             Me.btnPatientNotesBasic3, Me.btnApptHistory3, Me.btnPatientNotesLegacy3, Me.btnPatientAlerts3, Me.btnAddWaitingList3, Me.btnViewDocs3, Me.btnScan3, Me.btnPatientReports3)
         Arrange(Me.tabPrescriptions, Me.lblDiagnosis, Me.btnAddDiagnosis, Me.btnDeleteDiagnosis, Me.btnViewPatientDiagInfo, Me.gcDiagnosis, Me.LabelControl2, Me.btnAddPrescription, Me.btnDeletePrescription, Me.gcPrescriptions, _
-            Me.LabelControl3, Me.btnAddProcedure, Me.btnDeleteProcedure, Me.gcProcedures, Me.btnAddVitals, Me.cboVitals, Me.btnAddHeightWeight, Me.cboHeightWeight, Me.PopupContainerControl2, Me.PopupContainerControl1, Me.Button3, Me.btnUpdate4, _
+            Me.LabelControl3, Me.btnAddProcedure, Me.btnDeleteProcedure, Me.gcProcedures, Me.btnAddVitals, Me.ceVitals, Me.txtLatestVitals, Me.PopupContainerControl2, Me.btnAddHeightWeight, Me.ceHeightWeight, Me.txtLatestHeightWeight, Me.PopupContainerControl1, Me.Button3, Me.btnUpdate4, _
             Me.btnPatientNotesBasic4, Me.btnApptHistory4, Me.btnPatientNotesLegacy4, Me.btnPatientAlerts4, Me.btnAddWaitingList4, Me.btnViewDocs4, Me.btnScan4, Me.btnPatientReports4)
         Arrange(Me.tabLabs, Me.Label48, Me.btnAddLab, Me.btnEditLab, Me.btnDeleteLab, Me.gcLabs, Me.btnUpdate5, _
             Me.btnPatientNotesBasic5, Me.btnApptHistory5, Me.btnPatientNotesLegacy5, Me.btnPatientAlerts5, Me.btnAddWaitingList5, Me.btnViewDocs5, Me.btnScan5, Me.btnPatientReports5)

@@ -553,7 +553,7 @@ Partial Public Class frmTreatmentPlan
         Me.pnlPlans.AutoScroll = True
         Me.pnlPlans.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnlPlans.Name = "pnlPlans"
-        Me.pnlPlans.Size = New System.Drawing.Size(999, 230)
+        Me.pnlPlans.Size = New System.Drawing.Size(999, 255)
         Me.c3180ca08d6d2c8e3e2124022446f4baf = New System.Windows.Forms.DataGridView
         Me.ca06a1cc025009dc83fa7dda70f8ca025 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ca50e10ad85ca99d73ebffa287cb66ed1 = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -644,6 +644,34 @@ Partial Public Class frmTreatmentPlan
         Me.gridTreatment.Location = New System.Drawing.Point(625, 128)
         Me.gridTreatment.Name = "gridTreatment"
         Me.gridTreatment.Size = New System.Drawing.Size(360, 92)
+        Me.cmbGroup = New System.Windows.Forms.ComboBox
+        Me.cmbGroup.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbGroup.Location = New System.Drawing.Point(12, 226)
+        Me.cmbGroup.Name = "cmbGroup"
+        Me.cmbGroup.Size = New System.Drawing.Size(115, 21)
+        Me.cmbTreatment = New System.Windows.Forms.ComboBox
+        Me.cmbTreatment.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbTreatment.Location = New System.Drawing.Point(132, 226)
+        Me.cmbTreatment.Name = "cmbTreatment"
+        Me.cmbTreatment.Size = New System.Drawing.Size(115, 21)
+        Me.cmbDosage = New System.Windows.Forms.ComboBox
+        Me.cmbDosage.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbDosage.Location = New System.Drawing.Point(252, 226)
+        Me.cmbDosage.Name = "cmbDosage"
+        Me.cmbDosage.Size = New System.Drawing.Size(115, 21)
+        Me.cmbFrequency = New System.Windows.Forms.ComboBox
+        Me.cmbFrequency.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFrequency.Location = New System.Drawing.Point(372, 226)
+        Me.cmbFrequency.Name = "cmbFrequency"
+        Me.cmbFrequency.Size = New System.Drawing.Size(115, 21)
+        Me.cmbDuration = New System.Windows.Forms.ComboBox
+        Me.cmbDuration.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbDuration.Location = New System.Drawing.Point(492, 226)
+        Me.cmbDuration.Name = "cmbDuration"
+        Me.cmbDuration.Size = New System.Drawing.Size(115, 21)
+        Me.RichEditControl1 = New DevExpress.XtraEditors.DateEdit
+        Me.RichEditControl1.Name = "RichEditControl1"
+        Me.RichEditControl1.Visible = False
         Me.pnlPlans.Controls.Add(Me.cfd816ebcefe13648c0b79476f6187f1d)
         Me.pnlPlans.Controls.Add(Me.c871b9fe1224fe3bea4209de453ffa928)
         Me.pnlPlans.Controls.Add(Me.ca4dd3df77b8058435a57af72f5f00f45)
@@ -658,6 +686,12 @@ Partial Public Class frmTreatmentPlan
         Me.pnlPlans.Controls.Add(Me.btnPrintTreatmentPlan)
         Me.pnlPlans.Controls.Add(Me.gridNotes)
         Me.pnlPlans.Controls.Add(Me.gridTreatment)
+        Me.pnlPlans.Controls.Add(Me.cmbGroup)
+        Me.pnlPlans.Controls.Add(Me.cmbTreatment)
+        Me.pnlPlans.Controls.Add(Me.cmbDosage)
+        Me.pnlPlans.Controls.Add(Me.cmbFrequency)
+        Me.pnlPlans.Controls.Add(Me.cmbDuration)
+        Me.pnlPlans.Controls.Add(Me.RichEditControl1)
         Me.pnlPlans.Controls.Add(Me.lblPlanNameLabel)
         Me.pnlPlans.Controls.Add(Me.cboPlanComboBoxEdit)
         Me.pnlPlans.Controls.Add(Me.btnSavePlan)

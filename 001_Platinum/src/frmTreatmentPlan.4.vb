@@ -7,8 +7,6 @@ Partial Public Class frmTreatmentPlan
     ''' </summary>
     Dim mblGridSelected As Boolean
 
-    Friend WithEvents cmbPlanName As System.Windows.Forms.ComboBox
-    Friend WithEvents dgvTreatmentPlan As System.Windows.Forms.DataGridView
     Friend WithEvents RichEditControl1 As DevExpress.XtraEditors.DateEdit
     Friend WithEvents cmbGroup As System.Windows.Forms.ComboBox
     Friend WithEvents cmbTreatment As System.Windows.Forms.ComboBox
@@ -21,12 +19,12 @@ Partial Public Class frmTreatmentPlan
     ''' hides the date editor, and columns 0 and 1 do nothing. Any exception goes to ProcessError
     ''' with its stack trace.
     ''' </summary>
-    Private Sub dgvTreatmentPlan_CellLeave(sender As Object, e As DataGridViewCellEventArgs) Handles dgvTreatmentPlan.CellLeave
+    Private Sub dgvTreatmentPlan_CellLeave(sender As Object, e As DataGridViewCellEventArgs) Handles gridTreatment.CellLeave
 
         Try
 
-            Dim col As Integer = dgvTreatmentPlan.CurrentCellAddress.X
-            Dim row As Integer = dgvTreatmentPlan.CurrentCellAddress.Y
+            Dim col As Integer = gridTreatment.CurrentCellAddress.X
+            Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
             Select Case col
                 Case 0
@@ -117,8 +115,8 @@ Partial Public Class frmTreatmentPlan
                 End If
                 If Len(strNew) > 50 Then strNew = strNew.Substring(0, 50)
                 Dim i As Integer
-                i = cmbPlanName.Items.Add(strNew)
-                cmbPlanName.Text = strNew
+                i = cboPlanNames.Items.Add(strNew)
+                cboPlanNames.Text = strNew
                 Exit Sub
         End Select
 
@@ -153,7 +151,7 @@ Partial Public Class frmTreatmentPlan
         ' entry appears wherever the database places it.
         Select Case intCombo
             Case 0
-                LoadGroups()
+                LoadPlanNames()
             Case 1
                 LoadTreatmentTypes()
             Case 3
@@ -167,10 +165,10 @@ Partial Public Class frmTreatmentPlan
     End Sub
 
     ''' <summary>
-    ''' Has no Handles clause, so it runs only where it is called. Each Load call opens and closes
-    ''' the shared connection itself, so the order of the calls carries no shared state.
+    ''' Fills the pick lists when the form opens. Each Load call opens and closes the shared
+    ''' connection itself, so the order of the calls carries no shared state.
     ''' </summary>
-    Private Sub frmTreatmentPlan_Load()
+    Private Sub frmTreatmentPlan_Load() Handles MyBase.Load
 
 
 
@@ -190,7 +188,7 @@ Partial Public Class frmTreatmentPlan
     ''' </summary>
     Public Sub LoadPlanNames()
         Dim strSelect As String = "SELECT      TreatmentPlanNameID, ColumnName From TreatmentPlanName"
-        cmbPlanName.Items.Clear()
+        cboPlanNames.Items.Clear()
         Dim myCommand As New SqlClient.SqlCommand(strSelect, gConnection)
         Try
             Dim dr As SqlClient.SqlDataReader
@@ -205,14 +203,14 @@ Partial Public Class frmTreatmentPlan
                 myCommand.Connection.Open()
             End If
             dr = myCommand.ExecuteReader()
-            With cmbPlanName
+            With cboPlanNames
                 While dr.Read
 
                     ' Rows whose first column is NULL are skipped.
                     If Not dr.IsDBNull(0) Then
 
-                        lID = dr.GetValue(1)
-                        strLst = "" & dr.GetString(0)
+                        lID = dr.GetValue(0)
+                        strLst = "" & dr.GetString(1)
 
                         .Items.Add(New Combo_Item(lID, strLst))
                     End If
@@ -450,21 +448,21 @@ Partial Public Class frmTreatmentPlan
     ''' </summary>
     Private Sub cmbGroup_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbGroup.SelectedIndexChanged
 
-        Dim col As Integer = dgvTreatmentPlan.CurrentCellAddress.X
-        Dim row As Integer = dgvTreatmentPlan.CurrentCellAddress.Y
+        Dim col As Integer = gridTreatment.CurrentCellAddress.X
+        Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        dgvTreatmentPlan.Rows(row).Cells(col).Value = CStr(cmbGroup.Text)
+        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbGroup.Text)
 
     End Sub
 
     ''' <summary>
     ''' Reset on every press, so the flag reflects only the latest click.
     ''' </summary>
-    Private Sub dgvTreatmentPlan_MouseDown(sender As Object, e As MouseEventArgs) Handles dgvTreatmentPlan.MouseDown
+    Private Sub dgvTreatmentPlan_MouseDown(sender As Object, e As MouseEventArgs) Handles gridTreatment.MouseDown
 
         mblGridSelected = True
         Dim hti As DataGridView.HitTestInfo
-        hti = dgvTreatmentPlan.HitTest(e.X, e.Y)
+        hti = gridTreatment.HitTest(e.X, e.Y)
         If hti.Type = DataGridViewHitTestType.Cell Then
             mblGridSelected = False
         End If
@@ -485,10 +483,10 @@ Partial Public Class frmTreatmentPlan
     ''' </summary>
     Private Sub cmbTreatment_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTreatment.SelectedIndexChanged
 
-        Dim col As Integer = dgvTreatmentPlan.CurrentCellAddress.X
-        Dim row As Integer = dgvTreatmentPlan.CurrentCellAddress.Y
+        Dim col As Integer = gridTreatment.CurrentCellAddress.X
+        Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        dgvTreatmentPlan.Rows(row).Cells(col).Value = CStr(cmbTreatment.Text)
+        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbTreatment.Text)
 
     End Sub
 
@@ -498,10 +496,10 @@ Partial Public Class frmTreatmentPlan
     ''' </summary>
     Private Sub cmbDosage_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDosage.SelectedIndexChanged
 
-        Dim col As Integer = dgvTreatmentPlan.CurrentCellAddress.X
-        Dim row As Integer = dgvTreatmentPlan.CurrentCellAddress.Y
+        Dim col As Integer = gridTreatment.CurrentCellAddress.X
+        Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        dgvTreatmentPlan.Rows(row).Cells(col).Value = CStr(cmbDosage.Text)
+        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbDosage.Text)
 
     End Sub
 
@@ -510,10 +508,10 @@ Partial Public Class frmTreatmentPlan
     ''' </summary>
     Private Sub cmbDuration_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDuration.SelectedIndexChanged
 
-        Dim col As Integer = dgvTreatmentPlan.CurrentCellAddress.X
-        Dim row As Integer = dgvTreatmentPlan.CurrentCellAddress.Y
+        Dim col As Integer = gridTreatment.CurrentCellAddress.X
+        Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        dgvTreatmentPlan.Rows(row).Cells(col).Value = CStr(cmbDuration.Text)
+        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbDuration.Text)
 
     End Sub
 
@@ -522,10 +520,10 @@ Partial Public Class frmTreatmentPlan
     ''' </summary>
     Private Sub cmbFrequency_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFrequency.SelectedIndexChanged
 
-        Dim col As Integer = dgvTreatmentPlan.CurrentCellAddress.X
-        Dim row As Integer = dgvTreatmentPlan.CurrentCellAddress.Y
+        Dim col As Integer = gridTreatment.CurrentCellAddress.X
+        Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        dgvTreatmentPlan.Rows(row).Cells(col).Value = CStr(cmbFrequency.Text)
+        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbFrequency.Text)
 
     End Sub
 
