@@ -484,7 +484,7 @@ CREATE VIEW vAlerts AS
 SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subject AS Subj, a.strRemarks AS Note,
     a.intToUser AS ToUser, a.bitActive AS Alert, a.dtmAlertDate AS AlertStart, a.dtmAlertEnd AS AlertEnd,
     ap.StartDate AS ApptStart, ap.EndDate AS ApptEnd
-FROM tblAlerts a LEFT JOIN Appointments ap ON ap.UniqueID = a.intAppointmentID LEFT JOIN providers p ON p.Resource_ID = ap.ResourceID
+FROM tblAlerts a LEFT JOIN Appointments ap ON ap.UniqueID = a.intAppointmentID LEFT JOIN tblProvidersTemp p ON p.ProviderId = ap.ResourceID
 GO
 -- frmAlerts: status 1 is a general alert, 4 one for the user in @intAddedBy; @intCenterId is who adds it.
 CREATE PROCEDURE spAddAlert @dtmAlert datetime, @intAlertStatus int, @intAddedBy int, @bitActive bit, @strRemarks nvarchar(max), @intCenterId int AS
@@ -731,13 +731,13 @@ CREATE VIEW vTransportationReport AS
 SELECT p.FirstName + ' ' + p.LastName AS FullName, p.Address1 AS PatientAddress,
     p.City + ', ' + p.State + ' ' + p.ZipCode AS CityStateZip, p.PatientNumber, p.HomePhone AS HPhone, p.CellPhone AS CPhone,
     p.WorkPhone AS OPhone, p.WorkPhone AS WPhone, a.TransportationAddress, a.TransportationRemarks, a.StartDate, ISNULL(r.Provider, '') AS Provider
-FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId LEFT JOIN providers r ON r.Resource_ID = a.ResourceID
+FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID
 WHERE a.Transportation = 1
 GO
 CREATE VIEW vTodaysApptsAllResourcesReport AS
 SELECT a.Subject, a.StartDate, a.EndDate, a.Label, a.Status, ISNULL(r.Provider, '') AS Provider, a.AlertRemarks,
     ISNULL(c.Category, '') AS Category, ISNULL(s.StatusName, '') AS StatusName
-FROM Appointments a LEFT JOIN providers r ON r.Resource_ID = a.ResourceID LEFT JOIN AppointmentCategories c ON c.CategoryID = a.Label
+FROM Appointments a LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID LEFT JOIN AppointmentCategories c ON c.CategoryID = a.Label
 LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status
 WHERE CAST(a.StartDate AS date) = CAST(GETDATE() AS date)
 GO
@@ -1319,7 +1319,7 @@ GO
 CREATE PROCEDURE spSelEmailAppts @FirstDate datetime, @SecondDate datetime = NULL, @ThirdDate datetime = NULL AS
 SELECT ISNULL(p.FirstName, '') + ' ' + ISNULL(p.LastName, '') AS Patient_name, a.StartDate AS [date], p.Email AS email1,
     a.UniqueID AS PracticeActivityID, p.PatientID AS pid, ISNULL(r.Provider, '') AS location, a.ResourceID, p.Email2 AS CC
-FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId LEFT JOIN providers r ON r.Resource_ID = a.ResourceID
+FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID
 WHERE (CAST(a.StartDate AS date) = CAST(@FirstDate AS date) OR a.StartDate BETWEEN @ThirdDate AND @SecondDate)
     AND a.Samedaycheck_Email = 0 AND p.Email <> ''
 ORDER BY a.StartDate;

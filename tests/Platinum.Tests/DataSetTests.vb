@@ -103,7 +103,7 @@ Public Class DataSetTests
     Public Sub TodaysAppointmentsAreTodays()
         Dim p = Patient("Today")
         Dim label = Insert("INSERT INTO AppointmentCategories (Category) VALUES ('Follow-up')")
-        Insert("INSERT INTO providers (Resource_ID, Provider) VALUES (@p0, 'Dr Today')", label)
+        Insert("INSERT INTO tblProvidersTemp (ProviderId, Provider, UserID, ScheduleID) VALUES (@p0, 'Dr Today', 0, 0)", label)
         Appointment(p, Today.AddHours(10), "today visit", label)
         Appointment(p, Today.AddDays(-1).AddHours(10), "yesterday visit", label)
         Dim ds As New dsTodaysApptAllResources
