@@ -51,20 +51,9 @@ Public Class CalendarBookingTests
     Public Sub DoubleClickOnAFreeSlotOpensTheAppointmentFormOnlyForAPickedPatient()
         Sql("INSERT INTO AppointmentCategories (Category, Color) VALUES ('Visit', 0)")
         Dim main = Calendar(AddPatient("Doe", "Jane"))
-        Dim opened As Boolean
-        Dim watch As New Timer With {.Interval = 100}
-        AddHandler watch.Tick, Sub()
-                                   Dim f = Application.OpenForms.OfType(Of Global.Platinum.frmAppointmentCustom).FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.Modal AndAlso x IsNot f) Then Return
-                                   opened = True
-                                   f.Enabled = True ' Mono leaves it disabled after the message boxes its load shows
-                                   f.Close()
-                               End Sub
-        watch.Start()
         Cursor.Position = main.SchedulerControl1.PointToScreen(LeeSlot)
-        Dim boxes = Answered(Sub() CalendarMoreTests.Raise(main.SchedulerControl1, "OnDoubleClick", EventArgs.Empty))
-        watch.Stop()
-        Assert.True(opened)
+        Dim boxes As List(Of String) = Nothing
+        Assert.True(AppointmentFormOpens(Sub() CalendarMoreTests.Raise(main.SchedulerControl1, "OnDoubleClick", EventArgs.Empty), boxes))
         Assert.DoesNotContain("Cannot Make Appointment", boxes)
 
         Answered(Sub() main.cboPatients.SelectedIndex = 0)

@@ -101,19 +101,7 @@ Public Class CalendarViewTests
         QuickBook(main, LeeLateSlot)
         Mouse(main, "OnMouseDown", MouseButtons.Left, LeeLateSlot) ' the visit clicked is the one Open Appointment opens
         Mouse(main, "OnMouseUp", MouseButtons.Left, LeeLateSlot)
-        Dim opened As Boolean
-        Dim watch As New Timer With {.Interval = 100}
-        AddHandler watch.Tick, Sub()
-                                   Dim f = Application.OpenForms.OfType(Of Global.Platinum.frmAppointmentCustom).FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.Modal AndAlso x IsNot f) Then Return
-                                   opened = True
-                                   f.Enabled = True ' Mono leaves it disabled after the message boxes its load shows
-                                   f.Close()
-                               End Sub
-        watch.Start()
-        Answered(Sub() main.OpenAppointmentToolStripMenuItem.PerformClick())
-        watch.Stop()
-        Assert.True(opened)
+        Assert.True(AppointmentFormOpens(Sub() main.OpenAppointmentToolStripMenuItem.PerformClick()))
     End Sub
 
     <Fact>

@@ -116,4 +116,21 @@ Friend Module JobHelpers
         Assert.Empty(Answered(Sub() f.btnUnassign.PerformClick()))
         f.Close()
     End Sub
+
+    ' Runs the step, its message boxes answered (their captions in boxes); true when it opened the appointment form, which is closed again.
+    Function AppointmentFormOpens(stepToRun As Action, Optional ByRef boxes As List(Of String) = Nothing) As Boolean
+        Dim opened As Boolean
+        Dim watch As New Timer With {.Interval = 100}
+        AddHandler watch.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of Global.Platinum.frmAppointmentCustom).FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.Modal AndAlso x IsNot f) Then Return
+                                   opened = True
+                                   f.Enabled = True ' Mono leaves it disabled after the message boxes its load shows
+                                   f.Close()
+                               End Sub
+        watch.Start()
+        boxes = Answered(stepToRun)
+        watch.Stop()
+        Return opened
+    End Function
 End Module
