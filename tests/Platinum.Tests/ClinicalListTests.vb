@@ -90,17 +90,7 @@ Public Class ClinicalListTests
     <Fact>
     Public Sub AlertListNamesThePatientAndTheUserWhoEnteredTheAlert()
         Dim ids = {AddPatient("Rowe", "Ann"), AddPatient("Lee", "Bo")}
-        Answered(Sub() MainWithPatient().bbUsers.PerformClick())
-        Dim users = Global.Platinum.My.MyProject.Forms.frmUsers
-        users.txtUsername.Text = "nurse" : users.txtLoginName.Text = "nurse"
-        users.txtFirstname.Text = "Nina" : users.txtLastname.Text = "Ray" : users.txtMiddlename.Text = "J"
-        Answered(Sub() users.btnUpdate.PerformClick())
-        users.Close()
-        Dim login As New Global.Platinum.frmLogin
-        Answered(Sub() login.Show())
-        login.txtUserName.Text = "nurse"
-        login.txtPassword.Text = "DEFAULT_PASSWORD"
-        Assert.Empty(Answered(Sub() login.OK.PerformClick()))
+        Assert.Empty(LogInNewUser("nurse", "Nina", "Ray", "J"))
         ' The two patients' appointments booked with the appointment form's alert fields (the calendar's booking writes them).
         For Each id In ids
             Sql("INSERT INTO Appointments (Type, StartDate, EndDate, Subject, PatientId, UserId, Alert, AlertActive, AlertRemarks) VALUES (0, @p1, @p2, 'Check-up', @p0, @p3, 1, 1, 'Bring X-rays')",

@@ -133,4 +133,19 @@ Friend Module JobHelpers
         watch.Stop()
         Return opened
     End Function
+
+    ' A user typed into the Users window (opened from the main window) and saved, then logged in with the password a new user is given; returns the login's boxes.
+    Function LogInNewUser(loginName As String, firstName As String, lastName As String, middleName As String) As List(Of String)
+        Answered(Sub() MainWithPatient().bbUsers.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmUsers
+        f.txtUsername.Text = loginName : f.txtLoginName.Text = loginName
+        f.txtFirstname.Text = firstName : f.txtLastname.Text = lastName : f.txtMiddlename.Text = middleName
+        Answered(Sub() f.btnUpdate.PerformClick())
+        f.Close()
+        Dim login As New Global.Platinum.frmLogin
+        Answered(Sub() login.Show())
+        login.txtUserName.Text = loginName
+        login.txtPassword.Text = "DEFAULT_PASSWORD"
+        Return Answered(Sub() login.OK.PerformClick())
+    End Function
 End Module

@@ -149,17 +149,7 @@ Public Class ToolsJobTests
 
     <Fact>
     Public Sub UserMadeInTheUsersWindowCanLogIn()
-        Answered(Sub() MainWithPatient().bbUsers.PerformClick())
-        Dim f = Global.Platinum.My.MyProject.Forms.frmUsers
-        f.txtUsername.Text = "jdoe" : f.txtLoginName.Text = "jdoe"
-        f.txtFirstname.Text = "John" : f.txtLastname.Text = "Doe" : f.txtMiddlename.Text = "Q"
-        Answered(Sub() f.btnUpdate.PerformClick())
-        f.Close()
-        Dim login As New Platinum.frmLogin
-        Answered(Sub() login.Show())
-        login.txtUserName.Text = "jdoe"
-        login.txtPassword.Text = "DEFAULT_PASSWORD" ' the password a new user is given
-        Assert.Empty(Answered(Sub() login.OK.PerformClick()))
+        Assert.Empty(LogInNewUser("jdoe", "John", "Doe", "Q"))
         Assert.Equal("jdoe", A.modGeneral.gUserName)
         Assert.Equal(CInt(Sql("SELECT idx FROM userlist WHERE usersLname = 'Doe'")), A.modGeneral.gLoginID)
     End Sub
