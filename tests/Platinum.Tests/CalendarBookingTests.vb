@@ -33,15 +33,27 @@ Public Class CalendarBookingTests
         Return main.SchedulerControl1.DayView.ViewInfo.CalcHitInfo(at, False).ViewInfo
     End Function
 
-    Private Shared Function Mouse(main As Global.Platinum.frmMain, method As String, button As MouseButtons, at As Point) As List(Of String)
+    Friend Shared Function Mouse(main As Global.Platinum.frmMain, method As String, button As MouseButtons, at As Point) As List(Of String)
         Return Answered(Sub() CalendarMoreTests.Raise(main.SchedulerControl1, method, New MouseEventArgs(button, 1, at.X, at.Y, 0)))
     End Function
 
-    ' Right-click on the free slot, then the appointment type chosen with Enter, as the quick booking menu takes it.
-    Private Shared Function QuickBook(main As Global.Platinum.frmMain, at As Point) As List(Of String)
+    ' Right-click on the free slot, then the appointment type chosen with Enter, as the quick booking menu takes it; the type
+    ' is first added through the menu's "<Add New>" where the list lacks it.
+    Friend Shared Function QuickBook(main As Global.Platinum.frmMain, at As Point) As List(Of String)
         Dim boxes = Mouse(main, "OnMouseDown", MouseButtons.Right, at)
         boxes.AddRange(Mouse(main, "OnMouseUp", MouseButtons.Right, at))
         main.ContextMenuStrip1.Close()
+        If main.cboApptType.FindStringExact("Fitting") < 0 Then
+            main.cboApptType.SelectedIndex = main.cboApptType.FindStringExact("<Add New>")
+            InDialog(Of Global.Platinum.frmApptTypeEdit)(Sub() CalendarMoreTests.Raise(main.cboApptType, "OnKeyDown", New KeyEventArgs(Keys.Enter)),
+                                                        Sub(d)
+                                                            d.txtApptTypeName.Text = "Fitting"
+                                                            d.btnOK.PerformClick()
+                                                        End Sub)
+            boxes.AddRange(Mouse(main, "OnMouseDown", MouseButtons.Right, at))
+            boxes.AddRange(Mouse(main, "OnMouseUp", MouseButtons.Right, at))
+            main.ContextMenuStrip1.Close()
+        End If
         main.cboApptType.SelectedIndex = main.cboApptType.FindStringExact("Fitting")
         boxes.AddRange(Answered(Sub() CalendarMoreTests.Raise(main.cboApptType, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
         Return boxes

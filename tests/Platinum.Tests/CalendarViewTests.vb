@@ -43,31 +43,6 @@ Public Class CalendarViewTests
         Return main.SchedulerStorage1.Resources.Items.Select(Function(r) r.Caption).ToArray()
     End Function
 
-    Private Shared Function Mouse(main As Global.Platinum.frmMain, method As String, button As MouseButtons, at As Point) As List(Of String)
-        Return Answered(Sub() CalendarMoreTests.Raise(main.SchedulerControl1, method, New MouseEventArgs(button, 1, at.X, at.Y, 0)))
-    End Function
-
-    ' Right-click on the free slot, then a type added through the menu's "<Add New>" and chosen with Enter.
-    Private Shared Function QuickBook(main As Global.Platinum.frmMain, at As Point) As List(Of String)
-        Dim boxes = Mouse(main, "OnMouseDown", MouseButtons.Right, at)
-        boxes.AddRange(Mouse(main, "OnMouseUp", MouseButtons.Right, at))
-        main.ContextMenuStrip1.Close()
-        If main.cboApptType.FindStringExact("Fitting") < 0 Then
-            main.cboApptType.SelectedIndex = main.cboApptType.FindStringExact("<Add New>")
-            InDialog(Of Global.Platinum.frmApptTypeEdit)(Sub() CalendarMoreTests.Raise(main.cboApptType, "OnKeyDown", New KeyEventArgs(Keys.Enter)),
-                                                        Sub(d)
-                                                            d.txtApptTypeName.Text = "Fitting"
-                                                            d.btnOK.PerformClick()
-                                                        End Sub)
-            boxes.AddRange(Mouse(main, "OnMouseDown", MouseButtons.Right, at))
-            boxes.AddRange(Mouse(main, "OnMouseUp", MouseButtons.Right, at))
-            main.ContextMenuStrip1.Close()
-        End If
-        main.cboApptType.SelectedIndex = main.cboApptType.FindStringExact("Fitting")
-        boxes.AddRange(Answered(Sub() CalendarMoreTests.Raise(main.cboApptType, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
-        Return boxes
-    End Function
-
     <Fact>
     Public Sub ChoosingAViewKeepsTheDoctorsOfEveryLocation()
         Dim main = Calendar()
@@ -90,7 +65,7 @@ Public Class CalendarViewTests
     Public Sub QuickBookingUnderTheLimitsWarnsOfNothing()
         Dim main = Calendar()
         Dim booked = CInt(Sql("SELECT COUNT(*) FROM Appointments"))
-        Assert.DoesNotContain("Duration", QuickBook(main, LeeSlot))
+        Assert.DoesNotContain("Duration", CalendarBookingTests.QuickBook(main, LeeSlot))
         Assert.Equal(booked + 1, CInt(Sql("SELECT COUNT(*) FROM Appointments")))
     End Sub
 
@@ -98,9 +73,9 @@ Public Class CalendarViewTests
     Public Sub QuickBookedVisitOpensInTheAppointmentForm()
         Sql("INSERT INTO AppointmentCategories (Category, Color) VALUES ('Visit', 0)") ' the form's labels (Options adds them through hidden SQL)
         Dim main = Calendar()
-        QuickBook(main, LeeLateSlot)
-        Mouse(main, "OnMouseDown", MouseButtons.Left, LeeLateSlot) ' the visit clicked is the one Open Appointment opens
-        Mouse(main, "OnMouseUp", MouseButtons.Left, LeeLateSlot)
+        CalendarBookingTests.QuickBook(main, LeeLateSlot)
+        CalendarBookingTests.Mouse(main, "OnMouseDown", MouseButtons.Left, LeeLateSlot) ' the visit clicked is the one Open Appointment opens
+        CalendarBookingTests.Mouse(main, "OnMouseUp", MouseButtons.Left, LeeLateSlot)
         Assert.True(AppointmentFormOpens(Sub() main.OpenAppointmentToolStripMenuItem.PerformClick()))
     End Sub
 

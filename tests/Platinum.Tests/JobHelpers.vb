@@ -148,4 +148,22 @@ Friend Module JobHelpers
         login.txtPassword.Text = "DEFAULT_PASSWORD"
         Return Answered(Sub() login.OK.PerformClick())
     End Function
+
+    ' Starts the stand-in stubs/NAME (its built program, under dotnet) on a free port of this machine, with the arguments
+    ' made from that port, and waits for its "listening" line.
+    Function StartStandIn(name As String, arguments As Func(Of Integer, String), ByRef port As Integer) As Process
+        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.Directory.Exists(IO.Path.Combine(root, "stubs", name))
+            root = IO.Path.GetDirectoryName(root.TrimEnd(IO.Path.DirectorySeparatorChar))
+        Loop
+        Dim dll As String = IO.Directory.GetFiles(IO.Path.Combine(root, "stubs", name, "bin"), name & ".dll", IO.SearchOption.AllDirectories).First()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim info As New ProcessStartInfo("dotnet", """" & dll & """ " & arguments(port)) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim standIn = Process.Start(info)
+        standIn.StandardOutput.ReadLine() ' the "listening" line
+        Return standIn
+    End Function
 End Module

@@ -46,21 +46,11 @@ Public Class OptionsStartTests
 
     <Fact>
     Public Sub StartAsksTheUpdatePageAndOffersNothingWhenItNamesThisVersion()
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "stubs", "UpdatePage"))
-            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim dll As String = Directory.GetFiles(Path.Combine(root, "stubs", "UpdatePage", "bin"), "UpdatePage.dll", SearchOption.AllDirectories).First()
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
         Dim version = GetType(Platinum.frmMain).Assembly.GetName().Version.ToString()
-        Dim info As New ProcessStartInfo("dotnet", """" & dll & """ " & port & " " & version) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Dim page = Process.Start(info)
+        Dim port As Integer
+        Dim page = StartStandIn("UpdatePage", Function(p) p & " " & version, port)
         Dim settings = Global.Platinum.My.MySettings.Default, before = settings.UpdateAddress
         Try
-            page.StandardOutput.ReadLine() ' the "listening" line
             settings.UpdateAddress = "http://127.0.0.1:" & port & "/update.html"
             Global.Platinum.My.MyProject.Forms.frmMain = Nothing
             Dim main = Global.Platinum.My.MyProject.Forms.frmMain

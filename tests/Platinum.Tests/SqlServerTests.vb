@@ -13,21 +13,9 @@ Public Class SqlServerFixture
     Private ReadOnly mData As String
 
     Public Sub New()
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "stubs", "SqlServer"))
-            root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim dll As String = Directory.GetFiles(Path.Combine(root, "stubs", "SqlServer", "bin"), "SqlServer.dll", SearchOption.AllDirectories).First()
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
+        Dim port As Integer
         mData = Path.Combine(Path.GetTempPath(), "sqlstandin-" & Guid.NewGuid().ToString("N"))
-        Dim info As New ProcessStartInfo("dotnet", """" & dll & """ " & port & " """ & mData & """")
-        info.UseShellExecute = False
-        info.RedirectStandardOutput = True
-        mServer = Process.Start(info)
-        mServer.StandardOutput.ReadLine() ' the "listening" line
+        mServer = StartStandIn("SqlServer", Function(p) p & " """ & mData & """", port)
         ConnectionString = "Data Source=127.0.0.1," & port & ";Initial Catalog=Platinum;User ID=PlatinumUser;Password=x;Pooling=false"
     End Sub
 
