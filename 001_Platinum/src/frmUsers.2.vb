@@ -102,7 +102,7 @@ Partial Public Class frmUsers
             Dim CmbItem28a As New Combo_Item(val_UserID, sqlUserGroupName)
             cbo_UserGroup.Items.Add(CmbItem28a)
 
-            FillComboBox(cbo_UserGroup, "", 0)
+            FillAComboBoxWithMRUAndValue(cbo_UserGroup, "", 0)
 
             'Fill CHECKBOX WITH VALUES
             FillControl(chkOffices, "")
@@ -166,16 +166,25 @@ Partial Public Class frmUsers
         gConnection.Close()
     End Sub
 
+    ''' <summary>
+    ''' Fills the list from the source named, as FillComboBox does; an empty name leaves it as it is.
+    ''' </summary>
+    Private Sub FillAComboBoxWithMRUAndValue(ByVal cbo As ComboBox, ByVal tableName As String, ByVal userId As Long)
+        If tableName = "" Then Exit Sub
+        FillComboBox(cbo, tableName, userId)
+    End Sub
 
     ''' <summary>
-    ''' A signed-in user whose password has expired must change it before maintaining users: the
-    ''' form closes after the warning.
+    ''' When the Options' passwords expire, a signed-in user whose password has expired must change
+    ''' it before maintaining users: the form closes after the warning.
     ''' </summary>
     Private Sub ClerksPasswordExpire(ByVal frm As Form, ByVal settingName As String)
         If gLoginID = 0 Then Exit Sub
         Dim user As New clsUser
         user.GetUserInfoByUserId(gLoginID)
-        If user.PasswordExpirationDate < Now Then
+        Dim Options As New clsProgramOptions
+        Options.GetProgramOptions()
+        If Options.PasswordExpires AndAlso user.PasswordExpirationDate < Now Then
             MsgBox("Your password has expired. Change it before maintaining users.", MsgBoxStyle.Exclamation, settingName)
             frm.BeginInvoke(New MethodInvoker(AddressOf frm.Close))
         End If

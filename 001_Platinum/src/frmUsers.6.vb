@@ -309,7 +309,7 @@ Partial Public Class frmUsers
     Private Sub UpdateGroupCombos(ByVal providerID As Long)
         cbo_UserGroup.Items.Clear()
         cbo_UserGroup.Items.Add(New Combo_Item(0, "UserGroup_Name"))
-        FillComboBox(cbo_UserGroup, "", 0)
+        FillAComboBoxWithMRUAndValue(cbo_UserGroup, "", 0)
         cbo_UserGroup.SelectedIndex = 0
     End Sub
 
