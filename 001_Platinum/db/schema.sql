@@ -748,10 +748,9 @@ CREATE TABLE CityStateZip (
     AreaCode nvarchar(10) NULL, TimeZone nvarchar(10) NULL, Country nvarchar(50) NULL, City nvarchar(50) NULL
 )
 GO
-CREATE TABLE ZipCodes (
-    ZipCode nvarchar(20) NULL, CityAndState nvarchar(100) NULL, County nvarchar(50) NULL, State nvarchar(20) NULL,
-    AreaCode nvarchar(10) NULL, TimeZone nvarchar(10) NULL, Country nvarchar(50) NULL, City nvarchar(50) NULL
-)
+-- The zip table under its other name (frmMailingAddress): the rows Tools > Zip Codes writes, one store.
+CREATE VIEW ZipCodes AS
+SELECT ZipCode, CityAndState, County, State, AreaCode, TimeZone, Country, City FROM CityStateZip
 GO
 CREATE TABLE sSchools (
     School nvarchar(100) NULL, Alphabetical nvarchar(100) NULL, County nvarchar(50) NULL, State nvarchar(20) NULL,
@@ -944,7 +943,8 @@ CREATE TABLE tblReferringProvider (
     ReferringAddress nvarchar(100) NULL, ReferringAddress2 nvarchar(100) NULL, ReferringState nvarchar(20) NULL,
     ReferringOtherAddress nvarchar(100) NULL, ReferringEmail nvarchar(100) NULL, ReferringNPI nvarchar(20) NULL,
     ReferringHomePhone nvarchar(30) NULL, ReferringMobilePhone nvarchar(30) NULL, ReferringOfficePhone nvarchar(30) NULL,
-    ReferringFax nvarchar(30) NULL, ReferringActive bit NULL
+    ReferringFax nvarchar(30) NULL, ReferringActive bit NULL,
+    ReferringZipCode nvarchar(20) NULL, ReferringCity nvarchar(50) NULL, ReferringPager nvarchar(30) NULL, ReferringDEA nvarchar(20) NULL
 )
 GO
 CREATE PROCEDURE spCheckRefProvName @ReferringProvFName nvarchar(50) AS
@@ -959,10 +959,10 @@ CREATE VIEW ReferringProviders AS
 SELECT ReferringProviderID AS ResourceNumber,
     LTRIM(ISNULL(ReferringProvFName, '') + ' ' + ISNULL(ReferringProvLName, '')) AS ReferringProviderName,
     ISNULL(ReferringSignature, '') AS Credentials, ISNULL(ReferringTitle, '') AS Title, ISNULL(ReferringActive, 1) AS Active,
-    '' AS ZipCode, '' AS City, ISNULL(ReferringState, '') AS State, ISNULL(ReferringEmail, '') AS EmailAddress,
-    ISNULL(ReferringHomePhone, '') AS OtherPhone, '' AS Pager, ISNULL(ReferringMobilePhone, '') AS CellPhone,
+    ISNULL(ReferringZipCode, '') AS ZipCode, ISNULL(ReferringCity, '') AS City, ISNULL(ReferringState, '') AS State, ISNULL(ReferringEmail, '') AS EmailAddress,
+    ISNULL(ReferringHomePhone, '') AS OtherPhone, ISNULL(ReferringPager, '') AS Pager, ISNULL(ReferringMobilePhone, '') AS CellPhone,
     ISNULL(ReferringAddress, '') AS Address1, ISNULL(ReferringAddress2, '') AS Address2, ISNULL(ReferringFax, '') AS Fax,
-    ISNULL(ReferringOfficePhone, '') AS WorkPhone, ISNULL(ReferringNPI, '') AS NPI, '' AS DEA
+    ISNULL(ReferringOfficePhone, '') AS WorkPhone, ISNULL(ReferringNPI, '') AS NPI, ISNULL(ReferringDEA, '') AS DEA
 FROM tblReferringProvider
 GO
 CREATE PROCEDURE GetReferringProviders @pResourceNumber int AS

@@ -3,6 +3,7 @@ Partial Public Class frmReferringProvider
 
     Dim refProvDataSet As New DataSet
     Dim refProvdataAdapter As New SqlClient.SqlDataAdapter
+    Private isNewReferrer As Boolean
     Friend WithEvents txtProviderAddress1 As System.Windows.Forms.TextBox
     Friend WithEvents txtEmailAddress As System.Windows.Forms.TextBox
     Friend WithEvents chkIsActive As System.Windows.Forms.CheckBox
@@ -223,6 +224,55 @@ Partial Public Class frmReferringProvider
         End With
     End Sub
 
+    ''' <summary>
+    ''' Saves the boxes LoadReferringProvider fills as a new referring provider, or over the one picked in
+    ''' cboProviders. The name's last word is the last name, as the list joins first and last name.
+    ''' </summary>
+    Private Sub SaveReferringProvider()
+        Dim strName As String = Trim(txtProviderName.Text)
+        Dim strSQL As String
+        If isNewReferrer = True Then
+            strSQL = "INSERT INTO tblReferringProvider (ReferringProvFName, ReferringProvLName, ReferringSignature, ReferringTitle, ReferringActive, " &
+                " ReferringZipCode, ReferringCity, ReferringState, ReferringEmail, ReferringHomePhone, ReferringPager, ReferringMobilePhone, " &
+                " ReferringAddress2, ReferringFax, ReferringOfficePhone, ReferringNPI, ReferringAddress, ReferringDEA) " &
+                " VALUES (@FName, @LName, @Credentials, @Title, @Active, @ZipCode, @City, @State, @Email, @OtherPhone, @Pager, @CellPhone, " &
+                " @Address2, @Fax, @WorkPhone, @NPI, @Address1, @DEA)"
+        Else
+            strSQL = "UPDATE tblReferringProvider SET ReferringProvFName = @FName, ReferringProvLName = @LName, ReferringSignature = @Credentials, " &
+                " ReferringTitle = @Title, ReferringActive = @Active, ReferringZipCode = @ZipCode, ReferringCity = @City, ReferringState = @State, " &
+                " ReferringEmail = @Email, ReferringHomePhone = @OtherPhone, ReferringPager = @Pager, ReferringMobilePhone = @CellPhone, " &
+                " ReferringAddress2 = @Address2, ReferringFax = @Fax, ReferringOfficePhone = @WorkPhone, ReferringNPI = @NPI, " &
+                " ReferringAddress = @Address1, ReferringDEA = @DEA WHERE ReferringProviderID = @ResourceNumber"
+        End If
+        Dim cmd As New SqlClient.SqlCommand(strSQL, gConnection)
+        cmd.Parameters.AddWithValue("@FName", NullIfEmpty(Trim(Mid(strName, 1, InStrRev(strName, " ")))))
+        cmd.Parameters.AddWithValue("@LName", NullIfEmpty(Mid(strName, InStrRev(strName, " ") + 1)))
+        cmd.Parameters.AddWithValue("@Credentials", NullIfEmpty(Trim(txtProviderCredentials.Text)))
+        cmd.Parameters.AddWithValue("@Title", NullIfEmpty(Trim(txtProviderTitle.Text)))
+        cmd.Parameters.AddWithValue("@Active", chkIsActive.Checked)
+        cmd.Parameters.AddWithValue("@ZipCode", NullIfEmpty(Trim(txtZipCode.Text)))
+        cmd.Parameters.AddWithValue("@City", NullIfEmpty(Trim(cboProviderCity.Text)))
+        cmd.Parameters.AddWithValue("@State", NullIfEmpty(Trim(txtState.Text)))
+        cmd.Parameters.AddWithValue("@Email", NullIfEmpty(Trim(txtEmailAddress.Text)))
+        cmd.Parameters.AddWithValue("@OtherPhone", NullIfEmpty(Trim(mtxtProviderOther.Text)))
+        cmd.Parameters.AddWithValue("@Pager", NullIfEmpty(Trim(mtxtProviderPager.Text)))
+        cmd.Parameters.AddWithValue("@CellPhone", NullIfEmpty(Trim(mtxtProviderCell.Text)))
+        cmd.Parameters.AddWithValue("@Address2", NullIfEmpty(Trim(txtProviderAddress2.Text)))
+        cmd.Parameters.AddWithValue("@Fax", NullIfEmpty(Trim(mtxtProviderFax.Text)))
+        cmd.Parameters.AddWithValue("@WorkPhone", NullIfEmpty(Trim(mtxtProviderPhone.Text)))
+        cmd.Parameters.AddWithValue("@NPI", NullIfEmpty(Trim(txtNPI.Text)))
+        cmd.Parameters.AddWithValue("@Address1", NullIfEmpty(Trim(txtProviderAddress1.Text)))
+        cmd.Parameters.AddWithValue("@DEA", NullIfEmpty(Trim(txtDEA.Text)))
+        cmd.Parameters.AddWithValue("@ResourceNumber", CLng(CType(cboProviders.SelectedItem, Combo_Item).Item_Value))
+        Try
+            If gConnection.State = ConnectionState.Closed Then gConnection.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        End Try
+        gConnection.Close()
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click, Button2.Click, btnGoToMailAddress.Click
         Me.Close()
     End Sub
@@ -269,13 +319,13 @@ Partial Public Class frmReferringProvider
             End If
         End If
 
-        ' Index 0 marks a new entry, and blnNewReferringProv records this for the save.
+        ' Index 0 marks a new entry, and isNewReferrer records this for the save.
         If cboProviders.SelectedIndex = 0 Then
-            blnNewReferringProv = True
-            Call ReturnNextProvCode()
+            isNewReferrer = True
+            Call SaveReferringProvider()
         Else
-            blnNewReferringProv = False
-            Call ReturnNextProvCode()
+            isNewReferrer = False
+            Call SaveReferringProvider()
         End If
 
         Dim x As String

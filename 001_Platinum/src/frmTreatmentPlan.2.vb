@@ -639,8 +639,16 @@ Partial Public Class frmTreatmentPlan
         Me.btnSelectAll.Size = New System.Drawing.Size(90, 23)
         Me.btnSelectAll.Text = "Select All"
         Me.gridTreatment = New System.Windows.Forms.DataGridView
-        Me.gridTreatment.AllowUserToAddRows = False
-        Me.gridTreatment.ColumnCount = 8
+        ' The columns frmPrintForm copies; the new-row line starts a row for the pick lists to fill.
+        Me.colGroup = New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "colGroup", .HeaderText = "Category"}
+        Me.colTreatmentType = New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "colTreatmentType", .HeaderText = "Treatment"}
+        Me.colStartDate = New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "colStartDate", .HeaderText = "Start Date"}
+        Me.colDosage = New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "colDosage", .HeaderText = "Why Needed"}
+        Me.colFrequency = New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "colFrequency", .HeaderText = "Frequency"}
+        Me.colDuration = New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "colDuration", .HeaderText = "Duration"}
+        Me.colComments = New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "colComments", .HeaderText = "Comments"}
+        Me.colTreatmentId = New System.Windows.Forms.DataGridViewTextBoxColumn With {.Name = "colTreatmentId", .HeaderText = "colTreatmentId", .Visible = False}
+        Me.gridTreatment.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colGroup, Me.colTreatmentType, Me.colStartDate, Me.colDosage, Me.colFrequency, Me.colDuration, Me.colComments, Me.colTreatmentId})
         Me.gridTreatment.Location = New System.Drawing.Point(625, 128)
         Me.gridTreatment.Name = "gridTreatment"
         Me.gridTreatment.Size = New System.Drawing.Size(360, 92)

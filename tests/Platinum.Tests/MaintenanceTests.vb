@@ -54,9 +54,7 @@ Public Class MaintenanceTests
             f.cboProviders.SelectedIndex = 0
             f.cmbReferringSignature.Items.Add(New Combo_Item(0, ""))
             f.cmbReferringSignature.SelectedIndex = 0
-            f.txtProviderName.Text = "Dr Kay Mills"
-            f.txtReferringProvFName.Text = "Kay"
-            f.txtReferringProvLName.Text = "Mills"
+            f.txtProviderName.Text = "Kay Mills"
             Run(f, AddressOf f.Button3.PerformClick)
         End Using
         Assert.Equal("Mills", Scalar("SELECT ReferringProvLName FROM tblReferringProvider WHERE ReferringProvFName = 'Kay'"))

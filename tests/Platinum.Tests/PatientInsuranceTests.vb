@@ -99,12 +99,10 @@ Public Class PatientInsuranceTests
         Dim main = MainWithPatient()
         Answered(Sub() main.bbReferringResources.PerformClick())
         Dim f = Global.Platinum.My.MyProject.Forms.frmReferringProvider
-        f.txtProviderName.Text = "Dr Lee"
-        f.txtReferringProvFName.Text = "Ann"
-        f.txtReferringProvLName.Text = "Lee"
-        f.txtAddress.Text = "1 Oak St"
+        f.txtProviderName.Text = "Ann Lee"
+        f.txtProviderAddress1.Text = "1 Oak St"
         f.txtEmailAddress.Text = "ann@lee.test"
-        f.txtReferringTitle.Text = "Dr"
+        f.txtProviderTitle.Text = "Dr"
         Answered(Sub() f.Button3.PerformClick())
         Answered(Sub() f.Close(), "No")
         Answered(Sub() main.bbReferringResources.PerformClick()) ' opened again, it lists the provider saved

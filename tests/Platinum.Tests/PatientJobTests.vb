@@ -110,13 +110,10 @@ Public Class PatientJobTests
         Assert.Equal(0, f.cboProviders.SelectedIndex)
         Assert.NotEmpty(Answered(Sub() f.Button3.PerformClick())) ' "Provider Name is required"
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider")))
-        f.txtProviderName.Text = "Dr Lee"
-        f.txtReferringProvFName.Text = "Ann"
-        f.txtReferringProvLName.Text = "Lee"
+        f.txtProviderName.Text = "Ann Lee"
         Answered(Sub() f.Button3.PerformClick())
         f.Hide()
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider WHERE ReferringProvFName = 'Ann' AND ReferringProvLName = 'Lee'")))
-        Assert.Contains(f.cmbReferringSignature.Items.Cast(Of Combo_Item), Function(c) c.Item_Text = "Ann Lee")
         Assert.Contains(main.cboReferringProvider1.Items.Cast(Of Combo_Item), Function(c) c.Item_Text = "Ann Lee")
     End Sub
 

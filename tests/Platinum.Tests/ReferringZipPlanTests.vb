@@ -1,0 +1,118 @@
+Imports System.Windows.Forms
+Imports A.Basic_Validation_Module
+
+' Issue 39 from the main window's controls: a referring provider edited after a pick, the mailing address's
+' zip look-up of the zip codes entered in Tools > Zip Codes, a treatment plan row filled from the pick lists.
+Public Class ReferringZipPlanTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        UseDatabase(fixture)
+        If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
+    End Sub
+
+    ' Runs the step; each modal window it opens that asks for a text gets the next of these typed and accepted, the others are closed.
+    Private Shared Sub TypedInTurn(stepToRun As Action, ParamArray texts() As String)
+        Dim k = 0
+        Dim typer As New Timer With {.Interval = 200}
+        AddHandler typer.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                       Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
+                                       If box Is Nothing Then f.Close() : Continue For
+                                       box.Text = texts(k) : k += 1
+                                       f.AcceptButton.PerformClick()
+                                   Next
+                               End Sub
+        typer.Start()
+        stepToRun()
+        typer.Stop()
+    End Sub
+
+    ' The referring provider window opened from the main window, the provider of that name picked in its list.
+    Private Shared Function Picked(main As Global.Platinum.frmMain, name As String) As Global.Platinum.frmReferringProvider
+        Answered(Sub() main.bbReferringResources.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmReferringProvider
+        f.cboProviders.SelectedIndex = f.cboProviders.FindStringExact(name)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub ReferringProviderEditedAfterAPickIsStoredAndShownOnReopening()
+        Dim main = MainWithPatient()
+        Dim f = Picked(main, "Tab Here to add new referring provider.")
+        For Each name In {"Ann Lee", "Bo Orr"}
+            f.txtProviderName.Text = name
+            Assert.Empty(Answered(Sub() f.Button3.PerformClick()))
+        Next
+        Answered(Sub() f.Close(), "No")
+        f = Picked(main, "Bo Orr")
+        f.txtProviderAddress1.Text = "2 Elm St"
+        f.txtEmailAddress.Text = "bo@orr.test"
+        Assert.Empty(Answered(Sub() f.Button3.PerformClick()))
+        Answered(Sub() f.Close(), "No")
+        f = Picked(main, "Bo Orr")
+        Dim shown = String.Join("/", f.txtProviderName.Text, f.txtProviderAddress1.Text, f.txtEmailAddress.Text)
+        Answered(Sub() f.Close(), "No")
+        f = Picked(main, "Ann Lee")
+        Dim other = String.Join("/", f.txtProviderName.Text, f.txtProviderAddress1.Text, f.txtEmailAddress.Text)
+        Answered(Sub() f.Close(), "No")
+        Assert.Equal("Bo Orr/2 Elm St/bo@orr.test", shown)
+        Assert.Equal("Ann Lee//", other)
+    End Sub
+
+    <Fact>
+    Public Sub MailingAddressZipListsTheZipCodesEnteredInToolsZipCodes()
+        Dim main = MainWithPatient(AddPatient("Orr", "Eve"))
+        Answered(Sub() main.bbZipCodes.PerformClick())
+        Dim z = Global.Platinum.My.MyProject.Forms.frmZipCodes
+        TypedInTurn(Sub() z.btnAddZipCode.PerformClick(), "75001", "Addison", "tx")
+        TypedInTurn(Sub() z.btnAddZipCode.PerformClick(), "97301", "Salem", "or")
+        z.Close()
+        Answered(Sub() main.Show())
+        Answered(Sub() main.btnMailingAddr.PerformClick())
+        main.Hide()
+        Dim f = Global.Platinum.My.MyProject.Forms.frmMailingAddress
+        Dim states As New List(Of String)
+        For Each zip In {"75001", "97301"}
+            f.txtZipCode.Focus()
+            f.txtZipCode.Text = zip
+            Assert.Empty(Answered(Sub() f.txtAddress1.Focus()))
+            states.Add(f.txtPatientState.Text & "/" & f.cboPatientCity.Items.Count)
+        Next
+        f.Close()
+        ' Add Zip's given SQL stores the zip and its state, never the city (README): one blank city per zip.
+        Assert.Equal({"TX/1", "OR/1"}, states)
+    End Sub
+
+    <Fact>
+    Public Sub TreatmentPlanRowTakesTreatmentDosageAndFrequencyFromThePickLists()
+        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        Answered(Sub() main.btnTreatmentPlan.PerformClick())
+        main.Hide()
+        Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
+        For Each item In {"Inhaler", "Nebulizer"}
+            Typed(Sub() plan.btnNewTreatment.PerformClick(), item)
+        Next
+        For Each item In {"10 mg", "20 mg"}
+            Typed(Sub() plan.btnNewDosage.PerformClick(), item)
+        Next
+        For Each item In {"Daily", "Twice daily"}
+            Typed(Sub() plan.btnNewFrequency.PerformClick(), item)
+        Next
+        ' A row started as a user starts one, the start date typed into the grid's new-row line; then each cell clicked and its list picked.
+        plan.gridTreatment.CurrentCell = plan.gridTreatment.Rows(0).Cells("colStartDate")
+        plan.gridTreatment.BeginEdit(True)
+        plan.gridTreatment.EditingControl.Text = "5/1/2024"
+        plan.gridTreatment.EndEdit()
+        Dim row = plan.gridTreatment.Rows(0)
+        For Each pick In {(plan.colTreatmentType, plan.cmbTreatment, "Nebulizer"), (plan.colDosage, plan.cmbDosage, "20 mg"), (plan.colFrequency, plan.cmbFrequency, "Twice daily")}
+            plan.gridTreatment.CurrentCell = row.Cells(pick.Item1.Index)
+            pick.Item2.SelectedIndex = pick.Item2.FindStringExact(pick.Item3)
+        Next
+        Dim filled = String.Join("/", row.Cells("colTreatmentType").Value, row.Cells("colDosage").Value, row.Cells("colFrequency").Value)
+        Answered(Sub() plan.Close(), "No")
+        Assert.Equal("Nebulizer/20 mg/Twice daily", filled)
+    End Sub
+End Class
