@@ -307,6 +307,8 @@ CREATE TABLE AppointmentCategories (
     DefaultCategory bit NOT NULL DEFAULT 0
 )
 GO
+INSERT INTO AppointmentCategories (Category) VALUES ('Appointment')
+GO
 CREATE PROCEDURE qsp_d_GetAppointmentCategory @Label int = NULL AS
 SELECT CategoryID, Category, Color, Duration, DefaultCategory FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label ORDER BY CategoryID;
 GO
@@ -486,10 +488,10 @@ SELECT a.intAppointmentID AS ApptID, a.intPatientID AS PtID, p.Provider, ap.Subj
     ap.StartDate AS ApptStart, ap.EndDate AS ApptEnd
 FROM tblAlerts a LEFT JOIN Appointments ap ON ap.UniqueID = a.intAppointmentID LEFT JOIN tblProvidersTemp p ON p.ProviderId = ap.ResourceID
 GO
--- frmAlerts: status 1 is a general alert, 4 one for the user in @intAddedBy; @intCenterId is who adds it.
+-- frmAlerts: status 1 is a general alert (no recipient), 4 one for the user in @intAddedBy; @intCenterId is who adds it.
 CREATE PROCEDURE spAddAlert @dtmAlert datetime, @intAlertStatus int, @intAddedBy int, @bitActive bit, @strRemarks nvarchar(max), @intCenterId int AS
 INSERT INTO tblAlerts (intAlertType, intToUser, intAddedBy, dtmAlertDate, strRemarks, bitActive)
-VALUES (CASE WHEN @intAlertStatus = 4 THEN 1 ELSE 0 END, @intAddedBy, @intCenterId, @dtmAlert, @strRemarks, @bitActive);
+VALUES (CASE WHEN @intAlertStatus = 4 THEN 1 ELSE 0 END, CASE WHEN @intAlertStatus = 4 THEN @intAddedBy END, @intCenterId, @dtmAlert, @strRemarks, @bitActive);
 SELECT SCOPE_IDENTITY();
 GO
 CREATE PROCEDURE spGetUserAlerts @intAddedBy int AS
@@ -737,7 +739,8 @@ GO
 CREATE VIEW vTodaysApptsAllResourcesReport AS
 SELECT a.Subject, a.StartDate, a.EndDate, a.Label, a.Status, ISNULL(r.Provider, '') AS Provider, a.AlertRemarks,
     ISNULL(c.Category, '') AS Category, ISNULL(s.StatusName, '') AS StatusName
-FROM Appointments a LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID LEFT JOIN AppointmentCategories c ON c.CategoryID = a.Label
+FROM Appointments a LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID
+LEFT JOIN AppointmentCategories c ON a.Label = (SELECT COUNT(*) FROM AppointmentCategories x WHERE x.CategoryID < c.CategoryID)
 LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status
 WHERE CAST(a.StartDate AS date) = CAST(GETDATE() AS date)
 GO

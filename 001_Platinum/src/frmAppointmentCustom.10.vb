@@ -98,12 +98,14 @@ Partial Public Class frmAppointmentCustom
 
     ''' <summary>
     ''' With the e-mail reminder ticked, the appointment goes on the patients' e-mail reminder list
-    ''' and its confirmation is mailed to the patient through the server of the e-mail options.
+    ''' under the patient's name and the calendar's doctor (as spSelEmailAppts reads them), and its
+    ''' confirmation is mailed to the patient through the server of the e-mail options.
     ''' </summary>
     Private Sub SendAppointmentNotifs(ByVal blnSend As Boolean, ByVal intAppointmentId As Integer)
         If Not blnSend OrElse intAppointmentId = 0 Then Exit Sub
-        Dim cmd As New SqlClient.SqlCommand("INSERT INTO tblAppointments (FldPatientID, FldAppointmentDate, FldPatientName, FldEmail) " &
-            "SELECT a.PatientId, a.StartDate, a.Subject, p.Email FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId WHERE a.UniqueID = @UniqueID", gConnection)
+        Dim cmd As New SqlClient.SqlCommand("INSERT INTO tblAppointments (FldPatientID, FldAppointmentDate, FldPatientName, FldEmail, FldProvider) " &
+            "SELECT a.PatientId, a.StartDate, ISNULL(p.FirstName, '') + ' ' + ISNULL(p.LastName, ''), p.Email, r.Provider FROM Appointments a INNER JOIN Patient p ON p.PatientID = a.PatientId " &
+            "LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID WHERE a.UniqueID = @UniqueID", gConnection)
         cmd.Parameters.AddWithValue("@UniqueID", intAppointmentId)
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
@@ -244,8 +246,9 @@ Partial Public Class frmAppointmentCustom
     End Sub
 
     ' frmTransportation saves the address for the patient in its hidden txtPatientId and puts it in
-    ' this form's transportation address.
+    ' this form's transportation address; with no patient picked it does nothing, as the address look-ups.
     Private Sub btnGetAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetAddress.Click
+        If txtPatient.Text = "" Then Exit Sub
         frmTransportation.txtPatientId.Text = CType(txtPatient.SelectedItem, Combo_Item).Item_Value
         frmTransportation.ShowDialog()
     End Sub
