@@ -42,21 +42,6 @@ Public Class AppointmentCategoryTests
         alerts.Close()
     End Sub
 
-    ' Nina Ray typed into the Users window (opened from the main window), her Status ticked (the alerts' user list has the
-    ' active users), saved, then logged in with the password a new user is given.
-    Private Shared Sub LogInActiveUser()
-        Answered(Sub() MainWithPatient().bbUsers.PerformClick())
-        Dim f = Global.Platinum.My.MyProject.Forms.frmUsers
-        f.txtUsername.Text = "nurse" : f.txtLoginName.Text = "nurse" : f.txtFirstname.Text = "Nina" : f.txtLastname.Text = "Ray" : f.txtMiddlename.Text = "J"
-        f.chkStatus.Checked = True
-        Answered(Sub() f.btnUpdate.PerformClick())
-        f.Close()
-        Dim login As New Global.Platinum.frmLogin
-        Answered(Sub() login.Show())
-        login.txtUserName.Text = "nurse" : login.txtPassword.Text = "DEFAULT_PASSWORD"
-        Assert.Empty(Answered(Sub() login.OK.PerformClick()))
-    End Sub
-
     ' Reports > Alert Rpts > User Alerts over today, as the date dialog opens: the notes listed.
     Private Shared Function UserAlerts() As String()
         MainWithPatient().mnuUserAlerts.PerformClick()
@@ -94,7 +79,7 @@ Public Class AppointmentCategoryTests
     <Fact>
     Public Sub UserAlertsListAUsersAlertAndNoGeneralOne()
         AddAlert("Fire drill at noon") ' at a start where nobody logs in (user 0)
-        LogInActiveUser()
+        Assert.Empty(LogInNewUser("nurse", "Nina", "Ray", "J", active:=True)) ' the alerts' user list has the active users
         AddAlert("Call the lab", "Ray, Nina")
         Assert.Equal({"Call the lab"}, UserAlerts())
         UseDatabase(mFixture) ' the next start, where nobody logs in

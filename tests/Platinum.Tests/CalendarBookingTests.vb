@@ -61,7 +61,6 @@ Public Class CalendarBookingTests
 
     <Fact>
     Public Sub DoubleClickOnAFreeSlotOpensTheAppointmentFormOnlyForAPickedPatient()
-        Sql("INSERT INTO AppointmentCategories (Category, Color) VALUES ('Visit', 0)")
         Dim main = Calendar(AddPatient("Doe", "Jane"))
         Cursor.Position = main.SchedulerControl1.PointToScreen(LeeSlot)
         Dim boxes As List(Of String) = Nothing

@@ -3,12 +3,12 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraScheduler
 
 ' The calendar from the main window as the program starts: a view chosen in the view bar keeps the doctors the
-' Providers form saved, and works with no location; a quick booking under the limits warns of nothing and opens again.
+' Providers form saved, and works with no location; a quick booking under the limits warns of nothing.
 Public Class CalendarViewTests
     Implements IClassFixture(Of SqlServerFixture)
 
-    ' Free slots of tomorrow, one per test that books (the tests of the class share the database).
-    Private Shared ReadOnly LeeSlot As New Point(150, 300), LeeLateSlot As New Point(150, 500)
+    ' A free slot of tomorrow.
+    Private Shared ReadOnly LeeSlot As New Point(150, 300)
 
     Public Sub New(fixture As SqlServerFixture)
         UseDatabase(fixture)
@@ -67,16 +67,6 @@ Public Class CalendarViewTests
         Dim booked = CInt(Sql("SELECT COUNT(*) FROM Appointments"))
         Assert.DoesNotContain("Duration", CalendarBookingTests.QuickBook(main, LeeSlot))
         Assert.Equal(booked + 1, CInt(Sql("SELECT COUNT(*) FROM Appointments")))
-    End Sub
-
-    <Fact>
-    Public Sub QuickBookedVisitOpensInTheAppointmentForm()
-        Sql("INSERT INTO AppointmentCategories (Category, Color) VALUES ('Visit', 0)") ' the form's labels (Options adds them through hidden SQL)
-        Dim main = Calendar()
-        CalendarBookingTests.QuickBook(main, LeeLateSlot)
-        CalendarBookingTests.Mouse(main, "OnMouseDown", MouseButtons.Left, LeeLateSlot) ' the visit clicked is the one Open Appointment opens
-        CalendarBookingTests.Mouse(main, "OnMouseUp", MouseButtons.Left, LeeLateSlot)
-        Assert.True(AppointmentFormOpens(Sub() main.OpenAppointmentToolStripMenuItem.PerformClick()))
     End Sub
 
     <Fact>

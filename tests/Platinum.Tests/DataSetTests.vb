@@ -102,7 +102,7 @@ Public Class DataSetTests
     <Fact>
     Public Sub TodaysAppointmentsAreTodays()
         Dim p = Patient("Today")
-        Dim label = Insert("INSERT INTO AppointmentCategories (Category) VALUES ('Follow-up')")
+        Dim label = Insert("INSERT INTO AppointmentCategories (Category) VALUES ('Follow-up'); SELECT COUNT(*) - 1 FROM AppointmentCategories") ' a visit's Label is its category's position
         Insert("INSERT INTO tblProvidersTemp (ProviderId, Provider, UserID, ScheduleID) VALUES (@p0, 'Dr Today', 0, 0)", label)
         Appointment(p, Today.AddHours(10), "today visit", label)
         Appointment(p, Today.AddDays(-1).AddHours(10), "yesterday visit", label)

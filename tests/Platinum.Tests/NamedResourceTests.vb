@@ -9,10 +9,10 @@ Public Class NamedResourceTests
         UseDatabase(fixture)
     End Sub
 
-    ' The practice's location and categories (the categories are written by frmOptions' hidden SQL),
+    ' The practice's location and two categories after the shipped one (more are written by frmOptions' hidden SQL),
     ' a patient's appointment of today with the second one, and frmMain started with it clicked.
     Private Shared Function MainWithAppointment(last As String, ByRef id As Integer) As Global.Platinum.frmMain
-        If CInt(Sql("SELECT COUNT(*) FROM AppointmentCategories")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") : Sql("INSERT INTO AppointmentCategories (Category, Color, Duration, DefaultCategory) VALUES ('Visit', -1, 30, 1), ('Urgent', -65536, 15, 0), ('Review', -16776961, 20, 0)")
+        If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)") : Sql("INSERT INTO AppointmentCategories (Category, Color, Duration, DefaultCategory) VALUES ('Urgent', -65536, 15, 0), ('Review', -16776961, 20, 0)")
         Dim start As Date = Today.AddHours(9)
         id = CInt(Sql("INSERT INTO Appointments (Type, StartDate, EndDate, OrigStartDate, OrigEndDate, Subject, Description, PatientId, Label, Status, LocationId, RecurrenceId, Transportation, TransportationAddress, TransportationRemarks, Alert, AlertActive, AlertRemarks, UserId) " &
                       "VALUES (0, @p0, @p1, @p0, @p1, @p2, 'knee pain', @p3, 1, 0, 1, 0, 0, '', '', 0, 0, '', 1); SELECT SCOPE_IDENTITY()", start, start.AddMinutes(30), last & ", Jane", AddPatient(last, "Jane")))
@@ -50,7 +50,7 @@ Public Class NamedResourceTests
     Public Sub CategoryChosenInTheMenuIsStored()
         Dim id As Integer
         Dim main = MainWithAppointment("Category", id)
-        Assert.Equal({"Visit", "Urgent", "Review"}, main.cmbContextMenuCategory.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+        Assert.Equal({"Appointment", "Urgent", "Review"}, main.cmbContextMenuCategory.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         Assert.Empty(Answered(Sub() main.AppointmentTypeToolStripMenuItem.ShowDropDown()))
         Assert.Equal("Urgent", main.cmbContextMenuCategory.Text)
         Assert.Empty(Answered(Sub() main.cmbContextMenuCategory.SelectedIndex = 2))
