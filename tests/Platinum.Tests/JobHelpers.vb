@@ -68,16 +68,18 @@ Friend Module JobHelpers
         filler.Stop()
     End Sub
 
-    ' Runs the step; every modal window it opens that asks for a text gets this one typed and accepted, the others are closed. Returns their captions.
-    Function Typed(stepToRun As Action, text As String) As List(Of String)
+    ' Runs the step; each modal window it opens that asks for a text gets the next of these typed (the last one for any more) and
+    ' accepted, the others are closed. Returns their captions.
+    Function Typed(stepToRun As Action, ParamArray texts() As String) As List(Of String)
         Dim captions As New List(Of String)
+        Dim k = 0
         Dim typer As New Timer With {.Interval = 200}
         AddHandler typer.Tick, Sub()
                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
                                        captions.Add(f.Text)
                                        Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
                                        If box Is Nothing Then f.Close() : Continue For
-                                       box.Text = text
+                                       box.Text = texts(Math.Min(k, texts.Length - 1)) : k += 1
                                        f.AcceptButton.PerformClick()
                                    Next
                                End Sub

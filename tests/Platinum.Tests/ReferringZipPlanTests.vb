@@ -11,23 +11,6 @@ Public Class ReferringZipPlanTests
         If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
     End Sub
 
-    ' Runs the step; each modal window it opens that asks for a text gets the next of these typed and accepted, the others are closed.
-    Private Shared Sub TypedInTurn(stepToRun As Action, ParamArray texts() As String)
-        Dim k = 0
-        Dim typer As New Timer With {.Interval = 200}
-        AddHandler typer.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
-                                       Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
-                                       If box Is Nothing Then f.Close() : Continue For
-                                       box.Text = texts(k) : k += 1
-                                       f.AcceptButton.PerformClick()
-                                   Next
-                               End Sub
-        typer.Start()
-        stepToRun()
-        typer.Stop()
-    End Sub
-
     ' The referring provider window opened from the main window, the provider of that name picked in its list.
     Private Shared Function Picked(main As Global.Platinum.frmMain, name As String) As Global.Platinum.frmReferringProvider
         Answered(Sub() main.bbReferringResources.PerformClick())
@@ -65,8 +48,8 @@ Public Class ReferringZipPlanTests
         Dim main = MainWithPatient(AddPatient("Orr", "Eve"))
         Answered(Sub() main.bbZipCodes.PerformClick())
         Dim z = Global.Platinum.My.MyProject.Forms.frmZipCodes
-        TypedInTurn(Sub() z.btnAddZipCode.PerformClick(), "75001", "Addison", "tx")
-        TypedInTurn(Sub() z.btnAddZipCode.PerformClick(), "97301", "Salem", "or")
+        Typed(Sub() z.btnAddZipCode.PerformClick(), "75001", "Addison", "tx")
+        Typed(Sub() z.btnAddZipCode.PerformClick(), "97301", "Salem", "or")
         z.Close()
         Answered(Sub() main.Show())
         Answered(Sub() main.btnMailingAddr.PerformClick())
