@@ -342,7 +342,7 @@ SELECT a.PatientId, a.UniqueID AS intAppointmentId, a.StartDate AS tiStartDate, 
     ISNULL(s.StatusName, '') AS Status, a.Location, r.Provider AS chvresource, a.Status AS AppointmentStatus, 0 AS Deleted, a.UserId
 FROM Appointments a LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID
 UNION ALL
-SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', h.Subject, h.Provider, h.AppointmentStatus, h.Deleted, NULL
+SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', '', h.Provider, h.AppointmentStatus, h.Deleted, NULL
 FROM AppointmentHistory h WHERE h.Deleted = 1
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistory @intPatientId int AS

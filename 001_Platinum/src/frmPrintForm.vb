@@ -19,8 +19,10 @@ Public Class frmPrintForm
         lblPatient.Text = frmTreatmentPlan.lblPatient.Caption
         lblPlanName.Text = frmTreatmentPlan.SelectedPlanName
 
-        Me.gridTreatment.RowCount = frmTreatmentPlan.gridTreatment.RowCount
-        For i As Integer = 0 To frmTreatmentPlan.gridTreatment.RowCount - 1
+        ' The plan grid's new-row line is no row of the plan.
+        Dim planRows As Integer = frmTreatmentPlan.gridTreatment.RowCount - If(frmTreatmentPlan.gridTreatment.AllowUserToAddRows, 1, 0)
+        Me.gridTreatment.RowCount = planRows
+        For i As Integer = 0 To planRows - 1
             ' Only the first seven columns are copied; the hidden id column stays empty.
             gridTreatment.Rows(i).Cells(0).Value = frmTreatmentPlan.gridTreatment.Rows(i).Cells(0).Value
             gridTreatment.Rows(i).Cells(1).Value = frmTreatmentPlan.gridTreatment.Rows(i).Cells(1).Value

@@ -116,10 +116,12 @@ Module modGlobal
 End Module
 
 ''' <summary>
-''' Tells the user of an error that CreateErrorEMailMessage has logged.
+''' Tells the user of an error that CreateErrorEMailMessage has logged, and adds it to the error log
+''' that the main window's start mails (SendErrorsToLANVILIN).
 ''' </summary>
 Public NotInheritable Class CF
     Public Shared Sub MailExceptionMesssage(ByVal message As String, ByVal caption As String)
+        IO.File.AppendAllText("PlatinumErrorLog.txt", message & vbCrLf)
         MessageBox.Show(message, caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 End Class

@@ -1,0 +1,81 @@
+Imports System.IO
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading.Tasks
+
+' Issue 45: the error log the start mails, a deleted visit in Appointment History, the treatment plan's print.
+Public Class ErrorLogHistoryPrintTests
+    Implements IClassFixture(Of SqlServerFixture)
+
+    Public Sub New(fixture As SqlServerFixture)
+        UseDatabase(fixture)
+        ' The main window's start needs the practice's location (the Locations job writes it).
+        If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
+    End Sub
+
+    <Fact>
+    Public Sub ErrorOfAFailingSaveIsMailedInTheLogAtTheNextStart()
+        Dim main = MainWithPatient(AddPatient("Baker", "Tom"))
+        Answered(Sub() main.Show())
+        Answered(Sub() main.btnMailingAddr.PerformClick())
+        main.Hide()
+        Dim f = Global.Platinum.My.MyProject.Forms.frmMailingAddress
+        Assert.Equal({"Platinum Error"}, Answered(Sub() f.btnUpdate.PerformClick())) ' its given SQL cannot run (README)
+        f.Close()
+        Assert.Contains(CStr(Sql("SELECT ErrorMessage FROM tblError64 ORDER BY ErrorID DESC")), File.ReadAllText("PlatinumErrorLog.txt"))
+        ' The next start mails the log to the error mail server setting: a listener on this machine (SmtpTests').
+        Dim listener As New TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim received = CType(GetType(SmtpTests).GetMethod("Receive", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {listener}), Task(Of String))
+        Global.Platinum.My.Settings.ErrorMailServer = "127.0.0.1"
+        Global.Platinum.My.Settings.ErrorMailPort = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        MainWithPatient()
+        Assert.True(received.Wait(10000))
+        listener.Stop()
+        Assert.Contains("Error log from customer", received.Result)
+        Assert.Contains("name=PlatinumErrorLog.txt", received.Result)
+        Assert.False(File.Exists("PlatinumErrorLog.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub DeletedVisitHasNoLocationInAppointmentHistory()
+        Dim pid = AddPatient("Hill", "Amy")
+        Dim start As Date = Today.AddHours(9)
+        Dim id = CInt(Sql("INSERT INTO Appointments (Type, StartDate, EndDate, Subject, Location, PatientId, ResourceID, Label, Status, LocationId) VALUES (0, @p0, @p1, 'Hill, Amy', 'North Clinic', @p2, 0, 0, 0, 1); SELECT SCOPE_IDENTITY()", start, start.AddMinutes(30), pid))
+        Dim main = MainWithPatient(pid)
+        main.AppointmentsTableAdapter.FillByFetch(main.PlatinumDataSet.Appointments, Today, Today.AddDays(7)) ' the calendar's fetch of the week
+        main.SchedulerControl1.SelectedAppointments.Add(main.SchedulerStorage1.Appointments.Items.Single(Function(a) CInt(a.Id) = id))
+        Typed(Sub() main.DeleteAppointmentToolStripMenuItem.PerformClick(), "moved away")
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        Answered(Sub() main.btnApptHistory.PerformClick())
+        main.Hide()
+        Dim f = Global.Platinum.My.MyProject.Forms.frmAppointmentHistory
+        Dim row = f.dgvAppointments.Rows(0)
+        Assert.Equal({"Deleted", ""}, {CStr(row.Cells("colStatus").Value), CStr(row.Cells("colLocation").Value)})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TreatmentPlanPrintListsOnlyTheTypedRows()
+        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        Answered(Sub() main.btnTreatmentPlan.PerformClick())
+        main.Hide()
+        Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
+        ' A row typed into the plan grid's new-row line, as ReferringZipPlanTests types one.
+        plan.gridTreatment.CurrentCell = plan.gridTreatment.Rows(0).Cells("colStartDate")
+        plan.gridTreatment.BeginEdit(True)
+        plan.gridTreatment.EditingControl.Text = "5/1/2024"
+        plan.gridTreatment.EndEdit()
+        plan.btnNewPlan.PerformClick()
+        plan.gridNotes.Rows(0).Cells(6).Value = "Scale and polish"
+        plan.cboPlanNames.Text = "Sheet A"
+        Dim print = Global.Platinum.My.MyProject.Forms.frmPrintForm, printed As String() = Nothing
+        AddHandler print.FormClosing, Sub() printed = print.gridTreatment.Rows.Cast(Of Windows.Forms.DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray()
+        Assert.Equal({"Platinum Error", "Print"}, Answered(Sub() plan.btnPrintTreatmentPlan.PerformClick())) ' the company details' error box, then the printer's
+        Assert.Equal({"5/1/2024"}, printed)
+        Answered(Sub() plan.Close(), "No")
+    End Sub
+End Class
