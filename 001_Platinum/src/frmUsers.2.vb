@@ -184,9 +184,9 @@ Partial Public Class frmUsers
         user.GetUserInfoByUserId(gLoginID)
         Dim Options As New clsProgramOptions
         Options.GetProgramOptions()
-        If Options.PasswordExpires AndAlso user.PasswordExpirationDate < Now Then
+        If Options.PasswordExpires AndAlso Today > user.PasswordExpirationDate Then
             MsgBox("Your password has expired. Change it before maintaining users.", MsgBoxStyle.Exclamation, settingName)
-            frm.BeginInvoke(New MethodInvoker(AddressOf frm.Close))
+            AddHandler frm.Shown, Sub() frm.Close()
         End If
     End Sub
 End Class
