@@ -950,8 +950,9 @@ CREATE TABLE tblReferringProvider (
     ReferringZipCode nvarchar(20) NULL, ReferringCity nvarchar(50) NULL, ReferringPager nvarchar(30) NULL, ReferringDEA nvarchar(20) NULL
 )
 GO
+-- The number of referring providers of the name (first and last, as the lists show it) that frmReferringProvider saves.
 CREATE PROCEDURE spCheckRefProvName @ReferringProvFName nvarchar(50) AS
-SELECT ReferringProviderID FROM tblReferringProvider WHERE ReferringProvFName = @ReferringProvFName;
+SELECT COUNT(*) FROM tblReferringProvider WHERE LTRIM(ISNULL(ReferringProvFName, '') + ' ' + ISNULL(ReferringProvLName, '')) = @ReferringProvFName;
 GO
 -- The referring provider lists (FillComboBox "Referring Provider"): ID and name.
 CREATE PROCEDURE Referring_Provider_S @user_id int = 0 AS

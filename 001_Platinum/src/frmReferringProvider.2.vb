@@ -36,17 +36,17 @@ Partial Public Class frmReferringProvider
     End Sub
 
     ''' <summary>
-    ''' Fills the city list with the cities of the zip code and shows its state.
+    ''' Shows the city and state of the zip code.
     ''' </summary>
-    Private Sub SelectZipForCity(ByVal cboCityList As ComboBox, ByVal txtStateBox As TextBox, ByVal zipCode As String)
-        cboCityList.Items.Clear()
+    Private Sub SelectZipForCity(ByVal txtCityBox As TextBox, ByVal txtStateBox As TextBox, ByVal zipCode As String)
+        txtCityBox.Clear()
         Dim cmd As New SqlClient.SqlCommand("SELECT City, State FROM CityStateZip WHERE ZipCode = @ZipCode", gConnection)
         cmd.Parameters.AddWithValue("@ZipCode", zipCode)
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
             Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader
             While reader.Read
-                cboCityList.Items.Add("" & reader.GetValue(0))
+                txtCityBox.Text = "" & reader.GetValue(0)
                 txtStateBox.Text = "" & reader.GetValue(1)
             End While
             reader.Close()
@@ -83,24 +83,19 @@ Partial Public Class frmReferringProvider
             End Select
 
             LoadReferringProvidersToDropdown()
-            ' The save reads the referring provider picked here: its placeholder first, as the save leaves it.
-            cmbReferringSignature.Items.Clear()
-            cmbReferringSignature.Items.Add(New Combo_Item(referringProviderID, "[Select a Referring Provider]"))
-            FillComboBox(cmbReferringSignature, "Referring Provider", 0)
-            cmbReferringSignature.SelectedIndex = 0
 
             If IsDemoMode = True Then
                 ' Demo mode allows longer zip codes than the five characters accepted otherwise.
-                txtZipCode.MaxLength = 7
+                cboZipCode.MaxLength = 7
             Else
-                txtZipCode.MaxLength = 5
+                cboZipCode.MaxLength = 5
             End If
 
             ' Index 0 is selected here so the form starts on the new-entry item. Changing the
             ' index raises SelectedIndexChanged, which clears and reloads the fields.
             cboProviders.SelectedIndex = 0
 
-            txtProviderName.Focus()
+            txtFullname.Focus()
         Catch Ex As Exception
             gConnection.Close()
             CreateErrorEMailMessage(Me, Ex.StackTrace, Ex.Message, True, "")
@@ -123,32 +118,32 @@ Partial Public Class frmReferringProvider
         'run retrieve logic
         ClearReferringProviderForm()
         LoadReferringProvider()
-        txtProviderName.Focus()
+        txtFullname.Focus()
     End Sub
 
     'clears out the current referring provider data
     Private Sub ClearReferringProviderForm()
 
         'reset all controls here
-        txtProviderName.Text = ""
-        txtEmailAddress.Text = ""
-        txtProviderAddress1.Text = ""
+        txtFullname.Text = ""
+        txtEmail.Text = ""
+        txtAddress1.Text = ""
         mtxtProviderPager.Text = ""
-        mtxtProviderFax.Text = ""
-        mtxtProviderOther.Text = ""
+        mtbFax.Text = ""
+        mtbTelephone2.Text = ""
         txtNPI.Text = ""
         txtState.Text = ""
-        txtZipCode.Text = ""
+        cboZipCode.Text = ""
         chkIsActive.Checked = True
         txtProviderCredentials.Text = ""
         txtProviderTitle.Text = ""
-        mtxtProviderPhone.Text = ""
-        txtProviderAddress2.Text = ""
-        mtxtProviderCell.Text = ""
+        mtbTelephone1.Text = ""
+        txtAddress2.Text = ""
+        mtbMobile.Text = ""
         txtDEA.Text = ""
 
         'clear city box
-        cboProviderCity.Items.Clear()
+        txtCity.Clear()
 
     End Sub
 
@@ -191,33 +186,33 @@ Partial Public Class frmReferringProvider
 
             ' With no row for this ID the fields stay as ClearReferringProviderForm left them.
             If .Rows.Count > 0 Then
-                txtProviderName.Text = "" + .Rows(0)("ReferringProviderName")
+                txtFullname.Text = "" + .Rows(0)("ReferringProviderName")
                 txtProviderCredentials.Text = "" + .Rows(0)("Credentials")
                 txtProviderTitle.Text = "" + .Rows(0)("Title")
 
                 chkIsActive.Checked = .Rows(0)("Active")
-                txtZipCode.Text = "" + .Rows(0)("ZipCode")
+                cboZipCode.Text = "" + .Rows(0)("ZipCode")
 
-                If Trim(txtZipCode.Text) <> "" Then
-                    SelectZipForCity(cboProviderCity, txtState, txtZipCode.Text)
+                If Trim(cboZipCode.Text) <> "" Then
+                    SelectZipForCity(txtCity, txtState, cboZipCode.Text)
                 Else
-                    cboProviderCity.Items.Clear()
+                    txtCity.Clear()
                     txtState.Text = ""
                 End If
 
                 ' The stored City and State are set after the zip lookup, so they replace whatever
                 ' the lookup put there.
-                cboProviderCity.Text = "" + .Rows(0)("City")
+                txtCity.Text = "" + .Rows(0)("City")
                 txtState.Text = "" + .Rows(0)("State")
-                txtEmailAddress.Text = "" + .Rows(0)("EmailAddress")
-                mtxtProviderOther.Text = "" + .Rows(0)("OtherPhone")
+                txtEmail.Text = "" + .Rows(0)("EmailAddress")
+                mtbTelephone2.Text = "" + .Rows(0)("OtherPhone")
                 mtxtProviderPager.Text = "" + .Rows(0)("Pager")
-                mtxtProviderCell.Text = "" + .Rows(0)("CellPhone")
-                txtProviderAddress2.Text = "" + .Rows(0)("Address2")
-                mtxtProviderFax.Text = "" + .Rows(0)("Fax")
-                mtxtProviderPhone.Text = "" + .Rows(0)("WorkPhone")
+                mtbMobile.Text = "" + .Rows(0)("CellPhone")
+                txtAddress2.Text = "" + .Rows(0)("Address2")
+                mtbFax.Text = "" + .Rows(0)("Fax")
+                mtbTelephone1.Text = "" + .Rows(0)("WorkPhone")
                 txtNPI.Text = "" + .Rows(0)("NPI")
-                txtProviderAddress1.Text = "" + .Rows(0)("Address1")
+                txtAddress1.Text = "" + .Rows(0)("Address1")
                 txtDEA.Text = "" + .Rows(0)("DEA")
             End If
 
@@ -229,7 +224,7 @@ Partial Public Class frmReferringProvider
     ''' cboProviders. The name's last word is the last name, as the list joins first and last name.
     ''' </summary>
     Private Sub SaveReferringProvider()
-        Dim strName As String = Trim(txtProviderName.Text)
+        Dim strName As String = Trim(txtFullname.Text)
         Dim strSQL As String
         If isNewReferrer = True Then
             strSQL = "INSERT INTO tblReferringProvider (ReferringProvFName, ReferringProvLName, ReferringSignature, ReferringTitle, ReferringActive, " &
@@ -250,18 +245,18 @@ Partial Public Class frmReferringProvider
         cmd.Parameters.AddWithValue("@Credentials", NullIfEmpty(Trim(txtProviderCredentials.Text)))
         cmd.Parameters.AddWithValue("@Title", NullIfEmpty(Trim(txtProviderTitle.Text)))
         cmd.Parameters.AddWithValue("@Active", chkIsActive.Checked)
-        cmd.Parameters.AddWithValue("@ZipCode", NullIfEmpty(Trim(txtZipCode.Text)))
-        cmd.Parameters.AddWithValue("@City", NullIfEmpty(Trim(cboProviderCity.Text)))
+        cmd.Parameters.AddWithValue("@ZipCode", NullIfEmpty(Trim(cboZipCode.Text)))
+        cmd.Parameters.AddWithValue("@City", NullIfEmpty(Trim(txtCity.Text)))
         cmd.Parameters.AddWithValue("@State", NullIfEmpty(Trim(txtState.Text)))
-        cmd.Parameters.AddWithValue("@Email", NullIfEmpty(Trim(txtEmailAddress.Text)))
-        cmd.Parameters.AddWithValue("@OtherPhone", NullIfEmpty(Trim(mtxtProviderOther.Text)))
+        cmd.Parameters.AddWithValue("@Email", NullIfEmpty(Trim(txtEmail.Text)))
+        cmd.Parameters.AddWithValue("@OtherPhone", NullIfEmpty(Trim(mtbTelephone2.Text)))
         cmd.Parameters.AddWithValue("@Pager", NullIfEmpty(Trim(mtxtProviderPager.Text)))
-        cmd.Parameters.AddWithValue("@CellPhone", NullIfEmpty(Trim(mtxtProviderCell.Text)))
-        cmd.Parameters.AddWithValue("@Address2", NullIfEmpty(Trim(txtProviderAddress2.Text)))
-        cmd.Parameters.AddWithValue("@Fax", NullIfEmpty(Trim(mtxtProviderFax.Text)))
-        cmd.Parameters.AddWithValue("@WorkPhone", NullIfEmpty(Trim(mtxtProviderPhone.Text)))
+        cmd.Parameters.AddWithValue("@CellPhone", NullIfEmpty(Trim(mtbMobile.Text)))
+        cmd.Parameters.AddWithValue("@Address2", NullIfEmpty(Trim(txtAddress2.Text)))
+        cmd.Parameters.AddWithValue("@Fax", NullIfEmpty(Trim(mtbFax.Text)))
+        cmd.Parameters.AddWithValue("@WorkPhone", NullIfEmpty(Trim(mtbTelephone1.Text)))
         cmd.Parameters.AddWithValue("@NPI", NullIfEmpty(Trim(txtNPI.Text)))
-        cmd.Parameters.AddWithValue("@Address1", NullIfEmpty(Trim(txtProviderAddress1.Text)))
+        cmd.Parameters.AddWithValue("@Address1", NullIfEmpty(Trim(txtAddress1.Text)))
         cmd.Parameters.AddWithValue("@DEA", NullIfEmpty(Trim(txtDEA.Text)))
         cmd.Parameters.AddWithValue("@ResourceNumber", CLng(CType(cboProviders.SelectedItem, Combo_Item).Item_Value))
         Try
@@ -284,7 +279,7 @@ Partial Public Class frmReferringProvider
         Dim myStr As String = ""
         g_IsRefProviderDirty = False
 
-        If Not Basic_Validation_Module.basic_Validate.sub_Text_Box(txtProviderName, "Provider Name") Then
+        If Not Basic_Validation_Module.basic_Validate.sub_Text_Box(txtFullname, "Provider Name") Then
             Exit Sub
         End If
 
@@ -302,7 +297,7 @@ Partial Public Class frmReferringProvider
             ' already carries it, so only a count above one is a duplicate. Example: editing
             ' "Smith" without renaming gives a count of 1 and saves, while a count of 2 is
             ' refused.
-            If Trim(txtProviderName.Text) = cboProviders.Text Then
+            If Trim(txtFullname.Text) = cboProviders.Text Then
                 If iExistingResources > 1 Then
                     ShowErrorMessage("Duplicate Referring Provider", "This name already exists in the database!")
                     gConnection.Close()

@@ -176,8 +176,7 @@ Partial Public Class frmReferringProvider
     End Sub
 
     ''' <summary>
-    ''' Looks up a provider by first name only. It returns 0 when the procedure yields no row or
-    ''' when the call fails.
+    ''' Counts the providers of the name being saved. It returns 0 when the call fails.
     ''' </summary>
     Public Function CheckRefProvName() As Long
 
@@ -185,7 +184,7 @@ Partial Public Class frmReferringProvider
         Dim cmdDB As SqlCommand
         Dim intUniqueRefProvId As Long
 
-        strRefProvFName = "" & Trim(txtReferringProvFName.Text)
+        strRefProvFName = "" & Trim(txtFullname.Text)
 
 
         Try

@@ -20,13 +20,13 @@ Partial Public Class frmReferringProvider
             ' any non-blank entry as an unsaved edit.
             rowVals = Me.PracticeRepositoryDataSet.Tables("ReferringProviders").Rows(0)
         Catch
-            If Trim(Me.RefProvNameTextBox.Text) <> "" Then
+            If Trim(Me.txtFullname.Text) <> "" Then
                 isDirty = True
             End If
-            If Trim(Me.RefProvCityTextBox.Text) <> "" Then
+            If Trim(Me.txtCity.Text) <> "" Then
                 isDirty = True
             End If
-            If Trim(Me.RefProvStateTextBox.Text) <> "" Then
+            If Trim(Me.txtState.Text) <> "" Then
                 isDirty = True
             End If
             ' The lookup combo and the search box are checked without Trim, so spaces alone count
@@ -99,14 +99,14 @@ Partial Public Class frmReferringProvider
         ' The active status is compared as a Boolean, with no empty-string fallback.
         ActiveStatus = rowVals("REFPROVACTIVESTATUS")
 
-        If currentrefprovname <> ("" & Me.RefProvNameTextBox.Text) Then
+        If currentrefprovname <> ("" & Me.txtFullname.Text) Then
             isDirty = True
         End If
 
-        If currentrefprovcity <> ("" & Me.RefProvCityTextBox.Text) Then
+        If currentrefprovcity <> ("" & Me.txtCity.Text) Then
             isDirty = True
         End If
-        If currentrefprovstate <> ("" & Me.RefProvStateTextBox.Text) Then
+        If currentrefprovstate <> ("" & Me.txtState.Text) Then
             isDirty = True
         End If
         If currentrefprovoid <> ("" & Me.ReferringProviderLKUPComboBox.Text) Then
@@ -149,7 +149,7 @@ Partial Public Class frmReferringProvider
             isDirty = True
         End If
 
-        If ActiveStatus <> Me.ReferringProviderActiveCheckbox.Checked Then
+        If ActiveStatus <> Me.chkIsActive.Checked Then
             isDirty = True
         End If
 
@@ -171,15 +171,15 @@ Partial Public Class frmReferringProvider
     End Sub
 
     Private Sub addReferringProv_Click(sender As System.Object, e As System.EventArgs) Handles btnOpenAddForm.Click
-        Dim wizStr As String = "You are requesting a New Referring Provider record be created for " & RefProvNameTextBox.Text & ". You will be prompted for information about this referring provider. " & vbCrLf & vbCrLf & "Hit OK to continue."
+        Dim wizStr As String = "You are requesting a New Referring Provider record be created for " & txtFullname.Text & ". You will be prompted for information about this referring provider. " & vbCrLf & vbCrLf & "Hit OK to continue."
         Dim sqlCmd As System.Data.SqlClient.SqlCommand
         Dim cRow As Integer
         ' Value of the selected entry. 0 means the placeholder, and the click then does nothing.
-        Dim adrnewrefProv As Long = CLng(CType(ReferringProviderNameComboBox.SelectedItem, Combo_Item).Item_Value)
+        Dim adrnewrefProv As Long = CLng(CType(cboProviders.SelectedItem, Combo_Item).Item_Value)
         Dim adrPrompt, tmprefprovloc As String
         Dim newRefProvLoc As String = ""
         Dim adrTitle As String = "New Referring Provider: Address"
-        adrPrompt = "Enter the address information for " & RefProvNameTextBox.Text & "."
+        adrPrompt = "Enter the address information for " & txtFullname.Text & "."
         cRow = 0
 
         If adrnewrefProv = 0 Then
@@ -224,7 +224,7 @@ Partial Public Class frmReferringProvider
             Call LoadAdrForProvider(adrTitle, adrPrompt, adrnewrefProv)
 
             Call LoadReferringProvidersToDropdown()
-            ReferringProviderNameComboBox.SelectedIndex = 0
+            cboProviders.SelectedIndex = 0
             ' The main form's text is saved before its items are cleared, so it can be put back
             ' afterwards.
             tmprefprovloc = "" & My.Forms.frmMain.ipReferringProviderDoctorComboBox.Text
@@ -248,17 +248,17 @@ Partial Public Class frmReferringProvider
 
     End Sub
 
-    Private Sub RefProvNameTextBox_Leave(sender As Object, e As EventArgs) Handles RefProvNameTextBox.Leave
+    Private Sub RefProvNameTextBox_Leave(sender As Object, e As EventArgs) Handles txtFullname.Leave
         ' Prefixing "" gives the box an empty string if Field.Parse returns Nothing.
-        RefProvNameTextBox.Text = "" & NullIfEmpty(RefProvNameTextBox.Text)
+        txtFullname.Text = "" & NullIfEmpty(txtFullname.Text)
     End Sub
 
-    Private Sub RefProvCityTextBox_Leave(sender As Object, e As EventArgs) Handles RefProvCityTextBox.Leave
-        RefProvCityTextBox.Text = "" & NullIfEmpty(RefProvCityTextBox.Text)
+    Private Sub RefProvCityTextBox_Leave(sender As Object, e As EventArgs) Handles txtCity.Leave
+        txtCity.Text = "" & NullIfEmpty(txtCity.Text)
     End Sub
 
-    Private Sub RefProvStateTextBox_Leave(sender As Object, e As EventArgs) Handles RefProvStateTextBox.Leave
-        RefProvStateTextBox.Text = "" & NullIfEmpty(RefProvStateTextBox.Text)
+    Private Sub RefProvStateTextBox_Leave(sender As Object, e As EventArgs) Handles txtState.Leave
+        txtState.Text = "" & NullIfEmpty(txtState.Text)
     End Sub
 
     Private Sub TextBoxExt5_Leave(sender As Object, e As EventArgs) Handles TextBoxExt5.Leave
@@ -347,7 +347,7 @@ Partial Public Class frmReferringProvider
     ''' Ticks the active box while an additional provider is being added.
     ''' </summary>
     Private Sub CheckBoxSet(ByVal checkName As String, ByVal itemID As Integer)
-        ReferringProviderActiveCheckbox.Checked = (itemID <> 0)
+        chkIsActive.Checked = (itemID <> 0)
     End Sub
 
     ''' <summary>

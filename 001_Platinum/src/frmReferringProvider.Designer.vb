@@ -48,51 +48,19 @@ Partial Class frmReferringProvider
         Me.btnGoToMailAddress = New System.Windows.Forms.Button
         Me.txtGPI = New System.Windows.Forms.TextBox
         Me.btnOpenAddForm = New DevExpress.XtraEditors.SimpleButton
-        Me.RefProvNameTextBox = New System.Windows.Forms.TextBox()
-        Me.RefProvCityTextBox = New System.Windows.Forms.TextBox()
-        Me.RefProvStateTextBox = New System.Windows.Forms.TextBox()
         Me.TextBoxExt5 = New System.Windows.Forms.TextBox()
         Me.TextBoxExt6 = New System.Windows.Forms.TextBox()
         Me.TextBoxExt7 = New System.Windows.Forms.TextBox()
         Me.TextBoxExt11 = New System.Windows.Forms.TextBox()
         Me.TextBoxExt14 = New System.Windows.Forms.TextBox()
         Me.ReferringProviderSearchTextBox = New System.Windows.Forms.TextBox()
-        Me.txtBusinessCode = New System.Windows.Forms.TextBox()
-        Me.cmdImportReferee = New System.Windows.Forms.Button()
-        Me.txtProviderAddress1 = New System.Windows.Forms.TextBox()
-        Me.txtEmailAddress = New System.Windows.Forms.TextBox()
         Me.chkIsActive = New System.Windows.Forms.CheckBox()
-        Me.cboProviderCity = New System.Windows.Forms.ComboBox()
         Me.txtProviderTitle = New System.Windows.Forms.TextBox()
         Me.txtProviderCredentials = New System.Windows.Forms.TextBox()
         Me.cboProviders = New System.Windows.Forms.ComboBox()
-        Me.txtProviderAddress2 = New System.Windows.Forms.TextBox()
-        Me.mtxtProviderPhone = New System.Windows.Forms.MaskedTextBox()
-        Me.mtxtProviderFax = New System.Windows.Forms.MaskedTextBox()
-        Me.mtxtProviderCell = New System.Windows.Forms.MaskedTextBox()
         Me.mtxtProviderPager = New System.Windows.Forms.MaskedTextBox()
-        Me.mtxtProviderOther = New System.Windows.Forms.MaskedTextBox()
         Me.txtDEA = New System.Windows.Forms.TextBox()
-        Me.txtUniqueRefProvID = New System.Windows.Forms.TextBox()
-        Me.txtOtherAddress = New System.Windows.Forms.TextBox()
-        Me.chkActive = New System.Windows.Forms.CheckBox()
-        Me.cmbTitle = New System.Windows.Forms.ComboBox()
-        Me.txtReferringProvFName = New System.Windows.Forms.TextBox()
-        Me.txtReferringProvMName = New System.Windows.Forms.TextBox()
-        Me.txtReferringProvLName = New System.Windows.Forms.TextBox()
-        Me.cmbReferringSignature = New System.Windows.Forms.ComboBox()
-        Me.txtReferringTitle = New System.Windows.Forms.TextBox()
-        Me.mskReferringHomePhone = New System.Windows.Forms.MaskedTextBox()
-        Me.mskReferringMobile = New System.Windows.Forms.MaskedTextBox()
-        Me.mskReferringOffice = New System.Windows.Forms.MaskedTextBox()
-        Me.mskReferringFax = New System.Windows.Forms.MaskedTextBox()
-        Me.mskReferringNPI = New System.Windows.Forms.MaskedTextBox()
-        Me.txtAddress = New System.Windows.Forms.TextBox()
-        Me.er = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.txtProviderName = New System.Windows.Forms.TextBox()
         Me.txtNPI = New System.Windows.Forms.TextBox()
-        Me.txtZipCode = New System.Windows.Forms.TextBox()
-        Me.ReferringProviderNameComboBox = New System.Windows.Forms.ComboBox()
         Me.ReferringProviderLKUPComboBox = New System.Windows.Forms.ComboBox()
         Me.ReferringProviderOnReferralTextBox = New System.Windows.Forms.TextBox()
         Me.TextBoxExt8 = New System.Windows.Forms.TextBox()
@@ -100,7 +68,6 @@ Partial Class frmReferringProvider
         Me.TextBoxExt10 = New System.Windows.Forms.TextBox()
         Me.TextBoxExt12 = New System.Windows.Forms.TextBox()
         Me.TextBoxExt13 = New System.Windows.Forms.TextBox()
-        Me.ReferringProviderActiveCheckbox = New System.Windows.Forms.CheckBox()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -563,7 +530,6 @@ Partial Class frmReferringProvider
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(512, 386)
-        Me.AutoScroll = True
         Me.Controls.Add(Me.btnOpenAddForm)
         Me.Controls.Add(Me.txtGPI)
         Me.Controls.Add(Me.btnGoToMailAddress)
@@ -609,317 +575,126 @@ Partial Class frmReferringProvider
         Me.Text = A.cd671dbd84d95aafa0006cf54b7f6c778.C493182bd664b80d52e6bd152a35f9b22(208942)
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         '
-        'RefProvNameTextBox
-        '
-        Me.RefProvNameTextBox.Location = New System.Drawing.Point(8, 394)
-        Me.RefProvNameTextBox.Name = "RefProvNameTextBox"
-        '
-        'RefProvCityTextBox
-        '
-        Me.RefProvCityTextBox.Location = New System.Drawing.Point(116, 394)
-        Me.RefProvCityTextBox.Name = "RefProvCityTextBox"
-        '
-        'RefProvStateTextBox
-        '
-        Me.RefProvStateTextBox.Location = New System.Drawing.Point(224, 394)
-        Me.RefProvStateTextBox.Name = "RefProvStateTextBox"
-        '
         'TextBoxExt5
         '
-        Me.TextBoxExt5.Location = New System.Drawing.Point(332, 394)
+        Me.TextBoxExt5.Location = New System.Drawing.Point(285, 205)
         Me.TextBoxExt5.Name = "TextBoxExt5"
         '
         'TextBoxExt6
         '
-        Me.TextBoxExt6.Location = New System.Drawing.Point(440, 394)
+        Me.TextBoxExt6.Location = New System.Drawing.Point(390, 205)
         Me.TextBoxExt6.Name = "TextBoxExt6"
         '
         'TextBoxExt7
         '
-        Me.TextBoxExt7.Location = New System.Drawing.Point(548, 394)
+        Me.TextBoxExt7.Location = New System.Drawing.Point(285, 228)
         Me.TextBoxExt7.Name = "TextBoxExt7"
         '
         'TextBoxExt11
         '
-        Me.TextBoxExt11.Location = New System.Drawing.Point(8, 420)
+        Me.TextBoxExt11.Location = New System.Drawing.Point(390, 228)
         Me.TextBoxExt11.Name = "TextBoxExt11"
         '
         'TextBoxExt14
         '
-        Me.TextBoxExt14.Location = New System.Drawing.Point(116, 420)
+        Me.TextBoxExt14.Location = New System.Drawing.Point(201, 349)
+        Me.TextBoxExt14.Size = New System.Drawing.Size(80, 20)
         Me.TextBoxExt14.Name = "TextBoxExt14"
         '
         'ReferringProviderSearchTextBox
         '
-        Me.ReferringProviderSearchTextBox.Location = New System.Drawing.Point(224, 420)
+        Me.ReferringProviderSearchTextBox.Location = New System.Drawing.Point(415, 90)
+        Me.ReferringProviderSearchTextBox.Size = New System.Drawing.Size(75, 20)
         Me.ReferringProviderSearchTextBox.Name = "ReferringProviderSearchTextBox"
-        '
-        'txtBusinessCode
-        '
-        Me.txtBusinessCode.Location = New System.Drawing.Point(332, 420)
-        Me.txtBusinessCode.Name = "txtBusinessCode"
-        '
-        'cmdImportReferee
-        '
-        Me.cmdImportReferee.Location = New System.Drawing.Point(440, 420)
-        Me.cmdImportReferee.Name = "cmdImportReferee"
-        Me.cmdImportReferee.Text = "ImportReferee"
-        Me.Controls.Add(Me.RefProvNameTextBox)
-        Me.Controls.Add(Me.RefProvCityTextBox)
-        Me.Controls.Add(Me.RefProvStateTextBox)
         Me.Controls.Add(Me.TextBoxExt5)
         Me.Controls.Add(Me.TextBoxExt6)
         Me.Controls.Add(Me.TextBoxExt7)
         Me.Controls.Add(Me.TextBoxExt11)
         Me.Controls.Add(Me.TextBoxExt14)
         Me.Controls.Add(Me.ReferringProviderSearchTextBox)
-        Me.Controls.Add(Me.txtBusinessCode)
-        Me.Controls.Add(Me.cmdImportReferee)
-        '
-        'txtProviderAddress1
-        '
-        Me.txtProviderAddress1.Location = New System.Drawing.Point(523, 420)
-        Me.txtProviderAddress1.Name = "txtProviderAddress1"
-        '
-        'txtEmailAddress
-        '
-        Me.txtEmailAddress.Location = New System.Drawing.Point(8, 449)
-        Me.txtEmailAddress.Name = "txtEmailAddress"
         '
         'chkIsActive
         '
-        Me.chkIsActive.Location = New System.Drawing.Point(116, 449)
+        Me.chkIsActive.Location = New System.Drawing.Point(410, 22)
+        Me.chkIsActive.Size = New System.Drawing.Size(80, 21)
         Me.chkIsActive.Name = "chkIsActive"
         Me.chkIsActive.Text = "IsActive"
         '
-        'cboProviderCity
-        '
-        Me.cboProviderCity.Location = New System.Drawing.Point(228, 449)
-        Me.cboProviderCity.Name = "cboProviderCity"
-        '
         'txtProviderTitle
         '
-        Me.txtProviderTitle.Location = New System.Drawing.Point(357, 449)
+        Me.txtProviderTitle.Location = New System.Drawing.Point(74, 46)
         Me.txtProviderTitle.Name = "txtProviderTitle"
         '
         'txtProviderCredentials
         '
-        Me.txtProviderCredentials.Location = New System.Drawing.Point(465, 449)
+        Me.txtProviderCredentials.Location = New System.Drawing.Point(177, 46)
         Me.txtProviderCredentials.Name = "txtProviderCredentials"
         '
         'cboProviders
         '
-        Me.cboProviders.Location = New System.Drawing.Point(8, 479)
+        Me.cboProviders.Location = New System.Drawing.Point(285, 22)
         Me.cboProviders.Name = "cboProviders"
-        '
-        'txtProviderAddress2
-        '
-        Me.txtProviderAddress2.Location = New System.Drawing.Point(137, 479)
-        Me.txtProviderAddress2.Name = "txtProviderAddress2"
-        '
-        'mtxtProviderPhone
-        '
-        Me.mtxtProviderPhone.Location = New System.Drawing.Point(245, 479)
-        Me.mtxtProviderPhone.Name = "mtxtProviderPhone"
-        '
-        'mtxtProviderFax
-        '
-        Me.mtxtProviderFax.Location = New System.Drawing.Point(353, 479)
-        Me.mtxtProviderFax.Name = "mtxtProviderFax"
-        '
-        'mtxtProviderCell
-        '
-        Me.mtxtProviderCell.Location = New System.Drawing.Point(461, 479)
-        Me.mtxtProviderCell.Name = "mtxtProviderCell"
         '
         'mtxtProviderPager
         '
-        Me.mtxtProviderPager.Location = New System.Drawing.Point(8, 506)
+        Me.mtxtProviderPager.Location = New System.Drawing.Point(415, 68)
+        Me.mtxtProviderPager.Size = New System.Drawing.Size(75, 20)
         Me.mtxtProviderPager.Name = "mtxtProviderPager"
-        '
-        'mtxtProviderOther
-        '
-        Me.mtxtProviderOther.Location = New System.Drawing.Point(116, 506)
-        Me.mtxtProviderOther.Name = "mtxtProviderOther"
         '
         'txtDEA
         '
-        Me.txtDEA.Location = New System.Drawing.Point(224, 506)
+        Me.txtDEA.Location = New System.Drawing.Point(284, 46)
         Me.txtDEA.Name = "txtDEA"
-        '
-        'txtUniqueRefProvID
-        '
-        Me.txtUniqueRefProvID.Location = New System.Drawing.Point(332, 506)
-        Me.txtUniqueRefProvID.Name = "txtUniqueRefProvID"
-        '
-        'txtOtherAddress
-        '
-        Me.txtOtherAddress.Location = New System.Drawing.Point(440, 506)
-        Me.txtOtherAddress.Name = "txtOtherAddress"
-        '
-        'chkActive
-        '
-        Me.chkActive.Location = New System.Drawing.Point(548, 506)
-        Me.chkActive.Name = "chkActive"
-        Me.chkActive.Text = "Active"
-        '
-        'cmbTitle
-        '
-        Me.cmbTitle.Location = New System.Drawing.Point(8, 536)
-        Me.cmbTitle.Name = "cmbTitle"
-        '
-        'txtReferringProvFName
-        '
-        Me.txtReferringProvFName.Location = New System.Drawing.Point(137, 536)
-        Me.txtReferringProvFName.Name = "txtReferringProvFName"
-        '
-        'txtReferringProvMName
-        '
-        Me.txtReferringProvMName.Location = New System.Drawing.Point(245, 536)
-        Me.txtReferringProvMName.Name = "txtReferringProvMName"
-        '
-        'txtReferringProvLName
-        '
-        Me.txtReferringProvLName.Location = New System.Drawing.Point(353, 536)
-        Me.txtReferringProvLName.Name = "txtReferringProvLName"
-        '
-        'cmbReferringSignature
-        '
-        Me.cmbReferringSignature.Location = New System.Drawing.Point(461, 536)
-        Me.cmbReferringSignature.Name = "cmbReferringSignature"
-        '
-        'txtReferringTitle
-        '
-        Me.txtReferringTitle.Location = New System.Drawing.Point(8, 563)
-        Me.txtReferringTitle.Name = "txtReferringTitle"
-        '
-        'mskReferringHomePhone
-        '
-        Me.mskReferringHomePhone.Location = New System.Drawing.Point(116, 563)
-        Me.mskReferringHomePhone.Name = "mskReferringHomePhone"
-        '
-        'mskReferringMobile
-        '
-        Me.mskReferringMobile.Location = New System.Drawing.Point(224, 563)
-        Me.mskReferringMobile.Name = "mskReferringMobile"
-        '
-        'mskReferringOffice
-        '
-        Me.mskReferringOffice.Location = New System.Drawing.Point(332, 563)
-        Me.mskReferringOffice.Name = "mskReferringOffice"
-        '
-        'mskReferringFax
-        '
-        Me.mskReferringFax.Location = New System.Drawing.Point(440, 563)
-        Me.mskReferringFax.Name = "mskReferringFax"
-        '
-        'mskReferringNPI
-        '
-        Me.mskReferringNPI.Location = New System.Drawing.Point(548, 563)
-        Me.mskReferringNPI.Name = "mskReferringNPI"
-        '
-        'txtAddress
-        '
-        Me.txtAddress.Location = New System.Drawing.Point(8, 589)
-        Me.txtAddress.Name = "txtAddress"
-        '
-        'er
-        '
-        Me.er.ContainerControl = Me
-        '
-        'txtProviderName
-        '
-        Me.txtProviderName.Location = New System.Drawing.Point(116, 589)
-        Me.txtProviderName.Name = "txtProviderName"
         '
         'txtNPI
         '
-        Me.txtNPI.Location = New System.Drawing.Point(224, 589)
+        Me.txtNPI.Location = New System.Drawing.Point(390, 46)
         Me.txtNPI.Name = "txtNPI"
-        '
-        'txtZipCode
-        '
-        Me.txtZipCode.Location = New System.Drawing.Point(332, 589)
-        Me.txtZipCode.Name = "txtZipCode"
-        '
-        'ReferringProviderNameComboBox
-        '
-        Me.ReferringProviderNameComboBox.Location = New System.Drawing.Point(440, 589)
-        Me.ReferringProviderNameComboBox.Name = "ReferringProviderNameComboBox"
         '
         'ReferringProviderLKUPComboBox
         '
-        Me.ReferringProviderLKUPComboBox.Location = New System.Drawing.Point(8, 616)
+        Me.ReferringProviderLKUPComboBox.Location = New System.Drawing.Point(415, 135)
+        Me.ReferringProviderLKUPComboBox.Size = New System.Drawing.Size(75, 21)
         Me.ReferringProviderLKUPComboBox.Name = "ReferringProviderLKUPComboBox"
         '
         'ReferringProviderOnReferralTextBox
         '
-        Me.ReferringProviderOnReferralTextBox.Location = New System.Drawing.Point(137, 616)
+        Me.ReferringProviderOnReferralTextBox.Location = New System.Drawing.Point(415, 157)
+        Me.ReferringProviderOnReferralTextBox.Size = New System.Drawing.Size(75, 20)
         Me.ReferringProviderOnReferralTextBox.Name = "ReferringProviderOnReferralTextBox"
         '
         'TextBoxExt8
         '
-        Me.TextBoxExt8.Location = New System.Drawing.Point(245, 616)
+        Me.TextBoxExt8.Location = New System.Drawing.Point(74, 0)
         Me.TextBoxExt8.Name = "TextBoxExt8"
         '
         'TextBoxExt9
         '
-        Me.TextBoxExt9.Location = New System.Drawing.Point(353, 616)
+        Me.TextBoxExt9.Location = New System.Drawing.Point(177, 0)
         Me.TextBoxExt9.Name = "TextBoxExt9"
         '
         'TextBoxExt10
         '
-        Me.TextBoxExt10.Location = New System.Drawing.Point(461, 616)
+        Me.TextBoxExt10.Location = New System.Drawing.Point(284, 0)
         Me.TextBoxExt10.Name = "TextBoxExt10"
         '
         'TextBoxExt12
         '
-        Me.TextBoxExt12.Location = New System.Drawing.Point(8, 643)
+        Me.TextBoxExt12.Location = New System.Drawing.Point(390, 0)
         Me.TextBoxExt12.Name = "TextBoxExt12"
         '
         'TextBoxExt13
         '
-        Me.TextBoxExt13.Location = New System.Drawing.Point(116, 643)
+        Me.TextBoxExt13.Location = New System.Drawing.Point(137, 178)
+        Me.TextBoxExt13.Size = New System.Drawing.Size(63, 20)
         Me.TextBoxExt13.Name = "TextBoxExt13"
-        '
-        'ReferringProviderActiveCheckbox
-        '
-        Me.ReferringProviderActiveCheckbox.Location = New System.Drawing.Point(224, 643)
-        Me.ReferringProviderActiveCheckbox.Name = "ReferringProviderActiveCheckbox"
-        Me.ReferringProviderActiveCheckbox.Text = "ReferringProviderActiveCheckbox"
-        Me.Controls.Add(Me.txtProviderAddress1)
-        Me.Controls.Add(Me.txtEmailAddress)
         Me.Controls.Add(Me.chkIsActive)
-        Me.Controls.Add(Me.cboProviderCity)
         Me.Controls.Add(Me.txtProviderTitle)
         Me.Controls.Add(Me.txtProviderCredentials)
         Me.Controls.Add(Me.cboProviders)
-        Me.Controls.Add(Me.txtProviderAddress2)
-        Me.Controls.Add(Me.mtxtProviderPhone)
-        Me.Controls.Add(Me.mtxtProviderFax)
-        Me.Controls.Add(Me.mtxtProviderCell)
         Me.Controls.Add(Me.mtxtProviderPager)
-        Me.Controls.Add(Me.mtxtProviderOther)
         Me.Controls.Add(Me.txtDEA)
-        Me.Controls.Add(Me.txtUniqueRefProvID)
-        Me.Controls.Add(Me.txtOtherAddress)
-        Me.Controls.Add(Me.chkActive)
-        Me.Controls.Add(Me.cmbTitle)
-        Me.Controls.Add(Me.txtReferringProvFName)
-        Me.Controls.Add(Me.txtReferringProvMName)
-        Me.Controls.Add(Me.txtReferringProvLName)
-        Me.Controls.Add(Me.cmbReferringSignature)
-        Me.Controls.Add(Me.txtReferringTitle)
-        Me.Controls.Add(Me.mskReferringHomePhone)
-        Me.Controls.Add(Me.mskReferringMobile)
-        Me.Controls.Add(Me.mskReferringOffice)
-        Me.Controls.Add(Me.mskReferringFax)
-        Me.Controls.Add(Me.mskReferringNPI)
-        Me.Controls.Add(Me.txtAddress)
-        Me.Controls.Add(Me.txtProviderName)
         Me.Controls.Add(Me.txtNPI)
-        Me.Controls.Add(Me.txtZipCode)
-        Me.Controls.Add(Me.ReferringProviderNameComboBox)
         Me.Controls.Add(Me.ReferringProviderLKUPComboBox)
         Me.Controls.Add(Me.ReferringProviderOnReferralTextBox)
         Me.Controls.Add(Me.TextBoxExt8)
@@ -927,7 +702,6 @@ Partial Class frmReferringProvider
         Me.Controls.Add(Me.TextBoxExt10)
         Me.Controls.Add(Me.TextBoxExt12)
         Me.Controls.Add(Me.TextBoxExt13)
-        Me.Controls.Add(Me.ReferringProviderActiveCheckbox)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -957,9 +731,6 @@ Partial Class frmReferringProvider
     Friend WithEvents btnGoToMailAddress As System.Windows.Forms.Button
     Friend WithEvents txtGPI As System.Windows.Forms.TextBox
     Friend WithEvents btnOpenAddForm As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents RefProvNameTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents RefProvCityTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents RefProvStateTextBox As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxExt5 As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxExt6 As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxExt7 As System.Windows.Forms.TextBox
@@ -968,7 +739,6 @@ Partial Class frmReferringProvider
     Friend WithEvents ReferringProviderSearchTextBox As System.Windows.Forms.TextBox
     Friend WithEvents txtBusinessCode As System.Windows.Forms.TextBox
     Friend WithEvents cmdImportReferee As System.Windows.Forms.Button
-    Friend WithEvents ReferringProviderNameComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ReferringProviderLKUPComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ReferringProviderOnReferralTextBox As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxExt8 As System.Windows.Forms.TextBox
@@ -976,5 +746,4 @@ Partial Class frmReferringProvider
     Friend WithEvents TextBoxExt10 As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxExt12 As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxExt13 As System.Windows.Forms.TextBox
-    Friend WithEvents ReferringProviderActiveCheckbox As System.Windows.Forms.CheckBox
 End Class

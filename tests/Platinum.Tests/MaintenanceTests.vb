@@ -52,9 +52,7 @@ Public Class MaintenanceTests
             Run(f, AddressOf f.Show)
             f.cboProviders.Items.Add(New Combo_Item(0, ""))
             f.cboProviders.SelectedIndex = 0
-            f.cmbReferringSignature.Items.Add(New Combo_Item(0, ""))
-            f.cmbReferringSignature.SelectedIndex = 0
-            f.txtProviderName.Text = "Kay Mills"
+            f.txtFullname.Text = "Kay Mills"
             Run(f, AddressOf f.Button3.PerformClick)
         End Using
         Assert.Equal("Mills", Scalar("SELECT ReferringProvLName FROM tblReferringProvider WHERE ReferringProvFName = 'Kay'"))

@@ -99,9 +99,9 @@ Public Class PatientInsuranceTests
         Dim main = MainWithPatient()
         Answered(Sub() main.bbReferringResources.PerformClick())
         Dim f = Global.Platinum.My.MyProject.Forms.frmReferringProvider
-        f.txtProviderName.Text = "Ann Lee"
-        f.txtProviderAddress1.Text = "1 Oak St"
-        f.txtEmailAddress.Text = "ann@lee.test"
+        f.txtFullname.Text = "Ann Lee"
+        f.txtAddress1.Text = "1 Oak St"
+        f.txtEmail.Text = "ann@lee.test"
         f.txtProviderTitle.Text = "Dr"
         Answered(Sub() f.Button3.PerformClick())
         Answered(Sub() f.Close(), "No")
@@ -109,7 +109,7 @@ Public Class PatientInsuranceTests
         f = Global.Platinum.My.MyProject.Forms.frmReferringProvider
         Dim id = CInt(Sql("SELECT ReferringProviderID FROM tblReferringProvider WHERE ReferringProvLName = 'Lee'"))
         f.cboProviders.SelectedIndex = f.cboProviders.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
-        Assert.Equal("Ann Lee/Dr/1 Oak St/ann@lee.test", String.Join("/", f.txtProviderName.Text, f.txtProviderTitle.Text, f.txtProviderAddress1.Text, f.txtEmailAddress.Text))
+        Assert.Equal("Ann Lee/Dr/1 Oak St/ann@lee.test", String.Join("/", f.txtFullname.Text, f.txtProviderTitle.Text, f.txtAddress1.Text, f.txtEmail.Text))
         Dim shown = Answered(Sub() f.Button3.PerformClick())
         Answered(Sub() f.Close(), "No")
         Assert.Empty(shown) ' no "Provider Name is required"

@@ -110,7 +110,7 @@ Public Class PatientJobTests
         Assert.Equal(0, f.cboProviders.SelectedIndex)
         Assert.NotEmpty(Answered(Sub() f.Button3.PerformClick())) ' "Provider Name is required"
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider")))
-        f.txtProviderName.Text = "Ann Lee"
+        f.txtFullname.Text = "Ann Lee"
         Answered(Sub() f.Button3.PerformClick())
         f.Hide()
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider WHERE ReferringProvFName = 'Ann' AND ReferringProvLName = 'Lee'")))

@@ -24,20 +24,20 @@ Public Class ReferringZipPlanTests
         Dim main = MainWithPatient()
         Dim f = Picked(main, "Tab Here to add new referring provider.")
         For Each name In {"Ann Lee", "Bo Orr"}
-            f.txtProviderName.Text = name
+            f.txtFullname.Text = name
             Assert.Empty(Answered(Sub() f.Button3.PerformClick()))
         Next
         Answered(Sub() f.Close(), "No")
         f = Picked(main, "Bo Orr")
-        f.txtProviderAddress1.Text = "2 Elm St"
-        f.txtEmailAddress.Text = "bo@orr.test"
+        f.txtAddress1.Text = "2 Elm St"
+        f.txtEmail.Text = "bo@orr.test"
         Assert.Empty(Answered(Sub() f.Button3.PerformClick()))
         Answered(Sub() f.Close(), "No")
         f = Picked(main, "Bo Orr")
-        Dim shown = String.Join("/", f.txtProviderName.Text, f.txtProviderAddress1.Text, f.txtEmailAddress.Text)
+        Dim shown = String.Join("/", f.txtFullname.Text, f.txtAddress1.Text, f.txtEmail.Text)
         Answered(Sub() f.Close(), "No")
         f = Picked(main, "Ann Lee")
-        Dim other = String.Join("/", f.txtProviderName.Text, f.txtProviderAddress1.Text, f.txtEmailAddress.Text)
+        Dim other = String.Join("/", f.txtFullname.Text, f.txtAddress1.Text, f.txtEmail.Text)
         Answered(Sub() f.Close(), "No")
         Assert.Equal("Bo Orr/2 Elm St/bo@orr.test", shown)
         Assert.Equal("Ann Lee//", other)
