@@ -44,10 +44,10 @@ Public Class PatientInsuranceTests
         Dim shown = Answered(Sub() main.btnMailingAddr.PerformClick())
         main.Hide()
         Dim f = Global.Platinum.My.MyProject.Forms.frmMailingAddress
-        f.Hide()
+        Dim fields = String.Join("/", f.txtAddress1.Text, f.txtAddress2.Text, f.cboPatientCity.Text, f.txtPatientState.Text, f.txtZipCode.Text, f.txtEmail.Text)
+        Answered(Sub() f.Close(), "No")
         Assert.Empty(shown)
-        Assert.Equal("PO Box 9/Unit 2/Salem/OR/97301/tom@home.test",
-                     String.Join("/", f.txtAddress1.Text, f.txtAddress2.Text, f.cboPatientCity.Text, f.txtPatientState.Text, f.txtZipCode.Text, f.txtEmail.Text))
+        Assert.Equal("PO Box 9/Unit 2/Salem/OR/97301/tom@home.test", fields)
         f.Close()
     End Sub
 

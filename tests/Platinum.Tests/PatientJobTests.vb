@@ -112,7 +112,7 @@ Public Class PatientJobTests
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider")))
         f.txtFullname.Text = "Ann Lee"
         Answered(Sub() f.Button3.PerformClick())
-        f.Hide()
+        Answered(Sub() f.Close(), "No") ' closed as a user does, so the next opening loads afresh
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider WHERE ReferringProvFName = 'Ann' AND ReferringProvLName = 'Lee'")))
         Assert.Contains(main.cboReferringProvider1.Items.Cast(Of Combo_Item), Function(c) c.Item_Text = "Ann Lee")
     End Sub
@@ -127,8 +127,9 @@ Public Class PatientJobTests
         Dim f = Global.Platinum.My.MyProject.Forms.frmInsuranceCompany
         Assert.Equal(0, f.cboInsComInsType.SelectedIndex)
         f.cboInsComInsType.SelectedIndex = f.cboInsComInsType.Items.Cast(Of Combo_Item).ToList().FindIndex(Function(c) CInt(c.Item_Value) = id)
-        f.Hide()
-        Assert.Equal("Acme Health claims@acme.test 1 Main St", String.Join(" ", f.txtInsComName.Text, f.txtInsComEmail.Text, f.txtInsComAdd2.Text))
+        Dim shown = String.Join(" ", f.txtInsComName.Text, f.txtInsComEmail.Text, f.txtInsComAdd2.Text)
+        Answered(Sub() f.Close(), "No")
+        Assert.Equal("Acme Health claims@acme.test 1 Main St", shown)
     End Sub
 
     <Fact>

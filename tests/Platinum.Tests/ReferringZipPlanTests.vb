@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Issue 39 from the main window's controls: a referring provider edited after a pick, the mailing address's
+' Issues 39 and 44 from the main window's controls: a referring provider edited after a pick, a taken name refused, the mailing address's
 ' zip look-up of the zip codes entered in Tools > Zip Codes, a treatment plan row filled from the pick lists.
 Public Class ReferringZipPlanTests
     Implements IClassFixture(Of SqlServerFixture)
@@ -23,6 +23,7 @@ Public Class ReferringZipPlanTests
     Public Sub ReferringProviderEditedAfterAPickIsStoredAndShownOnReopening()
         Dim main = MainWithPatient()
         Dim f = Picked(main, "Tab Here to add new referring provider.")
+        Assert.All(f.Controls.Cast(Of Control), Sub(c) Assert.True(f.ClientRectangle.Contains(c.Bounds), c.Name)) ' none below the form
         For Each name In {"Ann Lee", "Bo Orr"}
             f.txtFullname.Text = name
             Assert.Empty(Answered(Sub() f.Button3.PerformClick()))
@@ -41,6 +42,27 @@ Public Class ReferringZipPlanTests
         Answered(Sub() f.Close(), "No")
         Assert.Equal("Bo Orr/2 Elm St/bo@orr.test", shown)
         Assert.Equal("Ann Lee//", other)
+    End Sub
+
+    <Fact>
+    Public Sub ANewProviderWithATakenNameIsRefusedAndAnEditKeepingItsNameSaves()
+        Dim main = MainWithPatient()
+        Dim f = Picked(main, "Tab Here to add new referring provider.")
+        f.txtFullname.Text = "Cy Dunn"
+        Assert.Empty(Answered(Sub() f.Button3.PerformClick()))
+        Answered(Sub() f.Close(), "No")
+        f = Picked(main, "Tab Here to add new referring provider.")
+        f.txtFullname.Text = "Cy Dunn"
+        Dim refused = Answered(Sub() f.Button3.PerformClick())
+        Answered(Sub() f.Close(), "No")
+        f = Picked(main, "Cy Dunn")
+        f.txtEmail.Text = "cy@dunn.test"
+        Dim kept = Answered(Sub() f.Button3.PerformClick())
+        Answered(Sub() f.Close(), "No")
+        Assert.Equal({"This name already exists in the database!"}, refused)
+        Assert.Empty(kept)
+        Assert.Equal("cy@dunn.test", Sql("SELECT ReferringEmail FROM tblReferringProvider WHERE ReferringProvLName = 'Dunn'"))
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblReferringProvider WHERE ReferringProvLName = 'Dunn'")))
     End Sub
 
     <Fact>
