@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports System.Data.SqlClient
@@ -19,7 +18,7 @@ Public Class DocumentMailJobTests
         listener = New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         port = CType(listener.LocalEndpoint, IPEndPoint).Port
-        Return CType(GetType(SmtpTests).GetMethod("Receive", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {listener}), Task(Of String))
+        Return SmtpTests.Receive(listener)
     End Function
 
     ' A patient's appointment tomorrow, on the main window's calendar and selected as by a click on it.

@@ -17,7 +17,7 @@ Public Class EmailJobTests
         Dim appt = CInt(Sql("INSERT INTO Appointments (StartDate, PatientId, ResourceID) VALUES (@p0, @p1, 0); SELECT SCOPE_IDENTITY()", Today.AddHours(9), p))
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
-        Dim received = CType(GetType(SmtpTests).GetMethod("Receive", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {listener}), Task(Of String))
+        Dim received = SmtpTests.Receive(listener)
 
         Dim f As New Platinum.frmEmail
         Answered(Sub() f.Show())

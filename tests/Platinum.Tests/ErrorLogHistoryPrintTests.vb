@@ -1,7 +1,5 @@
 Imports System.IO
 Imports System.Net.Sockets
-Imports System.Reflection
-Imports System.Threading.Tasks
 
 ' Issue 45: the error log the start mails, a deleted visit in Appointment History, the treatment plan's print.
 Public Class ErrorLogHistoryPrintTests
@@ -26,7 +24,7 @@ Public Class ErrorLogHistoryPrintTests
         ' The next start mails the log to the error mail server setting: a listener on this machine (SmtpTests').
         Dim listener As New TcpListener(Net.IPAddress.Loopback, 0)
         listener.Start()
-        Dim received = CType(GetType(SmtpTests).GetMethod("Receive", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, {listener}), Task(Of String))
+        Dim received = SmtpTests.Receive(listener)
         Global.Platinum.My.Settings.ErrorMailServer = "127.0.0.1"
         Global.Platinum.My.Settings.ErrorMailPort = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
         MainWithPatient()

@@ -6,7 +6,7 @@ Imports System.Threading.Tasks
 Public Class SmtpTests
 
     ' A one-message SMTP server on 127.0.0.1: answers every command and hands back all it was sent.
-    Private Shared Function Receive(listener As TcpListener) As Task(Of String)
+    Friend Shared Function Receive(listener As TcpListener) As Task(Of String)
         Return Task.Run(Function()
                             Using client = listener.AcceptTcpClient(), stream = client.GetStream()
                                 Dim reader As New StreamReader(stream)
