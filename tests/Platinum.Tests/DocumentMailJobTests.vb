@@ -1,7 +1,4 @@
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Threading.Tasks
 Imports System.Windows.Forms
 Imports System.Data.SqlClient
 
@@ -12,14 +9,6 @@ Public Class DocumentMailJobTests
     Public Sub New(fixture As SqlServerFixture)
         UseDatabase(fixture)
     End Sub
-
-    ' A one-message SMTP listener on 127.0.0.1 (SmtpTests') and its port.
-    Private Shared Function Listen(ByRef port As Integer, ByRef listener As TcpListener) As Task(Of String)
-        listener = New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        port = CType(listener.LocalEndpoint, IPEndPoint).Port
-        Return SmtpTests.Receive(listener)
-    End Function
 
     ' A patient's appointment tomorrow, on the main window's calendar and selected as by a click on it.
     Private Shared Function Booked(main As Platinum.frmMain, patientId As Integer) As Integer
@@ -130,25 +119,6 @@ Public Class DocumentMailJobTests
         Assert.False(f.cboPatient.Enabled)
         Assert.StartsWith("Hart, Cy", f.cboPatient.Text)
         f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ErrorLogIsMailedAtStartToTheServerTheSettingsName()
-        Dim port As Integer, listener As TcpListener = Nothing
-        Dim received = Listen(port, listener)
-        ' The practice's mail server for the error log, as the user sets it: this machine's listener.
-        Global.Platinum.My.Settings.ErrorMailServer = "127.0.0.1"
-        Global.Platinum.My.Settings.ErrorMailPort = port
-        File.WriteAllText("PlatinumErrorLog.txt", "an error")
-        ' The main window's start needs the practice's location (the Locations job writes it).
-        Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
-        MainWithPatient()
-        Assert.True(received.Wait(10000))
-        Dim seen = received.Result
-        listener.Stop()
-        Assert.Contains("Subject: Error log from customer", seen)
-        Assert.Contains("PlatinumErrorLog.txt", seen)
-        Assert.False(File.Exists("PlatinumErrorLog.txt"))
     End Sub
 
     <Fact>

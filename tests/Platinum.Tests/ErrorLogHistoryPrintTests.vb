@@ -25,11 +25,17 @@ Public Class ErrorLogHistoryPrintTests
         Dim listener As New TcpListener(Net.IPAddress.Loopback, 0)
         listener.Start()
         Dim received = SmtpTests.Receive(listener)
-        Global.Platinum.My.Settings.ErrorMailServer = "127.0.0.1"
-        Global.Platinum.My.Settings.ErrorMailPort = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
-        MainWithPatient()
-        Assert.True(received.Wait(10000))
-        listener.Stop()
+        Dim settings = Global.Platinum.My.MySettings.Default
+        settings.ErrorMailServer = "127.0.0.1"
+        settings.ErrorMailPort = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        Try
+            MainWithPatient()
+            Assert.True(received.Wait(10000))
+        Finally
+            ' Every later start mails the log there: the setting goes back to the default port, where nothing listens.
+            settings.ErrorMailPort = CInt(settings.Properties("ErrorMailPort").DefaultValue)
+            listener.Stop()
+        End Try
         Assert.Contains("Error log from customer", received.Result)
         Assert.Contains("name=PlatinumErrorLog.txt", received.Result)
         Assert.False(File.Exists("PlatinumErrorLog.txt"))
