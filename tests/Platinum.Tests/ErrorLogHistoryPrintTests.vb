@@ -62,17 +62,8 @@ Public Class ErrorLogHistoryPrintTests
 
     <Fact>
     Public Sub TreatmentPlanPrintListsOnlyTheTypedRows()
-        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
-        Answered(Sub() main.Show())
-        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
-        Answered(Sub() main.btnTreatmentPlan.PerformClick())
-        main.Hide()
-        Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
-        ' A row typed into the plan grid's new-row line, as ReferringZipPlanTests types one.
-        plan.gridTreatment.CurrentCell = plan.gridTreatment.Rows(0).Cells("colStartDate")
-        plan.gridTreatment.BeginEdit(True)
-        plan.gridTreatment.EditingControl.Text = "5/1/2024"
-        plan.gridTreatment.EndEdit()
+        Dim plan = ReferringZipPlanTests.PlanOfNewPatient()
+        ReferringZipPlanTests.StartRow(plan)
         plan.btnNewPlan.PerformClick()
         plan.gridNotes.Rows(0).Cells(6).Value = "Scale and polish"
         plan.cboPlanNames.Text = "Sheet A"

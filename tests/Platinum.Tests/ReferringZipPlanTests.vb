@@ -19,6 +19,24 @@ Public Class ReferringZipPlanTests
         Return f
     End Function
 
+    ' The treatment plan window of a new patient, opened from the patient tab of the main window.
+    Friend Shared Function PlanOfNewPatient() As Global.Platinum.frmTreatmentPlan
+        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
+        Answered(Sub() main.Show())
+        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
+        Answered(Sub() main.btnTreatmentPlan.PerformClick())
+        main.Hide()
+        Return Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
+    End Function
+
+    ' A plan row started as a user starts one: the start date typed into the grid's new-row line.
+    Friend Shared Sub StartRow(plan As Global.Platinum.frmTreatmentPlan)
+        plan.gridTreatment.CurrentCell = plan.gridTreatment.Rows(0).Cells("colStartDate")
+        plan.gridTreatment.BeginEdit(True)
+        plan.gridTreatment.EditingControl.Text = "5/1/2024"
+        plan.gridTreatment.EndEdit()
+    End Sub
+
     <Fact>
     Public Sub ReferringProviderEditedAfterAPickIsStoredAndShownOnReopening()
         Dim main = MainWithPatient()
@@ -91,12 +109,7 @@ Public Class ReferringZipPlanTests
 
     <Fact>
     Public Sub TreatmentPlanRowTakesTreatmentDosageAndFrequencyFromThePickLists()
-        Dim main = MainWithPatient(AddPatient("Rowe", "Ann"))
-        Answered(Sub() main.Show())
-        main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
-        Answered(Sub() main.btnTreatmentPlan.PerformClick())
-        main.Hide()
-        Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
+        Dim plan = PlanOfNewPatient()
         For Each item In {"Inhaler", "Nebulizer"}
             Typed(Sub() plan.btnNewTreatment.PerformClick(), item)
         Next
@@ -106,11 +119,7 @@ Public Class ReferringZipPlanTests
         For Each item In {"Daily", "Twice daily"}
             Typed(Sub() plan.btnNewFrequency.PerformClick(), item)
         Next
-        ' A row started as a user starts one, the start date typed into the grid's new-row line; then each cell clicked and its list picked.
-        plan.gridTreatment.CurrentCell = plan.gridTreatment.Rows(0).Cells("colStartDate")
-        plan.gridTreatment.BeginEdit(True)
-        plan.gridTreatment.EditingControl.Text = "5/1/2024"
-        plan.gridTreatment.EndEdit()
+        StartRow(plan) ' then each cell clicked and its list picked
         Dim row = plan.gridTreatment.Rows(0)
         For Each pick In {(plan.colTreatmentType, plan.cmbTreatment, "Nebulizer"), (plan.colDosage, plan.cmbDosage, "20 mg"), (plan.colFrequency, plan.cmbFrequency, "Twice daily")}
             plan.gridTreatment.CurrentCell = row.Cells(pick.Item1.Index)
