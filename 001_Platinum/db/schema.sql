@@ -246,11 +246,12 @@ CREATE TABLE Users (
     User_Role nvarchar(50) NULL, User_Text nvarchar(max) NULL
 )
 GO
-CREATE TABLE usr (
-    id int NOT NULL,
-    usrnam nvarchar(50) NULL,
-    ustatus nvarchar(10) NULL
-)
+-- The users grid's deactivation (frmUsers.9.vb) updates usr: the users of userlist under their other names.
+CREATE VIEW usr AS
+SELECT idx AS id, usersName AS usrnam, CASE WHEN activestatus = 1 THEN 'act' ELSE 'inact' END AS ustatus FROM userlist
+GO
+CREATE TRIGGER trgUsrStatus ON usr INSTEAD OF UPDATE AS
+UPDATE userlist SET activestatus = 0 WHERE idx IN (SELECT id FROM inserted WHERE ustatus = 'inact')
 GO
 CREATE TABLE lUsers (
     UserId int IDENTITY(1,1) NOT NULL PRIMARY KEY,

@@ -39,7 +39,7 @@ Partial Public Class frmReferringProvider
     ''' Shows the city and state of the zip code.
     ''' </summary>
     Private Sub SelectZipForCity(ByVal txtCityBox As TextBox, ByVal txtStateBox As TextBox, ByVal zipCode As String)
-        txtCityBox.Clear()
+        txtCityBox.Clear() : txtStateBox.Text = ""
         Dim cmd As New SqlClient.SqlCommand("SELECT City, State FROM CityStateZip WHERE ZipCode = @ZipCode", gConnection)
         cmd.Parameters.AddWithValue("@ZipCode", zipCode)
         Try

@@ -261,6 +261,11 @@ Partial Public Class frmReferringProvider
         txtState.Text = "" & NullIfEmpty(txtState.Text)
     End Sub
 
+    ' The typed zip's city and state, as the load looks them up; the state box is read-only.
+    Private Sub cboZipCode_Leave(sender As Object, e As EventArgs) Handles cboZipCode.Leave
+        If Trim(cboZipCode.Text) <> "" Then SelectZipForCity(txtCity, txtState, Trim(cboZipCode.Text))
+    End Sub
+
     Private Sub TextBoxExt5_Leave(sender As Object, e As EventArgs) Handles TextBoxExt5.Leave
         TextBoxExt5.Text = "" & NullIfEmpty(TextBoxExt5.Text)
         If TextBoxExt5.Text <> "" Then

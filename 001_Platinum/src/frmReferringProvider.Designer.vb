@@ -268,7 +268,7 @@ Partial Class frmReferringProvider
         '
         Me.cboZipCode.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
         Me.cboZipCode.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
-        Me.cboZipCode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboZipCode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown
         Me.cboZipCode.Font = New System.Drawing.Font(A.cd671dbd84d95aafa0006cf54b7f6c778.C493182bd664b80d52e6bd152a35f9b22(2931), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboZipCode.FormattingEnabled = True
         Me.cboZipCode.Location = New System.Drawing.Point(74, 22)

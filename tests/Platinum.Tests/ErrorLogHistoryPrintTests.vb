@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Net.Sockets
 
-' Issue 45: the error log the start mails, a deleted visit in Appointment History, the treatment plan's print.
+' Issues 45 and 48: the error log the start mails, an error's box when the log can't be written, a deleted visit in Appointment History, the treatment plan's print.
 Public Class ErrorLogHistoryPrintTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -39,6 +39,23 @@ Public Class ErrorLogHistoryPrintTests
         Assert.Contains("Error log from customer", received.Result)
         Assert.Contains("name=PlatinumErrorLog.txt", received.Result)
         Assert.False(File.Exists("PlatinumErrorLog.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub ErrorShowsItsBoxWhenTheLogCannotBeWritten()
+        File.Delete("PlatinumErrorLog.txt")
+        Directory.CreateDirectory("PlatinumErrorLog.txt") ' a folder of the log's name: the log can't be written
+        Try
+            Dim main = MainWithPatient(AddPatient("Dunn", "Al"))
+            Answered(Sub() main.Show())
+            Answered(Sub() main.btnMailingAddr.PerformClick())
+            main.Hide()
+            Dim f = Global.Platinum.My.MyProject.Forms.frmMailingAddress
+            Assert.Equal({"Platinum Error"}, Answered(Sub() f.btnUpdate.PerformClick()))
+            f.Close()
+        Finally
+            Directory.Delete("PlatinumErrorLog.txt")
+        End Try
     End Sub
 
     <Fact>

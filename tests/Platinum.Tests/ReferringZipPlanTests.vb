@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Issues 39 and 44 from the main window's controls: a referring provider edited after a pick, a taken name refused, the mailing address's
+' Issues 39, 44 and 48 from the main window's controls: a referring provider edited after a pick, typed zips, a taken name refused, the mailing address's
 ' zip look-up of the zip codes entered in Tools > Zip Codes, a treatment plan row filled from the pick lists.
 Public Class ReferringZipPlanTests
     Implements IClassFixture(Of SqlServerFixture)
@@ -60,6 +60,31 @@ Public Class ReferringZipPlanTests
         Answered(Sub() f.Close(), "No")
         Assert.Equal("Bo Orr/2 Elm St/bo@orr.test", shown)
         Assert.Equal("Ann Lee//", other)
+    End Sub
+
+    <Fact>
+    Public Sub ReferringProvidersTypedZipsAreSavedAndAZipOfToolsZipCodesGivesItsState()
+        Dim main = MainWithPatient()
+        Answered(Sub() main.bbZipCodes.PerformClick())
+        Dim z = Global.Platinum.My.MyProject.Forms.frmZipCodes
+        Typed(Sub() z.btnAddZipCode.PerformClick(), "60601", "Chicago", "il")
+        z.Close()
+        Dim f = Picked(main, "Tab Here to add new referring provider.")
+        For Each provider In {({"Di Park", "60601"}), ({"Ed Voss", "99501"})}
+            f.txtFullname.Text = provider(0)
+            f.cboZipCode.Focus()
+            f.cboZipCode.Text = provider(1)
+            Assert.Empty(Answered(Sub() f.txtAddress1.Focus()))
+            Assert.Empty(Answered(Sub() f.Button3.PerformClick()))
+        Next
+        Answered(Sub() f.Close(), "No")
+        Dim shown As New List(Of String)
+        For Each name In {"Di Park", "Ed Voss"}
+            f = Picked(main, name)
+            shown.Add(f.cboZipCode.Text & "/" & f.txtState.Text)
+            Answered(Sub() f.Close(), "No")
+        Next
+        Assert.Equal({"60601/IL", "99501/"}, shown)
     End Sub
 
     <Fact>

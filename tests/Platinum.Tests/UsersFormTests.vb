@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
-' Users (Tools > Users in frmMain): its fields take the clicks a user makes, and the expired-password warning (issue 43), on a fresh database.
+' Users (Tools > Users in frmMain): its fields take the clicks a user makes, the expired-password warning (issue 43), a user deactivated from the users grid (issue 48), on a fresh database.
 Public Class UsersFormTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -46,6 +46,25 @@ Public Class UsersFormTests
         Answered(Sub() f.btnUpdate.PerformClick())
         f.Close()
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM userlist WHERE loginName = 'mlee' AND usersName = 'Mary Lee' AND pass = 'Secret1'")))
+    End Sub
+
+    <Fact>
+    Public Sub UserDoubleClickedInTheUsersGridAndConfirmedIsDeactivatedAndAnotherStaysActive()
+        Dim f As Global.Platinum.frmUsers = Nothing
+        For Each name In {"pgone", "pstay"}
+            Answered(Sub() MainWithPatient().bbUsers.PerformClick())
+            f = Global.Platinum.My.MyProject.Forms.frmUsers
+            f.txtLoginName.Text = name : f.txtUsername.Text = name : f.txtFirstname.Text = "Pat" : f.txtLastname.Text = "Kay" : f.txtMiddlename.Text = "Q" : f.chkStatus.Checked = True
+            Answered(Sub() f.btnUpdate.PerformClick())
+            If name = "pgone" Then f.Close()
+        Next
+        Dim rows = f.dgvUsers.Controls.OfType(Of DataGridView)().Single()
+        rows.CurrentCell = rows.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CType(r.DataBoundItem, Data.DataRowView)("usersName").Equals("pgone")).Cells(0)
+        Dim boxes = Answered(Sub() CalendarMoreTests.Raise(rows, "OnDoubleClick", EventArgs.Empty), "Yes")
+        f.Close()
+        Assert.Contains("Client", boxes)
+        Assert.False(CBool(Sql("SELECT activestatus FROM userlist WHERE loginName = 'pgone'")))
+        Assert.True(CBool(Sql("SELECT activestatus FROM userlist WHERE loginName = 'pstay'")))
     End Sub
 
     <Fact>

@@ -121,7 +121,11 @@ End Module
 ''' </summary>
 Public NotInheritable Class CF
     Public Shared Sub MailExceptionMesssage(ByVal message As String, ByVal caption As String)
-        IO.File.AppendAllText("PlatinumErrorLog.txt", message & vbCrLf)
+        Try
+            IO.File.AppendAllText("PlatinumErrorLog.txt", message & vbCrLf)
+        Catch ex As Exception
+            ' A log that can't be written loses the log line, not the box.
+        End Try
         MessageBox.Show(message, caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 End Class

@@ -59,6 +59,20 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public LabelAutoSizeMode AutoSizeMode { get => mode; set { mode = value; AutoSize = value != LabelAutoSizeMode.None; } }
         protected override void OnCreateControl() { base.OnCreateControl(); Look.Apply(this, Appearance); }
+        // A fixed box a few pixels shorter than the font's line (sizes made for Windows' fonts): Mono's Label draws no line
+        // there, so the line is drawn here, clipped to the box.
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            int line = Font.Height;
+            if (AutoSize || Height >= line) { base.OnPaint(e); return; }
+            string align = TextAlign.ToString();
+            using var format = new StringFormat(StringFormatFlags.NoWrap)
+            {
+                Alignment = align.EndsWith("Center") ? StringAlignment.Center : align.EndsWith("Right") ? StringAlignment.Far : StringAlignment.Near
+            };
+            using var brush = new SolidBrush(ForeColor);
+            e.Graphics.DrawString(Text, Font, brush, new RectangleF(0, (Height - line) / 2f, Width, line), format);
+        }
     }
 
     public class GroupControl : GroupBox, ISupportInitialize
