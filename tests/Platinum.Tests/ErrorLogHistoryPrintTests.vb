@@ -11,15 +11,20 @@ Public Class ErrorLogHistoryPrintTests
         If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
     End Sub
 
-    <Fact>
-    Public Sub ErrorOfAFailingSaveIsMailedInTheLogAtTheNextStart()
-        Dim main = MainWithPatient(AddPatient("Baker", "Tom"))
+    ' The patient's mailing address (the patient tab's button) saved as it opens: the captions of the boxes the save shows.
+    Private Shared Function MailingAddressSaveBoxes(patientId As Integer) As List(Of String)
+        Dim main = MainWithPatient(patientId)
         Answered(Sub() main.Show())
         Answered(Sub() main.btnMailingAddr.PerformClick())
         main.Hide()
         Dim f = Global.Platinum.My.MyProject.Forms.frmMailingAddress
-        Assert.Equal({"Platinum Error"}, Answered(Sub() f.btnUpdate.PerformClick())) ' its given SQL cannot run (README)
+        MailingAddressSaveBoxes = Answered(Sub() f.btnUpdate.PerformClick())
         f.Close()
+    End Function
+
+    <Fact>
+    Public Sub ErrorOfAFailingSaveIsMailedInTheLogAtTheNextStart()
+        Assert.Equal({"Platinum Error"}, MailingAddressSaveBoxes(AddPatient("Baker", "Tom"))) ' its given SQL cannot run (README)
         Assert.Contains(CStr(Sql("SELECT ErrorMessage FROM tblError64 ORDER BY ErrorID DESC")), File.ReadAllText("PlatinumErrorLog.txt"))
         ' The next start mails the log to the error mail server setting: a listener on this machine (SmtpTests').
         Dim listener As New TcpListener(Net.IPAddress.Loopback, 0)
@@ -46,13 +51,7 @@ Public Class ErrorLogHistoryPrintTests
         File.Delete("PlatinumErrorLog.txt")
         Directory.CreateDirectory("PlatinumErrorLog.txt") ' a folder of the log's name: the log can't be written
         Try
-            Dim main = MainWithPatient(AddPatient("Dunn", "Al"))
-            Answered(Sub() main.Show())
-            Answered(Sub() main.btnMailingAddr.PerformClick())
-            main.Hide()
-            Dim f = Global.Platinum.My.MyProject.Forms.frmMailingAddress
-            Assert.Equal({"Platinum Error"}, Answered(Sub() f.btnUpdate.PerformClick()))
-            f.Close()
+            Assert.Equal({"Platinum Error"}, MailingAddressSaveBoxes(AddPatient("Dunn", "Al")))
         Finally
             Directory.Delete("PlatinumErrorLog.txt")
         End Try

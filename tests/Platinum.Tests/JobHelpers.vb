@@ -136,16 +136,21 @@ Friend Module JobHelpers
         Return opened
     End Function
 
-    ' A user typed into the Users window (opened from the main window), its Status ticked when active, and saved, then logged
-    ' in with the password a new user is given; returns the login's boxes.
-    Function LogInNewUser(loginName As String, firstName As String, lastName As String, middleName As String, Optional active As Boolean = False) As List(Of String)
+    ' A user saved through Users (Tools > Users in the main window): the window, left open, its users grid filled by the save.
+    Function SavedUser(loginName As String, firstName As String, lastName As String, middleName As String, active As Boolean) As Global.Platinum.frmUsers
         Answered(Sub() MainWithPatient().bbUsers.PerformClick())
         Dim f = Global.Platinum.My.MyProject.Forms.frmUsers
         f.txtUsername.Text = loginName : f.txtLoginName.Text = loginName
         f.txtFirstname.Text = firstName : f.txtLastname.Text = lastName : f.txtMiddlename.Text = middleName
         If active Then f.chkStatus.Checked = True
         Answered(Sub() f.btnUpdate.PerformClick())
-        f.Close()
+        Return f
+    End Function
+
+    ' A user typed into the Users window (opened from the main window), its Status ticked when active, and saved, then logged
+    ' in with the password a new user is given; returns the login's boxes.
+    Function LogInNewUser(loginName As String, firstName As String, lastName As String, middleName As String, Optional active As Boolean = False) As List(Of String)
+        SavedUser(loginName, firstName, lastName, middleName, active).Close()
         Dim login As New Global.Platinum.frmLogin
         Answered(Sub() login.Show())
         login.txtUserName.Text = loginName

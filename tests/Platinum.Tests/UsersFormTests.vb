@@ -50,14 +50,8 @@ Public Class UsersFormTests
 
     <Fact>
     Public Sub UserDoubleClickedInTheUsersGridAndConfirmedIsDeactivatedAndAnotherStaysActive()
-        Dim f As Global.Platinum.frmUsers = Nothing
-        For Each name In {"pgone", "pstay"}
-            Answered(Sub() MainWithPatient().bbUsers.PerformClick())
-            f = Global.Platinum.My.MyProject.Forms.frmUsers
-            f.txtLoginName.Text = name : f.txtUsername.Text = name : f.txtFirstname.Text = "Pat" : f.txtLastname.Text = "Kay" : f.txtMiddlename.Text = "Q" : f.chkStatus.Checked = True
-            Answered(Sub() f.btnUpdate.PerformClick())
-            If name = "pgone" Then f.Close()
-        Next
+        SavedUser("pgone", "Pat", "Kay", "Q", True).Close()
+        Dim f = SavedUser("pstay", "Pat", "Kay", "Q", True)
         Dim rows = f.dgvUsers.Controls.OfType(Of DataGridView)().Single()
         rows.CurrentCell = rows.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CType(r.DataBoundItem, Data.DataRowView)("usersName").Equals("pgone")).Cells(0)
         Dim boxes = Answered(Sub() CalendarMoreTests.Raise(rows, "OnDoubleClick", EventArgs.Empty), "Yes")
