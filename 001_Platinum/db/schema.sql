@@ -336,27 +336,29 @@ CREATE TABLE AppointmentHistory (
     AppointmentStatus int NULL, Deleted bit NOT NULL DEFAULT 0, DeleteReason nvarchar(255) NULL
 )
 GO
--- frmAppointmentHistory's grid columns: the booked appointments, and the deleted ones kept in AppointmentHistory; the
--- status by name ('Deleted' for a deleted one), as its totals count them. vAppointmentHistoryReport prints these rows.
+-- frmAppointmentHistory's rows: the booked appointments, and the deleted ones kept in AppointmentHistory; the
+-- status by name ('Deleted' for a deleted one), as its totals count them, and the login of the user who entered the
+-- visit. vAppointmentHistoryReport prints these rows; the procedures hand the grid its designed columns.
 CREATE VIEW vAppointmentHistoryGrid AS
 SELECT a.PatientId, a.UniqueID AS intAppointmentId, a.StartDate AS tiStartDate, a.EndDate AS tiEndDate,
-    ISNULL(s.StatusName, '') AS Status, a.Location, r.Provider AS chvresource, a.Status AS AppointmentStatus, 0 AS Deleted, a.UserId
+    ISNULL(s.StatusName, '') AS Status, a.Location, r.Provider AS chvresource, u.LoginName AS inintial, a.Status AS AppointmentStatus, 0 AS Deleted, a.UserId
 FROM Appointments a LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID
+    LEFT JOIN tblUser u ON u.UserId = a.UserId
 UNION ALL
-SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', '', h.Provider, h.AppointmentStatus, h.Deleted, NULL
+SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', '', h.Provider, NULL, h.AppointmentStatus, h.Deleted, NULL
 FROM AppointmentHistory h WHERE h.Deleted = 1
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistory @intPatientId int AS
-SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId ORDER BY tiStartDate DESC;
+SELECT intAppointmentId, tiStartDate, tiEndDate, Status, Location, chvresource, inintial FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId ORDER BY tiStartDate DESC;
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistoryAllNoDelete @intPatientId int, @intAppointmentStatus int = NULL AS
-SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND Deleted = 0 ORDER BY tiStartDate DESC;
+SELECT intAppointmentId, tiStartDate, tiEndDate, Status, Location, chvresource, inintial FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND Deleted = 0 ORDER BY tiStartDate DESC;
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistoryByStatus @intPatientId int, @intAppointmentStatus int AS
-SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND AppointmentStatus = @intAppointmentStatus ORDER BY tiStartDate DESC;
+SELECT intAppointmentId, tiStartDate, tiEndDate, Status, Location, chvresource, inintial FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND AppointmentStatus = @intAppointmentStatus AND Deleted = 0 ORDER BY tiStartDate DESC;
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistoryDelete @intPatientId int AS
-SELECT * FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND Deleted = 1 ORDER BY tiStartDate DESC;
+SELECT intAppointmentId, tiStartDate, tiEndDate, Status, Location, chvresource, inintial FROM vAppointmentHistoryGrid WHERE PatientId = @intPatientId AND Deleted = 1 ORDER BY tiStartDate DESC;
 GO
 CREATE TABLE appointment (
     AptNum int IDENTITY(1,1) NOT NULL PRIMARY KEY,

@@ -242,6 +242,7 @@ Partial Public Class frmAppointmentCustom
     Private Sub btnRecurrence_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecurrence.Click
         frmRecurrenceCustom.CancelButtonClicked = False
         frmRecurrenceCustom.ShowDialog()
+        Me.Enabled = True ' the dialog's OK only hides it, which leaves this form disabled under Mono
         blnIsRepeatingAppointment = frmRecurrenceCustom.CancelButtonClicked
     End Sub
 

@@ -36,17 +36,17 @@ Partial Public Class frmReferringProvider
     End Sub
 
     ''' <summary>
-    ''' Shows the city and state of the zip code.
+    ''' Shows the state of the zip code, and its city where the look-up gives one (a typed city stays otherwise).
     ''' </summary>
     Private Sub SelectZipForCity(ByVal txtCityBox As TextBox, ByVal txtStateBox As TextBox, ByVal zipCode As String)
-        txtCityBox.Clear() : txtStateBox.Text = ""
+        txtStateBox.Text = ""
         Dim cmd As New SqlClient.SqlCommand("SELECT City, State FROM CityStateZip WHERE ZipCode = @ZipCode", gConnection)
         cmd.Parameters.AddWithValue("@ZipCode", zipCode)
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
             Dim reader As SqlClient.SqlDataReader = cmd.ExecuteReader
             While reader.Read
-                txtCityBox.Text = "" & reader.GetValue(0)
+                If "" & reader.GetValue(0) <> "" Then txtCityBox.Text = "" & reader.GetValue(0)
                 txtStateBox.Text = "" & reader.GetValue(1)
             End While
             reader.Close()

@@ -88,6 +88,7 @@ Partial Public Class frmUsers
         Try
 
             tabUnit.TabPages.Remove(tab_User)
+            tabUnit.SelectedIndex = -1 : tabUnit.SelectedTab = tab_Users ' shows the remaining page (Mono leaves it hidden after the removal)
             ClerksPasswordExpire(Me, "Clerk.Password_Expire")
             AddDeleteBtn(Me)
             sqlUserGroupName = "UserGroup_Name"

@@ -101,7 +101,6 @@ Public Class CalendarTests
                                 End Sub
         picker.Start()
         form.btnRecurrence.PerformClick()
-        form.Enabled = True ' Mono leaves the owner disabled when a dialog ends by hiding
         Run(Sub() form.btnSave.PerformClick(), form)
 
         Dim days = CInt(Scalar("SELECT COUNT(DISTINCT CAST(StartDate AS date)) FROM Appointments WHERE PatientId = @p0", patientId))

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Net.Sockets
 
-' Issues 45 and 48: the error log the start mails, an error's box when the log can't be written, a deleted visit in Appointment History, the treatment plan's print.
+' Issues 45, 48 and 51: the error log the start mails, an error's box when the log can't be written, Appointment History's rows (who entered a visit, a deleted one), the treatment plan's print.
 Public Class ErrorLogHistoryPrintTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -58,21 +58,27 @@ Public Class ErrorLogHistoryPrintTests
     End Sub
 
     <Fact>
-    Public Sub DeletedVisitHasNoLocationInAppointmentHistory()
+    Public Sub HistoryNamesWhoEnteredAVisitAndListsADeletedOneOnlyUnderAllAndDeletedWithNoLocation()
+        Assert.Empty(LogInNewUser("hkay", "Hal", "Kay", "H"))
         Dim pid = AddPatient("Hill", "Amy")
         Dim start As Date = Today.AddHours(9)
-        Dim id = CInt(Sql("INSERT INTO Appointments (Type, StartDate, EndDate, Subject, Location, PatientId, ResourceID, Label, Status, LocationId) VALUES (0, @p0, @p1, 'Hill, Amy', 'North Clinic', @p2, 0, 0, 0, 1); SELECT SCOPE_IDENTITY()", start, start.AddMinutes(30), pid))
+        Dim ids = {start, start.AddHours(2)}.Select(Function(t) CInt(Sql("INSERT INTO Appointments (Type, StartDate, EndDate, Subject, Location, PatientId, ResourceID, Label, Status, LocationId, UserId) VALUES (0, @p0, @p1, 'Hill, Amy', 'North Clinic', @p2, 0, 0, 0, 1, @p3); SELECT SCOPE_IDENTITY()", t, t.AddMinutes(30), pid, A.modGeneral.gLoginID))).ToArray()
         Dim main = MainWithPatient(pid)
         main.AppointmentsTableAdapter.FillByFetch(main.PlatinumDataSet.Appointments, Today, Today.AddDays(7)) ' the calendar's fetch of the week
-        main.SchedulerControl1.SelectedAppointments.Add(main.SchedulerStorage1.Appointments.Items.Single(Function(a) CInt(a.Id) = id))
+        main.SchedulerControl1.SelectedAppointments.Add(main.SchedulerStorage1.Appointments.Items.Single(Function(a) CInt(a.Id) = ids(0)))
         Typed(Sub() main.DeleteAppointmentToolStripMenuItem.PerformClick(), "moved away")
         Answered(Sub() main.Show())
         main.tabPatientInformation.SelectedTab = main.tabPatientGeneral
         Answered(Sub() main.btnApptHistory.PerformClick())
         main.Hide()
         Dim f = Global.Platinum.My.MyProject.Forms.frmAppointmentHistory
-        Dim row = f.dgvAppointments.Rows(0)
-        Assert.Equal({"Deleted", ""}, {CStr(row.Cells("colStatus").Value), CStr(row.Cells("colLocation").Value)})
+        Dim rows = Function() f.dgvAppointments.Rows.Cast(Of Windows.Forms.DataGridViewRow).Select(Function(r) String.Join("/", "" & r.Cells("colStatus").Value, "" & r.Cells("colLocation").Value, "" & r.Cells("colEnteredBy").Value)).ToArray()
+        Assert.Equal({"/North Clinic/hkay", "Deleted//"}, rows())
+        Assert.Equal(7, f.dgvAppointments.ColumnCount) ' the designed columns only
+        f.optNone.Checked = True
+        Assert.Equal({"/North Clinic/hkay"}, rows())
+        f.optDeleted.Checked = True
+        Assert.Equal({"Deleted//"}, rows())
         f.Close()
     End Sub
 

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Issues 39, 44 and 48 from the main window's controls: a referring provider edited after a pick, typed zips, a taken name refused, the mailing address's
+' Issues 39, 44, 48 and 51 from the main window's controls: a referring provider edited after a pick, typed zips, a taken name refused, the mailing address's
 ' zip look-up of the zip codes entered in Tools > Zip Codes, a treatment plan row filled from the pick lists.
 Public Class ReferringZipPlanTests
     Implements IClassFixture(Of SqlServerFixture)
@@ -63,17 +63,18 @@ Public Class ReferringZipPlanTests
     End Sub
 
     <Fact>
-    Public Sub ReferringProvidersTypedZipsAreSavedAndAZipOfToolsZipCodesGivesItsState()
+    Public Sub ReferringProvidersTypedZipsKeepTheirCityAndAZipOfToolsZipCodesGivesItsState()
         Dim main = MainWithPatient()
         Answered(Sub() main.bbZipCodes.PerformClick())
         Dim z = Global.Platinum.My.MyProject.Forms.frmZipCodes
         Typed(Sub() z.btnAddZipCode.PerformClick(), "60601", "Chicago", "il")
         z.Close()
         Dim f = Picked(main, "Tab Here to add new referring provider.")
-        For Each provider In {({"Di Park", "60601"}), ({"Ed Voss", "99501"})}
+        For Each provider In {({"Di Park", "Skokie", "60601"}), ({"Ed Voss", "Nome", "99501"})}
             f.txtFullname.Text = provider(0)
+            f.txtCity.Text = provider(1)
             f.cboZipCode.Focus()
-            f.cboZipCode.Text = provider(1)
+            f.cboZipCode.Text = provider(2)
             Assert.Empty(Answered(Sub() f.txtAddress1.Focus()))
             Assert.Empty(Answered(Sub() f.Button3.PerformClick()))
         Next
@@ -81,10 +82,12 @@ Public Class ReferringZipPlanTests
         Dim shown As New List(Of String)
         For Each name In {"Di Park", "Ed Voss"}
             f = Picked(main, name)
-            shown.Add(f.cboZipCode.Text & "/" & f.txtState.Text)
+            f.cboZipCode.Focus()
+            Answered(Sub() f.txtAddress1.Focus())
+            shown.Add(f.cboZipCode.Text & "/" & f.txtCity.Text & "/" & f.txtState.Text)
             Answered(Sub() f.Close(), "No")
         Next
-        Assert.Equal({"60601/IL", "99501/"}, shown)
+        Assert.Equal({"60601/Skokie/IL", "99501/Nome/"}, shown)
     End Sub
 
     <Fact>

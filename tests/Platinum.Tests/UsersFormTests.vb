@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
-' Users (Tools > Users in frmMain): its fields take the clicks a user makes, the expired-password warning (issue 43), a user deactivated from the users grid (issue 48), on a fresh database.
+' Users (Tools > Users in frmMain): its fields take the clicks a user makes, the expired-password warning (issue 43), a user deactivated from the users grid on screen (issues 48, 51), on a fresh database.
 Public Class UsersFormTests
     Implements IClassFixture(Of SqlServerFixture)
 
@@ -53,6 +53,7 @@ Public Class UsersFormTests
         SavedUser("pgone", "Pat", "Kay", "Q", True).Close()
         Dim f = SavedUser("pstay", "Pat", "Kay", "Q", True)
         Dim rows = f.dgvUsers.Controls.OfType(Of DataGridView)().Single()
+        Assert.True(rows.Visible)
         rows.CurrentCell = rows.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CType(r.DataBoundItem, Data.DataRowView)("usersName").Equals("pgone")).Cells(0)
         Dim boxes = Answered(Sub() CalendarMoreTests.Raise(rows, "OnDoubleClick", EventArgs.Empty), "Yes")
         f.Close()
