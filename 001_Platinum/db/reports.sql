@@ -6,11 +6,10 @@
 CREATE VIEW dbo.vAppointmentHistoryReport AS
 SELECT g.PatientId, ISNULL(p.FirstName, '') + ' ' + ISNULL(p.LastName, '') AS FullName,
        g.tiStartDate AS StartDate, g.tiEndDate AS EndDate, ISNULL(g.Status, '') AS Status, ISNULL(g.Location, '') AS Location,
-       ISNULL(g.chvresource, '') AS Provider, ISNULL(u.LoginName, '') AS EnteredBy, p.Address1 AS Address,
+       ISNULL(g.chvresource, '') AS Provider, ISNULL(g.inintial, '') AS EnteredBy, p.Address1 AS Address,
        ISNULL(p.City, '') + ', ' + ISNULL(p.State, '') + ' ' + ISNULL(p.ZipCode, '') AS CityStateZip
 FROM dbo.vAppointmentHistoryGrid g
 JOIN dbo.Patient p ON p.PatientID = g.PatientId
-LEFT JOIN dbo.tblUser u ON u.UserId = g.UserId
 GO
 
 CREATE VIEW dbo.vAppointmentHistoryReportPrevAppt AS

@@ -341,11 +341,11 @@ GO
 -- visit. vAppointmentHistoryReport prints these rows; the procedures hand the grid its designed columns.
 CREATE VIEW vAppointmentHistoryGrid AS
 SELECT a.PatientId, a.UniqueID AS intAppointmentId, a.StartDate AS tiStartDate, a.EndDate AS tiEndDate,
-    ISNULL(s.StatusName, '') AS Status, a.Location, r.Provider AS chvresource, u.LoginName AS inintial, a.Status AS AppointmentStatus, 0 AS Deleted, a.UserId
+    ISNULL(s.StatusName, '') AS Status, a.Location, r.Provider AS chvresource, u.LoginName AS inintial, a.Status AS AppointmentStatus, 0 AS Deleted
 FROM Appointments a LEFT JOIN AppointmentStatuses s ON s.StatusID = a.Status LEFT JOIN tblProvidersTemp r ON r.ProviderId = a.ResourceID
     LEFT JOIN tblUser u ON u.UserId = a.UserId
 UNION ALL
-SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', '', h.Provider, NULL, h.AppointmentStatus, h.Deleted, NULL
+SELECT h.PatientId, h.AppointmentId, h.StartDate, h.EndDate, 'Deleted', '', h.Provider, NULL, h.AppointmentStatus, h.Deleted
 FROM AppointmentHistory h WHERE h.Deleted = 1
 GO
 CREATE PROCEDURE usp_GetAllAppointmentHistory @intPatientId int AS
