@@ -122,8 +122,8 @@ Partial Module AppUtils
         If LVResults = "" Then
             UpdateBackupDate()
         Else
-            ' A stored value that CDate cannot read is dropped by the empty Catch. Nothing is
-            ' updated and False is returned.
+            ' A stored value that CDate cannot read is logged and today's date is written over it.
+            ' False is returned.
             Try
                 Dim LVCheckDate As Date = CDate(LVResults)
                 ' The backup is due once the stored date plus 7 days is today or earlier. For
@@ -135,6 +135,8 @@ Partial Module AppUtils
                     LVResult = True
                 End If
             Catch ex As Exception
+                CreateErrorEMailMessage(TextStore.GetText(300102), ex.StackTrace, ex.Message, True, "")
+                UpdateBackupDate()
             End Try
         End If
         Return LVResult
@@ -384,8 +386,9 @@ Partial Module AppUtils
 
             If ldataReader.Read Then
                 If Not ldataReader.IsDBNull(0) Then
-                    TestDateFrom = CStr(ldataReader.GetValue(0))
+                    Dim LVDateFrom As String = CStr(ldataReader.GetValue(0))
                     TestDateTo = CStr(ldataReader.GetValue(1))
+                    TestDateFrom = LVDateFrom
                 End If
             Else
                 TestDateFrom = ""
