@@ -833,6 +833,7 @@ End Sub
       Catch ex As Exception
          CreateErrorEMailMessage(StringTable.GetString(238262), StringTable.GetString(285914), ex.Message, True, "") ''SQL錯誤||SQL查詢指令執行失敗
       End Try
+      gConnection.Close()
 End Function
 End Module
 End Namespace
