@@ -474,7 +474,13 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
 
             For Each strFile In strFiles
                 dtWrite = File.GetLastWriteTime(strFile)
-                If dtWrite < dtLimit Then Kill(strFile)
+                If dtWrite < dtLimit Then
+                    Try
+                        Kill(strFile)
+                    Catch exFile As Exception
+                        Diagnostics.Debug.WriteLine(strFile & ": " & exFile.Message)
+                    End Try
+                End If
             Next
 
         Catch ex As Exception
