@@ -54,13 +54,11 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
                         strSql += .Columns(i).ToString & " = "
                         If originalValue = "" Then
                             strSql += "'" & row(.Columns(i), DataRowVersion.Current).ToString.Replace("'", "''") & "'"
-                            whereClause += " AND " & .Columns(i).ToString & " = "
-                            whereClause = Mid(whereClause, 1, Len(whereClause) - 3)
-                            whereClause &= " AND " & .Columns(i).ToString & " <> '"
+                            whereClause += "(" & .Columns(i).ToString & " IS NULL" & If(.Columns(i).DataType Is GetType(String), " OR " & .Columns(i).ToString & " = ''", "") & ")"
 
                         ElseIf currentValue = "" Then
                             whereClause += .Columns(i).ToString & " = "
-                            strSql += " = ''" 'This should not happen
+                            strSql += If(IsDBNull(row(.Columns(i), DataRowVersion.Current)), "NULL", "''") 'This should not happen
                             whereClause += "'" & row(.Columns(i), DataRowVersion.Original).ToString.Replace("'", "''") & "'"
                         Else
                             whereClause += .Columns(i).ToString & " = "
@@ -109,7 +107,7 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
                         If originalValue = "" Then
                             strSql += "'" & row(.Columns(i), DataRowVersion.Current).ToString.Replace("'", "''") & "'"
                         ElseIf currentValue = "" Then
-                            strSql += " = ''" 'This should not happen
+                            strSql += If(IsDBNull(row(.Columns(i), DataRowVersion.Current)), "NULL", "''") 'This should not happen
                         Else
                             strSql += "'" & row(.Columns(i), DataRowVersion.Current).ToString.Replace("'", "''") & "'"
                         End If
@@ -156,9 +154,8 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
                         If strAudit <> "" Then
                             strAudit += vbNullChar
                         End If
-                        ' Only under "Notes" are DateTime columns reduced to HH:mm. A change of
-                        ' date alone with the same time then shows equal values, and a null
-                        ' DateTime makes TimeValue throw.
+                        ' Only under "Notes" are DateTime columns reduced to HH:mm, unless only
+                        ' the date changed; a null DateTime shows as NULL.
                         If strDateTimeType <> "Notes" Then
                             If originalValue = "" Then originalValue = "NULL"
                             If CurrentValue = "" Then CurrentValue = "NULL"
@@ -166,8 +163,12 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
                             strAudit = strAudit & .Columns(intCount).ToString & " from '" & originalValue & "' " & " to '" & CurrentValue
                         Else
                             If origDataset.Tables(strTableName).Columns(intCount).DataType.Name = "DateTime" Then
-                                strOriginal = String.Format("{0:HH:mm}", TimeValue(origRow(.Columns(intCount), DataRowVersion.Original).ToString))
-                                strCurrent = String.Format("{0:HH:mm}", TimeValue(origRow(.Columns(intCount), DataRowVersion.Current).ToString))
+                                strOriginal = If(originalValue = "", "NULL", String.Format("{0:HH:mm}", TimeValue(originalValue)))
+                                strCurrent = If(CurrentValue = "", "NULL", String.Format("{0:HH:mm}", TimeValue(CurrentValue)))
+                                If strOriginal = strCurrent Then
+                                    strOriginal = originalValue
+                                    strCurrent = CurrentValue
+                                End If
                                 strAudit = strAudit & .Columns(intCount).ToString & " from '" & strOriginal & "' " & " to '" & strCurrent
                             Else
                                 If originalValue = "" Then originalValue = "NULL"
