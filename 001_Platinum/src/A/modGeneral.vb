@@ -238,6 +238,7 @@ Partial Module modGeneral
             xmlstr = "Persist Security Info=False;Integrated Security=false;Data Source=" & Host & ";Initial Catalog=" & DBName & ";user ID=" & UserName
 
         Catch exp As Exception
+            If fs IsNot Nothing Then fs.Close()
             CreateErrorEMailMessage("GetConnectionString", exp.StackTrace, exp.Message, True, "")
         End Try
         Return xmlstr
@@ -277,6 +278,7 @@ Partial Module modGeneral
             xmlstr = "Persist Security Info=False;Integrated Security=false;Data Source=" & Host & ";Initial Catalog=master;User ID=DB_USER_PLACEHOLDER;Password=DB_PASSWORD_PLACEHOLDER"
 
         Catch exp As Exception
+            If fs IsNot Nothing Then fs.Close()
             CreateErrorEMailMessage("GetMasterConnectionString", exp.StackTrace, exp.Message, True, "")
         End Try
         Return xmlstr
