@@ -39,9 +39,9 @@ Partial Module modMain
             dr = SqlCmd.ExecuteReader()
             ' Temp name
             While dr.Read()
-                ' A row whose first column is null still gets an empty display text here.
+                ' A row whose name column is null still gets an empty display text here.
                 strTempName = ""
-                If dr.IsDBNull(0) = False Then
+                If dr.IsDBNull(1) = False Then
                     strTempName = "" & dr.GetString(1)
                     ' Pads the name to at least 25 characters so the phone part starts in the same
                     ' column. Longer names are not cut.
