@@ -11,6 +11,9 @@ Namespace My
 
         Public Sub SetUserOverride(ByVal [property] As String, ByVal value As String)
             Me([property]) = value
+            If Array.IndexOf(userOverrides, [property]) >= 0 Then
+                Me([property] + userOverrideSuffix) = value
+            End If
         End Sub
 
         Private Sub userOverride_SettingsLoaded(ByVal sender As Object, ByVal e As System.Configuration.SettingsLoadedEventArgs) Handles Me.SettingsLoaded
@@ -26,14 +29,16 @@ Namespace My
         End Sub
 
         ''' <summary>
-        ''' The current value is copied into the override on every save, so a value set through
-        ''' SetUserOverride persists.
+        ''' The current value is copied into an override that is already set on every save, so a
+        ''' value set through SetUserOverride persists.
         ''' </summary>
         Private Sub userOverride_SettingsSaving(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
             Dim overrideName As String
             For Each settingName As String In userOverrides
                 overrideName = settingName + userOverrideSuffix
-                Me(overrideName) = Me(settingName)
+                If CStr(Me(overrideName)).Length > 0 Then
+                    Me(overrideName) = Me(settingName)
+                End If
             Next
         End Sub
 
