@@ -224,6 +224,16 @@ Public Class RptSchedulerDay
     Friend WithEvents XrLabel1 As DevExpress.XtraReports.UI.XRLabel
 
     ''' <summary>
+    ''' Copies the visible hours and time scale from the work-week view before the detail band is laid out.
+    ''' </summary>
+    Private Sub RptSchedulerDay_BeforePrint(ByVal sender As System.Object, _
+    ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        DayViewTimeCells1.VisibleTime.Start = frmMain.SchedulerControl1.Views.WorkWeekView.VisibleTime.Start
+        DayViewTimeCells1.VisibleTime.End = frmMain.SchedulerControl1.Views.WorkWeekView.VisibleTime.End
+        DayViewTimeCells1.TimeScale = frmMain.SchedulerControl1.Views.WorkWeekView.TimeScale
+    End Sub
+
+    ''' <summary>
     ''' Besides stamping the print time, this copies the visible hours and time scale from the
     ''' scheduler form's work-week view, so the printed rows follow the screen rather than the
     ''' designer values.
