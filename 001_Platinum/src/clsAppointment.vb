@@ -594,7 +594,7 @@ Public Class clsAppointment
                     End Try
 
                     If Not dt.IsDBNull(9) Then Email = "" & dt.GetString(9)
-                    LastNameFirst = "" & dt.GetString(10)
+                    If Not dt.IsDBNull(10) Then LastNameFirst = "" & dt.GetString(10)
                     Try
                         If Not dt.IsDBNull(11) Then OtherPhone = "" & dt.GetString(11).Substring(0, 3) & "-" & dt.GetString(11).Substring(3, 3) & "-" & dt.GetString(11).Substring(6, 4)
                     Catch
