@@ -122,15 +122,14 @@ Public Class clsImages
                 If dbRead.IsDBNull(0) = False Then
                     With Me
                         .ImageId = dbRead.GetValue(0)
-                        ' GetString throws on a null column. The Catch logs it, and nodes already
-                        ' appended stay in the tree.
-                        .Description = dbRead.GetString(1)
+                        ' A null text column is read as an empty string.
+                        .Description = "" & dbRead.GetValue(1)
                         ' ScanDate is a String, so the DateTime is converted using the current
                         ' culture's date format. Column 2 is skipped here.
                         .ScanDate = dbRead.GetDateTime(3)
-                        ScannedBy = dbRead.GetString(4)
-                        .Path = dbRead.GetString(5)
-                        .ImageName = dbRead.GetString(6)
+                        ScannedBy = "" & dbRead.GetValue(4)
+                        .Path = "" & dbRead.GetValue(5)
+                        .ImageName = "" & dbRead.GetValue(6)
                     End With
                 End If
 
@@ -185,12 +184,12 @@ Public Class clsImages
                         .ImageId = dbRead2.GetValue(0)
                         .PatientId = dbRead2.GetValue(1)
                         .CategoryId = dbRead2.GetValue(2)
-                        .Description = "" & dbRead2.GetString(3)
+                        .Description = "" & dbRead2.GetValue(3)
                         .ScanDate = dbRead2.GetDateTime(4)
                         .ScannedBy = dbRead2.GetString(5)
-                        .Path = "" & dbRead2.GetString(6)
-                        .ImageName = "" & dbRead2.GetString(7)
-                        .CategoryName = "" & dbRead2.GetString(8)
+                        .Path = "" & dbRead2.GetValue(6)
+                        .ImageName = "" & dbRead2.GetValue(7)
+                        .CategoryName = "" & dbRead2.GetValue(8)
 
                     End With
                 End If
