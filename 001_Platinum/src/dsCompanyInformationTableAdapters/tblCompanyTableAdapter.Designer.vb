@@ -147,8 +147,8 @@ Namespace dsCompanyInformationTableAdapters
             Me._adapter.InsertCommand = New Global.System.Data.SqlClient.SqlCommand
             Me._adapter.InsertCommand.Connection = Me.Connection
             Me._adapter.InsertCommand.CommandText = "INSERT INTO [tblCompany] ([CompanyId], [CompanyName], [CompanyAddress], [CompanyC"& _ 
-                "ity], [CompanyPhone], [CompanyFax]) VALUES (@CompanyId, @CompanyName, @CompanyAd"& _ 
-                "dress, @CompanyCity, @CompanyPhone, @CompanyFax)"
+                "ity], [CompanyPhone], [CompanyFax], [CompanyEmail]) VALUES (@CompanyId, @CompanyName, @CompanyAd"& _ 
+                "dress, @CompanyCity, @CompanyPhone, @CompanyFax, @CompanyEmail)"
             Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
             param = Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CompanyId", Global.System.Data.SqlDbType.TinyInt, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CompanyId", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CompanyName", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CompanyName", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
@@ -156,6 +156,7 @@ Namespace dsCompanyInformationTableAdapters
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CompanyCity", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CompanyCity", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             param = Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CompanyPhone", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CompanyPhone", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             param = Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CompanyFax", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CompanyFax", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            param = Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@CompanyEmail", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "CompanyEmail", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand
             Me._adapter.UpdateCommand.Connection = Me.Connection
             Me._adapter.UpdateCommand.CommandText = "UPDATE [tblCompany] SET [CompanyId] = @CompanyId, [CompanyName] = @CompanyName, ["& _ 
@@ -324,6 +325,7 @@ Namespace dsCompanyInformationTableAdapters
             Else
                 Me.Adapter.InsertCommand.Parameters(5).Value = CType(CompanyFax,String)
             End If
+            Me.Adapter.InsertCommand.Parameters(6).Value = ""
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
             If ((Me.Adapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                         <> Global.System.Data.ConnectionState.Open) Then
