@@ -140,7 +140,7 @@ Partial Class frmAddLab
         '
         Me.Label4.AutoSize = True
         Me.Label4.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label4.Location = New System.Drawing.Point(21, 195)
+        Me.Label4.Location = New System.Drawing.Point(21, 221)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(85, 14)
         Me.Label4.TabIndex = 171
@@ -162,7 +162,7 @@ Partial Class frmAddLab
         '
         Me.Label5.AutoSize = True
         Me.Label5.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label5.Location = New System.Drawing.Point(12, 221)
+        Me.Label5.Location = New System.Drawing.Point(12, 195)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(94, 14)
         Me.Label5.TabIndex = 173
