@@ -39,7 +39,8 @@ Partial Public Class frmAppointmentCustom
             ' Example: start 09:30 with 45 minutes gives 10:15.
             ToTime.EditValue = DateAdd(DateInterval.Minute, iMinutes, FromTime.EditValue)
 
-        Catch
+        Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(Me, ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning)
         End Try
         ' Closes the shared connection even when the lookup failed.
         gConnection.Close()
