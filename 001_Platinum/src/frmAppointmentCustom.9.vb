@@ -44,12 +44,21 @@ Partial Public Class frmAppointmentCustom
 
 #Region " Apts Activities "
         ''' <summary>
-        ''' The base comparison runs first; a name or status difference then counts as a change even
+        ''' The base comparison runs first; a difference in any custom field then counts as a change even
         ''' when the base reports none.
         ''' </summary>
         Public Overrides Function IsAppointmentChanged() As Boolean
             If Not MyBase.IsAppointmentChanged Then
                 If SourceCustomName <> CustomName OrElse SourceCustomStatus <> CustomStatus Then Return True
+                If Not Object.Equals(SourcePatientId, PatientId) Then Return True
+                If Not Object.Equals(SourceTransportation, Transportation) Then Return True
+                If Not Object.Equals(SourceTransportationAddress, TransportationAddress) Then Return True
+                If Not Object.Equals(SourceTransportationRemarks, TransportationRemarks) Then Return True
+                If Not Object.Equals(SourceLocationId, LocationId) Then Return True
+                If Not Object.Equals(SourceRecurrenceId, RecurrenceId) Then Return True
+                If Not Object.Equals(SourceAlert, Alert) Then Return True
+                If Not Object.Equals(SourceAlertActive, AlertActive) Then Return True
+                If Not Object.Equals(SourceAlertRemarks, AlertRemarks) Then Return True
                 Return False
             Else : Return True
             End If
