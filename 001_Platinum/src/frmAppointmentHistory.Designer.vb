@@ -339,7 +339,7 @@ Partial Class frmAppointmentHistory
         'btnGo
         '
         Me.btnGo.Image = Global.Platinum.My.Resources.Reload24
-        Me.btnGo.Location = New System.Drawing.Point(660, 580)
+        Me.btnGo.Location = New System.Drawing.Point(748, 580)
         Me.btnGo.Name = "btnGo"
         Me.btnGo.Size = New System.Drawing.Size(86, 30)
         Me.btnGo.TabIndex = 7
