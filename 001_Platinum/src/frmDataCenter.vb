@@ -200,6 +200,9 @@ Public Class frmDataCenter
                 TotalFilter &= id
             Next x
 
+            If conditionEnd < 0 Then
+                TotalFilter &= "NULL"
+            End If
             TotalFilter += ")"
             Dim cmdFilter As String
 
@@ -249,6 +252,7 @@ Public Class frmDataCenter
             frmReports.ReportViewer1.RefreshReport()
 
         Catch ex As Exception
+            gConnection.Close()
             Cursor = Cursors.Default
             MsgBox(ex.Message)
         End Try
@@ -265,7 +269,7 @@ Public Class frmDataCenter
 
         ' The count shown is the number of rows that pass the current filter, which is the same
         ' set SendBCC walks.
-        Dim result As Integer = MsgBox("Are you sure you want to send a new email " & " to campaign " & cboEmailCampaign.Text & " sent to " & gvData.RowCount.ToString & " contacts?", vbYesNo, "Are you sure?")
+        Dim result As Integer = MsgBox("Are you sure you want to send a new email " & " to campaign " & cboEmailCampaign.Text & " sent to " & gvData.DataRowCount.ToString & " contacts?", vbYesNo, "Are you sure?")
         If result = DialogResult.No Then
             Exit Sub
         Else
@@ -388,7 +392,7 @@ Public Class frmDataCenter
 
         ' This walks view rows, not the DataTable, so only contacts passing the current column
         ' filter are mailed. That matches the count shown in the confirmation prompt.
-        For i As Integer = 0 To gvData.RowCount - 1 Step 1
+        For i As Integer = 0 To gvData.DataRowCount - 1 Step 1
             row = gvData.GetDataRow(i)
             ' Column index 16 of the result set is used as the recipient address, so reordering
             ' the columns returned by spDataCenter or spDataCenterByDateRange changes who gets
