@@ -110,7 +110,7 @@ Public Class frmDatabaseServer
 
         'Set Global cnSaver Connection String
         gConnectionString = GetMasterConnectionString()
-        Dim strSQL As String = "CREATE DATABASE PSA_ISP"
+        Dim strSQL As String = "IF DB_ID('PSA_ISP') IS NULL CREATE DATABASE PSA_ISP"
         gConnection = New SqlConnection(gConnectionString)
         Dim cmd As New SqlCommand(strSQL, gConnection)
         Try
@@ -123,6 +123,8 @@ Public Class frmDatabaseServer
             gConnection.Close()
             Cursor = Cursors.Default
         Catch excp As Exception
+            gConnection.Close()
+            cmd.Dispose()
             Dim message As String = "Login failed."
             Dim strReply As Microsoft.VisualBasic.MsgBoxResult
             strReply = MsgBox(message, MsgBoxStyle.Exclamation, "Database Server")
