@@ -29,7 +29,7 @@ Public Class frmDeleteImageCategory
         ' ItemValue is the MetaDataID stored by the Load handler, and it keys the delete below.
         iCatID = CType(cboCategory.SelectedItem, Combo_Item).Item_Value
         Dim strUpdate As String
-        strUpdate = "Select ImageCategory From DocumentImages Where ImageCategory = " & iCatID & ""
+        strUpdate = "Update DocumentImages Set ImageCategory = NULL Where ImageCategory = " & iCatID & ""
         Dim strDeleteCatID As String
         strDeleteCatID = ""
         Dim dbCmd As SqlCommand
@@ -73,8 +73,8 @@ Public Class frmDeleteImageCategory
         Dim strCatName As String
         Dim iCatID As Long
         Try
-            ' The subquery yields one minimum ID, so the list holds at most one category.
-            strSQL = "Select MetaDataID, MetaData  From MetaData Where MetaDataID in (Select min(MetaDataID) from MetaData Where ukey ='23')"
+            ' Every image category is listed so that any of them can be chosen.
+            strSQL = "Select MetaDataID, MetaData  From MetaData Where ukey ='23'"
             strCatName = ""
             Dim dbCmd As SqlCommand
             dbCmd = New SqlCommand(strSQL, gConnection)
