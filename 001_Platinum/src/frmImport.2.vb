@@ -43,7 +43,7 @@ Partial Public Class frmImport
 
             If System.IO.File.Exists(FILE_NAME) = True Then
 
-                Dim objReader As New StreamReader(FILE_NAME)
+                Using objReader As New StreamReader(FILE_NAME)
                 Do While objReader.Peek() <> -1
                     TextLine = objReader.ReadLine()
                     ' Splits on tabs only, so quotes and embedded tabs are kept as plain text.
@@ -54,6 +54,7 @@ Partial Public Class frmImport
 
                 Loop
                 objReader.Close()
+                End Using
                 For i = 0 To DataGridView1.Columns.Count() - 1
                     ' Row 0 is the first line of the file and serves as the header row. It also
                     ' stays in the grid as data.
