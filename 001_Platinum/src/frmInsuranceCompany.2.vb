@@ -154,7 +154,13 @@ Partial Public Class frmInsuranceCompany
             Exit Sub
         End Try
 
-        da.Fill(ds, "IC")
+        Try
+            da.Fill(ds, "IC")
+        Catch ex As Exception
+            gConnection.Close()
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+            Exit Sub
+        End Try
 
         da.Dispose()
         gConnection.Close()
