@@ -53,7 +53,13 @@ Partial Public Class frmLocations
             sMailingZip = "" & Trim$(txtMailingZip.Text)
 
             '
-            sSQL = "EXEC mpLocationsUpd " & FacilityID
+            sSQL = "EXEC mpLocationsUpd " & FacilityID & _
+                ", @vcAreaCode = @vcAreaCode, @vcStreetAddress = @vcStreetAddress, @vcCity = @vcCity" & _
+                ", @vcState = @vcState, @vcZipCode = @vcZipCode, @vcCountyCode = @vcCountyCode" & _
+                ", @vcPhoneNumber = @vcPhoneNumber, @vcFaxNumber = @vcFaxNumber" & _
+                ", @vcMailingAddress = @vcMailingAddress, @vcMailingCity = @vcMailingCity" & _
+                ", @vcEDIEnabled = @vcEDIEnabled, @vcMailingState = @vcMailingState" & _
+                ", @vcMailingZipCode = @vcMailingZipCode"
             '
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
             cmdCmd = New SqlClient.SqlCommand(sSQL, gConnection)
@@ -181,7 +187,8 @@ Partial Public Class frmLocations
             If Trim$(txtMailingCity.Text) <> "" Then Return True
             If Trim$(txtMailingState.Text) <> "" Then Return True
             If Trim$(txtMailingZip.Text) <> "" Then Return True
-            ' Every field is blank, so the result stays False.
+            If chkEDIEnabled.Checked Then Return True
+            ' Every field is blank and EDI is unticked, so the result stays False.
             Exit Function
         End Try
 
