@@ -50,7 +50,7 @@ Partial Public Class frmMain
         FormAlreadyOpen(frmCalendar, False)
         frmCalendar.Show()
     End Sub
-    Private Sub SampleDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tabPgForms.DragEnter
+    Private Sub SampleDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles tabPgForms.DragDrop
         ' Takes the dragged TextBox out of the drag data and adds it to this tab page.
         Dim DragTextBox As TextBox = CType(e.Data.GetData(GetType(TextBox)), TextBox)
         Me.tabPgForms.Controls.Add(DragTextBox)
@@ -105,9 +105,9 @@ Partial Public Class frmMain
             .Items.Add("")
             .Items.Add("2nd Card   Ex. Form" & "(" & CStr(intCard2) & ")") 'show how many are available
             .Items.Add("Resident/1st Card   Ex. Form" & "(" & CStr(intRes1) & ")")
-            .Items.Add("MD" & "(" & CStr(intSM) & ")")
-            .Items.Add("IA" & "(" & CStr(intMD) & ")")
-            .Items.Add("SM" & "(" & CStr(intIA) & ")")
+            .Items.Add("MD" & "(" & CStr(intMD) & ")")
+            .Items.Add("IA" & "(" & CStr(intIA) & ")")
+            .Items.Add("SM" & "(" & CStr(intSM) & ")")
         End With
     End Sub
     Private Sub cboExFSCopy_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboExFSCopy.SelectedIndexChanged
@@ -295,10 +295,10 @@ Partial Public Class frmMain
             strName = InputBox("Drag and Drop the label." & vbCrLf & "Type Name of EM/Surgeon: ", "Add EM/Surgeon", lblExFMP.Text)
         End While
         strName = Patient.CapitalizeName(strName)
-        ' Names over 15 characters are cut to their first 14. A 20-character name shows 14
+        ' Names over 15 characters are cut to their first 15. A 20-character name shows 15
         ' characters, and a 15-character name is kept whole.
         If Len(strName) > 15 Then
-            lblExFMP.Text = strName.Substring(0, 14)
+            lblExFMP.Text = strName.Substring(0, 15)
         Else
             lblExFMP.Text = strName
         End If
