@@ -77,9 +77,9 @@ Partial Public Class frmMain
         While (Trim(sNewString)) = ""
             sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblFirstName.Text)
         End While
-        ' The text passes through RemoveSpacesInPhoneNumber before the length check, so the
-        ' 15-character limit applies to its result, not to what the user typed.
-        sNewString = RemoveSpacesInPhoneNumber(sNewString)
+        ' The text is trimmed before the length check, so the 15-character limit applies to the
+        ' trimmed result, not to what the user typed.
+        sNewString = Trim(sNewString)
         ' Only the first 15 characters are kept. A 20-character entry loses its last 5 characters.
         If Len(sNewString) > 15 Then
             lblFirstName.Text = sNewString.Substring(0, 15)
@@ -118,7 +118,7 @@ Partial Public Class frmMain
         While (Trim(sNewString)) = ""
             sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblMother.Text)
         End While
-        sNewString = RemoveSpacesInPhoneNumber(sNewString)
+        sNewString = Trim(sNewString)
         If Len(sNewString) > 15 Then
             lblMother.Text = sNewString.Substring(0, 15)
         Else : lblMother.Text = sNewString
@@ -155,7 +155,7 @@ Partial Public Class frmMain
         While (Trim(sNewString)) = ""
             sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblFather.Text)
         End While
-        sNewString = RemoveSpacesInPhoneNumber(sNewString)
+        sNewString = Trim(sNewString)
         If Len(sNewString) > 15 Then
             lblFather.Text = sNewString.Substring(0, 15)
         Else : lblFather.Text = sNewString
@@ -191,7 +191,7 @@ Partial Public Class frmMain
         While (Trim(sNewString)) = ""
             sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblBirthday.Text)
         End While
-        sNewString = RemoveSpacesInPhoneNumber(sNewString)
+        sNewString = Trim(sNewString)
         If Len(sNewString) > 15 Then
             lblBirthday.Text = sNewString.Substring(0, 15)
         Else : lblBirthday.Text = sNewString
@@ -243,7 +243,7 @@ Partial Public Class frmMain
         While (Trim(sNewString)) = ""
             sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblDeathDate.Text)
         End While
-        sNewString = RemoveSpacesInPhoneNumber(sNewString)
+        sNewString = Trim(sNewString)
         If Len(sNewString) > 15 Then
             lblDeathDate.Text = sNewString.Substring(0, 15)
         Else : lblDeathDate.Text = sNewString
@@ -279,7 +279,7 @@ Partial Public Class frmMain
         While (Trim(sNewString)) = ""
             sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblLastName.Text)
         End While
-        sNewString = RemoveSpacesInPhoneNumber(sNewString)
+        sNewString = Trim(sNewString)
         If Len(sNewString) > 15 Then
             lblLastName.Text = sNewString.Substring(0, 15)
         Else : lblLastName.Text = sNewString
@@ -296,10 +296,5 @@ Partial Public Class frmMain
         MouseDownForDrag(txtTemp, lblTemp, e)
     End Sub
 #End Region
-
-    ' A caption as typed, without its spaces.
-    Private Function RemoveSpacesInPhoneNumber(ByVal text As String) As String
-        Return text.Replace(" ", "")
-    End Function
 
 End Class

@@ -68,7 +68,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", cfc8660f5671f501100be43f0531aa584.Text)
         End While
-        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
+        strInput = Trim(strInput)
 
         ' Captions of 15 characters or fewer are kept whole. A 20-character caption becomes its
         ' first 14 characters.
@@ -119,7 +119,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c8ee7ae18bd1f26972cacf1055c28ec79.Text)
         End While
-        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
+        strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
             c8ee7ae18bd1f26972cacf1055c28ec79.Text = strInput.Substring(0, 14)
@@ -156,7 +156,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c400287fc0ea8e16e5cd6f70def2bc013.Text)
         End While
-        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
+        strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
             c400287fc0ea8e16e5cd6f70def2bc013.Text = strInput.Substring(0, 14)
@@ -193,7 +193,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c7c1a98329c09b1f9797bc46c0e715763.Text)
         End While
-        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
+        strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
             c7c1a98329c09b1f9797bc46c0e715763.Text = strInput.Substring(0, 14)
@@ -230,7 +230,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c9dcd765ab37821cd09b39681fb1e4ac7.Text)
         End While
-        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
+        strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
             c9dcd765ab37821cd09b39681fb1e4ac7.Text = strInput.Substring(0, 14)
@@ -267,7 +267,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c20914606527e5a49614f0ec7a18fe134.Text)
         End While
-        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
+        strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
             c20914606527e5a49614f0ec7a18fe134.Text = strInput.Substring(0, 14)
@@ -304,7 +304,7 @@ Partial Public Class frmMain
         While Trim(strInput) = ""
             strInput = InputBox("Please enter the new caption", "Customise", c4147861afd466e1faf471cfa51f41ff1.Text)
         End While
-        strInput = CStr(RemoveSpacesInPhoneNumber(strInput))
+        strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
             c4147861afd466e1faf471cfa51f41ff1.Text = strInput.Substring(0, 14)
