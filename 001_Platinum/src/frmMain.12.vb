@@ -53,11 +53,11 @@ Partial Class frmMain
         ' The blank check runs on the raw text, before cleaning, so the loop does not see anything
         ' that cleaning removes.
         b = CStr(modGeneral.CleanInput(b))
-        ' Text of 16 or more characters keeps only its first 14. Text of up to 15 characters is
-        ' kept whole, so a 20-character entry becomes 14 characters and a 15-character entry stays
+        ' Text of 16 or more characters keeps only its first 15. Text of up to 15 characters is
+        ' kept whole, so a 20-character entry becomes 15 characters and a 15-character entry stays
         ' 15.
         If Len(b) > 15 Then
-            Label3.Text = b.Substring(0, 14)
+            Label3.Text = b.Substring(0, 15)
         Else
             Label3.Text = b
         End If
@@ -99,7 +99,7 @@ Partial Class frmMain
         Loop
         b = CStr(modGeneral.CleanInput(b))
         If Len(b) > 15 Then
-            Label4.Text = b.Substring(0, 14)
+            Label4.Text = b.Substring(0, 15)
         Else
             Label4.Text = b
         End If
@@ -135,7 +135,7 @@ Partial Class frmMain
         Loop
         b = CStr(modGeneral.CleanInput(b))
         If Len(b) > 15 Then
-            Label5.Text = b.Substring(0, 14)
+            Label5.Text = b.Substring(0, 15)
         Else
             Label5.Text = b
         End If
@@ -171,7 +171,7 @@ Partial Class frmMain
         Loop
         b = CStr(modGeneral.CleanInput(b))
         If Len(b) > 15 Then
-            Label6.Text = b.Substring(0, 14)
+            Label6.Text = b.Substring(0, 15)
         Else
             Label6.Text = b
         End If
@@ -215,7 +215,7 @@ Partial Class frmMain
         Loop
         b = CStr(modGeneral.CleanInput(b))
         If Len(b) > 15 Then
-            CheckBox1.Text = b.Substring(0, 14)
+            CheckBox1.Text = b.Substring(0, 15)
         Else
             CheckBox1.Text = b
         End If
@@ -250,7 +250,7 @@ Partial Class frmMain
         Loop
         b = CStr(modGeneral.CleanInput(b))
         If Len(b) > 15 Then
-            CheckBox2.Text = b.Substring(0, 14)
+            CheckBox2.Text = b.Substring(0, 15)
         Else
             CheckBox2.Text = b
         End If
@@ -285,7 +285,7 @@ Partial Class frmMain
         Loop
         b = CStr(modGeneral.CleanInput(b))
         If Len(b) > 15 Then
-            CheckBox3.Text = b.Substring(0, 14)
+            CheckBox3.Text = b.Substring(0, 15)
         Else
             CheckBox3.Text = b
         End If
