@@ -71,9 +71,9 @@ Partial Public Class frmMain
         strInput = Trim(strInput)
 
         ' Captions of 15 characters or fewer are kept whole. A 20-character caption becomes its
-        ' first 14 characters.
+        ' first 15 characters.
         If Len(strInput) > 15 Then
-            cfc8660f5671f501100be43f0531aa584.Text = strInput.Substring(0, 14)
+            cfc8660f5671f501100be43f0531aa584.Text = strInput.Substring(0, 15)
         Else
             cfc8660f5671f501100be43f0531aa584.Text = strInput
         End If
@@ -107,7 +107,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Same rename steps as the handler above: only when customisation is on, repeated until
-    ''' non-blank, and cut to 14 characters when longer than 15.
+    ''' non-blank, and cut to 15 characters when longer than 15.
     ''' </summary>
     Private Sub c8ee7ae18bd1f26972cacf1055c28ec79_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c8ee7ae18bd1f26972cacf1055c28ec79.Click
         On Error Resume Next
@@ -122,7 +122,7 @@ Partial Public Class frmMain
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c8ee7ae18bd1f26972cacf1055c28ec79.Text = strInput.Substring(0, 14)
+            c8ee7ae18bd1f26972cacf1055c28ec79.Text = strInput.Substring(0, 15)
         Else
             c8ee7ae18bd1f26972cacf1055c28ec79.Text = strInput
         End If
@@ -159,7 +159,7 @@ Partial Public Class frmMain
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c400287fc0ea8e16e5cd6f70def2bc013.Text = strInput.Substring(0, 14)
+            c400287fc0ea8e16e5cd6f70def2bc013.Text = strInput.Substring(0, 15)
         Else
             c400287fc0ea8e16e5cd6f70def2bc013.Text = strInput
         End If
@@ -196,7 +196,7 @@ Partial Public Class frmMain
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c7c1a98329c09b1f9797bc46c0e715763.Text = strInput.Substring(0, 14)
+            c7c1a98329c09b1f9797bc46c0e715763.Text = strInput.Substring(0, 15)
         Else
             c7c1a98329c09b1f9797bc46c0e715763.Text = strInput
         End If
@@ -233,7 +233,7 @@ Partial Public Class frmMain
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c9dcd765ab37821cd09b39681fb1e4ac7.Text = strInput.Substring(0, 14)
+            c9dcd765ab37821cd09b39681fb1e4ac7.Text = strInput.Substring(0, 15)
         Else
             c9dcd765ab37821cd09b39681fb1e4ac7.Text = strInput
         End If
@@ -270,7 +270,7 @@ Partial Public Class frmMain
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c20914606527e5a49614f0ec7a18fe134.Text = strInput.Substring(0, 14)
+            c20914606527e5a49614f0ec7a18fe134.Text = strInput.Substring(0, 15)
         Else
             c20914606527e5a49614f0ec7a18fe134.Text = strInput
         End If
@@ -307,7 +307,7 @@ Partial Public Class frmMain
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c4147861afd466e1faf471cfa51f41ff1.Text = strInput.Substring(0, 14)
+            c4147861afd466e1faf471cfa51f41ff1.Text = strInput.Substring(0, 15)
         Else
             c4147861afd466e1faf471cfa51f41ff1.Text = strInput
         End If
