@@ -32,12 +32,12 @@ Partial Public Class frmMain
         ' Negated grab point minus the page's offsets in the form. MouseMove adds it to the
         ' cursor's form position, so the grab point stays under the cursor: e.X 5 and offsets 10
         ' give -15, and a cursor at x 100 gives Left 85.
-        mouseX = (0 - e.X) - (tabStrips.Left + SplitMain.Left)
+        mouseX = (0 - e.X) - (tabStrips.Left + SplitMain.Left + tbpgxStrips.Left)
         mouseY = (0 - e.Y) - (tabStrips.Top + SplitMain.Top + tbpgxStrips.Top)
         Dim clipLeft As Integer = PointToClient(MousePosition).X - PassedControl.Location.X
         Dim clipTop As Integer = PointToClient(MousePosition).Y - PassedControl.Location.Y
-        Dim clipWidth As Integer = Me.ClientSize.Width - (PassedControl.Width - clipLeft)
-        Dim clipHeight As Integer = Me.ClientSize.Height - (PassedControl.Height - clipTop)
+        Dim clipWidth As Integer = Me.ClientSize.Width - PassedControl.Width
+        Dim clipHeight As Integer = Me.ClientSize.Height - PassedControl.Height
         Dim r As System.Drawing.Rectangle = New Rectangle(clipLeft, clipTop, clipWidth, clipHeight)
         ' Clips the cursor to a screen rectangle built from the form's client size, so it cannot
         ' leave the window while dragging.
