@@ -16,9 +16,9 @@ Partial Public Class frmMain
     ''' menu was shown on, which need not be the control that has focus.
     ''' </summary>
     Private Sub SetDefaultValuesToControls(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDefaultValues.Click
-        ' Errors are ignored and execution moves to the next statement. A field can therefore end
-        ' up hidden even if its reset failed, and the refresh at the end still runs.
-        On Error Resume Next
+        ' An error while resetting a field is reported and the field stays visible; the refresh
+        ' at the end is then skipped.
+        On Error GoTo ErrReset
         ' Only an explicit Yes continues. No leaves every field untouched and also skips the
         ' refresh.
         If MsgBox("Sei sicuro di voler inserire i valori predefiniti ?", MsgBoxStyle.YesNo, "Patient Management") = MsgBoxResult.No Then Exit Sub
@@ -192,11 +192,15 @@ Partial Public Class frmMain
                 mskCampo19.Visible = False : lblMskCampo19.Visible = False
         End Select
 
+        On Error Resume Next
         RefreshTabPage(Me, tabPageCampi)
         ' The visible-fields list is rebuilt after the Visible flags are set above, so the hidden
         ' field drops out of it. Moving this before the Select Case would leave that field listed.
         Me.RefreshFieldsCombo(tabPageCampi, cboCampiVisibili)
+        Exit Sub
 
+ErrReset:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Patient Management")
     End Sub
 
     ' Puts a field back to its default value: empty, with its label's caption.
