@@ -15,9 +15,9 @@ Partial Public Class frmMain
         Dim s As String = InputBox(GetString(143278), GetString(142623), cmsUserDefined.SourceControl.TabIndex)
 
         ' Cancel returns an empty string, which is not numeric, so the prompt comes back. The loop
-        ' ends only on a numeric entry. A decimal entry passes the check and is rounded when
-        ' assigned, so "3.6" becomes 4.
-        Do While Not IsNumeric(s)
+        ' ends only on a numeric entry that rounds to a valid, non-negative tab position. A decimal
+        ' entry passes the check and is rounded when assigned, so "3.6" becomes 4.
+        Do While Not IsNumeric(s) OrElse Math.Round(CDbl(s)) < 0 OrElse Math.Round(CDbl(s)) > Integer.MaxValue
             s = InputBox(GetString(143278), GetString(142623), cmsUserDefined.SourceControl.TabIndex)
         Loop
 
