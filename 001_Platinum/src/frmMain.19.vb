@@ -59,9 +59,8 @@ Partial Public Class frmMain
                 If .Rows.Count > 0 Then
 
 
-                    ' This column is assigned without a DBNull check. A null value throws, and the
-                    ' Catch then leaves all later fields holding the previous user's values.
-                    chkEnabledPerm.Checked = .Rows(0)(GetResourceString(5872))
+                    ' A null value in this column is mapped to False.
+                    chkEnabledPerm.Checked = IIf(Not IsDBNull(.Rows(0)(GetResourceString(5872))), .Rows(0)(GetResourceString(5872)), False)
                     ' Concatenating with "" turns a DBNull column into an empty string instead of
                     ' throwing.
                     txtEngName.Text = "" & .Rows(0)(GetResourceString(136667))
@@ -189,7 +188,7 @@ Partial Public Class frmMain
                     txtEng_remark.Text = "" & .Rows(0)(GetResourceString(144654))
                     ' The values 0 to 3 each select one radio button. Any other value falls back
                     ' to the same button as 0.
-                    Select Case .Rows(0)(GetResourceString(144687))
+                    Select Case IIf(IsDBNull(.Rows(0)(GetResourceString(144687))), 0, .Rows(0)(GetResourceString(144687)))
                         Case 0
                             radEng_NV.Checked = True
                         Case 1
@@ -203,12 +202,11 @@ Partial Public Class frmMain
                     End Select
 
                     txtLogName.Text = "" & .Rows(0)(GetResourceString(26643))
-                    ' These three flags are assigned directly, like the one above. Unlike the
-                    ' checkboxes further down, a null value here is not mapped to False and throws
-                    ' instead.
-                    Me.ckbEnableAddPob.Checked = .Rows(0)(GetResourceString(144726))
-                    Me.ckbEnableEditPob.Checked = .Rows(0)(GetResourceString(144753))
-                    Me.ckbEnable_DelPob.Checked = .Rows(0)(GetResourceString(144782))
+                    ' Like the flag above and the checkboxes further down, a null value in these
+                    ' three flags is mapped to False.
+                    Me.ckbEnableAddPob.Checked = IIf(Not IsDBNull(.Rows(0)(GetResourceString(144726))), .Rows(0)(GetResourceString(144726)), False)
+                    Me.ckbEnableEditPob.Checked = IIf(Not IsDBNull(.Rows(0)(GetResourceString(144753))), .Rows(0)(GetResourceString(144753)), False)
+                    Me.ckbEnable_DelPob.Checked = IIf(Not IsDBNull(.Rows(0)(GetResourceString(144782))), .Rows(0)(GetResourceString(144782)), False)
                     Me.txtProciency_Level.Text = "" & .Rows(0)(GetResourceString(144807))
                     Me.txtDriver_License.Text = "" & .Rows(0)(GetResourceString(144826))
                     Me.txtCompany_ID.Text = "" & .Rows(0)(GetResourceString(143013))
