@@ -75,7 +75,7 @@ Partial Public Class frmMain
                     Dim t As Type = ds.Tables("ComboData").Columns(i).DataType
 
 
-                    If Not t.Name = "Boolean" Then
+                    If Not t.Name = "DateTime" Then
 
 
                         ' Concatenating with "" turns a DBNull value into an empty string instead
