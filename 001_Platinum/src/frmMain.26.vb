@@ -175,6 +175,8 @@ Partial Public Class frmMain
 		' Every exit path below resets the cursor to Default before returning.
 		Me.Cursor = Cursors.WaitCursor
 
+		Try
+
 		' BeginEdit/EndEdit applies all field changes as one edit, so the row's change events and
 		' constraints are checked once at EndEdit.
 		PatientRow.BeginEdit()
@@ -275,7 +277,6 @@ Partial Public Class frmMain
 		PatientRow.EndEdit()
 		PatientRow = Nothing
 
-		Try
 			' The audit is built before any Update call, while the row still holds its pending
 			' changes.
 			AuditString = CreateUpdateAudit(DataSet_Patient, TableName_Patient, "")
@@ -317,7 +318,7 @@ Partial Public Class frmMain
 			DeletedRow(Field_PatientDeletion_ResponsiblePersonSurname) = Trim(txtPatientDeletionResponsiblePersonSurname.Text)
 			DeletedRow(Field_PatientDeletion_ResponsiblePersonPhone) = Trim(txtPatientDeletionResponsiblePersonPhone.Text)
 			DeletedRow(Field_PatientDeletion_ResponsiblePersonMobile) = Trim(txtPatientDeletionResponsiblePersonMobile.Text)
-			DeletedRow(Field_PatientDeletion_ResponsiblePersonEmail) = Trim(txtPatientDeletionFirstName.Text)
+			DeletedRow(Field_PatientDeletion_ResponsiblePersonEmail) = Trim(txtPatientDeletionResponsiblePersonEmail.Text)
 			DeletedRow(Field_PatientDeletion_Street) = Trim(txtPatientDeletionStreet.Text)
 			DeletedRow(Field_PatientDeletion_Town) = Trim(txtPatientDeletionTown.Text)
 			DeletedRow(Field_PatientDeletion_County) = Trim(txtPatientDeletionCounty.Text)

@@ -704,6 +704,7 @@ Partial Class frmMain
     Friend WithEvents txtPatientDeletionResponsiblePersonSurname As System.Windows.Forms.TextBox
     Friend WithEvents txtPatientDeletionResponsiblePersonPhone As System.Windows.Forms.TextBox
     Friend WithEvents txtPatientDeletionResponsiblePersonMobile As System.Windows.Forms.TextBox
+    Friend WithEvents txtPatientDeletionResponsiblePersonEmail As System.Windows.Forms.TextBox
     Friend WithEvents txtPatientDeletionStreet As System.Windows.Forms.TextBox
     Friend WithEvents txtPatientDeletionTown As System.Windows.Forms.TextBox
     Friend WithEvents txtPatientDeletionCounty As System.Windows.Forms.TextBox
@@ -3563,6 +3564,7 @@ Partial Class frmMain
         Me.txtPatientDeletionResponsiblePersonSurname = New TextBox With {.Name = "txtPatientDeletionResponsiblePersonSurname"}
         Me.txtPatientDeletionResponsiblePersonPhone = New TextBox With {.Name = "txtPatientDeletionResponsiblePersonPhone"}
         Me.txtPatientDeletionResponsiblePersonMobile = New TextBox With {.Name = "txtPatientDeletionResponsiblePersonMobile"}
+        Me.txtPatientDeletionResponsiblePersonEmail = New TextBox With {.Name = "txtPatientDeletionResponsiblePersonEmail"}
         Me.txtPatientDeletionStreet = New TextBox With {.Name = "txtPatientDeletionStreet"}
         Me.txtPatientDeletionTown = New TextBox With {.Name = "txtPatientDeletionTown"}
         Me.txtPatientDeletionCounty = New TextBox With {.Name = "txtPatientDeletionCounty"}
