@@ -195,17 +195,17 @@ Partial Public Class frmMain
             ' ReleaseRecord.
             If ErrMsg <> "" Then
                 ErrMsg = ErrMsg & vbCrLf & CreateUpdateAudit(dsPatientAddress, PatientAddressTable, "")
-                Dim TestString As String = ErrMsg.Substring(Len(ErrMsg) - 1, 1)
-                If TestString = vbCrLf Then ErrMsg = ErrMsg.Substring(0, Len(ErrMsg) - 1)
+                Dim TestString As String = ErrMsg.Substring(Len(ErrMsg) - 2, 2)
+                If TestString = vbCrLf Then ErrMsg = ErrMsg.Substring(0, Len(ErrMsg) - 2)
             Else
                 ErrMsg = CreateUpdateAudit(dsPatientAddress, PatientAddressTable, "")
             End If
 
             UpdateSQLString = UpdateString(dsPatientAddress, PatientAddressTable, "PatientID", PatientID)
             RowString = Microsoft.VisualBasic.Right(UpdateSQLString, 4)
-            ' Rollback happens only when both rows report DEAD. If just one does, the other row's
-            ' update still goes ahead and is committed.
-            If RowString = "DEAD" And (Not SavedOK) Then
+            ' Rollback happens when either row reports DEAD, so neither row's update is
+            ' committed.
+            If RowString = "DEAD" Or (Not SavedOK) Then
                 SqlTransaction.Rollback()
                 SqlTransaction = Nothing
                 Me.Cursor = Cursors.Default
