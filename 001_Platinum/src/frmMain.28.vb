@@ -555,9 +555,22 @@ Partial Public Class frmMain
                 PatientDirty = True
             End If
 
+            If cboMale.Checked Then
+                PatientDirty = True
+            End If
+            If chkConsent1.Checked Or chkConsent2.Checked Or chkConsent3.Checked Or chkConsent4.Checked Then
+                PatientDirty = True
+            End If
+            If chkConsent5.Checked Or chkConsent6.Checked Or chkConsent7.Checked Or chkConsent8.Checked Then
+                PatientDirty = True
+            End If
+            If chkConsent9.Checked Or chkConsent10.Checked Or chkConsent11.Checked Or chkConsent12.Checked Then
+                PatientDirty = True
+            End If
+
             ' Return the new-record result here, because everything below reads a stored row.
-            ' Gender and the consent checkboxes are never read on this path. A new record where
-            ' only boxes are ticked therefore returns False.
+            ' Gender and the consent checkboxes are read above, so a new record where only boxes
+            ' are ticked returns True.
             Exit Function
         End Try
 
