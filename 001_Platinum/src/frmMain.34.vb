@@ -256,7 +256,7 @@ Partial Public Class frmMain
                         .ClearSelection()
                     End With
 
-                ElseIf pMode = LS_PATIENT_NAME Then
+                ElseIf pMode = LS_PATIENT_NAME Or pMode = LS_PATIENTS Then
                     With dgvSearch
                         .Rows.Add(lngKey, _
                            strItemDescription, _
@@ -427,12 +427,12 @@ Partial Public Class frmMain
         blnChangingAnAppointment = False
         Try
             Dim lngUpdate As Integer
-            ' A failed save is swallowed here, so the deleted rows stay pending in dtsAvailability
+            ' A failed save is reported here, and the deleted rows stay pending in dtsAvailability
             ' and are retried by the next Update.
             lngUpdate = adaAvailability.Update(dtsAvailability)
             dtsAvailability.AcceptChanges()
         Catch ex As Exception
-            ' no action
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, LoadResString(LANG_APPLICATION_TITLE))
         End Try
 
     End Sub
@@ -442,12 +442,12 @@ Partial Public Class frmMain
         blnChangingAnAppointment = False
         Try
             Dim lngUpdate As Integer
-            ' A failed save is swallowed here, so the inserted rows stay pending and are retried
+            ' A failed save is reported here, and the inserted rows stay pending and are retried
             ' by the next Update.
             lngUpdate = adaAvailability.Update(dtsAvailability)
             dtsAvailability.AcceptChanges()
         Catch ex As Exception
-            ' no action
+            CreateErrorEMailMessage(Me, LANG_UNABLE_TO_CREATE_EVENT, ex.Message, True, "")
         End Try
 
     End Sub
