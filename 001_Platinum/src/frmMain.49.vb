@@ -39,18 +39,18 @@ Partial Public Class frmMain
     Private Sub LabReportToolStripItem_Click(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles LabReportToolStripItem.ItemClick
         CheckForDev()
         Dim test = CheckForAdminRole()
-        If test = True Then End
+        If test = True Then Exit Sub
         test = CheckForConfirmRole()
-        If test = True Then End
+        If test = True Then Exit Sub
 
     End Sub
 
     Private Sub LabResultsToolStripItem_Click(ByVal sender As System.Object, ByVal e As ItemClickEventArgs) Handles LabResultsToolStripItem.ItemClick
         CheckForDev()
         Dim test = CheckForAdminRole()
-        If test = True Then End
+        If test = True Then Exit Sub
         test = CheckForConfirmRole()
-        If test = True Then End
+        If test = True Then Exit Sub
 
     End Sub
 
@@ -265,9 +265,9 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' This runs on LostFocus, not on Click, so it fires whenever focus leaves the button.
+    ''' This runs on Click, so it fires only when the button is actually clicked.
     ''' </summary>
-    Private Sub btnApprove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApprove.LostFocus
+    Private Sub btnApprove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApprove.Click
         ' The flags are set before RefreshSchedulerData is called so that the refresh sees the new
         ' state.
         AddPending = False
