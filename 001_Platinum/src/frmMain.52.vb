@@ -18,9 +18,9 @@ Partial Public Class frmMain
             Dim serverversion As String = GetServerVersion()
             Dim localversion As String = My.Application.Info.Version.ToString
 
-            ' The comparison is of plain strings, so any difference, including an older or padded
-            ' server value, opens the update dialog.
-            If serverversion <> localversion Then
+            ' The comparison is of plain strings, so any difference from a non-empty server value,
+            ' including an older or padded one, opens the update dialog.
+            If serverversion <> "" AndAlso serverversion <> localversion Then
 
                 frmUpdate.ShowDialog()
 
