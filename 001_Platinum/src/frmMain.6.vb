@@ -49,9 +49,8 @@ Partial Public Class frmMain
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If PatientDirty() Then
             If MsgBox("The current patient has unsaved edits which will be lost if you exit now. " & gCOMPANYMANE & " recommends you cancel the exit" _
-                     & " and save the current patient's edits before exiting the application. Do you really want to exit?", MsgBoxStyle.YesNo, gCOMPANYMANE) = MsgBoxResult.Yes Then
+                     & " and save the current patient's edits before exiting the application. Do you really want to exit?", MsgBoxStyle.YesNo, gCOMPANYMANE) = MsgBoxResult.No Then
                 e.Cancel = True
-                frmMain_Closed(Me, e) ' fake it but fool close anyway
             End If
         Else
             ' Stale locks are purged and this session's patient locks are released while the
@@ -91,7 +90,7 @@ Partial Public Class frmMain
                     ' Rows with a null ID in column 0 are skipped. Column 0 becomes the Long key
                     ' and column 1 becomes the text.
                     If Not dr.IsDBNull(0) Then
-                        sKey = "" & dr.GetString(1)
+                        sKey = If(dr.IsDBNull(1), "", dr.GetString(1))
                         lKey = CLng(dr.GetValue(0))
                         .Properties.Items.Add(New Combo_Item(lKey, sKey))
                     End If
