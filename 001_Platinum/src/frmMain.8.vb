@@ -52,7 +52,7 @@ Partial Class frmMain
             dr = cmd.ExecuteReader()
             Do While dr.Read()
                 strText = ""
-                If Not dr.IsDBNull(0) Then
+                If Not dr.IsDBNull(1) Then
                     strText = "" & dr.GetString(1)
                     ' Pads the name to 25 characters so that phone numbers start in the same
                     ' column when names are shorter. Longer names are not cut.
@@ -180,8 +180,11 @@ Partial Class frmMain
             If Not objOptions.EnableUserDefinedFields Then
                 intIndex = 0
                 For Each objPage In tabPatient.TabPages
-                    If CallByName(objPage, "", CallType.Get) = "" Then tabPatient.Controls.Remove(tabPatient.TabPages(intIndex))
-                    intIndex += 1
+                    If CallByName(objPage, "", CallType.Get) = "" Then
+                        tabPatient.Controls.Remove(tabPatient.TabPages(intIndex))
+                    Else
+                        intIndex += 1
+                    End If
                 Next
                 BarSubItem4.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
             Else
