@@ -43,16 +43,19 @@ Public Class frmNotesLegacy1
             'fill the patient combobox with the names returned from the stored procedure
             Do While myreader.Read
                 strPatientComboboxName = ""
-                If myreader.IsDBNull(0) = False Then
+                If myreader.IsDBNull(1) = False Then
                     strPatientComboboxName = "" & myreader.GetString(1)
                     ' Pads the name to 25 characters so the formatted value lines up after it.
                     ' Longer names are not cut, so those rows lose the alignment.
                     strPatientComboboxName = strPatientComboboxName.PadRight(25)
                     If myreader.IsDBNull(2) = False Then
-                        ' Needs a value of at least ten characters: "1234567890" becomes
-                        ' "123-456-7890". A shorter value throws, and the Catch ends the fill with
-                        ' the list only partly loaded.
-                        strPatientComboboxName = strPatientComboboxName & myreader.GetString(2).Substring(0, 3) & "-" & myreader.GetString(2).Substring(3, 3) & "-" & myreader.GetString(2).Substring(6, 4)
+                        ' A value of at least ten characters is formatted: "1234567890" becomes
+                        ' "123-456-7890". A shorter value is shown as stored.
+                        If myreader.GetString(2).Length >= 10 Then
+                            strPatientComboboxName = strPatientComboboxName & myreader.GetString(2).Substring(0, 3) & "-" & myreader.GetString(2).Substring(3, 3) & "-" & myreader.GetString(2).Substring(6, 4)
+                        Else
+                            strPatientComboboxName = strPatientComboboxName & myreader.GetString(2)
+                        End If
                     End If
                 End If
                 longPatientId = myreader.GetValue(0)
@@ -156,6 +159,7 @@ Public Class frmNotesLegacy1
             oAppointment.GetAppointmentByID(intPatientId)
             frmNotesLegacyAdd.lblPatientName.Text = "" & oAppointment.LastNameFirst
         Catch ex As Exception
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 
