@@ -106,7 +106,9 @@ Partial Public Class frmOptions
             intIndex = .Items.Add("Category 20")
             intIndex = .Items.Add("Category 21")
         End With
-        cbGridInterval.SelectedIndex = 0
+        If cbGridInterval.Items.Count > 0 Then
+            cbGridInterval.SelectedIndex = 0
+        End If
         cbGridDefaultView.SelectedIndex = 0
     End Sub
 
