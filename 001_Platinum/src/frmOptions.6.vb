@@ -271,8 +271,13 @@ Partial Public Class frmOptions
 
         ' Runs before the insert. An exception thrown here by the number check stops the whole
         ' add.
-        cda64151c11a6eb2f6293456c86c4a711()
-        Me.cd3eef9f9c0207756e7e08244886d3292()
+        Try
+            cda64151c11a6eb2f6293456c86c4a711()
+            Me.cd3eef9f9c0207756e7e08244886d3292()
+        Catch ex As Exception
+            CreateErrorEMailMessage(Me, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(187319), ex.Message, True, "")
+            Exit Sub
+        End Try
 
         Me.txtAppointmentCategoryId.Text = ""
         Me.txtName.Text = ""
