@@ -85,7 +85,7 @@ Partial Class frmPatientEmailReminders
         Me.lblPatient.Name = "lblPatient"
         Me.lblPatient.Size = New System.Drawing.Size(39, 13)
         Me.lblPatient.TabIndex = 1
-        Me.lblPatient.Text = "Before"
+        Me.lblPatient.Text = "Patient"
         '
         'cboPatient
         '
