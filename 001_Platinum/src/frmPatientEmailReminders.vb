@@ -50,13 +50,13 @@ Public Class frmPatientEmailReminders
 
             Do While SQLReader.Read
                 strName = ""
-                If Not SQLReader.IsDBNull(0) Then
+                If Not SQLReader.IsDBNull(1) Then
                     strName = String.Concat("", SQLReader.GetString(1))
                     ' Padding lines up the number after names of up to 25 characters; longer names
                     ' are not cut.
                     strName = strName.PadRight(25)
-                    If Not SQLReader.IsDBNull(2) Then
-                        ' Column 2 must hold at least 10 characters, e.g. "0123456789" shows as
+                    If Not SQLReader.IsDBNull(2) AndAlso SQLReader.GetString(2).Length >= 10 Then
+                        ' Column 2 is shown only when it holds at least 10 characters, e.g. "0123456789" shows as
                         ' "012.345.6789".
                         strName = strName & SQLReader.GetString(2).Substring(0, 3) & "." & SQLReader.GetString(2).Substring(3, 3) & "." & SQLReader.GetString(2).Substring(6, 4)
                     End If
@@ -88,6 +88,8 @@ Public Class frmPatientEmailReminders
 
     End Sub
     Private Sub fillEmailReminders()
+
+        If cboPatient.SelectedItem Is Nothing Then Exit Sub
 
         Dim intPatientID As Long = CLng(CType(cboPatient.SelectedItem, Combo_Item).Item_Value)
 
@@ -133,8 +135,8 @@ Public Class frmPatientEmailReminders
             da.SelectCommand.CommandType = CommandType.Text
             ' All three parameters are always sent; a query that doesn't name one ignores it.
             da.SelectCommand.Parameters.AddWithValue("@PatientID", CStr(intPatientID))
-            da.SelectCommand.Parameters.AddWithValue("@StartDate", CStr(dtmStartDate))
-            da.SelectCommand.Parameters.AddWithValue("@EndDate", CStr(dtmEndDate))
+            da.SelectCommand.Parameters.AddWithValue("@StartDate", dtmStartDate)
+            da.SelectCommand.Parameters.AddWithValue("@EndDate", dtmEndDate)
             Dim intRecordCount = da.Fill(ds, "Email Reminders")
 
             da.Dispose()
