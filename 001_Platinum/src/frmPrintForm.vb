@@ -69,6 +69,7 @@ Public Class frmPrintForm
         e.PageSettings.Margins.Bottom = 50
         'print the bitmap on printer page
         e.Graphics.DrawImageUnscaled(myBitmap, 20, 30, e.MarginBounds.Width, e.MarginBounds.Height)
+        myBitmap.Dispose()
         e.HasMorePages = False
     End Sub
 End Class
