@@ -19,6 +19,7 @@ Public Class frmProviderColors
     Private Sub dgvProviders_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvProviders.CellContentClick
         Dim c As Integer = dgvProviders.CurrentCellAddress.X
         If c = 3 Then
+            cboColor.Visible = True
             cboColor.ShowPopup()
             btnCloseColor.Visible = True
             btnCloseColor.BringToFront()
