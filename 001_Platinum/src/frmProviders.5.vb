@@ -167,6 +167,8 @@ Partial Public Class frmProviders
             ' not disposed.
             debug = False
             ConcurrencyError()
+            sqlProviders.Dispose()
+            gConnection.Close()
             Return debug
 
         Catch ex As Exception
