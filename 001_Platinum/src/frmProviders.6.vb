@@ -79,15 +79,14 @@ Partial Public Class frmProviders
                     For iLoop = 0 To dtsProviderDetail.Tables("ProviderDetail").Columns.Count - 1
                         With My.Forms.frmConcurrency.dgvConcurrency
                             objFieldType = dtsProviderDetail.Tables("ProviderDetail").Columns(iLoop).DataType
-                            ' DateTime columns are shown as time only. The "hh" format is the
-                            ' 12-hour clock, so 14:30 shows as "02:30".
+                            ' DateTime columns are shown as time only. The "HH" format is the
+                            ' 24-hour clock, so 14:30 shows as "14:30".
                             If objFieldType.Name <> "DateTime" Then
                                 .Rows(iLoop).Cells(3).Value = dtsProviderDetail.Tables("ProviderDetail").Rows(0).Item(dtsProviderDetail.Tables("ProviderDetail").Columns(iLoop).ToString)
                             Else
-                                ' A null date here cannot go into a String. The Catch then stops
-                                ' the loop, and the remaining grid rows keep their old values.
-                                strValue = dtsProviderDetail.Tables("ProviderDetail").Rows(0).Item(dtsProviderDetail.Tables("ProviderDetail").Columns(iLoop).ToString)
-                                strValue = String.Format("{0:hh:mm}", TimeValue(strValue))
+                                ' A null date here is shown as an empty value.
+                                strValue = dtsProviderDetail.Tables("ProviderDetail").Rows(0).Item(dtsProviderDetail.Tables("ProviderDetail").Columns(iLoop).ToString).ToString
+                                If strValue <> "" Then strValue = String.Format("{0:HH:mm}", TimeValue(strValue))
                                 .Rows(iLoop).Cells(3).Value = strValue
                             End If
                         End With
