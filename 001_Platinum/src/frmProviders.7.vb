@@ -96,7 +96,7 @@ Partial Public Class frmProviders
             If Trim(txtWorkTel.Text) <> "" Then dirty = True
             If Trim(txtHomeTel.Text) <> "" Then dirty = True
             If Trim(txtCell.Text) <> "" Then dirty = True
-            If txtEmail.Text <> "" Then dirty = True
+            If Trim(txtEmail.Text) <> "" Then dirty = True
             If Trim(txtProviderFirstName.Text) <> "" Then dirty = True
             If Trim(txtProviderLastName.Text) <> "" Then dirty = True
             If Trim(txtProviderTitle.Text) <> "" Then dirty = True
