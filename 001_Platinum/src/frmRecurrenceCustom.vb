@@ -45,6 +45,13 @@ Partial Public Class frmRecurrenceCustom
                     Exit Sub
                 End If
             End If
+            ' Daily needs one of its two patterns chosen, since clicking Daily clears both.
+            If optDaily.Checked Then
+                If Not optDailyEvery.Checked And Not optDaily0.Checked Then
+                    MsgBox("", MsgBoxStyle.OkOnly)
+                    Exit Sub
+                End If
+            End If
             ' Monthly needs one of its two patterns chosen, since selecting Monthly alone
             ' picks neither.
             If optMonthly.Checked Then
