@@ -88,6 +88,7 @@ Public Class frmReportDates
             xrReport.XrLabel30.DataBindings.Add("Text", xrReport.DataSource, "AdmitDate")
             xrReport.ShowPreview()
         Catch ex As Exception
+            gConnection.Close()
             ' Any failure is shown as a message, and no preview opens.
             Select Case (ex.Message)
                 Case Else
