@@ -71,7 +71,8 @@ Public Class frmSplash
             Catch ex As Exception
                 Return False
             Finally
-
+                If gConnection.State <> ConnectionState.Closed Then gConnection.Close()
+                Me.Cursor = Cursors.Default
             End Try
 
         End If
@@ -124,19 +125,18 @@ Public Class frmSplash
 
         End If
 
-        sVersion = CheckVersionControlInfo()
-
         'If the version of the exe is not equal to the version in the database then run the upgrade script.
         Try
+            sVersion = CheckVersionControlInfo()
             If sVersion <> sCurrentVersion Then
-                ' An empty result comes from a missing row, a NULL value or a failed query.
+                ' An empty result comes from a missing row or a NULL value.
                 If sVersion = "" Then sVersion = "2.0.1.a" 'default to lowest version upgrade (this was the last version before we added this routine)
 
                 Dim s2() As String = sVersion.Split(".")
                 Dim s1() As String = sCurrentVersion.Split(".")
 
                 ' The implicit string-to-Integer conversion throws on a non-numeric part. The
-                ' empty Catch then skips all updates, and the main form still opens.
+                ' Catch then reports the error and ends the program.
                 Dim v2 As Integer = s2(1)
                 Dim v1 As Integer = s1(1)
 
@@ -146,7 +146,8 @@ Public Class frmSplash
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Smart Studio")
+            End
         End Try
 
 
@@ -199,9 +200,10 @@ Public Class frmSplash
 
 
         Catch ex As Exception
-
+            Throw
         Finally
-
+            If gConnection.State <> ConnectionState.Closed Then gConnection.Close()
+            Me.Cursor = Cursors.Default
         End Try
 
 
@@ -229,9 +231,10 @@ Public Class frmSplash
 
 
         Catch ex As Exception
-
+            Throw
         Finally
-
+            If gConnection.State <> ConnectionState.Closed Then gConnection.Close()
+            Me.Cursor = Cursors.Default
         End Try
 
         Return sResult
