@@ -44,7 +44,7 @@ Partial Class frmTravelAppointment
         Me.timeEnd.Location = New System.Drawing.Point(219, 63)
         Me.timeEnd.Name = "timeEnd"
         Me.timeEnd.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
-        Me.timeEnd.Properties.Mask.EditMask = "hh:mm"
+        Me.timeEnd.Properties.Mask.EditMask = "hh:mm tt"
         Me.timeEnd.Size = New System.Drawing.Size(92, 20)
         Me.timeEnd.TabIndex = 112
         '
@@ -83,7 +83,7 @@ Partial Class frmTravelAppointment
         Me.timeStart.Location = New System.Drawing.Point(219, 40)
         Me.timeStart.Name = "timeStart"
         Me.timeStart.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
-        Me.timeStart.Properties.Mask.EditMask = "hh:mm"
+        Me.timeStart.Properties.Mask.EditMask = "hh:mm tt"
         Me.timeStart.Size = New System.Drawing.Size(92, 20)
         Me.timeStart.TabIndex = 109
         '
