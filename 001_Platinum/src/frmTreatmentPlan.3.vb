@@ -112,7 +112,7 @@ Partial Public Class frmTreatmentPlan
 
     ''' <summary>
     ''' The formatted date is written straight into the cell, and setting Value in code does not
-    ''' raise CellEndEdit. Picking a date therefore does not set the modified flag.
+    ''' raise CellEndEdit. Picking a date therefore sets the modified flag here.
     ''' </summary>
     Private Sub cd62de1b826f256661dac5e638db0ab1b(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ClosedEventArgs) Handles c57373b6614a76ee4623600b6fb824c4a.Closed
         Dim nCurrCol As Integer = Me.c3180ca08d6d2c8e3e2124022446f4baf.CurrentCellAddress.X
@@ -125,6 +125,7 @@ Partial Public Class frmTreatmentPlan
                     ' so month 3 and day 7 produce "3" and "7".
                     .Value = c57373b6614a76ee4623600b6fb824c4a.DateTime.Month & cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219728) & c57373b6614a76ee4623600b6fb824c4a.DateTime.Day & cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219728) & c57373b6614a76ee4623600b6fb824c4a.DateTime.Year
                 End With
+                c361911c491ac11e4e043b815e68f9a4e = True
             Else
                 Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(nCurrRow).Cells(nCurrCol).Value = ""
             End If
@@ -188,9 +189,16 @@ Partial Public Class frmTreatmentPlan
                     cb732044657de607c3bb52987003b8c32.Visible = False
                     c4db4dc8b1460e274b329ec768687a9ac.Visible = False
 
-                ' This case does not read the cell value, so the date picker keeps whatever date
-                ' it last held.
+                ' This case loads the cell's date into the date picker, or clears the picker when
+                ' the cell holds no date.
                 Case 2
+                    Dim sDate As String = "" & Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(nCurrRow).Cells(nCurrCol).Value
+                    Dim aParts() As String = sDate.Split(New String() {cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219728)}, StringSplitOptions.None)
+                    If aParts.Length = 3 Then
+                        c57373b6614a76ee4623600b6fb824c4a.EditValue = New Date(CInt(aParts(2)), CInt(aParts(0)), CInt(aParts(1)))
+                    Else
+                        c57373b6614a76ee4623600b6fb824c4a.EditValue = Nothing
+                    End If
 
                     c57373b6614a76ee4623600b6fb824c4a.Left = nLeft
                     c57373b6614a76ee4623600b6fb824c4a.Top = nTop
