@@ -52,7 +52,7 @@ Partial Public Class frmUsers
           For i As Integer = 0 To mdsGen.Tables("Users").Columns.Count - 1
             With My.Forms.frmConcurrency.dgvConcurrency
               Dim dt As Type = mdsGen.Tables("Users").Columns(i).DataType
-              If dt.Name <> "Boolean" Then
+              If dt.Name <> "DateTime" Then
                 .Rows(i).Cells(3).Value = mdsGen.Tables("Users").Rows(0)(mdsGen.Tables("Users").Columns(i).ToString)
               Else
                 Dim strTemp As String
@@ -86,7 +86,7 @@ Partial Public Class frmUsers
   End Sub
 
   Private Sub mSetLocation(ByVal lngKey As Object, ByVal lngLocation As Object)
-    Dim strSQL As String = "Update user_Locations set Location=@location where Key_value=@key "
+    Dim strSQL As String = "If Not Exists (Select 1 From user_Locations where Key_value=@key and Location=@location) Insert Into user_Locations(Key_value, Location) Values(@key, @location)"
     Try
       ' On success the connection stays open, and only the error path closes it.
       If gConnection.State = ConnectionState.Closed Then
