@@ -55,7 +55,7 @@ Public Class frmVitals
 
         'Attempt to add the record
         Try
-            Dim sSql As String = "insert into pnrpvs(pnrsid, createddate, status, changedorig, changednew, changedprompt) values(?, ?, 1, ?, ?, ?)"
+            Dim sSql As String = "insert into pnrpvs(pnrsid, createddate, status, changedorig, changednew, changedprompt) values(@pnrsid, @createddate, 1, @changedorig, @changednew, @changedprompt)"
             Dim oCmd As New SqlClient.SqlCommand(sSql, gConnection)
             oCmd.Parameters.AddWithValue("pnrsid", iPnrSid)
             oCmd.Parameters.AddWithValue("createddate", dtRecordDate)
