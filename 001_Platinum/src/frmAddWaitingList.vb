@@ -52,12 +52,12 @@ Public Class frmAddWaitingList
             myReader = SqlCmd.ExecuteReader
             While myReader.Read
                 StrPatient = ""
-                If Not myReader.IsDBNull(0) Then
+                If Not myReader.IsDBNull(1) Then
                     StrPatient = "" & myReader.GetString(1)
                     StrPatient = StrPatient.PadRight(25)
-                    If Not myReader.IsDBNull(2) Then
-                        ' Column 2 needs at least ten characters. It is split 3, 3 and 4 around
-                        ' Dash, and a shorter value makes Substring throw into the catch.
+                    If Not myReader.IsDBNull(2) AndAlso myReader.GetString(2).Length >= 10 Then
+                        ' Column 2 is shown only when it holds at least ten characters. It is split
+                        ' 3, 3 and 4 around Dash.
                         StrPatient = StrPatient & myReader.GetString(2).Substring(0, 3) & Dash & myReader.GetString(2).Substring(3, 3) & Dash & myReader.GetString(2).Substring(6, 4)
                     End If
 

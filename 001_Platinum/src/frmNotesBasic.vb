@@ -157,15 +157,14 @@ Partial Public Class frmNotesBasic
             ' and save handlers, which test for empty text.
             cboPatients.Items.Add(New Combo_Item(id, strLastName))
             While dr.Read
-                If Not dr.IsDBNull(0) Then
+                If Not dr.IsDBNull(1) Then
                     strLastName = "" & dr.GetString(1)
                     ' Pads the name to 25 characters so the phone numbers line up in a column;
                     ' longer names are not cut and push their number right.
                     strLastName = strLastName.PadRight(25)
-                    If Not dr.IsDBNull(2) Then
-                        ' Column 2 must hold at least 10 characters; a shorter value throws, and
-                        ' the catch stops filling the list at that row. Example: "0123456789"
-                        ' shows as "012-345-6789".
+                    If Not dr.IsDBNull(2) AndAlso dr.GetString(2).Length >= 10 Then
+                        ' Column 2 is shown only when it holds at least 10 characters. Example:
+                        ' "0123456789" shows as "012-345-6789".
                         strLastName = strLastName & dr.GetString(2).Substring(0, 3) & "-" & dr.GetString(2).Substring(3, 3) & "-" & dr.GetString(2).Substring(6, 4)
                     End If
                 End If

@@ -46,10 +46,10 @@ Partial Module modMain
                     ' Pads the name to at least 25 characters so the phone part starts in the same
                     ' column. Longer names are not cut.
                     strTempName = strTempName.PadRight(25)
-                    If (dr.IsDBNull(2) = False) Then
-                        ' Column 2 must hold at least 10 characters; a shorter value throws and
-                        ' ends the whole fill. For example, ten digits come out as 3, 3 and 4
-                        ' digits with Getsetting(857) between each group.
+                    If (dr.IsDBNull(2) = False) AndAlso dr.GetString(2).Length >= 10 Then
+                        ' Column 2 is shown only when it holds at least 10 characters. For example,
+                        ' ten digits come out as 3, 3 and 4 digits with Getsetting(857) between
+                        ' each group.
                         strTempName = strTempName & " " & dr.GetString(2).Substring(0, 3) & Getsetting(857) & dr.GetString(2).Substring(3, 3) & Getsetting(857) & dr.GetString(2).Substring(6, 4)
 
                     End If
