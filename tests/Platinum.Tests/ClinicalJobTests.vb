@@ -146,6 +146,20 @@ Public Class ClinicalJobTests
     End Sub
 
     <Fact>
+    Public Sub VitalsTypedIntoTheVitalsFormAreSavedForThePickedPatient()
+        Dim id = AddPatient("Lee", "Bo")
+        Dim main = MainOnTab(id, Function(m) m.tabPrescriptions)
+        InDialog(Of Global.Platinum.frmVitals)(Sub() main.btnAddVitals.PerformClick(),
+            Sub(v)
+                v.txtBloodPressure.Text = "120/80"
+                Answered(Sub() v.btnUpdate.PerformClick())
+                If Not v.IsDisposed Then v.Close()
+            End Sub)
+        main.Hide()
+        Assert.Equal("120/80", Sql("SELECT changedorig FROM pnrpvs WHERE pnrsid = @p0", id))
+    End Sub
+
+    <Fact>
     Public Sub TreatmentPlanOfThePickedPatientIsSaved()
         Dim id = AddPatient("Lee", "Bo")
         Dim main = MainOnTab(id, Function(m) m.tabPatientGeneral)

@@ -60,7 +60,7 @@ Public Class DocumentMailJobTests
         Answered(Sub() scan.Show())
         Assert.Contains("X-rays", scan.cmbSCategory.Properties.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         scan.Close()
-        ' The delete form lists the first category left (its given SQL lists one): each is deleted in turn.
+        ' The delete form lists every category: each is deleted in turn.
         Dim deleted As New List(Of String)
         Do
             Answered(Sub() main.mnuDeleteCategory.PerformClick())
