@@ -36,12 +36,12 @@ Public Class dsPrescriptions
             AddHandler Me.Relations.CollectionChanged, schemaChangedHandler1
             Return
         End If
-        Dim strSchema As String = CType(info.GetValue(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4343),GetType(String)),String)
+        Dim strSchema As String = CType(info.GetValue(A.NumberedStrings.GetString(4343),GetType(String)),String)
         If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
-            If (Not (ds.Tables(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4210))) Is Nothing) Then
-                MyBase.Tables.Add(New usp_GetPatientActivityDataTable(ds.Tables(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4210))))
+            If (Not (ds.Tables(A.NumberedStrings.GetString(4210))) Is Nothing) Then
+                MyBase.Tables.Add(New usp_GetPatientActivityDataTable(ds.Tables(A.NumberedStrings.GetString(4210))))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -128,8 +128,8 @@ Public Class dsPrescriptions
             Me.Reset
             Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet()
             ds.ReadXml(reader)
-            If (Not (ds.Tables(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4210))) Is Nothing) Then
-                MyBase.Tables.Add(New usp_GetPatientActivityDataTable(ds.Tables(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4210))))
+            If (Not (ds.Tables(A.NumberedStrings.GetString(4210))) Is Nothing) Then
+                MyBase.Tables.Add(New usp_GetPatientActivityDataTable(ds.Tables(A.NumberedStrings.GetString(4210))))
             End If
             Me.DataSetName = ds.DataSetName
             Me.Prefix = ds.Prefix
@@ -160,7 +160,7 @@ Public Class dsPrescriptions
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Friend Overloads Sub InitVars(ByVal initTable As Boolean)
-        Me.tableusp_GetPatientActivity = CType(MyBase.Tables(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4210)),usp_GetPatientActivityDataTable)
+        Me.tableusp_GetPatientActivity = CType(MyBase.Tables(A.NumberedStrings.GetString(4210)),usp_GetPatientActivityDataTable)
         If (initTable = true) Then
             If (Not (Me.tableusp_GetPatientActivity) Is Nothing) Then
                 Me.tableusp_GetPatientActivity.InitVars
@@ -170,9 +170,9 @@ Public Class dsPrescriptions
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Private Sub InitClass()
-        Me.DataSetName = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(27193)
+        Me.DataSetName = A.NumberedStrings.GetString(27193)
         Me.Prefix = ""
-        Me.Namespace = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(27224)
+        Me.Namespace = A.NumberedStrings.GetString(27224)
         Me.EnforceConstraints = true
         Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
         Me.tableusp_GetPatientActivity = New usp_GetPatientActivityDataTable()
@@ -260,7 +260,7 @@ Public Class dsPrescriptions
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
             MyBase.New
-            Me.TableName = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4210)
+            Me.TableName = A.NumberedStrings.GetString(4210)
             Me.BeginInit
             Me.InitClass
             Me.EndInit
@@ -366,23 +366,23 @@ Public Class dsPrescriptions
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Friend Sub InitVars()
-            Me.columnTransId = MyBase.Columns(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4362))
-            Me.columnDescription = MyBase.Columns(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(407))
-            Me.columnDate = MyBase.Columns(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4377))
+            Me.columnTransId = MyBase.Columns(A.NumberedStrings.GetString(4362))
+            Me.columnDescription = MyBase.Columns(A.NumberedStrings.GetString(407))
+            Me.columnDate = MyBase.Columns(A.NumberedStrings.GetString(4377))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitClass()
-            Me.columnTransId = New Global.System.Data.DataColumn(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4362), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnTransId = New Global.System.Data.DataColumn(A.NumberedStrings.GetString(4362), GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTransId)
-            Me.columnDescription = New Global.System.Data.DataColumn(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(407), GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnDescription = New Global.System.Data.DataColumn(A.NumberedStrings.GetString(407), GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDescription)
-            Me.columnDate = New Global.System.Data.DataColumn(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4377), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
-            Me.columnDate.ExtendedProperties.Add(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4386), A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4449))
-            Me.columnDate.ExtendedProperties.Add(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4470), A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4531))
-            Me.columnDate.ExtendedProperties.Add(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4552), A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4377))
+            Me.columnDate = New Global.System.Data.DataColumn(A.NumberedStrings.GetString(4377), GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnDate.ExtendedProperties.Add(A.NumberedStrings.GetString(4386), A.NumberedStrings.GetString(4449))
+            Me.columnDate.ExtendedProperties.Add(A.NumberedStrings.GetString(4470), A.NumberedStrings.GetString(4531))
+            Me.columnDate.ExtendedProperties.Add(A.NumberedStrings.GetString(4552), A.NumberedStrings.GetString(4377))
             MyBase.Columns.Add(Me.columnDate)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4601), New Global.System.Data.DataColumn() {Me.columnTransId}, true))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint(A.NumberedStrings.GetString(4601), New Global.System.Data.DataColumn() {Me.columnTransId}, true))
             Me.columnTransId.AutoIncrement = true
             Me.columnTransId.AllowDBNull = false
             Me.columnTransId.ReadOnly = true
@@ -450,23 +450,23 @@ Public Class dsPrescriptions
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
             Dim ds As dsPrescriptions = New dsPrescriptions()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
-            any1.Namespace = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4624)
+            any1.Namespace = A.NumberedStrings.GetString(4624)
             any1.MinOccurs = New Decimal(0)
             any1.MaxOccurs = Decimal.MaxValue
             any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
             sequence.Items.Add(any1)
             Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
-            any2.Namespace = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4689)
+            any2.Namespace = A.NumberedStrings.GetString(4689)
             any2.MinOccurs = New Decimal(1)
             any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
             sequence.Items.Add(any2)
             Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
-            attribute1.Name = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4772)
+            attribute1.Name = A.NumberedStrings.GetString(4772)
             attribute1.FixedValue = ds.Namespace
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
-            attribute2.Name = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4791)
-            attribute2.FixedValue = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4818)
+            attribute2.Name = A.NumberedStrings.GetString(4791)
+            attribute2.FixedValue = A.NumberedStrings.GetString(4818)
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
@@ -541,7 +541,7 @@ Public Class dsPrescriptions
                 Try 
                     Return CType(Me(Me.tableusp_GetPatientActivity.DescriptionColumn),String)
                 Catch e As Global.System.InvalidCastException
-                    Throw New Global.System.Data.StrongTypingException(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(4881), e)
+                    Throw New Global.System.Data.StrongTypingException(A.NumberedStrings.GetString(4881), e)
                 End Try
             End Get
             Set

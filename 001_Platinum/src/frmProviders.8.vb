@@ -75,7 +75,7 @@ Partial Public Class frmProviders
             ' moves on and the text is kept.
             If Not IsDigitsOnly(c0b431ec5c82dbab684ed9a2292a5f3e7.Text) Then
                 Dim result As MsgBoxResult
-                result = MsgBox(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(152407))
+                result = MsgBox(A.NumberedStrings.GetString(152407))
             End If
         End If
     End Sub
@@ -109,7 +109,7 @@ Partial Public Class frmProviders
                 ' the rejected value.
                 e.Cancel = True
                 cbbe464355e6451e56a27b21d08b83a25.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbbe464355e6451e56a27b21d08b83a25, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbbe464355e6451e56a27b21d08b83a25, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
@@ -122,7 +122,7 @@ Partial Public Class frmProviders
                 Or Not IsNumeric(cf4912f7d48cf0f78323e603b386bb7e6.Text) Then
                 e.Cancel = True
                 cf4912f7d48cf0f78323e603b386bb7e6.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cf4912f7d48cf0f78323e603b386bb7e6, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cf4912f7d48cf0f78323e603b386bb7e6, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
@@ -135,7 +135,7 @@ Partial Public Class frmProviders
                 Or Not IsNumeric(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) Then
                 e.Cancel = True
                 c233723b2bdfca0a3a3d1d0cf7385d86f.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
@@ -148,7 +148,7 @@ Partial Public Class frmProviders
                 Or Not IsNumeric(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) Then
                 e.Cancel = True
                 ce38624b37cdb6ec5a8ff4e2139b8b35f.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
@@ -161,7 +161,7 @@ Partial Public Class frmProviders
                 Or Not IsNumeric(c636045057bdf995133fff3634ca91d80.Text) Then
                 e.Cancel = True
                 c636045057bdf995133fff3634ca91d80.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c636045057bdf995133fff3634ca91d80, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(106943))
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c636045057bdf995133fff3634ca91d80, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
@@ -215,11 +215,11 @@ Partial Public Class frmProviders
         ' than showing the entries for the previous code.
         c06abaa8602996480fbfe77fabeaaa8ea.Items.Clear()
         Dim sql As String
-        sql = A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53349)
+        sql = A.NumberedStrings.GetString(53349)
         Try
             Dim command = New SqlClient.SqlCommand(sql, gConnection)
             ' The text is passed untrimmed, so any surrounding spaces reach the stored procedure.
-            command.Parameters.AddWithValue(A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53390), cbb39bf5d13ec75bef7990bd4e6f3d73d.Text)
+            command.Parameters.AddWithValue(A.NumberedStrings.GetString(53390), cbb39bf5d13ec75bef7990bd4e6f3d73d.Text)
             command.CommandType = CommandType.StoredProcedure
             ' Only a Closed connection is opened here; one that is already open is reused as it
             ' is.
@@ -252,7 +252,7 @@ Partial Public Class frmProviders
             If Not IsDigitsOnly(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) Then
                 e.Cancel = True
                 cbb39bf5d13ec75bef7990bd4e6f3d73d.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(53407))
+                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, A.NumberedStrings.GetString(53407))
             End If
         End If
     End Sub

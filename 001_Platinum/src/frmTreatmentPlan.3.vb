@@ -35,9 +35,9 @@ Partial Public Class frmTreatmentPlan
 
         c6a41ecf0708939d96952b7642915bb67.Items.Clear()
         Dim nID As Integer = 0
-        sText = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(162686)
+        sText = NumberedStrings.GetString(162686)
         Dim nIndex As Integer = c6a41ecf0708939d96952b7642915bb67.Items.Add(New Combo_Item(nID, sText))
-        c28bcce5c3e6f48e96ed4cf0eeeb0391e.EditValue = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(162686)
+        c28bcce5c3e6f48e96ed4cf0eeeb0391e.EditValue = NumberedStrings.GetString(162686)
 
 
         ' These lines need at least seven grid columns, or they throw.
@@ -65,22 +65,22 @@ Partial Public Class frmTreatmentPlan
         Dim nPatientID As Integer = cd043e0c2c88c3a13f40a8d97783121e2.Caption
         ' The patient ID is an Integer, so only its digits and sign are appended to the query
         ' text.
-        Dim sSQL As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219426) & nPatientID
+        Dim sSQL As String = NumberedStrings.GetString(219426) & nPatientID
 
         c6a41ecf0708939d96952b7642915bb67.Items.Clear()
         ' The placeholder is added first with ID -1, so it stays the first item even when the
         ' query fails. The Load handler adds the same text with ID 0, so a check for the
         ' placeholder by ID must accept both.
-        c6a41ecf0708939d96952b7642915bb67.Items.Add(New Combo_Item(-1, cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(162686)))
+        c6a41ecf0708939d96952b7642915bb67.Items.Add(New Combo_Item(-1, NumberedStrings.GetString(162686)))
 
-        Dim lcmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e)
+        Dim lcmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(sSQL, c1a5f6184e573d28d1024ab8c9e47e98c.SharedConnection)
 
         Try
             lcmd.CommandType = CommandType.Text
 
             ' The connection is opened only when it is Closed, and any other state is left as it
             ' is.
-            If c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed Then lcmd.Connection.Open()
+            If c1a5f6184e573d28d1024ab8c9e47e98c.SharedConnection.State = ConnectionState.Closed Then lcmd.Connection.Open()
             Dim lread As SqlClient.SqlDataReader
             lread = lcmd.ExecuteReader
             With c6a41ecf0708939d96952b7642915bb67
@@ -92,7 +92,7 @@ Partial Public Class frmTreatmentPlan
                         nID = lread.GetValue(0)
                         ' GetString throws if column 1 is NULL. The Catch then reports it, and the
                         ' items already added stay in the list.
-                        sName = "" & lread.GetString(1) & cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219668) & lread.GetValue(2)
+                        sName = "" & lread.GetString(1) & NumberedStrings.GetString(219668) & lread.GetValue(2)
                         Dim nItemIndex As Integer = .Items.Add(New Combo_Item(nID, sName))
                     End If
                 End While
@@ -101,13 +101,13 @@ Partial Public Class frmTreatmentPlan
         Catch ex As Exception
             ' The error is only reported and not rethrown, so the caller gets the placeholder plus
             ' any rows read before the failure.
-            Call CreateErrorEMailMessage(Me, cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219679), ex.Message, True, "")
+            Call CreateErrorEMailMessage(Me, NumberedStrings.GetString(219679), ex.Message, True, "")
         End Try
         lcmd = Nothing
 
         ' The shared connection is closed on exit, even if it was already open before this method
         ' ran.
-        c1a5f6184e573d28d1024ab8c9e47e98c.cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+        c1a5f6184e573d28d1024ab8c9e47e98c.SharedConnection.Close()
     End Sub
 
     ''' <summary>
@@ -123,7 +123,7 @@ Partial Public Class frmTreatmentPlan
                 With Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(nCurrRow).Cells(nCurrCol)
                     ' Month, day and year are joined by the separator string without zero padding,
                     ' so month 3 and day 7 produce "3" and "7".
-                    .Value = c57373b6614a76ee4623600b6fb824c4a.DateTime.Month & cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219728) & c57373b6614a76ee4623600b6fb824c4a.DateTime.Day & cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219728) & c57373b6614a76ee4623600b6fb824c4a.DateTime.Year
+                    .Value = c57373b6614a76ee4623600b6fb824c4a.DateTime.Month & NumberedStrings.GetString(219728) & c57373b6614a76ee4623600b6fb824c4a.DateTime.Day & NumberedStrings.GetString(219728) & c57373b6614a76ee4623600b6fb824c4a.DateTime.Year
                 End With
                 c361911c491ac11e4e043b815e68f9a4e = True
             Else
@@ -193,7 +193,7 @@ Partial Public Class frmTreatmentPlan
                 ' the cell holds no date.
                 Case 2
                     Dim sDate As String = "" & Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(nCurrRow).Cells(nCurrCol).Value
-                    Dim aParts() As String = sDate.Split(New String() {cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(219728)}, StringSplitOptions.None)
+                    Dim aParts() As String = sDate.Split(New String() {NumberedStrings.GetString(219728)}, StringSplitOptions.None)
                     If aParts.Length = 3 Then
                         c57373b6614a76ee4623600b6fb824c4a.EditValue = New Date(CInt(aParts(2)), CInt(aParts(0)), CInt(aParts(1)))
                     Else

@@ -160,7 +160,7 @@ Public NotInheritable Class clsGeneral
     ''' Field captions of the master records, from the numbered string table.
     ''' </summary>
     Public Shared Function DisplayFieldNameOfMaster(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 
     ' The text of the blank first item of frmMain's patient list, which stands for no patient.

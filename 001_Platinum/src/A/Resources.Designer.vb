@@ -25,7 +25,7 @@ Namespace Global.A
         Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
-                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304633), GetType(Resources).Assembly)
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager(NumberedStrings.GetString(304633), GetType(Resources).Assembly)
                     resourceMan = temp
                 End If
                 Return resourceMan
@@ -51,7 +51,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Add() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(188062), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(188062), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -61,7 +61,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Add2() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304670), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304670), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -71,7 +71,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Add3() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304679), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304679), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -81,7 +81,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property AddToPage() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304688), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304688), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -91,7 +91,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property LANVILINLogo() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304707), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304707), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -101,7 +101,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Arrow_Green_LeftF() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304724), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304724), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -111,7 +111,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Arrow_Green_RightF() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304759), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304759), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -121,7 +121,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Button_Accept() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304796), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304796), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -131,7 +131,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Button_Add() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304823), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304823), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -141,7 +141,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Button_Cancel() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304844), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304844), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -151,7 +151,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Button_Circle_BlackR() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304871), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304871), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -161,7 +161,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property CheckContainer_Icon() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304912), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304912), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -171,7 +171,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Circle___Black20x20() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304951), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304951), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -181,7 +181,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Circle___Green20x20() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(304990), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(304990), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -191,7 +191,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Circle___GreenWhite20x20() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305029), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305029), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -201,7 +201,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Circle___Red20x20() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305078), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305078), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -211,7 +211,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Clock() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305113), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305113), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -221,7 +221,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Clock1() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305124), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305124), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -231,7 +231,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Control_ActiveDocumentHost() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305137), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305137), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -241,7 +241,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property CustomerInfoCards_16x16() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305190), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305190), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -251,7 +251,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property First_aid_kit_Icon_32() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305237), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305237), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -261,7 +261,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Help() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305280), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305280), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -271,7 +271,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Help1() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305289), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305289), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -281,7 +281,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property info() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305300), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305300), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -291,7 +291,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property kdeprint_testprinter() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305309), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305309), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -301,7 +301,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property list2_add() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305350), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305350), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -311,7 +311,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Magnifier() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305369), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305369), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -321,7 +321,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Magnifier16() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305388), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305388), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -331,7 +331,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property messagebox_warning() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305411), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305411), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -341,7 +341,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property my_reports() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305448), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305448), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -351,7 +351,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property note_32x32() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305469), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305469), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -361,7 +361,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property old_edit_find() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305490), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305490), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -371,7 +371,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property P2_0256() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305517), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305517), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -381,7 +381,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property P2128() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305532), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305532), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -391,7 +391,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property P2180() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305543), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305543), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -401,7 +401,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property P272x72() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305554), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305554), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -411,7 +411,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property P2Square256() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305569), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305569), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -421,7 +421,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Period_16x16() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305592), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305592), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -431,7 +431,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Period_32x32() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305617), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305617), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -441,7 +441,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Persons() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305642), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305642), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -451,7 +451,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property pin_black() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305657), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305657), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -461,7 +461,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Player_Play() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305676), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305676), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -471,7 +471,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Player_Play1() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305699), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305699), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -481,7 +481,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Printer24() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305724), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305724), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -491,7 +491,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property question() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305743), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305743), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -501,7 +501,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property question16() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305760), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305760), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -511,7 +511,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Refresh24() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305781), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305781), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -521,7 +521,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Reload16() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305800), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305800), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -531,7 +531,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Reload24() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305817), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305817), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -541,7 +541,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property report__1_() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305834), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305834), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -551,7 +551,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property saveHS() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305855), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305855), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -561,7 +561,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property scanner() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305868), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305868), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -571,7 +571,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property Tools() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(97320), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(97320), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -581,7 +581,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property unpin16() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305883), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305883), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
@@ -591,7 +591,7 @@ Namespace Global.A
         '''</summary>
         Friend ReadOnly Property unpin1616() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject(cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(305898), resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject(NumberedStrings.GetString(305898), resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property

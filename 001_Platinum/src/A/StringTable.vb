@@ -6,8 +6,8 @@ Namespace Global.A
 ''' look-up finds no entry and returns its number in brackets, "[n]": no text, but as many
 ''' different strings as the table has, so names and keys read from it stay apart.
 ''' </summary>
-Public NotInheritable Class cd671dbd84d95aafa0006cf54b7f6c778
-    Public Shared Function c493182bd664b80d52e6bd152a35f9b22(ByVal n As Integer) As String
+Public NotInheritable Class NumberedStrings
+    Public Shared Function GetString(ByVal n As Integer) As String
         Return "[" & n & "]"
     End Function
 End Class
@@ -15,85 +15,85 @@ End Class
 ' The other holders of the same numbered table forward to the one look-up above.
 Public NotInheritable Class EncodedStrings
     Public Shared Function GetText(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Shared Function GetString(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class TextStore
     Public Shared Function GetText(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class StringResources
     Public Shared Function GetString(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class cCommonDesc
     Public Shared Function Words(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class myConsts
     Public Shared Function Statment(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class cSQLQueries
     Public Shared Function GetSQL(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class Language
     Public Shared Function GetString(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class cLanguage
     Public Shared Function ReturnString(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class modTranslator
     Public Shared Function Translate(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class localization
     Public Shared Function ReadXmlValue(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class clsMsg
     Public Shared Function GetGenericMsg(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class goCH
     Public Shared Function LoadSQLCodeFromLibrary(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Shared Function LoadSQLCodeFromLibraryEx39(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
 Public NotInheritable Class DataAccess
     Public Shared Function FetchUserData(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Class
 
@@ -102,28 +102,28 @@ End Class
 ''' </summary>
 Module StringLookups
     Public Function GetResourceString(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Function GetMessageString(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Function GetText(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Function GetSQL(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Function Rs(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Function GetSystemMessage(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Function LoadResString(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     Public Function CustomText(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
     ' The keyed look-ups (rs.GetString("..."), GetLocalResourceObject("...")).
     Public Function Rs() As KeyedStrings
@@ -145,28 +145,28 @@ End Class
 
 ' The numbered strings frmMain reads as Literal.pN.
 Public NotInheritable Class Literal
-    Public Shared ReadOnly p112 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(112)
-    Public Shared ReadOnly p193 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(193)
-    Public Shared ReadOnly p206 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(206)
-    Public Shared ReadOnly p207 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(207)
-    Public Shared ReadOnly p253 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(253)
-    Public Shared ReadOnly p270 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(270)
-    Public Shared ReadOnly p271 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(271)
-    Public Shared ReadOnly p272 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(272)
-    Public Shared ReadOnly p273 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(273)
-    Public Shared ReadOnly p277 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(277)
-    Public Shared ReadOnly p278 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(278)
-    Public Shared ReadOnly p291 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(291)
-    Public Shared ReadOnly p293 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(293)
-    Public Shared ReadOnly p901 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(901)
-    Public Shared ReadOnly p902 As String = cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(902)
+    Public Shared ReadOnly p112 As String = NumberedStrings.GetString(112)
+    Public Shared ReadOnly p193 As String = NumberedStrings.GetString(193)
+    Public Shared ReadOnly p206 As String = NumberedStrings.GetString(206)
+    Public Shared ReadOnly p207 As String = NumberedStrings.GetString(207)
+    Public Shared ReadOnly p253 As String = NumberedStrings.GetString(253)
+    Public Shared ReadOnly p270 As String = NumberedStrings.GetString(270)
+    Public Shared ReadOnly p271 As String = NumberedStrings.GetString(271)
+    Public Shared ReadOnly p272 As String = NumberedStrings.GetString(272)
+    Public Shared ReadOnly p273 As String = NumberedStrings.GetString(273)
+    Public Shared ReadOnly p277 As String = NumberedStrings.GetString(277)
+    Public Shared ReadOnly p278 As String = NumberedStrings.GetString(278)
+    Public Shared ReadOnly p291 As String = NumberedStrings.GetString(291)
+    Public Shared ReadOnly p293 As String = NumberedStrings.GetString(293)
+    Public Shared ReadOnly p901 As String = NumberedStrings.GetString(901)
+    Public Shared ReadOnly p902 As String = NumberedStrings.GetString(902)
 End Class
 End Namespace
 
 Namespace Global.GlobalValueResources
 Public NotInheritable Class StringTable
     Public Shared Function GetString(ByVal n As Integer) As String
-        Return A.cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return A.NumberedStrings.GetString(n)
     End Function
 End Class
 End Namespace

@@ -13,12 +13,12 @@ Imports Microsoft.VisualBasic.FileIO
 
 Namespace Global.A
 Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
-    Public ReadOnly Property cf632bf53a8b5dbd1f6e008fa3343fc6e As SqlConnection
+    Public ReadOnly Property SharedConnection As SqlConnection
         Get
             Return gConnection
         End Get
     End Property
-    Public cf01c395a3c1a33f7ea05f9664c0f07e7 As Long
+    Public AuditIDNumber As Long
     ''' <summary>
     ''' Builds an UPDATE for the first row of the table only, setting just the columns whose current
     ''' value differs from the original. Each changed column's original value is added to the WHERE
@@ -193,21 +193,21 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
     ''' caller relying on it staying open will find it closed.
     ''' </summary>
     Public Sub InsertAudit(ByVal taskCategory As String, ByVal auditType As String, ByVal typeItemId As Long)
-        Dim command As New SqlCommand("FB_AUDIT_INST", cf632bf53a8b5dbd1f6e008fa3343fc6e)
+        Dim command As New SqlCommand("FB_AUDIT_INST", SharedConnection)
         Try
-            If cf632bf53a8b5dbd1f6e008fa3343fc6e.State <> ConnectionState.Open Then cf632bf53a8b5dbd1f6e008fa3343fc6e.Open()
+            If SharedConnection.State <> ConnectionState.Open Then SharedConnection.Open()
             command.Parameters.AddWithValue("@A_TaskCat", taskCategory)
-            command.Parameters.AddWithValue("@A_IDNumber", cf01c395a3c1a33f7ea05f9664c0f07e7)
+            command.Parameters.AddWithValue("@A_IDNumber", AuditIDNumber)
             command.Parameters.AddWithValue("@A_Type", auditType)
             command.Parameters.AddWithValue("@A_TypeItemID", typeItemId)
             command.Parameters.AddWithValue("@A_LoggedAs", My.User.Name)
             command.CommandType = CommandType.StoredProcedure
             Dim rowsAffected As Integer = command.ExecuteNonQuery()
-            cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            SharedConnection.Close()
             command.Dispose()
 
         Catch ex As Exception
-            cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            SharedConnection.Close()
             CreateErrorEMailMessage("FB_AUDIT_INST", ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
@@ -220,16 +220,16 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
         Dim strProc As String = "MJ_Inst_Check"
         Try
 
-            Dim command As New SqlCommand(strProc, cf632bf53a8b5dbd1f6e008fa3343fc6e)
+            Dim command As New SqlCommand(strProc, SharedConnection)
             command.CommandType = CommandType.StoredProcedure
             Dim param2 As SqlParameter = command.Parameters.AddWithValue("@MJ_IDNum", idNumber)
             ' The connection is opened only when Closed, and it is always closed afterwards.
-            If cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed Then command.Connection.Open()
+            If SharedConnection.State = ConnectionState.Closed Then command.Connection.Open()
             CheckMjInst = CBool(command.ExecuteScalar())
             command = Nothing
-            cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            SharedConnection.Close()
         Catch ex As Exception
-            cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            SharedConnection.Close()
             CreateErrorEMailMessage("MJ_Inst_Check", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
@@ -237,15 +237,15 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
         Dim strProc As String = "CATCOMM_HEADER_BodySel"
         Try
 
-            Dim command As New SqlCommand(strProc, cf632bf53a8b5dbd1f6e008fa3343fc6e)
+            Dim command As New SqlCommand(strProc, SharedConnection)
             command.CommandType = CommandType.StoredProcedure
             Dim param2 As SqlParameter = command.Parameters.AddWithValue("@SEQNO", seqNo)
-            If cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed Then command.Connection.Open()
+            If SharedConnection.State = ConnectionState.Closed Then command.Connection.Open()
             HasCatCommHeaderBody = CBool(command.ExecuteScalar())
             command = Nothing
-            cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            SharedConnection.Close()
         Catch ex As Exception
-            cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            SharedConnection.Close()
             CreateErrorEMailMessage("CATCOMM_HEADER_BodySel", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function
@@ -255,15 +255,15 @@ Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
 
         Try
 
-            Dim command As New SqlCommand(strProc, cf632bf53a8b5dbd1f6e008fa3343fc6e)
+            Dim command As New SqlCommand(strProc, SharedConnection)
             command.CommandType = CommandType.StoredProcedure
             Dim param2 As SqlParameter = command.Parameters.AddWithValue("@SEQNO", seqNo)
-            If cf632bf53a8b5dbd1f6e008fa3343fc6e.State = ConnectionState.Closed Then command.Connection.Open()
+            If SharedConnection.State = ConnectionState.Closed Then command.Connection.Open()
             CheckNodFieldsTrigger = CBool(command.ExecuteScalar())
             command = Nothing
-            cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            SharedConnection.Close()
         Catch ex As Exception
-            cf632bf53a8b5dbd1f6e008fa3343fc6e.Close()
+            SharedConnection.Close()
             CreateErrorEMailMessage("NOD_FIELDS_Tgr", ex.StackTrace, ex.Message, True, "")
         End Try
     End Function

@@ -450,10 +450,10 @@ Partial Module modMain
 
     ''' <summary>
     ''' The numbered look-up this module reads its SQL and texts through; the table is not in the
-    ''' source, so it returns "" (see cd671dbd84d95aafa0006cf54b7f6c778).
+    ''' source, so it returns "" (see NumberedStrings).
     ''' </summary>
     Private Function Getsetting(ByVal n As Integer) As String
-        Return cd671dbd84d95aafa0006cf54b7f6c778.c493182bd664b80d52e6bd152a35f9b22(n)
+        Return NumberedStrings.GetString(n)
     End Function
 End Module
 End Namespace
