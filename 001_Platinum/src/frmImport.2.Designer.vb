@@ -9,14 +9,14 @@ Partial Class frmImport
     Friend WithEvents cf5e689dd267e7a024d5560978242269f As DevExpress.XtraBars.BarDockControl
     Friend WithEvents cde1b4e66597f62c91077c8544116f57b As DevExpress.XtraBars.BarDockControl
     Friend WithEvents cf9e1b46375ac816469622c27a7229b02 As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents c0179af0680f0297b2dd6b2a2efb0fb57 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuOpenFile As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents cb3b87aaf35f24d768965fa11a553ddb7 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents c448475bed4646448a76625ee73ded791 As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents c6dbbab8f881a039b5eeb2f96a1be1311 As System.Windows.Forms.ListBox
+    Friend WithEvents lbFileColumns As System.Windows.Forms.ListBox
     Friend WithEvents c337e7fcdfbc24496d57be7455b941862 As System.Windows.Forms.Label
-    Friend WithEvents cbe9961d19409354b75b2500a208e9c91 As System.Windows.Forms.DataGridView
-    Friend WithEvents c9fbcd566184f94dd2fe56d0f8728f967 As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents ca75fc91480b377fefc5bfa4f70d6750c As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents dgvFieldMapping As System.Windows.Forms.DataGridView
+    Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cb20af11c3244d632f80b5eb9500a7c92 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cf39eac36942a2a743ded692d36d77e2d As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cacf09e8a76d09b9dc0f7051c96b9d5ee As System.Windows.Forms.DataGridViewTextBoxColumn

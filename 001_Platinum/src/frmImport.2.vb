@@ -6,10 +6,10 @@ Partial Public Class frmImport
 
     Private RowCurrent As Integer
 
-    Private Sub BarButtonItem5_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles c0179af0680f0297b2dd6b2a2efb0fb57.ItemClick
+    Private Sub BarButtonItem5_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuOpenFile.ItemClick
         ' Clears the previous import so rows and headers from an earlier file are not mixed in.
         DataGridView1.Rows.Clear()
-        c6dbbab8f881a039b5eeb2f96a1be1311.Items.Clear()
+        lbFileColumns.Items.Clear()
         ReadDataFromTextFile()
         ' The count includes the header row.
         statusTotalRecords.Caption = "Rows: " + CStr(DataGridView1.RowCount)
@@ -61,7 +61,7 @@ Partial Public Class frmImport
                     If CStr(DataGridView1.Rows(0).Cells(i).Value) = "" Then
                         Continue For
                     Else
-                        c6dbbab8f881a039b5eeb2f96a1be1311.Items.Add(DataGridView1.Rows(0).Cells(i).Value)
+                        lbFileColumns.Items.Add(DataGridView1.Rows(0).Cells(i).Value)
                     End If
                 Next
 
@@ -91,55 +91,55 @@ Partial Public Class frmImport
     Private Sub GetColumnNames()
 
         ' Target fields are listed in the order of the import's insert, and RowCurrent refers to these row indexes.
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("LastName")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("FirstName")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("MiddleInitial")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("SSN")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("EMailAddress")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Phone")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Sex")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("BirthDate")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Address1")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Address2")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Address3")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("City")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Occupation")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Insurance")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Notes")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("EmergencyName")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("ReferredFrom")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("ReferredTo")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("State")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Zip")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("EmergencyPhone")
-        cbe9961d19409354b75b2500a208e9c91.Rows.Add("Country")
+        dgvFieldMapping.Rows.Add("LastName")
+        dgvFieldMapping.Rows.Add("FirstName")
+        dgvFieldMapping.Rows.Add("MiddleInitial")
+        dgvFieldMapping.Rows.Add("SSN")
+        dgvFieldMapping.Rows.Add("EMailAddress")
+        dgvFieldMapping.Rows.Add("Phone")
+        dgvFieldMapping.Rows.Add("Sex")
+        dgvFieldMapping.Rows.Add("BirthDate")
+        dgvFieldMapping.Rows.Add("Address1")
+        dgvFieldMapping.Rows.Add("Address2")
+        dgvFieldMapping.Rows.Add("Address3")
+        dgvFieldMapping.Rows.Add("City")
+        dgvFieldMapping.Rows.Add("Occupation")
+        dgvFieldMapping.Rows.Add("Insurance")
+        dgvFieldMapping.Rows.Add("Notes")
+        dgvFieldMapping.Rows.Add("EmergencyName")
+        dgvFieldMapping.Rows.Add("ReferredFrom")
+        dgvFieldMapping.Rows.Add("ReferredTo")
+        dgvFieldMapping.Rows.Add("State")
+        dgvFieldMapping.Rows.Add("Zip")
+        dgvFieldMapping.Rows.Add("EmergencyPhone")
+        dgvFieldMapping.Rows.Add("Country")
     End Sub
 
-    Private Sub ListBox1_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles c6dbbab8f881a039b5eeb2f96a1be1311.DragOver
+    Private Sub ListBox1_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lbFileColumns.DragOver
         If (e.Data.GetDataPresent(DataFormats.Text)) Then
             e.Effect = DragDropEffects.Move
             ' Moves the selection under the pointer while dragging over the list.
-            c6dbbab8f881a039b5eeb2f96a1be1311.SelectedIndex = c6dbbab8f881a039b5eeb2f96a1be1311.IndexFromPoint(c6dbbab8f881a039b5eeb2f96a1be1311.PointToClient(New Point(e.X, e.Y)))
+            lbFileColumns.SelectedIndex = lbFileColumns.IndexFromPoint(lbFileColumns.PointToClient(New Point(e.X, e.Y)))
         End If
     End Sub
 
-    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c6dbbab8f881a039b5eeb2f96a1be1311.MouseDown
+    Private Sub ListBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lbFileColumns.MouseDown
         ' Drags the text of whatever item is selected when the mouse goes down.
-        c6dbbab8f881a039b5eeb2f96a1be1311.DoDragDrop(c6dbbab8f881a039b5eeb2f96a1be1311.Text, DragDropEffects.Move Or DragDropEffects.Copy)
+        lbFileColumns.DoDragDrop(lbFileColumns.Text, DragDropEffects.Move Or DragDropEffects.Copy)
     End Sub
 
-    Private Sub AxDataGridView2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles cbe9961d19409354b75b2500a208e9c91.DragDrop
+    Private Sub AxDataGridView2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgvFieldMapping.DragDrop
         Dim I As Integer
         If (e.Data.GetDataPresent(DataFormats.Text)) Then
             ' The target row is RowCurrent, taken from the last mouse-up on this grid, not from
             ' the drop point. Cell 1 gets the dragged header text.
-            cbe9961d19409354b75b2500a208e9c91.Rows(RowCurrent).Cells(1).Value = e.Data.GetData(DataFormats.Text).ToString
-            For I = 0 To c6dbbab8f881a039b5eeb2f96a1be1311.Items.Count - 1
-                If c6dbbab8f881a039b5eeb2f96a1be1311.Items.Item(I).ToString = e.Data.GetData(DataFormats.Text).ToString Then
-                    ' Stores the header's position in c6dbbab8f881a039b5eeb2f96a1be1311, not its grid column. Empty headers
+            dgvFieldMapping.Rows(RowCurrent).Cells(1).Value = e.Data.GetData(DataFormats.Text).ToString
+            For I = 0 To lbFileColumns.Items.Count - 1
+                If lbFileColumns.Items.Item(I).ToString = e.Data.GetData(DataFormats.Text).ToString Then
+                    ' Stores the header's position in lbFileColumns, not its grid column. Empty headers
                     ' were never listed, so the two can differ. With duplicate headers, the first
                     ' match wins.
-                    cbe9961d19409354b75b2500a208e9c91.Rows(RowCurrent).Cells(2).Value = I
+                    dgvFieldMapping.Rows(RowCurrent).Cells(2).Value = I
                     Return
                 End If
             Next
@@ -149,7 +149,7 @@ Partial Public Class frmImport
     End Sub
 
 
-    Private Sub AxDataGridView2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles cbe9961d19409354b75b2500a208e9c91.DragEnter
+    Private Sub AxDataGridView2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgvFieldMapping.DragEnter
         If (e.Data.GetDataPresent(DataFormats.Text)) Then
             e.Effect = DragDropEffects.Copy
         Else
@@ -157,14 +157,14 @@ Partial Public Class frmImport
         End If
     End Sub
 
-    Private Sub AxDataGridView2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cbe9961d19409354b75b2500a208e9c91.MouseUp
-        RowCurrent = cbe9961d19409354b75b2500a208e9c91.CurrentRow.Index
+    Private Sub AxDataGridView2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvFieldMapping.MouseUp
+        RowCurrent = dgvFieldMapping.CurrentRow.Index
     End Sub
 
-    Private Sub AxDataGridView2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbe9961d19409354b75b2500a208e9c91.KeyDown
+    Private Sub AxDataGridView2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvFieldMapping.KeyDown
         If e.KeyCode = Keys.Delete Then
             ' Only the header text is cleared; the stored index in cell 2 stays.
-            cbe9961d19409354b75b2500a208e9c91.Rows(cbe9961d19409354b75b2500a208e9c91.CurrentRow.Index).Cells(1).Value = ""
+            dgvFieldMapping.Rows(dgvFieldMapping.CurrentRow.Index).Cells(1).Value = ""
         End If
     End Sub
 End Class

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class frmImport
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ca75fc91480b377fefc5bfa4f70d6750c.Click
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' sMsg holds the required-field message, which is what the user sees when validation
         ' fails.
         Dim sMsg As String = gsMsgRequiredField : Dim lTrans As SqlTransaction = Nothing : Dim razon As String = "" : Dim sError As String = ""
@@ -115,164 +115,164 @@ Partial Public Class frmImport
                     cmd.CommandType = CommandType.Text
                     cmd.CommandText = sQuery
 
-                    ' Cell 2 of cbe9961d19409354b75b2500a208e9c91 row n holds the source column chosen for field n. Rows 0 to
+                    ' Cell 2 of dgvFieldMapping row n holds the source column chosen for field n. Rows 0 to
                     ' 21 follow the field order of the insert, so reordering either side shifts
                     ' values into the wrong columns. For the two name fields, only a numeric
                     ' column choice reads the source; any other choice stores NULL.
                     Dim oNombre1 As Object
-                    oNombre1 = cbe9961d19409354b75b2500a208e9c91.Rows(0).Cells(2).Value
+                    oNombre1 = dgvFieldMapping.Rows(0).Cells(2).Value
                     If IsNumeric(oNombre1) Then
-                        oNombre1 = gFunTruncate(DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(0).Cells(2).Value).Value, 20)
+                        oNombre1 = gFunTruncate(DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(0).Cells(2).Value).Value, 20)
                     Else
                         oNombre1 = DBNull.Value
                     End If
                     Dim oNombre2 As Object
-                    oNombre2 = cbe9961d19409354b75b2500a208e9c91.Rows(1).Cells(2).Value
+                    oNombre2 = dgvFieldMapping.Rows(1).Cells(2).Value
                     If IsNumeric(oNombre2) Then
-                        oNombre2 = gFunTruncate(DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(1).Cells(2).Value).Value, 20)
+                        oNombre2 = gFunTruncate(DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(1).Cells(2).Value).Value, 20)
                     Else
                         oNombre2 = DBNull.Value
                     End If
                     Dim oInicial As Object
-                    oInicial = cbe9961d19409354b75b2500a208e9c91.Rows(2).Cells(2).Value
+                    oInicial = dgvFieldMapping.Rows(2).Cells(2).Value
                     ' A mapping cell that is Nothing or an empty string compares equal to Nothing
                     ' under late binding. That field is then stored as NULL instead of being read
                     ' from the source row.
                     If oInicial <> Nothing Then
-                        oInicial = FormatText(oInicial, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(2).Cells(2).Value).Value, 1)
+                        oInicial = FormatText(oInicial, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(2).Cells(2).Value).Value, 1)
                     Else
                         oInicial = DBNull.Value
                     End If
                     Dim oSsid As Object
-                    oSsid = cbe9961d19409354b75b2500a208e9c91.Rows(3).Cells(2).Value
+                    oSsid = dgvFieldMapping.Rows(3).Cells(2).Value
                     If oSsid <> Nothing Then
-                        oSsid = FormatText(oSsid, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(3).Cells(2).Value).Value, 50)
+                        oSsid = FormatText(oSsid, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(3).Cells(2).Value).Value, 50)
                     Else
                         oSsid = DBNull.Value
                     End If
                     Dim oEmail As Object
-                    oEmail = cbe9961d19409354b75b2500a208e9c91.Rows(4).Cells(2).Value
+                    oEmail = dgvFieldMapping.Rows(4).Cells(2).Value
                     If oEmail <> Nothing Then
-                        oEmail = FormatText(oEmail, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(4).Cells(2).Value).Value, 20)
+                        oEmail = FormatText(oEmail, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(4).Cells(2).Value).Value, 20)
                     Else
                         oEmail = DBNull.Value
                     End If
                     Dim oTelefono As Object
-                    oTelefono = cbe9961d19409354b75b2500a208e9c91.Rows(5).Cells(2).Value
+                    oTelefono = dgvFieldMapping.Rows(5).Cells(2).Value
                     If oTelefono <> Nothing Then
-                        oTelefono = FormatText(oTelefono, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(5).Cells(2).Value).Value, 30)
+                        oTelefono = FormatText(oTelefono, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(5).Cells(2).Value).Value, 30)
                     Else
                         oTelefono = DBNull.Value
                     End If
                     Dim oSex As Object
-                    oSex = cbe9961d19409354b75b2500a208e9c91.Rows(6).Cells(2).Value
+                    oSex = dgvFieldMapping.Rows(6).Cells(2).Value
                     If oSex <> Nothing Then
-                        oSex = FormatText(oSex, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(6).Cells(2).Value).Value, 2)
+                        oSex = FormatText(oSex, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(6).Cells(2).Value).Value, 2)
                     Else
                         oSex = DBNull.Value
                     End If
                     Dim oBirth As Object
-                    oBirth = cbe9961d19409354b75b2500a208e9c91.Rows(7).Cells(2).Value
+                    oBirth = dgvFieldMapping.Rows(7).Cells(2).Value
                     If oBirth <> Nothing Then
-                        oBirth = FormatText(oBirth, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(7).Cells(2).Value).Value, 10)
+                        oBirth = FormatText(oBirth, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(7).Cells(2).Value).Value, 10)
                     Else
                         oBirth = DBNull.Value
                     End If
                     Dim oAddress1 As Object
-                    oAddress1 = cbe9961d19409354b75b2500a208e9c91.Rows(8).Cells(2).Value
+                    oAddress1 = dgvFieldMapping.Rows(8).Cells(2).Value
                     If oAddress1 <> Nothing Then
-                        oAddress1 = FormatValue(oAddress1, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(8).Cells(2).Value).Value)
+                        oAddress1 = FormatValue(oAddress1, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(8).Cells(2).Value).Value)
                     Else
                         oAddress1 = DBNull.Value
                     End If
                     Dim oAddress2 As Object
-                    oAddress2 = cbe9961d19409354b75b2500a208e9c91.Rows(9).Cells(2).Value
+                    oAddress2 = dgvFieldMapping.Rows(9).Cells(2).Value
                     If oAddress2 <> Nothing Then
-                        oAddress2 = FormatValue(oAddress2, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(9).Cells(2).Value).Value)
+                        oAddress2 = FormatValue(oAddress2, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(9).Cells(2).Value).Value)
                     Else
                         oAddress2 = DBNull.Value
                     End If
                     Dim oAddress3 As Object
-                    oAddress3 = cbe9961d19409354b75b2500a208e9c91.Rows(10).Cells(2).Value
+                    oAddress3 = dgvFieldMapping.Rows(10).Cells(2).Value
                     If oAddress3 <> Nothing Then
-                        oAddress3 = FormatValue(oAddress3, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(10).Cells(2).Value).Value)
+                        oAddress3 = FormatValue(oAddress3, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(10).Cells(2).Value).Value)
                     Else
                         oAddress3 = DBNull.Value
                     End If
                     Dim oCity As Object
-                    oCity = cbe9961d19409354b75b2500a208e9c91.Rows(11).Cells(2).Value
+                    oCity = dgvFieldMapping.Rows(11).Cells(2).Value
                     If oCity <> Nothing Then
-                        oCity = FormatText(oCity, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(11).Cells(2).Value).Value, 10)
+                        oCity = FormatText(oCity, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(11).Cells(2).Value).Value, 10)
                     Else
                         oCity = DBNull.Value
                     End If
                     Dim oOccupation As Object
-                    oOccupation = cbe9961d19409354b75b2500a208e9c91.Rows(12).Cells(2).Value
+                    oOccupation = dgvFieldMapping.Rows(12).Cells(2).Value
                     If oOccupation <> Nothing Then
-                        oOccupation = FormatValue(oOccupation, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(12).Cells(2).Value).Value)
+                        oOccupation = FormatValue(oOccupation, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(12).Cells(2).Value).Value)
                     Else
                         oOccupation = DBNull.Value
                     End If
                     Dim oInsurance As Object
-                    oInsurance = cbe9961d19409354b75b2500a208e9c91.Rows(13).Cells(2).Value
+                    oInsurance = dgvFieldMapping.Rows(13).Cells(2).Value
                     If oInsurance <> Nothing Then
-                        oInsurance = FormatValue(oInsurance, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(13).Cells(2).Value).Value)
+                        oInsurance = FormatValue(oInsurance, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(13).Cells(2).Value).Value)
                     Else
                         oInsurance = DBNull.Value
                     End If
                     Dim oNotes As Object
-                    oNotes = cbe9961d19409354b75b2500a208e9c91.Rows(14).Cells(2).Value
+                    oNotes = dgvFieldMapping.Rows(14).Cells(2).Value
                     If oNotes <> Nothing Then
-                        oNotes = FormatText(oNotes, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(14).Cells(2).Value).Value, 100)
+                        oNotes = FormatText(oNotes, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(14).Cells(2).Value).Value, 100)
                     Else
                         oNotes = DBNull.Value
                     End If
                     Dim oEmergencyName As Object
-                    oEmergencyName = cbe9961d19409354b75b2500a208e9c91.Rows(15).Cells(2).Value
+                    oEmergencyName = dgvFieldMapping.Rows(15).Cells(2).Value
                     If oEmergencyName <> Nothing Then
-                        oEmergencyName = FormatText(oEmergencyName, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(15).Cells(2).Value).Value, 50)
+                        oEmergencyName = FormatText(oEmergencyName, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(15).Cells(2).Value).Value, 50)
                     Else
                         oEmergencyName = DBNull.Value
                     End If
                     Dim oRefFrom As Object
-                    oRefFrom = cbe9961d19409354b75b2500a208e9c91.Rows(16).Cells(2).Value
+                    oRefFrom = dgvFieldMapping.Rows(16).Cells(2).Value
                     If oRefFrom <> Nothing Then
-                        oRefFrom = FormatName(oRefFrom, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(16).Cells(2).Value).Value)
+                        oRefFrom = FormatName(oRefFrom, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(16).Cells(2).Value).Value)
                     Else
                         oRefFrom = DBNull.Value
                     End If
                     Dim oRefTo As Object
-                    oRefTo = cbe9961d19409354b75b2500a208e9c91.Rows(17).Cells(2).Value
+                    oRefTo = dgvFieldMapping.Rows(17).Cells(2).Value
                     If oRefTo <> Nothing Then
-                        oRefTo = FormatText(oRefTo, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(17).Cells(2).Value).Value, 6)
+                        oRefTo = FormatText(oRefTo, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(17).Cells(2).Value).Value, 6)
                     Else
                         oRefTo = DBNull.Value
                     End If
                     Dim oState As Object
-                    oState = cbe9961d19409354b75b2500a208e9c91.Rows(18).Cells(2).Value
+                    oState = dgvFieldMapping.Rows(18).Cells(2).Value
                     If oState <> Nothing Then
-                        oState = FormatText(oState, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(18).Cells(2).Value).Value, 50)
+                        oState = FormatText(oState, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(18).Cells(2).Value).Value, 50)
                     Else
                         oState = DBNull.Value
                     End If
                     Dim oZip As Object
-                    oZip = cbe9961d19409354b75b2500a208e9c91.Rows(19).Cells(2).Value
+                    oZip = dgvFieldMapping.Rows(19).Cells(2).Value
                     If oZip <> Nothing Then
-                        oZip = FormatValue(oZip, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(19).Cells(2).Value).Value)
+                        oZip = FormatValue(oZip, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(19).Cells(2).Value).Value)
                     Else
                         oZip = DBNull.Value
                     End If
                     Dim oEmergencyPhone As Object
-                    oEmergencyPhone = cbe9961d19409354b75b2500a208e9c91.Rows(20).Cells(2).Value
+                    oEmergencyPhone = dgvFieldMapping.Rows(20).Cells(2).Value
                     If oEmergencyPhone <> Nothing Then
-                        oEmergencyPhone = FormatText(oEmergencyPhone, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(20).Cells(2).Value).Value, 50)
+                        oEmergencyPhone = FormatText(oEmergencyPhone, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(20).Cells(2).Value).Value, 50)
                     Else
                         oEmergencyPhone = DBNull.Value
                     End If
                     Dim oCountry As Object
-                    oCountry = cbe9961d19409354b75b2500a208e9c91.Rows(21).Cells(2).Value
+                    oCountry = dgvFieldMapping.Rows(21).Cells(2).Value
                     If oCountry <> Nothing Then
-                        oCountry = FormatValue(oCountry, DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(21).Cells(2).Value).Value)
+                        oCountry = FormatValue(oCountry, DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(21).Cells(2).Value).Value)
                     Else
                         oCountry = DBNull.Value
                     End If

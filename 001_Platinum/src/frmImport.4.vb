@@ -59,8 +59,8 @@ Partial Public Class frmImport
         Dim bv2 As Object
         ' At least one mapping row needs a value in column 1. This flag stays the result unless a
         ' later check clears it.
-        For i = 0 To cbe9961d19409354b75b2500a208e9c91.RowCount - 1
-            If cbe9961d19409354b75b2500a208e9c91.Rows(i).Cells(1).Value <> "" Then
+        For i = 0 To dgvFieldMapping.RowCount - 1
+            If dgvFieldMapping.Rows(i).Cells(1).Value <> "" Then
                 bFlg = True
                 Exit For
             End If
@@ -70,14 +70,14 @@ Partial Public Class frmImport
             bFlg = False
         Else
             ' Both mapping values must be numeric before they are used as column indexes below.
-            bv1 = cbe9961d19409354b75b2500a208e9c91.Rows(0).Cells(2).Value
+            bv1 = dgvFieldMapping.Rows(0).Cells(2).Value
             If IsNumeric(bv1) = True Then
 
             Else
                 bFlg = False
                 Return bFlg
             End If
-            bv2 = cbe9961d19409354b75b2500a208e9c91.Rows(1).Cells(2).Value
+            bv2 = dgvFieldMapping.Rows(1).Cells(2).Value
             If IsNumeric(bv2) = True Then
 
             Else
@@ -89,8 +89,8 @@ Partial Public Class frmImport
                 ' The numbers typed in column 2 of the first two mapping rows are used as column
                 ' indexes into the preview grid. Every preview row after row 0 must have both
                 ' mapped cells filled.
-                bv1 = DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(0).Cells(2).Value).Value
-                bv2 = DataGridView1.Rows(i).Cells(cbe9961d19409354b75b2500a208e9c91.Rows(1).Cells(2).Value).Value
+                bv1 = DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(0).Cells(2).Value).Value
+                bv2 = DataGridView1.Rows(i).Cells(dgvFieldMapping.Rows(1).Cells(2).Value).Value
                 If CStr(bv1) = "" Or CStr(bv2) = "" Then
                     bFlg = False
                     Return bFlg
@@ -104,7 +104,7 @@ Partial Public Class frmImport
 
 #End Region
 
-    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c9fbcd566184f94dd2fe56d0f8728f967.Click
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()
     End Sub
 

@@ -12,7 +12,7 @@ Partial Class frmImport
         Me.bar3 = New DevExpress.XtraBars.Bar
         Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
         Me.bar1 = New DevExpress.XtraBars.Bar
-        Me.c0179af0680f0297b2dd6b2a2efb0fb57 = New DevExpress.XtraBars.BarButtonItem
+        Me.mnuOpenFile = New DevExpress.XtraBars.BarButtonItem
         Me.Bar4 = New DevExpress.XtraBars.Bar
         Me.statusTotalRecords = New DevExpress.XtraBars.BarStaticItem
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl
@@ -20,14 +20,14 @@ Partial Class frmImport
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl
         Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl
         Me.ofdChooseFile = New System.Windows.Forms.OpenFileDialog
-        Me.c6dbbab8f881a039b5eeb2f96a1be1311 = New System.Windows.Forms.ListBox
+        Me.lbFileColumns = New System.Windows.Forms.ListBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.cbe9961d19409354b75b2500a208e9c91 = New System.Windows.Forms.DataGridView
+        Me.dgvFieldMapping = New System.Windows.Forms.DataGridView
         Me.colDatabaseFields = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colImportedField = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colColIndex = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.c9fbcd566184f94dd2fe56d0f8728f967 = New DevExpress.XtraEditors.SimpleButton
-        Me.ca75fc91480b377fefc5bfa4f70d6750c = New DevExpress.XtraEditors.SimpleButton
+        Me.btnCancel = New DevExpress.XtraEditors.SimpleButton
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton
         Me.DataGridView1 = New System.Windows.Forms.DataGridView
         Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -77,7 +77,7 @@ Partial Class frmImport
         Me.optAppend = New System.Windows.Forms.RadioButton
         Me.optInsert = New System.Windows.Forms.RadioButton
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cbe9961d19409354b75b2500a208e9c91, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgvFieldMapping, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.gcImportOptions, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gcImportOptions.SuspendLayout()
@@ -103,7 +103,7 @@ Partial Class frmImport
         Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.BarManager1.DockControls.Add(Me.barDockControlRight)
         Me.BarManager1.Form = Me
-        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.c0179af0680f0297b2dd6b2a2efb0fb57, Me.statusTotalRecords})
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.mnuOpenFile, Me.statusTotalRecords})
         Me.BarManager1.MaxItemId = 2
         Me.BarManager1.StatusBar = Me.Bar4
         '
@@ -113,18 +113,18 @@ Partial Class frmImport
         Me.bar1.DockCol = 0
         Me.bar1.DockRow = 0
         Me.bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.c0179af0680f0297b2dd6b2a2efb0fb57)})
+        Me.bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.mnuOpenFile)})
         Me.bar1.OptionsBar.AllowQuickCustomization = False
         Me.bar1.OptionsBar.DisableCustomization = True
         Me.bar1.OptionsBar.DrawDragBorder = False
         Me.bar1.OptionsBar.UseWholeRow = True
         Me.bar1.Text = Global.[GlobalValueResources].StringTable.GetString(97320)
         '
-        'c0179af0680f0297b2dd6b2a2efb0fb57
+        'mnuOpenFile
         '
-        Me.c0179af0680f0297b2dd6b2a2efb0fb57.Caption = Global.[GlobalValueResources].StringTable.GetString(97331)
-        Me.c0179af0680f0297b2dd6b2a2efb0fb57.Id = 0
-        Me.c0179af0680f0297b2dd6b2a2efb0fb57.Name = Global.[GlobalValueResources].StringTable.GetString(97366)
+        Me.mnuOpenFile.Caption = Global.[GlobalValueResources].StringTable.GetString(97331)
+        Me.mnuOpenFile.Id = 0
+        Me.mnuOpenFile.Name = Global.[GlobalValueResources].StringTable.GetString(97366)
         '
         'Bar4
         '
@@ -180,14 +180,14 @@ Partial Class frmImport
         '
         Me.ofdChooseFile.FileName = Global.[GlobalValueResources].StringTable.GetString(97477)
         '
-        'c6dbbab8f881a039b5eeb2f96a1be1311
+        'lbFileColumns
         '
-        Me.c6dbbab8f881a039b5eeb2f96a1be1311.FormattingEnabled = True
-        Me.c6dbbab8f881a039b5eeb2f96a1be1311.ItemHeight = 14
-        Me.c6dbbab8f881a039b5eeb2f96a1be1311.Location = New System.Drawing.Point(13, 354)
-        Me.c6dbbab8f881a039b5eeb2f96a1be1311.Name = Global.[GlobalValueResources].StringTable.GetString(97508)
-        Me.c6dbbab8f881a039b5eeb2f96a1be1311.Size = New System.Drawing.Size(139, 200)
-        Me.c6dbbab8f881a039b5eeb2f96a1be1311.TabIndex = 12
+        Me.lbFileColumns.FormattingEnabled = True
+        Me.lbFileColumns.ItemHeight = 14
+        Me.lbFileColumns.Location = New System.Drawing.Point(13, 354)
+        Me.lbFileColumns.Name = Global.[GlobalValueResources].StringTable.GetString(97508)
+        Me.lbFileColumns.Size = New System.Drawing.Size(139, 200)
+        Me.lbFileColumns.TabIndex = 12
         '
         'Label1
         '
@@ -198,15 +198,15 @@ Partial Class frmImport
         Me.Label1.TabIndex = 17
         Me.Label1.Text = Global.[GlobalValueResources].StringTable.GetString(97537)
         '
-        'cbe9961d19409354b75b2500a208e9c91
+        'dgvFieldMapping
         '
-        Me.cbe9961d19409354b75b2500a208e9c91.AllowDrop = True
-        Me.cbe9961d19409354b75b2500a208e9c91.AllowUserToAddRows = False
-        Me.cbe9961d19409354b75b2500a208e9c91.AllowUserToDeleteRows = False
-        Me.cbe9961d19409354b75b2500a208e9c91.AllowUserToResizeColumns = False
-        Me.cbe9961d19409354b75b2500a208e9c91.AllowUserToResizeRows = False
-        Me.cbe9961d19409354b75b2500a208e9c91.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.cbe9961d19409354b75b2500a208e9c91.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colDatabaseFields, Me.colImportedField, Me.colColIndex})
+        Me.dgvFieldMapping.AllowDrop = True
+        Me.dgvFieldMapping.AllowUserToAddRows = False
+        Me.dgvFieldMapping.AllowUserToDeleteRows = False
+        Me.dgvFieldMapping.AllowUserToResizeColumns = False
+        Me.dgvFieldMapping.AllowUserToResizeRows = False
+        Me.dgvFieldMapping.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvFieldMapping.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colDatabaseFields, Me.colImportedField, Me.colColIndex})
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle1.Font = New System.Drawing.Font(Global.[GlobalValueResources].StringTable.GetString(2931), 8.25!)
@@ -214,14 +214,14 @@ Partial Class frmImport
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.White
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.cbe9961d19409354b75b2500a208e9c91.DefaultCellStyle = DataGridViewCellStyle1
-        Me.cbe9961d19409354b75b2500a208e9c91.Location = New System.Drawing.Point(196, 354)
-        Me.cbe9961d19409354b75b2500a208e9c91.MultiSelect = False
-        Me.cbe9961d19409354b75b2500a208e9c91.Name = Global.[GlobalValueResources].StringTable.GetString(97568)
-        Me.cbe9961d19409354b75b2500a208e9c91.ReadOnly = True
-        Me.cbe9961d19409354b75b2500a208e9c91.RowHeadersVisible = False
-        Me.cbe9961d19409354b75b2500a208e9c91.Size = New System.Drawing.Size(326, 200)
-        Me.cbe9961d19409354b75b2500a208e9c91.TabIndex = 22
+        Me.dgvFieldMapping.DefaultCellStyle = DataGridViewCellStyle1
+        Me.dgvFieldMapping.Location = New System.Drawing.Point(196, 354)
+        Me.dgvFieldMapping.MultiSelect = False
+        Me.dgvFieldMapping.Name = Global.[GlobalValueResources].StringTable.GetString(97568)
+        Me.dgvFieldMapping.ReadOnly = True
+        Me.dgvFieldMapping.RowHeadersVisible = False
+        Me.dgvFieldMapping.Size = New System.Drawing.Size(326, 200)
+        Me.dgvFieldMapping.TabIndex = 22
         '
         'colDatabaseFields
         '
@@ -244,25 +244,25 @@ Partial Class frmImport
         Me.colColIndex.ReadOnly = True
         Me.colColIndex.Visible = False
         '
-        'c9fbcd566184f94dd2fe56d0f8728f967
+        'btnCancel
         '
-        Me.c9fbcd566184f94dd2fe56d0f8728f967.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.c9fbcd566184f94dd2fe56d0f8728f967.Image = Global.Platinum.My.Resources.Button_Cancel
-        Me.c9fbcd566184f94dd2fe56d0f8728f967.Location = New System.Drawing.Point(751, 585)
-        Me.c9fbcd566184f94dd2fe56d0f8728f967.Name = Global.[GlobalValueResources].StringTable.GetString(57065)
-        Me.c9fbcd566184f94dd2fe56d0f8728f967.Size = New System.Drawing.Size(86, 30)
-        Me.c9fbcd566184f94dd2fe56d0f8728f967.TabIndex = 116
-        Me.c9fbcd566184f94dd2fe56d0f8728f967.Text = Global.[GlobalValueResources].StringTable.GetString(40564)
+        Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnCancel.Image = Global.Platinum.My.Resources.Button_Cancel
+        Me.btnCancel.Location = New System.Drawing.Point(751, 585)
+        Me.btnCancel.Name = Global.[GlobalValueResources].StringTable.GetString(57065)
+        Me.btnCancel.Size = New System.Drawing.Size(86, 30)
+        Me.btnCancel.TabIndex = 116
+        Me.btnCancel.Text = Global.[GlobalValueResources].StringTable.GetString(40564)
         '
-        'ca75fc91480b377fefc5bfa4f70d6750c
+        'btnSave
         '
-        Me.ca75fc91480b377fefc5bfa4f70d6750c.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ca75fc91480b377fefc5bfa4f70d6750c.Image = Global.Platinum.My.Resources.Button_Accept
-        Me.ca75fc91480b377fefc5bfa4f70d6750c.Location = New System.Drawing.Point(554, 585)
-        Me.ca75fc91480b377fefc5bfa4f70d6750c.Name = Global.[GlobalValueResources].StringTable.GetString(57092)
-        Me.ca75fc91480b377fefc5bfa4f70d6750c.Size = New System.Drawing.Size(177, 30)
-        Me.ca75fc91480b377fefc5bfa4f70d6750c.TabIndex = 115
-        Me.ca75fc91480b377fefc5bfa4f70d6750c.Text = Global.[GlobalValueResources].StringTable.GetString(97777)
+        Me.btnSave.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnSave.Image = Global.Platinum.My.Resources.Button_Accept
+        Me.btnSave.Location = New System.Drawing.Point(554, 585)
+        Me.btnSave.Name = Global.[GlobalValueResources].StringTable.GetString(57092)
+        Me.btnSave.Size = New System.Drawing.Size(177, 30)
+        Me.btnSave.TabIndex = 115
+        Me.btnSave.Text = Global.[GlobalValueResources].StringTable.GetString(97777)
         '
         'DataGridView1
         '
@@ -541,11 +541,11 @@ Partial Class frmImport
         Me.ClientSize = New System.Drawing.Size(859, 656)
         Me.Controls.Add(Me.gcImportOptions)
         Me.Controls.Add(Me.DataGridView1)
-        Me.Controls.Add(Me.c9fbcd566184f94dd2fe56d0f8728f967)
-        Me.Controls.Add(Me.ca75fc91480b377fefc5bfa4f70d6750c)
-        Me.Controls.Add(Me.cbe9961d19409354b75b2500a208e9c91)
+        Me.Controls.Add(Me.btnCancel)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.dgvFieldMapping)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.c6dbbab8f881a039b5eeb2f96a1be1311)
+        Me.Controls.Add(Me.lbFileColumns)
         Me.Controls.Add(Me.barDockControlLeft)
         Me.Controls.Add(Me.barDockControlRight)
         Me.Controls.Add(Me.barDockControlBottom)
@@ -555,7 +555,7 @@ Partial Class frmImport
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = Global.[GlobalValueResources].StringTable.GetString(98830)
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cbe9961d19409354b75b2500a208e9c91, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgvFieldMapping, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.gcImportOptions, System.ComponentModel.ISupportInitialize).EndInit()
         Me.gcImportOptions.ResumeLayout(False)

@@ -182,15 +182,15 @@ Public Class ToolsJobTests
         Answered(Sub() main.bbDataImport.PerformClick())
         Dim f = Global.Platinum.My.MyProject.Forms.frmImport
         f.ofdChooseFile.FileName = file
-        Answered(Sub() f.c0179af0680f0297b2dd6b2a2efb0fb57.PerformClick(), "Open") ' the import button, its file dialog
+        Answered(Sub() f.mnuOpenFile.PerformClick(), "Open") ' the import button, its file dialog
         ' What dropping the file's columns on the grid's fields leaves: the column's text and index.
-        Dim fields = f.cbe9961d19409354b75b2500a208e9c91
+        Dim fields = f.dgvFieldMapping
         For Each drop In {Tuple.Create("LastName", "Last", 0), Tuple.Create("FirstName", "First", 1), Tuple.Create("City", "Town", 2)}
             Dim row = fields.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = drop.Item1)
             row.SetValues(drop.Item1, drop.Item2, drop.Item3)
         Next
         f.optAppend.Checked = True
-        Assert.Equal("Import", Answered(Sub() f.ca75fc91480b377fefc5bfa4f70d6750c.PerformClick()).Last()) ' the closing message: imported
+        Assert.Equal("Import", Answered(Sub() f.btnSave.PerformClick()).Last()) ' the closing message: imported
         Assert.Equal("Eve Stone Dallas|Max Reed Plano", Sql("SELECT group_concat(FirstName + ' ' + LastName + ' ' + City, '|') FROM (SELECT * FROM Patient WHERE LastName IN ('Stone', 'Reed') ORDER BY FirstName)"))
         Assert.Contains("Reed, Max", main.cboPatients.Items.Cast(Of Object).Select(Function(i) i.ToString().Trim()))
         IO.Directory.Delete(IO.Path.GetDirectoryName(file), True)
