@@ -21,10 +21,10 @@ Partial Public Class frmMain
 
         frmTreatmentPlan.lblPatient.Caption = TempString
         ' This caption carries the patient ID to the treatment-plan window.
-        frmTreatmentPlan.cd043e0c2c88c3a13f40a8d97783121e2.Caption = MyID
+        frmTreatmentPlan.barLblPatientId.Caption = MyID
 
         ' This entry is added before GetPatientTreatmentPlans loads the patient's own plans.
-        frmTreatmentPlan.c6a41ecf0708939d96952b7642915bb67.Items.Add(New Combo_Item(-1, strNewTreatmentPlanString))
+        frmTreatmentPlan.ricboPatientPlans.Items.Add(New Combo_Item(-1, strNewTreatmentPlanString))
         frmTreatmentPlan.GetPatientTreatmentPlans()
 
         frmTreatmentPlan.Refresh()

@@ -114,7 +114,7 @@ Partial Public Class frmMain
 
         frmTreatmentPlan.Show()
         frmTreatmentPlan.lblPatient.Caption = strPatientName
-        frmTreatmentPlan.cd043e0c2c88c3a13f40a8d97783121e2.Caption = intPatientID
+        frmTreatmentPlan.barLblPatientId.Caption = intPatientID
         frmTreatmentPlan.Refresh()
 
         Me.Cursor = Cursors.Default

@@ -554,52 +554,52 @@ Partial Public Class frmTreatmentPlan
         Me.pnlPlans.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.pnlPlans.Name = "pnlPlans"
         Me.pnlPlans.Size = New System.Drawing.Size(999, 255)
-        Me.c3180ca08d6d2c8e3e2124022446f4baf = New System.Windows.Forms.DataGridView
-        Me.ca06a1cc025009dc83fa7dda70f8ca025 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.ca50e10ad85ca99d73ebffa287cb66ed1 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.c3678eafa5481586079f6d5d12ea3c080 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.c16cba91151d7bf4a863741f6e494f67b = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.c8120d107b81c0e56089738ffc0ab1c76 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.c64dc4c7585a38b152a1842e186e538df = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.c7f868c8340b5f9f23510cd33fba0a810 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.dgvPlanItems = New System.Windows.Forms.DataGridView
+        Me.colItemComment = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colItemCommentBy = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colItemDate = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colItemGroup = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colItemAssessment = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colItemInterventionPlan = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colItemServiceSource = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.c0e2da7c9e9649594be842b07bc2faca1 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.c3180ca08d6d2c8e3e2124022446f4baf.AllowUserToAddRows = False
-        Me.c3180ca08d6d2c8e3e2124022446f4baf.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ca06a1cc025009dc83fa7dda70f8ca025, Me.ca50e10ad85ca99d73ebffa287cb66ed1, Me.c3678eafa5481586079f6d5d12ea3c080, Me.c16cba91151d7bf4a863741f6e494f67b, Me.c8120d107b81c0e56089738ffc0ab1c76, Me.c64dc4c7585a38b152a1842e186e538df, Me.c7f868c8340b5f9f23510cd33fba0a810, Me.c0e2da7c9e9649594be842b07bc2faca1})
-        Me.c3180ca08d6d2c8e3e2124022446f4baf.Location = New System.Drawing.Point(12, 30)
-        Me.c3180ca08d6d2c8e3e2124022446f4baf.Name = "c3180ca08d6d2c8e3e2124022446f4baf"
-        Me.c3180ca08d6d2c8e3e2124022446f4baf.Size = New System.Drawing.Size(600, 190)
-        Me.c57d8a9d856afd8d74e94c3d9b4959bfa = New System.Windows.Forms.ComboBox
-        Me.c57d8a9d856afd8d74e94c3d9b4959bfa.Location = New System.Drawing.Point(12, 5)
-        Me.c57d8a9d856afd8d74e94c3d9b4959bfa.Name = "c57d8a9d856afd8d74e94c3d9b4959bfa"
-        Me.c57d8a9d856afd8d74e94c3d9b4959bfa.Size = New System.Drawing.Size(300, 21)
-        Me.c70c6c4f648c88a6c5d6b268d57baa3c9 = New DevExpress.XtraEditors.SimpleButton
-        Me.c70c6c4f648c88a6c5d6b268d57baa3c9.Location = New System.Drawing.Point(320, 4)
-        Me.c70c6c4f648c88a6c5d6b268d57baa3c9.Name = "c70c6c4f648c88a6c5d6b268d57baa3c9"
-        Me.c70c6c4f648c88a6c5d6b268d57baa3c9.Size = New System.Drawing.Size(90, 23)
-        Me.c70c6c4f648c88a6c5d6b268d57baa3c9.Text = "Add Row"
-        Me.cdea2fb8e46ef09e013442e387d123fb6 = New DevExpress.XtraEditors.SimpleButton
-        Me.cdea2fb8e46ef09e013442e387d123fb6.Location = New System.Drawing.Point(416, 4)
-        Me.cdea2fb8e46ef09e013442e387d123fb6.Name = "cdea2fb8e46ef09e013442e387d123fb6"
-        Me.cdea2fb8e46ef09e013442e387d123fb6.Size = New System.Drawing.Size(90, 23)
-        Me.cdea2fb8e46ef09e013442e387d123fb6.Text = "Save"
-        Me.cfd816ebcefe13648c0b79476f6187f1d = New System.Windows.Forms.ComboBox
-        Me.cfd816ebcefe13648c0b79476f6187f1d.Name = "cfd816ebcefe13648c0b79476f6187f1d"
-        Me.cfd816ebcefe13648c0b79476f6187f1d.Visible = False
-        Me.c871b9fe1224fe3bea4209de453ffa928 = New System.Windows.Forms.ComboBox
-        Me.c871b9fe1224fe3bea4209de453ffa928.Name = "c871b9fe1224fe3bea4209de453ffa928"
-        Me.c871b9fe1224fe3bea4209de453ffa928.Visible = False
-        Me.ca4dd3df77b8058435a57af72f5f00f45 = New System.Windows.Forms.ComboBox
-        Me.ca4dd3df77b8058435a57af72f5f00f45.Name = "ca4dd3df77b8058435a57af72f5f00f45"
-        Me.ca4dd3df77b8058435a57af72f5f00f45.Visible = False
-        Me.c4db4dc8b1460e274b329ec768687a9ac = New System.Windows.Forms.ComboBox
-        Me.c4db4dc8b1460e274b329ec768687a9ac.Name = "c4db4dc8b1460e274b329ec768687a9ac"
-        Me.c4db4dc8b1460e274b329ec768687a9ac.Visible = False
-        Me.cb732044657de607c3bb52987003b8c32 = New System.Windows.Forms.ComboBox
-        Me.cb732044657de607c3bb52987003b8c32.Name = "cb732044657de607c3bb52987003b8c32"
-        Me.cb732044657de607c3bb52987003b8c32.Visible = False
-        Me.c57373b6614a76ee4623600b6fb824c4a = New DevExpress.XtraEditors.DateEdit
-        Me.c57373b6614a76ee4623600b6fb824c4a.Name = "c57373b6614a76ee4623600b6fb824c4a"
-        Me.c57373b6614a76ee4623600b6fb824c4a.Visible = False
+        Me.dgvPlanItems.AllowUserToAddRows = False
+        Me.dgvPlanItems.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colItemComment, Me.colItemCommentBy, Me.colItemDate, Me.colItemGroup, Me.colItemAssessment, Me.colItemInterventionPlan, Me.colItemServiceSource, Me.c0e2da7c9e9649594be842b07bc2faca1})
+        Me.dgvPlanItems.Location = New System.Drawing.Point(12, 30)
+        Me.dgvPlanItems.Name = "dgvPlanItems"
+        Me.dgvPlanItems.Size = New System.Drawing.Size(600, 190)
+        Me.cboTitle = New System.Windows.Forms.ComboBox
+        Me.cboTitle.Location = New System.Drawing.Point(12, 5)
+        Me.cboTitle.Name = "cboTitle"
+        Me.cboTitle.Size = New System.Drawing.Size(300, 21)
+        Me.btnAddItemRow = New DevExpress.XtraEditors.SimpleButton
+        Me.btnAddItemRow.Location = New System.Drawing.Point(320, 4)
+        Me.btnAddItemRow.Name = "btnAddItemRow"
+        Me.btnAddItemRow.Size = New System.Drawing.Size(90, 23)
+        Me.btnAddItemRow.Text = "Add Row"
+        Me.btnSaveTreatmentPlan = New DevExpress.XtraEditors.SimpleButton
+        Me.btnSaveTreatmentPlan.Location = New System.Drawing.Point(416, 4)
+        Me.btnSaveTreatmentPlan.Name = "btnSaveTreatmentPlan"
+        Me.btnSaveTreatmentPlan.Size = New System.Drawing.Size(90, 23)
+        Me.btnSaveTreatmentPlan.Text = "Save"
+        Me.cboItemComment = New System.Windows.Forms.ComboBox
+        Me.cboItemComment.Name = "cboItemComment"
+        Me.cboItemComment.Visible = False
+        Me.cboItemCommentBy = New System.Windows.Forms.ComboBox
+        Me.cboItemCommentBy.Name = "cboItemCommentBy"
+        Me.cboItemCommentBy.Visible = False
+        Me.cboItemGroup = New System.Windows.Forms.ComboBox
+        Me.cboItemGroup.Name = "cboItemGroup"
+        Me.cboItemGroup.Visible = False
+        Me.cboItemInterventionPlan = New System.Windows.Forms.ComboBox
+        Me.cboItemInterventionPlan.Name = "cboItemInterventionPlan"
+        Me.cboItemInterventionPlan.Visible = False
+        Me.cboItemAssessment = New System.Windows.Forms.ComboBox
+        Me.cboItemAssessment.Name = "cboItemAssessment"
+        Me.cboItemAssessment.Visible = False
+        Me.deItemDate = New DevExpress.XtraEditors.DateEdit
+        Me.deItemDate.Name = "deItemDate"
+        Me.deItemDate.Visible = False
         Me.cboPlanNames = New System.Windows.Forms.ComboBox
         Me.cboPlanNames.Location = New System.Drawing.Point(625, 5)
         Me.cboPlanNames.Name = "cboPlanNames"
@@ -680,16 +680,16 @@ Partial Public Class frmTreatmentPlan
         Me.RichEditControl1 = New DevExpress.XtraEditors.DateEdit
         Me.RichEditControl1.Name = "RichEditControl1"
         Me.RichEditControl1.Visible = False
-        Me.pnlPlans.Controls.Add(Me.cfd816ebcefe13648c0b79476f6187f1d)
-        Me.pnlPlans.Controls.Add(Me.c871b9fe1224fe3bea4209de453ffa928)
-        Me.pnlPlans.Controls.Add(Me.ca4dd3df77b8058435a57af72f5f00f45)
-        Me.pnlPlans.Controls.Add(Me.c4db4dc8b1460e274b329ec768687a9ac)
-        Me.pnlPlans.Controls.Add(Me.cb732044657de607c3bb52987003b8c32)
-        Me.pnlPlans.Controls.Add(Me.c57373b6614a76ee4623600b6fb824c4a)
-        Me.pnlPlans.Controls.Add(Me.c3180ca08d6d2c8e3e2124022446f4baf)
-        Me.pnlPlans.Controls.Add(Me.c57d8a9d856afd8d74e94c3d9b4959bfa)
-        Me.pnlPlans.Controls.Add(Me.c70c6c4f648c88a6c5d6b268d57baa3c9)
-        Me.pnlPlans.Controls.Add(Me.cdea2fb8e46ef09e013442e387d123fb6)
+        Me.pnlPlans.Controls.Add(Me.cboItemComment)
+        Me.pnlPlans.Controls.Add(Me.cboItemCommentBy)
+        Me.pnlPlans.Controls.Add(Me.cboItemGroup)
+        Me.pnlPlans.Controls.Add(Me.cboItemInterventionPlan)
+        Me.pnlPlans.Controls.Add(Me.cboItemAssessment)
+        Me.pnlPlans.Controls.Add(Me.deItemDate)
+        Me.pnlPlans.Controls.Add(Me.dgvPlanItems)
+        Me.pnlPlans.Controls.Add(Me.cboTitle)
+        Me.pnlPlans.Controls.Add(Me.btnAddItemRow)
+        Me.pnlPlans.Controls.Add(Me.btnSaveTreatmentPlan)
         Me.pnlPlans.Controls.Add(Me.cboPlanNames)
         Me.pnlPlans.Controls.Add(Me.btnPrintTreatmentPlan)
         Me.pnlPlans.Controls.Add(Me.gridNotes)
@@ -709,21 +709,21 @@ Partial Public Class frmTreatmentPlan
         'plan bar: plan list, patient, and the add / delete items of the plan lists
         '
         Me.barPlans = New DevExpress.XtraBars.Bar
-        Me.c6a41ecf0708939d96952b7642915bb67 = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-        Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e = New DevExpress.XtraBars.BarEditItem
-        Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e.Caption = "Plans:"
-        Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e.Edit = Me.c6a41ecf0708939d96952b7642915bb67
-        Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e.Id = 28
-        Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e.Width = 200
+        Me.ricboPatientPlans = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+        Me.cboPatientPlans = New DevExpress.XtraBars.BarEditItem
+        Me.cboPatientPlans.Caption = "Plans:"
+        Me.cboPatientPlans.Edit = Me.ricboPatientPlans
+        Me.cboPatientPlans.Id = 28
+        Me.cboPatientPlans.Width = 200
         Me.barPlansToolBar = New DevExpress.XtraBars.BarEditItem
         Me.barPlansToolBar.Caption = "Treatment Sheets:"
         Me.barPlansToolBar.Edit = New DevExpress.XtraEditors.Repository.RepositoryItemComboBox
         Me.barPlansToolBar.Id = 43
         Me.barPlansToolBar.Width = 200
-        Me.cd043e0c2c88c3a13f40a8d97783121e2 = New DevExpress.XtraBars.BarStaticItem
-        Me.cd043e0c2c88c3a13f40a8d97783121e2.Caption = "0"
-        Me.cd043e0c2c88c3a13f40a8d97783121e2.Id = 29
-        Me.cd043e0c2c88c3a13f40a8d97783121e2.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+        Me.barLblPatientId = New DevExpress.XtraBars.BarStaticItem
+        Me.barLblPatientId.Caption = "0"
+        Me.barLblPatientId.Id = 29
+        Me.barLblPatientId.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
         Me.lblPatient = New DevExpress.XtraBars.BarStaticItem
         Me.lblPatient.Id = 30
         Me.mnuAddPlan = New DevExpress.XtraBars.BarButtonItem
@@ -741,36 +741,36 @@ Partial Public Class frmTreatmentPlan
         Me.btnNewDuration = New DevExpress.XtraBars.BarButtonItem
         Me.btnNewDuration.Caption = "New Duration"
         Me.btnNewDuration.Id = 35
-        Me.ce5c2c63573d343b0535a244bc15b6787 = New DevExpress.XtraBars.BarButtonItem
-        Me.ce5c2c63573d343b0535a244bc15b6787.Caption = "Delete Group"
-        Me.ce5c2c63573d343b0535a244bc15b6787.Id = 36
-        Me.cd956da992bf7d036965d47d8aeb9e34b = New DevExpress.XtraBars.BarButtonItem
-        Me.cd956da992bf7d036965d47d8aeb9e34b.Caption = "Delete Assessment"
-        Me.cd956da992bf7d036965d47d8aeb9e34b.Id = 37
-        Me.c79811258a8e52a1181883fcd62cc4afe = New DevExpress.XtraBars.BarButtonItem
-        Me.c79811258a8e52a1181883fcd62cc4afe.Caption = "Delete Objective"
-        Me.c79811258a8e52a1181883fcd62cc4afe.Id = 38
-        Me.c65ce8229ef3a0c409b75b5b3203e1aa6 = New DevExpress.XtraBars.BarButtonItem
-        Me.c65ce8229ef3a0c409b75b5b3203e1aa6.Caption = "Delete Intervention"
-        Me.c65ce8229ef3a0c409b75b5b3203e1aa6.Id = 39
-        Me.c18b9047cc3c327ab1f4af75e90a6db89 = New DevExpress.XtraBars.BarButtonItem
-        Me.c18b9047cc3c327ab1f4af75e90a6db89.Caption = "Delete Service Source"
-        Me.c18b9047cc3c327ab1f4af75e90a6db89.Id = 40
-        Me.c2174b0bd58676eb05cdeef85c00cb2fb = New DevExpress.XtraBars.BarButtonItem
-        Me.c2174b0bd58676eb05cdeef85c00cb2fb.Caption = "Delete Title"
-        Me.c2174b0bd58676eb05cdeef85c00cb2fb.Id = 41
-        Me.c59b5117d5197e578c43ebf19b8e7acda = New DevExpress.XtraBars.BarButtonItem
-        Me.c59b5117d5197e578c43ebf19b8e7acda.Caption = "Service Sen"
-        Me.c59b5117d5197e578c43ebf19b8e7acda.Id = 42
+        Me.btnDeleteGroup = New DevExpress.XtraBars.BarButtonItem
+        Me.btnDeleteGroup.Caption = "Delete Group"
+        Me.btnDeleteGroup.Id = 36
+        Me.btnDeleteAssessment = New DevExpress.XtraBars.BarButtonItem
+        Me.btnDeleteAssessment.Caption = "Delete Assessment"
+        Me.btnDeleteAssessment.Id = 37
+        Me.btnDeleteObjective = New DevExpress.XtraBars.BarButtonItem
+        Me.btnDeleteObjective.Caption = "Delete Objective"
+        Me.btnDeleteObjective.Id = 38
+        Me.btnDeleteIntervention = New DevExpress.XtraBars.BarButtonItem
+        Me.btnDeleteIntervention.Caption = "Delete Intervention"
+        Me.btnDeleteIntervention.Id = 39
+        Me.btnDeleteServiceSource = New DevExpress.XtraBars.BarButtonItem
+        Me.btnDeleteServiceSource.Caption = "Delete Service Source"
+        Me.btnDeleteServiceSource.Id = 40
+        Me.btnDeleteTitle = New DevExpress.XtraBars.BarButtonItem
+        Me.btnDeleteTitle.Caption = "Delete Title"
+        Me.btnDeleteTitle.Id = 41
+        Me.btnServiceSen = New DevExpress.XtraBars.BarButtonItem
+        Me.btnServiceSen.Caption = "Service Sen"
+        Me.btnServiceSen.Id = 42
         Me.barPlans.BarName = "Plans"
         Me.barPlans.DockCol = 0
         Me.barPlans.DockRow = 1
         Me.barPlans.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
-        Me.barPlans.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e), New DevExpress.XtraBars.LinkPersistInfo(Me.lblPatient), New DevExpress.XtraBars.LinkPersistInfo(Me.barPlansToolBar), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuAddPlan, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewTreatment), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewDosage), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewFrequency), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewDuration), New DevExpress.XtraBars.LinkPersistInfo(Me.ce5c2c63573d343b0535a244bc15b6787, True), New DevExpress.XtraBars.LinkPersistInfo(Me.cd956da992bf7d036965d47d8aeb9e34b), New DevExpress.XtraBars.LinkPersistInfo(Me.c79811258a8e52a1181883fcd62cc4afe), New DevExpress.XtraBars.LinkPersistInfo(Me.c65ce8229ef3a0c409b75b5b3203e1aa6), New DevExpress.XtraBars.LinkPersistInfo(Me.c18b9047cc3c327ab1f4af75e90a6db89), New DevExpress.XtraBars.LinkPersistInfo(Me.c2174b0bd58676eb05cdeef85c00cb2fb), New DevExpress.XtraBars.LinkPersistInfo(Me.c59b5117d5197e578c43ebf19b8e7acda)})
+        Me.barPlans.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.cboPatientPlans), New DevExpress.XtraBars.LinkPersistInfo(Me.lblPatient), New DevExpress.XtraBars.LinkPersistInfo(Me.barPlansToolBar), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuAddPlan, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewTreatment), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewDosage), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewFrequency), New DevExpress.XtraBars.LinkPersistInfo(Me.btnNewDuration), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDeleteGroup, True), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDeleteAssessment), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDeleteObjective), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDeleteIntervention), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDeleteServiceSource), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDeleteTitle), New DevExpress.XtraBars.LinkPersistInfo(Me.btnServiceSen)})
         Me.barPlans.Text = "Plans"
         Me.barManagerTxPlan.Bars.Add(Me.barPlans)
-        Me.barManagerTxPlan.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e, Me.cd043e0c2c88c3a13f40a8d97783121e2, Me.lblPatient, Me.barPlansToolBar, Me.mnuAddPlan, Me.btnNewTreatment, Me.btnNewDosage, Me.btnNewFrequency, Me.btnNewDuration, Me.ce5c2c63573d343b0535a244bc15b6787, Me.cd956da992bf7d036965d47d8aeb9e34b, Me.c79811258a8e52a1181883fcd62cc4afe, Me.c65ce8229ef3a0c409b75b5b3203e1aa6, Me.c18b9047cc3c327ab1f4af75e90a6db89, Me.c2174b0bd58676eb05cdeef85c00cb2fb, Me.c59b5117d5197e578c43ebf19b8e7acda})
-        Me.barManagerTxPlan.RepositoryItems.Add(Me.c6a41ecf0708939d96952b7642915bb67)
+        Me.barManagerTxPlan.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cboPatientPlans, Me.barLblPatientId, Me.lblPatient, Me.barPlansToolBar, Me.mnuAddPlan, Me.btnNewTreatment, Me.btnNewDosage, Me.btnNewFrequency, Me.btnNewDuration, Me.btnDeleteGroup, Me.btnDeleteAssessment, Me.btnDeleteObjective, Me.btnDeleteIntervention, Me.btnDeleteServiceSource, Me.btnDeleteTitle, Me.btnServiceSen})
+        Me.barManagerTxPlan.RepositoryItems.Add(Me.ricboPatientPlans)
         Me.barManagerTxPlan.RepositoryItems.Add(Me.barPlansToolBar.Edit)
         Me.barManagerTxPlan.MaxItemId = 44
         Me.Controls.Add(Me.pnlPlans)

@@ -2,18 +2,18 @@ Imports System.Data.SqlClient
 Partial Public Class frmTreatmentPlan
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents c57d8a9d856afd8d74e94c3d9b4959bfa As System.Windows.Forms.ComboBox
-    Friend WithEvents c3180ca08d6d2c8e3e2124022446f4baf As System.Windows.Forms.DataGridView
-    Friend WithEvents cd043e0c2c88c3a13f40a8d97783121e2 As DevExpress.XtraBars.BarStaticItem
-    Friend WithEvents c57373b6614a76ee4623600b6fb824c4a As DevExpress.XtraEditors.DateEdit
-    Friend WithEvents cfd816ebcefe13648c0b79476f6187f1d As System.Windows.Forms.ComboBox
-    Friend WithEvents c871b9fe1224fe3bea4209de453ffa928 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboTitle As System.Windows.Forms.ComboBox
+    Friend WithEvents dgvPlanItems As System.Windows.Forms.DataGridView
+    Friend WithEvents barLblPatientId As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents deItemDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cboItemComment As System.Windows.Forms.ComboBox
+    Friend WithEvents cboItemCommentBy As System.Windows.Forms.ComboBox
 
     ''' <summary>
     ''' Each delete handler sets the dialog's type, caption and list first, then shows the dialog
     ''' modally.
     ''' </summary>
-    Private Sub DeleteGroup_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ce5c2c63573d343b0535a244bc15b6787.ItemClick
+    Private Sub DeleteGroup_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDeleteGroup.ItemClick
         My.Forms.frmDropdownDelete.txtType.Text = "Group"
         CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).Text = "Delete Group"
         My.Forms.frmDropdownDelete.lblCaption.Text = "Groups"
@@ -42,7 +42,7 @@ Partial Public Class frmTreatmentPlan
 
         End Select
 
-        Me.c57d8a9d856afd8d74e94c3d9b4959bfa.Items.Clear()
+        Me.cboTitle.Items.Clear()
         'build connection
         Dim cmd As New System.Data.SqlClient.SqlCommand(sType, gConnection)
         Try
@@ -84,7 +84,7 @@ Partial Public Class frmTreatmentPlan
 
     End Sub
 
-    Private Sub DeleteAssessment_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cd956da992bf7d036965d47d8aeb9e34b.ItemClick
+    Private Sub DeleteAssessment_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDeleteAssessment.ItemClick
 
         My.Forms.frmDropdownDelete.txtType.Text = "Assessment"
         CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).Text = "Delete Assessment"
@@ -93,7 +93,7 @@ Partial Public Class frmTreatmentPlan
         Dim rst As DialogResult = CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).ShowDialog()
     End Sub
 
-    Private Sub DeleteObjectives_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles c79811258a8e52a1181883fcd62cc4afe.ItemClick
+    Private Sub DeleteObjectives_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDeleteObjective.ItemClick
 
         My.Forms.frmDropdownDelete.txtType.Text = "Objectives"
         CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).Text = "Delete Objective"
@@ -103,7 +103,7 @@ Partial Public Class frmTreatmentPlan
 
     End Sub
 
-    Private Sub DeleteInterventions_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles c65ce8229ef3a0c409b75b5b3203e1aa6.ItemClick
+    Private Sub DeleteInterventions_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDeleteIntervention.ItemClick
 
         My.Forms.frmDropdownDelete.txtType.Text = "Interventions"
         CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).Text = "Delete Intervention"
@@ -112,7 +112,7 @@ Partial Public Class frmTreatmentPlan
         Dim rst As DialogResult = CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).ShowDialog()
     End Sub
 
-    Private Sub DeleteServiceSource_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles c18b9047cc3c327ab1f4af75e90a6db89.ItemClick
+    Private Sub DeleteServiceSource_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDeleteServiceSource.ItemClick
 
         My.Forms.frmDropdownDelete.txtType.Text = "Service Source"
         CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).Text = "Delete Service Source"
@@ -121,7 +121,7 @@ Partial Public Class frmTreatmentPlan
         Dim rst As DialogResult = CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).ShowDialog()
     End Sub
 
-    Private Sub DeleteTitle_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles c2174b0bd58676eb05cdeef85c00cb2fb.ItemClick
+    Private Sub DeleteTitle_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDeleteTitle.ItemClick
         My.Forms.frmDropdownDelete.txtType.Text = "Title"
         CType(My.Forms.frmDropdownDelete, System.Windows.Forms.Form).Text = "Delete Title"
         My.Forms.frmDropdownDelete.lblCaption.Text = "Treatment Plan Title"
@@ -132,16 +132,16 @@ Partial Public Class frmTreatmentPlan
     ''' <summary>
     ''' All six inline editors are hidden whenever the title combo gains focus.
     ''' </summary>
-    Private Sub TitleCombo_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c57d8a9d856afd8d74e94c3d9b4959bfa.GotFocus
-        Me.c4db4dc8b1460e274b329ec768687a9ac.Visible = False
-        Me.cfd816ebcefe13648c0b79476f6187f1d.Visible = False
-        Me.c871b9fe1224fe3bea4209de453ffa928.Visible = False
-        Me.c57373b6614a76ee4623600b6fb824c4a.Visible = False
-        Me.ca4dd3df77b8058435a57af72f5f00f45.Visible = False
-        Me.cb732044657de607c3bb52987003b8c32.Visible = False
+    Private Sub TitleCombo_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTitle.GotFocus
+        Me.cboItemInterventionPlan.Visible = False
+        Me.cboItemComment.Visible = False
+        Me.cboItemCommentBy.Visible = False
+        Me.deItemDate.Visible = False
+        Me.cboItemGroup.Visible = False
+        Me.cboItemAssessment.Visible = False
     End Sub
 
-    Private Sub SelectOption6_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles c59b5117d5197e578c43ebf19b8e7acda.ItemClick
+    Private Sub SelectOption6_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnServiceSen.ItemClick
         SelectOption(6)
     End Sub
 
@@ -149,18 +149,18 @@ Partial Public Class frmTreatmentPlan
 
         ' A row is added only when the given row is the last one, e.g. row 4 with RowCount 5 adds
         ' a sixth row.
-        If row + 1 = Me.c3180ca08d6d2c8e3e2124022446f4baf.RowCount Then
+        If row + 1 = Me.dgvPlanItems.RowCount Then
 
-            Dim iRow As Integer = Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows.Add
+            Dim iRow As Integer = Me.dgvPlanItems.Rows.Add
         End If
 
     End Sub
 
-    Private Sub AddRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles c70c6c4f648c88a6c5d6b268d57baa3c9.Click
-        Dim iRow As Integer = Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows.Add
+    Private Sub AddRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddItemRow.Click
+        Dim iRow As Integer = Me.dgvPlanItems.Rows.Add
     End Sub
 
-    Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cdea2fb8e46ef09e013442e387d123fb6.Click
+    Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveTreatmentPlan.Click
 
         SaveTreatmentPlan()
 
@@ -172,13 +172,13 @@ Partial Public Class frmTreatmentPlan
     Public Sub SaveTreatmentPlan()
 
         'Validation
-        If Not basic_Validate.sub_Combo_Box(Me.c57d8a9d856afd8d74e94c3d9b4959bfa, "Treatment Plan") Then Exit Sub
+        If Not basic_Validate.sub_Combo_Box(Me.cboTitle, "Treatment Plan") Then Exit Sub
 
         Dim bCheck As Boolean = False
-        For iX As Integer = 0 To Me.c3180ca08d6d2c8e3e2124022446f4baf.RowCount - 1
-            For iY As Integer = 0 To Me.c3180ca08d6d2c8e3e2124022446f4baf.ColumnCount - 1
+        For iX As Integer = 0 To Me.dgvPlanItems.RowCount - 1
+            For iY As Integer = 0 To Me.dgvPlanItems.ColumnCount - 1
                 ' Unset cells compare equal to "" here, so only cells holding text count.
-                If Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(iX).Cells(iY).Value <> "" Then
+                If Me.dgvPlanItems.Rows(iX).Cells(iY).Value <> "" Then
                     bCheck = True
                     Exit For
                 End If
@@ -195,7 +195,7 @@ Partial Public Class frmTreatmentPlan
 
         ' One reference number is fetched per save and shared by every row inserted below.
         Dim iReferenceNo As Integer = GetReferenceNo()
-        Dim sTitle As String = Trim(Me.c57d8a9d856afd8d74e94c3d9b4959bfa.Text)
+        Dim sTitle As String = Trim(Me.cboTitle.Text)
         ' Today has no time part.
         Dim dDate As Date = Today
         Dim sTreating As String = gUserName
@@ -209,19 +209,19 @@ Partial Public Class frmTreatmentPlan
         Dim sServiceSen As String = ""
         ' CInt throws if the caption is not numeric. This runs outside any Try, so nothing is
         ' saved in that case.
-        Dim iItemNumber As Integer = CInt(Me.cd043e0c2c88c3a13f40a8d97783121e2.Caption)
+        Dim iItemNumber As Integer = CInt(Me.barLblPatientId.Caption)
 
         'Now save
-        For iX As Integer = 0 To Me.c3180ca08d6d2c8e3e2124022446f4baf.RowCount - 1
+        For iX As Integer = 0 To Me.dgvPlanItems.RowCount - 1
 
             ' Trim turns a Nothing cell into "", so every field is a string and never Nothing.
-            sComment = "" & Trim(CType(Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(iX).Cells(0).Value, String))
-            sCommentedBy = "" & Trim(CType(Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(iX).Cells(1).Value, String))
-            sGroupName = Trim(CType(Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(iX).Cells(2).Value, String))
-            sAssessment = "" & Trim(CType(Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(iX).Cells(3).Value, String))
-            sInterventionPlan = "" & Trim(CType(Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(iX).Cells(4).Value, String))
-            sServiceSource = "" & Trim(CType(Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(iX).Cells(5).Value, String))
-            sServiceSen = "" & Trim(CType(Me.c3180ca08d6d2c8e3e2124022446f4baf.Rows(iX).Cells(6).Value, String))
+            sComment = "" & Trim(CType(Me.dgvPlanItems.Rows(iX).Cells(0).Value, String))
+            sCommentedBy = "" & Trim(CType(Me.dgvPlanItems.Rows(iX).Cells(1).Value, String))
+            sGroupName = Trim(CType(Me.dgvPlanItems.Rows(iX).Cells(2).Value, String))
+            sAssessment = "" & Trim(CType(Me.dgvPlanItems.Rows(iX).Cells(3).Value, String))
+            sInterventionPlan = "" & Trim(CType(Me.dgvPlanItems.Rows(iX).Cells(4).Value, String))
+            sServiceSource = "" & Trim(CType(Me.dgvPlanItems.Rows(iX).Cells(5).Value, String))
+            sServiceSen = "" & Trim(CType(Me.dgvPlanItems.Rows(iX).Cells(6).Value, String))
             ' Long text is cut to its first 220 characters, e.g. 250 characters become 220.
             If Len(sServiceSen) > 220 Then sServiceSen = sServiceSen.Substring(0, 220)
 
@@ -277,7 +277,7 @@ Partial Public Class frmTreatmentPlan
         ' The plans are refreshed only after all rows have been tried, and then the bar editor is
         ' set to the saved title.
         GetPatientTreatmentPlans()
-        Me.c28bcce5c3e6f48e96ed4cf0eeeb0391e.EditValue = Me.c57d8a9d856afd8d74e94c3d9b4959bfa.Text
+        Me.cboPatientPlans.EditValue = Me.cboTitle.Text
         ' This confirmation is shown even when some rows failed and were only logged.
         Dim Result As MsgBoxResult = MsgBox("Treatment Plan has been saved.", MsgBoxStyle.OkOnly)
 

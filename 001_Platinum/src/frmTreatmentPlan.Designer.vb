@@ -99,14 +99,14 @@ Partial Class frmTreatmentPlan
     Friend WithEvents btnNewFrequency As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnNewDuration As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnPrintTreatmentPlan As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents ce5c2c63573d343b0535a244bc15b6787 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents cd956da992bf7d036965d47d8aeb9e34b As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents c79811258a8e52a1181883fcd62cc4afe As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents c65ce8229ef3a0c409b75b5b3203e1aa6 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents c18b9047cc3c327ab1f4af75e90a6db89 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents c2174b0bd58676eb05cdeef85c00cb2fb As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents c59b5117d5197e578c43ebf19b8e7acda As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents c70c6c4f648c88a6c5d6b268d57baa3c9 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDeleteGroup As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDeleteAssessment As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDeleteObjective As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDeleteIntervention As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDeleteServiceSource As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDeleteTitle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnServiceSen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAddItemRow As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents pnlPlans As System.Windows.Forms.Panel
     Friend WithEvents barPlans As DevExpress.XtraBars.Bar
 

@@ -108,28 +108,28 @@ Partial Public Class frmTreatmentPlan
 
     ' The obfuscated grid editors: the flag is set when a cell is edited; the text is the value of
     ' the cell an editor was laid over.
-    Private c361911c491ac11e4e043b815e68f9a4e As Boolean
-    Private c148c9843dec08a57e875dcc66945dc63 As String
+    Private m_gridModified As Boolean
+    Private m_cellText As String
     ' The plan chosen for printing, read by frmPrintForm.
     Friend SelectedPlanName As String = ""
 
     ''' <summary>
     ''' Starts the grid with every inline editor hidden.
     ''' </summary>
-    Private Sub c03e6ba96f020d149eb36f56c867685b6()
-        cfd816ebcefe13648c0b79476f6187f1d.Visible = False
-        c871b9fe1224fe3bea4209de453ffa928.Visible = False
-        c57373b6614a76ee4623600b6fb824c4a.Visible = False
-        ca4dd3df77b8058435a57af72f5f00f45.Visible = False
-        cb732044657de607c3bb52987003b8c32.Visible = False
-        c4db4dc8b1460e274b329ec768687a9ac.Visible = False
+    Private Sub HideGridEditors()
+        cboItemComment.Visible = False
+        cboItemCommentBy.Visible = False
+        deItemDate.Visible = False
+        cboItemGroup.Visible = False
+        cboItemAssessment.Visible = False
+        cboItemInterventionPlan.Visible = False
     End Sub
 
     ''' <summary>
     ''' Moves to the given column of the current row.
     ''' </summary>
     Private Sub SelectOption(ByVal Column As Integer)
-        With c3180ca08d6d2c8e3e2124022446f4baf
+        With dgvPlanItems
             If .CurrentCellAddress.Y >= 0 AndAlso Column < .ColumnCount Then .CurrentCell = .Rows(.CurrentCellAddress.Y).Cells(Column)
         End With
     End Sub
@@ -149,7 +149,7 @@ Partial Public Class frmTreatmentPlan
     End Function
 
     Private Function GetCurrentPatientID() As Integer
-        Return CInt(Val(cd043e0c2c88c3a13f40a8d97783121e2.Caption))
+        Return CInt(Val(barLblPatientId.Caption))
     End Function
 
     Private Function PlanNameExists(ByVal PlanName As String) As Boolean

@@ -167,15 +167,15 @@ Public Class ClinicalJobTests
         main.Hide()
         Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
         Assert.StartsWith("Lee, Bo", plan.lblPatient.Caption)
-        plan.c57d8a9d856afd8d74e94c3d9b4959bfa.Text = "Asthma plan"
-        Dim grid = plan.c3180ca08d6d2c8e3e2124022446f4baf
+        plan.cboTitle.Text = "Asthma plan"
+        Dim grid = plan.dgvPlanItems
         While grid.RowCount < 2
             grid.Rows.Add()
         End While
         grid.Rows(0).Cells(0).Value = "Use inhaler"
         grid.Rows(1).Cells(0).Value = "Review in May"
         ' Saved; the patient's plans are then read again through hidden SQL, which reports an error, and the save is told.
-        Assert.Equal({"Platinum Error", "Platinum"}, Answered(Sub() plan.cdea2fb8e46ef09e013442e387d123fb6.PerformClick()))
+        Assert.Equal({"Platinum Error", "Platinum"}, Answered(Sub() plan.btnSaveTreatmentPlan.PerformClick()))
         ' A new treatment sheet with a row is printed under its name: the print form (its company details read
         ' through hidden SQL, which reports an error) asks for the printer.
         plan.btnNewPlan.PerformClick()

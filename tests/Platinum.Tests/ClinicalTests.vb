@@ -54,7 +54,7 @@ Public Class ClinicalTests
         main.Hide()
         Dim plan = Global.Platinum.My.MyProject.Forms.frmTreatmentPlan
         Dim listed As New List(Of String)
-        InDialog(Of Global.Platinum.frmDropdownDelete)(Sub() plan.ce5c2c63573d343b0535a244bc15b6787.PerformClick(),
+        InDialog(Of Global.Platinum.frmDropdownDelete)(Sub() plan.btnDeleteGroup.PerformClick(),
                           Sub(d)
                               listed.AddRange(d.cboItems.Items.Cast(Of String))
                               d.cboItems.SelectedIndex = 0
