@@ -3,21 +3,21 @@ Imports System.Data.SqlClient
 Partial Public Class frmProviders
     Inherits System.Windows.Forms.Form
 
-    Dim cd5119414a60d6634004f27ce3beeb832 As New DataSet
-    Dim c743ff0417df490432a866f248778c7c6 As New SqlDataAdapter
+    Dim dsProviderDetail As New DataSet
+    Dim daProviderDetail As New SqlDataAdapter
     Private Const gsNAMEPROVLOCCHILDTABLE As String = "DALVIRENSysProviderLocations"
 
-    Friend WithEvents c7b5a92e30f930a2e26e60d9f052ff771 As System.Windows.Forms.TabControl
-    Friend WithEvents ca8b89685c1ebb435e30cd94a66a1afd0 As System.Windows.Forms.TabPage
-    Friend WithEvents c467f22cc4153fac0e5bde48d041b135c As System.Windows.Forms.TextBox
+    Friend WithEvents tcProviderProfile As System.Windows.Forms.TabControl
+    Friend WithEvents tpProfile As System.Windows.Forms.TabPage
+    Friend WithEvents txtRole As System.Windows.Forms.TextBox
     Friend WithEvents cf4912f7d48cf0f78323e603b386bb7e6 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents cbbe464355e6451e56a27b21d08b83a25 As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents c7cb28528a14467c8316e7432630ff6d3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboProviderList As System.Windows.Forms.ComboBox
     Friend WithEvents c233723b2bdfca0a3a3d1d0cf7385d86f As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ce38624b37cdb6ec5a8ff4e2139b8b35f As System.Windows.Forms.MaskedTextBox
     Friend WithEvents c636045057bdf995133fff3634ca91d80 As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents c0b431ec5c82dbab684ed9a2292a5f3e7 As System.Windows.Forms.TextBox
-    Friend WithEvents c31edc88884c69371d6975d846a96ae1c As System.Windows.Forms.CheckedListBox
+    Friend WithEvents txtIDNumber As System.Windows.Forms.TextBox
+    Friend WithEvents clbProviderLocations As System.Windows.Forms.CheckedListBox
 
     '-------------------------------------------------------------------------------------------------------
     '   Get the current DB values for each control
@@ -32,7 +32,7 @@ Partial Public Class frmProviders
 
         ' The key is parsed from the selected item's DisplayValue. This runs outside the Try, so a
         ' non-numeric value throws to the caller before any database work starts.
-        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, Combo_Item).Item_Value)
+        lngProviderKey = CLng(CType(cboProviderList.SelectedItem, Combo_Item).Item_Value)
 
         dtsProviderDetail = New Data.DataSet
         cmdProviderDetail = New SqlDataAdapter
@@ -111,8 +111,8 @@ Partial Public Class frmProviders
         Dim objChangedRecord As DataRow
         Dim strTempData As String
 
-        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, Combo_Item).Item_Value)
-        objChangedRecord = cd5119414a60d6634004f27ce3beeb832.Tables("tmpProviderDetail").Rows(0)
+        lngProviderKey = CLng(CType(cboProviderList.SelectedItem, Combo_Item).Item_Value)
+        objChangedRecord = dsProviderDetail.Tables("tmpProviderDetail").Rows(0)
 
         Dim strAuditString As String = ""
         Dim lngTableID As Long = 0
@@ -123,21 +123,21 @@ Partial Public Class frmProviders
 
         Try
             '   Update details of the selected provider
-            strAudit = CreateUpdateAudit(cd5119414a60d6634004f27ce3beeb832, "tmpProviderDetail", "ProviderTable")
+            strAudit = CreateUpdateAudit(dsProviderDetail, "tmpProviderDetail", "ProviderTable")
 
-            strUpdateStatement = BuildUpdateSql(cd5119414a60d6634004f27ce3beeb832, "tmpProviderDetail", "StaffKey = ", lngProviderKey)
+            strUpdateStatement = BuildUpdateSql(dsProviderDetail, "tmpProviderDetail", "StaffKey = ", lngProviderKey)
 
             '   Try and run the update statement
             If gConnection.State <> ConnectionState.Open Then
                 gConnection.Open()
             End If
 
-            c743ff0417df490432a866f248778c7c6.UpdateCommand = gConnection.CreateCommand
-            c743ff0417df490432a866f248778c7c6.UpdateCommand.CommandText = strUpdateStatement
+            daProviderDetail.UpdateCommand = gConnection.CreateCommand
+            daProviderDetail.UpdateCommand.CommandText = strUpdateStatement
 
             ' Update runs the command only for changed rows. If the command affects no rows, it
             ' raises DBConcurrencyException, which is handled separately below.
-            c743ff0417df490432a866f248778c7c6.Update(cd5119414a60d6634004f27ce3beeb832, "tmpProviderDetail")
+            daProviderDetail.Update(dsProviderDetail, "tmpProviderDetail")
 
             ' The audit record is written only when Update did not throw.
             InsertAudit(strTableName, strAudit, lngProviderKey)
@@ -148,7 +148,7 @@ Partial Public Class frmProviders
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
 
-        c743ff0417df490432a866f248778c7c6.Dispose()
+        daProviderDetail.Dispose()
 
         ' The location step runs even when the provider update above failed.
         If Dirty_Provider_Locations() = True Then
@@ -165,14 +165,14 @@ Partial Public Class frmProviders
 
         ' The list is rebuilt with "(None)" (key 0) at index 0, and that entry is selected, so no
         ' provider stays selected after saving.
-        Me.c7cb28528a14467c8316e7432630ff6d3.Items.Clear()
+        Me.cboProviderList.Items.Clear()
         strTempData = "(None)"
-        c7cb28528a14467c8316e7432630ff6d3.Items.Add(New Combo_Item(lngTableID, strTempData))
-        LoadComboBox(c7cb28528a14467c8316e7432630ff6d3, "spDALVIRENGetProviderList", 0)
-        c7b5a92e30f930a2e26e60d9f052ff771.SelectedTab = ca8b89685c1ebb435e30cd94a66a1afd0
-        c7cb28528a14467c8316e7432630ff6d3.SelectedIndex = 0
+        cboProviderList.Items.Add(New Combo_Item(lngTableID, strTempData))
+        LoadComboBox(cboProviderList, "spDALVIRENGetProviderList", 0)
+        tcProviderProfile.SelectedTab = tpProfile
+        cboProviderList.SelectedIndex = 0
         ' The DataSet is disposed here, so the next edit needs a freshly loaded one.
-        cd5119414a60d6634004f27ce3beeb832.Dispose()
+        dsProviderDetail.Dispose()
         Me.Refresh()
 
         FadeMessageBox("Ready")
@@ -212,7 +212,7 @@ Partial Public Class frmProviders
         Dim arrCurrentLocations() As Long
         Dim lngProviderKey As Long
 
-        lngProviderKey = CLng(CType(c7cb28528a14467c8316e7432630ff6d3.SelectedItem, Combo_Item).Item_Value)
+        lngProviderKey = CLng(CType(cboProviderList.SelectedItem, Combo_Item).Item_Value)
         ' This gives 1001 slots (indexes 0 to 1000). A provider with more links overflows the
         ' array, and the Catch then stops loading. Unused slots stay 0, so a list item whose key
         ' is 0 is always ticked.
@@ -247,12 +247,12 @@ Partial Public Class frmProviders
         ' The connection is closed whether or not the read succeeded.
         gConnection.Close()
 
-        With Me.c31edc88884c69371d6975d846a96ae1c
-            For intLoopCounter = 0 To Me.c31edc88884c69371d6975d846a96ae1c.Items.Count - 1
-                lngCurrentLocation = CType(c31edc88884c69371d6975d846a96ae1c.Items(intLoopCounter), Combo_Item).Item_Value
+        With Me.clbProviderLocations
+            For intLoopCounter = 0 To Me.clbProviderLocations.Items.Count - 1
+                lngCurrentLocation = CType(clbProviderLocations.Items(intLoopCounter), Combo_Item).Item_Value
                 ' Each item is ticked if it is assigned and unticked if not, so ticks left from a
                 ' previous provider are cleared.
-                Me.c31edc88884c69371d6975d846a96ae1c.SetItemChecked(intLoopCounter, ProvLocs(lngCurrentLocation, arrCurrentLocations))
+                Me.clbProviderLocations.SetItemChecked(intLoopCounter, ProvLocs(lngCurrentLocation, arrCurrentLocations))
             Next
         End With
 
@@ -296,7 +296,7 @@ Partial Public Class frmProviders
         ' MaskCompleted is true once all required mask positions are filled. Focus then moves on,
         ' so the fields are filled in sequence.
         If cbbe464355e6451e56a27b21d08b83a25.MaskCompleted Then
-            c467f22cc4153fac0e5bde48d041b135c.Focus()
+            txtRole.Focus()
         End If
 
     End Sub
@@ -362,7 +362,7 @@ Partial Public Class frmProviders
     Private Sub mtxtEntityVATNo_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles c636045057bdf995133fff3634ca91d80.TextChanged
 
         If c636045057bdf995133fff3634ca91d80.MaskCompleted Then
-            c0b431ec5c82dbab684ed9a2292a5f3e7.Focus()
+            txtIDNumber.Focus()
         End If
 
     End Sub
@@ -374,7 +374,7 @@ Partial Public Class frmProviders
     Private Sub SaveProviderLocations(ByVal p_lngProviderID As Long)
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
-            For Each item As Object In c31edc88884c69371d6975d846a96ae1c.CheckedItems
+            For Each item As Object In clbProviderLocations.CheckedItems
                 Dim cmd As New SqlCommand("INSERT INTO DALVIRENSysProviderLocations (ProviderID, LocationID) VALUES (@piProviderID, @piLocationID)", gConnection)
                 cmd.Parameters.AddWithValue("@piProviderID", p_lngProviderID)
                 cmd.Parameters.AddWithValue("@piLocationID", CType(item, Combo_Item).Item_Value)

@@ -5,17 +5,17 @@ Partial Public Class frmProviders
     ''' WithEvents is what allows the Handles clauses below to bind to these controls; without it
     ''' those handlers do not compile.
     ''' </summary>
-    Friend WithEvents c7685420b28fa883bbb386230b3b2c233 As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserText As System.Windows.Forms.TextBox
     Friend WithEvents c06abaa8602996480fbfe77fabeaaa8ea As System.Windows.Forms.ComboBox
     Friend WithEvents c1a0e2e7c6f57544ea0ae6e6fd220c05e As System.Windows.Forms.TextBox
     Friend WithEvents c1fe1e4ba48e1f0e40369b96abe505575 As System.Windows.Forms.TextBox
-    Friend WithEvents c9c7edd44119043ea5def849f2a468ec5 As System.Windows.Forms.TextBox
-    Friend WithEvents ce871cdf0bd92df09f4362ca5ae988f95 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPassword As System.Windows.Forms.TextBox
+    Friend WithEvents txtProfileName As System.Windows.Forms.TextBox
     ''' <summary>
     ''' A single ErrorProvider shows a separate icon for each control, and SetError with "" removes
     ''' the icon for that control only.
     ''' </summary>
-    Friend WithEvents c3a0bd3ae58d6a9e9392577cc76d02fa8 As System.Windows.Forms.ErrorProvider
+    Friend WithEvents ErrorProviderProfile As System.Windows.Forms.ErrorProvider
     Friend WithEvents cbb39bf5d13ec75bef7990bd4e6f3d73d As System.Windows.Forms.TextBox
 
 #Region "Private Events - Profile Tab"
@@ -33,60 +33,60 @@ Partial Public Class frmProviders
         ' Concatenating with "" gives an empty string when the call returns Nothing.
         c1fe1e4ba48e1f0e40369b96abe505575.Text = "" & NullIfEmpty(c1fe1e4ba48e1f0e40369b96abe505575.Text)
     End Sub
-    Private Sub ProfileText2_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
-        OldValue = ce871cdf0bd92df09f4362ca5ae988f95.Text
+    Private Sub ProfileText2_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtProfileName.GotFocus
+        OldValue = txtProfileName.Text
     End Sub
-    Private Sub ProfileText2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.KeyDown
-        RestoreTextOnEscape(ce871cdf0bd92df09f4362ca5ae988f95, e)
+    Private Sub ProfileText2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtProfileName.KeyDown
+        RestoreTextOnEscape(txtProfileName, e)
     End Sub
-    Private Sub ProfileText3_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.GotFocus
-        OldValue = c9c7edd44119043ea5def849f2a468ec5.Text
+    Private Sub ProfileText3_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtPassword.GotFocus
+        OldValue = txtPassword.Text
     End Sub
-    Private Sub ProfileText3_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.KeyDown
-        RestoreTextOnEscape(c9c7edd44119043ea5def849f2a468ec5, e)
+    Private Sub ProfileText3_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtPassword.KeyDown
+        RestoreTextOnEscape(txtPassword, e)
     End Sub
-    Private Sub ProfileText2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles ce871cdf0bd92df09f4362ca5ae988f95.Leave
-        ce871cdf0bd92df09f4362ca5ae988f95.Text = "" & NullIfEmpty(ce871cdf0bd92df09f4362ca5ae988f95.Text)
+    Private Sub ProfileText2_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtProfileName.Leave
+        txtProfileName.Text = "" & NullIfEmpty(txtProfileName.Text)
     End Sub
-    Private Sub ProfileText3_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c9c7edd44119043ea5def849f2a468ec5.Leave
-        c9c7edd44119043ea5def849f2a468ec5.Text = "" & NullIfEmpty(c9c7edd44119043ea5def849f2a468ec5.Text)
+    Private Sub ProfileText3_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtPassword.Leave
+        txtPassword.Text = "" & NullIfEmpty(txtPassword.Text)
     End Sub
-    Private Sub ProfileText4_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.GotFocus
-        OldValue = c467f22cc4153fac0e5bde48d041b135c.Text
+    Private Sub ProfileText4_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtRole.GotFocus
+        OldValue = txtRole.Text
     End Sub
-    Private Sub ProfileText4_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.KeyDown
-        RestoreTextOnEscape(c467f22cc4153fac0e5bde48d041b135c, e)
+    Private Sub ProfileText4_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtRole.KeyDown
+        RestoreTextOnEscape(txtRole, e)
     End Sub
-    Private Sub ProfileText4_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c467f22cc4153fac0e5bde48d041b135c.Leave
-        c467f22cc4153fac0e5bde48d041b135c.Text = "" & NullIfEmpty(c467f22cc4153fac0e5bde48d041b135c.Text)
+    Private Sub ProfileText4_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtRole.Leave
+        txtRole.Text = "" & NullIfEmpty(txtRole.Text)
     End Sub
-    Private Sub ProfileText5_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.GotFocus
-        OldValue = c0b431ec5c82dbab684ed9a2292a5f3e7.Text
+    Private Sub ProfileText5_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtIDNumber.GotFocus
+        OldValue = txtIDNumber.Text
     End Sub
-    Private Sub ProfileText5_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.KeyDown
-        RestoreTextOnEscape(c0b431ec5c82dbab684ed9a2292a5f3e7, e)
+    Private Sub ProfileText5_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtIDNumber.KeyDown
+        RestoreTextOnEscape(txtIDNumber, e)
     End Sub
-    Private Sub ProfileText5_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.Leave
+    Private Sub ProfileText5_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtIDNumber.Leave
         ' The reformatting runs first, so both the blank test and the validity check below see the
         ' reformatted text.
-        c0b431ec5c82dbab684ed9a2292a5f3e7.Text = "" & NullIfEmpty(c0b431ec5c82dbab684ed9a2292a5f3e7.Text)
-        If c0b431ec5c82dbab684ed9a2292a5f3e7.Text <> "" Then
+        txtIDNumber.Text = "" & NullIfEmpty(txtIDNumber.Text)
+        If txtIDNumber.Text <> "" Then
             ' A failed check here only shows a message; unlike the phone and code boxes, focus
             ' moves on and the text is kept.
-            If Not IsDigitsOnly(c0b431ec5c82dbab684ed9a2292a5f3e7.Text) Then
+            If Not IsDigitsOnly(txtIDNumber.Text) Then
                 Dim result As MsgBoxResult
                 result = MsgBox(A.NumberedStrings.GetString(152407))
             End If
         End If
     End Sub
-    Private Sub ProfileText6_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.GotFocus
-        OldValue = c7685420b28fa883bbb386230b3b2c233.Text
+    Private Sub ProfileText6_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtUserText.GotFocus
+        OldValue = txtUserText.Text
     End Sub
-    Private Sub ProfileText6_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c7685420b28fa883bbb386230b3b2c233.KeyDown
-        RestoreTextOnEscape(c7685420b28fa883bbb386230b3b2c233, e)
+    Private Sub ProfileText6_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtUserText.KeyDown
+        RestoreTextOnEscape(txtUserText, e)
     End Sub
-    Private Sub ProfileText6_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c7685420b28fa883bbb386230b3b2c233.Leave
-        c7685420b28fa883bbb386230b3b2c233.Text = "" & NullIfEmpty(c7685420b28fa883bbb386230b3b2c233.Text)
+    Private Sub ProfileText6_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtUserText.Leave
+        txtUserText.Text = "" & NullIfEmpty(txtUserText.Text)
     End Sub
 #Region "Validating"
     ''' <summary>
@@ -94,7 +94,7 @@ Partial Public Class frmProviders
     ''' an earlier failure.
     ''' </summary>
     Private Sub Phone1_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.Validated
-        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbbe464355e6451e56a27b21d08b83a25, "")
+        ErrorProviderProfile.SetError(cbbe464355e6451e56a27b21d08b83a25, "")
     End Sub
     ''' <summary>
     ''' Empty or space-only text passes. Any other text must be exactly 10 characters long and pass
@@ -109,12 +109,12 @@ Partial Public Class frmProviders
                 ' the rejected value.
                 e.Cancel = True
                 cbbe464355e6451e56a27b21d08b83a25.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbbe464355e6451e56a27b21d08b83a25, A.NumberedStrings.GetString(106943))
+                ErrorProviderProfile.SetError(cbbe464355e6451e56a27b21d08b83a25, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
     Private Sub Phone2_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.Validated
-        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cf4912f7d48cf0f78323e603b386bb7e6, "")
+        ErrorProviderProfile.SetError(cf4912f7d48cf0f78323e603b386bb7e6, "")
     End Sub
     Private Sub Phone2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cf4912f7d48cf0f78323e603b386bb7e6.Validating
         If Trim(cf4912f7d48cf0f78323e603b386bb7e6.Text) <> "" Then
@@ -122,12 +122,12 @@ Partial Public Class frmProviders
                 Or Not IsNumeric(cf4912f7d48cf0f78323e603b386bb7e6.Text) Then
                 e.Cancel = True
                 cf4912f7d48cf0f78323e603b386bb7e6.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cf4912f7d48cf0f78323e603b386bb7e6, A.NumberedStrings.GetString(106943))
+                ErrorProviderProfile.SetError(cf4912f7d48cf0f78323e603b386bb7e6, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
     Private Sub Phone3_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validated
-        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, "")
+        ErrorProviderProfile.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, "")
     End Sub
     Private Sub Phone3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c233723b2bdfca0a3a3d1d0cf7385d86f.Validating
         If Trim(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) <> "" Then
@@ -135,12 +135,12 @@ Partial Public Class frmProviders
                 Or Not IsNumeric(c233723b2bdfca0a3a3d1d0cf7385d86f.Text) Then
                 e.Cancel = True
                 c233723b2bdfca0a3a3d1d0cf7385d86f.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, A.NumberedStrings.GetString(106943))
+                ErrorProviderProfile.SetError(c233723b2bdfca0a3a3d1d0cf7385d86f, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
     Private Sub Phone4_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.Validated
-        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, "")
+        ErrorProviderProfile.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, "")
     End Sub
     Private Sub Phone4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.Validating
         If Trim(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) <> "" Then
@@ -148,12 +148,12 @@ Partial Public Class frmProviders
                 Or Not IsNumeric(ce38624b37cdb6ec5a8ff4e2139b8b35f.Text) Then
                 e.Cancel = True
                 ce38624b37cdb6ec5a8ff4e2139b8b35f.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, A.NumberedStrings.GetString(106943))
+                ErrorProviderProfile.SetError(ce38624b37cdb6ec5a8ff4e2139b8b35f, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
     Private Sub Phone5_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.Validated
-        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c636045057bdf995133fff3634ca91d80, "")
+        ErrorProviderProfile.SetError(c636045057bdf995133fff3634ca91d80, "")
     End Sub
     Private Sub Phone5_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles c636045057bdf995133fff3634ca91d80.Validating
         If Trim(c636045057bdf995133fff3634ca91d80.Text) <> "" Then
@@ -161,7 +161,7 @@ Partial Public Class frmProviders
                 Or Not IsNumeric(c636045057bdf995133fff3634ca91d80.Text) Then
                 e.Cancel = True
                 c636045057bdf995133fff3634ca91d80.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(c636045057bdf995133fff3634ca91d80, A.NumberedStrings.GetString(106943))
+                ErrorProviderProfile.SetError(c636045057bdf995133fff3634ca91d80, A.NumberedStrings.GetString(106943))
             End If
         End If
     End Sub
@@ -243,7 +243,7 @@ Partial Public Class frmProviders
         gConnection.Close()
     End Sub
     Private Sub ZipText_Validated(ByVal sender As Object, ByVal e As EventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validated
-        c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, "")
+        ErrorProviderProfile.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, "")
     End Sub
     Private Sub ZipText_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cbb39bf5d13ec75bef7990bd4e6f3d73d.Validating
         If Trim(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) <> "" Then
@@ -252,12 +252,12 @@ Partial Public Class frmProviders
             If Not IsDigitsOnly(cbb39bf5d13ec75bef7990bd4e6f3d73d.Text) Then
                 e.Cancel = True
                 cbb39bf5d13ec75bef7990bd4e6f3d73d.SelectAll()
-                c3a0bd3ae58d6a9e9392577cc76d02fa8.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, A.NumberedStrings.GetString(53407))
+                ErrorProviderProfile.SetError(cbb39bf5d13ec75bef7990bd4e6f3d73d, A.NumberedStrings.GetString(53407))
             End If
         End If
     End Sub
 #End Region
-    Private Sub OpenDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles c695d85bb78c3dddc817559b091e663f6.Click
+    Private Sub OpenDialogButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnZipCodes.Click
         Dim result As DialogResult
         ' ShowDialog is modal, so this handler does not continue until the dialog closes.
         result = My.Forms.frmZipCodes.ShowDialog()
@@ -270,11 +270,11 @@ Partial Public Class frmProviders
     ''' <summary>
     ''' A full box moves on to the location list, as the masked boxes before it do.
     ''' </summary>
-    Private Sub ProfileText5_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.TextChanged
-        If c0b431ec5c82dbab684ed9a2292a5f3e7.TextLength = c0b431ec5c82dbab684ed9a2292a5f3e7.MaxLength Then c31edc88884c69371d6975d846a96ae1c.Focus()
+    Private Sub ProfileText5_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtIDNumber.TextChanged
+        If txtIDNumber.TextLength = txtIDNumber.MaxLength Then clbProviderLocations.Focus()
     End Sub
 
-    Private Sub LocationList_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c31edc88884c69371d6975d846a96ae1c.LostFocus
-        c31edc88884c69371d6975d846a96ae1c.ClearSelected()
+    Private Sub LocationList_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles clbProviderLocations.LostFocus
+        clbProviderLocations.ClearSelected()
     End Sub
 End Class

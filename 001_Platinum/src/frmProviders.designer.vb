@@ -101,12 +101,12 @@ Partial Class frmProviders
         Me.btnUnassign = New System.Windows.Forms.Button
         Me.BtnClose = New System.Windows.Forms.Button
         Me.rdoInactive = New System.Windows.Forms.RadioButton()
-        Me.c695d85bb78c3dddc817559b091e663f6 = New System.Windows.Forms.Button()
+        Me.btnZipCodes = New System.Windows.Forms.Button()
         Me.btnChangeLocation = New System.Windows.Forms.Button()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
-        Me.c7b5a92e30f930a2e26e60d9f052ff771 = New System.Windows.Forms.TabControl()
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0 = New System.Windows.Forms.TabPage()
+        Me.tcProviderProfile = New System.Windows.Forms.TabControl()
+        Me.tpProfile = New System.Windows.Forms.TabPage()
         Me.grpActive = New System.Windows.Forms.GroupBox()
         Me.tctProviders = New System.Windows.Forms.TabControl()
         Me.ProviderTab = New System.Windows.Forms.TabPage()
@@ -126,23 +126,23 @@ Partial Class frmProviders
         Me.txtZipCode = New System.Windows.Forms.TextBox()
         Me.txtEmail = New System.Windows.Forms.TextBox()
         Me.cboProvider = New System.Windows.Forms.ComboBox()
-        Me.c3a0bd3ae58d6a9e9392577cc76d02fa8 = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.ErrorProviderProfile = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e = New System.Windows.Forms.TextBox()
         Me.c1fe1e4ba48e1f0e40369b96abe505575 = New System.Windows.Forms.TextBox()
-        Me.c7685420b28fa883bbb386230b3b2c233 = New System.Windows.Forms.TextBox()
-        Me.c9c7edd44119043ea5def849f2a468ec5 = New System.Windows.Forms.TextBox()
-        Me.ce871cdf0bd92df09f4362ca5ae988f95 = New System.Windows.Forms.TextBox()
-        Me.c467f22cc4153fac0e5bde48d041b135c = New System.Windows.Forms.TextBox()
-        Me.c7cb28528a14467c8316e7432630ff6d3 = New System.Windows.Forms.ComboBox()
+        Me.txtUserText = New System.Windows.Forms.TextBox()
+        Me.txtPassword = New System.Windows.Forms.TextBox()
+        Me.txtProfileName = New System.Windows.Forms.TextBox()
+        Me.txtRole = New System.Windows.Forms.TextBox()
+        Me.cboProviderList = New System.Windows.Forms.ComboBox()
         Me.c06abaa8602996480fbfe77fabeaaa8ea = New System.Windows.Forms.ComboBox()
-        Me.c0b431ec5c82dbab684ed9a2292a5f3e7 = New System.Windows.Forms.TextBox()
+        Me.txtIDNumber = New System.Windows.Forms.TextBox()
         Me.cbb39bf5d13ec75bef7990bd4e6f3d73d = New System.Windows.Forms.TextBox()
         Me.cbbe464355e6451e56a27b21d08b83a25 = New System.Windows.Forms.MaskedTextBox()
         Me.cf4912f7d48cf0f78323e603b386bb7e6 = New System.Windows.Forms.MaskedTextBox()
         Me.c233723b2bdfca0a3a3d1d0cf7385d86f = New System.Windows.Forms.MaskedTextBox()
         Me.c636045057bdf995133fff3634ca91d80 = New System.Windows.Forms.MaskedTextBox()
         Me.ce38624b37cdb6ec5a8ff4e2139b8b35f = New System.Windows.Forms.MaskedTextBox()
-        Me.c31edc88884c69371d6975d846a96ae1c = New System.Windows.Forms.CheckedListBox()
+        Me.clbProviderLocations = New System.Windows.Forms.CheckedListBox()
         Me.CboMonWorkHrsTo = New System.Windows.Forms.DateTimePicker()
         Me.cbCM = New System.Windows.Forms.CheckBox()
         Me.cbDirect = New System.Windows.Forms.CheckBox()
@@ -1524,11 +1524,11 @@ Partial Class frmProviders
         Me.rdoInactive.Name = "rdoInactive"
         Me.rdoInactive.Text = "Inactive"
         '
-        'c695d85bb78c3dddc817559b091e663f6
+        'btnZipCodes
         '
-        Me.c695d85bb78c3dddc817559b091e663f6.Location = New System.Drawing.Point(120, 547)
-        Me.c695d85bb78c3dddc817559b091e663f6.Name = "c695d85bb78c3dddc817559b091e663f6"
-        Me.c695d85bb78c3dddc817559b091e663f6.Text = "c695d85bb78c3dddc817559b091e663f6"
+        Me.btnZipCodes.Location = New System.Drawing.Point(120, 547)
+        Me.btnZipCodes.Name = "btnZipCodes"
+        Me.btnZipCodes.Text = "btnZipCodes"
         '
         'btnChangeLocation
         '
@@ -1536,7 +1536,7 @@ Partial Class frmProviders
         Me.btnChangeLocation.Name = "btnChangeLocation"
         Me.btnChangeLocation.Text = "ChangeLocation"
         Me.Controls.Add(Me.rdoInactive)
-        Me.Controls.Add(Me.c695d85bb78c3dddc817559b091e663f6)
+        Me.Controls.Add(Me.btnZipCodes)
         Me.Controls.Add(Me.btnChangeLocation)
         '
         'TabControl1
@@ -1550,16 +1550,16 @@ Partial Class frmProviders
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Text = "TabPage2"
         '
-        'c7b5a92e30f930a2e26e60d9f052ff771
+        'tcProviderProfile
         '
-        Me.c7b5a92e30f930a2e26e60d9f052ff771.Location = New System.Drawing.Point(8, 650)
-        Me.c7b5a92e30f930a2e26e60d9f052ff771.Name = "c7b5a92e30f930a2e26e60d9f052ff771"
-        Me.c7b5a92e30f930a2e26e60d9f052ff771.Size = New System.Drawing.Size(640, 219)
+        Me.tcProviderProfile.Location = New System.Drawing.Point(8, 650)
+        Me.tcProviderProfile.Name = "tcProviderProfile"
+        Me.tcProviderProfile.Size = New System.Drawing.Size(640, 219)
         '
-        'ca8b89685c1ebb435e30cd94a66a1afd0
+        'tpProfile
         '
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Name = "ca8b89685c1ebb435e30cd94a66a1afd0"
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Text = "ca8b89685c1ebb435e30cd94a66a1afd0"
+        Me.tpProfile.Name = "tpProfile"
+        Me.tpProfile.Text = "tpProfile"
         '
         'grpActive
         '
@@ -1664,9 +1664,9 @@ Partial Class frmProviders
         Me.cboProvider.Location = New System.Drawing.Point(353, 2514)
         Me.cboProvider.Name = "cboProvider"
         '
-        'c3a0bd3ae58d6a9e9392577cc76d02fa8
+        'ErrorProviderProfile
         '
-        Me.c3a0bd3ae58d6a9e9392577cc76d02fa8.ContainerControl = Me
+        Me.ErrorProviderProfile.ContainerControl = Me
         '
         'c1a0e2e7c6f57544ea0ae6e6fd220c05e
         '
@@ -1678,40 +1678,40 @@ Partial Class frmProviders
         Me.c1fe1e4ba48e1f0e40369b96abe505575.Location = New System.Drawing.Point(116, 6)
         Me.c1fe1e4ba48e1f0e40369b96abe505575.Name = "c1fe1e4ba48e1f0e40369b96abe505575"
         '
-        'c7685420b28fa883bbb386230b3b2c233
+        'txtUserText
         '
-        Me.c7685420b28fa883bbb386230b3b2c233.Location = New System.Drawing.Point(224, 6)
-        Me.c7685420b28fa883bbb386230b3b2c233.Name = "c7685420b28fa883bbb386230b3b2c233"
+        Me.txtUserText.Location = New System.Drawing.Point(224, 6)
+        Me.txtUserText.Name = "txtUserText"
         '
-        'c9c7edd44119043ea5def849f2a468ec5
+        'txtPassword
         '
-        Me.c9c7edd44119043ea5def849f2a468ec5.Location = New System.Drawing.Point(332, 6)
-        Me.c9c7edd44119043ea5def849f2a468ec5.Name = "c9c7edd44119043ea5def849f2a468ec5"
+        Me.txtPassword.Location = New System.Drawing.Point(332, 6)
+        Me.txtPassword.Name = "txtPassword"
         '
-        'ce871cdf0bd92df09f4362ca5ae988f95
+        'txtProfileName
         '
-        Me.ce871cdf0bd92df09f4362ca5ae988f95.Location = New System.Drawing.Point(440, 6)
-        Me.ce871cdf0bd92df09f4362ca5ae988f95.Name = "ce871cdf0bd92df09f4362ca5ae988f95"
+        Me.txtProfileName.Location = New System.Drawing.Point(440, 6)
+        Me.txtProfileName.Name = "txtProfileName"
         '
-        'c467f22cc4153fac0e5bde48d041b135c
+        'txtRole
         '
-        Me.c467f22cc4153fac0e5bde48d041b135c.Location = New System.Drawing.Point(8, 32)
-        Me.c467f22cc4153fac0e5bde48d041b135c.Name = "c467f22cc4153fac0e5bde48d041b135c"
+        Me.txtRole.Location = New System.Drawing.Point(8, 32)
+        Me.txtRole.Name = "txtRole"
         '
-        'c7cb28528a14467c8316e7432630ff6d3
+        'cboProviderList
         '
-        Me.c7cb28528a14467c8316e7432630ff6d3.Location = New System.Drawing.Point(116, 32)
-        Me.c7cb28528a14467c8316e7432630ff6d3.Name = "c7cb28528a14467c8316e7432630ff6d3"
+        Me.cboProviderList.Location = New System.Drawing.Point(116, 32)
+        Me.cboProviderList.Name = "cboProviderList"
         '
         'c06abaa8602996480fbfe77fabeaaa8ea
         '
         Me.c06abaa8602996480fbfe77fabeaaa8ea.Location = New System.Drawing.Point(245, 32)
         Me.c06abaa8602996480fbfe77fabeaaa8ea.Name = "c06abaa8602996480fbfe77fabeaaa8ea"
         '
-        'c0b431ec5c82dbab684ed9a2292a5f3e7
+        'txtIDNumber
         '
-        Me.c0b431ec5c82dbab684ed9a2292a5f3e7.Location = New System.Drawing.Point(374, 32)
-        Me.c0b431ec5c82dbab684ed9a2292a5f3e7.Name = "c0b431ec5c82dbab684ed9a2292a5f3e7"
+        Me.txtIDNumber.Location = New System.Drawing.Point(374, 32)
+        Me.txtIDNumber.Name = "txtIDNumber"
         '
         'cbb39bf5d13ec75bef7990bd4e6f3d73d
         '
@@ -1743,11 +1743,11 @@ Partial Class frmProviders
         Me.ce38624b37cdb6ec5a8ff4e2139b8b35f.Location = New System.Drawing.Point(440, 59)
         Me.ce38624b37cdb6ec5a8ff4e2139b8b35f.Name = "ce38624b37cdb6ec5a8ff4e2139b8b35f"
         '
-        'c31edc88884c69371d6975d846a96ae1c
+        'clbProviderLocations
         '
-        Me.c31edc88884c69371d6975d846a96ae1c.Location = New System.Drawing.Point(8, 85)
-        Me.c31edc88884c69371d6975d846a96ae1c.Name = "c31edc88884c69371d6975d846a96ae1c"
-        Me.c31edc88884c69371d6975d846a96ae1c.Size = New System.Drawing.Size(140, 94)
+        Me.clbProviderLocations.Location = New System.Drawing.Point(8, 85)
+        Me.clbProviderLocations.Name = "clbProviderLocations"
+        Me.clbProviderLocations.Size = New System.Drawing.Size(140, 94)
         '
         'CboMonWorkHrsTo
         '
@@ -3018,8 +3018,8 @@ Partial Class frmProviders
         Me.txtmobile.Name = "txtmobile"
         Me.Controls.Add(Me.TabControl1)
         Me.TabControl1.Controls.Add(Me.TabPage2)
-        Me.Controls.Add(Me.c7b5a92e30f930a2e26e60d9f052ff771)
-        Me.c7b5a92e30f930a2e26e60d9f052ff771.Controls.Add(Me.ca8b89685c1ebb435e30cd94a66a1afd0)
+        Me.Controls.Add(Me.tcProviderProfile)
+        Me.tcProviderProfile.Controls.Add(Me.tpProfile)
         Me.Controls.Add(Me.grpActive)
         Me.Controls.Add(Me.tctProviders)
         Me.tctProviders.Controls.Add(Me.ProviderTab)
@@ -3039,22 +3039,22 @@ Partial Class frmProviders
         Me.Controls.Add(Me.txtZipCode)
         Me.Controls.Add(Me.txtEmail)
         Me.Controls.Add(Me.cboProvider)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c1fe1e4ba48e1f0e40369b96abe505575)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c7685420b28fa883bbb386230b3b2c233)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c9c7edd44119043ea5def849f2a468ec5)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.ce871cdf0bd92df09f4362ca5ae988f95)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c467f22cc4153fac0e5bde48d041b135c)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c7cb28528a14467c8316e7432630ff6d3)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c06abaa8602996480fbfe77fabeaaa8ea)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c0b431ec5c82dbab684ed9a2292a5f3e7)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cbb39bf5d13ec75bef7990bd4e6f3d73d)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cbbe464355e6451e56a27b21d08b83a25)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cf4912f7d48cf0f78323e603b386bb7e6)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c233723b2bdfca0a3a3d1d0cf7385d86f)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c636045057bdf995133fff3634ca91d80)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.ce38624b37cdb6ec5a8ff4e2139b8b35f)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c31edc88884c69371d6975d846a96ae1c)
+        Me.tpProfile.Controls.Add(Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e)
+        Me.tpProfile.Controls.Add(Me.c1fe1e4ba48e1f0e40369b96abe505575)
+        Me.tpProfile.Controls.Add(Me.txtUserText)
+        Me.tpProfile.Controls.Add(Me.txtPassword)
+        Me.tpProfile.Controls.Add(Me.txtProfileName)
+        Me.tpProfile.Controls.Add(Me.txtRole)
+        Me.tpProfile.Controls.Add(Me.cboProviderList)
+        Me.tpProfile.Controls.Add(Me.c06abaa8602996480fbfe77fabeaaa8ea)
+        Me.tpProfile.Controls.Add(Me.txtIDNumber)
+        Me.tpProfile.Controls.Add(Me.cbb39bf5d13ec75bef7990bd4e6f3d73d)
+        Me.tpProfile.Controls.Add(Me.cbbe464355e6451e56a27b21d08b83a25)
+        Me.tpProfile.Controls.Add(Me.cf4912f7d48cf0f78323e603b386bb7e6)
+        Me.tpProfile.Controls.Add(Me.c233723b2bdfca0a3a3d1d0cf7385d86f)
+        Me.tpProfile.Controls.Add(Me.c636045057bdf995133fff3634ca91d80)
+        Me.tpProfile.Controls.Add(Me.ce38624b37cdb6ec5a8ff4e2139b8b35f)
+        Me.tpProfile.Controls.Add(Me.clbProviderLocations)
         Me.Panel2.Controls.Add(Me.CboMonWorkHrsTo)
         Me.Panel1.Controls.Add(Me.cbCM)
         Me.Panel1.Controls.Add(Me.cbDirect)
@@ -3387,7 +3387,7 @@ Partial Class frmProviders
     Friend WithEvents btnUnassign As System.Windows.Forms.Button
     Friend WithEvents BtnClose As System.Windows.Forms.Button
     Friend WithEvents rdoInactive As System.Windows.Forms.RadioButton
-    Friend WithEvents c695d85bb78c3dddc817559b091e663f6 As System.Windows.Forms.Button
+    Friend WithEvents btnZipCodes As System.Windows.Forms.Button
     Friend WithEvents btnChangeLocation As System.Windows.Forms.Button
     Friend WithEvents tctProviders As System.Windows.Forms.TabControl
     Friend WithEvents ProviderTab As System.Windows.Forms.TabPage

@@ -35,29 +35,29 @@ Partial Public Class frmUsers
     Private Const PERCENT_DATE_FORMAT As String = "{0:HH:mm}"
     Private Const REFRESHED_RECORD As String = "The record was changed by another user. The current values are shown in the last column."
 
-    Dim c46f72d788ec94c3ae7cc08388905eb49 As New DataSet
-    Dim c22425b9f70383822c8e34d4ba4ae0a8f As New SqlDataAdapter
+    Dim dsUsers As New DataSet
+    Dim daUsers As New SqlDataAdapter
 
-    Friend WithEvents cbb22de21c94682e460a5bedda4313962 As System.Windows.Forms.TabControl
-    Friend WithEvents ca8b89685c1ebb435e30cd94a66a1afd0 As System.Windows.Forms.TabPage
-    Friend WithEvents c0b431ec5c82dbab684ed9a2292a5f3e7 As System.Windows.Forms.TextBox
+    Friend WithEvents tcUserProfile As System.Windows.Forms.TabControl
+    Friend WithEvents tpProfile As System.Windows.Forms.TabPage
+    Friend WithEvents txtIDNumber As System.Windows.Forms.TextBox
     Friend WithEvents c636045057bdf995133fff3634ca91d80 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents ce38624b37cdb6ec5a8ff4e2139b8b35f As System.Windows.Forms.MaskedTextBox
     Friend WithEvents c233723b2bdfca0a3a3d1d0cf7385d86f As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents c7685420b28fa883bbb386230b3b2c233 As System.Windows.Forms.TextBox
-    Friend WithEvents c467f22cc4153fac0e5bde48d041b135c As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserText As System.Windows.Forms.TextBox
+    Friend WithEvents txtRole As System.Windows.Forms.TextBox
     Friend WithEvents cf4912f7d48cf0f78323e603b386bb7e6 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents cbbe464355e6451e56a27b21d08b83a25 As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents c508b95378d786e83faaeb01da080861b As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCurrentlyActive As System.Windows.Forms.CheckBox
     Friend WithEvents c06abaa8602996480fbfe77fabeaaa8ea As System.Windows.Forms.ComboBox
     Friend WithEvents c1a0e2e7c6f57544ea0ae6e6fd220c05e As System.Windows.Forms.TextBox
-    Friend WithEvents c5f840d50ed4d0952c8eb429d3e75831c As System.Windows.Forms.TextBox
-    Friend WithEvents c9c7edd44119043ea5def849f2a468ec5 As System.Windows.Forms.TextBox
-    Friend WithEvents ce871cdf0bd92df09f4362ca5ae988f95 As System.Windows.Forms.TextBox
-    Friend WithEvents c5c6cf339327a87b85958159bc401bb84 As System.Windows.Forms.ComboBox
-    Friend WithEvents c01f3c7689231d652ad9426f5ee2e578e As System.Windows.Forms.CheckedListBox
-    Friend WithEvents c128c2b71d94718d99c9644caec965509 As System.Windows.Forms.TextBox
-    Friend WithEvents c151a271fefb74f1be851bed4dd79379c As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserLastName As System.Windows.Forms.TextBox
+    Friend WithEvents txtPassword As System.Windows.Forms.TextBox
+    Friend WithEvents txtProfileName As System.Windows.Forms.TextBox
+    Friend WithEvents cboUserList As System.Windows.Forms.ComboBox
+    Friend WithEvents lbxUserProviders As System.Windows.Forms.CheckedListBox
+    Friend WithEvents txtUserMiddleInitial As System.Windows.Forms.TextBox
+    Friend WithEvents txtUserFirstName As System.Windows.Forms.TextBox
     Friend WithEvents cc30714d3d77098d643641fbcc831b032 As System.Windows.Forms.TextBox
     Friend WithEvents cbb39bf5d13ec75bef7990bd4e6f3d73d As System.Windows.Forms.TextBox
 
@@ -69,7 +69,7 @@ Partial Public Class frmUsers
         Dim myParam As SqlParameter
         Dim sqlText As String = ""
         Dim uname As String = "" & Trim(Me.txtLoginName.Text)
-        Dim id As Long = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value
+        Dim id As Long = CType(Me.cboUserList.SelectedItem, Combo_Item).Item_Value
 
 
         Try
@@ -136,7 +136,7 @@ Partial Public Class frmUsers
     Private Sub DeleteUserProviders(ByVal pUserId As Object)
         Dim drSelect As Object
         Dim i As Long
-        For Each drSelect In c01f3c7689231d652ad9426f5ee2e578e.CheckedItems
+        For Each drSelect In lbxUserProviders.CheckedItems
             i = CType(drSelect, Combo_Item).Item_Value
 
             DeleteUserProvider(pUserId, i)
@@ -180,7 +180,7 @@ Partial Public Class frmUsers
     End Sub
     Public Function UpdateUserInfo() As Boolean
         Dim selectItemId As Long
-        Dim myUserId As Long = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value
+        Dim myUserId As Long = CType(Me.cboUserList.SelectedItem, Combo_Item).Item_Value
 
         Dim drCurrent As DataRow
 
@@ -192,17 +192,17 @@ Partial Public Class frmUsers
         Dim retval As Boolean = True
 
 
-        drCurrent = Me.c46f72d788ec94c3ae7cc08388905eb49.Tables(STR_USERS_TABLE_NAME).Rows(0)
+        drCurrent = Me.dsUsers.Tables(STR_USERS_TABLE_NAME).Rows(0)
 
         With drCurrent
             .BeginEdit()
 
-            .Item(USER_LAST_NAME) = Trim(Me.c5f840d50ed4d0952c8eb429d3e75831c.Text)
-            .Item(USER_MIDDLE_INITIAL) = Trim(Me.c128c2b71d94718d99c9644caec965509.Text)
-            .Item("User_First_Name") = Trim(Me.c151a271fefb74f1be851bed4dd79379c.Text)
+            .Item(USER_LAST_NAME) = Trim(Me.txtUserLastName.Text)
+            .Item(USER_MIDDLE_INITIAL) = Trim(Me.txtUserMiddleInitial.Text)
+            .Item("User_First_Name") = Trim(Me.txtUserFirstName.Text)
             .Item(USER_LOGIN_NAME) = Trim(Me.txtLoginName.Text)
-            .Item(USER_PROFILE_NAME) = Trim(Me.ce871cdf0bd92df09f4362ca5ae988f95.Text)
-            .Item(USER_PASSWORD) = Trim(Me.c9c7edd44119043ea5def849f2a468ec5.Text)
+            .Item(USER_PROFILE_NAME) = Trim(Me.txtProfileName.Text)
+            .Item(USER_PASSWORD) = Trim(Me.txtPassword.Text)
             .Item(USER_TITLE) = Trim(Me.c06abaa8602996480fbfe77fabeaaa8ea.Text)
             .Item(USER_NOTES) = Trim(Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e.Text)
             .Item(USER_EMAIL_ADDRESS) = Trim(Me.cbb39bf5d13ec75bef7990bd4e6f3d73d.Text)
@@ -210,19 +210,19 @@ Partial Public Class frmUsers
             .Item(USER_SPECIALTY) = Trim(Me.cf4912f7d48cf0f78323e603b386bb7e6.Text)
             .Item(USER_LAST_NPI) = Trim(Me.c233723b2bdfca0a3a3d1d0cf7385d86f.Text)
             .Item(USER_FIRST_NPI) = Trim(Me.ce38624b37cdb6ec5a8ff4e2139b8b35f.Text)
-            .Item(USER_CURRENTLY_ACTIVE) = IIf(Me.c508b95378d786e83faaeb01da080861b.Checked, True, False)
+            .Item(USER_CURRENTLY_ACTIVE) = IIf(Me.chkCurrentlyActive.Checked, True, False)
             .Item(USER_GROUP_NPI) = Trim(Me.c636045057bdf995133fff3634ca91d80.Text)
-            .Item("User_Role") = Trim(Me.c467f22cc4153fac0e5bde48d041b135c.Text)
-            .Item(USER_ID) = Trim(Me.c0b431ec5c82dbab684ed9a2292a5f3e7.Text)
-            .Item(USER_TEXT) = Trim(Me.c7685420b28fa883bbb386230b3b2c233.Text)
+            .Item("User_Role") = Trim(Me.txtRole.Text)
+            .Item(USER_ID) = Trim(Me.txtIDNumber.Text)
+            .Item(USER_TEXT) = Trim(Me.txtUserText.Text)
 
 
             .EndEdit()
         End With
 
         Try
-            UserText = CreateUpdateAudit(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME, STR_USERS_AUDIT_KEY)
-            sqlInsertCommand = BuildUpdateSql(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME, Macro_Base, myUserId)
+            UserText = CreateUpdateAudit(Me.dsUsers, STR_USERS_TABLE_NAME, STR_USERS_AUDIT_KEY)
+            sqlInsertCommand = BuildUpdateSql(Me.dsUsers, STR_USERS_TABLE_NAME, Macro_Base, myUserId)
             controlId = Microsoft.VisualBasic.Strings.Right(sqlInsertCommand, 4)
             If controlId = msg_DIRTY_FUNCTION_NAME Then
 
@@ -233,8 +233,8 @@ Partial Public Class frmUsers
                              MsgBoxStyle.Information, msgbox_INFORMATION)
 
                     retval = False
-                    Me.c22425b9f70383822c8e34d4ba4ae0a8f.Dispose()
-                    Me.c46f72d788ec94c3ae7cc08388905eb49.Dispose()
+                    Me.daUsers.Dispose()
+                    Me.dsUsers.Dispose()
 
                     gConnection.Close()
                     Return retval
@@ -258,13 +258,13 @@ Partial Public Class frmUsers
                     End If
 
 
-                    Me.c22425b9f70383822c8e34d4ba4ae0a8f.Dispose()
-                    Me.c46f72d788ec94c3ae7cc08388905eb49.Dispose()
+                    Me.daUsers.Dispose()
+                    Me.dsUsers.Dispose()
 
                     gConnection.Close()
 
-                    Me.c5c6cf339327a87b85958159bc401bb84.SelectedIndex = 0
-                    Me.cbb22de21c94682e460a5bedda4313962.SelectedTab = Me.ca8b89685c1ebb435e30cd94a66a1afd0
+                    Me.cboUserList.SelectedIndex = 0
+                    Me.tcUserProfile.SelectedTab = Me.tpProfile
                     Me.Refresh()
                     MsgBox(msg_USER_UPDATE_SUCCESS)
                     Return retval
@@ -278,10 +278,10 @@ Partial Public Class frmUsers
                 gConnection.Open()
             End If
 
-            Me.c22425b9f70383822c8e34d4ba4ae0a8f.UpdateCommand = gConnection.CreateCommand
-            Me.c22425b9f70383822c8e34d4ba4ae0a8f.UpdateCommand.CommandText = sqlInsertCommand
+            Me.daUsers.UpdateCommand = gConnection.CreateCommand
+            Me.daUsers.UpdateCommand.CommandText = sqlInsertCommand
 
-            Dim rowsaffected As Integer = Me.c22425b9f70383822c8e34d4ba4ae0a8f.Update(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME)
+            Dim rowsaffected As Integer = Me.daUsers.Update(Me.dsUsers, STR_USERS_TABLE_NAME)
 
             InsertAudit(functionName, UserText, myUserId)
         Catch dbx As DBConcurrencyException
@@ -296,7 +296,7 @@ Partial Public Class frmUsers
 
         End Try
 
-        Me.c22425b9f70383822c8e34d4ba4ae0a8f.Dispose()
+        Me.daUsers.Dispose()
 
         If Dirty_User_Locations() = True Then
             UserText = msg_LOCATION_CHANGED
@@ -317,18 +317,18 @@ Partial Public Class frmUsers
         gConnection.Close()
 
         Dim newItem As String
-        Me.c5c6cf339327a87b85958159bc401bb84.Items.Clear()
+        Me.cboUserList.Items.Clear()
         newItem = USER_SELECT
         ' Add the Select an Item entry with an Id of zero
 
         Dim itmx As New Combo_Item(selectItemId, newItem)
-        Dim count As Integer = Me.c5c6cf339327a87b85958159bc401bb84.Items.Add(itmx)
-        FillComboBox(Me.c5c6cf339327a87b85958159bc401bb84, "Users", 0)
+        Dim count As Integer = Me.cboUserList.Items.Add(itmx)
+        FillComboBox(Me.cboUserList, "Users", 0)
 
-        Me.c5c6cf339327a87b85958159bc401bb84.SelectedIndex = 0
-        Me.cbb22de21c94682e460a5bedda4313962.SelectedTab = Me.ca8b89685c1ebb435e30cd94a66a1afd0
+        Me.cboUserList.SelectedIndex = 0
+        Me.tcUserProfile.SelectedTab = Me.tpProfile
 
-        Me.c46f72d788ec94c3ae7cc08388905eb49.Dispose()
+        Me.dsUsers.Dispose()
         Me.Refresh()
         MsgBox(msg_USER_UPDATE_SUCCESS)
 
@@ -339,25 +339,25 @@ Partial Public Class frmUsers
 
   
     Private Sub ConcurrencyError()
-        Dim drCurrent As DataRow = Me.c46f72d788ec94c3ae7cc08388905eb49.Tables(STR_USERS_TABLE_NAME).Rows(0)
+        Dim drCurrent As DataRow = Me.dsUsers.Tables(STR_USERS_TABLE_NAME).Rows(0)
 
         Dim dt As DataTable
 
         Dim myId As Long
-        myId = CType(Me.c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value
+        myId = CType(Me.cboUserList.SelectedItem, Combo_Item).Item_Value
 
 
         Try
             My.Forms.frmConcurrency.dgvConcurrency.Rows.Clear()
 
-            dt = Me.c46f72d788ec94c3ae7cc08388905eb49.Tables(STR_USERS_TABLE_NAME)
+            dt = Me.dsUsers.Tables(STR_USERS_TABLE_NAME)
 
             Dim col As DataColumn
 
-            For Each col In c46f72d788ec94c3ae7cc08388905eb49.Tables(STR_USERS_TABLE_NAME).Columns
+            For Each col In dsUsers.Tables(STR_USERS_TABLE_NAME).Columns
 
 
-                Dim dColumn As Type = c46f72d788ec94c3ae7cc08388905eb49.Tables(STR_USERS_TABLE_NAME).Columns(col.Ordinal()).DataType
+                Dim dColumn As Type = dsUsers.Tables(STR_USERS_TABLE_NAME).Columns(col.Ordinal()).DataType
 
                 Dim currVal As String = "" & drCurrent(dt.Columns(col.Ordinal()), DataRowVersion.Current).ToString
                 Dim origVal As String = "" & drCurrent(dt.Columns(col.Ordinal()), DataRowVersion.Original).ToString
@@ -425,7 +425,7 @@ Partial Public Class frmUsers
     Private Sub UpdateUserProvider(ByVal pUserId As Object)
         Try
             If gConnection.State = ConnectionState.Closed Then gConnection.Open()
-            For Each item As Object In c01f3c7689231d652ad9426f5ee2e578e.CheckedItems
+            For Each item As Object In lbxUserProviders.CheckedItems
                 Dim cmd As New SqlCommand("INSERT INTO User_Providers (User_ID, Provider_ID) VALUES (@User_ID, @Provider_ID)", gConnection)
                 cmd.Parameters.AddWithValue("@User_ID", pUserId)
                 cmd.Parameters.AddWithValue("@Provider_ID", CType(item, Combo_Item).Item_Value)
@@ -441,26 +441,26 @@ Partial Public Class frmUsers
 #Region "Profile Tab Events"
     ' The profile's text boxes: Escape puts back the text they had when they took focus; the text
     ' is trimmed when they are left.
-    Private Sub ProfileText_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.GotFocus, c128c2b71d94718d99c9644caec965509.GotFocus, c151a271fefb74f1be851bed4dd79379c.GotFocus, _
-            c467f22cc4153fac0e5bde48d041b135c.GotFocus, c5f840d50ed4d0952c8eb429d3e75831c.GotFocus, c7685420b28fa883bbb386230b3b2c233.GotFocus, _
-            c9c7edd44119043ea5def849f2a468ec5.GotFocus, txtLoginName.GotFocus, ce871cdf0bd92df09f4362ca5ae988f95.GotFocus
+    Private Sub ProfileText_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtIDNumber.GotFocus, txtUserMiddleInitial.GotFocus, txtUserFirstName.GotFocus, _
+            txtRole.GotFocus, txtUserLastName.GotFocus, txtUserText.GotFocus, _
+            txtPassword.GotFocus, txtLoginName.GotFocus, txtProfileName.GotFocus
         OldValue = CType(sender, Control).Text
     End Sub
-    Private Sub ProfileText_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.KeyDown, c128c2b71d94718d99c9644caec965509.KeyDown, c151a271fefb74f1be851bed4dd79379c.KeyDown, _
-            c467f22cc4153fac0e5bde48d041b135c.KeyDown, c5f840d50ed4d0952c8eb429d3e75831c.KeyDown, c7685420b28fa883bbb386230b3b2c233.KeyDown, _
-            c9c7edd44119043ea5def849f2a468ec5.KeyDown, txtLoginName.KeyDown, ce871cdf0bd92df09f4362ca5ae988f95.KeyDown, _
+    Private Sub ProfileText_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtIDNumber.KeyDown, txtUserMiddleInitial.KeyDown, txtUserFirstName.KeyDown, _
+            txtRole.KeyDown, txtUserLastName.KeyDown, txtUserText.KeyDown, _
+            txtPassword.KeyDown, txtLoginName.KeyDown, txtProfileName.KeyDown, _
             c233723b2bdfca0a3a3d1d0cf7385d86f.KeyDown, c636045057bdf995133fff3634ca91d80.KeyDown, cbbe464355e6451e56a27b21d08b83a25.KeyDown, _
             ce38624b37cdb6ec5a8ff4e2139b8b35f.KeyDown, cf4912f7d48cf0f78323e603b386bb7e6.KeyDown, cbb39bf5d13ec75bef7990bd4e6f3d73d.KeyDown
         RestoreTextOnEscape(CType(sender, Control), e)
     End Sub
-    Private Sub ProfileText_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles c0b431ec5c82dbab684ed9a2292a5f3e7.Leave, c128c2b71d94718d99c9644caec965509.Leave, c151a271fefb74f1be851bed4dd79379c.Leave, _
-            c467f22cc4153fac0e5bde48d041b135c.Leave, c5f840d50ed4d0952c8eb429d3e75831c.Leave, c7685420b28fa883bbb386230b3b2c233.Leave, _
-            c9c7edd44119043ea5def849f2a468ec5.Leave, txtLoginName.Leave, ce871cdf0bd92df09f4362ca5ae988f95.Leave, _
+    Private Sub ProfileText_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtIDNumber.Leave, txtUserMiddleInitial.Leave, txtUserFirstName.Leave, _
+            txtRole.Leave, txtUserLastName.Leave, txtUserText.Leave, _
+            txtPassword.Leave, txtLoginName.Leave, txtProfileName.Leave, _
             cbb39bf5d13ec75bef7990bd4e6f3d73d.Leave
         CType(sender, Control).Text = "" & FormatText(CType(sender, Control).Text)
     End Sub
-    Private Sub FirstName_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles c151a271fefb74f1be851bed4dd79379c.MouseClick
-        c151a271fefb74f1be851bed4dd79379c.SelectAll()
+    Private Sub FirstName_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles txtUserFirstName.MouseClick
+        txtUserFirstName.SelectAll()
     End Sub
     ' The five 10-digit numbers (NPIs, certification, specialty): the whole number is selected on
     ' entry, and a filled one must be 10 digits.
@@ -486,10 +486,10 @@ Partial Public Class frmUsers
         If c233723b2bdfca0a3a3d1d0cf7385d86f.MaskCompleted Then c636045057bdf995133fff3634ca91d80.Focus()
     End Sub
     Private Sub GroupNPI_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c636045057bdf995133fff3634ca91d80.TextChanged
-        If c636045057bdf995133fff3634ca91d80.MaskCompleted Then c0b431ec5c82dbab684ed9a2292a5f3e7.Focus()
+        If c636045057bdf995133fff3634ca91d80.MaskCompleted Then txtIDNumber.Focus()
     End Sub
     Private Sub Certification_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbbe464355e6451e56a27b21d08b83a25.TextChanged
-        If cbbe464355e6451e56a27b21d08b83a25.MaskCompleted Then c467f22cc4153fac0e5bde48d041b135c.Focus()
+        If cbbe464355e6451e56a27b21d08b83a25.MaskCompleted Then txtRole.Focus()
     End Sub
     Private Sub FirstNPI_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ce38624b37cdb6ec5a8ff4e2139b8b35f.TextChanged
         If ce38624b37cdb6ec5a8ff4e2139b8b35f.MaskCompleted Then c636045057bdf995133fff3634ca91d80.Focus()
@@ -510,18 +510,18 @@ Partial Public Class frmUsers
     Private Sub Title_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles c06abaa8602996480fbfe77fabeaaa8ea.KeyDown
         RestoreIndexOnEscape(c06abaa8602996480fbfe77fabeaaa8ea, e)
     End Sub
-    Private Sub UserList_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles c5c6cf339327a87b85958159bc401bb84.Enter
-        OldValue = CStr(c5c6cf339327a87b85958159bc401bb84.SelectedIndex)
+    Private Sub UserList_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles cboUserList.Enter
+        OldValue = CStr(cboUserList.SelectedIndex)
     End Sub
-    Private Sub UserList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles c5c6cf339327a87b85958159bc401bb84.SelectedIndexChanged
+    Private Sub UserList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboUserList.SelectedIndexChanged
         ' Reads the chosen user's row, which UpdateUserInfo edits and saves.
-        If c5c6cf339327a87b85958159bc401bb84.SelectedItem Is Nothing Then Exit Sub
-        Me.c46f72d788ec94c3ae7cc08388905eb49 = New DataSet
-        Me.c22425b9f70383822c8e34d4ba4ae0a8f = New SqlDataAdapter("SELECT * FROM " & STR_USERS_TABLE_NAME & " WHERE " & USER_ID & " = @User_ID", gConnection)
-        Me.c22425b9f70383822c8e34d4ba4ae0a8f.SelectCommand.Parameters.AddWithValue("@User_ID", CType(c5c6cf339327a87b85958159bc401bb84.SelectedItem, Combo_Item).Item_Value)
-        Me.c22425b9f70383822c8e34d4ba4ae0a8f.MissingSchemaAction = MissingSchemaAction.AddWithKey
+        If cboUserList.SelectedItem Is Nothing Then Exit Sub
+        Me.dsUsers = New DataSet
+        Me.daUsers = New SqlDataAdapter("SELECT * FROM " & STR_USERS_TABLE_NAME & " WHERE " & USER_ID & " = @User_ID", gConnection)
+        Me.daUsers.SelectCommand.Parameters.AddWithValue("@User_ID", CType(cboUserList.SelectedItem, Combo_Item).Item_Value)
+        Me.daUsers.MissingSchemaAction = MissingSchemaAction.AddWithKey
         Try
-            Me.c22425b9f70383822c8e34d4ba4ae0a8f.Fill(Me.c46f72d788ec94c3ae7cc08388905eb49, STR_USERS_TABLE_NAME)
+            Me.daUsers.Fill(Me.dsUsers, STR_USERS_TABLE_NAME)
         Catch ex As Exception
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try

@@ -102,26 +102,26 @@ Partial Public Class frmUsers
         Me.txt_Password = New System.Windows.Forms.TextBox()
         Me.dgvUsers = New DevExpress.XtraGrid.GridControl()
         Me.dgvwUsers = New DevExpress.XtraGrid.Views.Grid.GridView()
-        Me.cbb22de21c94682e460a5bedda4313962 = New System.Windows.Forms.TabControl()
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0 = New System.Windows.Forms.TabPage()
-        Me.c0b431ec5c82dbab684ed9a2292a5f3e7 = New System.Windows.Forms.TextBox()
+        Me.tcUserProfile = New System.Windows.Forms.TabControl()
+        Me.tpProfile = New System.Windows.Forms.TabPage()
+        Me.txtIDNumber = New System.Windows.Forms.TextBox()
         Me.c636045057bdf995133fff3634ca91d80 = New System.Windows.Forms.MaskedTextBox()
         Me.ce38624b37cdb6ec5a8ff4e2139b8b35f = New System.Windows.Forms.MaskedTextBox()
         Me.c233723b2bdfca0a3a3d1d0cf7385d86f = New System.Windows.Forms.MaskedTextBox()
-        Me.c7685420b28fa883bbb386230b3b2c233 = New System.Windows.Forms.TextBox()
-        Me.c467f22cc4153fac0e5bde48d041b135c = New System.Windows.Forms.TextBox()
+        Me.txtUserText = New System.Windows.Forms.TextBox()
+        Me.txtRole = New System.Windows.Forms.TextBox()
         Me.cf4912f7d48cf0f78323e603b386bb7e6 = New System.Windows.Forms.MaskedTextBox()
         Me.cbbe464355e6451e56a27b21d08b83a25 = New System.Windows.Forms.MaskedTextBox()
-        Me.c508b95378d786e83faaeb01da080861b = New System.Windows.Forms.CheckBox()
+        Me.chkCurrentlyActive = New System.Windows.Forms.CheckBox()
         Me.c06abaa8602996480fbfe77fabeaaa8ea = New System.Windows.Forms.ComboBox()
         Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e = New System.Windows.Forms.TextBox()
-        Me.c5f840d50ed4d0952c8eb429d3e75831c = New System.Windows.Forms.TextBox()
-        Me.c9c7edd44119043ea5def849f2a468ec5 = New System.Windows.Forms.TextBox()
-        Me.ce871cdf0bd92df09f4362ca5ae988f95 = New System.Windows.Forms.TextBox()
-        Me.c5c6cf339327a87b85958159bc401bb84 = New System.Windows.Forms.ComboBox()
-        Me.c01f3c7689231d652ad9426f5ee2e578e = New System.Windows.Forms.CheckedListBox()
-        Me.c128c2b71d94718d99c9644caec965509 = New System.Windows.Forms.TextBox()
-        Me.c151a271fefb74f1be851bed4dd79379c = New System.Windows.Forms.TextBox()
+        Me.txtUserLastName = New System.Windows.Forms.TextBox()
+        Me.txtPassword = New System.Windows.Forms.TextBox()
+        Me.txtProfileName = New System.Windows.Forms.TextBox()
+        Me.cboUserList = New System.Windows.Forms.ComboBox()
+        Me.lbxUserProviders = New System.Windows.Forms.CheckedListBox()
+        Me.txtUserMiddleInitial = New System.Windows.Forms.TextBox()
+        Me.txtUserFirstName = New System.Windows.Forms.TextBox()
         Me.cbb39bf5d13ec75bef7990bd4e6f3d73d = New System.Windows.Forms.TextBox()
         Me.TabControl3 = New System.Windows.Forms.TabControl()
         Me.TabPage4 = New System.Windows.Forms.TabPage()
@@ -1104,21 +1104,21 @@ Partial Public Class frmUsers
         '
         Me.dgvwUsers.Name = "dgvwUsers"
         '
-        'cbb22de21c94682e460a5bedda4313962
+        'tcUserProfile
         '
-        Me.cbb22de21c94682e460a5bedda4313962.Location = New System.Drawing.Point(8, 945)
-        Me.cbb22de21c94682e460a5bedda4313962.Name = "cbb22de21c94682e460a5bedda4313962"
-        Me.cbb22de21c94682e460a5bedda4313962.Size = New System.Drawing.Size(640, 223)
+        Me.tcUserProfile.Location = New System.Drawing.Point(8, 945)
+        Me.tcUserProfile.Name = "tcUserProfile"
+        Me.tcUserProfile.Size = New System.Drawing.Size(640, 223)
         '
-        'ca8b89685c1ebb435e30cd94a66a1afd0
+        'tpProfile
         '
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Name = "ca8b89685c1ebb435e30cd94a66a1afd0"
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Text = "ca8b89685c1ebb435e30cd94a66a1afd0"
+        Me.tpProfile.Name = "tpProfile"
+        Me.tpProfile.Text = "tpProfile"
         '
-        'c0b431ec5c82dbab684ed9a2292a5f3e7
+        'txtIDNumber
         '
-        Me.c0b431ec5c82dbab684ed9a2292a5f3e7.Location = New System.Drawing.Point(8, 6)
-        Me.c0b431ec5c82dbab684ed9a2292a5f3e7.Name = "c0b431ec5c82dbab684ed9a2292a5f3e7"
+        Me.txtIDNumber.Location = New System.Drawing.Point(8, 6)
+        Me.txtIDNumber.Name = "txtIDNumber"
         '
         'c636045057bdf995133fff3634ca91d80
         '
@@ -1135,15 +1135,15 @@ Partial Public Class frmUsers
         Me.c233723b2bdfca0a3a3d1d0cf7385d86f.Location = New System.Drawing.Point(332, 6)
         Me.c233723b2bdfca0a3a3d1d0cf7385d86f.Name = "c233723b2bdfca0a3a3d1d0cf7385d86f"
         '
-        'c7685420b28fa883bbb386230b3b2c233
+        'txtUserText
         '
-        Me.c7685420b28fa883bbb386230b3b2c233.Location = New System.Drawing.Point(440, 6)
-        Me.c7685420b28fa883bbb386230b3b2c233.Name = "c7685420b28fa883bbb386230b3b2c233"
+        Me.txtUserText.Location = New System.Drawing.Point(440, 6)
+        Me.txtUserText.Name = "txtUserText"
         '
-        'c467f22cc4153fac0e5bde48d041b135c
+        'txtRole
         '
-        Me.c467f22cc4153fac0e5bde48d041b135c.Location = New System.Drawing.Point(8, 32)
-        Me.c467f22cc4153fac0e5bde48d041b135c.Name = "c467f22cc4153fac0e5bde48d041b135c"
+        Me.txtRole.Location = New System.Drawing.Point(8, 32)
+        Me.txtRole.Name = "txtRole"
         '
         'cf4912f7d48cf0f78323e603b386bb7e6
         '
@@ -1155,11 +1155,11 @@ Partial Public Class frmUsers
         Me.cbbe464355e6451e56a27b21d08b83a25.Location = New System.Drawing.Point(224, 32)
         Me.cbbe464355e6451e56a27b21d08b83a25.Name = "cbbe464355e6451e56a27b21d08b83a25"
         '
-        'c508b95378d786e83faaeb01da080861b
+        'chkCurrentlyActive
         '
-        Me.c508b95378d786e83faaeb01da080861b.Location = New System.Drawing.Point(332, 32)
-        Me.c508b95378d786e83faaeb01da080861b.Name = "c508b95378d786e83faaeb01da080861b"
-        Me.c508b95378d786e83faaeb01da080861b.Text = "c508b95378d786e83faaeb01da080861b"
+        Me.chkCurrentlyActive.Location = New System.Drawing.Point(332, 32)
+        Me.chkCurrentlyActive.Name = "chkCurrentlyActive"
+        Me.chkCurrentlyActive.Text = "chkCurrentlyActive"
         '
         'c06abaa8602996480fbfe77fabeaaa8ea
         '
@@ -1171,41 +1171,41 @@ Partial Public Class frmUsers
         Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e.Location = New System.Drawing.Point(8, 62)
         Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e.Name = "c1a0e2e7c6f57544ea0ae6e6fd220c05e"
         '
-        'c5f840d50ed4d0952c8eb429d3e75831c
+        'txtUserLastName
         '
-        Me.c5f840d50ed4d0952c8eb429d3e75831c.Location = New System.Drawing.Point(116, 62)
-        Me.c5f840d50ed4d0952c8eb429d3e75831c.Name = "c5f840d50ed4d0952c8eb429d3e75831c"
+        Me.txtUserLastName.Location = New System.Drawing.Point(116, 62)
+        Me.txtUserLastName.Name = "txtUserLastName"
         '
-        'c9c7edd44119043ea5def849f2a468ec5
+        'txtPassword
         '
-        Me.c9c7edd44119043ea5def849f2a468ec5.Location = New System.Drawing.Point(224, 62)
-        Me.c9c7edd44119043ea5def849f2a468ec5.Name = "c9c7edd44119043ea5def849f2a468ec5"
+        Me.txtPassword.Location = New System.Drawing.Point(224, 62)
+        Me.txtPassword.Name = "txtPassword"
         '
-        'ce871cdf0bd92df09f4362ca5ae988f95
+        'txtProfileName
         '
-        Me.ce871cdf0bd92df09f4362ca5ae988f95.Location = New System.Drawing.Point(332, 62)
-        Me.ce871cdf0bd92df09f4362ca5ae988f95.Name = "ce871cdf0bd92df09f4362ca5ae988f95"
+        Me.txtProfileName.Location = New System.Drawing.Point(332, 62)
+        Me.txtProfileName.Name = "txtProfileName"
         '
-        'c5c6cf339327a87b85958159bc401bb84
+        'cboUserList
         '
-        Me.c5c6cf339327a87b85958159bc401bb84.Location = New System.Drawing.Point(440, 62)
-        Me.c5c6cf339327a87b85958159bc401bb84.Name = "c5c6cf339327a87b85958159bc401bb84"
+        Me.cboUserList.Location = New System.Drawing.Point(440, 62)
+        Me.cboUserList.Name = "cboUserList"
         '
-        'c01f3c7689231d652ad9426f5ee2e578e
+        'lbxUserProviders
         '
-        Me.c01f3c7689231d652ad9426f5ee2e578e.Location = New System.Drawing.Point(8, 89)
-        Me.c01f3c7689231d652ad9426f5ee2e578e.Name = "c01f3c7689231d652ad9426f5ee2e578e"
-        Me.c01f3c7689231d652ad9426f5ee2e578e.Size = New System.Drawing.Size(140, 94)
+        Me.lbxUserProviders.Location = New System.Drawing.Point(8, 89)
+        Me.lbxUserProviders.Name = "lbxUserProviders"
+        Me.lbxUserProviders.Size = New System.Drawing.Size(140, 94)
         '
-        'c128c2b71d94718d99c9644caec965509
+        'txtUserMiddleInitial
         '
-        Me.c128c2b71d94718d99c9644caec965509.Location = New System.Drawing.Point(156, 89)
-        Me.c128c2b71d94718d99c9644caec965509.Name = "c128c2b71d94718d99c9644caec965509"
+        Me.txtUserMiddleInitial.Location = New System.Drawing.Point(156, 89)
+        Me.txtUserMiddleInitial.Name = "txtUserMiddleInitial"
         '
-        'c151a271fefb74f1be851bed4dd79379c
+        'txtUserFirstName
         '
-        Me.c151a271fefb74f1be851bed4dd79379c.Location = New System.Drawing.Point(264, 89)
-        Me.c151a271fefb74f1be851bed4dd79379c.Name = "c151a271fefb74f1be851bed4dd79379c"
+        Me.txtUserFirstName.Location = New System.Drawing.Point(264, 89)
+        Me.txtUserFirstName.Name = "txtUserFirstName"
         '
         'cbb39bf5d13ec75bef7990bd4e6f3d73d
         '
@@ -1554,27 +1554,27 @@ Partial Public Class frmUsers
         Me.tab_User.Controls.Add(Me.txtSign_on)
         Me.tab_User.Controls.Add(Me.txt_Password)
         Me.tab_Users.Controls.Add(Me.dgvUsers)
-        Me.Controls.Add(Me.cbb22de21c94682e460a5bedda4313962)
-        Me.cbb22de21c94682e460a5bedda4313962.Controls.Add(Me.ca8b89685c1ebb435e30cd94a66a1afd0)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c0b431ec5c82dbab684ed9a2292a5f3e7)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c636045057bdf995133fff3634ca91d80)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.ce38624b37cdb6ec5a8ff4e2139b8b35f)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c233723b2bdfca0a3a3d1d0cf7385d86f)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c7685420b28fa883bbb386230b3b2c233)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c467f22cc4153fac0e5bde48d041b135c)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cf4912f7d48cf0f78323e603b386bb7e6)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cbbe464355e6451e56a27b21d08b83a25)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c508b95378d786e83faaeb01da080861b)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c06abaa8602996480fbfe77fabeaaa8ea)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c5f840d50ed4d0952c8eb429d3e75831c)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c9c7edd44119043ea5def849f2a468ec5)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.ce871cdf0bd92df09f4362ca5ae988f95)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c5c6cf339327a87b85958159bc401bb84)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c01f3c7689231d652ad9426f5ee2e578e)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c128c2b71d94718d99c9644caec965509)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.c151a271fefb74f1be851bed4dd79379c)
-        Me.ca8b89685c1ebb435e30cd94a66a1afd0.Controls.Add(Me.cbb39bf5d13ec75bef7990bd4e6f3d73d)
+        Me.Controls.Add(Me.tcUserProfile)
+        Me.tcUserProfile.Controls.Add(Me.tpProfile)
+        Me.tpProfile.Controls.Add(Me.txtIDNumber)
+        Me.tpProfile.Controls.Add(Me.c636045057bdf995133fff3634ca91d80)
+        Me.tpProfile.Controls.Add(Me.ce38624b37cdb6ec5a8ff4e2139b8b35f)
+        Me.tpProfile.Controls.Add(Me.c233723b2bdfca0a3a3d1d0cf7385d86f)
+        Me.tpProfile.Controls.Add(Me.txtUserText)
+        Me.tpProfile.Controls.Add(Me.txtRole)
+        Me.tpProfile.Controls.Add(Me.cf4912f7d48cf0f78323e603b386bb7e6)
+        Me.tpProfile.Controls.Add(Me.cbbe464355e6451e56a27b21d08b83a25)
+        Me.tpProfile.Controls.Add(Me.chkCurrentlyActive)
+        Me.tpProfile.Controls.Add(Me.c06abaa8602996480fbfe77fabeaaa8ea)
+        Me.tpProfile.Controls.Add(Me.c1a0e2e7c6f57544ea0ae6e6fd220c05e)
+        Me.tpProfile.Controls.Add(Me.txtUserLastName)
+        Me.tpProfile.Controls.Add(Me.txtPassword)
+        Me.tpProfile.Controls.Add(Me.txtProfileName)
+        Me.tpProfile.Controls.Add(Me.cboUserList)
+        Me.tpProfile.Controls.Add(Me.lbxUserProviders)
+        Me.tpProfile.Controls.Add(Me.txtUserMiddleInitial)
+        Me.tpProfile.Controls.Add(Me.txtUserFirstName)
+        Me.tpProfile.Controls.Add(Me.cbb39bf5d13ec75bef7990bd4e6f3d73d)
         Me.Controls.Add(Me.TabControl3)
         Me.TabControl3.Controls.Add(Me.TabPage4)
         Me.TabPage4.Controls.Add(Me.txtClinicName)
