@@ -50,13 +50,13 @@ Partial Public Class frmMain
     Private Sub txtFirstName_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtFirstName.MouseMove
         ' Moves are passed on only while StartMouseDownForDragging is True. This handler never
         ' sets that flag.
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseMoveForDrag(txtFirstName, lblFirstName, e)
+        If StartMouseDownForDragging Then MouseMoveForDrag(txtFirstName, lblFirstName, e)
     End Sub
 
     Private Sub txtFirstName_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtFirstName.MouseUp
         ' Releases are passed on only while StartMouseDownForDragging is True, matching the move
         ' handler.
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseUpForDrag(txtFirstName, lblFirstName, e)
+        If StartMouseDownForDragging Then MouseUpForDrag(txtFirstName, lblFirstName, e)
     End Sub
 
     ''' <summary>
@@ -68,7 +68,7 @@ Partial Public Class frmMain
         ' is still realigned even if an earlier step fails.
         On Error Resume Next
         ' Captions can be changed only in editing mode. Outside it, a double-click does nothing.
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
+        If blnCustomiseMode = False Then Exit Sub
         Dim sNewString As String
         sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblFirstName.Text)
         ' InputBox returns an empty string when the user presses Cancel, so this loop asks again
@@ -99,11 +99,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtMother_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtMother.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseMoveForDrag(txtMother, lblMother, e)
+        If StartMouseDownForDragging Then MouseMoveForDrag(txtMother, lblMother, e)
     End Sub
 
     Private Sub txtMother_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtMother.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseUpForDrag(txtMother, lblMother, e)
+        If StartMouseDownForDragging Then MouseUpForDrag(txtMother, lblMother, e)
     End Sub
 
     ''' <summary>
@@ -112,7 +112,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub lblMother_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblMother.DoubleClick
         On Error Resume Next
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
+        If blnCustomiseMode = False Then Exit Sub
         Dim sNewString As String
         sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblMother.Text)
         While (Trim(sNewString)) = ""
@@ -137,11 +137,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtFather_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtFather.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseMoveForDrag(txtFather, lblFather, e)
+        If StartMouseDownForDragging Then MouseMoveForDrag(txtFather, lblFather, e)
     End Sub
 
     Private Sub txtFather_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtFather.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseUpForDrag(txtFather, lblFather, e)
+        If StartMouseDownForDragging Then MouseUpForDrag(txtFather, lblFather, e)
     End Sub
 
     ''' <summary>
@@ -149,7 +149,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub lblFather_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblFather.DoubleClick
         On Error Resume Next
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
+        If blnCustomiseMode = False Then Exit Sub
         Dim sNewString As String
         sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblFather.Text)
         While (Trim(sNewString)) = ""
@@ -173,11 +173,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtBirthday_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtBirthday.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseMoveForDrag(txtBirthday, lblBirthday, e)
+        If StartMouseDownForDragging Then MouseMoveForDrag(txtBirthday, lblBirthday, e)
     End Sub
 
     Private Sub txtBirthday_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtBirthday.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseUpForDrag(txtBirthday, lblBirthday, e)
+        If StartMouseDownForDragging Then MouseUpForDrag(txtBirthday, lblBirthday, e)
     End Sub
 
     ''' <summary>
@@ -185,7 +185,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub lblBirthday_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBirthday.DoubleClick
         On Error Resume Next
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
+        If blnCustomiseMode = False Then Exit Sub
         Dim sNewString As String
         sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblBirthday.Text)
         While (Trim(sNewString)) = ""
@@ -209,11 +209,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtAge_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtAge.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseMoveForDrag(txtAge, lblAge, e)
+        If StartMouseDownForDragging Then MouseMoveForDrag(txtAge, lblAge, e)
     End Sub
 
     Private Sub txtAge_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtAge.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseUpForDrag(txtAge, lblAge, e)
+        If StartMouseDownForDragging Then MouseUpForDrag(txtAge, lblAge, e)
     End Sub
 
     ''' <summary>
@@ -225,11 +225,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtDeathDate_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtDeathDate.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseMoveForDrag(txtDeathDate, lblDeathDate, e)
+        If StartMouseDownForDragging Then MouseMoveForDrag(txtDeathDate, lblDeathDate, e)
     End Sub
 
     Private Sub txtDeathDate_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtDeathDate.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseUpForDrag(txtDeathDate, lblDeathDate, e)
+        If StartMouseDownForDragging Then MouseUpForDrag(txtDeathDate, lblDeathDate, e)
     End Sub
 
     ''' <summary>
@@ -237,7 +237,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub lblDeathDate_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDeathDate.DoubleClick
         On Error Resume Next
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
+        If blnCustomiseMode = False Then Exit Sub
         Dim sNewString As String
         sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblDeathDate.Text)
         While (Trim(sNewString)) = ""
@@ -261,11 +261,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtLastName_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtLastName.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseMoveForDrag(txtLastName, lblLastName, e)
+        If StartMouseDownForDragging Then MouseMoveForDrag(txtLastName, lblLastName, e)
     End Sub
 
     Private Sub txtLastName_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtLastName.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 Then MouseUpForDrag(txtLastName, lblLastName, e)
+        If StartMouseDownForDragging Then MouseUpForDrag(txtLastName, lblLastName, e)
     End Sub
 
     ''' <summary>
@@ -273,7 +273,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub lblLastName_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblLastName.DoubleClick
         On Error Resume Next
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
+        If blnCustomiseMode = False Then Exit Sub
         Dim sNewString As String
         sNewString = InputBox("Change value to:", "Place Correct Field Text Box", lblLastName.Text)
         While (Trim(sNewString)) = ""

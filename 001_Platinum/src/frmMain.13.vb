@@ -14,68 +14,68 @@ Partial Public Class frmMain
     ''' MouseMove and MouseUp handler below checks it, so the pointer only moves a control between
     ''' those two calls.
     ''' </summary>
-    Private c804f025ad64506d9bc4a1d77449ccfc5 As Boolean
+    Private StartMouseDownForDragging As Boolean
     ''' <summary>
     ''' Horizontal offset added to the pointer's form-client X in MouseMoveForDrag to get the
     ''' dragged control's new Left.
     ''' </summary>
-    Private c115912fc9ee1d3feac8156606fcacbbb As Long
+    Private lngDragOffsetX As Long
     ''' <summary>
     ''' Vertical offset added to the pointer's form-client Y in MouseMoveForDrag to get the dragged
     ''' control's new Top.
     ''' </summary>
-    Private ca87ea23d5d3ac40ef63bd3920860d9dd As Long
+    Private lngDragOffsetY As Long
     ''' <summary>
     ''' Customisation switch. While False, the Click handlers return before prompting and the drag
     ''' routines do nothing.
     ''' </summary>
-    Private c24e388efe130fc5d52e3bd9a67cddb8b As Boolean
-    Friend WithEvents c9727b0fbfb7268918a8c583be2f6add2 As System.Windows.Forms.SplitContainer
-    Friend WithEvents c12b2b9323434a1de787efdd2c43c96a7 As System.Windows.Forms.TabControl
-    Friend WithEvents cff7f562f64cd3aca7cf0081747e92bfd As System.Windows.Forms.TabPage
-    Friend WithEvents c4147861afd466e1faf471cfa51f41ff1 As System.Windows.Forms.CheckBox
-    Friend WithEvents c20914606527e5a49614f0ec7a18fe134 As System.Windows.Forms.CheckBox
-    Friend WithEvents c9dcd765ab37821cd09b39681fb1e4ac7 As System.Windows.Forms.CheckBox
-    Friend WithEvents c7c1a98329c09b1f9797bc46c0e715763 As System.Windows.Forms.CheckBox
-    Friend WithEvents c400287fc0ea8e16e5cd6f70def2bc013 As System.Windows.Forms.CheckBox
-    Friend WithEvents c8ee7ae18bd1f26972cacf1055c28ec79 As System.Windows.Forms.CheckBox
-    Friend WithEvents cfc8660f5671f501100be43f0531aa584 As System.Windows.Forms.CheckBox
+    Private blnCustomiseMode As Boolean
+    Friend WithEvents SplitDragFields As System.Windows.Forms.SplitContainer
+    Friend WithEvents tabDragFields As System.Windows.Forms.TabControl
+    Friend WithEvents tpDragFields As System.Windows.Forms.TabPage
+    Friend WithEvents chkCustom1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCustom2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCustom3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCustom4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCustom5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCustom6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCustom7 As System.Windows.Forms.CheckBox
     Friend WithEvents c30af3a26eb036ffcc5be90b0e876a1ca As System.Windows.Forms.CheckBox
 
     ''' <summary>
     ''' Ends a drag only if one is in progress, so a plain click does not run the drop logic.
     ''' </summary>
-    Private Sub cfc8660f5671f501100be43f0531aa584_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cfc8660f5671f501100be43f0531aa584.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseUpForDragCheckbox(Me.cfc8660f5671f501100be43f0531aa584, e)
+    Private Sub chkCustom7_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom7.MouseUp
+        If StartMouseDownForDragging = True Then
+            MouseUpForDragCheckbox(Me.chkCustom7, e)
         End If
     End Sub
 
     ''' <summary>
     ''' Asks for a new caption only while customisation is on.
     ''' </summary>
-    Private Sub cfc8660f5671f501100be43f0531aa584_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cfc8660f5671f501100be43f0531aa584.Click
+    Private Sub chkCustom7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustom7.Click
         ' Any error from a later statement is skipped and execution continues with the next one,
         ' so a failing step never stops the form.
         On Error Resume Next
 
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Return
+        If blnCustomiseMode = False Then Return
 
         Dim strInput As String
-        strInput = InputBox("Please enter the new caption", "Customise", cfc8660f5671f501100be43f0531aa584.Text)
+        strInput = InputBox("Please enter the new caption", "Customise", chkCustom7.Text)
         ' Cancel also returns an empty string, so the prompt repeats until non-blank text is
         ' entered.
         While Trim(strInput) = ""
-            strInput = InputBox("Please enter the new caption", "Customise", cfc8660f5671f501100be43f0531aa584.Text)
+            strInput = InputBox("Please enter the new caption", "Customise", chkCustom7.Text)
         End While
         strInput = Trim(strInput)
 
         ' Captions of 15 characters or fewer are kept whole. A 20-character caption becomes its
         ' first 15 characters.
         If Len(strInput) > 15 Then
-            cfc8660f5671f501100be43f0531aa584.Text = strInput.Substring(0, 15)
+            chkCustom7.Text = strInput.Substring(0, 15)
         Else
-            cfc8660f5671f501100be43f0531aa584.Text = strInput
+            chkCustom7.Text = strInput
         End If
     End Sub
 
@@ -83,9 +83,9 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Only left-button presses are passed on to start a drag.
     ''' </summary>
-    Private Sub c8ee7ae18bd1f26972cacf1055c28ec79_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c8ee7ae18bd1f26972cacf1055c28ec79.MouseDown
+    Private Sub chkCustom6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom6.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            MouseDownForDragCheckbox(Me.c8ee7ae18bd1f26972cacf1055c28ec79, e)
+            MouseDownForDragCheckbox(Me.chkCustom6, e)
         End If
     End Sub
 
@@ -93,15 +93,15 @@ Partial Public Class frmMain
     ''' MouseMove also fires when no button is held. The flag stops the checkbox from following the
     ''' pointer unless a drag was started.
     ''' </summary>
-    Private Sub c8ee7ae18bd1f26972cacf1055c28ec79_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c8ee7ae18bd1f26972cacf1055c28ec79.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseMoveForDragCheckbox(Me.c8ee7ae18bd1f26972cacf1055c28ec79, e)
+    Private Sub chkCustom6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom6.MouseMove
+        If StartMouseDownForDragging = True Then
+            MouseMoveForDragCheckbox(Me.chkCustom6, e)
         End If
     End Sub
 
-    Private Sub c8ee7ae18bd1f26972cacf1055c28ec79_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c8ee7ae18bd1f26972cacf1055c28ec79.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseUpForDragCheckbox(Me.c8ee7ae18bd1f26972cacf1055c28ec79, e)
+    Private Sub chkCustom6_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom6.MouseUp
+        If StartMouseDownForDragging = True Then
+            MouseUpForDragCheckbox(Me.chkCustom6, e)
         End If
     End Sub
 
@@ -109,207 +109,207 @@ Partial Public Class frmMain
     ''' Same rename steps as the handler above: only when customisation is on, repeated until
     ''' non-blank, and cut to 15 characters when longer than 15.
     ''' </summary>
-    Private Sub c8ee7ae18bd1f26972cacf1055c28ec79_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c8ee7ae18bd1f26972cacf1055c28ec79.Click
+    Private Sub chkCustom6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustom6.Click
         On Error Resume Next
 
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Return
+        If blnCustomiseMode = False Then Return
 
         Dim strInput As String
-        strInput = InputBox("Please enter the new caption", "Customise", c8ee7ae18bd1f26972cacf1055c28ec79.Text)
+        strInput = InputBox("Please enter the new caption", "Customise", chkCustom6.Text)
         While Trim(strInput) = ""
-            strInput = InputBox("Please enter the new caption", "Customise", c8ee7ae18bd1f26972cacf1055c28ec79.Text)
+            strInput = InputBox("Please enter the new caption", "Customise", chkCustom6.Text)
         End While
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c8ee7ae18bd1f26972cacf1055c28ec79.Text = strInput.Substring(0, 15)
+            chkCustom6.Text = strInput.Substring(0, 15)
         Else
-            c8ee7ae18bd1f26972cacf1055c28ec79.Text = strInput
+            chkCustom6.Text = strInput
         End If
     End Sub
 
-    Private Sub c400287fc0ea8e16e5cd6f70def2bc013_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c400287fc0ea8e16e5cd6f70def2bc013.MouseDown
+    Private Sub chkCustom5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom5.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            MouseDownForDragCheckbox(Me.c400287fc0ea8e16e5cd6f70def2bc013, e)
+            MouseDownForDragCheckbox(Me.chkCustom5, e)
         End If
     End Sub
 
-    Private Sub c400287fc0ea8e16e5cd6f70def2bc013_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c400287fc0ea8e16e5cd6f70def2bc013.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseMoveForDragCheckbox(Me.c400287fc0ea8e16e5cd6f70def2bc013, e)
+    Private Sub chkCustom5_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom5.MouseMove
+        If StartMouseDownForDragging = True Then
+            MouseMoveForDragCheckbox(Me.chkCustom5, e)
         End If
     End Sub
 
-    Private Sub c400287fc0ea8e16e5cd6f70def2bc013_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c400287fc0ea8e16e5cd6f70def2bc013.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseUpForDragCheckbox(Me.c400287fc0ea8e16e5cd6f70def2bc013, e)
+    Private Sub chkCustom5_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom5.MouseUp
+        If StartMouseDownForDragging = True Then
+            MouseUpForDragCheckbox(Me.chkCustom5, e)
         End If
     End Sub
 
-    Private Sub c400287fc0ea8e16e5cd6f70def2bc013_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c400287fc0ea8e16e5cd6f70def2bc013.Click
+    Private Sub chkCustom5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustom5.Click
         On Error Resume Next
 
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Return
+        If blnCustomiseMode = False Then Return
 
         Dim strInput As String
-        strInput = InputBox("Please enter the new caption", "Customise", c400287fc0ea8e16e5cd6f70def2bc013.Text)
+        strInput = InputBox("Please enter the new caption", "Customise", chkCustom5.Text)
         While Trim(strInput) = ""
-            strInput = InputBox("Please enter the new caption", "Customise", c400287fc0ea8e16e5cd6f70def2bc013.Text)
+            strInput = InputBox("Please enter the new caption", "Customise", chkCustom5.Text)
         End While
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c400287fc0ea8e16e5cd6f70def2bc013.Text = strInput.Substring(0, 15)
+            chkCustom5.Text = strInput.Substring(0, 15)
         Else
-            c400287fc0ea8e16e5cd6f70def2bc013.Text = strInput
+            chkCustom5.Text = strInput
         End If
     End Sub
 
-    Private Sub c7c1a98329c09b1f9797bc46c0e715763_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c7c1a98329c09b1f9797bc46c0e715763.MouseDown
+    Private Sub chkCustom4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom4.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            MouseDownForDragCheckbox(Me.c7c1a98329c09b1f9797bc46c0e715763, e)
+            MouseDownForDragCheckbox(Me.chkCustom4, e)
         End If
     End Sub
 
-    Private Sub c7c1a98329c09b1f9797bc46c0e715763_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c7c1a98329c09b1f9797bc46c0e715763.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseMoveForDragCheckbox(Me.c7c1a98329c09b1f9797bc46c0e715763, e)
+    Private Sub chkCustom4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom4.MouseMove
+        If StartMouseDownForDragging = True Then
+            MouseMoveForDragCheckbox(Me.chkCustom4, e)
         End If
     End Sub
 
-    Private Sub c7c1a98329c09b1f9797bc46c0e715763_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c7c1a98329c09b1f9797bc46c0e715763.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseUpForDragCheckbox(Me.c7c1a98329c09b1f9797bc46c0e715763, e)
+    Private Sub chkCustom4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom4.MouseUp
+        If StartMouseDownForDragging = True Then
+            MouseUpForDragCheckbox(Me.chkCustom4, e)
         End If
     End Sub
 
-    Private Sub c7c1a98329c09b1f9797bc46c0e715763_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c7c1a98329c09b1f9797bc46c0e715763.Click
+    Private Sub chkCustom4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustom4.Click
         On Error Resume Next
 
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Return
+        If blnCustomiseMode = False Then Return
 
         Dim strInput As String
-        strInput = InputBox("Please enter the new caption", "Customise", c7c1a98329c09b1f9797bc46c0e715763.Text)
+        strInput = InputBox("Please enter the new caption", "Customise", chkCustom4.Text)
         While Trim(strInput) = ""
-            strInput = InputBox("Please enter the new caption", "Customise", c7c1a98329c09b1f9797bc46c0e715763.Text)
+            strInput = InputBox("Please enter the new caption", "Customise", chkCustom4.Text)
         End While
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c7c1a98329c09b1f9797bc46c0e715763.Text = strInput.Substring(0, 15)
+            chkCustom4.Text = strInput.Substring(0, 15)
         Else
-            c7c1a98329c09b1f9797bc46c0e715763.Text = strInput
+            chkCustom4.Text = strInput
         End If
     End Sub
 
-    Private Sub c9dcd765ab37821cd09b39681fb1e4ac7_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c9dcd765ab37821cd09b39681fb1e4ac7.MouseDown
+    Private Sub chkCustom3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom3.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            MouseDownForDragCheckbox(Me.c9dcd765ab37821cd09b39681fb1e4ac7, e)
+            MouseDownForDragCheckbox(Me.chkCustom3, e)
         End If
     End Sub
 
-    Private Sub c9dcd765ab37821cd09b39681fb1e4ac7_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c9dcd765ab37821cd09b39681fb1e4ac7.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseMoveForDragCheckbox(Me.c9dcd765ab37821cd09b39681fb1e4ac7, e)
+    Private Sub chkCustom3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom3.MouseMove
+        If StartMouseDownForDragging = True Then
+            MouseMoveForDragCheckbox(Me.chkCustom3, e)
         End If
     End Sub
 
-    Private Sub c9dcd765ab37821cd09b39681fb1e4ac7_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c9dcd765ab37821cd09b39681fb1e4ac7.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseUpForDragCheckbox(Me.c9dcd765ab37821cd09b39681fb1e4ac7, e)
+    Private Sub chkCustom3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom3.MouseUp
+        If StartMouseDownForDragging = True Then
+            MouseUpForDragCheckbox(Me.chkCustom3, e)
         End If
     End Sub
 
-    Private Sub c9dcd765ab37821cd09b39681fb1e4ac7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c9dcd765ab37821cd09b39681fb1e4ac7.Click
+    Private Sub chkCustom3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustom3.Click
         On Error Resume Next
 
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Return
+        If blnCustomiseMode = False Then Return
 
         Dim strInput As String
-        strInput = InputBox("Please enter the new caption", "Customise", c9dcd765ab37821cd09b39681fb1e4ac7.Text)
+        strInput = InputBox("Please enter the new caption", "Customise", chkCustom3.Text)
         While Trim(strInput) = ""
-            strInput = InputBox("Please enter the new caption", "Customise", c9dcd765ab37821cd09b39681fb1e4ac7.Text)
+            strInput = InputBox("Please enter the new caption", "Customise", chkCustom3.Text)
         End While
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c9dcd765ab37821cd09b39681fb1e4ac7.Text = strInput.Substring(0, 15)
+            chkCustom3.Text = strInput.Substring(0, 15)
         Else
-            c9dcd765ab37821cd09b39681fb1e4ac7.Text = strInput
+            chkCustom3.Text = strInput
         End If
     End Sub
 
-    Private Sub c20914606527e5a49614f0ec7a18fe134_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c20914606527e5a49614f0ec7a18fe134.MouseDown
+    Private Sub chkCustom2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom2.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            MouseDownForDragCheckbox(Me.c20914606527e5a49614f0ec7a18fe134, e)
+            MouseDownForDragCheckbox(Me.chkCustom2, e)
         End If
     End Sub
 
-    Private Sub c20914606527e5a49614f0ec7a18fe134_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c20914606527e5a49614f0ec7a18fe134.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseMoveForDragCheckbox(Me.c20914606527e5a49614f0ec7a18fe134, e)
+    Private Sub chkCustom2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom2.MouseMove
+        If StartMouseDownForDragging = True Then
+            MouseMoveForDragCheckbox(Me.chkCustom2, e)
         End If
     End Sub
 
-    Private Sub c20914606527e5a49614f0ec7a18fe134_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c20914606527e5a49614f0ec7a18fe134.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseUpForDragCheckbox(Me.c20914606527e5a49614f0ec7a18fe134, e)
+    Private Sub chkCustom2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom2.MouseUp
+        If StartMouseDownForDragging = True Then
+            MouseUpForDragCheckbox(Me.chkCustom2, e)
         End If
     End Sub
 
-    Private Sub c20914606527e5a49614f0ec7a18fe134_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c20914606527e5a49614f0ec7a18fe134.Click
+    Private Sub chkCustom2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustom2.Click
         On Error Resume Next
 
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Return
+        If blnCustomiseMode = False Then Return
 
         Dim strInput As String
-        strInput = InputBox("Please enter the new caption", "Customise", c20914606527e5a49614f0ec7a18fe134.Text)
+        strInput = InputBox("Please enter the new caption", "Customise", chkCustom2.Text)
         While Trim(strInput) = ""
-            strInput = InputBox("Please enter the new caption", "Customise", c20914606527e5a49614f0ec7a18fe134.Text)
+            strInput = InputBox("Please enter the new caption", "Customise", chkCustom2.Text)
         End While
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c20914606527e5a49614f0ec7a18fe134.Text = strInput.Substring(0, 15)
+            chkCustom2.Text = strInput.Substring(0, 15)
         Else
-            c20914606527e5a49614f0ec7a18fe134.Text = strInput
+            chkCustom2.Text = strInput
         End If
     End Sub
 
-    Private Sub c4147861afd466e1faf471cfa51f41ff1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c4147861afd466e1faf471cfa51f41ff1.MouseDown
+    Private Sub chkCustom1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            MouseDownForDragCheckbox(Me.c4147861afd466e1faf471cfa51f41ff1, e)
+            MouseDownForDragCheckbox(Me.chkCustom1, e)
         End If
     End Sub
 
-    Private Sub c4147861afd466e1faf471cfa51f41ff1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c4147861afd466e1faf471cfa51f41ff1.MouseMove
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseMoveForDragCheckbox(Me.c4147861afd466e1faf471cfa51f41ff1, e)
+    Private Sub chkCustom1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom1.MouseMove
+        If StartMouseDownForDragging = True Then
+            MouseMoveForDragCheckbox(Me.chkCustom1, e)
         End If
     End Sub
 
-    Private Sub c4147861afd466e1faf471cfa51f41ff1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles c4147861afd466e1faf471cfa51f41ff1.MouseUp
-        If c804f025ad64506d9bc4a1d77449ccfc5 = True Then
-            MouseUpForDragCheckbox(Me.c4147861afd466e1faf471cfa51f41ff1, e)
+    Private Sub chkCustom1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkCustom1.MouseUp
+        If StartMouseDownForDragging = True Then
+            MouseUpForDragCheckbox(Me.chkCustom1, e)
         End If
     End Sub
 
-    Private Sub c4147861afd466e1faf471cfa51f41ff1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles c4147861afd466e1faf471cfa51f41ff1.Click
+    Private Sub chkCustom1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCustom1.Click
         On Error Resume Next
 
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Return
+        If blnCustomiseMode = False Then Return
 
         Dim strInput As String
-        strInput = InputBox("Please enter the new caption", "Customise", c4147861afd466e1faf471cfa51f41ff1.Text)
+        strInput = InputBox("Please enter the new caption", "Customise", chkCustom1.Text)
         While Trim(strInput) = ""
-            strInput = InputBox("Please enter the new caption", "Customise", c4147861afd466e1faf471cfa51f41ff1.Text)
+            strInput = InputBox("Please enter the new caption", "Customise", chkCustom1.Text)
         End While
         strInput = Trim(strInput)
 
         If Len(strInput) > 15 Then
-            c4147861afd466e1faf471cfa51f41ff1.Text = strInput.Substring(0, 15)
+            chkCustom1.Text = strInput.Substring(0, 15)
         Else
-            c4147861afd466e1faf471cfa51f41ff1.Text = strInput
+            chkCustom1.Text = strInput
         End If
     End Sub
 
@@ -321,16 +321,16 @@ Partial Public Class frmMain
     ''' nothing while customisation is off.
     ''' </summary>
     Public Sub MouseDownForDrag(ByRef PassedControl As Control, ByRef PassedControl2 As Control, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If Not c24e388efe130fc5d52e3bd9a67cddb8b = False Then
-            c804f025ad64506d9bc4a1d77449ccfc5 = True
+        If Not blnCustomiseMode = False Then
+            StartMouseDownForDragging = True
             ' Subtracting e.X keeps the grab point under the pointer, and subtracting the tab
             ' control and split container Lefts moves from form coordinates to the page. Example:
             ' pointer X 300, e.X 10, tab Left 5, split Left 200, PassedControl2 width 40 gives
             ' offset -10 - (5 + 200 - 40) = -175, so the new Left is 125.
-            c115912fc9ee1d3feac8156606fcacbbb = -e.X - (Me.c12b2b9323434a1de787efdd2c43c96a7.Left + Me.c9727b0fbfb7268918a8c583be2f6add2.Left - PassedControl2.Width)
+            lngDragOffsetX = -e.X - (Me.tabDragFields.Left + Me.SplitDragFields.Left - PassedControl2.Width)
             ' Same idea vertically, with the tab page Top also removed. Example: e.Y 4 and Tops 5,
             ' 30 and 20 give offset -59, so pointer Y 120 places the control at Top 61.
-            ca87ea23d5d3ac40ef63bd3920860d9dd = -e.Y - (Me.c12b2b9323434a1de787efdd2c43c96a7.Top + Me.c9727b0fbfb7268918a8c583be2f6add2.Top + Me.cff7f562f64cd3aca7cf0081747e92bfd.Top)
+            lngDragOffsetY = -e.Y - (Me.tabDragFields.Top + Me.SplitDragFields.Top + Me.tpDragFields.Top)
             Dim intClientSizeX As Integer ' Client space width to be used for cursor clipping rectangle  
             Dim intClientSizeY As Integer ' Client space height to be used for cursor clipping rectangle  
             Dim offsetFromTopLeftOfDraggedControlX As Integer
@@ -358,26 +358,26 @@ Partial Public Class frmMain
     ''' enforced.
     ''' </summary>
     Private Sub MouseUpForDrag(ByRef PassedControl As Control, ByRef PassedControl2 As Control, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
+        If blnCustomiseMode = False Then Exit Sub
         ' Example: page width 400 at Left 0 and control width 80. A Left above 320 is reset to
         ' 300, leaving a 20 px margin.
-        If PassedControl.Left > cff7f562f64cd3aca7cf0081747e92bfd.Width - PassedControl.Width Then
+        If PassedControl.Left > tpDragFields.Width - PassedControl.Width Then
             'Too far right, so move it back inside the page and keep the other control on its left
-            PassedControl.Left = cff7f562f64cd3aca7cf0081747e92bfd.Left + cff7f562f64cd3aca7cf0081747e92bfd.Width - PassedControl.Width - 20
+            PassedControl.Left = tpDragFields.Left + tpDragFields.Width - PassedControl.Width - 20
             ' Keeps the companion 5 px to the left of the moved control.
             PassedControl2.Left = PassedControl.Left - (PassedControl2.Width + 5)
         End If
         ' Example: page Top 0 and Height 300. Any Top above 250 is clamped to 250.
-        If PassedControl.Top > cff7f562f64cd3aca7cf0081747e92bfd.Top + cff7f562f64cd3aca7cf0081747e92bfd.Height - 50 Then
+        If PassedControl.Top > tpDragFields.Top + tpDragFields.Height - 50 Then
             'Too far down, so move it back up
-            PassedControl.Top = cff7f562f64cd3aca7cf0081747e92bfd.Top + cff7f562f64cd3aca7cf0081747e92bfd.Height - 50
+            PassedControl.Top = tpDragFields.Top + tpDragFields.Height - 50
             PassedControl2.Left = PassedControl.Left - (PassedControl2.Width + 5)
             ' Keeps the companion 3 px lower than the control, matching MouseMoveForDrag.
             PassedControl2.Top = PassedControl.Top + 3
         End If
         ' The flag and the clip are cleared only after clamping. Once the flag is False, the
         ' MouseMove handlers stop calling the reposition routine.
-        c804f025ad64506d9bc4a1d77449ccfc5 = False
+        StartMouseDownForDragging = False
         Cursor.Clip = Nothing
         PassedControl.Invalidate()
     End Sub
@@ -387,12 +387,12 @@ Partial Public Class frmMain
     ''' companion along.
     ''' </summary>
     Private Sub MouseMoveForDrag(ByRef PassedControl As Control, ByRef PassedControl2 As Control, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If c24e388efe130fc5d52e3bd9a67cddb8b = False Then Exit Sub
+        If blnCustomiseMode = False Then Exit Sub
         Dim mousePoint As Point
         mousePoint = New Point
         mousePoint = Me.PointToClient(MousePosition)
         ' CInt does not overflow here, because both offsets were built from Integer-sized values.
-        mousePoint.Offset(CInt(c115912fc9ee1d3feac8156606fcacbbb), CInt(ca87ea23d5d3ac40ef63bd3920860d9dd))
+        mousePoint.Offset(CInt(lngDragOffsetX), CInt(lngDragOffsetY))
         PassedControl.Location = mousePoint
         ' Example: control at (125, 61) with a companion 40 px wide puts the companion at (80,
         ' 64).

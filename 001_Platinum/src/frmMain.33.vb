@@ -48,8 +48,8 @@ Partial Class frmMain
 
     ''' <summary>
     ''' The fields that remember a selection index, and this one, send key presses to
-    ''' c21fb7c9f955f30497a96e825f49c8d08. Text and masked fields use
-    ''' c001caae6b087955ca646896e585c4149 instead. Keep that pairing when a field is added or its
+    ''' RestoreIndexOnEscape. Text and masked fields use
+    ''' RestoreTextOnEscape instead. Keep that pairing when a field is added or its
     ''' type is changed, since the two helpers are called for different kinds of field.
     ''' </summary>
     Private Sub c459752403525cabc66a3dc7f8ce978fa(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cc0c478f3b075f9330156646f5c097397.KeyDown

@@ -2678,16 +2678,16 @@ Partial Class frmMain
         Me.btnReportAssistant = New DevExpress.XtraBars.BarButtonItem With {.Name = "btnReportAssistant", .Caption = "Report Assistant"}
         Me.ReportAssistant_chkOption = New CheckBox With {.Name = "ReportAssistant_chkOption", .Text = "Report Assistant chk Option"}
         ' frmMain.13.vb
-        Me.c9727b0fbfb7268918a8c583be2f6add2 = New SplitContainer With {.Name = "c9727b0fbfb7268918a8c583be2f6add2"}
-        Me.c12b2b9323434a1de787efdd2c43c96a7 = New TabControl With {.Name = "c12b2b9323434a1de787efdd2c43c96a7"}
-        Me.cff7f562f64cd3aca7cf0081747e92bfd = New TabPage With {.Name = "cff7f562f64cd3aca7cf0081747e92bfd", .AutoScroll = True}
-        Me.c4147861afd466e1faf471cfa51f41ff1 = New CheckBox With {.Name = "c4147861afd466e1faf471cfa51f41ff1"}
-        Me.c20914606527e5a49614f0ec7a18fe134 = New CheckBox With {.Name = "c20914606527e5a49614f0ec7a18fe134"}
-        Me.c9dcd765ab37821cd09b39681fb1e4ac7 = New CheckBox With {.Name = "c9dcd765ab37821cd09b39681fb1e4ac7"}
-        Me.c7c1a98329c09b1f9797bc46c0e715763 = New CheckBox With {.Name = "c7c1a98329c09b1f9797bc46c0e715763"}
-        Me.c400287fc0ea8e16e5cd6f70def2bc013 = New CheckBox With {.Name = "c400287fc0ea8e16e5cd6f70def2bc013"}
-        Me.c8ee7ae18bd1f26972cacf1055c28ec79 = New CheckBox With {.Name = "c8ee7ae18bd1f26972cacf1055c28ec79"}
-        Me.cfc8660f5671f501100be43f0531aa584 = New CheckBox With {.Name = "cfc8660f5671f501100be43f0531aa584"}
+        Me.SplitDragFields = New SplitContainer With {.Name = "SplitDragFields"}
+        Me.tabDragFields = New TabControl With {.Name = "tabDragFields"}
+        Me.tpDragFields = New TabPage With {.Name = "tpDragFields", .AutoScroll = True}
+        Me.chkCustom1 = New CheckBox With {.Name = "chkCustom1"}
+        Me.chkCustom2 = New CheckBox With {.Name = "chkCustom2"}
+        Me.chkCustom3 = New CheckBox With {.Name = "chkCustom3"}
+        Me.chkCustom4 = New CheckBox With {.Name = "chkCustom4"}
+        Me.chkCustom5 = New CheckBox With {.Name = "chkCustom5"}
+        Me.chkCustom6 = New CheckBox With {.Name = "chkCustom6"}
+        Me.chkCustom7 = New CheckBox With {.Name = "chkCustom7"}
         Me.c30af3a26eb036ffcc5be90b0e876a1ca = New CheckBox With {.Name = "c30af3a26eb036ffcc5be90b0e876a1ca"}
         ' frmMain.14.Designer.vb
         Me.barSubMemberPaymentDialog = New DevExpress.XtraBars.BarSubItem With {.Name = "barSubMemberPaymentDialog", .Caption = "Sub Member Payment Dialog"}
@@ -2774,9 +2774,9 @@ Partial Class frmMain
         ' frmMain.16.vb
         Me.btnDefaultValues = New Button With {.Name = "btnDefaultValues", .Text = "Default Values"}
         ' frmMain.17.vb
-        Me.c867c3009586439e3b1033766cd9179b9 = New ComboBox With {.Name = "c867c3009586439e3b1033766cd9179b9"}
-        Me.c9ff7c6afe38fbbb0e384d941bfc88ff5 = New ComboBox With {.Name = "c9ff7c6afe38fbbb0e384d941bfc88ff5"}
-        Me.c0d3a88826dbcf5bcf47779b9899e407a = New ContextMenuStrip(Me.components) With {.Name = "c0d3a88826dbcf5bcf47779b9899e407a"}
+        Me.cboComboMenu1 = New ComboBox With {.Name = "cboComboMenu1"}
+        Me.cboComboMenu2 = New ComboBox With {.Name = "cboComboMenu2"}
+        Me.cmsComboMenu = New ContextMenuStrip(Me.components) With {.Name = "cmsComboMenu"}
         ' frmMain.25.vb
         Me.cboDBList = New ComboBox With {.Name = "cboDBList"}
         ' frmMain.29.vb
