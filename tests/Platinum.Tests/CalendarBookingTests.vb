@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Windows.Forms
 Imports DevExpress.XtraScheduler
 
-' Calendar jobs A2-A9 from the main window as the program starts: booking on a double-click, quick booking on the
+' Calendar jobs from the main window as the program starts: booking on a double-click, quick booking on the
 ' clicked doctor, status, move and delete shown at once, and the chosen view kept for the next start.
 Public Class CalendarBookingTests
     Implements IClassFixture(Of SqlServerFixture)

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraScheduler
 Imports A.Basic_Validation_Module
 
-' Calendar jobs A2, A4, A5, A6, A8 and A10 as the main window's menus and the forms run them.
+' Calendar jobs as the main window's menus and the forms run them.
 Public Class CalendarMoreTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Clinical record jobs (issue 25) from their controls in the main window, for a picked patient, on data typed into the program's forms.
+' Clinical record jobs from their controls in the main window, for a picked patient, on data typed into the program's forms.
 Public Class ClinicalJobTests
     Implements IClassFixture(Of SqlServerFixture)
 

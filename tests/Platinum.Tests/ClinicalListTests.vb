@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Clinical lists (issue 34) from their controls in the main window, two patients picked in turn: the treatment
+' Clinical lists from their controls in the main window, two patients picked in turn: the treatment
 ' plan's pick lists and saved sheets, the latest height/weight and vitals, the alert list's names, the Add Diagnosis title.
 Public Class ClinicalListTests
     Implements IClassFixture(Of SqlServerFixture)

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Clinical jobs (E2, E5-E8, E10-E14) through frmMain's menus and the forms they open, on the SQL Server stand-in.
+' Clinical jobs through frmMain's menus and the forms they open, on the SQL Server stand-in.
 Public Class ClinicalTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports System.Data.SqlClient
 
-' The document and mail jobs of issue 26 (F1, F4, F6, F7, F8, F9, G1, G2, G5, G7) from frmMain's controls on the SQL Server stand-in.
+' The document and mail jobs from frmMain's controls on the SQL Server stand-in.
 Public Class DocumentMailJobTests
     Implements IClassFixture(Of SqlServerFixture)
 

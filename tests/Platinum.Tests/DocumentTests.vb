@@ -2,7 +2,7 @@ Imports System.IO
 Imports A.modGeneral
 Imports A.Basic_Validation_Module
 
-' Scanned documents (F2, F3, F5; F1 in DocumentMailJobTests) through their forms on the SQL Server stand-in: files under the images path, rows in Images.
+' Scanned documents through their forms on the SQL Server stand-in: files under the images path, rows in Images.
 Public Class DocumentTests
     Implements IClassFixture(Of SqlServerFixture)
 

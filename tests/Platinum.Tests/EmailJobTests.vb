@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Threading.Tasks
 
-' The e-mail jobs (G1, G2) through frmEmail and frmPatientEmailReminders on the SQL Server stand-in.
+' The e-mail jobs through frmEmail and frmPatientEmailReminders on the SQL Server stand-in.
 Public Class EmailJobTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -1,4 +1,4 @@
-' The zip code table (I4) through frmZipCodes on the SQL Server stand-in.
+' The zip code table through frmZipCodes on the SQL Server stand-in.
 Public Class MaintenanceJobTests
     Implements IClassFixture(Of SqlServerFixture)
 

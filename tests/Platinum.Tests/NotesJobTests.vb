@@ -1,7 +1,7 @@
 Imports System.IO
 Imports A.Basic_Validation_Module
 
-' Patient notes (E9) through frmNotesBasic on the SQL Server stand-in: the note is an RTF file in the patient's folder.
+' Patient notes through frmNotesBasic on the SQL Server stand-in: the note is an RTF file in the patient's folder.
 Public Class NotesJobTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -5,7 +5,7 @@ Imports System.Net.Sockets
 Imports System.Windows.Forms
 
 ' Options kept, the start's update check against the update page stand-in, the housekeeping backup
-' and the users' duplicate logins (issue 35), each from its control in frmMain on a fresh database.
+' and the users' duplicate logins, each from its control in frmMain on a fresh database.
 Public Class OptionsStartTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Patient jobs (B1, B6, E3, E4) through frmMain's own pick list, buttons and menus on the SQL Server stand-in.
+' Patient jobs through frmMain's own pick list, buttons and menus on the SQL Server stand-in.
 Public Class PatientEntryTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Patients and insurance (issue 33): the Extended tab's insurers, the mailing address, patient numbers,
+' Patients and insurance: the Extended tab's insurers, the mailing address, patient numbers,
 ' the insurers' refresh after a company save and the referring provider's pick, from frmMain's controls.
 Public Class PatientInsuranceTests
     Implements IClassFixture(Of SqlServerFixture)

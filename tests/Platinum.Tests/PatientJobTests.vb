@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Patient and insurance jobs (B1-B8, D1, D2) from frmMain's own controls on the SQL Server stand-in.
+' Patient and insurance jobs from frmMain's own controls on the SQL Server stand-in.
 Public Class PatientJobTests
     Implements IClassFixture(Of SqlServerFixture)
 

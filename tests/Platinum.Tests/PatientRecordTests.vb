@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports A.Basic_Validation_Module
 
-' Patient record jobs (B2, B9, C6) through the program's own forms on the SQL Server stand-in.
+' Patient record jobs through the program's own forms on the SQL Server stand-in.
 Public Class PatientRecordTests
     Implements IClassFixture(Of SqlServerFixture)
 

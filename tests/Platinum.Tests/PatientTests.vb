@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
 
-' Patient jobs run through the program's own forms against the SQL Server stand-in: the quick add (B4) from frmMain's Add Patient.
+' Patient jobs run through the program's own forms against the SQL Server stand-in: the quick add from frmMain's Add Patient.
 Public Class PatientTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -1,4 +1,4 @@
-' Reports opened from frmMain's report menus on frmReports (H2, H4), the report selector (H12) and the
+' Reports opened from frmMain's report menus on frmReports, the report selector and the
 ' patient import (J1), over the SQL Server stand-in.
 Public Class ReportAndImportTests
     Implements IClassFixture(Of SqlServerFixture)

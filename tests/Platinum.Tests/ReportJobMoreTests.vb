@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' Reports frmMain's report menus and patient buttons open (H2, H5, H7-H10, H12, report days and month, A17), over
+' Reports frmMain's report menus and patient buttons open (report days and month among them), over
 ' rows of the SQL Server stand-in.
 Public Class ReportJobMoreTests
     Implements IClassFixture(Of SqlServerFixture)

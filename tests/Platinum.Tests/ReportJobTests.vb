@@ -1,6 +1,6 @@
 Imports Microsoft.Reporting.WinForms
 
-' The Data Center (H11) through frmDataCenter on the SQL Server stand-in.
+' The Data Center through frmDataCenter on the SQL Server stand-in.
 Public Class ReportJobTests
     Implements IClassFixture(Of SqlServerFixture)
 

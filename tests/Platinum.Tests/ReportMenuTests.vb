@@ -1,4 +1,4 @@
-' The reports frmMain's report menu opens on frmReports (H3, H6), over rows of the SQL Server stand-in.
+' The reports frmMain's report menu opens on frmReports, over rows of the SQL Server stand-in.
 Public Class ReportMenuTests
     Implements IClassFixture(Of SqlServerFixture)
 

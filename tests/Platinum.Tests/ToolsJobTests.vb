@@ -4,7 +4,7 @@ Imports System.Threading.Tasks
 Imports System.Windows.Forms
 
 ' Providers, users, options, patient numbers, categories, clock, update check, import, export,
-' teeth table and activation (issue 28), each started from its control in frmMain on the stand-in.
+' teeth table and activation, each started from its control in frmMain on the stand-in.
 Public Class ToolsJobTests
     Implements IClassFixture(Of SqlServerFixture)
 

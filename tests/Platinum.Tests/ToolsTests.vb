@@ -1,4 +1,4 @@
-' Tools jobs (G4, G5, I3, I5, I9) through the program's own menus and forms on the SQL Server stand-in.
+' Tools jobs through the program's own menus and forms on the SQL Server stand-in.
 Public Class ToolsTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
-' Users (Tools > Users in frmMain): its fields take the clicks a user makes, the expired-password warning (issue 43), a user deactivated from the users grid on screen (issues 48, 51), on a fresh database.
+' Users (Tools > Users in frmMain): its fields take the clicks a user makes, the expired-password warning, a user deactivated from the users grid on screen, on a fresh database.
 Public Class UsersFormTests
     Implements IClassFixture(Of SqlServerFixture)
 

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Users (Tools > Users in frmMain) opening: the user-group list and the password-expiry check (issue 40), on a fresh database.
+' Users (Tools > Users in frmMain) opening: the user-group list and the password-expiry check, on a fresh database.
 Public Class UsersGroupTests
     Implements IClassFixture(Of SqlServerFixture)
 

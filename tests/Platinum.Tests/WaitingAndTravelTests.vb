@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraScheduler
 Imports A.Basic_Validation_Module
 
-' Calendar jobs A12-A16 and G3: transportation and travel from the appointment form, the waiting list (filled, added to
+' Calendar jobs: transportation and travel from the appointment form, the waiting list (filled, added to
 ' from the main window, booked from) and the reminder call list, on the SQL Server stand-in.
 Public Class WaitingAndTravelTests
     Implements IClassFixture(Of SqlServerFixture)
