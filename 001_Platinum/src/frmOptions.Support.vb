@@ -319,7 +319,7 @@ End Class
 Namespace Global.A
 Partial Module c1a5f6184e573d28d1024ab8c9e47e98c
     ''' <summary>The name the stored-value conversion of frmOptions gives in its messages and audit: the program's.</summary>
-    Public ReadOnly Property c2d7462517119a19ab366d48dac5a15d0 As String
+    Public ReadOnly Property ProgramName As String
         Get
             Return applicationName
         End Get
