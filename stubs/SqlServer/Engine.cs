@@ -1,5 +1,5 @@
 // Stand-in for SQL Server: one SQLite file per database, a new one made from the T-SQL schema in
-// 001_Platinum/db; runs batches and stored procedures (kept from the schema's CREATE PROCEDUREs).
+// Platinum/db; runs batches and stored procedures (kept from the schema's CREATE PROCEDUREs).
 using System.Globalization;
 using System.Text.RegularExpressions;
 using Microsoft.Data.Sqlite;
