@@ -52,7 +52,7 @@ Partial Class frmMain
         Loop
         ' The blank check runs on the raw text, before cleaning, so the loop does not see anything
         ' that cleaning removes.
-        b = CStr(modGeneral.CleanInput(b))
+        b = modGeneral.CleanInput(b)
         ' Text of 16 or more characters keeps only its first 15. Text of up to 15 characters is
         ' kept whole, so a 20-character entry becomes 15 characters and a 15-character entry stays
         ' 15.
@@ -97,7 +97,7 @@ Partial Class frmMain
         Do While Trim(b) = ""
             b = InputBox("", "", Label4.Text)
         Loop
-        b = CStr(modGeneral.CleanInput(b))
+        b = modGeneral.CleanInput(b)
         If Len(b) > 15 Then
             Label4.Text = b.Substring(0, 15)
         Else
@@ -133,7 +133,7 @@ Partial Class frmMain
         Do While Trim(b) = ""
             b = InputBox("", "", Label5.Text)
         Loop
-        b = CStr(modGeneral.CleanInput(b))
+        b = modGeneral.CleanInput(b)
         If Len(b) > 15 Then
             Label5.Text = b.Substring(0, 15)
         Else
@@ -169,7 +169,7 @@ Partial Class frmMain
         Do While Trim(b) = ""
             b = InputBox("", "", Label6.Text)
         Loop
-        b = CStr(modGeneral.CleanInput(b))
+        b = modGeneral.CleanInput(b)
         If Len(b) > 15 Then
             Label6.Text = b.Substring(0, 15)
         Else
@@ -213,7 +213,7 @@ Partial Class frmMain
         Do While Trim(b) = ""
             b = InputBox("", "", CheckBox1.Text)
         Loop
-        b = CStr(modGeneral.CleanInput(b))
+        b = modGeneral.CleanInput(b)
         If Len(b) > 15 Then
             CheckBox1.Text = b.Substring(0, 15)
         Else
@@ -248,7 +248,7 @@ Partial Class frmMain
         Do While Trim(b) = ""
             b = InputBox("", "", CheckBox2.Text)
         Loop
-        b = CStr(modGeneral.CleanInput(b))
+        b = modGeneral.CleanInput(b)
         If Len(b) > 15 Then
             CheckBox2.Text = b.Substring(0, 15)
         Else
@@ -283,7 +283,7 @@ Partial Class frmMain
         Do While Trim(b) = ""
             b = InputBox("", "", CheckBox3.Text)
         Loop
-        b = CStr(modGeneral.CleanInput(b))
+        b = modGeneral.CleanInput(b)
         If Len(b) > 15 Then
             CheckBox3.Text = b.Substring(0, 15)
         Else

@@ -453,7 +453,7 @@ Partial Public Class frmTreatmentPlan
         Dim col As Integer = gridTreatment.CurrentCellAddress.X
         Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbGroup.Text)
+        gridTreatment.Rows(row).Cells(col).Value = cmbGroup.Text
 
     End Sub
 
@@ -488,7 +488,7 @@ Partial Public Class frmTreatmentPlan
         Dim col As Integer = gridTreatment.CurrentCellAddress.X
         Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbTreatment.Text)
+        gridTreatment.Rows(row).Cells(col).Value = cmbTreatment.Text
 
     End Sub
 
@@ -501,7 +501,7 @@ Partial Public Class frmTreatmentPlan
         Dim col As Integer = gridTreatment.CurrentCellAddress.X
         Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbDosage.Text)
+        gridTreatment.Rows(row).Cells(col).Value = cmbDosage.Text
 
     End Sub
 
@@ -513,7 +513,7 @@ Partial Public Class frmTreatmentPlan
         Dim col As Integer = gridTreatment.CurrentCellAddress.X
         Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbDuration.Text)
+        gridTreatment.Rows(row).Cells(col).Value = cmbDuration.Text
 
     End Sub
 
@@ -525,7 +525,7 @@ Partial Public Class frmTreatmentPlan
         Dim col As Integer = gridTreatment.CurrentCellAddress.X
         Dim row As Integer = gridTreatment.CurrentCellAddress.Y
 
-        gridTreatment.Rows(row).Cells(col).Value = CStr(cmbFrequency.Text)
+        gridTreatment.Rows(row).Cells(col).Value = cmbFrequency.Text
 
     End Sub
 
