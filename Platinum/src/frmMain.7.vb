@@ -321,7 +321,7 @@ Partial Public Class frmMain
             dr = cmdSQL.ExecuteReader()
             Do While dr.Read()
                 strProvName = ""
-                If Not dr.IsDBNull(0) Then
+                If Not dr.IsDBNull(1) Then
                     strProvName = strProvName & dr.GetString(1)
                     ' Padding the name to 25 characters lines up the price text after it.
                     strProvName = strProvName.PadRight(25)

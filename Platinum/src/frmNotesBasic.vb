@@ -77,7 +77,7 @@ Partial Public Class frmNotesBasic
 
                 While dr.Read()
 
-                    If Not dr.IsDBNull(0) Then
+                    If Not dr.IsDBNull(1) Then
                         strName = "" & dr.GetString(1)
                         lstNotes.Items.Add(strName)
                     End If
@@ -313,7 +313,7 @@ Partial Public Class frmNotesBasic
             dr = command.ExecuteReader()
             PatientName = ""
             If dr.Read Then
-                If Not dr.IsDBNull(0) Then
+                If Not dr.IsDBNull(1) Then
                     PatientName = "" & dr.GetString(1)
                 End If
             End If

@@ -343,10 +343,9 @@ Partial Public Class frmScanDocs
             dr = X.ExecuteReader
             While dr.Read()
                 Dim strPName As String = ""
-                If Not dr.IsDBNull(0) Then
+                If Not dr.IsDBNull(1) Then
                     strPName = "" & dr.GetString(1)
-                    ' The name is padded to 25 characters so the column 2 text lines up. Column 1
-                    ' must not be null when column 0 is set.
+                    ' The name is padded to 25 characters so the column 2 text lines up.
                     strPName = strPName.PadRight(25)
                     If Not dr.IsDBNull(2) Then
                         Try

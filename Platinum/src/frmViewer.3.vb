@@ -50,7 +50,7 @@ Partial Public Class frmViewer
             While SqlDataReader.Read()
                 Dim DropDownItem As String = ""
 
-                If Not SqlDataReader.IsDBNull(0) Then
+                If Not SqlDataReader.IsDBNull(1) Then
                     DropDownItem = DropDownItem & SqlDataReader.GetString(1)
                     'Fill The Value inside the string with spaces to assure 
                     'that the dateSPA values will be displayed in the same location
