@@ -230,25 +230,18 @@ Public Class RptSchedulerDay
     ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
         DayViewTimeCells1.VisibleTime.Start = frmMain.SchedulerControl1.Views.WorkWeekView.VisibleTime.Start
         DayViewTimeCells1.VisibleTime.End = frmMain.SchedulerControl1.Views.WorkWeekView.VisibleTime.End
+
+        ' The time scale sets the row count. For example, 6:00 to 19:00 at 30 minutes gives 26
+        ' rows.
         DayViewTimeCells1.TimeScale = frmMain.SchedulerControl1.Views.WorkWeekView.TimeScale
     End Sub
 
     ''' <summary>
-    ''' Besides stamping the print time, this copies the visible hours and time scale from the
-    ''' scheduler form's work-week view, so the printed rows follow the screen rather than the
-    ''' designer values.
+    ''' Stamps the print time.
     ''' </summary>
     Private Sub lblDatePrinted_BeforePrint(ByVal sender As System.Object, _
     ByVal e As System.Drawing.Printing.PrintEventArgs) Handles lblDatePrinted.BeforePrint
         ' Joining Now to a string formats it with the current culture's date and time settings.
         lblDatePrinted.Text = "Printed: " & Now
-
-        'match printing time scale with screen control time scale.
-        DayViewTimeCells1.VisibleTime.Start = frmMain.SchedulerControl1.Views.WorkWeekView.VisibleTime.Start
-        DayViewTimeCells1.VisibleTime.End = frmMain.SchedulerControl1.Views.WorkWeekView.VisibleTime.End
-
-        ' The time scale sets the row count. For example, 6:00 to 19:00 at 30 minutes gives 26
-        ' rows.
-        DayViewTimeCells1.TimeScale = frmMain.SchedulerControl1.Views.WorkWeekView.TimeScale
     End Sub
 End Class
