@@ -199,8 +199,6 @@ Public Class frmSplash
             Me.Cursor = Cursors.Default
 
 
-        Catch ex As Exception
-            Throw
         Finally
             If gConnection.State <> ConnectionState.Closed Then gConnection.Close()
             Me.Cursor = Cursors.Default
@@ -230,8 +228,6 @@ Public Class frmSplash
             Me.Cursor = Cursors.Default
 
 
-        Catch ex As Exception
-            Throw
         Finally
             If gConnection.State <> ConnectionState.Closed Then gConnection.Close()
             Me.Cursor = Cursors.Default
