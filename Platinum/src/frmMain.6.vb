@@ -28,13 +28,6 @@ Partial Public Class frmMain
     Private WithEvents oSMTP As OSSMTP_Plus.SMTPSession
 
     ''' <summary>
-    ''' This has no Handles clause, so it runs only if a handler is attached to it with AddHandler.
-    ''' </summary>
-    Private Sub frmMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
-        End
-    End Sub
-
-    ''' <summary>
     ''' Ends the process at once with End, so no code after FormClosing gets a chance to run.
     ''' </summary>
     Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
