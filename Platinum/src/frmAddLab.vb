@@ -99,7 +99,7 @@ Public Class frmAddLab
                 query = "UPDATE dbo.ClientLabs SET LabId = @LabId, LabLocationId=@LabLocationId,  " & _
                 "LabDescription = @LabDescription, LabDateOrdered = @LabDateOrdered,   " & _
                 " LabDatePerformed = @LabDatePerformed, LabDateResultsRecieved=@LabDateResultsRecieved, " & _
-                " LabResults = @LabResults WHERE LabId = " & LabIdLookup
+                " LabResults = @LabResults WHERE ClientLabId = " & LabIdLookup
 
             End If
 

@@ -305,10 +305,10 @@ Partial Public Class frmAppointmentCustom
     End Sub
 
     Private Sub cboPhone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMainBrowse.Click
-        If cboPhone.Text <> "" Then
+        If cboPhone.Text <> "" AndAlso cboPhone.SelectedItem IsNot Nothing Then
             Dim sID As Integer
-            ' This handler runs on btnPhoneSearch.Click. It reads the patient ID from the selected
-            ' ComboboxItem, not from the typed text.
+            ' This handler runs on btnMainBrowse.Click. It reads the patient ID from the selected
+            ' ComboboxItem, not from the typed text, so typed text with no entry picked does nothing.
             sID = CType(cboPhone.SelectedItem, Combo_Item).Item_Value
 
             Dim oPatient As New clsAppointment

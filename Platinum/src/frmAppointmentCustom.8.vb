@@ -134,8 +134,8 @@ Partial Public Class frmAppointmentCustom
         cUpdateStartDate = dateStartDate.DateTime.Date & " " & timeStartTime.Time
         cUpdateEndDate = dateEndDate.DateTime.Date & " " & timeEndTime.Time
 
-        ' This is modal and returns only after the dialog closes.
-        Me.ShowDialog()
+        ' This is modal and returns only after the dialog closes; a form already shown stays as it is.
+        If Not Me.Visible Then Me.ShowDialog()
     End Sub
 #End Region
 

@@ -322,6 +322,7 @@ Partial Public Class frmImport
                     Dim iPatientMasterID As Object = cmd.ExecuteScalar
 
                     lTrans.Commit()
+                    lTrans = Nothing
 
                     ' The connection is closed after every committed row and reopened at the top
                     ' of the next iteration.
@@ -336,7 +337,8 @@ Partial Public Class frmImport
                 frmMain.cboPatients.SelectedIndex = 0
                 frmMain.FillComboBoxQuickClick()
             Catch ex As Exception
-                lTrans.Rollback()
+                ' Only a row's open transaction is rolled back; committed rows stay saved.
+                If lTrans IsNot Nothing Then lTrans.Rollback()
                 Me.Cursor = Cursors.Default
                 frmWait.Close()
                 CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")

@@ -353,10 +353,10 @@ Partial Public Class frmLocations
 
             mtbFaxNumber.Text = "" + fax
 
-            txtDefaultDuration.Text = "" +
+            txtDefaultDuration.Text = "" &
             dtLocations.Rows(0).Item("DefaultDuration")
 
-            txtSurchargePercent.Text = "" +
+            txtSurchargePercent.Text = "" &
             dtLocations.Rows(0).Item("SurchargePercent")
 
             txtTaxCode.Text = "" +

@@ -227,7 +227,7 @@ Partial Class frmLocations
         Me.txtPOSTCODE.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtPOSTCODE.Location = New System.Drawing.Point(97, 197)
         Me.txtPOSTCODE.Margin = New System.Windows.Forms.Padding(1)
-        Me.txtPOSTCODE.Mask = "LLL"
+        Me.txtPOSTCODE.Mask = ""
         Me.txtPOSTCODE.Name = "txtPOSTCODE"
         Me.txtPOSTCODE.Size = New System.Drawing.Size(97, 20)
         Me.txtPOSTCODE.TabIndex = 43

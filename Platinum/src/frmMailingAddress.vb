@@ -91,9 +91,10 @@ Public Class frmMailingAddress
         Dim i As Integer = CInt(txtPatientId.Text)
         Me.Cursor = Cursors.WaitCursor
 
-        silentSQLStr = "UPDATE Patient SET Address1 = '', Address2 = '', City = '', State = '', " + _
-                       "ZipCode = '', MailingAddress1= '', MailingAddress2 = " + _
-                       "'" + CStr(i)
+        ' The boxes go back to the mailing columns they were loaded from (frmMain's Mailing Addr button).
+        silentSQLStr = "UPDATE Patient SET MailingAddress1 = @Address1, MailingAddress2 = @Address2, MailingCity = @City, " + _
+                       "MailingState = @State, MailingZip = @ZipCode, Email2 = @MailingAddress1 " + _
+                       "WHERE PatientID = @PatientID"
         Dim command As SqlClient.SqlCommand
         Try
             If (gConnection.State = ConnectionState.Closed) Then
@@ -106,6 +107,7 @@ Public Class frmMailingAddress
             command.Parameters.AddWithValue("@State", RemoveInvalidChars(txtPatientState.Text))
             command.Parameters.AddWithValue("@ZipCode", RemoveInvalidChars(txtZipCode.Text))
             command.Parameters.AddWithValue("@MailingAddress1", RemoveInvalidChars(txtEmail.Text))
+            command.Parameters.AddWithValue("@PatientID", i)
 
             command.ExecuteScalar()
         Catch ex As Exception
@@ -117,8 +119,9 @@ Public Class frmMailingAddress
         End Try
         InsertAudit(sQuery, sAuditDescription, CLng(txtPatientId.Text))
         gConnection.Close()
-        ' The clinic selected on frmMain must be a Combo_Item, or the cast throws.
-        Dim MailId As Long = CLng(DirectCast(frmMain.cboClinic.SelectedItem, Combo_Item).Item_Value)
+        ' The clinic selected on frmMain, 0 while none is.
+        Dim MailId As Long = 0
+        If frmMain.cboClinic.SelectedItem IsNot Nothing Then MailId = CLng(DirectCast(frmMain.cboClinic.SelectedItem, Combo_Item).Item_Value)
         If GetSystemFlag(CInt(MailId)) > 0 Then
             frmMain.txtSilentMedCallSQL.Text = "Silent Meditech-Patient Field Update Triggered"
             frmMain.txtSilentMedCallSQL.ForeColor = Color.DarkBlue

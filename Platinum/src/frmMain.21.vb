@@ -42,15 +42,14 @@ Partial Public Class frmMain
     Friend WithEvents cboSex As System.Windows.Forms.ComboBox
 
     ''' <summary>
-    ''' Any unsaved changes are offered for refresh first, then the form is cleared whether the user
+    ''' Any unsaved changes are offered for saving first, then the form is cleared whether the user
     ''' answers Yes or No.
     ''' </summary>
     Private Sub mnuQuickClick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuickClick.Click
         If PatientDirty() Then
             If MsgBox("The patient information has been updated." + gs_AppName + "Would you like to save before adding a quick click patient?", MsgBoxStyle.YesNo, gs_AppName + "System Tracker") = MsgBoxResult.Yes Then
-                ' Yes runs the same name check and list refresh as the refresh menu item before
-                ' the fields are cleared.
-                mnuRefreshQuickClick_Click(Me, e)
+                ' Yes saves the patient before the fields are cleared.
+                btnSaveChk_Click(Me, e)
             End If
         End If
         ClearState()

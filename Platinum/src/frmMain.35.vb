@@ -24,13 +24,15 @@ Partial Public Class frmMain
 
         LoadAllFiles()
 
-        ' End stops the whole application, not just this handler.
+        ' A read-only user or a locked calendar gets no editor, as below.
         If IsReadOnly() Then
-            End
+            e.Handled = True
+            Exit Sub
         End If
 
         If IsCalendarLocked() Then
-            End
+            e.Handled = True
+            Exit Sub
         End If
         ' The patient picked in cboPatients and the home phone on file for them are checked (clsAppointment
         ' reads it by the patient id). A phone still holding gPhoneInvalidText counts as empty.

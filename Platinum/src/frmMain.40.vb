@@ -197,7 +197,7 @@ Partial Public Class frmMain
                     End With
                 Else
                     With frmNotesBasic
-                        .RichEditControl1.LoadDocument(fileName, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
+                        .RichEditControl1.LoadDocument(fileName & foundFile, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
                     End With
                 End If
             End If

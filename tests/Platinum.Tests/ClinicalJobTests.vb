@@ -81,7 +81,7 @@ Public Class ClinicalJobTests
     End Sub
 
     <Fact>
-    Public Sub LabsAreAddedToThePickedPatientAndOneRemoved()
+    Public Sub LabsAreAddedToThePickedPatientOneRemovedAndOneEdited()
         Dim id = AddPatient("Lee", "Bo")
         Dim main = MainWithPatient(id)
         main.mnuLabTypes.PerformClick()
@@ -108,9 +108,17 @@ Public Class ClinicalJobTests
         Assert.Equal({"Fasting", "Follow-up"}, CType(main.gcLabs.DataSource, DataTable).Select("", "TestLink").Select(Function(r) r("TestLink")))
         main.gvLabs.FocusedRowHandle = CType(main.gcLabs.DataSource, DataTable).Rows.IndexOf(CType(main.gcLabs.DataSource, DataTable).Select("TestLink = 'Fasting'")(0))
         Answered(Sub() main.btnDeleteLab.PerformClick(), "Yes")
-        main.Hide()
         Assert.Equal({"Follow-up"}, CType(main.gcLabs.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("TestLink")))
+        ' The lab left is edited: only its own row changes, not the other labs of its type.
+        main.gvLabs.FocusedRowHandle = 0
+        Answered(Sub() main.btnEditLab.PerformClick()) ' the form's load of the lab is a hidden look-up
+        Dim edit = Global.Platinum.My.MyProject.Forms.frmAddLab
+        edit.cboLabType.SelectedIndex = 1 : edit.cboLabLocation.SelectedIndex = 1
+        edit.txtLabDescription.Text = "Follow-up visit"
+        Answered(Sub() edit.btnUpdate.PerformClick())
+        main.Hide()
         Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM ClientLabs WHERE PatientId = @p0 AND LabId IS NOT NULL", id)))
+        Assert.Equal("Fasting|Follow-up visit", Sql("SELECT group_concat(LabDescription, '|') FROM (SELECT LabDescription FROM ClientLabs WHERE PatientId = @p0 ORDER BY ClientLabId)", id))
     End Sub
 
     <Fact>

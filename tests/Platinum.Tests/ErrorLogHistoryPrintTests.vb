@@ -11,20 +11,19 @@ Public Class ErrorLogHistoryPrintTests
         If CInt(Sql("SELECT COUNT(*) FROM Locations")) = 0 Then Sql("INSERT INTO Locations (Name, ClinicID) VALUES ('North Clinic', 0)")
     End Sub
 
-    ' The patient's mailing address (the patient tab's button) saved as it opens: the captions of the boxes the save shows.
-    Private Shared Function MailingAddressSaveBoxes(patientId As Integer) As List(Of String)
-        Dim main = MainWithPatient(patientId)
-        Answered(Sub() main.Show())
-        Answered(Sub() main.btnMailingAddr.PerformClick())
-        main.Hide()
-        Dim f = Global.Platinum.My.MyProject.Forms.frmMailingAddress
-        MailingAddressSaveBoxes = Answered(Sub() f.btnUpdate.PerformClick())
+    ' A new user typed into Users (the main window's Tools) and saved: the captions of the boxes the save shows.
+    Private Shared Function UserSaveBoxes(loginName As String) As List(Of String)
+        Answered(Sub() MainWithPatient().bbUsers.PerformClick())
+        Dim f = Global.Platinum.My.MyProject.Forms.frmUsers
+        f.txtUsername.Text = loginName : f.txtLoginName.Text = loginName
+        f.txtFirstname.Text = "Tom" : f.txtLastname.Text = "Baker" : f.txtMiddlename.Text = "T"
+        UserSaveBoxes = Answered(Sub() f.btnUpdate.PerformClick())
         f.Close()
     End Function
 
     <Fact>
     Public Sub ErrorOfAFailingSaveIsMailedInTheLogAtTheNextStart()
-        Assert.Equal({"Platinum Error"}, MailingAddressSaveBoxes(AddPatient("Baker", "Tom"))) ' its given SQL cannot run (README)
+        Assert.Equal({"Platinum Error"}, UserSaveBoxes("tbaker")) ' its name check's procedure is hidden (README)
         Assert.Contains(CStr(Sql("SELECT ErrorMessage FROM tblError64 ORDER BY ErrorID DESC")), File.ReadAllText("PlatinumErrorLog.txt"))
         ' The next start mails the log to the error mail server setting: a listener on this machine (SmtpTests').
         Dim listener As New TcpListener(Net.IPAddress.Loopback, 0)
@@ -51,7 +50,7 @@ Public Class ErrorLogHistoryPrintTests
         File.Delete("PlatinumErrorLog.txt")
         Directory.CreateDirectory("PlatinumErrorLog.txt") ' a folder of the log's name: the log can't be written
         Try
-            Assert.Equal({"Platinum Error"}, MailingAddressSaveBoxes(AddPatient("Dunn", "Al")))
+            Assert.Equal({"Platinum Error"}, UserSaveBoxes("adunn"))
         Finally
             Directory.Delete("PlatinumErrorLog.txt")
         End Try

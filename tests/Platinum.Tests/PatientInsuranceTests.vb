@@ -34,10 +34,9 @@ Public Class PatientInsuranceTests
     End Sub
 
     <Fact>
-    Public Sub MailingAddressButtonShowsThePatientsMailingAddress()
-        ' The mailing address form's own save is given SQL that cannot run (README): the address is put in the stand-in.
-        Dim id = CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone, MailingAddress1, MailingAddress2, MailingCity, MailingState, MailingZip, Email2) " &
-                          "VALUES ('Tom', 'Baker', '5551234567', 'PO Box 9', 'Unit 2', 'Salem', 'OR', '97301', 'tom@home.test'); SELECT SCOPE_IDENTITY()"))
+    Public Sub MailingAddressButtonShowsThePatientsMailingAddressAndUpdateSavesIt()
+        Dim id = CInt(Sql("INSERT INTO Patient (FirstName, LastName, HomePhone, Address1, MailingAddress1, MailingAddress2, MailingCity, MailingState, MailingZip, Email2) " &
+                          "VALUES ('Tom', 'Baker', '5551234567', '1 Main St', 'PO Box 9', 'Unit 2', 'Salem', 'OR', '97301', 'tom@home.test'); SELECT SCOPE_IDENTITY()"))
         Sql("INSERT INTO CityStateZip (ZipCode, State, City) VALUES ('97301', 'OR', 'Salem'), ('97301', 'OR', 'Keizer')") ' the zip table the form lists its cities from
         Dim main = MainWithPatient(id)
         Answered(Sub() main.Show())
@@ -45,10 +44,11 @@ Public Class PatientInsuranceTests
         main.Hide()
         Dim f = Global.Platinum.My.MyProject.Forms.frmMailingAddress
         Dim fields = String.Join("/", f.txtAddress1.Text, f.txtAddress2.Text, f.cboPatientCity.Text, f.txtPatientState.Text, f.txtZipCode.Text, f.txtEmail.Text)
-        Answered(Sub() f.Close(), "No")
+        f.txtAddress1.Text = "PO Box 10"
+        Answered(Sub() f.btnUpdate.PerformClick())
         Assert.Empty(shown)
         Assert.Equal("PO Box 9/Unit 2/Salem/OR/97301/tom@home.test", fields)
-        f.Close()
+        Assert.Equal("PO Box 10/Unit 2/Salem/1 Main St", Sql("SELECT MailingAddress1 + '/' + MailingAddress2 + '/' + MailingCity + '/' + Address1 FROM Patient WHERE PatientID = @p0", id))
     End Sub
 
     <Fact>

@@ -84,6 +84,18 @@ Public Class PatientJobTests
     End Sub
 
     <Fact>
+    Public Sub UnsavedPatientIsSavedWhenQuickClickAsksAndYesIsAnswered()
+        Dim main = MainWithPatient()
+        Answered(Sub() main.Show())
+        Answered(Sub() main.NewPatientToolStripMenuItem.PerformClick(), "No")
+        main.txtFirstName.Text = "Ned"
+        main.txtLastName.Text = "Hart"
+        Answered(Sub() Record.Exception(Sub() main.mnuQuickClick.PerformClick()), "Yes") ' the item list it resets next is filled by nothing (README)
+        main.Hide()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM tblPatientDetails WHERE Firstname = 'Ned' AND Lastname = 'Hart'")))
+    End Sub
+
+    <Fact>
     Public Sub PatientChangedMeanwhileShowsTheClashAndIsOverwrittenOnRequest()
         Dim id = AddPatient("Orr", "Eva")
         Dim main = MainWithPatient(id)
