@@ -13,12 +13,9 @@ Public Class ErrorLogHistoryPrintTests
 
     ' A new user typed into Users (the main window's Tools) and saved: the captions of the boxes the save shows.
     Private Shared Function UserSaveBoxes(loginName As String) As List(Of String)
-        Answered(Sub() MainWithPatient().bbUsers.PerformClick())
-        Dim f = Global.Platinum.My.MyProject.Forms.frmUsers
-        f.txtUsername.Text = loginName : f.txtLoginName.Text = loginName
-        f.txtFirstname.Text = "Tom" : f.txtLastname.Text = "Baker" : f.txtMiddlename.Text = "T"
-        UserSaveBoxes = Answered(Sub() f.btnUpdate.PerformClick())
-        f.Close()
+        Dim boxes As List(Of String) = Nothing
+        SavedUser(loginName, "Tom", "Baker", "T", False, boxes).Close()
+        Return boxes
     End Function
 
     <Fact>

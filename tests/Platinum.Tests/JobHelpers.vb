@@ -136,14 +136,15 @@ Friend Module JobHelpers
         Return opened
     End Function
 
-    ' A user saved through Users (Tools > Users in the main window): the window, left open, its users grid filled by the save.
-    Function SavedUser(loginName As String, firstName As String, lastName As String, middleName As String, active As Boolean) As Global.Platinum.frmUsers
+    ' A user saved through Users (Tools > Users in the main window): the window, left open, its users grid filled by the save
+    ' (the captions of the boxes the save shows in boxes).
+    Function SavedUser(loginName As String, firstName As String, lastName As String, middleName As String, active As Boolean, Optional ByRef boxes As List(Of String) = Nothing) As Global.Platinum.frmUsers
         Answered(Sub() MainWithPatient().bbUsers.PerformClick())
         Dim f = Global.Platinum.My.MyProject.Forms.frmUsers
         f.txtUsername.Text = loginName : f.txtLoginName.Text = loginName
         f.txtFirstname.Text = firstName : f.txtLastname.Text = lastName : f.txtMiddlename.Text = middleName
         If active Then f.chkStatus.Checked = True
-        Answered(Sub() f.btnUpdate.PerformClick())
+        boxes = Answered(Sub() f.btnUpdate.PerformClick())
         Return f
     End Function
 
