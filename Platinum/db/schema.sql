@@ -308,7 +308,8 @@ CREATE TABLE AppointmentCategories (
     DefaultCategory bit NOT NULL DEFAULT 0
 )
 GO
-INSERT INTO AppointmentCategories (Category) VALUES ('Appointment')
+-- Colours are opaque ARGB values (Color.ToArgb); -1 is white.
+INSERT INTO AppointmentCategories (Category, Color) VALUES ('Appointment', -1)
 GO
 CREATE PROCEDURE qsp_d_GetAppointmentCategory @Label int = NULL AS
 SELECT CategoryID, Category, Color, Duration, DefaultCategory FROM AppointmentCategories WHERE @Label IS NULL OR CategoryID = @Label ORDER BY CategoryID;

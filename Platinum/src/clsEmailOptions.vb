@@ -231,11 +231,11 @@ Public Class clsEmailOptions
 
                     End With
                 End If
-                dbRead.Close()
-                cmd = Nothing
-
-                gConnection.Close()
             End If
+            dbRead.Close()
+            cmd = Nothing
+
+            gConnection.Close()
         Catch ex As Exception
             ' On failure the connection is closed before logging, and the error is not rethrown.
             cmd = Nothing
@@ -293,11 +293,11 @@ Public Class clsEmailOptions
                     End With
 
                 End If
-                dbRead.Close()
-                cmd = Nothing
-
-                gConnection.Close()
             End If
+            dbRead.Close()
+            cmd = Nothing
+
+            gConnection.Close()
         Catch ex As Exception
             cmd = Nothing
             gConnection.Close()

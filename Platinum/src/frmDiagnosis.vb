@@ -193,9 +193,9 @@ Public Class frmDiagnosis
 
             gConnection.Close()
         Catch exSQL As Exception
-            ' For this error number the user is told to delete the existing allocation, and the
-            ' dialog stays open.
-            If Err.Number = 5 Then
+            ' When the server refuses a second allocation (duplicate key, error 2627) the user is
+            ' told to delete the existing one, and the dialog stays open.
+            If TypeOf exSQL Is SqlClient.SqlException AndAlso CType(exSQL, SqlClient.SqlException).Number = 2627 Then
                 Dim sTable As String = IIf(systemType = "Dental", "tracking", "tbl_activities")
                 Dim strMain As String = IIf(systemType = "Dental", "Activity", "Activity")
                 Dim errMsg As String = "Please delete allocated " & sTable & " before adding another activity of " & strMain

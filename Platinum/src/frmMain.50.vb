@@ -33,7 +33,7 @@ Partial Public Class frmMain
 
     Private Sub btnDeleteEstimate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteEstimate.Click
 
-        If (cboPatients.Text = "Select Patient") Then
+        If (cboPatients.Text = "Select Patient") Or cboPatients.SelectedItem Is Nothing Then
             Exit Sub
         End If
 

@@ -277,7 +277,7 @@ Partial Public Class frmNotesBasic
                 RichEditControl1.LoadDocument(strFilePath, DocumentFormat.Rtf)
             End If
 
-            isFormLoading = True
+            isFormLoading = False
             hasFormChanged = False
 
         Catch ex As Exception

@@ -172,7 +172,6 @@ Partial Public Class frmOptions
             ' written and the form is only refreshed.
             strWord = Strings.Right(strUpdateClause, 4)
             If strWord = PassChanged Then Me.Refresh() : Exit Sub
-            InsertAudit(strTableName, strCashierAudit, 0)
             ' Opened only when needed, because calling Open on a connection that is already open
             ' throws.
             If gConnection.State <> Data.ConnectionState.Open Then gConnection.Open()

@@ -44,7 +44,7 @@ Partial Public Class frmOptions
                 chkdrawmin02_20.Checked = dt.Rows(0)("drawmin02_20")
                 txtdrawinfo20.Text = dt.Rows(0)("drawinfo20")
                 chkdrawmin01_20.Checked = dt.Rows(0)("drawmin01_20")
-                cbagechild20.Text = dt.Rows(0)("agechild20")
+                cbagechild20.Text = "" & dt.Rows(0)("agechild20")
                 ' Any value other than "Type 2" falls back to Type 1.
                 Select Case dt.Rows(0)("drawtype20")
                     Case "Type 1"

@@ -106,9 +106,9 @@ Partial Public Class frmOptions
         txtAppointmentCategoryId.Text = CType(dgvCategories.Item(0, Row).Value, String)
         ' Availability
         txtName.Text = "" & dgvCategories.Item(1, Row).Value
-        ' The colour is read from the current cell. Only column 1 cells were given the category
-        ' colour during loading.
-        txtName.BackColor = dgvCategories.CurrentCell.Style.BackColor
+        ' The colour is read from the row's column 1 cell, the only one given the category colour
+        ' during loading.
+        txtName.BackColor = dgvCategories.Item(1, Row).Style.BackColor
         cboColor.Color = txtName.BackColor
 
         ' The duration text is split at a fixed position: the first five characters are treated as

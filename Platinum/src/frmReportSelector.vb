@@ -48,7 +48,7 @@ Public Class frmReportSelector
         FormAlreadyOpen(frmPatientEmailReminders, True)
 
         frmPatientEmailReminders.Show()
-        frmPatientEmailReminders.txtPatientId.Text = Now.Ticks.ToString()
+        frmPatientEmailReminders.txtPatientId.Text = iReportId.ToString()
 
         'Mantis 4216 Load the patient specific reminders
         Dim strReminder As String = "" & frmMain.ejAd.Text & ", " & _

@@ -13,6 +13,7 @@ Partial Public Class frmScanDocs
         Public Const msgNothingEnteredAbort As String = "Nothing was entered; nothing was added."
         Public Const msgTitleInputError As String = "Input Error"
         Public Const msgCategoryAdded As String = "Category added"
+        Public Const msgCategoryDeleted As String = "Category deleted"
         Public Const msgDeletePage As String = "Delete the page shown?"
         Public Const msgTitleConfirmation As String = "Confirm"
         Public Const msgSelectCategory As String = "Category"
@@ -206,7 +207,7 @@ Partial Public Class frmScanDocs
         End If
         Try
             Dim sqlQuery As String
-            sqlQuery = "INSERT INTO ImagesCategory (ImagesCategoryName) VALUES (@Category)"
+            sqlQuery = "DELETE FROM ImagesCategory WHERE ImagesCategoryName = @Category"
             Dim sqlCommand = New SqlCommand(sqlQuery, gConnection)
             sqlCommand.Parameters.AddWithValue("Category", myCategory)
             If gConnection.State = ConnectionState.Closed Then
@@ -214,8 +215,8 @@ Partial Public Class frmScanDocs
             End If
             sqlCommand.ExecuteNonQuery()
             gConnection.Close()
-            FillCategoryComboBox() 'Refreshes the Category combobox with new category
-            Dictionary.LogThis(Dictionary.msgCategoryAdded)
+            FillCategoryComboBox() 'Refreshes the Category combobox without the deleted category
+            Dictionary.LogThis(Dictionary.msgCategoryDeleted)
         Catch ex As Exception
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             gConnection.Close()

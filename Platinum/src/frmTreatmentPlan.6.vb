@@ -86,7 +86,7 @@ Partial Public Class frmTreatmentPlan
 
             SQL = "INSERT INTO Notes (Pman_table,Record,ToothNumb,Sequence, Date,Type_,TxProviders, " _
                   & "TxPt,Condition, Tx, Notes_) " _
-                  & "VALUES(@a,@b,@c,'',@d,@e,@f,@g,@h,@i,@j)"
+                  & "VALUES(@a,@b,@e,@f,@d,@c,@g,'',@h,@i,@j)"
 
             ' Each row is inserted in its own Try. A failed row shows an error and the loop moves
             ' on, and rows already inserted stay saved.

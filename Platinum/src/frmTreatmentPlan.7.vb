@@ -21,6 +21,7 @@ Partial Public Class frmTreatmentPlan
         Try
             query = "sp_DeletePlanName"
             Dim cmd As New SqlCommand(query, gConnection)
+            cmd.CommandType = CommandType.StoredProcedure
             cmd.Parameters.AddWithValue("@RecordID", recId)
             ' An already open connection is reused, then closed on both success and failure.
             If gConnection.State = ConnectionState.Closed Then

@@ -311,7 +311,7 @@ Partial Public Class frmUsers
             InsertAudit(functionName, UserText, myUserId)
 
             UpdateUserProvider(myUserId)
-            DeleteLocationsForUser(myUserId)
+            DeleteUserProviders(myUserId)
         End If
   
         gConnection.Close()

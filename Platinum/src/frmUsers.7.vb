@@ -312,7 +312,7 @@ Partial Public Class frmUsers
                 Exit Sub
             End Try
 
-            InsertAudit(action, msg2, provider)
+            InsertAudit(action, msg2, userid)
 
             ' The list is cleared and rebuilt so it reflects the stored procedure's change, and
             ' the first entry is then selected.

@@ -33,6 +33,7 @@ Partial Public Class frmViewer
 
             'Clear Combo
             cboPatient.Items.Clear()
+            RepositoryItemComboBox6.Items.Clear()
             DescSearchCombo.Properties.Items.Clear()
             ImagePatientLabel.Items.Clear()
 

@@ -49,13 +49,14 @@ Public Class ClinicalListTests
             ' The sheet's name is picked from its list; its saved rows are read through given SQL that cannot run (README).
             Assert.Equal({"Platinum Error"}, Answered(Sub() plan.cboPlanNames.Text = sheet))
             plan.btnNewPlan.PerformClick()
+            plan.gridNotes.Rows(0).Cells(0).Value = "14" : plan.gridNotes.Rows(0).Cells(1).Value = "2" : plan.gridNotes.Rows(0).Cells(3).Value = "Dr Kim"
             plan.gridNotes.Rows(0).Cells(6).Value = "Review in May"
             ' "Successfully Saved"; the list is read again and the name picked in it, whose rows are read as above.
             Assert.Equal({"Platinum", "Platinum Error"}, Answered(Sub() plan.btnSavePlan.PerformClick()))
             Assert.Equal(sheet, plan.cboPlanNames.Text)
             Assert.Contains(sheet, Listed(plan.cboPlanNames))
             Answered(Sub() plan.Close(), "No")
-            Assert.Equal(sheet, Sql("SELECT Record FROM Notes WHERE Pman_table = @p0", ids(k)))
+            Assert.Equal(sheet & "|14|2|Dr Kim|Review in May", Sql("SELECT Record + '|' + ToothNumb + '|' + CAST(Sequence AS nvarchar(10)) + '|' + TxProviders + '|' + Notes_ FROM Notes WHERE Pman_table = @p0", ids(k)))
         Next
     End Sub
 

@@ -27,6 +27,8 @@ Public Class NotesJobTests
         Assert.Equal("", f.RichEditControl1.Text)
         Answered(Sub() f.cboPatients.SelectedIndex = 0)
         Assert.Equal("Allergic to penicillin", f.RichEditControl1.Text.Trim())
+        Answered(Sub() f.cboPatients.SelectedIndex = 1) ' a loaded note does not hold the next pick back
+        Assert.Equal("", f.RichEditControl1.Text)
         f.Close()
         Directory.Delete(folder, True)
     End Sub

@@ -164,22 +164,30 @@ Public Class ReportJobMoreTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub ReportSelectorRowOpensItsReportForThePatientPicked()
-        Dim p = AddPatient("Reed", "Max")
-        ' The selector is modal: its header row is double-clicked while it shows.
+    ' The selector is modal: the row is double-clicked while it shows.
+    Private Shared Sub SelectorRowOpened(patientId As Integer, row As Integer)
         Dim clicker As New Timer With {.Interval = 200}
         AddHandler clicker.Tick, Sub()
                                      Dim selector = Application.OpenForms.OfType(Of Platinum.frmReportSelector).FirstOrDefault(Function(f) f.Visible)
                                      If selector Is Nothing Then Return
                                      clicker.Stop()
-                                     selector.dgvReports.CurrentCell = selector.dgvReports(0, 0)
-                                     GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(selector.dgvReports, {New DataGridViewCellEventArgs(0, 0)})
+                                     selector.dgvReports.CurrentCell = selector.dgvReports(0, row)
+                                     Answered(Sub() GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(selector.dgvReports, {New DataGridViewCellEventArgs(0, row)}))
                                      selector.Close()
                                  End Sub
         clicker.Start()
-        OnPatientTab(p, Sub(main) main.btnPatientReports.PerformClick())
+        OnPatientTab(patientId, Sub(main) main.btnPatientReports.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub ReportSelectorRowOpensItsReportForThePatientPicked()
+        Dim p = AddPatient("Reed", "Max")
+        SelectorRowOpened(p, 0) ' the header report
         Assert.Equal({"Max Reed"}, Names(Shown()))
+        SelectorRowOpened(p, 1) ' the e-mail reminders, kept under the patient's id
+        Dim reminders = Platinum.My.MyProject.Forms.frmPatientEmailReminders
+        Assert.Equal(CStr(p), reminders.txtPatientId.Text)
+        reminders.Close()
     End Sub
 
     <Fact>
