@@ -194,8 +194,8 @@ Partial Public Class frmNotesBasic
             hasFormChanged = True
 
         End If
-        ' The flag covers only the first content change after a load, so the change raised by
-        ' loading is not counted as an edit, and later typing is.
+        ' The flag covers only the first content change of a load (LoadNoteRTF clears it again at
+        ' its end), so that change is not counted as an edit, and later typing is.
         isFormLoading = False
 
     End Sub
