@@ -50,7 +50,7 @@ Public Class OptionsStartTests
         Dim grid = f.dgvCategories
         For Each column In {1, 0} ' its name, then its id
             grid.CurrentCell = grid(column, 0)
-            GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(column, 0)})
+            CalendarMoreTests.Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(column, 0))
             Assert.Equal("Appointment", f.txtName.Text)
             Assert.Equal(Drawing.Color.White.ToArgb(), f.cboColor.Color.ToArgb()) ' the shipped category's colour
         Next

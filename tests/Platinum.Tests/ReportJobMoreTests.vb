@@ -172,7 +172,7 @@ Public Class ReportJobMoreTests
                                      If selector Is Nothing Then Return
                                      clicker.Stop()
                                      selector.dgvReports.CurrentCell = selector.dgvReports(0, row)
-                                     Answered(Sub() GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(selector.dgvReports, {New DataGridViewCellEventArgs(0, row)}))
+                                     Answered(Sub() CalendarMoreTests.Raise(selector.dgvReports, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, row)))
                                      selector.Close()
                                  End Sub
         clicker.Start()
