@@ -94,7 +94,7 @@ Public Class frmAddPatientQuick
             cmdTemp.ExecuteScalar()
             cnTemp.Commit()
         Catch ex As Exception
-            cnTemp.Rollback()
+            If cnTemp IsNot Nothing Then cnTemp.Rollback()
             Cursor = Cursors.Default
             gConnection.Close()
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")

@@ -135,7 +135,7 @@ Public Class frmEmail
             ' True only when the id is found in Email_exclusions. That branch adds the next-day
             ' sentence and the looked-up email address.
             If CheckExemptions(PAId) Then
-                LocationEmail = GetLocationEmail(PAId)
+                LocationEmail = GetLocationEmail(Loc)
                 If includeresource Then
                     BodyText = "Dear " & PName & "," & vbCrLf & Emailbody & vbCrLf & vbCrLf & PAppt & "  " & Location & vbCrLf & vbCrLf & "Next Day Session as per your appointment with us . " & LocationEmail & "  " & Emailsignature & vbCrLf & vbCrLf & Emaildisclaimer
                 Else

@@ -239,7 +239,7 @@ Partial Public Class frmMain
                         Next
                     Case "S"
                         For i = 1 To 10
-                            boxname = "cSignedMD_" & i
+                            boxname = "cSM_" & i
                             For Each boxes As Control In Me.tabPgForms.Controls
                                 If boxes.Name = boxname Then
                                     If boxes.Visible = False Then

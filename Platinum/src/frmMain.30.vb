@@ -305,9 +305,8 @@ Partial Public Class frmMain
 
     Private Sub mtbExpiryDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mtbExpiryDate.Validating
         If Trim(mtbExpiryDate.Text) <> "" Then
-            ' The masked box reuses the ten-character numeric rule on its Text. Any character
-            ' IsNumeric rejects, such as a separator, makes the entry fail.
-            If Not (Len(mtbExpiryDate.Text) = 10) Or Not IsNumeric(mtbExpiryDate.Text) Then
+            ' The masked box takes a ten-character date, such as 31/12/2027.
+            If Not (Len(mtbExpiryDate.Text) = 10) Or Not IsDate(mtbExpiryDate.Text) Then
                 e.Cancel = True
                 mtbExpiryDate.SelectAll()
                 ep.SetError(mtbExpiryDate, strAlert.AlertBox(clsAlert.AlertEnum.InvalidInput))
@@ -321,9 +320,8 @@ Partial Public Class frmMain
 
     Private Sub dtpLTADecisionDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dtpLTADecisionDate.Validating
         If Trim(dtpLTADecisionDate.Text) <> "" Then
-            ' The date controls apply the same test to their Text, so only a ten-character string
-            ' that IsNumeric accepts passes. Blank text is still allowed.
-            If Not (Len(dtpLTADecisionDate.Text) = 10) Or Not IsNumeric(dtpLTADecisionDate.Text) Then
+            ' The date controls take a ten-character date in their Text. Blank text is still allowed.
+            If Not (Len(dtpLTADecisionDate.Text) = 10) Or Not IsDate(dtpLTADecisionDate.Text) Then
                 e.Cancel = True
                 dtpLTADecisionDate.SelectAll()
                 ep.SetError(dtpLTADecisionDate, strAlert.AlertBox(clsAlert.AlertEnum.InvalidInput))
@@ -338,7 +336,7 @@ Partial Public Class frmMain
 
     Private Sub dtpRegistrationDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dtpRegistrationDate.Validating
         If Trim(dtpRegistrationDate.Text) <> "" Then
-            If Not (Len(dtpRegistrationDate.Text) = 10) Or Not IsNumeric(dtpRegistrationDate.Text) Then
+            If Not (Len(dtpRegistrationDate.Text) = 10) Or Not IsDate(dtpRegistrationDate.Text) Then
                 e.Cancel = True
                 dtpRegistrationDate.SelectAll()
                 ep.SetError(dtpRegistrationDate, strAlert.AlertBox(clsAlert.AlertEnum.InvalidInput))
@@ -352,7 +350,7 @@ Partial Public Class frmMain
 
     Private Sub dtpIssueDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dtpIssueDate.Validating
         If Trim(dtpIssueDate.Text) <> "" Then
-            If Not (Len(dtpIssueDate.Text) = 10) Or Not IsNumeric(dtpIssueDate.Text) Then
+            If Not (Len(dtpIssueDate.Text) = 10) Or Not IsDate(dtpIssueDate.Text) Then
                 e.Cancel = True
                 dtpIssueDate.SelectAll()
                 ep.SetError(dtpIssueDate, strAlert.AlertBox(clsAlert.AlertEnum.InvalidInput))

@@ -240,10 +240,10 @@ Partial Public Class frmMain
     Private Sub barMaximizeAppointments_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbPatientSideBar.ItemClick
         Call LoadAllFiles()
         If IsReadOnly() Then
-            End
+            Exit Sub
         End If
         If IsCalendarLocked() Then
-            End
+            Exit Sub
         End If
 
         ' panelLeft stays hidden while its panels are switched and is shown again at the end.

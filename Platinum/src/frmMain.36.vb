@@ -130,6 +130,8 @@ Partial Public Class frmMain
         conn.bFullFetch = True
         schedDoctor.RefreshData()
 
+        'suspend updates while adding appointments
+        schedDoctor.BeginUpdate()
         Try
             With ComboUser
 
@@ -138,8 +140,6 @@ Partial Public Class frmMain
 
             End With
 
-            'suspend updates while adding appointments
-            schedDoctor.BeginUpdate()
             'bind only those doctors for this user
             'community records not doctor records
             'this versions does not user doctors but goes
@@ -155,13 +155,12 @@ Partial Public Class frmMain
             'load the checked communities for this view
             LoadScheduleEvents()
 
-            schedDoctor.EndUpdate()
-
-
         Catch ex As System.Exception
             gConnection.Close()
             CreateErrorEMailMessage(Me, "", ex.Message, True, "")
 
+        Finally
+            schedDoctor.EndUpdate()
         End Try
 
     End Sub

@@ -221,6 +221,8 @@ Partial Public Class frmMain
         On Error Resume Next
         Dim strStartTag, strEndTag, strEndPos, strStartPos, strOldCategory As String
         Dim strBody As String = GetAppointmentDescription()
+        ' A failed read leaves the stored description as it is.
+        If strBody Is Nothing Then Exit Sub
         strStartTag = rs.GetString("strCategoryStartTag")
         strEndTag = rs.GetString("strCategoryEndTag")
         ' InStr is 1-based and returns 0 when the tag is missing. Substring then throws,
@@ -272,14 +274,15 @@ Partial Public Class frmMain
             End If
             Dim cmdGetDescription As New SqlCommand(SQL, gConnection)
             cmdGetDescription.CommandType = CommandType.Text
-            ' Concatenating with "" turns a Nothing or DBNull result into an empty string. The
-            ' same empty string is returned when the read fails.
+            ' Concatenating with "" turns a Nothing or DBNull result into an empty string. Nothing
+            ' is returned when the read fails.
             strDescription = CStr("" & cmdGetDescription.ExecuteScalar())
             cmdGetDescription = Nothing
             gConnection.Close()
         Catch ex As Exception
             gConnection.Close()
             CreateErrorEMailMessage(Me, rs.GetString("strGetDescriptionFailed"), ex.Message, True, "")
+            strDescription = Nothing
         End Try
         Return strDescription
     End Function

@@ -193,7 +193,6 @@ Partial Public Class frmMain
                         doc = frmNotesBasic.RichEditControl1.Document
                         oSecond = doc.Sections(0)
 
-                        oSecond.EndUpdateHeader(oSubDoc)
                     End With
                 Else
                     With frmNotesBasic

@@ -198,7 +198,8 @@ Partial Public Class frmMain
 
     Private Sub barbtnPatientDiagnosisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbAddDiagnosis.ItemClick, btnAddDiagnosis.Click
         Dim Id As Long
-        ' The picked patient.
+        ' The picked patient; text typed that names no entry picks none.
+        If cboPatients.SelectedItem Is Nothing Then Exit Sub
         Id = CType(cboPatients.SelectedItem, Combo_Item).Item_Value
 
 

@@ -251,8 +251,6 @@ Partial Public Class frmMain
 
                 section.EndUpdateHeader(currentHeader)
 
-                frmNotesBasic.RichEditControl1.Document.Sections(0).EndUpdateHeader(currentHeader)
-
             Else
                 'Read and load the RichEditControl.
                 frmNotesBasic.RichEditControl1.LoadDocument(System.IO.Path.Combine(System.IO.Path.GetDirectoryName(strNotePath), strFile), DevExpress.XtraRichEdit.DocumentFormat.Rtf)

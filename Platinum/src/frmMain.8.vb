@@ -165,12 +165,11 @@ Partial Class frmMain
             modGlobal.intBusinessType = objOptions.BusinessType
             modGlobal.blnEnforcePatientTypeDurations = objOptions.EnforcePatientTypeDurations
             ' This overrides the resize setting above. Enforced durations always block resizing.
-            ' Otherwise resizing returns to Custom unless restriction 3 is active, so with
-            ' restriction 2 resizing ends up Custom.
+            ' Otherwise resizing returns to Custom unless restriction 2 or 3 is active.
             If modGlobal.blnEnforcePatientTypeDurations Then
                 modGlobal.blnAllowResizing = False
                 dayAppointmentView.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.None
-            ElseIf Not modGlobal.blnCustomRestriction Then
+            ElseIf objOptions.AppointmentRestriction <> 2 And Not modGlobal.blnCustomRestriction Then
                 modGlobal.blnAllowResizing = True
                 dayAppointmentView.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.Custom
             End If

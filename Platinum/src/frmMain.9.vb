@@ -148,13 +148,12 @@ Partial Public Class frmMain
 
 			'Set whether allowed to resize appointments
 			modGlobal.blnEnforcePatientTypeDurations = clsProgramOpt.EnforcePatientTypeDurations
-			' This runs after the AppointmentRestriction block and overrides its resize setting in
-			' every mode. Enforced type durations always turn resizing off, and otherwise resizing
-			' is always Custom, even under restriction 2.
+			' This runs after the AppointmentRestriction block. Enforced type durations always turn
+			' resizing off; otherwise resizing returns to Custom unless restriction 2 or 3 is active.
 			If modGlobal.blnEnforcePatientTypeDurations = True Then
 				modGlobal.blnAllowResizing = False
 				Me.cbScheduler.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.None
-			Else
+			ElseIf clsProgramOpt.AppointmentRestriction <> 2 And Not modGlobal.blnCustomRestriction Then
 				modGlobal.blnAllowResizing = True
 				Me.cbScheduler.OptionsCustomization.AllowAppointmentResize = UsedAppointmentType.Custom
 			End If

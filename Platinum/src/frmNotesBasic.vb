@@ -271,7 +271,6 @@ Partial Public Class frmNotesBasic
                 characterProperties1.UnderlineColor = Color.Black
                 subDoc.EndUpdateCharacters(characterProperties1)
                 sectionPage.EndUpdateHeader(subDoc)
-                RichEditControl1.Document.Sections(0).EndUpdateHeader(subDoc)
 
             Else
                 RichEditControl1.LoadDocument(strFilePath, DocumentFormat.Rtf)

@@ -98,15 +98,14 @@ Public Class frmPatientsForReports
         End Try
 
 
-        adoDataAdapter.Fill(adoDataSet, "t1")
-        ado_table = adoDataSet.Tables("t1")
-        adoDataAdapter.Dispose()
-
-        ' This closes the shared connection even if it was already open before this method ran.
-        gConnection.Close()
-
-
         Try
+            adoDataAdapter.Fill(adoDataSet, "t1")
+            ado_table = adoDataSet.Tables("t1")
+            adoDataAdapter.Dispose()
+
+            ' This closes the shared connection even if it was already open before this method ran.
+            gConnection.Close()
+
             frmMasterPatientList.grdPatientList.DataSource = ado_table
             frmMasterPatientList.Refresh()
 
@@ -118,7 +117,7 @@ Public Class frmPatientsForReports
 
 
         Catch ex As Exception
-
+            gConnection.Close()
             Dim Result As MsgBoxResult = MsgBox(ex.Message)
         End Try
 

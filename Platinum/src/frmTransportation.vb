@@ -5,7 +5,7 @@ Public Class frmTransportation
     End Sub
 
     Private Sub btnOK1_Click(sender As System.Object, e As System.EventArgs) Handles btnOK1.Click
-        If cboAddress.Text = "" Then
+        If cboAddress.Text = "" Or cboAddress.Text = "Add New" Then
             MsgBox("Invalid Address selected!", MsgBoxStyle.Information, "Transportation")
             Exit Sub
         End If

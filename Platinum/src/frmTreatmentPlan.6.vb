@@ -100,7 +100,8 @@ Partial Public Class frmTreatmentPlan
                 Dim m1 As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@a", PtID)
                 Dim m2 As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@b", NewPlanName)
                 Dim m4 As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@c", 1) 'Inserting a dummy data.
-                Dim m5 As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@d", NewPlanName)
+                ' Date holds the picked plan's id, the block that the load and the replace look up.
+                Dim m5 As SqlClient.SqlParameter = cmd.Parameters.AddWithValue("@d", If(cboPlanNames.SelectedItem Is Nothing, NewPlanName, CType(cboPlanNames.SelectedItem, Combo_Item).Item_Value))
                 cmd.Parameters.AddWithValue("@e", ToothNumb)
                 cmd.Parameters.AddWithValue("@f", Sequence)
                 cmd.Parameters.AddWithValue("@g", TP)

@@ -44,9 +44,8 @@ Partial Public Class frmUsers
 
         Dim Response As Object
         Dim val_UserID As Long
-        ' This needs a selected item in cbo_UserGroup, or .Value is read from Nothing. Load gives
-        ' it one by selecting index 0.
-        val_UserID = CLng(CType(cbo_UserGroup.SelectedItem, Combo_Item).Item_Value)
+        ' Load selects index 0 of cbo_UserGroup; a load that failed before that leaves none.
+        If cbo_UserGroup.SelectedItem IsNot Nothing Then val_UserID = CLng(CType(cbo_UserGroup.SelectedItem, Combo_Item).Item_Value)
 
         ' When UserDirty1 is set, the form closes without asking to save. The flag is cleared
         ' before the data objects are disposed.

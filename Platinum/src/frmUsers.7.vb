@@ -132,9 +132,8 @@ Partial Public Class frmUsers
             userfield1 = "" & dr(FIELDS.USERFIELD1)
             userfield2 = "" & dr(FIELDS.USERFIELD2)
             userfield3 = "" & dr(FIELDS.USERFIELD3)
-            ' A null in this column throws here. The Catch below then reports the error and the
-            ' function returns False, because no comparison has run yet.
-            ShowEnrollmentInvite = CBool(dr(FIELDS.ShowEnrollmentInvite))
+            ' A null in this column is read as unticked.
+            If Not IsDBNull(dr(FIELDS.ShowEnrollmentInvite)) Then ShowEnrollmentInvite = CBool(dr(FIELDS.ShowEnrollmentInvite))
             ipadNo = "" & dr(FIELDS.IpadNo)
             termination = "" & dr(FIELDS.TERMINATION)
 

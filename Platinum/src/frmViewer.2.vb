@@ -76,6 +76,9 @@ Partial Public Class frmViewer
         ' The tree is cleared before the query, so a failed load leaves it empty rather than
         ' showing the previous patient.
         Me.treeImage.ClearNodes()
+        ' Node appends are batched until EndUnboundLoad, so the tree is not redrawn once per
+        ' row; the load is ended however the read ends.
+        Me.treeImage.BeginUnboundLoad()
         Try
             Dim sql As String = "sp_get_tree_parent_nodes_categories"
             Dim cmd As New SqlCommand(sql, gConnection)
@@ -101,9 +104,6 @@ Partial Public Class frmViewer
             Dim grandParentIdFromSQL As Integer
             Dim ccc As Integer = 0
             Dim index2 As Integer = 0
-            ' Node appends are batched until EndUnboundLoad, so the tree is not redrawn once per
-            ' row.
-            Me.treeImage.BeginUnboundLoad()
 
             While dr.Read
                 With Me.treeImage
@@ -162,7 +162,6 @@ Partial Public Class frmViewer
             End While
 
 
-            Me.treeImage.EndUnboundLoad()
             dr.Close()
             gConnection.Close()
 
@@ -170,6 +169,8 @@ Partial Public Class frmViewer
         Catch ex As Exception
             gConnection.Close()
             CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
+        Finally
+            Me.treeImage.EndUnboundLoad()
         End Try
 
     End Sub

@@ -349,6 +349,7 @@ Partial Public Class frmViewer
 
         Catch ex As Exception
             'problem in saving the file
+            CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
         End Try
     End Sub
 

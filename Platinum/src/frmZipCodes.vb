@@ -312,6 +312,12 @@ Public Class frmZipCodes
         If MsgBox("Are you sure you wish to delete the city " & strCityText & " from the zip code " & strZipText & "?", MsgBoxStyle.YesNo, "Confirm") = vbNo Then Exit Sub
         Try
             Me.Cursor = Cursors.WaitCursor
+            Dim sDeleteCmd As New SqlClient.SqlCommand("DELETE FROM CityStateZip WHERE ZipCode=@Zip AND City=@City", gConnection)
+            sDeleteCmd.Parameters.AddWithValue("@Zip", strZipText)
+            sDeleteCmd.Parameters.AddWithValue("@City", strCityText)
+            If gConnection.State = ConnectionState.Closed Then sDeleteCmd.Connection.Open()
+            sDeleteCmd.ExecuteNonQuery()
+            sDeleteCmd.Dispose()
             Dim strCmd As String = "SELECT ZipCode FROM ClientList WHERE ZipCode='" & strZipText & "' AND City=@City"
             Dim sSQLCmd As SqlClient.SqlCommand
             sSQLCmd = New SqlClient.SqlCommand(strCmd, gConnection)

@@ -56,7 +56,9 @@ Public Class ClinicalListTests
             Assert.Equal(sheet, plan.cboPlanNames.Text)
             Assert.Contains(sheet, Listed(plan.cboPlanNames))
             Answered(Sub() plan.Close(), "No")
-            Assert.Equal(sheet & "|14|2|Dr Kim|Review in May", Sql("SELECT Record + '|' + ToothNumb + '|' + CAST(Sequence AS nvarchar(10)) + '|' + TxProviders + '|' + Notes_ FROM Notes WHERE Pman_table = @p0", ids(k)))
+            ' Date holds the plan's id: the block its rows are read and replaced under.
+            Dim block = Sql("SELECT CAST(TreatmentPlanNameID AS nvarchar(10)) FROM TreatmentPlanName WHERE ColumnName = @p0", sheet)
+            Assert.Equal(sheet & "|" & block & "|14|2|Dr Kim|Review in May", Sql("SELECT Record + '|' + [Date] + '|' + ToothNumb + '|' + CAST(Sequence AS nvarchar(10)) + '|' + TxProviders + '|' + Notes_ FROM Notes WHERE Pman_table = @p0", ids(k)))
         Next
     End Sub
 

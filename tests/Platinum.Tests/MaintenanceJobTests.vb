@@ -16,6 +16,9 @@ Public Class MaintenanceJobTests
         Assert.Empty(Answered(Sub() f.cboCity.Focus()))
         Assert.Equal({"ADDISON", "DALLAS"}, f.cboCity.Items.Cast(Of String)())
         Assert.Equal("TX", f.txtState.Text)
+        f.cboCity.SelectedIndex = 1 ' one city deleted from the zip
+        Assert.Equal("Confirm", Answered(Sub() f.btnDeleteCity.PerformClick(), "Yes").First())
+        Assert.Equal({"ADDISON"}, f.cboCity.Items.Cast(Of String)())
         Assert.Equal("Confirm", Answered(Sub() f.btnDeleteZipCode.PerformClick(), "Yes").First())
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM CityStateZip")))
         Assert.Empty(f.cboCity.Items)

@@ -18,7 +18,8 @@ Public Class NotesJobTests
         Answered(Sub() f.Show())
         ' The patient list's look-up is hidden: the two patients are put in as it would.
         f.cboPatients.Items.AddRange({New Combo_Item(7, "Rowe, Ann"), New Combo_Item(8, "Lee, Bo")})
-        Answered(Sub() f.cboPatients.SelectedIndex = 0)
+        ' No note yet: a new one with the patient's header, whose name is read through hidden SQL (its error box alone).
+        Assert.Equal({"Platinum Error"}, Answered(Sub() f.cboPatients.SelectedIndex = 0))
         f.RichEditControl1.Text = "Allergic to penicillin"
         Assert.Contains("Note Saved.", Answered(Sub() f.btnSave.PerformClick()))
         Assert.True(File.Exists(folder & "7/7PatientNote.rtf"))

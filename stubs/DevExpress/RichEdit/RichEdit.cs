@@ -183,6 +183,7 @@ namespace DevExpress.XtraRichEdit.API.Native
     public class Section
     {
         readonly Dictionary<HeaderFooterType, HeaderSubDocument> headers = new Dictionary<HeaderFooterType, HeaderSubDocument>();
+        readonly HashSet<SubDocument> updating = new HashSet<SubDocument>();
         readonly RichEditControl control;
         internal Section(RichEditControl control) { this.control = control; }
         public bool DifferentFirstPage { get; set; }
@@ -192,9 +193,15 @@ namespace DevExpress.XtraRichEdit.API.Native
         public SubDocument BeginUpdateHeader(HeaderFooterType type)
         {
             if (!headers.TryGetValue(type, out var h)) headers[type] = h = new HeaderSubDocument();
+            updating.Add(h);
             return h;
         }
-        public void EndUpdateHeader(SubDocument header) => control.ShowHeader();
+        // Each BeginUpdateHeader takes one EndUpdateHeader; a header not being updated is refused.
+        public void EndUpdateHeader(SubDocument header)
+        {
+            if (!updating.Remove(header)) throw new InvalidOperationException("The header is not being updated.");
+            control.ShowHeader();
+        }
     }
 
     public class SectionCollection : Collection<Section> { }
