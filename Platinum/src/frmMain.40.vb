@@ -188,11 +188,6 @@ Partial Public Class frmMain
                         ' again.
                         oSubDoc.EndUpdateCharacters(oProperty)
                         oSecond.EndUpdateHeader(oSubDoc)
-
-                        Dim doc As Document
-                        doc = frmNotesBasic.RichEditControl1.Document
-                        oSecond = doc.Sections(0)
-
                     End With
                 Else
                     With frmNotesBasic
