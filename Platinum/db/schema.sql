@@ -764,10 +764,9 @@ CREATE TABLE sSchools (
     AreaCode nvarchar(10) NULL, TimeZone nvarchar(10) NULL, Country nvarchar(50) NULL, City nvarchar(50) NULL
 )
 GO
-CREATE TABLE ClientList (
-    ClientID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    ZipCode nvarchar(20) NULL, City nvarchar(50) NULL
-)
+-- The clients under their other name (frmZipCodes): the patients whose address uses a zip and city.
+CREATE VIEW ClientList AS
+SELECT PatientID AS ClientID, ZipCode, City FROM Patient
 GO
 CREATE PROCEDURE procGetCityStateByZipCode @ZipCode nvarchar(20) AS
 SELECT * FROM CityStateZip WHERE ZipCode = @ZipCode;

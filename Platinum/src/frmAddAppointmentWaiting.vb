@@ -294,9 +294,12 @@ Public Class frmAddAppointmentWaiting
                 gConnection.Close()
                 acmdInsert1.Dispose()
             Catch Ex As Exception
-                ' A failed insert is only logged. The refresh, the success message and the
-                ' waiting-list prompt still follow.
+                ' A failed insert is shown and the form stays open with the entry on the waiting
+                ' list.
+                gConnection.Close()
+                frmMBox.Close()
                 Call CreateErrorEMailMessage(Me, "btnUpdate_Click", Ex.Message, True, "")
+                Exit Sub
             End Try
 
             'force refresh

@@ -21,12 +21,12 @@ Public Class frmEmailCampaign
         If Not basic_Validate.sub_Text_Box(txtMessage, "Email Message") Then Exit Sub
         If Not basic_Validate.sub_Text_Box(txtSignature, "Email Signature") Then Exit Sub
 
-        ' Both branches catch and report their own errors without telling this method, so the form
-        ' closes below whether or not the save succeeded.
+        ' Both branches catch and report their own errors and return False, and the form then stays
+        ' open with what was typed.
         If txtName.Visible Then
-            UpdateCampaign()
+            If Not UpdateCampaign() Then Exit Sub
         Else
-            EditCampaign()
+            If Not EditCampaign() Then Exit Sub
         End If
 
         CloseForm("Save")
@@ -172,7 +172,7 @@ Public Class frmEmailCampaign
 
 #Region "trying approach below"
 
-    Private Sub UpdateCampaign()
+    Private Function UpdateCampaign() As Boolean
 
         Try
             Dim CampaignName As String = Trim(txtName.Text)
@@ -214,6 +214,7 @@ Public Class frmEmailCampaign
                 Next
 
             End If
+            UpdateCampaign = True
 
         Catch ex As Exception
             gConnection.Close()
@@ -221,7 +222,7 @@ Public Class frmEmailCampaign
 
         End Try
 
-    End Sub
+    End Function
 
     Private Sub UpdateLinks(ByVal iCampaignID As Integer, ByVal strDescription As String, ByVal strLink As String)
         'Lets Keep it Safe
@@ -267,7 +268,7 @@ Public Class frmEmailCampaign
 
 #End Region
 
-    Private Sub EditCampaign()
+    Private Function EditCampaign() As Boolean
 
         Dim iID As Long = CType(cboName.SelectedItem, Combo_Item).Item_Value
 
@@ -317,12 +318,13 @@ Public Class frmEmailCampaign
                     UpdateLinks(CInt(iID), strDescription, strLink)
                 Next
             End If
+            EditCampaign = True
 
         Catch ex As Exception
             gConnection.Close()
             CreateErrorEMailMessage(Me, "EditCampaign", ex.Message, True, "")
         End Try
-    End Sub
+    End Function
 
     Private Sub btnAddLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddLink.Click
         'happens when form addLink.vb closes

@@ -39,7 +39,7 @@ Partial Public Class frmMain
             plcHldrOutstandingBilling.Panel2Collapsed = True
             Try
                 Dim ciStartWith As Integer
-                ciStartWith = ddlPatientsNotes.FindString(x) + 1
+                ciStartWith = ddlPatientsNotes.FindStringExact(x) + 1
                 ddlPatients.SelectedIndex = ciStartWith
             Catch ex As Exception
                 ddlPatients.SelectedIndex = 0
@@ -141,9 +141,9 @@ Partial Public Class frmMain
                 ' is reset at the end of this handler.
                 bIsClickEvent = True
                 Try
-                    ' If FindString returns -1 for no match, adding 1 gives index 0, the first
+                    ' If FindStringExact returns -1 for no match, adding 1 gives index 0, the first
                     ' entry.
-                    iAssignedComboIndex = frmNotesBasic.cboOrders.FindString(i) + 1
+                    iAssignedComboIndex = frmNotesBasic.cboOrders.FindStringExact(i) + 1
                     frmNotesBasic.cboPatients.SelectedIndex = iAssignedComboIndex
                 Catch ex As Exception
                     frmNotesBasic.cboPatients.SelectedIndex = 0
@@ -234,7 +234,7 @@ Partial Public Class frmMain
 
         iPatientId = oAppointment.PatientId
         Try
-            iAssignedComboIndex = frmNotesLegacy1.cboPatientIndex.FindString(i)
+            iAssignedComboIndex = frmNotesLegacy1.cboPatientIndex.FindStringExact(i)
             frmNotesLegacy1.cboPatient.SelectedIndex = iAssignedComboIndex
         Catch ex As Exception
             frmNotesLegacy1.cboPatient.SelectedIndex = 0

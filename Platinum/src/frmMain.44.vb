@@ -46,6 +46,7 @@ Partial Public Class frmMain
         ' Column 0 of the focused row is the prescription ID and column 1 is the text shown in the
         ' confirmation.
         Dim row As DataRow = grdPatientPrescriptions.GetDataRow(grdPatientPrescriptions.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         strText = row(1)
         intPrescriptionID = row(0)
         If MsgBox("Delete prescription - " + strText + "?", MsgBoxStyle.YesNo, strApplication) = MsgBoxResult.No Then Exit Sub
@@ -75,6 +76,7 @@ Partial Public Class frmMain
         ' Column 0 of the focused row is the procedure ID and column 1 is the text shown in the
         ' confirmation.
         Dim row As DataRow = grdPatientProcedures.GetDataRow(grdPatientProcedures.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
         strText = row(1)
         intProcedureID = row(0)
         If MsgBox("Delete procedure - " + strText + "?", MsgBoxStyle.YesNo, strApplication) = MsgBoxResult.No Then Exit Sub
@@ -143,9 +145,9 @@ Partial Public Class frmMain
         FormAlreadyOpen(frmAddWaitingList, True)
         frmAddWaitingList.Show()
         Try
-            ' FindString returns the first item that starts with the ID text, or -1 when none
-            ' does. An index of -1 clears the selection.
-            intLoc = frmAddWaitingList.cbopatientIndex.FindString(intPatientID)
+            ' FindStringExact returns the first item that is the ID text, or -1 when none
+            ' is. An index of -1 clears the selection.
+            intLoc = frmAddWaitingList.cbopatientIndex.FindStringExact(intPatientID)
             ' The index found in cbopatientIndex is applied to cboPatient, so both lists must
             ' be in the same order.
             frmAddWaitingList.cboPatient.SelectedIndex = intLoc
@@ -202,7 +204,7 @@ Partial Public Class frmMain
         frmScanDocs.Show()
 
         Try
-            intLoc = frmScanDocs.cmbsearchName.FindString(intPatientID)
+            intLoc = frmScanDocs.cmbsearchName.FindStringExact(intPatientID)
             frmScanDocs.cmb_Physicians.SelectedIndex = intLoc
         Catch
             frmScanDocs.cmb_Physicians.SelectedIndex = 0

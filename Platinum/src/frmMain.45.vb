@@ -59,7 +59,7 @@ Partial Public Class frmMain
         'Now let's find that patient in the Combo Box
 
         Try
-            ii = frmViewer.ImagePatientLabel.FindString(l)
+            ii = frmViewer.ImagePatientLabel.FindStringExact(l)
             frmViewer.cboPatient.SelectedIndex = ii
         Catch
 

@@ -57,10 +57,10 @@ Partial Public Class frmMain
             objAppointment.GetAppointmentByUniqueID(intCurrentAppointmentUniqueID)
             intRecipientID = objAppointment.PatientId
             Try
-                ' FindString returns -1 when no entry matches, so the +1 turns a miss into index
+                ' FindStringExact returns -1 when no entry matches, so the +1 turns a miss into index
                 ' 0. A hit at index 4 in cboPatientIndex selects index 5 in cboPatient, so
                 ' cboPatient holds one more leading entry than the ID list.
-                intMatchIndex = frmPatientEmailReminders.cboPatientIndex.FindString(intRecipientID) + 1
+                intMatchIndex = frmPatientEmailReminders.cboPatientIndex.FindStringExact(intRecipientID) + 1
                 frmPatientEmailReminders.cboPatient.SelectedIndex = intMatchIndex
             Catch
                 frmPatientEmailReminders.cboPatient.SelectedIndex = 0
@@ -134,7 +134,7 @@ Partial Public Class frmMain
             Dim SqlComm As New SqlClient.SqlCommand(strQueryString, gConnection)
             SqlComm.CommandType = CommandType.StoredProcedure
             SqlComm.Parameters.AddWithValue("patid", intPatID)
-            Dim note As DateTime
+            Dim note As Object
             Dim ID As Integer
             Dim Date1 As String
             Dim Time As String
@@ -145,13 +145,14 @@ Partial Public Class frmMain
             Dim reader As SqlClient.SqlDataReader = SqlComm.ExecuteReader()
             While reader.Read()
                 ' Rows whose first column is null are skipped, so the IIf fallback for column 0 is
-                ' never taken.
+                ' never taken. A null date shows as an empty cell; If reads a text column only when
+                ' it is not null.
                 If Not reader.IsDBNull(0) Then
                     ID = IIf(reader.IsDBNull(0), "", reader.GetValue(0))
                     note = IIf(reader.IsDBNull(1), "", reader.GetValue(1))
-                    Date1 = IIf(reader.IsDBNull(2), "", reader.GetString(2))
-                    Time = IIf(reader.IsDBNull(3), "", reader.GetString(3))
-                    Value = IIf(reader.IsDBNull(4), "", reader.GetString(4))
+                    Date1 = If(reader.IsDBNull(2), "", reader.GetString(2))
+                    Time = If(reader.IsDBNull(3), "", reader.GetString(3))
+                    Value = If(reader.IsDBNull(4), "", reader.GetString(4))
                     ' The cell order ID, date, date text, time and value must match the dgvVitals
                     ' columns. The vitals popup text after a delete reads cells 1 to 4 by these
                     ' positions.

@@ -203,10 +203,10 @@ Partial Public Class frmMain
 
             'move patient to frmNotesBasic
             Try
-                ' FindString returns -1 when the ID is absent, so the +1 turns a miss into index
+                ' FindStringExact returns -1 when the ID is absent, so the +1 turns a miss into index
                 ' 0. A hit is shifted by one because the name combo's index is one ahead of the ID
                 ' combo's, e.g. an ID found at 3 selects name 4.
-                intNoteDetail = frmNotesBasic.cboOrders.FindString(CStr(intPatient)) + 1
+                intNoteDetail = frmNotesBasic.cboOrders.FindStringExact(CStr(intPatient)) + 1
                 frmNotesBasic.cboPatients.SelectedIndex = intNoteDetail
             Catch
                 frmNotesBasic.cboPatients.SelectedIndex = 0
@@ -302,7 +302,7 @@ Partial Public Class frmMain
 
             ' Unlike the basic notes form, no offset is added here, so a miss (-1) clears the
             ' selection. An out-of-range index throws and falls back to item 0.
-            intPos = frmNotesLegacy1.cboPatientIndex.FindString(CStr(intPatient))
+            intPos = frmNotesLegacy1.cboPatientIndex.FindStringExact(CStr(intPatient))
             frmNotesLegacy1.cboPatient.SelectedIndex = intPos
         Catch
             frmNotesLegacy1.cboPatient.SelectedIndex = 0

@@ -119,7 +119,7 @@ Partial Public Class frmMain
 
     Private Sub btnScanDocs1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScan.Click
 
-        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
+        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Or Me.cAssessor.SelectedItem Is Nothing Then
             Exit Sub
         End If
 
@@ -135,9 +135,9 @@ Partial Public Class frmMain
         Call frmScanDocs.Show()
 
         Try
-            ' The id is matched as text by prefix, so id 1 also matches an item starting with
-            ' "12". If setting the index throws, the first item is chosen instead.
-            i = frmScanDocs.cmbsearchName.FindString(CStr(id))
+            ' The id is matched as the whole item text, so id 1 does not match "12". If setting
+            ' the index throws, the first item is chosen instead.
+            i = frmScanDocs.cmbsearchName.FindStringExact(CStr(id))
             frmScanDocs.cmb_Physicians.SelectedIndex = i
         Catch
             frmScanDocs.cmb_Physicians.SelectedIndex = 0
@@ -153,7 +153,7 @@ Partial Public Class frmMain
         ' is chosen.
         If Not EmailValid() Then Exit Sub
 
-        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Then
+        If Me.cAssessor.Text = "" Or Me.cAssessor.Text = GetSQL(60093) Or Me.cAssessor.SelectedItem Is Nothing Then
             Exit Sub
         End If
 
@@ -166,7 +166,7 @@ Partial Public Class frmMain
         Dim i As Integer
 
         Try
-            i = frmViewer.ImagePatientLabel.FindString(CStr(id))
+            i = frmViewer.ImagePatientLabel.FindStringExact(CStr(id))
             frmViewer.cboPatient.SelectedIndex = i
         Catch
             frmViewer.cboPatient.SelectedIndex = 0
@@ -180,7 +180,7 @@ Partial Public Class frmMain
 
     Private Sub btnReports1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPatientReports.Click, ReportsToolStripMenuItem.Click
 
-        If Me.cboPatients.Text = "" Or Me.cboPatients.Text = GetSQL(60093) Then
+        If Me.cboPatients.Text = "" Or Me.cboPatients.Text = GetSQL(60093) Or Me.cboPatients.SelectedItem Is Nothing Then
             Exit Sub
         End If
 

@@ -201,8 +201,8 @@ Partial Public Class frmOptions
     End Sub
 
     ''' <summary>
-    ''' On Error Resume Next skips any failing read or row and keeps looping, and intCount still
-    ''' counts that row. AppUpdate.mdb is opened by a relative path.
+    ''' On Error Resume Next skips any failing read or row and keeps looping; intCount counts only the
+    ''' rows read and inserted. AppUpdate.mdb is opened by a relative path.
     ''' </summary>
     Private Sub updateteeth()
         On Error Resume Next
@@ -238,13 +238,13 @@ Partial Public Class frmOptions
 
             ' Columns are read by position: 0 teeth, 1 set, 2 code, 3 date. Concatenating with ""
             ' turns DBNull into an empty string.
+            Err.Clear()
             strTeeth = "" & dtDDNList.Rows(count).Item(0)
             strSet = "" & dtDDNList.Rows(count).Item(1)
             strCode = "" & dtDDNList.Rows(count).Item(2)
             strDate = "" & dtDDNList.Rows(count).Item(3)
 
-            InsertPreTx(strTeeth, strSet, strCode, strDate)
-            intCount += 1
+            If Err.Number = 0 AndAlso InsertPreTx(strTeeth, strSet, strCode, strDate) Then intCount += 1
             Me.lblProgress.Text = intCount & " records processed."
             ' The loop runs on the UI thread, so Refresh is needed to repaint the progress count.
             Me.Refresh()
@@ -262,9 +262,9 @@ Partial Public Class frmOptions
 
     ''' <summary>
     ''' Opens gConnection only if it is closed and leaves it open. updateteeth closes it after the last
-    ''' row.
+    ''' row. Returns False when a step of the insert failed.
     ''' </summary>
-    Private Sub InsertPreTx(ByVal tooth As String, ByVal [set] As String, ByVal code As String, ByVal pdate As String)
+    Private Function InsertPreTx(ByVal tooth As String, ByVal [set] As String, ByVal code As String, ByVal pdate As String) As Boolean
         On Error Resume Next
         'insert the data to data teeth
         Dim strSQL As String = "INSERT INTO Teeth ([Teeth], [Set], [Codes], [Date]) VALUES(@Teeth, @Set, @Codes,@Date);"
@@ -285,8 +285,9 @@ Partial Public Class frmOptions
         End If
 
         command.ExecuteNonQuery()
+        InsertPreTx = (Err.Number = 0)
 
-    End Sub
+    End Function
 
 #End Region
 

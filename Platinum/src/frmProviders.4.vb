@@ -140,13 +140,13 @@ Partial Public Class frmProviders
 
             daProvider.SelectCommand.CommandType = CommandType.StoredProcedure
             Dim getVal As SqlParameter = daProvider.SelectCommand.Parameters.AddWithValue("@ProvID", intProvID)
+            daProvider.Fill(dsProvider, "ProviderInfo")
 
         Catch ex As Exception
             gConnection.Close()
             Call CreateErrorEMailMessage(Me, ex.StackTrace, ex.Message, True, "")
             Exit Sub
         End Try
-        daProvider.Fill(dsProvider, "ProviderInfo")
         daProvider.Dispose()
         gConnection.Close()
 

@@ -371,10 +371,10 @@ Public Class frmWaitingList
             End If
 
             Try
-                ' FindString matches a prefix without regard to case, so "12" can find "123". It
+                ' FindStringExact matches the whole id text, so "12" does not find "123". It
                 ' returns -1 when nothing matches. The index is applied to cmbPatient, so both
                 ' combos must list patients in the same order.
-                Dim index As Integer = frmAddWaitingList.cbopatientIndex.FindString(CStr(s))
+                Dim index As Integer = frmAddWaitingList.cbopatientIndex.FindStringExact(CStr(s))
                 frmAddWaitingList.cboPatient.SelectedIndex = index
             Catch
                 'Enter try catch since cbo has not been populated with current pt name.

@@ -53,10 +53,12 @@ Public Class frmZipCodes
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim strCmd As String = "Insert into CityStateZip (ZipCode, State) VALUES (@0, @State)"
+            ' The row gets its city here, so the update below finds it by that city.
+            Dim strCmd As String = "Insert into CityStateZip (ZipCode, State, City) VALUES (@0, @State, @City)"
             sSQLCmd = New SqlClient.SqlCommand(strCmd, gConnection)
             sSQLCmd.Parameters.AddWithValue("@0", strZipText)
             sSQLCmd.Parameters.AddWithValue("@State", strStateText)
+            sSQLCmd.Parameters.AddWithValue("@City", UCase(strCityText))
 
             ' A connection that is already open is reused rather than opened a second time.
             If gConnection.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
@@ -136,7 +138,9 @@ Public Class frmZipCodes
 
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim strCmd As String = "Update CityStateZip Set " & _
+            ' The new city's row is inserted first, as for a new zip, and the update then fills it in.
+            Dim strCmd As String = "Insert into CityStateZip (ZipCode, State, City) VALUES (@Zip, @State, @City); " & _
+             "Update CityStateZip Set " & _
              "City=@City, " & _
              "State=@State, " & _
              "ZipCode=@Zip, " & _
@@ -258,6 +262,20 @@ Public Class frmZipCodes
         If MsgBox("Are you sure you wish to delete the zip code " & strZipText & "?", MsgBoxStyle.YesNo, "Confirm") = vbNo Then Exit Sub
         Try
             Me.Cursor = Cursors.WaitCursor
+            ' A zip that clients still use is kept.
+            Dim strCmd2 As String = "SELECT ZipCode FROM ClientList WHERE ZipCode='" & strZipText & "'"
+            Dim sSQLCmd2 As SqlClient.SqlCommand
+            sSQLCmd2 = New SqlClient.SqlCommand(strCmd2, gConnection)
+            If gConnection.State = ConnectionState.Closed Then sSQLCmd2.Connection.Open()
+            Dim testZip As Object = sSQLCmd2.ExecuteScalar()
+            sSQLCmd2.Dispose()
+            If testZip IsNot Nothing Then
+                Me.Cursor = Cursors.Default
+                gConnection.Close()
+                MsgBox("Zip Code " & strZipText & " is in use and cannot be deleted", MsgBoxStyle.Information, "Error")
+                Exit Sub
+            End If
+            '------------------------------------
             ' This removes every row for the zip, which means all of its cities.
             Dim strCmd As String = "DELETE FROM CityStateZip WHERE ZipCode='" & strZipText & "'"
             Dim sSQLCmd As SqlClient.SqlCommand
@@ -265,13 +283,6 @@ Public Class frmZipCodes
             If gConnection.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
             sSQLCmd.ExecuteScalar()
             sSQLCmd.Dispose()
-            '------------------------------------
-            Dim strCmd2 As String = "SELECT ZipCode FROM ClientList WHERE ZipCode='" & strZipText & "'"
-            Dim sSQLCmd2 As SqlClient.SqlCommand
-            sSQLCmd2 = New SqlClient.SqlCommand(strCmd2, gConnection)
-            If gConnection.State = ConnectionState.Closed Then sSQLCmd2.Connection.Open()
-            Dim testZip As Object = sSQLCmd2.ExecuteScalar()
-            sSQLCmd2.Dispose()
             gConnection.Close()
         Catch ex As Exception
             Me.Cursor = Cursors.Default
@@ -312,12 +323,7 @@ Public Class frmZipCodes
         If MsgBox("Are you sure you wish to delete the city " & strCityText & " from the zip code " & strZipText & "?", MsgBoxStyle.YesNo, "Confirm") = vbNo Then Exit Sub
         Try
             Me.Cursor = Cursors.WaitCursor
-            Dim sDeleteCmd As New SqlClient.SqlCommand("DELETE FROM CityStateZip WHERE ZipCode=@Zip AND City=@City", gConnection)
-            sDeleteCmd.Parameters.AddWithValue("@Zip", strZipText)
-            sDeleteCmd.Parameters.AddWithValue("@City", strCityText)
-            If gConnection.State = ConnectionState.Closed Then sDeleteCmd.Connection.Open()
-            sDeleteCmd.ExecuteNonQuery()
-            sDeleteCmd.Dispose()
+            ' A city that clients of the zip still use is kept.
             Dim strCmd As String = "SELECT ZipCode FROM ClientList WHERE ZipCode='" & strZipText & "' AND City=@City"
             Dim sSQLCmd As SqlClient.SqlCommand
             sSQLCmd = New SqlClient.SqlCommand(strCmd, gConnection)
@@ -325,6 +331,18 @@ Public Class frmZipCodes
             If gConnection.State = ConnectionState.Closed Then sSQLCmd.Connection.Open()
             Dim testCity As Object = sSQLCmd.ExecuteScalar()
             sSQLCmd.Dispose()
+            If testCity IsNot Nothing Then
+                Me.Cursor = Cursors.Default
+                gConnection.Close()
+                MsgBox("The city " & strCityText & " is in use and cannot be deleted", MsgBoxStyle.Information, "Error")
+                Exit Sub
+            End If
+            Dim sDeleteCmd As New SqlClient.SqlCommand("DELETE FROM CityStateZip WHERE ZipCode=@Zip AND City=@City", gConnection)
+            sDeleteCmd.Parameters.AddWithValue("@Zip", strZipText)
+            sDeleteCmd.Parameters.AddWithValue("@City", strCityText)
+            If gConnection.State = ConnectionState.Closed Then sDeleteCmd.Connection.Open()
+            sDeleteCmd.ExecuteNonQuery()
+            sDeleteCmd.Dispose()
             gConnection.Close()
         Catch ex As Exception
             Me.Cursor = Cursors.Default

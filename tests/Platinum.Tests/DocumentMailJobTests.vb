@@ -106,6 +106,7 @@ Public Class DocumentMailJobTests
     <Fact>
     Public Sub RemindersListIsFixedToThePatientOnlyFromTheCalendar()
         Dim pid = CInt(Sql("INSERT INTO Patient (FirstName, LastName, Email, HomePhone) VALUES ('Cy', 'Hart', 'cy@example.com', '5551234567'); SELECT SCOPE_IDENTITY()"))
+        Sql("SET IDENTITY_INSERT Patient ON; INSERT INTO Patient (PatientID, FirstName, LastName, Email) VALUES (@p0, 'Al', 'Abe', 'al@example.com')", pid * 10) ' listed first, its id starting with Hart's
         Dim main = MainWithPatient()
         Answered(Sub() main.mnuEmailRemindersReport.PerformClick())
         Dim f = Global.Platinum.My.MyProject.Forms.frmPatientEmailReminders

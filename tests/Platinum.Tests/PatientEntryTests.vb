@@ -39,6 +39,7 @@ Public Class PatientEntryTests
         Answered(Sub() main.Show())
         main.tabPatientInformation.SelectedTab = main.tabPrescriptions ' its list shows the patient's prescription
         Answered(Sub() main.btnDeletePrescription.PerformClick(), "Yes")
+        Assert.Empty(Answered(Sub() main.btnDeletePrescription.PerformClick())) ' its list is empty now
         main.Hide()
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Prescriptions WHERE PatientID = @p0", id)))
     End Sub
@@ -63,5 +64,6 @@ Public Class PatientEntryTests
         Assert.Equal(1, main.DsProcedures.usp_GetPatientActivity.Rows.Count)
         Answered(Sub() main.mnuDeleteProcedure.PerformClick(), "Yes")
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Procedures WHERE PatientID = @p0", id)))
+        Assert.Empty(Answered(Sub() main.mnuDeleteProcedure.PerformClick())) ' its list is empty now
     End Sub
 End Class

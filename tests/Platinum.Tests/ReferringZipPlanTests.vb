@@ -63,7 +63,7 @@ Public Class ReferringZipPlanTests
     End Sub
 
     <Fact>
-    Public Sub ReferringProvidersTypedZipsKeepTheirCityAndAZipOfToolsZipCodesGivesItsState()
+    Public Sub ReferringProvidersTypedZipsKeepTheirCityAndAZipOfToolsZipCodesGivesItsCityAndState()
         Dim main = MainWithPatient()
         Answered(Sub() main.bbZipCodes.PerformClick())
         Dim z = Global.Platinum.My.MyProject.Forms.frmZipCodes
@@ -87,7 +87,7 @@ Public Class ReferringZipPlanTests
             shown.Add(f.cboZipCode.Text & "/" & f.txtCity.Text & "/" & f.txtState.Text)
             Answered(Sub() f.Close(), "No")
         Next
-        Assert.Equal({"60601/Skokie/IL", "99501/Nome/"}, shown)
+        Assert.Equal({"60601/CHICAGO/IL", "99501/Nome/"}, shown)
     End Sub
 
     <Fact>

@@ -29,6 +29,8 @@ Public Class ToolsTests
         Answered(Sub() f.btnDeleteLink.PerformClick(), "Yes")
         Assert.Equal("Map", f.gridLinks.Rows(0).Cells(0).Value)
         Assert.Equal("Map", Sql("SELECT group_concat(sLinkDescription) FROM tblEmailCampaignLinks WHERE lCampaignID = @p0", id))
+        Assert.NotEmpty(Answered(Sub() f.btnUpdate.PerformClick())) ' the server refuses the given NOW()
+        Assert.True(f.Visible) ' and what was typed stays
         f.Close()
     End Sub
 

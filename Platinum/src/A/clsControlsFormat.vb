@@ -601,10 +601,10 @@ Module clsControlsFormat
     End Function
 
     Public Function FormatPhone(ByVal value As String) As Object
-        If IsNumeric(value) Then
+        If IsNumeric(value) AndAlso value.Length >= 10 Then
             ' Numeric input is split into groups of 3, 3 and 4 characters joined by the separator,
             ' so "5551234567" gives "555", "123" and "4567". Characters after the tenth are
-            ' dropped. Numeric input shorter than ten characters throws.
+            ' dropped. Shorter input gives DBNull, as text that is not a number does.
             Return value.Substring(0, 3) + StringTable.GetString(857) + value.Substring(3, 3) + StringTable.GetString(857) + value.Substring(6, 4)
         Else
             Return DBNull.Value
